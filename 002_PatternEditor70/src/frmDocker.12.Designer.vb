@@ -1,0 +1,61 @@
+Partial Class frmDocker
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents fraFI As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl22 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cboFIColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraPR As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl32 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents cboColorEdit As DevExpress.XtraEditors.ColorEdit
+    Public WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents chbtnWidth4 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnWidth3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnWidth2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnWidth1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnWidth0 As DevExpress.XtraEditors.CheckButton
+    Public WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents chkPRDefaults As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl35 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lstSymbolFiles As System.Windows.Forms.ListBox
+    Friend WithEvents cboSFStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboCHStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents fraSymSelect As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl42 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtSymSelect As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optScale2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optScale1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl46 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optYPScale2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYPScale1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboGRColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl47 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents lblOF6 As System.Windows.Forms.Label
+    Friend WithEvents lblOF5 As System.Windows.Forms.Label
+    Friend WithEvents lblOF4 As System.Windows.Forms.Label
+    Friend WithEvents lblOF3 As System.Windows.Forms.Label
+    Friend WithEvents lblOF2 As System.Windows.Forms.Label
+    Friend WithEvents lblOF1 As System.Windows.Forms.Label
+    Friend WithEvents lblOF0 As System.Windows.Forms.Label
+    Friend WithEvents chkOF4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkOF0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents cmdRUApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSymSelect As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSymCreate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSKApply As DevExpress.XtraEditors.SimpleButton
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbNeckSplit As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPantHemMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents lblScreen As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnReset As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDone As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents lblSepHorz As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabHemline As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSlvLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label7 As Label
+    Friend WithEvents optSlvLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label8 As Label
+    Friend WithEvents optSlvLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSleeveThreeHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveShortHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveWristHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveWrist As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveThree As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowLen As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveShort As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl17 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label12 As Label
+    Friend WithEvents optSheathLength6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSheathLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSheathLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSheathBlouse As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSheathFloor As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optSheathLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSheathMaxi As DevExpress.XtraEditors.ComboBoxEdit
+End Class

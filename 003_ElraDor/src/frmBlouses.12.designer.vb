@@ -1,0 +1,57 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabStyle As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpHemSweep As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHemSweep2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpPleats As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkCbBoxPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkSFPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCfBoxPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabDarts As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpUBDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl50 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkBWaistPleats As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFWaistPleats As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl37 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl36 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBTorsoDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl96 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl95 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbBustPt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShldBustPt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl49 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl50 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl35 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl34 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbDartOverride As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl36 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl35 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+End Class

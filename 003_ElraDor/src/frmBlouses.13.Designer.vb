@@ -1,0 +1,55 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbBUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl46 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl47 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl48 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl17 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl16 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabSleeve As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpSlvSettings As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSleevePleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbow As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optPlacket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabCollar As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpCollarStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl31 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cmbCollar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optCollarLine1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCollarSpread As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCollarPoints As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optCollarLine3 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optMidriffStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl51 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl98 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkBeltBack As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBeltFront As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl55 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkBKickPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFKickPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl41 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl40 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHemShape7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl40 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl39 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGodetStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl38 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabSettings As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl47 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl46 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+End Class

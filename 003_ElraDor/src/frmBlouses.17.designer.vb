@@ -1,0 +1,55 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl57 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl58 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl59 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl60 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents picBack As System.Windows.Forms.PictureBox
+    Friend WithEvents picFront As System.Windows.Forms.PictureBox
+    Friend WithEvents picStylePicFront As System.Windows.Forms.PictureBox
+    Friend WithEvents picStylePicBack As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbStretch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpUFDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCollarBand As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl41 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl52 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optYokeStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFYoke As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl86 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbYokeGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl87 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollarBandWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkBYoke As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPeplum10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem10 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optTrainHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl28 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl71 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optTrainWaist3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl29 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl72 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optTrain2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl111 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbTrainLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optPanel0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanel2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanel1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl21 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl59 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl61 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl113 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl114 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl115 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl116 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl117 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl118 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl119 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl120 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket6 As DevExpress.XtraEditors.ComboBoxEdit
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl33 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkShoulderPlacket As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label3 As Label
+    Friend WithEvents cmbCollarBandHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optYokeSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl11 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl22 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl94 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl108 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl48 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl91 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl92 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl93 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents mnuGarments As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFitGarments As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBlouses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDresses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnJumpsuits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPants As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSkirts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAccessories As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbGuideSheet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCalc As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optHemSweep3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvPlacket As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl23 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPlacket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPlacket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvGodet As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl21 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveGodet3 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optSheathLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSheathMidi As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optSheathLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSheathKnee As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSheathMini As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPantLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbPantAnkleHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optPantLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbPantAnkle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optPantLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents cmbPantKneeHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantBermudaHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantShortsHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantCapriHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantCapri As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantKnee As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantBermuda As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantShorts As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl16 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label11 As Label
+    Friend WithEvents optSkirtLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSkirtFloor As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optSkirtLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSkirtMaxi As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optSkirtLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSkirtMidi As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSkirtKnee As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSkirtMini As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl17 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFacings As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents LabelControl51 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GroupControl24 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl53 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl55 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl61 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl62 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkZeroEase As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents grpUFDarts As DevExpress.XtraEditors.GroupControl
+	Friend WithEvents XtraScrollableControl25 As DevExpress.XtraEditors.XtraScrollableControl
+	Friend WithEvents optFDarts0 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optFDarts1 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents GroupControl19 As DevExpress.XtraEditors.GroupControl
+	Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+	Friend WithEvents optPantCut4 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optPantCut3 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optPantCut2 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optPantCut1 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents GroupControl25 As DevExpress.XtraEditors.GroupControl
+	Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+	Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents GroupControl26 As DevExpress.XtraEditors.GroupControl
+	Friend WithEvents XtraScrollableControl26 As DevExpress.XtraEditors.XtraScrollableControl
+	Friend WithEvents cmbBustPt As DevExpress.XtraEditors.ComboBoxEdit
+	Friend WithEvents cmbShldBustPt As DevExpress.XtraEditors.ComboBoxEdit
+	Friend WithEvents LabelControl49 As DevExpress.XtraEditors.LabelControl
+	Friend WithEvents LabelControl50 As DevExpress.XtraEditors.LabelControl
+	Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
+	Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+	Friend WithEvents GroupControl27 As DevExpress.XtraEditors.GroupControl
+	Friend WithEvents XtraScrollableControl27 As DevExpress.XtraEditors.XtraScrollableControl
+	Friend WithEvents optShellFDarts0 As DevExpress.XtraEditors.CheckEdit
+	Friend WithEvents optShellFDarts1 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,62 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabGeneral As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabDarts As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl37 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl36 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbShoulderDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl35 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl34 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbDartOverride As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl36 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl35 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBShoulderDartLen As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl46 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl47 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl48 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tabPants As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBDartPosition As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFDartPosition As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl49 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbBCrotchExt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFCrotchExt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHipShape As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSsDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbLowWaist As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCbDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl71 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl72 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl73 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl74 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl85 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl87 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl88 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl89 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSsMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl42 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl41 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbNeckPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl57 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl58 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl59 As DevExpress.XtraEditors.LabelControl
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents LabelControl60 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl44 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl43 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbCrotchEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl64 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl68 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl69 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl70 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbChestEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl45 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl44 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSideHipPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideWaistPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl75 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl76 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl77 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSideArmPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl46 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl45 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHipDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbArmhole As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl80 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl82 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grpBCrotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl12 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl11 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl13 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl51 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl15 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl52 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFWaistDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+End Class

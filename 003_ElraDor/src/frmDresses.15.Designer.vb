@@ -1,0 +1,57 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabStyle As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl55 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBodLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl23 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl65 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optMidriffStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl26 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl68 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBWaistStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl25 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl67 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFWaistStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabDarts As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents optFDarts10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl37 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl36 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbShoulderDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBTorsoDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl102 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl101 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbBustPt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShldBustPt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl49 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl50 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl35 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl34 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbDartOverride As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl36 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl35 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl46 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl47 As DevExpress.XtraEditors.LabelControl
+End Class

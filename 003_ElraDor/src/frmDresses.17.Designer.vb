@@ -1,0 +1,53 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl74 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl100 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlareDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfExtension As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl88 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCbExtension As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl89 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl92 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl20 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl63 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWrapShape6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl48 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optInsetPleats2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPleats1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl49 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optTiers3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTiers2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTiers1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl50 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGores2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGores1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl59 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirtLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl51 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirtYoke7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpHemSweep As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+End Class

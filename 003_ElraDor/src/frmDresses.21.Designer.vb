@@ -1,0 +1,54 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbPocket6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkShoulderPlacket As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl47 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl91 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl58 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl96 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl97 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl98 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl99 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents LabelControl62 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optBodLength0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvPlacket As DevExpress.XtraEditors.GroupControl
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUBDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl12 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkBWaistPleats As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFWaistPleats As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl17 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl16 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl19 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts14 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl30 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optTrainHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl31 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl71 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optTrainWaist3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl32 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl72 As DevExpress.XtraEditors.XtraScrollableControl
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optTrain2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl41 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl40 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHemShape8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl40 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl39 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGodetStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl38 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPanel1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanel2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanel0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl33 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl24 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl53 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optInset2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optInset1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkRuching As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl28 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optYokeSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBYoke As DevExpress.XtraEditors.CheckEdit
+End Class

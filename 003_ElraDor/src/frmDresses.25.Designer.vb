@@ -1,0 +1,56 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents LabelControl86 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkFYoke As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl30 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvCap As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl25 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdCapReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapUp As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapDown As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCapEase As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCap As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl63 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optClosure17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl22 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optCollarLine2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCollarLine3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCollarLine1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCollarStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl31 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollarBandHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollarBandWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkCollarBand As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCollarSpread As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCollarPoints As DevExpress.XtraEditors.ComboBoxEdit
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grpCollarRoll As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl29 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optRollType4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCollarShawlNotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl26 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbNotchDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optShawlNotchType3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optShawlNotchType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbNotchWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optShawlNotchType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl48 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstMainStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents imgStyles As System.Windows.Forms.ImageList
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents mnuGarments As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFitGarments As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBlouses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDresses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnJumpsuits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPants As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSkirts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAccessories As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbGuideSheet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents chkSort As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCalc As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+End Class

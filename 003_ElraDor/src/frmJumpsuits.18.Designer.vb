@@ -1,0 +1,50 @@
+Partial Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbPocket2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl117 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl118 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl119 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl120 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPantGusset As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPantHemMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl94 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl108 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl11 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl48 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl91 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl92 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl93 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents LabelControl62 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpSlvPlacket As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl23 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPlacket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPlacket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvGodet As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl21 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveGodet3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveGodet2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveGodet1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvLength As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkDetachable As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optSlvLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvHemShape As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveHemShape7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl34 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbSleeveCuffWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCuffLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl35 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpSlvUnderarm As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkSleeveGusset As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl104 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optUnderarmSeam6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvSettings As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSleevePleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbow As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpUFDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUBDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+End Class

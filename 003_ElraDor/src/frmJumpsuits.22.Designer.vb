@@ -1,0 +1,54 @@
+Partial Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GroupControl20 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl52 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optYokeSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBYoke As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl90 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl97 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkFYoke As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl30 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkShoulderPlacket As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvCap As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl25 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdCapReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapUp As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapDown As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCapEase As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCap As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optClosure17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optCollarLine2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCollarLine3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCollarLine1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCollarStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl31 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollarBandHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbCollarBandWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkCollarBand As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCollarSpread As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCollarPoints As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpCollarRoll As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl29 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optRollType4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCollarShawlNotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl26 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbNotchDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optShawlNotchType3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optShawlNotchType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl86 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbNotchWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optShawlNotchType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl24 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstMainStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents imgStyles As System.Windows.Forms.ImageList
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents mnuGarments As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFitGarments As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBlouses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDresses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnJumpsuits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPants As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSkirts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAccessories As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbGuideSheet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmMeasure
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents DTPicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtFirstName As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtLastName As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblCrotchLength As System.Windows.Forms.Label
+    Friend WithEvents txtCrotchLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBraSize As System.Windows.Forms.Label
+    Friend WithEvents lblWeight As System.Windows.Forms.Label
+    Friend WithEvents txtWeight As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblHeight As System.Windows.Forms.Label
+    Friend WithEvents lblHip As System.Windows.Forms.Label
+    Friend WithEvents lblWaist As System.Windows.Forms.Label
+    Friend WithEvents lblNeck As System.Windows.Forms.Label
+    Friend WithEvents lblBWidth As System.Windows.Forms.Label
+    Friend WithEvents lblChest As System.Windows.Forms.Label
+    Friend WithEvents txtHeight As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtHip As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtWaist As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtNeck As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtBWidth As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtChest As FocusedTextBox.FocusedTextBox
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblBicep As System.Windows.Forms.Label
+    Friend WithEvents txtBicep As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblCb As System.Windows.Forms.Label
+    Friend WithEvents txtCb As FocusedTextBox.FocusedTextBox
+    Friend WithEvents tabMeas As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabMeasurements As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabPhotos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl51 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picPhoto1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picPhoto3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picPhoto2 As System.Windows.Forms.PictureBox
+    Friend WithEvents chkShowAllCharts As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkChartActive As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbBraSize As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lstCharts As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents webMeasures As System.Windows.Forms.WebBrowser
+    Friend WithEvents rtfNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents webChartSummary As System.Windows.Forms.WebBrowser
+    Friend WithEvents btnInCM As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCmIn As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents btnUnits As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDB As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMeasure
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnClear0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClear2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClear1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabData As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpNotes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents t As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtDartHorz As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtDartPtVert As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtInseamLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtWristLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtShortLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas10 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas9 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtMeas8 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas10 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas6 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas9 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas7 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas8 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas6 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas5 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas5 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas4 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas7 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas4 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents txtUnderBust As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents txtKneeDepth As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label24 As Label
+End Class

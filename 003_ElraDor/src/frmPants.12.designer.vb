@@ -1,0 +1,52 @@
+Partial Class frmPants
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPantGusset As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPantHemMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl24 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents GroupControl11 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkSkort As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmPants
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optCrotchCut3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCrotchCut2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCrotchCut1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUFDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaist7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl59 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPantLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl38 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl40 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl39 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGodetStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBCrotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl44 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optLegCut5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLegCut4 As DevExpress.XtraEditors.CheckEdit
+End Class

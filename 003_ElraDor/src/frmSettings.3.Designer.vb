@@ -1,0 +1,54 @@
+Partial Class frmSettings
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkPrintMarks As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkReviewSummary As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkSetFitDefaults As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tvFolders As System.Windows.Forms.TreeView
+    Friend WithEvents txtEmail As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtReturn As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents optLock1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtName As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents lblDeactivate2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents optLock2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lblDeactivate1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents btnDelete5 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdd5 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDelete4 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdd4 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkOn4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents btnDelete3 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkOn3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents btnAdd3 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDelete2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkOn1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtReminder1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents chkOn5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents btnAdd2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkOn2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtReminder2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents btnDelete1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmbReminder1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtReminder3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents btnAdd1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmbReminder2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtReminder4 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents cmbReminder3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtReminder5 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents cmbReminder4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbReminder5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblLastUpdate As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lnkUpdate As DevExpress.XtraEditors.HyperlinkLabelControl
+    Friend WithEvents lblUpdates As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDownload As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBackUp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnLock As DevExpress.XtraBars.BarButtonItem
+End Class

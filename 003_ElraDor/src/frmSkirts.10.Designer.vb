@@ -1,0 +1,54 @@
+Partial Class frmSkirts
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optSkirtLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpPleats As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkSFPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkBKickPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFKickPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCbBoxPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCfBoxPleat As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpHemSweep As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHemSweep3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUYoke As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirtYoke7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents XtraTabPage4 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl33 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl32 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbLPocketHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl32 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktBag As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktOpen As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents XtraTabPage6 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl38 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem4 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmSkirts
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbPocket8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl117 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl118 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl119 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl120 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optLPocket4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optClosure5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtYoke4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl13 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+End Class

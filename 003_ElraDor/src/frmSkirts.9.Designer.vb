@@ -1,0 +1,55 @@
+Partial Class frmSkirts
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpWaistFit As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents optGores4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGores2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGores1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGores3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl12 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFlounce5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWrapShape6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optInsetPleats2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPleats1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optTiers3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTiers2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTiers1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl59 As DevExpress.XtraEditors.XtraScrollableControl
+End Class
