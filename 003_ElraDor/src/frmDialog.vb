@@ -1,0 +1,15 @@
+Public Class frmDialog
+
+    Private Sub frmDialog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+    End Sub
+
+    ''' <summary>
+    ''' The four buttons share this handler: the answer CustomBox returns is the button's Tag,
+    ''' 0 for OK, 1 for NO, 2 for YES and 3 for CANCEL.
+    ''' </summary>
+    Private Sub btn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn0.Click, btn1.Click, btn2.Click, btn3.Click
+        intMsgReturn = CInt(CType(sender, DevExpress.XtraEditors.SimpleButton).Tag)
+        Me.Hide()
+    End Sub
+End Class
