@@ -121,6 +121,30 @@ Module Constants
     'Define the unit type for measurement
     Friend Const unInch As Short = 0
     Friend Const unCM As Short = 1
+    Friend Const UNITS_ENGLISH As Integer = unInch
+    Friend Const UNITS_METRIC As Integer = unCM
+    Friend Enum UnitsOfMeasure
+        inch = unInch
+        cm = unCM
+    End Enum
+
+    'The spread types under the names the setup and layout details forms use
+    Friend Const SPREAD_FLAT As Integer = spreadFlat
+    Friend Const SPREAD_FOLD As Integer = spreadFolded
+    Friend Enum ClothingFolds
+        FlatFold = spreadFlat
+        DoubleFold = spreadFolded
+    End Enum
+
+    'The entity kind and user tool ids the layout and file tools compare
+    Friend Enum KindOf
+        kSymbol = objSymbols
+    End Enum
+    Friend Enum gUser
+        NoTool = 0
+    End Enum
+    Friend Const dctUserToolsFileOpen As Integer = 2086
+    Friend Const dctNoAction As Integer = 0
     ''' <summary>
     ''' programPM to programCS are fields, not constants, so code can change them at run time.
     ''' </summary>

@@ -128,5 +128,6 @@ Module modYCGlobals
     Friend gdpP3 As Point2d
     Friend gdpP4 As Point2d
     Friend intMsgReturn As Integer
+    Friend gaScaledDxf() As Long
 
 End Module
