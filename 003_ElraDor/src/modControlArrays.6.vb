@@ -103,19 +103,6 @@ Module modControlArrays
     Friend cmbHemWidth As DevExpress.XtraEditors.ComboBoxEdit
 
     'Array according to style number : controls, and variables
-    Friend cmbPocket As DevExpress.XtraEditors.ComboBoxEdit()
-    Friend cmbPocketWidth As DevExpress.XtraEditors.ComboBoxEdit()
-    Friend cmbPocketHeight As DevExpress.XtraEditors.ComboBoxEdit()
-    Friend LClosureBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend PantLegStyleBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend WrapShapeBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend WaistBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend WaistFitBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend PantLengthBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend CrotchCutBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend LPockets As DevExpress.XtraEditors.CheckEdit()
-    Friend PantHemBtns As DevExpress.XtraEditors.CheckEdit()
-    Friend GodetStyleBtns As DevExpress.XtraEditors.CheckEdit()
 
     ''' <summary>
     ''' Copies references to the controls of frmPants into the module fields. The controls are not

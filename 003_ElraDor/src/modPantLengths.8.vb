@@ -7,14 +7,9 @@ Partial Module modPantLengths
     ''' </summary>
     Private HemAllowance As Double,
             CfWaistPt As Point2d,
-            CbWaistPt As Point2d,
             FSideWaist As Point2d,
             FCrotchPt As Point2d,
-            DartPt1 As Point2d,
-            FHip As Double,
-            BHip As Double,
             Crotch As Double,
-            DartAngle As Double,
             FGrain As Double,
             BGrain As Double,
             FHem As Double,
@@ -28,7 +23,6 @@ Partial Module modPantLengths
             Inseam As Point2d,
             P0 As Point2d,
             P1 As Point2d,
-            P2 As Point2d,
             FSideHip As Point2d,
             BSideHip As Point2d
 

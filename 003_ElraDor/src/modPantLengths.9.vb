@@ -2,12 +2,8 @@ Option Explicit On
 
 Module modPantLengths
 
-    Private CfWaistPt As Point2d, FSideWaist As Point2d, BSideWaist As Point2d, FCrotchPt As Point2d, BCrotchPt As Point2d
-    Private Crotch As Double, dAngle As Double, LegLength As Double, FGrain As Double, BGrain As Double, FHem As Double, BHem As Double
-    Private FCrotchExt As Double, BCrotchExt As Double, dpP0 As Point2d, dpP1 As Point2d, dpP2 As Point2d, Ss As Point2d, Inseam As Point2d
-
-    Private P0 As Point2d, P1 As Point2d, FSideHip As Point2d, BSideHip As Point2d
-    Private bReturnVal As Boolean
+    Private BSideWaist As Point2d, BCrotchPt As Point2d
+    Private dAngle As Double, LegLength As Double
 
     ''' <summary>
     ''' Draws the front leg from the shorts cut points (ShortsSS, ShortsInseam) down to the hem for

@@ -1,12 +1,6 @@
 Imports CADEngineCameo.NET
 
 Partial Module modSkirtStyles
-	Private FMidHip As Point2d
-	Private BMidHip As Point2d
-	Private CbHem As Point2d
-	Private dpP1 As Point2d
-	Private BSideWaist As Point2d
-	Private BSideHem As Point2d
 
 	' ***************************************************************************************
 	' StraightTenGoredSkirtFront

@@ -5,8 +5,6 @@ Imports System.Math
 Imports DevExpress.XtraEditors
 Partial Module modSkirtStyles
 #Region "Skirts"
-	Private dpP2 As Point2d
-	Private BExtension As Double
 	
 	
 	

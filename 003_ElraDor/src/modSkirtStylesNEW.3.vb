@@ -10,9 +10,7 @@ Partial Module modSkirtStylesNEW
 
 #End Region
 
-    Private CfHem As modStructures.Point2d, CbHem As modStructures.Point2d,
-        dpP0 As modStructures.Point2d, dpP1 As modStructures.Point2d,
-        dpP2 As modStructures.Point2d, CbWaistPt As modStructures.Point2d, DartPoint As modStructures.Point2d
+    Private CfHem As modStructures.Point2d
 
     ''' <summary>
     ''' The parameters have the same names as the module-level CbWaistPt and CbHem fields, so inside

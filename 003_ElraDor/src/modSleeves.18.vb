@@ -1,16 +1,10 @@
 Partial Module modSleeves
 
-    Dim FCapUnderInt As Point2d, BCapUnderInt As Point2d, FElbowUnderInt As Point2d, _
-        BElbowUnderInt As Point2d, FWristUnderInt As Point2d, BWristUnderInt As Point2d, _
-        BUarmLength1 As Double, BUarmLength2 As Double, UpperBCap1 As Double, UpperBCap2 As Double
-    Dim dpP0 As Point2d, dpP1 As Point2d, dpEasePt As Point2d, _
-        FUarmPt As Point2d, BUArmPt As Point2d
+    Dim FCapUnderInt As Point2d
+    Dim dpP0 As Point2d
 
-    Dim Distance As Double, BCapline As Double, FCapline As Double, FBicep As Double, _
-        BBicep As Double, Bicep As Double, Cap As Double, BElbow As Double, _
-        FElbow As Double, Wrist As Double, ShldElbow As Double
-    Dim PtA As Point2d, PtB As Point2d, PtD As Point2d, PtC As Point2d, Cap1 As Point2d, _
-        Cap2 As Point2d, Cap3 As Point2d, Cap4 As Point2d, Cap5 As Point2d
+    Dim Distance As Double
+    Dim PtA As Point2d
 
     Friend Sub CenterPlacketSleeve()
         Dim ptMid As New Point2d, dpP2 As New Point2d, Betweendistance As Double

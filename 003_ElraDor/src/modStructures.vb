@@ -394,6 +394,7 @@ Module modStructures
     Friend UClosure As Integer
     Friend BClosure As Integer
     Friend LClosure As Integer
+    Friend Closure As Integer
     '03, 03A, 03B, 04 04A 04B, 05, 05A, 05B
     Friend FDarts As Integer
     Friend BDarts As Integer
@@ -731,6 +732,7 @@ Module modStructures
     Friend CrotchWidth As Double
     'Collar Chapter 05
     Friend CollarBandWidth, CollarBandHeight As Double
+    Friend MitredCorners As Boolean
     'Settings Originally for Yoke making 5.04
     Friend YokeGathers As Double
     ''' <summary>
