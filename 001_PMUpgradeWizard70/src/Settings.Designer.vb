@@ -37,3 +37,19 @@ End Sub
         End Get
     End Property
 End Class
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.PMUpgradeWizard70.Settings
+            Get
+                Return Global.PMUpgradeWizard70.Settings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

@@ -193,17 +193,17 @@ Public Class frmUpgrade
             Me.Cursor = Cursors.WaitCursor
 
             'start upgrade
+            ' sChartsCode is passed to GetCodes and is used right after as the database
+            ' password.
+            GetCodes(sChartsCode)
             If udtGlobal.iVersionFrom = 6 Then
-                ' sChartsCode is passed to GetCodes and is used right after as the database
-                ' password.
-                GetCodes(sChartsCode)
-
                 ' For v6 the source is taken from the Backup\Databases folder under gsSystemPath,
                 ' not from the folder where the charts file was found above. Both connection
                 ' strings use the same password that GetCodes put in sChartsCode.
                 gsChartsFrom = "Data Source=" & gsSystemPath & "\Backup\Databases\" & sChartsFrom & ";Password=" & sChartsCode & ";"
-                gsChartsTo = "Data Source=" & gsSystemPath & "\Databases\" & udtGlobal.Program & "Charts.sdf;Password=" & sChartsCode & ";"
             End If
+            gsChartsTo = "Data Source=" & gsSystemPath & "\Databases\" & udtGlobal.Program & "Charts.sdf;Password=" & sChartsCode & ";"
+            gsPhotosTo = "Data Source=" & gsSystemPath & "\Databases\PM7Photos" & gsChartsExt
 
             modUpgrade.BeginUpgrade()
 

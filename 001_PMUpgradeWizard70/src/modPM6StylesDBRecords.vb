@@ -444,7 +444,7 @@ Module modPM6StylesDBRecords
     ''' And does not short-circuit. Only StyleName and GarmentType change in udtStyle.
     ''' </summary>
     Friend Sub LoadStyleSettings2()
-        Dim SQLConnect As New SqlCeConnection(gsChartsTo)
+        Dim SQLConnect As New SqlCeConnection(gsChartsFrom)
         Dim SQL As String = ""
         Dim Ds As New DataTable
         Dim Rs As DataRow

@@ -138,14 +138,14 @@ Module modPhotos
     End Sub
 
     ''' <summary>
-    ''' Chart photos are read from the system folder, not the upgrade source, and the name is used
-    ''' as given. Every Charts row with this first and last name gets the image.
+    ''' Chart photos are read from the old program's Charts\Photos folder, and the name is used as
+    ''' given. Every Charts row with this first and last name gets the image.
     ''' </summary>
     Public Sub SaveMeasImageToDB(sField As String, sImage As String)
 
         Try
 
-            Dim sPath As String = gsSystemPath & "\Charts\Photos\"
+            Dim sPath As String = gsPMPath & "\Charts\Photos\"
             Dim destFileName As String = sPath & sImage
 
             If System.IO.File.Exists(destFileName) = True Then

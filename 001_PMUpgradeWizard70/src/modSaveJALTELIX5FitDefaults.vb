@@ -170,9 +170,9 @@ Module modSaveJALTELIX5FitDefaults
                 " AND GarmentType = " & udtDefault.GarmentType
 
             sqlCeCommand.CommandText = sSQL
-            ' Nothing is stored as an empty string for ZeroEase, WildCut and Notes.
-            sqlCeCommand.Parameters.AddWithValue("@ZeroEase", If(udtDefault.ZeroEase, ""))
-            sqlCeCommand.Parameters.AddWithValue("@WildCut", If(udtDefault.WildCut, ""))
+            ' ZeroEase and WildCut go in as their text; a Nothing Notes is stored as an empty string.
+            sqlCeCommand.Parameters.AddWithValue("@ZeroEase", If(CStr(udtDefault.ZeroEase), ""))
+            sqlCeCommand.Parameters.AddWithValue("@WildCut", If(CStr(udtDefault.WildCut), ""))
             ' The note here comes from FitNotes, not from the Notes field written to the Defaults
             ' table.
             sqlCeCommand.Parameters.AddWithValue("@Notes", If(udtDefault.FitNotes, ""))

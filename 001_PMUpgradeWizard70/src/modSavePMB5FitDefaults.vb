@@ -189,7 +189,7 @@ Module modSavePMB5FitDefaults
             Cmd.CommandText = sql
             ' WildCut and Notes are text, so they go in as parameters instead of being
             ' concatenated. A Nothing value is stored as an empty string.
-            Cmd.Parameters.AddWithValue("@WildCut", If(udtDefault.WildCut, ""))
+            Cmd.Parameters.AddWithValue("@WildCut", If(CStr(udtDefault.WildCut), ""))
             Cmd.Parameters.AddWithValue("@Notes", If(udtDefault.FitNotes, ""))
             Cmd.Parameters.AddWithValue("@FirstName", If(udtDefault.FirstName, ""))
             Cmd.Parameters.AddWithValue("@LastName", If(udtDefault.LastName, ""))

@@ -18,6 +18,18 @@ Module modUtilties
     Friend gsCurrCulture As String = ""
 #End Region
 
+    'PM7 garment types, the same numbers as the gt constants in modGlobals
+    Friend Enum eGarmentType
+        Jacket = 4
+        Jumpsuit = 5
+        Pants = 6
+        Skirt = 8
+        Foundation = 10
+        Activewear = 11
+        Swimwear = 12
+        Infant = 13
+    End Enum
+
     Friend Sub CopyFilesAndFolders(ByVal FolderFrom As DirectoryInfo, ByVal FolderTo As DirectoryInfo)
         ' ********************************************************************************
         '   Procedure:  CopyFilesAndFolders
@@ -179,7 +191,7 @@ Module modUtilties
     End Function
 
     ''' <summary>
-    ''' Only version-6 program codes are remapped. Any value not listed, and any other program,
+    ''' Only the version-7 program codes listed are remapped. Any value not listed, and any other program,
     ''' passes through unchanged. The result is written to both the default and the style records.
     ''' </summary>
     Friend Sub ConvertGarmentType(ByVal iGarmentType As Integer)
@@ -200,7 +212,7 @@ Module modUtilties
 
         Select Case udtGlobal.Program
 
-            Case "PMC6" 'Children's Wear
+            Case "PMC7" 'Children's Wear
                 Select Case iGarmentType
                     ' Sheath has no version-7 counterpart for this line and becomes Skirt.
                     Case 7 'Sheath
@@ -211,7 +223,7 @@ Module modUtilties
                         iTemp = eGarmentType.Infant
                 End Select
 
-            Case "JALTELIX6" 'MOB
+            Case "JALTELIX7" 'MOB
                 Select Case iGarmentType
                     Case 4
                         iTemp = eGarmentType.Jumpsuit
@@ -221,7 +233,7 @@ Module modUtilties
                         iTemp = eGarmentType.Skirt
                 End Select
 
-            Case "PMT6"
+            Case "PMT7"
                 Select Case iGarmentType
                     Case 3
                         iTemp = eGarmentType.Jacket
@@ -231,7 +243,7 @@ Module modUtilties
                         iTemp = eGarmentType.Pants
                 End Select
 
-            Case "PMV6"
+            Case "PMV7"
                 Select Case iGarmentType
                     Case 2
                         iTemp = eGarmentType.Foundation

@@ -26,6 +26,7 @@ Partial Public Class frmDocker
     Dim bChangeWidth As Boolean = False
     Dim bChangeStyle As Boolean = False
     Dim bChangeType As Boolean = False
+    Dim h, i, j, k, l, m, p, q As Double
 
     Public Sub New()
         InitializeComponent()

@@ -22,6 +22,7 @@ Partial Class frmMain
     Dim bDirectDistanceEntry As Boolean = False
 
     Dim sKey As String = ""
+    Dim v As String = ""
 
     Public Sub New()
         InitializeComponent()

@@ -373,7 +373,7 @@ Partial Class frmMain
         ShowDocker()
     End Sub
 
-    Private Sub CAD1_EscapeKey() Handles CAD1.EscapeKey
+    Private Sub CAD1_EscapeKey() Handles CAD1.EscapeKey, btnEscape.ItemClick
 
         Try
 
@@ -500,7 +500,7 @@ Partial Class frmMain
         gbDrawingHasChanged = True
     End Sub
 
-    Private Sub CAD1_SpaceBar() Handles CAD1.SpaceBar
+    Private Sub CAD1_SpaceBar() Handles CAD1.SpaceBar, btnSpace.ItemClick
         ' SpaceBar repeats the last tool recorded in glPrevUserTool. A value of 0 means there is
         ' no tool to repeat.
         glCurrUserTool = glPrevUserTool
@@ -579,10 +579,14 @@ Partial Class frmMain
 
     End Sub
 
-    Private Sub CAD1_EnterKey() Handles CAD1.EnterKey
+    Private Sub CAD1_EnterKey() Handles CAD1.EnterKey, btnEnter.ItemClick
 
         ' Any error in ProcessEnterKey is ignored, so the label and flags are always reset.
         On Error Resume Next
+        ' A value entered on the keypad goes to the drawing as one typed there does: x,y as a point,
+        ' a number as a direct distance.
+        Dim sXY() As String = Split(lblCmd.Text, ",")
+        If bDirectDistanceEntry And UBound(sXY) = 1 Then CAD1_XY(Val(sXY(0)), Val(sXY(1))) Else If bDirectDistanceEntry And IsNumeric(lblCmd.Text) Then CAD1_DirectDistance(Val(lblCmd.Text))
         CAD1.ProcessEnterKey()
         lblCmd.Text = ""
         ' These flags make the next keypad digit start a new number instead of appending to the

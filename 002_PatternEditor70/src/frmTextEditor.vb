@@ -174,7 +174,7 @@ Public Class frmTextEditor
         End Try
     End Sub
 
-    Private Sub btnApply_Click(eventSender As Object, eventArgs As EventArgs) Handles btnApply.Click
+    Private Sub btnApply_Click(eventSender As Object, eventArgs As EventArgs) Handles btnApply.ItemClick
         Const bValue As Boolean = False
         Dim sString As String = ""
         Dim bErased As Boolean = bValue
@@ -213,7 +213,7 @@ Public Class frmTextEditor
         End Try
     End Sub
 
-    Private Sub btnCancel_Click(eventSender As Object, eventArgs As EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(eventSender As Object, eventArgs As EventArgs) Handles btnCancel.ItemClick
         gActiveCAD.AbortTool()
         glToolID = 0
         glCurrUserTool = 0
@@ -225,12 +225,12 @@ Public Class frmTextEditor
         Dispose()
     End Sub
 
-    Private Sub btnPaste_Click(eventSender As Object, eventArgs As EventArgs) Handles btnPaste.Click
+    Private Sub btnPaste_Click(eventSender As Object, eventArgs As EventArgs) Handles btnPaste.ItemClick
         ' This replaces all content and formatting with the clipboard's plain text.
         txtText.Text = System.Windows.Forms.Clipboard.GetText
     End Sub
 
-    Private Sub btnImport_Click(eventSender As Object, eventArgs As EventArgs) Handles btnImport.Click
+    Private Sub btnImport_Click(eventSender As Object, eventArgs As EventArgs) Handles btnImport.ItemClick
         Dim sFileName As String = ""
 
         CD1.InitialDirectory = My.Application.Info.DirectoryPath
@@ -252,7 +252,7 @@ Public Class frmTextEditor
         txtText.LoadFile(sFileName)
     End Sub
 
-    Private Sub btnHelp_Click(eventSender As Object, eventArgs As EventArgs) Handles btnHelp.Click
+    Private Sub btnHelp_Click(eventSender As Object, eventArgs As EventArgs) Handles btnHelp.ItemClick
         frmHelp.Show()
         frmHelp.BringToFront()
     End Sub

@@ -105,13 +105,13 @@ Module modPEFunctionCalls
         gActiveCAD.GetCurrentZoom(MinWin.X, MinWin.Y, MaxWin.X, MaxWin.Y)
     End Sub
 
-    Friend Sub GetPointBP(lEHandle As Long, iIndex As Integer, ByRef dpP0 As Point2d)
-        Dim b As Boolean = gActiveCAD.GetPoint(lEHandle, iIndex, dpP0.X, dpP0.Y)
-    End Sub
+    Friend Function GetPointBP(lEHandle As Long, iIndex As Integer, ByRef dpP0 As Point2d) As Boolean
+        GetPointBP = gActiveCAD.GetPoint(lEHandle, iIndex, dpP0.X, dpP0.Y)
+    End Function
 
-    Friend Sub LocatePt(lEHandle As Long, StartPt As Point2d, dDistance As Double, ByRef dpReturn As Point2d)
-        Dim b As Boolean = gActiveCAD.LocatePointAlongAnEntity(lEHandle, StartPt.X, StartPt.Y, dDistance, dpReturn.X, dpReturn.Y)
-    End Sub
+    Friend Function LocatePt(lEHandle As Long, StartPt As Point2d, dDistance As Double, ByRef dpReturn As Point2d) As Boolean
+        LocatePt = gActiveCAD.LocatePointAlongAnEntity(lEHandle, StartPt.X, StartPt.Y, dDistance, dpReturn.X, dpReturn.Y)
+    End Function
 
     Friend Sub LocatePtLine(lEHandle As Long, StartPt As Point2d, EndPoint As Point2d, dDistance As Double, ByRef dpReturn As Point2d)
         Dim b As Long = 0

@@ -23,8 +23,8 @@ Module modPEGridTools
         gActiveCAD.SetColor(-1, GridColor)
         ' The layer and colour are set before drawing so that every line and point added below
         ' lands on the grid layer.
-        gActiveCAD.SetLayer(-1, Obj.Gridline)
-        gActiveCAD.SetLayerLock(Obj.Gridline, True)
+        gActiveCAD.SetLayer(-1, lyGrid)
+        gActiveCAD.SetLayerLock(lyGrid, True)
 
         'Draw Grid
         For i = 0 To iNumRows - 1

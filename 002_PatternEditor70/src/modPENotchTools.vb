@@ -21,7 +21,7 @@ Module modPENotchTools
                           ByVal NtDist As Double)
         Try
             With gActiveCAD
-                gActiveCAD.SetLayer(-1&, plwNotches)
+                gActiveCAD.SetLayer(-1&, lyVSlitNotch)
                 gActiveCAD.SetColor(-1&, colNotches)
                 Dim p2, p3 As Point2d
                 Dim EHandle As Long
@@ -41,7 +41,7 @@ Module modPENotchTools
                 Bool = gActiveCAD.Last(EHandle)
                 Bool = gActiveCAD.SetCurrentEntity(EHandle)
                 Bool = gActiveCAD.SetSelected(EHandle, True)
-                Dim XVal As Integer = mnsSlit
+                Dim XVal As Integer = XDataVSlitNotch
                 ' XData slot 5 stores the notch type on the line, so the notch kind can be read
                 ' back from it.
                 Bool = gActiveCAD.SetXData(EHandle, 5, XVal)
@@ -87,7 +87,7 @@ Module modPENotchTools
                           ByVal NtDist As Double)
         Try
             With gActiveCAD
-                gActiveCAD.SetLayer(-1&, plwTNotches)
+                gActiveCAD.SetLayer(-1&, lyTNotch)
                 gActiveCAD.SetColor(-1&, colNotches)
                 Dim p1, p2, p3, p4 As Point2d
                 Dim EHandle As Long
@@ -102,7 +102,7 @@ Module modPENotchTools
                 Bool = gActiveCAD.Last(EHandle)
                 Bool = gActiveCAD.SetCurrentEntity(EHandle)
                 Bool = gActiveCAD.SetSelected(EHandle, True)
-                Dim XVal As Integer = mnsTNotch
+                Dim XVal As Integer = XDataTNotch
                 ' Only the stem carries the type tag; the crossbar drawn below does not.
                 Bool = gActiveCAD.SetXData(EHandle, 5, XVal)
 
@@ -152,7 +152,7 @@ Module modPENotchTools
                          ByVal NtDist As Double)
         Try
             With gActiveCAD
-                gActiveCAD.SetLayer(-1&, plwNotches)
+                gActiveCAD.SetLayer(-1&, lyVSlitNotch)
                 gActiveCAD.SetColor(-1&, colNotches)
                 Dim p1, p2, p3, p4 As Point2d
                 Dim EHandle As Long
@@ -172,7 +172,7 @@ Module modPENotchTools
                 Bool = gActiveCAD.Last(EHandle)
                 Bool = gActiveCAD.SetCurrentEntity(EHandle)
                 Bool = gActiveCAD.SetSelected(EHandle, True)
-                Dim XVal As Integer = mnsNotch
+                Dim XVal As Integer = XDataNotch
                 Bool = gActiveCAD.SetXData(EHandle, 5, XVal)
 
                 'LEFT SIDE
@@ -214,7 +214,7 @@ Module modPENotchTools
                          ByVal NtDist As Double)
         Try
             With gActiveCAD
-                gActiveCAD.SetLayer(-1&, plwUNotches)
+                gActiveCAD.SetLayer(-1&, lyUNotch)
                 gActiveCAD.SetColor(-1&, colNotches)
                 Dim p1, p2, p3, p4, p5, p6, p7 As Point2d
                 Dim EHandle As Long
@@ -285,7 +285,7 @@ Module modPENotchTools
                          ByVal NtDist As Double)
         Try
             With gActiveCAD
-                gActiveCAD.SetLayer(-1&, plwCastleNotches)
+                gActiveCAD.SetLayer(-1&, lyCastleNotch)
                 gActiveCAD.SetColor(-1&, colNotches)
                 Dim p1, p2, p3, p4, p5, p6 As Point2d
                 Dim EHandle As Long
@@ -307,7 +307,7 @@ Module modPENotchTools
                 Bool = gActiveCAD.Last(EHandle)
                 Bool = gActiveCAD.SetCurrentEntity(EHandle)
                 Bool = gActiveCAD.SetSelected(EHandle, True)
-                Dim XVal As Integer = mnsCastle
+                Dim XVal As Integer = XDataCastleNotch
                 ' Only the first side carries the type tag.
                 Bool = gActiveCAD.SetXData(EHandle, 5, XVal)
 

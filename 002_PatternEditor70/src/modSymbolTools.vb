@@ -86,8 +86,8 @@ Module modSymbolTools
             Dim bTest As Boolean = False
             Dim dpP As Point2d
 
-            ' The cases below must match the combo entries exactly. Any other text, including the
-            ' resource strings added in LoadSymbols, falls to Case Else and is placed as a library
+            ' The cases below must match the combo entries exactly. Any other text, such as the
+            ' symbol file names added in LoadSymbols, falls to Case Else and is placed as a library
             ' symbol under that name.
             Select Case frmDocker.cboYP.Text
                 Case "One-way Grain"

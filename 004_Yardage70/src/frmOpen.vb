@@ -447,7 +447,7 @@ Public Class frmOpen
                     frmYardageMain.sbDrawingName.Caption = "Drawing Name: " & gsDrawingName
                     gsBackUpName = sPathName
                     GetRecentFiles()
-                    WriteRecentFiles(gsDrawingName)
+                    WriteRecentFiles(sPathName)
 
                 Case 2084
                     ' On an empty drawing the base point is left unset, so the merge uses the

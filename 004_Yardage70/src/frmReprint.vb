@@ -9,7 +9,7 @@ Public Class frmReprint
     Private sDeleteFileName As String = ""
     Private Sub frmReprint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
-        GetReprintFiles(gsSystemPath & "\Contents\Reprints\YC|")
+        GetReprintFiles(gsSystemPath & "\Contents\Reprints\YC\")
 
     End Sub
     Private Sub GetReprintFiles(Path As String)
@@ -79,7 +79,7 @@ Public Class frmReprint
                 ' deleted file's path.
                 sDeleteFileName = ""
                 sReprintFileName = ""
-                GetReprintFiles(gsSystemPath & "\Contents\Reprints\YC|")
+                GetReprintFiles(gsSystemPath & "\Contents\Reprints\YC\")
 
             End If
         End If
@@ -88,7 +88,7 @@ Public Class frmReprint
 
     Private Sub lstPrintFiles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstPrintFiles.SelectedIndexChanged
         Dim bStatus As Boolean = False
-        Dim sRePrintPath As String = gsSystemPath & "\Contents\Reprints\YC|"
+        Dim sRePrintPath As String = gsSystemPath & "\Contents\Reprints\YC\"
         CADReprint.ClearDrawing()
 
 

@@ -22,10 +22,10 @@ Module modYCFileTools
                         Case 2
                             gActiveCAD.PurgeErased()
                             gActiveCAD.UnloadUnusedSymbolDefinitions()
-                            ' "Drawing1" is treated as never named, so it goes to frmSaveLayout
+                            ' "Drawing 1" is treated as never named, so it goes to frmSaveLayout
                             ' instead of overwriting. frmOpen is not shown here; SaveCADFile shows
                             ' it later if glCurrUserTool matches dctUserToolsFileOpen.
-                            If gsDrawingName = "Drawing1" Then
+                            If gsDrawingName = "Drawing 1" Then
                                 'give the old drawing a  name
                                 glCurrUserTool = 2086
                                 frmSaveLayout.ShowDialog()
@@ -122,7 +122,7 @@ Module modYCFileTools
                             gActiveCAD.SetPrintScale(udtPrint.PrintScale)
                             gActiveCAD.SetPrintAllToBlack(udtPrint.AllToBlack)
                             gActiveCAD.SetPrintLineWidth(udtPrint.LineWidth)
-                            gActiveCAD.SetPrintHelpFile(gsSystemPath + "\Help\PMPrintHelp.htm")
+                            gActiveCAD.SetPrintHelpFile(gsPrintHelpHTML)
                             gActiveCAD.SetRestorePrintFolder(gsSystemPath + "\Contents\Reprints\YC\")
                             gActiveCAD.SetPrintSetup(True)
                             gActiveCAD.EnablePrintScale(True)
@@ -235,7 +235,7 @@ Module modYCFileTools
                                     gActiveCAD.UnloadUnusedSymbolDefinitions()
                                     ' A default name or an empty name both go to frmSaveLayout to
                                     ' get a name before saving.
-                                    If gsDrawingName = "Drawing1" Then
+                                    If gsDrawingName = "Drawing 1" Then
                                         'give the old drawing a  name
                                         glCurrUserTool = 2088
                                         frmSaveLayout.ShowDialog()
@@ -361,11 +361,8 @@ Module modYCFileTools
             'Save Layout
             bDrawingSaved = gActiveCAD.SaveLAS(sPathName + sFileName + "." + sExt)
 
-            ' Example: sFileName "Quilt" writes gsSystemPath + "\Layouts\Images\Quilt.png".
-            sPathName = gsSystemPath + "\Layouts\Images\"
-
-            'Save screen shot
-            gActiveCAD.SaveBitmap(sPathName + sFileName + ".png", lWidth, lHeight)
+            'Save screen shot: sFileName "Quilt" writes gsSystemPath + "\Layouts\Images\Quilt.png".
+            gActiveCAD.SaveBitmap(gsSystemPath + "\Layouts\Images\" + sFileName + ".png", lWidth, lHeight)
 
             giUndoLevel = 0
             KillTempFiles()
@@ -377,7 +374,7 @@ Module modYCFileTools
                 gsDrawingName = sFileName  'store file name for later use
                 frmYardageMain.sbDrawingName.Caption = "Drawing Name: " & sFileName
                 'store file name for use on title bars
-                gbLayoutSaved = True
+                gbStyleSaved = True
             End If
 
             'Turn Construction Point On

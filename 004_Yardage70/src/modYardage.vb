@@ -9,8 +9,8 @@ Module modYardage
     Friend iResetFlag As Integer = 0
 
     ''' <summary>
-    ''' Returns True as soon as one valid symbol (kind 14) lies on any layer but 41. Registration
-    ''' symbols alone leave it False. The selection is cleared first as a side effect.
+    ''' Returns True as soon as one valid entity that is not a symbol (kind 14) lies on a layer other
+    ''' than the layout's own (15 text, 41 stripes, 48 fabric). The selection is cleared first as a side effect.
     ''' </summary>
     Friend Function CheckForAllBlocks() As Boolean
 
@@ -30,10 +30,10 @@ Module modYardage
             lKind = gActiveCAD.GetKind(lObj)
             If gActiveCAD.IsValid(lObj) = True Then
                 Select Case lKind
-                    Case 14 'OBJECT.SYMBOL
+                    Case Is <> 14 'NOT AN OBJECT.SYMBOL
                         lLayer = gActiveCAD.GetLayer(lObj)
                         Select Case lLayer
-                            Case 41 'LAYOUT:  REGISTRATION
+                            Case 15, 41, 48 'LAYOUT:  TEXT, REGISTRATION, FABRIC
                                 Exit Select
                             Case Else
                                 CheckForAllBlocks = True

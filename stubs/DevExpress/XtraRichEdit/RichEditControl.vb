@@ -1,0 +1,328 @@
+' Stand-in for DevExpress: the rich-text editor control and its document server
+' (DevExpress.XtraRichEdit). Documents load from and save to RTF, HTML, plain text and OpenXml, and
+' export to PDF; the control shows its document in a RichTextBox where it can be edited.
+Imports System.ComponentModel
+Imports System.IO
+Imports DevExpress.Utils
+Imports DevExpress.XtraRichEdit.API.Layout
+Imports DevExpress.XtraRichEdit.API.Native
+Imports DevExpress.XtraRichEdit.Model
+
+Namespace DevExpress.XtraRichEdit
+
+    Public Enum DocumentFormat
+        Undefined = 0
+        PlainText = 1
+        Rtf = 2
+        Html = 3
+        OpenXml = 4
+        Mht = 5
+        WordML = 6
+        OpenDocument = 7
+        Doc = 9
+    End Enum
+
+    Public Enum RichEditTableGridLinesVisibility
+        Auto = 0
+        Visible = 1
+        Hidden = 2
+    End Enum
+
+    Public Class TableOptions
+        Public Property GridLines As RichEditTableGridLinesVisibility = RichEditTableGridLinesVisibility.Auto
+    End Class
+
+    Public Class RichEditControlOptions
+        Public ReadOnly Property TableOptions As New TableOptions
+    End Class
+
+    Public Class RichEditAppearance
+        Public ReadOnly Property Text As New AppearanceObject
+    End Class
+
+    ''' <summary>The loading, saving and export that the control and the server share.</summary>
+    Friend Class DocHost
+        Friend ReadOnly Doc As New Document()
+
+        Friend Shared Function NormPath(sPath As String) As String
+            If Path.DirectorySeparatorChar = "\"c Then Return sPath
+            Return sPath.Replace("\"c, Path.DirectorySeparatorChar)
+        End Function
+
+        Friend Sub Load(sPath As String, fmt As DocumentFormat)
+            sPath = NormPath(sPath)
+            Dim ab As Byte() = File.ReadAllBytes(sPath)
+            If fmt = DocumentFormat.Undefined Then fmt = DetectFormat(sPath, ab.Take(16).ToArray())
+            Doc.SetModel(DocFormats.Read(New MemoryStream(ab), fmt, Path.GetDirectoryName(Path.GetFullPath(sPath))))
+        End Sub
+
+        Friend Sub Load(stream As Stream, fmt As DocumentFormat)
+            Doc.SetModel(DocFormats.Read(stream, fmt, Directory.GetCurrentDirectory()))
+        End Sub
+
+        Friend Sub Save(sPath As String, fmt As DocumentFormat)
+            sPath = NormPath(sPath)
+            If fmt = DocumentFormat.Undefined Then fmt = DetectFormat(sPath, New Byte() {})
+            Using fs As FileStream = File.Create(sPath)
+                DocFormats.Write(Doc, fs, fmt)
+            End Using
+        End Sub
+
+        Friend Sub ExportPdf(sPath As String)
+            Using fs As FileStream = File.Create(NormPath(sPath))
+                DevExpress.Pdf.Native.ExportPdf(Doc, fs)
+            End Using
+        End Sub
+
+        Friend Function GetString(fmt As DocumentFormat) As String
+            Select Case fmt
+                Case DocumentFormat.Rtf : Return WriteRtf(Doc)
+                Case DocumentFormat.Html : Return WriteHtml(Doc.mModel)
+                Case Else : Return Doc.mModel.GetText(0, Doc.mModel.Length)
+            End Select
+        End Function
+
+        Friend Sub SetString(s As String, fmt As DocumentFormat)
+            Select Case fmt
+                Case DocumentFormat.Rtf : Doc.SetModel(ReadRtf(If(s, "")))
+                Case DocumentFormat.Html : Doc.SetModel(ReadHtml(If(s, ""), Directory.GetCurrentDirectory()))
+                Case Else : Doc.SetModel(ReadPlain(If(s, "")))
+            End Select
+        End Sub
+    End Class
+
+    ''' <summary>A rich-text document without a window: load, change, save and export.</summary>
+    Public Class RichEditDocumentServer
+        Implements IDisposable
+        Private ReadOnly mHost As New DocHost()
+
+        Public ReadOnly Property Document As Document
+            Get
+                Return mHost.Doc
+            End Get
+        End Property
+
+        Public ReadOnly Property DocumentLayout As DocumentLayout
+            Get
+                Return New DocumentLayout(mHost.Doc)
+            End Get
+        End Property
+
+        Public Sub LoadDocument(fileName As String)
+            mHost.Load(fileName, DocumentFormat.Undefined)
+        End Sub
+        Public Sub LoadDocument(fileName As String, documentFormat As DocumentFormat)
+            mHost.Load(fileName, documentFormat)
+        End Sub
+        Public Sub LoadDocument(stream As Stream, documentFormat As DocumentFormat)
+            mHost.Load(stream, documentFormat)
+        End Sub
+        Public Sub SaveDocument(fileName As String, documentFormat As DocumentFormat)
+            mHost.Save(fileName, documentFormat)
+        End Sub
+        Public Sub SaveDocument(stream As Stream, documentFormat As DocumentFormat)
+            DocFormats.Write(mHost.Doc, stream, documentFormat)
+        End Sub
+        Public Sub ExportToPdf(fileName As String)
+            mHost.ExportPdf(fileName)
+        End Sub
+        Public Sub ExportToPdf(stream As Stream)
+            DevExpress.Pdf.Native.ExportPdf(mHost.Doc, stream)
+        End Sub
+        Public Sub BeginUpdate()
+        End Sub
+        Public Sub EndUpdate()
+        End Sub
+
+        Public Property Text As String
+            Get
+                Return mHost.GetString(DocumentFormat.PlainText)
+            End Get
+            Set(value As String)
+                mHost.SetString(value, DocumentFormat.PlainText)
+            End Set
+        End Property
+        Public Property RtfText As String
+            Get
+                Return mHost.GetString(DocumentFormat.Rtf)
+            End Get
+            Set(value As String)
+                mHost.SetString(value, DocumentFormat.Rtf)
+            End Set
+        End Property
+        Public Property HtmlText As String
+            Get
+                Return mHost.GetString(DocumentFormat.Html)
+            End Get
+            Set(value As String)
+                mHost.SetString(value, DocumentFormat.Html)
+            End Set
+        End Property
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
+    ''' <summary>The editor control: its document shown and edited in a RichTextBox. Edits made
+    ''' there go back into the document before it is read, saved, exported or printed.</summary>
+    Public Class RichEditControl
+        Inherits Control
+        Private ReadOnly mHost As New DocHost()
+        Friend ReadOnly mBox As New RichTextBox()
+        Private miUpdate As Integer
+        Private mbPushing As Boolean
+        Private mbDirty As Boolean
+        Private mbStale As Boolean
+
+        Public ReadOnly Property Options As New RichEditControlOptions
+        Public ReadOnly Property Appearance As New RichEditAppearance
+        Public Property MenuManager As Object
+        Public Property [ReadOnly] As Boolean
+            Get
+                Return mBox.ReadOnly
+            End Get
+            Set(value As Boolean)
+                mBox.ReadOnly = value
+            End Set
+        End Property
+
+        Public Sub New()
+            mBox.Dock = DockStyle.Fill
+            mBox.BorderStyle = BorderStyle.None
+            mBox.HideSelection = False
+            Controls.Add(mBox)
+            AddHandler mBox.TextChanged, Sub() If Not mbPushing Then mbDirty = True
+            AddHandler mHost.Doc.ModelChanged, Sub() If miUpdate = 0 Then ShowDocument()
+            AddHandler Appearance.Text.Changed, Sub() mBox.Font = Appearance.Text.Font
+        End Sub
+
+        ''' <summary>The document with any edits made in the box taken in.</summary>
+        Friend Function GetDoc() As Document
+            If mbDirty Then
+                mbDirty = False
+                Dim model As DocModel
+                Try
+                    model = ReadRtf(mBox.Rtf)
+                    If model.Text.Replace(vbCr, "").Trim() <> mBox.Text.Replace(vbCr, "").Replace(vbLf, "").Trim() Then model = ReadPlain(mBox.Text)
+                Catch
+                    model = ReadPlain(mBox.Text)
+                End Try
+                model.Pictures.AddRange(mHost.Doc.mModel.Pictures)
+                mHost.Doc.mModel = model
+                mHost.Doc.Version += 1
+            End If
+            Return mHost.Doc
+        End Function
+
+        Private Sub ShowDocument()
+            mbStale = True
+            mbDirty = False
+            If IsHandleCreated Then
+                BeginInvoke(New MethodInvoker(AddressOf PushDocument))
+            End If
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If mbStale Then BeginInvoke(New MethodInvoker(AddressOf PushDocument))
+        End Sub
+
+        ''' <summary>Puts the document into the box, as RTF where the box reads it, else as text.</summary>
+        Friend Sub PushDocument()
+            If Not mbStale Then Exit Sub
+            mbStale = False
+            mbPushing = True
+            Try
+                Try
+                    mBox.Rtf = WriteRtf(mHost.Doc)
+                Catch
+                    mBox.Text = mHost.Doc.mModel.GetText(0, mHost.Doc.mModel.Length)
+                End Try
+                mbDirty = False
+            Finally
+                mbPushing = False
+            End Try
+        End Sub
+
+        Public ReadOnly Property Document As Document
+            Get
+                Return GetDoc()
+            End Get
+        End Property
+
+        Public ReadOnly Property DocumentLayout As DocumentLayout
+            Get
+                Return New DocumentLayout(GetDoc())
+            End Get
+        End Property
+
+        Public Sub BeginUpdate()
+            GetDoc()
+            miUpdate += 1
+        End Sub
+
+        Public Sub EndUpdate()
+            miUpdate = Math.Max(0, miUpdate - 1)
+            If miUpdate = 0 Then ShowDocument()
+        End Sub
+
+        Public Sub LoadDocument(fileName As String)
+            mHost.Load(fileName, DocumentFormat.Undefined)
+        End Sub
+        Public Sub LoadDocument(fileName As String, documentFormat As DocumentFormat)
+            mHost.Load(fileName, documentFormat)
+        End Sub
+        Public Sub LoadDocument(stream As Stream, documentFormat As DocumentFormat)
+            mHost.Load(stream, documentFormat)
+        End Sub
+        Public Sub SaveDocument(fileName As String, documentFormat As DocumentFormat)
+            GetDoc()
+            mHost.Save(fileName, documentFormat)
+        End Sub
+        Public Sub SaveDocument(stream As Stream, documentFormat As DocumentFormat)
+            DocFormats.Write(GetDoc(), stream, documentFormat)
+        End Sub
+        Public Sub ExportToPdf(fileName As String)
+            GetDoc()
+            mHost.ExportPdf(fileName)
+        End Sub
+        Public Sub ExportToPdf(stream As Stream)
+            DevExpress.Pdf.Native.ExportPdf(GetDoc(), stream)
+        End Sub
+
+        <Browsable(True), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)>
+        Public Overrides Property Text As String
+            Get
+                GetDoc()
+                Return mHost.GetString(DocumentFormat.PlainText)
+            End Get
+            Set(value As String)
+                mHost.SetString(value, DocumentFormat.PlainText)
+            End Set
+        End Property
+        Public Property RtfText As String
+            Get
+                GetDoc()
+                Return mHost.GetString(DocumentFormat.Rtf)
+            End Get
+            Set(value As String)
+                mHost.SetString(value, DocumentFormat.Rtf)
+            End Set
+        End Property
+        Public Property HtmlText As String
+            Get
+                GetDoc()
+                Return mHost.GetString(DocumentFormat.Html)
+            End Get
+            Set(value As String)
+                mHost.SetString(value, DocumentFormat.Html)
+            End Set
+        End Property
+
+        ''' <summary>Marks the box's content as changed by a command on its selection.</summary>
+        Friend Sub BoxEdited()
+            mbDirty = True
+        End Sub
+    End Class
+
+End Namespace
