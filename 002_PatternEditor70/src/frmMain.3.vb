@@ -356,7 +356,7 @@ Partial Class frmMain
 
     End Sub
 
-    Private Sub CAD1_DeleteKey() Handles CAD1.DeleteKey, btnErase.ItemClick
+    Private Sub CAD1_DeleteKey() Handles CAD1.DeleteKey
         ' With nothing selected, Delete does nothing.
         If CAD1.IsAnythingSelected() Then
             glCurrUserTool = 2070

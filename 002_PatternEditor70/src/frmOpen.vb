@@ -510,7 +510,8 @@ Public Class frmOpen
 
                 ' Hide this form.
                 Me.Hide()
-                gsDrawingName = GetFileNameWithoutExtension(sFileSelected)
+                gsDrawingName = Path.GetFileName(sFileSelected)
+                sPathName = Path.GetDirectoryName(sFileSelected)
                 sExtension = GetFileExtension(sFileSelected)
                 sExtension = sExtension.ToLower
                 udtGlobal.LastOpenPath = sPathName

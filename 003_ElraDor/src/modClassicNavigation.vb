@@ -355,7 +355,7 @@ Module modClassicNavigation
     ''' Routes a setting group name to the routine that sets up its combo box, then redraws.
     ''' Unmatched names only cause the redraw.
     ''' </summary>
-    Friend Sub EnableSettingsByStyle(ByVal sStyleGroup As String)
+    Friend Sub EnableSettingsByStyle(Optional ByVal sStyleGroup As String = "")
 
         Select Case sStyleGroup
 

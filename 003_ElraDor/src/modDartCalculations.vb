@@ -423,7 +423,7 @@ Module modDartCalculations
 	''' Besides FHip and BHip, this also rewrites the module FChest and BChest and the four gd
 	''' measurement globals, the same way GetChest does.
 	''' </summary>
-	Friend Sub GetHip(ByRef FHip As Double, ByRef BHip As Double)
+	Friend Sub GetHip(ByRef FHip As Double, Optional ByRef BHip As Double = 0)
 
 		Dim xtra As Double = 0
 

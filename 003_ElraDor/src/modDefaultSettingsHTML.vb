@@ -22,8 +22,8 @@ Module modDefaultSettingsHTML
 
         ' GetDefaultPantLength and GetDefaultSleeveLength run before the page is built. Any side
         ' effects they have happen first.
-        sPantLength = modGarmentLengths.GetDefaultPantLength()
-        sSleeveLength = modGarmentLengths.GetDefaultSleeveLength()
+        modGarmentLengths.GetDefaultPantLength()
+        modGarmentLengths.GetDefaultSleeveLength()
 
         ' Clears the text from any earlier run. Without this, each call would append a second full
         ' HTML document to the previous one before writing the file.

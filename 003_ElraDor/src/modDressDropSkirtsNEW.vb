@@ -93,7 +93,7 @@ Module modDressDropSkirtsNEW
             Select Case udtStyle.HemShape
                 Case 1
                     If udtStyle.HemlineTreatment > 0 Then
-                        HemAllowance = udtSheathDefaults.Seam
+                        HemAllowance = udtDefault.SeamAll
                     Else
                         Select Case udtStyleText.LStyle
                             Case "Scarf Hem"

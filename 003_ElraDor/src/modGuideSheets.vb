@@ -653,7 +653,7 @@ Module modGuideSheets
     '''   ''' <param name="sImageName"></param>
     '''   ''' <param name="sImageTitle"></param>
     '''   ''' <remarks></remarks>
-    Friend Sub PlaceImageWithCaptionAbove(ByVal sImageName As String, ByVal sImageTitle As String)
+    Friend Sub PlaceImageWithCaptionAbove(ByVal sImageName As String, Optional ByVal sImageTitle As String = "")
 
         ' Stays at 1 unless the picture is wider than the table, so smaller pictures keep their
         ' own size.
@@ -689,7 +689,7 @@ Module modGuideSheets
     '''   ''' <param name="sImageTitle1"></param>
     '''   ''' <param name="sImageTitle2"></param>
     '''   ''' <remarks></remarks>
-    Friend Sub PlaceImagesTwoWithCaption(ByVal sImageName1 As String, ByVal sImageName2 As String, ByVal sImageTitle1 As String, ByVal sImageTitle2 As String)
+    Friend Sub PlaceImagesTwoWithCaption(ByVal sImageName1 As String, ByVal sImageName2 As String, Optional ByVal sImageTitle1 As String = "", Optional ByVal sImageTitle2 As String = "")
 
         Dim dDiv As Double = 1.0
         If gbPrintImages Then

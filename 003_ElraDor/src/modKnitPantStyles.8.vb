@@ -216,7 +216,7 @@ Partial Module modKnitPantStyles
         Exit Sub
 NoSideseamSlacksBack_Error:
 
-        GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ExceptionError)
+        GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, Err.GetException())
 
     End Sub
 
@@ -371,7 +371,7 @@ NoSideseamSlacksBack_Error:
 
 CulottesFront_Error:
 
-        GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ExceptionError)
+        GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, Err.GetException())
 
     End Sub
 
@@ -656,7 +656,7 @@ CulottesFront_Error:
         Exit Sub
 TieredSlacksFront_Error:
 
-        GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ExceptionError)
+        GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, Err.GetException())
 
     End Sub
 

@@ -708,7 +708,7 @@ Module modMarkings
     '-------------------------------------------------------------------------------
     ' AddSeams
     '-------------------------------------------------------------------------------
-    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, ByVal Mitre As Boolean)
+    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, Optional ByVal Mitre As Boolean = True)
         Dim iSALayer As Integer = -1
         Dim iSAColor As Color
         Dim dReturnVal As Double = 0

@@ -34,8 +34,8 @@ Partial Module modPatterns
             If Style <> "No Pocket" Then
                 ' Sizes come straight from the combo text; text that will not convert to a number
                 ' makes the implicit conversion throw.
-                udtSetting.UPocketHeight = cmbPocketHeight.Item(Ndx).Text / udtGlobal.dUnits
-                udtSetting.UPocketWidth = cmbPocketWidth.Item(Ndx).Text / udtGlobal.dUnits
+                udtSetting.UPocketHeight = cmbPocketHeight(Ndx).Text / udtGlobal.dUnits
+                udtSetting.UPocketWidth = cmbPocketWidth(Ndx).Text / udtGlobal.dUnits
 
                 Select Case Style
                     Case "Accordion"
@@ -108,8 +108,8 @@ Partial Module modPatterns
             ' Flap slots test for "No Flap", and names such as "Chevron" here go to the flap
             ' routines, not the pocket ones.
             If Style <> "No Flap" Then
-                udtSetting.UPocketHeight = cmbPocketHeight.Item(Ndx).Text / udtGlobal.dUnits
-                udtSetting.UPocketWidth = cmbPocketWidth.Item(Ndx).Text / udtGlobal.dUnits
+                udtSetting.UPocketHeight = cmbPocketHeight(Ndx).Text / udtGlobal.dUnits
+                udtSetting.UPocketWidth = cmbPocketWidth(Ndx).Text / udtGlobal.dUnits
                 Select Case Style
                     Case "Rectangle"
                         RectangleFlap((Ndx))

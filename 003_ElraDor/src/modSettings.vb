@@ -2,7 +2,7 @@ Imports System.Data.SqlServerCe
 Imports DevExpress.XtraBars
 Imports System.IO
 
-Module modSettings
+Module Settings
 
 #Region " Global Settings "
     ''' <summary>

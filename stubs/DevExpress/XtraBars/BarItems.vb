@@ -61,10 +61,10 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Link As BarItemLink
     End Class
 
-    ''' <summary>One place where an item is shown: a bar, a sub menu or a popup menu.</summary>
+    ''' <summary>One place where an item is shown: a bar or a sub menu.</summary>
     Public Class BarItemLink
         Friend mStripItem As ToolStripItem
-        Public Sub New(item As BarItem)
+        Friend Sub New(item As BarItem)
             Me.Item = item
         End Sub
         Public ReadOnly Property Item As BarItem
@@ -73,10 +73,6 @@ Namespace DevExpress.XtraBars
         Public Property Caption As String = ""
         Public Property Width As Integer
         Public Property PaintStyle As BarItemPaintStyle = BarItemPaintStyle.Standard
-        ''' <summary>Clicks the link as a user does.</summary>
-        Public Sub PerformClick()
-            Item.ClickLink(Me)
-        End Sub
     End Class
 
     Public Class BarItemImageOptions
@@ -174,12 +170,6 @@ Namespace DevExpress.XtraBars
                 mHint = If(value, "")
                 UpdateLinks()
             End Set
-        End Property
-
-        Public ReadOnly Property Links As IList(Of BarItemLink)
-            Get
-                Return mLinks
-            End Get
         End Property
 
         ''' <summary>Clicks the item as a user does (through its first link, if it has one).</summary>

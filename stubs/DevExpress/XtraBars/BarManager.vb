@@ -288,21 +288,6 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        ''' <summary>The links shown on the bar, in order.</summary>
-        Public ReadOnly Property ItemLinks As IList(Of BarItemLink)
-            Get
-                Dim list As New List(Of BarItemLink)
-                If mStrip IsNot Nothing Then
-                    For Each info As LinkPersistInfo In LinksPersistInfo
-                        For Each link As BarItemLink In info.Item.mLinks
-                            If link.mStripItem IsNot Nothing AndAlso link.mStripItem.Owner Is mStrip Then list.Add(link)
-                        Next
-                    Next
-                End If
-                Return list
-            End Get
-        End Property
-
         Friend Sub Build()
             Dim bMenu As Boolean = Manager IsNot Nothing AndAlso Manager.MainMenu Is Me
             Dim bStatus As Boolean = Manager IsNot Nothing AndAlso Manager.StatusBar Is Me

@@ -169,6 +169,7 @@ Namespace DevExpress.XtraNavBar
 
     Public Class NavBarControl
         Inherits ScrollableControl
+        Implements System.ComponentModel.ISupportInitialize
         Private mUpdate As Integer
 
         Public Sub New()
@@ -195,6 +196,11 @@ Namespace DevExpress.XtraNavBar
         Public Sub EndUpdate()
             mUpdate -= 1
             If mUpdate <= 0 Then Invalidate()
+        End Sub
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Friend Sub OnLinkClicked(link As NavBarItemLink)

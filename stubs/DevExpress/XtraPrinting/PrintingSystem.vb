@@ -23,15 +23,11 @@ Namespace DevExpress.XtraPrinting
 
     ''' <summary>One printed page.</summary>
     Public Class Page
-        Public ReadOnly Property Index As Integer
-        Public ReadOnly Property Image As Image
+        Friend ReadOnly Index As Integer
+        Friend ReadOnly Image As Image
         Friend Sub New(iIndex As Integer, img As Image)
             Index = iIndex : Image = img
         End Sub
-    End Class
-
-    Public Class PageList
-        Inherits Collection(Of Page)
     End Class
 
     Public Class LinkCollection
@@ -55,8 +51,6 @@ Namespace DevExpress.XtraPrinting
         Inherits XtraForm
         Private ReadOnly mSystem As PrintingSystem
         Private ReadOnly mPanel As New FlowLayoutPanel()
-
-        Public Shadows Property AllowFormSkin As Boolean = True
 
         Friend Sub New(ps As PrintingSystem)
             mSystem = ps
@@ -91,9 +85,7 @@ Namespace DevExpress.XtraPrinting
         Private mPreview As PrintPreviewFormEx
 
         Public ReadOnly Property Links As LinkCollection
-        Public ReadOnly Property Pages As New PageList
-        ''' <summary>The PNG files that the last print wrote.</summary>
-        Public ReadOnly Property PrintedFiles As New List(Of String)
+        Friend ReadOnly Pages As New List(Of Page)
 
         Public Sub New()
             Links = New LinkCollection(Me)
@@ -118,10 +110,6 @@ Namespace DevExpress.XtraPrinting
         End Sub
 
         Public Sub ExecCommand(command As PrintingSystemCommand)
-            ExecCommand(command, New Object() {})
-        End Sub
-
-        Public Sub ExecCommand(command As PrintingSystemCommand, args As Object())
             Select Case command
                 Case PrintingSystemCommand.Print, PrintingSystemCommand.PrintDirect : Print()
                 Case PrintingSystemCommand.ClosePreview : If mPreview IsNot Nothing Then mPreview.Close()
@@ -138,11 +126,9 @@ Namespace DevExpress.XtraPrinting
             Dim sFolder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Printouts")
             Directory.CreateDirectory(sFolder)
             Dim sJob As String = "Print_" & DateTime.Now.ToString("yyyyMMdd_HHmmss_fff")
-            PrintedFiles.Clear()
             For Each pg As Page In Pages
                 Dim sFile As String = Path.Combine(sFolder, sJob & "_p" & (pg.Index + 1) & ".png")
                 pg.Image.Save(sFile, Imaging.ImageFormat.Png)
-                PrintedFiles.Add(sFile)
             Next
         End Sub
 
@@ -165,15 +151,11 @@ Namespace DevExpress.XtraPrinting
         Public Property Component As Object
         Public Property Landscape As Boolean
         Public Property PaperKind As DXPaperKind = DXPaperKind.Letter
-        Public Property Margins As New System.Drawing.Printing.Margins(100, 100, 100, 100)
 
         Public Sub New()
         End Sub
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
-        End Sub
-        Public Sub New(ps As PrintingSystem)
-            PrintingSystemBase = ps
         End Sub
 
         Public Property PrintingSystemBase As PrintingSystem
@@ -208,7 +190,7 @@ Namespace DevExpress.XtraPrinting
                 Using shot As New Bitmap(Math.Max(1, ctl.Width), Math.Max(1, ctl.Height)), g As Graphics = Graphics.FromImage(page)
                     ctl.DrawToBitmap(shot, New Rectangle(0, 0, shot.Width, shot.Height))
                     g.Clear(Color.White)
-                    Dim ml As Integer = Margins.Left * iDpi \ 100, mt As Integer = Margins.Top * iDpi \ 100
+                    Dim ml As Integer = iDpi, mt As Integer = iDpi   ' one inch
                     Dim f As Single = Math.Min(1.0F, Math.Min((page.Width - 2 * ml) / CSng(shot.Width), (page.Height - 2 * mt) / CSng(shot.Height)))
                     g.DrawImage(shot, ml, mt, shot.Width * f, shot.Height * f)
                 End Using

@@ -44,8 +44,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
     Public Class CharacterProperties
         Friend ReadOnly mRange As DocumentRange
         Public Property Bold As Boolean?
-        Public Property Italic As Boolean?
-        Public Property Underline As Boolean?
         Public Property FontSize As Single?
         Public Property FontName As String
         Public Property ForeColor As Color?
@@ -64,9 +62,8 @@ Namespace DevExpress.XtraRichEdit.API.Native
 
     Public Class Field
         Public ReadOnly Property Range As DocumentRange
-        Public ReadOnly Property CodeRange As DocumentRange
         Friend Sub New(range As DocumentRange)
-            Me.Range = range : CodeRange = range
+            Me.Range = range
         End Sub
     End Class
 
@@ -159,12 +156,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
             End Get
         End Property
 
-        Public ReadOnly Property Text As String
-            Get
-                Return mModel.GetText(0, mModel.Length)
-            End Get
-        End Property
-
         Public Function CreatePosition(iPos As Integer) As DocumentPosition
             Return New DocumentPosition(Math.Max(0, Math.Min(iPos, mModel.Length)))
         End Function
@@ -183,10 +174,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
             Return New DocumentRange(pos.ToInt(), s.Length)
         End Function
 
-        Public Function AppendText(text As String) As DocumentRange
-            Return InsertText(CreatePosition(mModel.Length), text)
-        End Function
-
         Public Function GetText(range As DocumentRange) As String
             Return mModel.GetText(range.Start.ToInt(), range.Length)
         End Function
@@ -203,8 +190,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
         Public Sub EndUpdateCharacters(cp As CharacterProperties)
             For Each r As TextRun In mModel.RunsIn(cp.mRange.Start.ToInt(), cp.mRange.Length)
                 If cp.Bold.HasValue Then r.Bold = cp.Bold.Value
-                If cp.Italic.HasValue Then r.Italic = cp.Italic.Value
-                If cp.Underline.HasValue Then r.Underline = cp.Underline.Value
                 If cp.FontSize.HasValue Then r.FontSize = cp.FontSize.Value
                 If cp.FontName IsNot Nothing Then r.FontName = cp.FontName
                 If cp.ForeColor.HasValue Then r.ForeColor = cp.ForeColor.Value
@@ -435,10 +420,8 @@ Namespace DevExpress.XtraRichEdit.API.Layout
     End Class
 
     Public Class LayoutPage
-        Public ReadOnly Property Index As Integer
         Public ReadOnly Property PageAreas As LayoutPageAreaCollection
-        Friend Sub New(iIndex As Integer, iStart As Integer, iLength As Integer)
-            Index = iIndex
+        Friend Sub New(iStart As Integer, iLength As Integer)
             PageAreas = New LayoutPageAreaCollection(New List(Of LayoutPageArea) From {New LayoutPageArea(New FixedRange(iStart, iLength))})
         End Sub
     End Class
@@ -454,7 +437,7 @@ Namespace DevExpress.XtraRichEdit.API.Layout
         Public Function GetPage(iIndex As Integer) As LayoutPage
             Dim pages As List(Of LaidPage) = PageBuilder.Build(mDoc)
             If iIndex < 0 OrElse iIndex >= pages.Count Then Return Nothing
-            Return New LayoutPage(iIndex, pages(iIndex).Start, pages(iIndex).Length)
+            Return New LayoutPage(pages(iIndex).Start, pages(iIndex).Length)
         End Function
     End Class
 

@@ -55,8 +55,9 @@ Namespace DevExpress.XtraRichEdit.Model
                         Case DocumentFormat.Html, DocumentFormat.Mht : s = WriteHtml(doc.mModel)
                         Case Else : s = doc.mModel.GetText(0, doc.mModel.Length)
                     End Select
-                    Dim ab As Byte() = If(fmt = DocumentFormat.Rtf, Encoding.ASCII.GetBytes(s), New UTF8Encoding(True).GetBytes(s))
-                    If fmt <> DocumentFormat.Rtf Then ab = New UTF8Encoding(True).GetPreamble().Concat(Encoding.UTF8.GetBytes(s)).ToArray()
+                    ' RTF is plain ASCII with its escapes; HTML and text are UTF-8 with a byte order mark.
+                    Dim ab As Byte() = If(fmt = DocumentFormat.Rtf, Encoding.ASCII.GetBytes(s),
+                                          New UTF8Encoding(True).GetPreamble().Concat(Encoding.UTF8.GetBytes(s)).ToArray())
                     stream.Write(ab, 0, ab.Length)
             End Select
         End Sub
@@ -273,7 +274,7 @@ Namespace DevExpress.XtraRichEdit.Model
                                         st.Run.FontName = fonts(n)
                                     End If
                                 Case "fs" : st.Run.FontSize = n / 2.0F
-                                Case "cf" : st.Run.ForeColor = If(n > 0 AndAlso n < colors.Count, colors(n), Color.Black)
+                                Case "cf" : st.Run.ForeColor = If(n >= 0 AndAlso n < colors.Count, colors(n), Color.Black)
                                 Case "b" : st.Run.Bold = (n <> 0)
                                 Case "i" : st.Run.Italic = (n <> 0)
                                 Case "ul" : st.Run.Underline = (n <> 0)
@@ -461,12 +462,12 @@ Namespace DevExpress.XtraRichEdit.Model
                 "center", "blockquote", "pre", "hr", "dl", "dt", "dd", "caption", "section", "article", "header", "footer"}
             Dim voids As New HashSet(Of String) From {"br", "img", "meta", "link", "hr", "input", "col", "base", "area", "param", "wbr"}
             Dim skips As New HashSet(Of String) From {"head", "script", "style", "title", "noscript"}
-            Dim stack As New List(Of KeyValuePair(Of String, TextRun))
+            Dim stack As New List(Of Tuple(Of String, TextRun, Boolean))   ' open tag, format before it, page break after it
             Dim cur As New TextRun() With {.FontName = "Times New Roman", .FontSize = 12}
             If css.Rules.ContainsKey("body") Then ApplyStyle(cur, css.Rules("body"))
             Dim iSkip As Integer = 0
             Dim bCellInRow As Boolean = False
-            Dim bNeedSpace As Boolean = False
+            Dim lists As New List(Of Integer)   ' per open list: the last number, or -1 for bullets
 
             Dim AtParaStart = Function() m.Runs.Count = 0 OrElse m.Runs(m.Runs.Count - 1).Text.EndsWith(vbCr) OrElse m.Runs(m.Runs.Count - 1).Text.EndsWith(ChrW(12))
             Dim Add = Sub(t As String)
@@ -481,7 +482,6 @@ Namespace DevExpress.XtraRichEdit.Model
                       End Sub
             Dim Break = Sub()
                             If Not AtParaStart() Then Add(vbCr)
-                            bNeedSpace = False
                         End Sub
 
             For Each mt As Match In Regex.Matches(sHtml, "<!--.*?-->|<!\[CDATA\[.*?\]\]>|<(/?)([a-zA-Z][a-zA-Z0-9]*)([^>]*)>|<![^>]*>|[^<]+|<", RegexOptions.Singleline)
@@ -505,15 +505,15 @@ Namespace DevExpress.XtraRichEdit.Model
                 If iSkip > 0 Then Continue For
 
                 If bClose Then
-                    Dim k As Integer = stack.FindLastIndex(Function(p) p.Key = sTag)
+                    Dim k As Integer = stack.FindLastIndex(Function(p) p.Item1 = sTag)
                     If k < 0 Then Continue For
                     If blocks.Contains(sTag) Then Break()
                     If sTag = "tr" Then bCellInRow = False
-                    Dim sAfter As String = stack(k).Value.FieldCode
-                    cur = stack(k).Value
-                    cur.FieldCode = Nothing
+                    If (sTag = "ol" OrElse sTag = "ul") AndAlso lists.Count > 0 Then lists.RemoveAt(lists.Count - 1)
+                    Dim bBreakAfter As Boolean = stack(k).Item3
+                    cur = stack(k).Item2
                     stack.RemoveRange(k, stack.Count - k)
-                    If sAfter = "after" Then Add(ChrW(12))
+                    If bBreakAfter Then Add(ChrW(12))
                     Continue For
                 End If
 
@@ -532,12 +532,20 @@ Namespace DevExpress.XtraRichEdit.Model
                         bCellInRow = True
                 End Select
                 If blocks.Contains(sTag) Then Break()
+                If sTag = "ol" Then lists.Add(0)
+                If sTag = "ul" Then lists.Add(-1)
+                If sTag = "li" AndAlso lists.Count > 0 Then
+                    If lists(lists.Count - 1) >= 0 Then
+                        lists(lists.Count - 1) += 1
+                        Add(lists(lists.Count - 1) & "." & vbTab)
+                    Else
+                        Add(ChrW(&H2022) & vbTab)
+                    End If
+                End If
                 If voids.Contains(sTag) OrElse sAttrs.TrimEnd().EndsWith("/") Then Continue For
 
                 ' Open a format: the tag's own, then its style sheet rules, then its style attribute.
-                stack.Add(New KeyValuePair(Of String, TextRun)(sTag, cur))
                 Dim r As TextRun = cur.Clone()
-                r.FieldCode = Nothing
                 Select Case sTag
                     Case "b", "strong", "th" : r.Bold = True
                     Case "i", "em", "cite" : r.Italic = True
@@ -562,9 +570,7 @@ Namespace DevExpress.XtraRichEdit.Model
                 Next
                 If Attr(sAttrs, "style") IsNot Nothing Then sBreak &= ApplyStyle(r, Attr(sAttrs, "style"))
                 If sBreak.Contains("before") AndAlso m.Length > 0 Then Break() : Add(ChrW(12))
-                ' The closing tag reads the page break wish from the format it restores.
-                stack(stack.Count - 1) = New KeyValuePair(Of String, TextRun)(sTag, cur.Clone())
-                stack(stack.Count - 1).Value.FieldCode = If(sBreak.Contains("after"), "after", Nothing)
+                stack.Add(Tuple.Create(sTag, cur, sBreak.Contains("after")))
                 cur = r
             Next
             ' A page ends with no empty paragraph.

@@ -3,20 +3,50 @@
 Imports System.IO
 Imports DevExpress.XtraRichEdit.API.Native
 Imports Pkg = DocumentFormat.OpenXml.Packaging
+Imports DocumentFormat.OpenXml.Packaging
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 Imports OX = DocumentFormat.OpenXml
+Imports A = DocumentFormat.OpenXml.Drawing
+Imports DW = DocumentFormat.OpenXml.Drawing.Wordprocessing
+Imports PIC = DocumentFormat.OpenXml.Drawing.Pictures
 
 Namespace DevExpress.XtraRichEdit.Model
 
     Friend Module OpenXmlFormat
 
-        Private Function MakeParagraphs(model As DocModel) As List(Of W.Paragraph)
+        ''' <summary>A picture as an inline drawing of the main part, at its size on the page.</summary>
+        Private Function MakePicture(main As Pkg.MainDocumentPart, img As Image, iId As Integer) As W.Drawing
+            Dim ip As Pkg.ImagePart = main.AddImagePart(Pkg.ImagePartType.Png)
+            Using ms As New MemoryStream()
+                img.Save(ms, Imaging.ImageFormat.Png)
+                ms.Position = 0
+                ip.FeedData(ms)
+            End Using
+            Dim sz As SizeF = PageBuilder.PictureSize(img, 468)
+            Dim cx As Long = CLng(sz.Width * 12700), cy As Long = CLng(sz.Height * 12700)
+            Dim pict As New PIC.Picture(
+                New PIC.NonVisualPictureProperties(New PIC.NonVisualDrawingProperties() With {.Id = 0UI, .Name = "Picture" & iId & ".png"}, New PIC.NonVisualPictureDrawingProperties()),
+                New PIC.BlipFill(New A.Blip() With {.Embed = main.GetIdOfPart(ip)}, New A.Stretch(New A.FillRectangle())),
+                New PIC.ShapeProperties(New A.Transform2D(New A.Offset() With {.X = 0L, .Y = 0L}, New A.Extents() With {.Cx = cx, .Cy = cy}),
+                                        New A.PresetGeometry(New A.AdjustValueList()) With {.Preset = A.ShapeTypeValues.Rectangle}))
+            Return New W.Drawing(New DW.Inline(
+                New DW.Extent() With {.Cx = cx, .Cy = cy},
+                New DW.DocProperties() With {.Id = CUInt(iId), .Name = "Picture " & iId},
+                New A.Graphic(New A.GraphicData(pict) With {.Uri = "http://schemas.openxmlformats.org/drawingml/2006/picture"})) With
+                {.DistanceFromTop = 0UI, .DistanceFromBottom = 0UI, .DistanceFromLeft = 0UI, .DistanceFromRight = 0UI})
+        End Function
+
+        Private Function MakeParagraphs(model As DocModel, main As Pkg.MainDocumentPart) As List(Of W.Paragraph)
             Dim list As New List(Of W.Paragraph)
             For Each para As List(Of TextRun) In model.Paragraphs()
                 Dim p As New W.Paragraph()
                 Dim jc As W.JustificationValues = {W.JustificationValues.Left, W.JustificationValues.Right, W.JustificationValues.Center, W.JustificationValues.Both}(CInt(para(0).Align))
                 p.Append(New W.ParagraphProperties(New W.Justification() With {.Val = jc}))
                 For Each r As TextRun In para
+                    If r.Picture IsNot Nothing AndAlso main IsNot Nothing Then
+                        p.Append(New W.Run(MakePicture(main, r.Picture, list.Count * 100 + p.ChildElements.Count + 1)))
+                        Continue For
+                    End If
                     If r.Picture IsNot Nothing OrElse r.Text.Length = 0 Then Continue For
                     Dim rp As New W.RunProperties()
                     rp.Append(New W.RunFonts() With {.Ascii = r.FontName, .HighAnsi = r.FontName})
@@ -53,12 +83,12 @@ Namespace DevExpress.XtraRichEdit.Model
             Using wd As Pkg.WordprocessingDocument = Pkg.WordprocessingDocument.Create(ms, OX.WordprocessingDocumentType.Document)
                 Dim main As Pkg.MainDocumentPart = wd.AddMainDocumentPart()
                 Dim body As New W.Body()
-                For Each p As W.Paragraph In MakeParagraphs(doc.mModel) : body.Append(p) : Next
+                For Each p As W.Paragraph In MakeParagraphs(doc.mModel, main) : body.Append(p) : Next
                 Dim sec As Section = doc.Sections(0)
                 Dim sp As New W.SectionProperties()
                 If sec.mFooter.mModel.Length > 0 Then
                     Dim fp As Pkg.FooterPart = main.AddNewPart(Of Pkg.FooterPart)()
-                    fp.Footer = New W.Footer(MakeParagraphs(sec.mFooter.mModel))
+                    fp.Footer = New W.Footer(MakeParagraphs(sec.mFooter.mModel, Nothing))
                     fp.Footer.Save()
                     sp.Append(New W.FooterReference() With {.Type = W.HeaderFooterValues.Default, .Id = main.GetIdOfPart(fp)})
                 End If

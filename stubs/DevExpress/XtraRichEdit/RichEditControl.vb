@@ -93,7 +93,6 @@ Namespace DevExpress.XtraRichEdit
 
     ''' <summary>A rich-text document without a window: load, change, save and export.</summary>
     Public Class RichEditDocumentServer
-        Implements IDisposable
         Private ReadOnly mHost As New DocHost()
 
         Public ReadOnly Property Document As Document
@@ -129,11 +128,6 @@ Namespace DevExpress.XtraRichEdit
         Public Sub ExportToPdf(stream As Stream)
             DevExpress.Pdf.Native.ExportPdf(mHost.Doc, stream)
         End Sub
-        Public Sub BeginUpdate()
-        End Sub
-        Public Sub EndUpdate()
-        End Sub
-
         Public Property Text As String
             Get
                 Return mHost.GetString(DocumentFormat.PlainText)
@@ -158,9 +152,6 @@ Namespace DevExpress.XtraRichEdit
                 mHost.SetString(value, DocumentFormat.Html)
             End Set
         End Property
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
     ''' <summary>The editor control: its document shown and edited in a RichTextBox. Edits made
@@ -177,14 +168,6 @@ Namespace DevExpress.XtraRichEdit
         Public ReadOnly Property Options As New RichEditControlOptions
         Public ReadOnly Property Appearance As New RichEditAppearance
         Public Property MenuManager As Object
-        Public Property [ReadOnly] As Boolean
-            Get
-                Return mBox.ReadOnly
-            End Get
-            Set(value As Boolean)
-                mBox.ReadOnly = value
-            End Set
-        End Property
 
         Public Sub New()
             mBox.Dock = DockStyle.Fill

@@ -19,6 +19,11 @@ Namespace DevExpress.XtraRichEdit.UI
         Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
             MyBase.InsertItem(index, item)
             RichEditBarController.Owners(item) = mController
+            ' The font name list offers the fonts installed here.
+            Dim cbo As RepositoryItemComboBox = TryCast(TryCast(item, ChangeFontNameItem)?.Edit, RepositoryItemComboBox)
+            If cbo IsNot Nothing AndAlso cbo.Items.Count = 0 Then
+                For Each ff As FontFamily In FontFamily.Families : cbo.Items.Add(ff.Name) : Next
+            End If
         End Sub
     End Class
 
@@ -71,12 +76,13 @@ Namespace DevExpress.XtraRichEdit.UI
                         End Sub)
         End Sub
 
-        ''' <summary>Sets the page of the editor's first section; margins in inches.</summary>
+        ''' <summary>Acts on the editor's first section.</summary>
         Friend Sub OnSection(item As BarItem, act As Action(Of API.Native.Section))
             Dim ctl As RichEditControl = RichEditBarController.ControlOf(item)
             If ctl IsNot Nothing Then act(ctl.Document.Sections(0))
         End Sub
 
+        ''' <summary>Sets the margins of the editor's first section, in inches.</summary>
         Friend Sub SetMargins(item As BarItem, l As Single, r As Single, t As Single, b As Single)
             OnSection(item, Sub(s)
                                 s.Margins.Left_ = l * 72 : s.Margins.Right_ = r * 72 : s.Margins.Top_ = t * 72 : s.Margins.Bottom_ = b * 72

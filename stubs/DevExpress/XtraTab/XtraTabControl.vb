@@ -77,6 +77,7 @@ Namespace DevExpress.XtraTab
 
     Public Class XtraTabControl
         Inherits TabControl
+        Implements System.ComponentModel.ISupportInitialize
         Private mPrevPage As XtraTabPage
 
         Public Sub New()
@@ -128,6 +129,11 @@ Namespace DevExpress.XtraTab
 
         Friend Sub HidePage(p As XtraTabPage)
             If MyBase.TabPages.Contains(p) Then MyBase.TabPages.Remove(p)
+        End Sub
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)

@@ -221,7 +221,7 @@ Namespace DevExpress.XtraBars.Ribbon
                         Dim a As AppearanceObject = it.AppearanceCaption.Normal
                         If Not a.Options.UseFont Then a = Gallery.Appearance.ItemCaptionAppearance.Normal
                         Dim rText As New Rectangle(r.X + 2, r.Y + sz.Height + 8, r.Width - 4, r.Height - sz.Height - 8)
-                        TextRenderer.DrawText(e.Graphics, it.Caption, If(a.Options.UseFont, a.Font, Font), rText, If(Not it.Enabled, SystemColors.GrayText, If(it.Checked, SystemColors.HighlightText, ForeColor)), TextFormatFlags.HorizontalCenter Or TextFormatFlags.WordBreak)
+                        TextRenderer.DrawText(e.Graphics, it.Caption, If(a.Options.UseFont, a.Font, Font), rText, If(Not it.Enabled, SystemColors.GrayText, If(a.Options.UseForeColor, a.ForeColor, If(it.Checked, SystemColors.HighlightText, ForeColor))), TextFormatFlags.HorizontalCenter Or TextFormatFlags.WordBreak)
                     End If
                 Next
             Next
@@ -297,10 +297,10 @@ Namespace DevExpress.XtraBars.Ribbon.Gallery
         Friend Sub ClickItem(item As GalleryItem)
             Select Case ItemCheckMode
                 Case ItemCheckMode.None
-                Case ItemCheckMode.SingleRadio, ItemCheckMode.SingleRadioInGroup
-                    item.Checked = True
-                Case Else
+                Case ItemCheckMode.Multiple, ItemCheckMode.MultipleInGroup
                     item.Checked = Not item.Checked
+                Case Else
+                    item.Checked = True
             End Select
             RaiseEvent ItemClick(Me, New GalleryItemClickEventArgs(Me, item))
         End Sub
