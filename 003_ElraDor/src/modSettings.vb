@@ -2,7 +2,7 @@ Imports System.Data.SqlServerCe
 Imports DevExpress.XtraBars
 Imports System.IO
 
-Module Settings
+Module modSettings
 
 #Region " Global Settings "
     ''' <summary>

@@ -23,8 +23,10 @@ Module modStyleDBRecords
 
     ''' <summary>
     ''' The structure that a style table is read into, boxed so that its fields can be set by name.
+    ''' It is held As ValueType: Visual Basic copies a boxed structure held As Object whenever it is
+    ''' passed on, and the fields would then be set in the copy.
     ''' </summary>
-    Private Function GetStyleStructure(ByVal sTable As String) As Object
+    Private Function GetStyleStructure(ByVal sTable As String) As ValueType
         Select Case sTable
             Case "StyleOptions" : Return udtStyle
             Case "StyleText" : Return udtStyleText
@@ -32,7 +34,7 @@ Module modStyleDBRecords
         End Select
     End Function
 
-    Private Sub SetStyleStructure(ByVal sTable As String, ByVal oRecord As Object)
+    Private Sub SetStyleStructure(ByVal sTable As String, ByVal oRecord As ValueType)
         Select Case sTable
             Case "StyleOptions" : udtStyle = oRecord
             Case "StyleText" : udtStyleText = oRecord
@@ -40,7 +42,7 @@ Module modStyleDBRecords
         End Select
     End Sub
 
-    Private Function GetStyleField(ByVal oRecord As Object, ByVal sColumn As String) As FieldInfo
+    Private Function GetStyleField(ByVal oRecord As ValueType, ByVal sColumn As String) As FieldInfo
         Dim sField As String = sColumn
 
         For Each sPair As String In sRenamedColumns
@@ -70,7 +72,7 @@ Module modStyleDBRecords
     Private Sub ExecuteStyleCommand(ByVal sSQL As String, ByVal sTable As String, ByVal colColumns As List(Of String))
         Dim cn As New SqlCeConnection(gsChartsData)
         Dim cmd As New SqlCeCommand(sSQL, cn)
-        Dim oRecord As Object = GetStyleStructure(sTable)
+        Dim oRecord As ValueType = GetStyleStructure(sTable)
 
         Try
             cmd.Parameters.AddWithValue("@StyleName", If(udtStyle.StyleName, ""))
@@ -95,7 +97,7 @@ Module modStyleDBRecords
             For Each sTable As String In sStyleTables
                 Dim dtStyle As DataTable = SelectStyleRows(sTable)
                 If dtStyle.Rows.Count <> 0 Then
-                    Dim oRecord As Object = GetStyleStructure(sTable)
+                    Dim oRecord As ValueType = GetStyleStructure(sTable)
                     For Each dcColumn As DataColumn In dtStyle.Columns
                         Dim fiField As FieldInfo = GetStyleField(oRecord, dcColumn.ColumnName)
                         Dim oValue As Object = dtStyle.Rows(0)(dcColumn)
@@ -151,7 +153,7 @@ Module modStyleDBRecords
         Try
             For Each sTable As String In sStyleTables
                 Dim dtStyle As DataTable = SelectStyleRows(sTable)
-                Dim oRecord As Object = GetStyleStructure(sTable)
+                Dim oRecord As ValueType = GetStyleStructure(sTable)
                 Dim colColumns As New List(Of String)
                 Dim sSet As String = ""
 

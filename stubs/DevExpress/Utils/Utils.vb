@@ -71,21 +71,44 @@ Namespace DevExpress.Utils
     Public Class ImageCollection
         Inherits Component
         Implements ISupportInitialize
-        Private ReadOnly oList As New ImageList
+        Friend ReadOnly List As New ImageList
         Public Property ImageStream As ImageCollectionStreamer
+        Public ReadOnly Property Images As ImageCollectionImages
         Public Sub New()
+            Images = New ImageCollectionImages(List)
         End Sub
         Public Sub New(container As IContainer)
+            Me.New()
             container?.Add(Me)
         End Sub
-        Public ReadOnly Property Images As ImageList.ImageCollection
-            Get
-                Return oList.Images
-            End Get
-        End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ' The images of an image collection. A key named for an image that the stream did not carry
+    ' stands for a blank image of the collection's size.
+    Public Class ImageCollectionImages
+        Private ReadOnly lstImages As ImageList
+        Friend Sub New(lst As ImageList)
+            lstImages = lst
+        End Sub
+        Public ReadOnly Property Count As Integer
+            Get
+                Return lstImages.Images.Count
+            End Get
+        End Property
+        Default Public ReadOnly Property Item(index As Integer) As Image
+            Get
+                Return lstImages.Images(index)
+            End Get
+        End Property
+        Public Sub SetKeyName(index As Integer, sKey As String)
+            Do While lstImages.Images.Count <= index
+                lstImages.Images.Add(New Bitmap(lstImages.ImageSize.Width, lstImages.ImageSize.Height))
+            Loop
+            lstImages.Images.SetKeyName(index, sKey)
         End Sub
     End Class
 

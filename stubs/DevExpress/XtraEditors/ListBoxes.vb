@@ -94,7 +94,7 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Object)
                 oImages = value
-                Dim lst As ImageList = TryCast(value, ImageList)
+                Dim lst As ImageList = If(TypeOf value Is ImageCollection, DirectCast(value, ImageCollection).List, TryCast(value, ImageList))
                 If lst IsNot Nothing Then ItemHeight = Math.Max(Font.Height + 2, lst.ImageSize.Height + 2)
                 Invalidate()
             End Set
@@ -138,7 +138,7 @@ Namespace DevExpress.XtraEditors
         Friend Sub DrawImageItem(e As DrawItemEventArgs, oImages As Object, iImageIndex As Integer, sText As String)
             Dim colImages As ImageList.ImageCollection = Nothing
             If TypeOf oImages Is ImageList Then colImages = DirectCast(oImages, ImageList).Images
-            If TypeOf oImages Is ImageCollection Then colImages = DirectCast(oImages, ImageCollection).Images
+            If TypeOf oImages Is ImageCollection Then colImages = DirectCast(oImages, ImageCollection).List.Images
             Dim iLeft As Integer = e.Bounds.Left + 2
             If colImages IsNot Nothing AndAlso iImageIndex >= 0 AndAlso iImageIndex < colImages.Count Then
                 Dim img As Image = colImages(iImageIndex)

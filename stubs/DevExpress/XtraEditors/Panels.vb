@@ -42,6 +42,27 @@ Namespace DevExpress.XtraEditors
             IconOptions = New FormIconOptions(Me)
             Appearance.Attach(Me)
         End Sub
+
+        ' Mono leaves the other windows disabled when a dialog ends by Hide or Dispose rather than
+        ' by Close: a hidden dialog ends as Close ends it, and a disposed one gives the other
+        ' windows back first.
+        Private bDisposing As Boolean
+        Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+            If Not value AndAlso Modal AndAlso Not bDisposing AndAlso DialogResult = DialogResult.None Then
+                DialogResult = DialogResult.Cancel
+                Return
+            End If
+            MyBase.SetVisibleCore(value)
+        End Sub
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            bDisposing = True
+            If disposing AndAlso Modal Then
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                    If f IsNot Me Then f.Enabled = True
+                Next
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class XtraUserControl
@@ -68,7 +89,6 @@ Namespace DevExpress.XtraEditors
     End Class
 
     Public Class GroupCaptionImageOptions
-        Public Property Image As Image
         Public Property Location As GroupElementLocation
     End Class
 

@@ -175,6 +175,7 @@ Namespace DevExpress.XtraNavBar
         Public Sub New()
             Groups = New NavBarGroupCollection(Me)
             Items = New NavBarItemCollection(Me)
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             DoubleBuffered = True
             AutoScroll = True
         End Sub

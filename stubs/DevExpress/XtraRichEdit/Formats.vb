@@ -38,7 +38,7 @@ Namespace DevExpress.XtraRichEdit.Model
                     If fmt = DocumentFormat.Undefined Then fmt = DetectFormat("", ab.Take(16).ToArray())
                     Select Case fmt
                         Case DocumentFormat.Rtf : Return ReadRtf(Encoding.GetEncoding(1252).GetString(ab))
-                        Case DocumentFormat.Html, DocumentFormat.Mht : Return ReadHtml(DecodeText(ab), sBaseFolder)
+                        Case DocumentFormat.Html : Return ReadHtml(DecodeText(ab), sBaseFolder)
                         Case Else : Return ReadPlain(DecodeText(ab))
                     End Select
             End Select
@@ -52,7 +52,7 @@ Namespace DevExpress.XtraRichEdit.Model
                     Dim s As String
                     Select Case fmt
                         Case DocumentFormat.Rtf : s = WriteRtf(doc)
-                        Case DocumentFormat.Html, DocumentFormat.Mht : s = WriteHtml(doc.mModel)
+                        Case DocumentFormat.Html : s = WriteHtml(doc.mModel)
                         Case Else : s = doc.mModel.GetText(0, doc.mModel.Length)
                     End Select
                     ' RTF is plain ASCII with its escapes; HTML and text are UTF-8 with a byte order mark.
@@ -106,7 +106,7 @@ Namespace DevExpress.XtraRichEdit.Model
                 "\pichgoal" & CInt(sz.Height * 20) & " " & BitConverter.ToString(ms.ToArray()).Replace("-", "") & "}"
         End Function
 
-        Private Sub RtfBody(model As DocModel, sb As StringBuilder, fonts As List(Of String), colors As List(Of Color))
+        Private Sub RtfBody(model As DocModel, sb As StringBuilder, fonts As List(Of String), colors As List(Of Color), bPictures As Boolean)
             Dim paras As List(Of List(Of TextRun)) = model.Paragraphs()
             Dim bEndsWithMark As Boolean = model.Text.EndsWith(vbCr)
             For i As Integer = 0 To paras.Count - 1
@@ -120,7 +120,7 @@ Namespace DevExpress.XtraRichEdit.Model
                     If r.Italic Then sb.Append("\i")
                     If r.Underline Then sb.Append("\ul")
                     sb.Append(" ")
-                    If r.Picture IsNot Nothing Then
+                    If r.Picture IsNot Nothing AndAlso bPictures Then
                         sb.Append(RtfPicture(r.Picture))
                     ElseIf r.FieldCode IsNot Nothing Then
                         sb.Append("{\field{\*\fldinst " & r.FieldCode & "}{\fldrslt " & RtfEscape(r.Text) & "}}")
@@ -134,7 +134,8 @@ Namespace DevExpress.XtraRichEdit.Model
             Next
         End Sub
 
-        Friend Function WriteRtf(doc As Document) As String
+        ''' <summary>The document as RTF; without pictures, each stands as one character.</summary>
+        Friend Function WriteRtf(doc As Document, Optional bPictures As Boolean = True) As String
             Dim fonts As New List(Of String) From {"Verdana"}
             Dim colors As New List(Of Color) From {Color.Black}
             Dim sec As Section = doc.Sections(0)
@@ -145,10 +146,10 @@ Namespace DevExpress.XtraRichEdit.Model
                 "\margb" & CInt(m.Bottom_ * 20) & If(sec.Page.Landscape, "\landscape", "") & vbCrLf)
             If sec.mFooter.mModel.Length > 0 Then
                 body.Append("{\footer ")
-                RtfBody(sec.mFooter.mModel, body, fonts, colors)
+                RtfBody(sec.mFooter.mModel, body, fonts, colors, bPictures)
                 body.Append("\par}" & vbCrLf)
             End If
-            RtfBody(doc.mModel, body, fonts, colors)
+            RtfBody(doc.mModel, body, fonts, colors, bPictures)
             Dim sb As New StringBuilder("{\rtf1\ansi\ansicpg1252\deff0\uc1" & vbCrLf & "{\fonttbl")
             For i As Integer = 0 To fonts.Count - 1
                 sb.Append("{\f" & i & "\fnil " & fonts(i) & ";}")

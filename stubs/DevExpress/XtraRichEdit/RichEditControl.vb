@@ -1,7 +1,6 @@
 ' Stand-in for DevExpress: the rich-text editor control and its document server
 ' (DevExpress.XtraRichEdit). Documents load from and save to RTF, HTML, plain text and OpenXml, and
 ' export to PDF; the control shows its document in a RichTextBox where it can be edited.
-Imports System.ComponentModel
 Imports System.IO
 Imports DevExpress.Utils
 Imports DevExpress.XtraRichEdit.API.Layout
@@ -16,10 +15,6 @@ Namespace DevExpress.XtraRichEdit
         Rtf = 2
         Html = 3
         OpenXml = 4
-        Mht = 5
-        WordML = 6
-        OpenDocument = 7
-        Doc = 9
     End Enum
 
     Public Enum RichEditTableGridLinesVisibility
@@ -154,8 +149,9 @@ Namespace DevExpress.XtraRichEdit
         End Property
     End Class
 
-    ''' <summary>The editor control: its document shown and edited in a RichTextBox. Edits made
-    ''' there go back into the document before it is read, saved, exported or printed.</summary>
+    ''' <summary>The editor control: its document shown and edited in a RichTextBox. Text typed,
+    ''' cut or pasted there goes back into the document before it is read, saved, exported or
+    ''' printed; the format commands of the bar items act on the document itself.</summary>
     Public Class RichEditControl
         Inherits Control
         Private ReadOnly mHost As New DocHost()
@@ -183,19 +179,28 @@ Namespace DevExpress.XtraRichEdit
         Friend Function GetDoc() As Document
             If mbDirty Then
                 mbDirty = False
-                Dim model As DocModel
-                Try
-                    model = ReadRtf(mBox.Rtf)
-                    If model.Text.Replace(vbCr, "").Trim() <> mBox.Text.Replace(vbCr, "").Replace(vbLf, "").Trim() Then model = ReadPlain(mBox.Text)
-                Catch
-                    model = ReadPlain(mBox.Text)
-                End Try
-                model.Pictures.AddRange(mHost.Doc.mModel.Pictures)
-                mHost.Doc.mModel = model
-                mHost.Doc.Version += 1
+                TakeBoxText()
             End If
             Return mHost.Doc
         End Function
+
+        ''' <summary>Puts the box's changed stretch of text in place of the document's. The box
+        ''' holds one character for each of the document's: a line end for a paragraph mark or
+        ''' page break, and a stand-in character for a picture.</summary>
+        Private Sub TakeBoxText()
+            Dim m As DocModel = mHost.Doc.mModel
+            Dim sOld As String = m.Text
+            Dim sNew As String = mBox.Text
+            Dim Same = Function(a As Char, b As Char) a = b OrElse a = PictureChar OrElse
+                                                         (b = ChrW(10) AndAlso (a = ChrW(13) OrElse a = ChrW(12)))
+            Dim p As Integer = 0
+            Do While p < sOld.Length AndAlso p < sNew.Length AndAlso Same(sOld(p), sNew(p)) : p += 1 : Loop
+            Dim q As Integer = 0
+            Do While q < sOld.Length - p AndAlso q < sNew.Length - p AndAlso Same(sOld(sOld.Length - 1 - q), sNew(sNew.Length - 1 - q)) : q += 1 : Loop
+            If sOld.Length - p - q > 0 Then m.Delete(p, sOld.Length - p - q)
+            If sNew.Length - p - q > 0 Then m.Insert(p, sNew.Substring(p, sNew.Length - p - q).Replace(vbLf, vbCr))
+            mHost.Doc.Version += 1
+        End Sub
 
         Private Sub ShowDocument()
             mbStale = True
@@ -215,12 +220,15 @@ Namespace DevExpress.XtraRichEdit
             If Not mbStale Then Exit Sub
             mbStale = False
             mbPushing = True
+            Dim iStart As Integer = mBox.SelectionStart, iLength As Integer = mBox.SelectionLength
             Try
                 Try
-                    mBox.Rtf = WriteRtf(mHost.Doc)
+                    ' The box can't show pictures: each stands as one character there.
+                    mBox.Rtf = WriteRtf(mHost.Doc, False)
                 Catch
-                    mBox.Text = mHost.Doc.mModel.GetText(0, mHost.Doc.mModel.Length)
+                    mBox.Text = mHost.Doc.mModel.Text.Replace(vbCr, vbLf)
                 End Try
+                mBox.Select(Math.Min(iStart, mBox.TextLength), iLength)
                 mbDirty = False
             Finally
                 mbPushing = False
@@ -273,7 +281,6 @@ Namespace DevExpress.XtraRichEdit
             DevExpress.Pdf.Native.ExportPdf(GetDoc(), stream)
         End Sub
 
-        <Browsable(True), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)>
         Public Overrides Property Text As String
             Get
                 GetDoc()
@@ -301,11 +308,6 @@ Namespace DevExpress.XtraRichEdit
                 mHost.SetString(value, DocumentFormat.Html)
             End Set
         End Property
-
-        ''' <summary>Marks the box's content as changed by a command on its selection.</summary>
-        Friend Sub BoxEdited()
-            mbDirty = True
-        End Sub
     End Class
 
 End Namespace

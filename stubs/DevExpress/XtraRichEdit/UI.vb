@@ -64,17 +64,20 @@ Namespace DevExpress.XtraRichEdit.UI
     Friend Module modCommands
         Friend Sub OnBox(item As BarItem, act As Action(Of RichTextBox))
             Dim ctl As RichEditControl = RichEditBarController.ControlOf(item)
-            If ctl Is Nothing Then Exit Sub
-            act(ctl.mBox)
-            ctl.BoxEdited()
+            If ctl IsNot Nothing Then act(ctl.mBox)
         End Sub
 
-        Friend Sub ToggleStyle(item As BarItem, st As FontStyle)
-            OnBox(item, Sub(b)
-                            Dim f As Font = If(b.SelectionFont, b.Font)
-                            b.SelectionFont = New Font(f, f.Style Xor st)
-                        End Sub)
+        ''' <summary>Changes the format of the document's runs that the box has selected.</summary>
+        Friend Sub OnRuns(item As BarItem, act As Action(Of List(Of TextRun)))
+            Dim ctl As RichEditControl = RichEditBarController.ControlOf(item)
+            If ctl Is Nothing OrElse ctl.mBox.SelectionLength = 0 Then Exit Sub
+            Dim doc As API.Native.Document = ctl.Document
+            Dim runs As List(Of TextRun) = doc.mModel.RunsIn(ctl.mBox.SelectionStart, ctl.mBox.SelectionLength)
+            If runs.Count = 0 Then Exit Sub
+            act(runs)
+            doc.Changed()
         End Sub
+
 
         ''' <summary>Acts on the editor's first section.</summary>
         Friend Sub OnSection(item As BarItem, act As Action(Of API.Native.Section))
@@ -126,7 +129,10 @@ Namespace DevExpress.XtraRichEdit.UI
     Public Class ToggleFontBoldItem
         Inherits BarButtonItem
         Protected Overrides Sub OnClick(link As BarItemLink)
-            ToggleStyle(Me, FontStyle.Bold)
+            OnRuns(Me, Sub(runs)
+                           Dim bOn As Boolean = Not runs(0).Bold
+                           runs.ForEach(Sub(r) r.Bold = bOn)
+                       End Sub)
             MyBase.OnClick(link)
         End Sub
     End Class
@@ -134,7 +140,10 @@ Namespace DevExpress.XtraRichEdit.UI
     Public Class ToggleFontItalicItem
         Inherits BarButtonItem
         Protected Overrides Sub OnClick(link As BarItemLink)
-            ToggleStyle(Me, FontStyle.Italic)
+            OnRuns(Me, Sub(runs)
+                           Dim bOn As Boolean = Not runs(0).Italic
+                           runs.ForEach(Sub(r) r.Italic = bOn)
+                       End Sub)
             MyBase.OnClick(link)
         End Sub
     End Class
@@ -142,7 +151,10 @@ Namespace DevExpress.XtraRichEdit.UI
     Public Class ToggleFontUnderlineItem
         Inherits BarButtonItem
         Protected Overrides Sub OnClick(link As BarItemLink)
-            ToggleStyle(Me, FontStyle.Underline)
+            OnRuns(Me, Sub(runs)
+                           Dim bOn As Boolean = Not runs(0).Underline
+                           runs.ForEach(Sub(r) r.Underline = bOn)
+                       End Sub)
             MyBase.OnClick(link)
         End Sub
     End Class
@@ -150,11 +162,11 @@ Namespace DevExpress.XtraRichEdit.UI
     Public Class ChangeFontColorItem
         Inherits BarButtonItem
         Protected Overrides Sub OnClick(link As BarItemLink)
-            OnBox(Me, Sub(b)
-                          Using dlg As New ColorDialog() With {.Color = b.SelectionColor}
-                              If dlg.ShowDialog() = DialogResult.OK Then b.SelectionColor = dlg.Color
-                          End Using
-                      End Sub)
+            OnRuns(Me, Sub(runs)
+                           Using dlg As New ColorDialog() With {.Color = runs(0).ForeColor}
+                               If dlg.ShowDialog() = DialogResult.OK Then runs.ForEach(Sub(r) r.ForeColor = dlg.Color)
+                           End Using
+                       End Sub)
             MyBase.OnClick(link)
         End Sub
     End Class
@@ -162,11 +174,15 @@ Namespace DevExpress.XtraRichEdit.UI
     Public Class ShowFontFormItem
         Inherits BarButtonItem
         Protected Overrides Sub OnClick(link As BarItemLink)
-            OnBox(Me, Sub(b)
-                          Using dlg As New FontDialog() With {.Font = If(b.SelectionFont, b.Font), .ShowColor = True, .Color = b.SelectionColor}
-                              If dlg.ShowDialog() = DialogResult.OK Then b.SelectionFont = dlg.Font : b.SelectionColor = dlg.Color
-                          End Using
-                      End Sub)
+            OnRuns(Me, Sub(runs)
+                           Using dlg As New FontDialog() With {.Font = runs(0).GetFont(), .ShowColor = True, .Color = runs(0).ForeColor}
+                               If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+                               For Each r As TextRun In runs
+                                   r.FontName = dlg.Font.Name : r.FontSize = dlg.Font.Size : r.ForeColor = dlg.Color
+                                   r.Bold = dlg.Font.Bold : r.Italic = dlg.Font.Italic : r.Underline = dlg.Font.Underline
+                               Next
+                           End Using
+                       End Sub)
             MyBase.OnClick(link)
         End Sub
     End Class
@@ -176,10 +192,7 @@ Namespace DevExpress.XtraRichEdit.UI
         Public Sub New()
             AddHandler EditValueChanged, Sub()
                                              If EditValue Is Nothing Then Exit Sub
-                                             OnBox(Me, Sub(b)
-                                                           Dim f As Font = If(b.SelectionFont, b.Font)
-                                                           b.SelectionFont = New Font(CStr(EditValue), f.Size, f.Style)
-                                                       End Sub)
+                                             OnRuns(Me, Sub(runs) runs.ForEach(Sub(r) r.FontName = CStr(EditValue)))
                                          End Sub
         End Sub
     End Class
@@ -190,10 +203,7 @@ Namespace DevExpress.XtraRichEdit.UI
             AddHandler EditValueChanged, Sub()
                                              Dim sng As Single = CSng(Val(If(EditValue, "0").ToString()))
                                              If sng <= 0 Then Exit Sub
-                                             OnBox(Me, Sub(b)
-                                                           Dim f As Font = If(b.SelectionFont, b.Font)
-                                                           b.SelectionFont = New Font(f.FontFamily, sng, f.Style)
-                                                       End Sub)
+                                             OnRuns(Me, Sub(runs) runs.ForEach(Sub(r) r.FontSize = sng))
                                          End Sub
         End Sub
     End Class
