@@ -106,8 +106,6 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Public Event ItemClick As ItemClickEventHandler
-        ''' <summary>Raised with ItemClick, for the callers that handle Click.</summary>
-        Public Event Click As EventHandler
 
         Public Property Manager As BarManager
         Public Property Name As String = ""
@@ -185,7 +183,6 @@ Namespace DevExpress.XtraBars
         Protected Overridable Sub OnClick(link As BarItemLink)
             Dim e As New ItemClickEventArgs(Me, link)
             RaiseEvent ItemClick(Me, e)
-            RaiseEvent Click(Me, e)
             If Manager IsNot Nothing Then Manager.RaiseItemClick(e)
         End Sub
 
