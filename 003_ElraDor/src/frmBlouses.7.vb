@@ -297,7 +297,7 @@ Partial Public Class frmBlouses
         SetStyleOptions("BDarts")
     End Sub
 
-    Private Sub optClosure(ByVal sender As Object, ByVal e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure8.Click, optClosure15.Click, optClosure17.Click
+    Private Sub optClosure(ByVal sender As Object, ByVal e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure8.Click, optClosure15.Click, optClosure17.Click
         udtStyle.UClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyle.LClosure = udtStyle.UClosure
         udtStyleText.UClosure = CType(sender, DevExpress.XtraEditors.CheckEdit).Text

@@ -282,6 +282,18 @@ Partial Public Class frmDresses
         End If
     End Sub
 
+    Private Sub cmbNotchDepth_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbNotchDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.NotchDepth = cmbNotchDepth.Text / udtGlobal.dUnits
+        EnableSettingsByStyle()
+    End Sub
+
+    Private Sub cmbNotchWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbNotchWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.NotchWidth = cmbNotchWidth.Text / udtGlobal.dUnits
+        EnableSettingsByStyle()
+    End Sub
+
     ''' <summary>
     ''' Lowers the sleeve cap ease by one 0.1 step, redraws, then shows the resulting cap
     ''' difference.

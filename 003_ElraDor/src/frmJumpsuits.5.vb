@@ -446,6 +446,31 @@ Partial Public Class frmJumpsuits
         udtStyleText.GodetStyle = CType(sender, CheckEdit).Text
         Call SetStyleOptions("GodetStyle")
     End Sub
+    Private Sub optHemShape(ByVal sender As Object, ByVal e As System.EventArgs) Handles optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click, optHemShape6.Click, optHemShape7.Click
+        udtStyle.HemShape = CType(sender, CheckEdit).Tag
+        udtStyleText.HemShape = CType(sender, CheckEdit).Text
+        Call SetStyleOptions("HemShape")
+    End Sub
+    Private Sub chkCbBoxPleat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCbBoxPleat.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.CbBoxPleat = chkCbBoxPleat.Checked
+        Call SetStyleOptions("CbPleat")
+    End Sub
+    Private Sub chkCfBoxPleat_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCfBoxPleat.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.CFBoxPleat = chkCfBoxPleat.Checked
+        Call SetStyleOptions("CfPleat")
+    End Sub
+    Private Sub cmbNotchDepth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNotchDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.NotchDepth = cmbNotchDepth.Text / udtGlobal.dUnits
+        Call EnableSettingsByStyle("")
+    End Sub
+    Private Sub cmbNotchWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNotchWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.NotchWidth = cmbNotchWidth.Text / udtGlobal.dUnits
+        Call EnableSettingsByStyle("")
+    End Sub
     Private Sub optFDarts(ByVal sender As Object, ByVal e As System.EventArgs) Handles optFDarts0.Click, optFDarts1.Click, optFDarts2.Click,
      optFDarts3.Click, optFDarts4.Click, optFDarts5.Click, optFDarts6.Click, optFDarts7.Click, optFDarts8.Click, optFDarts9.Click,
      optFDarts10.Click, optFDarts11.Click, optFDarts12.Click, optFDarts13.Click, optFDarts14.Click, optFDarts15.Click

@@ -12,7 +12,7 @@ Module modEnumerations
         Shorts = 41
         Tunic = 42
         Dress = gtDress
-        SweaterSet = 43
+        SweaterSet = gtAccessories
         Sloper = gtSloper
         Blouse = gtTop
         Jumpsuit = gtJumpsuit
@@ -133,7 +133,7 @@ Module modEnumerations
     End Enum
     Friend Enum eCustomButtons
         Ok = MsgBoxOk
-        YesNoCancel = MsgBoxYesNoCancel
+        YesNoCancel = MsgBoxYesNo
     End Enum
     Friend Enum ePrintStyle
         PrintOnly = conPrintPatterns

@@ -532,6 +532,11 @@ Module modStartUp
                     frmWildStyles.WindowState = FormWindowState.Maximized
                     frmWildStyles.Show()
 
+                Case "frmCollections"
+                    frmCollections.MdiParent = frmMain
+                    frmCollections.WindowState = FormWindowState.Maximized
+                    frmCollections.Show()
+
                 Case "frmPrint"
                     gActiveCAD = frmPrint.CADAll 'Always prints from CADAll
                     gsDrawFrontCAD = frmPrint.CAD2 'For drawpicFront
