@@ -663,6 +663,27 @@ Friend Module modPECommands
                     ' edit pattern
                     glCurrUserTool = 2162
                     CADMouseEvents.ShowDocker()
+                Case 2137, 2195
+                    ' mitre, rounding...the docker's apply starts the tool
+                    CADMouseEvents.ShowDocker()
+                Case 2219
+                    ' seam allowance around the selected objects
+                    If CheckForSelected() Then
+                        CADMouseEvents.ShowDocker()
+                    End If
+                Case 2150
+                    ' notches...click on the selected edge, then the docker
+                    If CheckForSelected() Then
+                        glClickCount = 0
+                        gActiveCAD.UserTool(1)
+                        glToolID = gActiveCAD.GetCurrentToolId()
+                    End If
+                Case 2082
+                    ' fold out...pick three lines, then the docker
+                    glClickCount = 0
+                    glEHandle0 = 0
+                    gActiveCAD.UserTool(3)
+                    glToolID = gActiveCAD.GetCurrentToolId()
                 Case 2161
                     If CheckForSelected() Then
                         ' create a new layout and place selected objects onto the layout (ready for drawing tools)
@@ -790,7 +811,7 @@ Friend Module modPECommands
                         udtText.TextAngle = gActiveCAD.GetTextAngle(lEHnd)
                         'get the text's color
                         gActiveCAD.GetColorRGB(lEHnd, lRed, lGreen, lBlue)
-                        udtText.TextColor = System.Drawing.Color.FromArgb(CInt(lRed + lGreen + lBlue))
+                        udtText.TextColor = System.Drawing.Color.FromArgb(CInt(lRed), CInt(lGreen), CInt(lBlue))
                         GetPointBP(lEHnd, 0, gdpP0)
                         ' For a single text object, glEHandle0 and gdpP0 hold its handle and base
                         ' point for the editor.

@@ -45,7 +45,8 @@ Public Class frmReport
                     ' the restyled pages.
                     SetRTFPageStyle()
                     RTFAddPaginationFooter(gsFooter, True)
-                    'enable saving the report
+                    'enable saving the report, next to the page it was loaded from
+                    gsReportDocSave = Path.ChangeExtension(gsReportName, Nothing)
                     bDocSaved = True
 
                 End If
@@ -215,7 +216,8 @@ Public Class frmReport
 
                 End Select
 
-                'enable saving the report
+                'enable saving the report, next to the file opened
+                gsReportDocSave = Path.ChangeExtension(sDoc, Nothing)
                 bDocSaved = True
 
 

@@ -197,7 +197,7 @@ Partial Public Class frmSettings
               ByVal e As System.EventArgs) Handles btnSave.ItemClick
 
         ' Tabs are matched by position, so reordering TabPages changes which save branch runs.
-        ' Only the first tab writes udtGlobal and calls UpdateSettings; the second and third both
+        ' Only the first tab writes udtGlobal and calls UpdateSettings; the second and fourth both
         ' call UpdateConfigSettings and differ only in the message. Any other tab saves nothing
         ' and shows no message.
         If tabAll.SelectedTabPage Is tabAll.TabPages(0) Then
@@ -228,7 +228,7 @@ Partial Public Class frmSettings
             sMsg = "Program alerts have been saved."
             iResponse = CustomBox(sMsg, 1)
 
-        ElseIf tabAll.SelectedTabPage Is tabAll.TabPages(2) Then
+        ElseIf tabAll.SelectedTabPage Is tabAll.TabPages(3) Then
 
             UpdateConfigSettings()
 
