@@ -42,7 +42,7 @@ Public Class StartAndKeysTests
                  Xunit.Assert.False(PatternEditor70.modPEGlobals.gbRetailMode)
                  Xunit.Assert.EndsWith("- Evaluation", Main.Text)
                  Xunit.Assert.Same(Main.CAD1, PatternEditor70.modPEGlobals.gActiveCAD)
-                 Xunit.Assert.Equal(iEnts, Entities().Count)
+                 Xunit.Assert.Equal(iEnts, iStartEntities)
              End Sub)
     End Sub
 

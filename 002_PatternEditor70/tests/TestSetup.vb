@@ -7,6 +7,11 @@ Friend Module UiThread
     Private ReadOnly oWork As New System.Collections.Concurrent.BlockingCollection(Of Action)
     ' The messages the program showed through frmDialog, answered with its first button.
     Friend ReadOnly lstShown As New List(Of String)
+    ' The button a test answers the program's messages with (0 OK, 1 No, 2 Yes, 3 Cancel); when it
+    ' is not shown, the first button shown. Each run starts with OK.
+    Friend iAnswer As Integer
+    ' The number of entities in the drawing the program started with.
+    Friend iStartEntities As Integer
 
     ' Runs a on the program's thread, with a timer that answers the program's messages.
     Friend Sub OnUi(a As Action)
@@ -27,6 +32,7 @@ Friend Module UiThread
         oWork.Add(Sub()
                       Dim tDialogs As New Timer With {.Interval = 50}
                       AddHandler tDialogs.Tick, AddressOf AnswerDialogs
+                      iAnswer = 0
                       Try
                           tDialogs.Start()
                           a()
@@ -34,6 +40,8 @@ Friend Module UiThread
                       Catch ex As Exception
                           exFail = ex
                       Finally
+                          ' Nothing shipped sets retail mode: a test of a licensed job sets it itself.
+                          PatternEditor70.modPEGlobals.gbRetailMode = False
                           tDialogs.Dispose()
                           oDone.Set()
                       End Try
@@ -44,12 +52,26 @@ Friend Module UiThread
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            Dim dlg As PatternEditor70.frmDialog = TryCast(f, PatternEditor70.frmDialog)
-            If dlg IsNot Nothing AndAlso dlg.Visible Then
-                lstShown.Add(dlg.lblInfo.Text)
-                dlg.btn0.PerformClick()
-            End If
+            If Not (TypeOf f Is PatternEditor70.frmDialog OrElse TypeOf f Is PatternEditor70.frmReminder) OrElse Not f.Visible Then Continue For
+            lstShown.Add(f.Controls.Find("lblInfo", True)(0).Text)
+            Dim b As List(Of Control) = Enumerable.Range(0, 4).Select(Function(i) f.Controls.Find("btn" & i, True).FirstOrDefault()).ToList()
+            Dim oPress As Control = If(b(iAnswer) IsNot Nothing AndAlso b(iAnswer).Visible, b(iAnswer), b.First(Function(c) c IsNot Nothing AndAlso c.Visible))
+            CType(oPress, Button).PerformClick()
         Next
+    End Sub
+
+    ' Answers the next file dialog d as a user does: the file's name typed in and Open/Save pressed.
+    Friend Sub AnswerFileDialog(d As FileDialog, sFile As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                               Dim oName As Control = TryCast(GetType(FileDialog).GetField("fileNameComboBox", f)?.GetValue(d), Control)
+                               If oName Is Nothing OrElse Not oName.Visible Then Exit Sub
+                               t.Dispose()
+                               oName.Text = sFile
+                               CType(GetType(FileDialog).GetField("openSaveButton", f).GetValue(d), Button).PerformClick()
+                           End Sub
+        t.Start()
     End Sub
 
     ' Starts the program as its start form does: frmMain's Load runs StartProgram, in the test's
@@ -57,7 +79,17 @@ Friend Module UiThread
     Friend Sub StartProgram()
         If PatternEditor70.My.MyProject.Forms.frmMain.Visible Then Exit Sub
         PatternEditor70.modPEGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+        ' The help window reads the media player's version from <Program Files>\Windows Media
+        ' Player\wmplayer.exe; none is installed here, so an empty file stands for it.
+        Dim sWmp As String = IO.Path.GetFullPath(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sWmp))
+        If Not IO.File.Exists(sWmp) Then IO.File.WriteAllBytes(sWmp, {})
         PatternEditor70.My.MyProject.Forms.frmMain.Show()
         Application.DoEvents()
+        Dim h As Long, b As Boolean = PatternEditor70.My.MyProject.Forms.frmMain.CAD1.First(h)
+        While b
+            iStartEntities += 1
+            b = PatternEditor70.My.MyProject.Forms.frmMain.CAD1.Next(h)
+        End While
     End Sub
 End Module

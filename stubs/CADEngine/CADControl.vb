@@ -130,11 +130,16 @@ Namespace CADEngine.NET
             If ppi > 0 Then mBitmapPPI = ppi
         End Sub
 
+        ''' <summary>Reads an image through the file system (Image.FromFile under Mono does not take MONO_IOMAP paths).</summary>
+        Friend Shared Function ReadImage(fileName As String) As Image
+            Return Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fileName)))
+        End Function
+
         ''' <summary>Places an image with its lower left corner at the origin, mBitmapPPI pixels to the inch.</summary>
         Public Function AddBitmapEntity(fileName As String) As Boolean
             Try
                 Dim w As Double, hgt As Double
-                Using img As Image = Image.FromFile(fileName)
+                Using img As Image = ReadImage(fileName)
                     w = img.Width / mBitmapPPI : hgt = img.Height / mBitmapPPI
                 End Using
                 Dim e As CADEntity = NewEntity(Kind.KIND_BITMAP, 0, 0, w, hgt)

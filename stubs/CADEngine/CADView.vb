@@ -194,7 +194,7 @@ Namespace CADEngine.NET
                         End Try
                     Case Kind.KIND_BITMAP
                         Try
-                            Using img As Image = Image.FromFile(e.Text)
+                            Using img As Image = ReadImage(e.Text)
                                 Dim a As PointF = v.ToScreen(New DPt(e.P(0).X, e.P(1).Y)), b As PointF = v.ToScreen(New DPt(e.P(1).X, e.P(0).Y))
                                 g.DrawImage(img, New RectangleF(a.X, a.Y, b.X - a.X, b.Y - a.Y))
                             End Using
