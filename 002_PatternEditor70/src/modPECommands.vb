@@ -663,8 +663,8 @@ Friend Module modPECommands
                     ' edit pattern
                     glCurrUserTool = 2162
                     CADMouseEvents.ShowDocker()
-                Case 2137, 2195
-                    ' mitre, rounding...the docker's apply starts the tool
+                Case 2137, 2195, 2214
+                    ' mitre, rounding, selection filter...the docker's apply does the work
                     CADMouseEvents.ShowDocker()
                 Case 2219
                     ' seam allowance around the selected objects
@@ -683,6 +683,18 @@ Friend Module modPECommands
                     glClickCount = 0
                     glEHandle0 = 0
                     gActiveCAD.UserTool(3)
+                    glToolID = gActiveCAD.GetCurrentToolId()
+                Case 2002, 2003
+                    ' align the selected objects horizontally or vertically...two clicks
+                    If CheckForSelected() Then
+                        glClickCount = 0
+                        gActiveCAD.UserTool(2)
+                        glToolID = gActiveCAD.GetCurrentToolId()
+                    End If
+                Case 2231
+                    ' point midway between two clicks
+                    glClickCount = 0
+                    gActiveCAD.UserTool(2)
                     glToolID = gActiveCAD.GetCurrentToolId()
                 Case 2161
                     If CheckForSelected() Then

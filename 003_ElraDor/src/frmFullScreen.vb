@@ -7,8 +7,8 @@ Public Class frmFullScreen
     Dim bConstPt As Boolean = False
     Dim bIsLoading As Boolean = False
     Dim TotalDist As Double = 0
-    Dim bDirectDistanceEntry As Boolean = False
-    Dim bCmdLineCleared As Boolean = True
+    Friend bDirectDistanceEntry As Boolean = False
+    Friend bCmdLineCleared As Boolean = True
 
     Private Sub frmFullScreen_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try

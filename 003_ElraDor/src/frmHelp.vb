@@ -307,12 +307,12 @@ Public Class frmHelp
         Dim sFileName As String = ""
         Dim sFolder As String = gsSystemPath & "\Movies\"
         Dim iMovieIndex As Integer = 0
-        ' Reads the version of wmplayer.exe under Program Files. This runs before the loading
-        ' check, so it happens on every selection.
-        Dim fvi As FileVersionInfo = FileVersionInfo.GetVersionInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
         Dim bUseVS As Boolean = False
 
         If bIsLoading = True Then Exit Sub
+
+        ' Reads the version of wmplayer.exe under Program Files, once a video is chosen.
+        Dim fvi As FileVersionInfo = FileVersionInfo.GetVersionInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
 
         'get the index of the selected movie
         iMovieIndex = CInt(tvVideos.SelectedNode.Tag)

@@ -2,8 +2,6 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
 Public Class frmTouchMode
 
-    Dim bDirectDistanceEntry As Boolean = False
-    Dim bCmdLineCleared As Boolean = True
     Dim frmLocation As Point
     Private Sub frmTouchMode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
@@ -24,12 +22,12 @@ Public Class frmTouchMode
 
     Private Sub ProcessNumberKeys(ByVal sKey As String)
         Dim j As String
-        bDirectDistanceEntry = True
+        frmFullScreen.bDirectDistanceEntry = True
         ' The first key press replaces whatever text the command line holds; later presses append
         ' to it.
-        If bCmdLineCleared Then
+        If frmFullScreen.bCmdLineCleared Then
             frmFullScreen.lblCmd.Text = ""
-            bCmdLineCleared = False
+            frmFullScreen.bCmdLineCleared = False
         End If
         j = frmFullScreen.lblCmd.Text
         frmFullScreen.lblCmd.Text = j & sKey

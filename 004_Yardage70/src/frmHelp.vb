@@ -159,13 +159,14 @@ Public Class frmHelp
         Dim sFileName As String = ""
         Dim sVideoPath As String = gsSystemPath & "\Movies\"
 
+        If bIsLoading Then Exit Sub
+
         Dim VersionInfo As FileVersionInfo
         ' GetVersionInfo throws FileNotFoundException when wmplayer.exe is not at this path.
         VersionInfo = FileVersionInfo.GetVersionInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
 
         Dim bNewVersion As Boolean = False
 
-        If bIsLoading Then Exit Sub
         ' The root's Tag is also 0, so selecting "Program" resolves to the same video as
         ' "Introduction".
         Dim iVideoIndex As Integer = CInt(tvVideos.SelectedNode.Tag)
