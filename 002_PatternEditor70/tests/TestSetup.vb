@@ -79,11 +79,6 @@ Friend Module UiThread
     Friend Sub StartProgram()
         If PatternEditor70.My.MyProject.Forms.frmMain.Visible Then Exit Sub
         PatternEditor70.modPEGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
-        ' The help window reads the media player's version from <Program Files>\Windows Media
-        ' Player\wmplayer.exe; none is installed here, so an empty file stands for it.
-        Dim sWmp As String = IO.Path.GetFullPath(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sWmp))
-        If Not IO.File.Exists(sWmp) Then IO.File.WriteAllBytes(sWmp, {})
         PatternEditor70.My.MyProject.Forms.frmMain.Show()
         Application.DoEvents()
         Dim h As Long, b As Boolean = PatternEditor70.My.MyProject.Forms.frmMain.CAD1.First(h)

@@ -197,23 +197,12 @@ Public Class ToolsDesignHelpTests
              End Sub)
     End Sub
 
-    ' The help window reads the version of the machine's media player (Windows Media Player 11 or
-    ' later plays the videos inside the window). Here that is a file with such a version where the
-    ' code looks for it.
-    Private Shared Sub MediaPlayerInstalled()
-        Dim sPlayer As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe")
-        If IO.File.Exists(sPlayer) AndAlso FileVersionInfo.GetVersionInfo(sPlayer).FileMajorPart > 10 Then Exit Sub
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(sPlayer)))
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Microsoft.VisualStudio.CodeCoverage.Shim.dll"), sPlayer, True)
-    End Sub
-
     ' Program Help: a topic of the index writes and shows its page; an article is shown; a video
     ' goes to the media player.
     <Xunit.Fact>
     Public Sub Help_ShowsTopicsArticlesAndVideos()
         OnUi(Sub()
                  Start()
-                 MediaPlayerInstalled()
                  IO.Directory.CreateDirectory(IO.Path.Combine(PatternEditor70.modPEGlobals.gsSystemPath, "Movies", "PE"))
                  IO.File.WriteAllText(IO.Path.Combine(PatternEditor70.modPEGlobals.gsSystemPath, "Movies", "PE", "Points.mp4"), "")
                  PatternEditor70.My.MyProject.Forms.frmMain.btnHelp.PerformClick()
@@ -239,7 +228,6 @@ Public Class ToolsDesignHelpTests
                  Start()
                  Dim sFile As String = IO.Path.Combine(PatternEditor70.modPEGlobals.gsSystemPath, "TechSupport.txt")
                  If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
-                 MediaPlayerInstalled()
                  PatternEditor70.My.MyProject.Forms.frmMain.btnHelp.PerformClick()
                  Dim t As New Timer With {.Interval = 100}
                  AddHandler t.Tick, Sub()
@@ -613,7 +601,6 @@ Public Class ToolsDesignHelpTests
     Public Sub HelpPrintArticle_PrintsItsPages()
         OnUi(Sub()
                  Start()
-                 MediaPlayerInstalled()
                  PatternEditor70.modPEGlobals.gbRetailMode = True
                  Dim sOut As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Printouts")
                  Dim iBefore As Integer = If(IO.Directory.Exists(sOut), IO.Directory.GetFiles(sOut).Length, 0)
