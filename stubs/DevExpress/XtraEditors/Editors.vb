@@ -66,6 +66,12 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' Clearing the list raises no SelectedIndexChanged: the callers fill their lists again and
+        ' read the selection only once an item is chosen.
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            If MyBase.Items.Count > 0 Then MyBase.OnSelectedIndexChanged(e)
+        End Sub
+
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
             RaiseEvent EditValueChanged(Me, e)

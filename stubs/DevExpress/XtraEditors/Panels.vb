@@ -58,7 +58,11 @@ Namespace DevExpress.XtraEditors
             bDisposing = True
             If disposing AndAlso Modal Then
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                    If f IsNot Me Then f.Enabled = True
+                    ' Mono's WebBrowser, which has no engine here, can throw as its form comes back.
+                    Try
+                        If f IsNot Me Then f.Enabled = True
+                    Catch ex As NullReferenceException
+                    End Try
                 Next
             End If
             MyBase.Dispose(disposing)

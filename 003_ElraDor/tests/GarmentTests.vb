@@ -1,0 +1,343 @@
+Imports System.Reflection
+Imports Xunit
+
+' Each garment drafted from its Classic form as the program opens it: the start, the evaluation
+' screen, the home screen's garment button, then a style and an option chosen through the form.
+Public Class GarmentTests
+
+    Private Shared ReadOnly sGarmentError As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "error.txt")
+    Private Shared ReadOnly sGarmentHtml As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Contents", "HTML")
+
+    ' Runs a on a program thread of its own after the start, answering the program's messages and
+    ' reminders with their first button and closing the decimal and ease charts; lstShown gets
+    ' their text or name.
+    Private Shared Sub GarmentRun(a As Action, Optional lstShown As List(Of String) = Nothing)
+        Dim exFail As Exception = Nothing
+        If lstShown Is Nothing Then lstShown = New List(Of String)
+        Dim lst As List(Of String) = lstShown
+        IO.File.Delete(sGarmentError)
+        Dim oUi As New Threading.Thread(
+            Sub()
+                Dim tDialogs As New Timer With {.Interval = 50}
+                Try
+                    ElraDor.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+                    AddHandler tDialogs.Tick, Sub()
+                                                  For Each dlg As ElraDor.frmDialog In Application.OpenForms.OfType(Of ElraDor.frmDialog)().ToArray()
+                                                      If dlg.Visible Then lst.Add(dlg.lblInfo.Text) : dlg.btn0.PerformClick()
+                                                  Next
+                                                  For Each frmChart As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is ElraDor.frmDecimal OrElse TypeOf x Is ElraDor.frmEase).ToArray()
+                                                      If frmChart.Visible Then lst.Add(frmChart.Name) : frmChart.Close()
+                                                  Next
+                                                  For Each rem1 As ElraDor.frmReminder In Application.OpenForms.OfType(Of ElraDor.frmReminder)().ToArray()
+                                                      If rem1.Visible Then
+                                                          lst.Add("Reminder")
+                                                          If rem1.btn0.Visible Then rem1.btn0.PerformClick() Else rem1.btn1.PerformClick()
+                                                      End If
+                                                  Next
+                                              End Sub
+                    tDialogs.Start()
+                    Dim tApp As Type = GetType(ElraDor.frmDialog).Assembly.GetType("ElraDor.My.MyApplication")
+                    Dim oApp As Object = Activator.CreateInstance(tApp, True)
+                    tApp.GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oApp, New Object() {Nothing, Nothing})
+                    Application.DoEvents()
+                    ElraDor.My.MyProject.Forms.frmLicense1.btnEvaluate.PerformClick()
+                    Application.DoEvents()
+                    ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Classic
+                    ElraDor.modStructures.udtGlobal.InterfaceStyle = 1
+                    a()
+                    Application.DoEvents()
+                Catch ex As Exception
+                    exFail = ex
+                Finally
+                    tDialogs.Dispose()
+                    ElraDor.My.MyProject.Forms.frmMain.Close()
+                End Try
+            End Sub)
+        oUi.SetApartmentState(Threading.ApartmentState.STA)
+        oUi.Start()
+        Assert.True(oUi.Join(TimeSpan.FromMinutes(3)), "The program did not come back.")
+        If exFail IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exFail).Throw()
+    End Sub
+
+    ' What a draft left: CAD1's entity count, width and height, the sketch symbols in CAD2 and CAD3,
+    ' and the text of Summary.htm and Dimensions.htm.
+    Private Class GarmentShot
+        Friend Entities As Integer, Width As Double, Height As Double
+        Friend Front As New List(Of String), Back As New List(Of String)
+        Friend Summary As String, Dimensions As String, Points As Double
+    End Class
+
+    Private Shared Function GarmentShoot() As GarmentShot
+        Dim r As New GarmentShot
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+        Dim h As Long
+        Dim x0 As Double = Double.MaxValue, y0 As Double = Double.MaxValue, x1 As Double = Double.MinValue, y1 As Double = Double.MinValue
+        Dim ok As Boolean = cad.First(h)
+        While ok
+            Dim a, b, c, d As Double
+            If cad.GetEntityExtents(h, a, b, c, d) Then
+                r.Entities += 1
+                x0 = Math.Min(x0, a) : y0 = Math.Min(y0, b) : x1 = Math.Max(x1, c) : y1 = Math.Max(y1, d)
+                r.Points += a + 2 * b + 3 * c + 4 * d
+            End If
+            ok = cad.Next(h)
+        End While
+        If r.Entities > 0 Then r.Width = x1 - x0 : r.Height = y1 - y0
+        For Each oSketch In {New With {.Cad = ElraDor.modGlobals.gsDrawFrontCAD, .Names = r.Front}, New With {.Cad = ElraDor.modGlobals.gsDrawBackCAD, .Names = r.Back}}
+            ok = oSketch.Cad.First(h)
+            While ok
+                If oSketch.Cad.GetKind(h) = 14 Then oSketch.Names.Add(oSketch.Cad.GetSymbolName(h))
+                ok = oSketch.Cad.Next(h)
+            End While
+        Next
+        r.Summary = GarmentPage("Summary.htm")
+        r.Dimensions = GarmentPage("Dimensions.htm")
+        Return r
+    End Function
+
+    Private Shared Function GarmentPage(sName As String) As String
+        Dim s As String = IO.File.ReadAllText(IO.Path.Combine(sGarmentHtml, sName))
+        Return Text.RegularExpressions.Regex.Replace(Text.RegularExpressions.Regex.Replace(s, "<[^>]*>", " "), "(\s|&nbsp;)+", " ")
+    End Function
+
+    ' The sketch symbols a draft places, as a library in the program's drawings folder, each a
+    ' plain line (the shipped data holds no sketch libraries).
+    Private Shared Sub GarmentSymbols(ParamArray sNames() As String)
+        Dim sDraw As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Drawings", "JALTELIX7")
+        IO.Directory.CreateDirectory(sDraw)
+        Dim sb As New Text.StringBuilder("LAS" & vbTab & "1" & vbLf)
+        For Each s As String In sNames
+            sb.Append("BLOCK" & vbTab & s & vbTab & "0" & vbLf & "ENT" & vbTab & "1" & vbTab & "1" & vbTab & "0,0,0" & vbTab & "0" & vbTab & "1" & vbTab & "0,0;1,1" & vbLf & "ENDBLOCK" & vbLf)
+        Next
+        For Each f As String In {"TopSymbols", "SloperSymbols", "PantSymbols", "SkirtSymbols", "KnitsAccessories"}
+            IO.File.WriteAllText(IO.Path.Combine(sDraw, f & ".las"), sb.ToString())
+        Next
+    End Sub
+
+    ' The chart's girths, as the measurement chart holds them.
+    Private Shared Sub GarmentChart(dChest As Double, dWaist As Double, dHip As Double)
+        ElraDor.modStructures.udtMeas.ChestCir = dChest
+        ElraDor.modStructures.udtMeas.WaistCir = dWaist
+        ElraDor.modStructures.udtMeas.HipCir = dHip
+    End Sub
+
+    Private Shared Function GarmentControl(Of T As Control)(f As Form, sName As String) As T
+        Return CType(f.Controls.Find(sName, True)(0), T)
+    End Function
+
+    ' A click on a list item or an option button, as the mouse gives it.
+    Private Shared Sub GarmentClick(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub GarmentStyle(f As Form, sStyle As String)
+        Dim lst As ListBox = GarmentControl(Of ListBox)(f, "lstMainStyles")
+        lst.SelectedIndex = lst.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf(sStyle)
+        Assert.True(lst.SelectedIndex >= 0, sStyle & " is not in the style list.")
+        GarmentClick(lst)
+    End Sub
+
+    ' Picks the first item of a combo that differs from its current text; returns that text.
+    Private Shared Function GarmentCombo(f As Form, sName As String) As String
+        Dim cmb As ComboBox = GarmentControl(Of ComboBox)(f, sName)
+        Dim sOld As String = cmb.Text
+        For i As Integer = cmb.Items.Count - 1 To 0 Step -1
+            If cmb.Items(i).ToString() <> sOld Then cmb.SelectedIndex = i : Exit For
+        Next
+        Application.DoEvents()
+        Return cmb.Text
+    End Function
+
+    ' Opens a garment from the home screen's button with a chart of the test's own, chooses the
+    ' style in the style list and records the draft; then redrafts it for a larger chart, then
+    ' chooses another value in the combo sCombo.
+    Private Shared Function GarmentDraft(sButton As String, sStyle As String, sCombo As String) As GarmentShot()
+        Dim r(2) As GarmentShot
+        GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
+        GarmentRun(Sub()
+                       GarmentChart(34, 26, 36)
+                       ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0).Select()
+                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                       Application.DoEvents()
+                       Dim f As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag)
+                       Assert.True(f.Visible)
+                       GarmentStyle(f, sStyle)
+                       r(0) = GarmentShoot()
+                       GarmentChart(42, 34, 44)
+                       GarmentStyle(f, sStyle)
+                       r(1) = GarmentShoot()
+                       Dim sValue As String = GarmentCombo(f, sCombo)
+                       r(2) = GarmentShoot()
+                       r(2).Summary &= " [" & sValue & "]"
+                   End Sub)
+        Return r
+    End Function
+
+    ' The checks every garment's draft must pass.
+    Private Shared Sub GarmentCheck(r() As GarmentShot, sStyle As String, sFront As String, sBack As String, sWidth As String, sLabel As String)
+        Assert.True(r(0).Entities > 20, "CAD1 holds " & r(0).Entities & " entities.")
+        If sWidth <> "" Then Assert.True(r(1).Width > r(0).Width + 1, "A larger chart gave width " & r(1).Width & " against " & r(0).Width)
+        Assert.Contains(sFront, r(0).Front)
+        If sBack <> "" Then Assert.Contains(sBack, r(0).Back)
+        Assert.Contains("Style Summary: " & sStyle, r(0).Summary)
+        If sWidth <> "" Then Assert.Contains("Style: " & sStyle, r(0).Summary)
+        Assert.Contains("Chart: Sample Measurements", r(0).Summary)
+        If sWidth <> "" Then Assert.True(r(1).Dimensions.Contains(sWidth), r(1).Dimensions)
+        Dim sValue As String = r(2).Summary.Substring(r(2).Summary.LastIndexOf("["c)).Trim("["c, "]"c)
+        If sLabel <> "" Then Assert.Contains(sLabel & ": " & sValue & " ", r(2).Summary)
+        Assert.NotEqual(r(1).Points, r(2).Points)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentTopsDraftFromChartStyleAndEase()
+        Dim r() As GarmentShot = GarmentDraft("btnBlouses", "Classic", "cmbHipEase")
+        ' Chest 42 with the fit default's 2 of ease.
+        GarmentCheck(r, "Classic", "Classic", "Classic", "Total Chest Width: 44", "Hip Ease")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentFitTopDraftsFromChartStyleAndEase()
+        Dim r() As GarmentShot = GarmentDraft("btnFitGarments", "Fitting Top", "cmbHipEase")
+        GarmentCheck(r, "Fitting Top", "FittingTop", "FittingTopBack", "Total Chest Width: 44", "Hip Ease")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentDressDraftsFromChartStyleAndEase()
+        Dim r() As GarmentShot = GarmentDraft("btnDresses", "Classic", "cmbChestEase")
+        GarmentCheck(r, "Classic", "Classic", "Classic", "Total Chest Width: 44", "Chest Ease")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentJumpsuitDraftsFromChartStyleAndEase()
+        Dim r() As GarmentShot = GarmentDraft("btnJumpsuits", "Jumpsuit", "cmbHipEase")
+        GarmentCheck(r, "Jumpsuit", "FrontCrotch", "BackCrotch", "Total Hip Width: 46", "Hip Ease")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentPantsDraftFromChartStyleAndEase()
+        Dim r() As GarmentShot = GarmentDraft("btnPants", "Classic", "cmbHipEase")
+        GarmentCheck(r, "Classic", "FrontCrotch", "BackCrotch", "Total Hip Width: 46", "Hip Ease")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentSkirtDraftsFromChartStyleAndEase()
+        Dim r() As GarmentShot = GarmentDraft("btnSkirts", "Classic", "cmbHipEase")
+        GarmentCheck(r, "Classic", "StraightKnee", "StraightKnee", "Total Hip Width: 46", "Hip Ease")
+    End Sub
+
+    <Fact>
+    Public Sub GarmentAccessoryDraftsFromChartStyleAndLength()
+        Dim r() As GarmentShot = GarmentDraft("btnAccessories", "Bath Wrap", "cmbLength")
+        GarmentCheck(r, "Bath Wrap", "SpaWrap", "", "", "")
+    End Sub
+
+    ' Opens the tops form from the home screen with the Classic style chosen, then runs a.
+    Private Shared Sub GarmentTops(a As Action(Of Form), Optional lstShown As List(Of String) = Nothing)
+        GarmentSymbols("Classic")
+        GarmentRun(Sub()
+                       GarmentChart(36, 28, 38)
+                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnBlouses", True)(0), Button).PerformClick()
+                       Application.DoEvents()
+                       Dim f As Form = Application.OpenForms("frmBlouses")
+                       GarmentStyle(f, "Classic")
+                       a(f)
+                   End Sub, lstShown)
+    End Sub
+
+    <Fact>
+    Public Sub GarmentTopsClosureOptionRedraws()
+        Dim r(1) As GarmentShot
+        GarmentTops(Sub(f)
+                        r(0) = GarmentShoot()
+                        GarmentClick(GarmentControl(Of CheckBox)(f, "optClosure4"))
+                        r(1) = GarmentShoot()
+                        Assert.Equal(4, ElraDor.modStructures.udtStyle.UClosure)
+                    End Sub)
+        Assert.Contains("Front Closure: Front Zipper", r(0).Summary)
+        Assert.Contains("Front Closure: Double Breasted", r(1).Summary)
+        Assert.NotEqual(r(0).Points, r(1).Points)
+    End Sub
+
+    <Fact>
+    Public Sub GarmentTopsLengthComboRedraws()
+        Dim r(1) As GarmentShot, sLength As String = "", dCb As Double
+        GarmentTops(Sub(f)
+                        dCb = ElraDor.modStructures.udtMeas.Cb
+                        r(0) = GarmentShoot()
+                        sLength = GarmentCombo(f, "cmbLength")
+                        r(1) = GarmentShoot()
+                    End Sub)
+        ' The length is taken below the waist: the chart's center back length comes on top.
+        Assert.Contains("Finished Cb/Hem Length: " & (CDbl(sLength) + dCb) & " ", r(1).Dimensions)
+        Assert.True(r(1).Height > r(0).Height + 1, "The pattern kept its height " & r(0).Height)
+    End Sub
+
+    <Fact>
+    Public Sub GarmentTopsTabsToolbarAndGarmentSwitch()
+        Dim lstShown As New List(Of String)
+        Dim r(2) As GarmentShot, iSleeveFlag As Integer, sSleeve As String = "", dCapEase As Double, bOverlay As Boolean, sSwitched As String = ""
+        Dim sDefaults As String = IO.Path.Combine(sGarmentHtml, "PMDefaults.htm")
+        If IO.File.Exists(sDefaults) Then IO.File.Delete(sDefaults)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        r(0) = GarmentShoot()
+                        frm.tabAll.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.Items.IndexOf("Set In")
+                        GarmentClick(frm.lstSleeveStyles)
+                        iSleeveFlag = ElraDor.modGlobals.giComponentFlag
+                        r(1) = GarmentShoot()
+                        sSleeve = ElraDor.modStructures.udtStyleText.SleeveStyle
+                        frm.cmdCapUp.PerformClick()
+                        dCapEase = ElraDor.modStructures.udtSetting.SleeveCapEase
+                        frm.tabAll.SelectedTabPageIndex = 0
+                        frm.tabPatterns.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        bOverlay = ElraDor.modStructures.udtGlobal.ShowSloper
+                        frm.tbSloper.PerformClick()
+                        Application.DoEvents()
+                        bOverlay = bOverlay Xor ElraDor.modStructures.udtGlobal.ShowSloper
+                        r(2) = GarmentShoot()
+                        frm.tbSloper.PerformClick()
+                        frm.tbZoomAll.PerformClick()
+                        frm.tbDecimal.PerformClick()
+                        frm.tbEase.PerformClick()
+                        frm.btnDresses.PerformClick()
+                        Application.DoEvents()
+                        sSwitched = ElraDor.modGlobals.gsFormFlag & " " & Application.OpenForms("frmDresses").Visible
+                    End Sub, lstShown)
+        ' The sleeve tab draws the sleeve alone.
+        Assert.Equal(3, iSleeveFlag)
+        Assert.True(r(1).Entities > 0 AndAlso r(1).Width < r(0).Width, "The sleeve tab drew " & r(1).Entities & " entities " & r(1).Width & " wide.")
+        Assert.Contains("Sleeve Style: " & sSleeve, r(1).Summary)
+        Assert.Equal(0.1, dCapEase, 6)
+        Assert.True(IO.File.Exists(sDefaults), "The fit defaults page was not written.")
+        Assert.True(bOverlay)
+        Assert.NotEqual(r(0).Entities, r(2).Entities)
+        Assert.Contains("frmDecimal", lstShown)
+        Assert.Contains("frmEase", lstShown)
+        Assert.Equal("frmDresses True", sSwitched)
+    End Sub
+
+    <Fact>
+    Public Sub GarmentFitPantsAndSkirtDraft()
+        Dim r(1) As GarmentShot
+        GarmentSymbols("FittingTop")
+        GarmentRun(Sub()
+                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnFitGarments", True)(0), Button).PerformClick()
+                       Application.DoEvents()
+                       Dim f As Form = Application.OpenForms("frmSlopers")
+                       GarmentStyle(f, "Fitting Pants")
+                       r(0) = GarmentShoot()
+                       GarmentStyle(f, "Fitting Skirt")
+                       r(1) = GarmentShoot()
+                   End Sub)
+        Assert.Contains("Style: Fitting Pants", r(0).Summary)
+        Assert.Contains("Style: Fitting Skirt", r(1).Summary)
+        Assert.True(r(0).Entities > 20 AndAlso r(1).Entities > 10, r(0).Entities & " and " & r(1).Entities & " entities.")
+        Assert.True(r(0).Height > r(1).Height + 10, "The pants are no longer than the skirt.")
+    End Sub
+
+End Class
