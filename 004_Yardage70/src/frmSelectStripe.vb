@@ -57,6 +57,7 @@ Public Class frmSelectStripe
     End Sub
 
     Private Sub btnDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.ItemClick
+        gActiveCAD = frmYardageMain.CAD1
         frmYardageMain.btnShowStripes.Enabled = True
         frmYardageMain.btnShowStripes.Enabled = True
         Dispose()

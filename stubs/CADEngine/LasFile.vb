@@ -500,7 +500,10 @@ Namespace CADEngine.NET
                     End Using
                     Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(fileName))
                     If Not Directory.Exists(dir) Then Directory.CreateDirectory(dir)
-                    bmp.Save(fileName, fmt)
+                    ' Through a stream: Bitmap.Save with a file name does not take MONO_IOMAP paths.
+                    Using fs As New FileStream(fileName, FileMode.Create)
+                        bmp.Save(fs, fmt)
+                    End Using
                 End Using
             Catch ex As Exception
             End Try

@@ -200,6 +200,7 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            If Properties.iInitLevel > 0 Then Exit Sub
             If Checked AndAlso IsRadio AndAlso Parent IsNot Nothing Then
                 For Each ctl As Control In Parent.Controls
                     If ctl IsNot Me AndAlso TypeOf ctl Is CheckEdit AndAlso DirectCast(ctl, CheckEdit).Properties.RadioGroupIndex = Properties.RadioGroupIndex Then

@@ -54,7 +54,20 @@ Namespace DevExpress.XtraEditors
             End If
             MyBase.SetVisibleCore(value)
         End Sub
+        ' A dialog that disposes itself while it is shown is disposed once its ShowDialog has
+        ' returned: under Mono a second dialog opened meanwhile would take the message that ends
+        ' the first, which then never returns.
+        Private bDisposeAfterDialog As Boolean
+        Public Shadows Function ShowDialog() As DialogResult
+            Return ShowDialog(Nothing)
+        End Function
+        Public Shadows Function ShowDialog(ByVal owner As IWin32Window) As DialogResult
+            Dim r As DialogResult = MyBase.ShowDialog(owner)
+            If bDisposeAfterDialog Then Dispose()
+            Return r
+        End Function
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible AndAlso Not bDisposeAfterDialog Then bDisposeAfterDialog = True : Hide() : Exit Sub
             bDisposing = True
             If disposing AndAlso Modal Then
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()

@@ -28,9 +28,13 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent EditValueChanged(sender, e)
         End Sub
 
+        ' Between BeginInit and EndInit the designer is setting the editor up: it raises no events.
+        Friend iInitLevel As Integer
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            iInitLevel += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If iInitLevel > 0 Then iInitLevel -= 1
         End Sub
     End Class
 

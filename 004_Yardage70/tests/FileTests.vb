@@ -1,0 +1,105 @@
+' Open, merge, save, save as and the evaluation mode's refusals, each from its toolbar button.
+' The licensed jobs begin behind the licence check: the test sets gbRetailMode as a passed check leaves it.
+Public Class FileTests
+
+    <Xunit.Fact>
+    Public Sub Evaluation_RefusesOpenMergeSaveSaveAsAndPrint()
+        OnUi(Sub()
+                 Example()
+                 For Each b As DevExpress.XtraBars.BarItem In {Main.btnOpen, Main.btnMerge, Main.btnSave, Main.btnSaveAs, Main.btnPrint}
+                     b.PerformClick()
+                 Next
+                 Xunit.Assert.Equal(5, lstShown.Count)
+                 Xunit.Assert.All(lstShown, Sub(s) Xunit.Assert.StartsWith("This program is running in evaluation mode.", s))
+                 Xunit.Assert.False(Application.OpenForms.OfType(Of Yardage70.frmOpen)().Any())
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub SaveAs_WritesTheLayoutAndItsPicture()
+        OnUi(Sub()
+                 Example(True)
+                 LayPieces()
+                 Setup("60", True)
+                 Dim sLyt As String = Path("\Layouts\Blouse Two.lyt"), sPng As String = Path("\Layouts\Images\Blouse Two.png")
+                 If IO.File.Exists(sLyt) Then IO.File.Delete(sLyt)
+                 If IO.File.Exists(sPng) Then IO.File.Delete(sPng)
+                 WhenShown(Of Yardage70.frmSaveLayout)(Sub(f)
+                                                            f.txtLayoutName.Text = "Blouse Two"
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                 qAnswers.Enqueue(1)
+                 Main.btnSaveAs.PerformClick()
+                 Xunit.Assert.Equal("Save layout to a style record?", lstShown.Last())
+                 Xunit.Assert.True(IO.File.Exists(sPng))
+                 Dim lEnts As String() = IO.File.ReadAllLines(sLyt).Where(Function(s) s.StartsWith("ENT" & vbTab)).ToArray()
+                 Xunit.Assert.Equal(5, lEnts.Count(Function(s) s.StartsWith("ENT" & vbTab & "14" & vbTab)))
+                 Xunit.Assert.Equal(4, lEnts.Count(Function(s) s.StartsWith("ENT" & vbTab & "1" & vbTab & "48" & vbTab)))
+                 Xunit.Assert.Equal(2, lEnts.Count(Function(s) s.StartsWith("ENT" & vbTab & "7" & vbTab & "15" & vbTab)))
+                 Xunit.Assert.Equal(Path("\Layouts\Blouse Two"), Scalar("SELECT YCLastSavedFile1 FROM Config WHERE ID = 0"))
+                 Xunit.Assert.Equal("Drawing Name: Blouse Two", Main.sbDrawingName.Caption)
+                 ' A saved layout can be set up again without the "not saved" question.
+                 Dim iShown As Integer = lstShown.Count
+                 Setup("45", False)
+                 Xunit.Assert.Equal(iShown, lstShown.Count)
+                 Xunit.Assert.Equal("Current Width: 45 in", Main.lblCurrWidth.Caption)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Save_PutsTheYardageOnAnUnnamedLayoutAndAsksForAName()
+        OnUi(Sub()
+                 Example(True)
+                 LayPieces()
+                 Setup("45", False)
+                 Dim sLyt As String = Path("\Layouts\Unnamed.lyt")
+                 If IO.File.Exists(sLyt) Then IO.File.Delete(sLyt)
+                 WhenShown(Of Yardage70.frmSaveLayout)(Sub(f)
+                                                            f.txtLayoutName.Text = "Unnamed"
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                 qAnswers.Enqueue(1)
+                 Main.btnSave.PerformClick()
+                 Dim lText As List(Of String) = Ents(7, 15).Select(Function(h) Main.CAD1.GetTextString(h)).ToList()
+                 Xunit.Assert.Equal("Fabric Length: 48 in    Fabric Length: 1.33 yds", lText(0))
+                 Xunit.Assert.StartsWith("Fabric Width: 45 in", lText(1))
+                 Xunit.Assert.True(IO.File.Exists(sLyt))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Open_LoadsTheChosenFileAndRemembersIt()
+        OnUi(Sub()
+                 Example(True)
+                 Dim sDir As String = IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Layouts")
+                 IO.File.Copy(Path("\Examples\YCDemo_Blouse.las"), IO.Path.Combine(sDir, "Opened.las"), True)
+                 qAnswers.Enqueue(1)
+                 Main.btnNew.PerformClick()
+                 Main.CAD1.AddLine(0, 0, 5, 5)
+                 WhenShown(Of Yardage70.frmOpen)(Sub(f) OpenIn(f, sDir, "Opened.las"))
+                 qAnswers.Enqueue(1) : qAnswers.Enqueue(2)
+                 Main.btnOpen.PerformClick()
+                 Xunit.Assert.Equal({"The current layout has changed.  Save the changes?", "Clear the drawing screen before opening file?"}, lstShown.Skip(1))
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+                 Xunit.Assert.Equal(5, Ents().Count)
+                 Xunit.Assert.Equal("Opened.las", Yardage70.modYCGlobals.gsDrawingName)
+                 Xunit.Assert.Equal(sDir & "\Opened.las", Scalar("SELECT Recent1 FROM YCRecentFiles WHERE ID = 0"))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Merge_AddsTheFileToTheRightOfTheDrawing()
+        OnUi(Sub()
+                 Example(True)
+                 Dim sDir As String = IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Examples")
+                 WhenShown(Of Yardage70.frmOpen)(Sub(f) OpenIn(f, sDir, "YCDemo_Blouse.las"))
+                 Main.btnMerge.PerformClick()
+                 Dim l As List(Of Long) = Ents(14)
+                 Xunit.Assert.Equal(10, l.Count)
+                 Dim x0, y0, x1, y1 As Double
+                 Main.CAD1.GetEntityExtents(l(5), x0, y0, x1, y1)
+                 Xunit.Assert.Equal(49, x0, 6)
+             End Sub)
+    End Sub
+End Class

@@ -1,0 +1,220 @@
+' The other jobs of the main window and its dialogs, each from its button as the program joins it.
+Public Class JobTests
+
+    ' Layout Setup and Calculate on the example's pieces laid on 45 in of fabric.
+    Private Shared Sub Laid(Optional bRetail As Boolean = False)
+        Example(bRetail)
+        LayPieces()
+        Setup("45", False)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub SaveAs_AttachesTheLayoutToAStyle()
+        OnUi(Sub()
+                 Laid(True)
+                 Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Shirt', 2, 0)")
+                 Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Skirt', 8, 0)")
+                 Main.btnCalculate.PerformClick()
+                 WhenShown(Of Yardage70.frmSaveLayout)(Sub(f)
+                                                            f.txtLayoutName.Text = "Shirt Layout"
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                 WhenShown(Of Yardage70.frmStyleName)(Sub(f)
+                                                           f.tvStyles.SelectedNode = f.tvStyles.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Classic Shirt")
+                                                           f.btnSave.PerformClick()
+                                                       End Sub)
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(2)
+                 Main.btnSaveAs.PerformClick()
+                 Xunit.Assert.Equal("Layout details for Shirt Layout have been saved to Classic Shirt.", lstShown.Last())
+                 Xunit.Assert.Equal("Classic Shirt", Scalar("SELECT StyleName FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
+                 Xunit.Assert.Equal(48.0, CDbl(Scalar("SELECT Length FROM Layouts WHERE LayoutName = 'Shirt Layout'")))
+                 Xunit.Assert.Equal(45.0, CDbl(Scalar("SELECT Width FROM Layouts WHERE LayoutName = 'Shirt Layout'")))
+                 Xunit.Assert.True(CBool(Scalar("SELECT LayoutSaved FROM StyleOptions WHERE StyleName = 'Classic Shirt'")))
+                 Xunit.Assert.False(CBool(Scalar("SELECT LayoutSaved FROM StyleOptions WHERE StyleName = 'Classic Skirt'")))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Print_RendersTheLayoutAndKeepsAReprint()
+        OnUi(Sub()
+                 Laid(True)
+                 Main.btnCalculate.PerformClick()
+                 Yardage70.modYCGlobals.gsDrawingName = "Printed.lyt"
+                 IO.Directory.CreateDirectory(Printouts())
+                 For Each s As String In IO.Directory.GetFiles(Printouts(), "Printed_p*.png") : IO.File.Delete(s) : Next
+                 Dim sReprint As String = IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Contents", "Reprints", "YC", "Printed.las")
+                 If IO.File.Exists(sReprint) Then IO.File.Delete(sReprint)
+                 ' Marks on, yardage printed, fabric rectangle kept.
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(2) : qAnswers.Enqueue(2)
+                 Main.btnPrint.PerformClick()
+                 Xunit.Assert.NotEmpty(IO.Directory.GetFiles(Printouts(), "Printed_p*.png"))
+                 Xunit.Assert.True(IO.File.Exists(Path("\Contents\HTML\PMPrintHelp.htm")))
+                 Xunit.Assert.False(IO.File.Exists(Path("\Contents\Printed.las")))
+                 Xunit.Assert.True(IO.File.Exists(sReprint))
+                 Xunit.Assert.Equal(2, Ents(7, 15).Count)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Reprint_ListsAndPrintsAPastPrint()
+        OnUi(Sub()
+                 Laid(True)
+                 Dim sDir As String = IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Contents", "Reprints", "YC")
+                 Main.CAD1.SaveLAS(IO.Path.Combine(sDir, "Again.las"))
+                 IO.Directory.CreateDirectory(Printouts())
+                 For Each s As String In IO.Directory.GetFiles(Printouts(), "Again_p*.png") : IO.File.Delete(s) : Next
+                 WhenShown(Of Yardage70.frmReprint)(Sub(f)
+                                                         f.lstPrintFiles.SelectedItem = "Again.las"
+                                                         f.btnPrint.PerformClick()
+                                                         f.btnDone.PerformClick()
+                                                     End Sub)
+                 qAnswers.Enqueue(1)
+                 Main.btnReprint.PerformClick()
+                 Xunit.Assert.NotEmpty(IO.Directory.GetFiles(Printouts(), "Again_p*.png"))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Units_ShowsTheYardageInCentimetres()
+        OnUi(Sub()
+                 Laid()
+                 Main.btnCalculate.PerformClick()
+                 Main.btnUnits.PerformClick()
+                 Try
+                     Xunit.Assert.Equal("Units: CM", Main.btnUnits.Caption)
+                     Xunit.Assert.Equal("Current Length: 121.92 cm / 1.22 m", Main.lblCurrLengthIns.Caption)
+                     Xunit.Assert.Equal("Current Width: 114.3 cm", Main.lblCurrWidth.Caption)
+                 Finally
+                     Main.btnUnits.PerformClick()
+                 End Try
+                 Xunit.Assert.Equal("Current Length: 48 in / 1.33 yds", Main.lblCurrLengthIns.Caption)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub UngroupAndGroup_MakeLooseLinesAPieceAgain()
+        OnUi(Sub()
+                 Laid()
+                 Dim h As Long = Ents(14)(4)
+                 Main.CAD1.SetSelected(h, True)
+                 qAnswers.Enqueue(2)
+                 Main.btnUngroup.PerformClick()
+                 Xunit.Assert.Equal(4, Ents(14).Count)
+                 Dim lLoose As List(Of Long) = Ents().Where(Function(e) Main.CAD1.GetLayer(e) = 105).ToList()
+                 Xunit.Assert.Equal(7, lLoose.Count)
+                 ' Setup now refuses the loose lines.
+                 Setup("45", False)
+                 Xunit.Assert.StartsWith("This file contains patterns that have not been grouped.", lstShown.Last())
+                 lstUser.Clear()
+                 For Each e As Long In lLoose : Main.CAD1.SetSelected(e, True) : Next
+                 Main.btnGroup.PerformClick()
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+                 Xunit.Assert.Empty(Ents().Where(Function(e) Main.CAD1.GetLayer(e) = 105 AndAlso Main.CAD1.GetKind(e) <> 14))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub CopyFlipRotate_ChangeTheSelectedPiece()
+        OnUi(Sub()
+                 Laid()
+                 Dim h As Long = Ents(14)(0)
+                 Main.CAD1.SetSelected(h, True)
+                 Main.btnCopy.PerformClick()
+                 Xunit.Assert.Equal(6, Ents(14).Count)
+                 Dim hFront As Long = Ents(14)(0)
+                 Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(hFront, True)
+                 Main.btnFlipH.PerformClick()
+                 Dim sx, sy As Double
+                 Main.CAD1.GetSymScale(hFront, sx, sy)
+                 Xunit.Assert.Equal(-1, sx * sy, 6)
+                 Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(hFront, True)
+                 Main.btnRotate.PerformClick()
+                 Xunit.Assert.Equal(Math.PI / 4, Math.Abs(Main.CAD1.GetSymAngle(hFront)), 6)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Undo_TakesBackTheLastCommand()
+        OnUi(Sub()
+                 Laid()
+                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Main.btnCopy.PerformClick()
+                 Xunit.Assert.Equal(6, Ents(14).Count)
+                 Main.btnUndo.PerformClick()
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Delete_ErasesTheSelection()
+        OnUi(Sub()
+                 Laid()
+                 Main.CAD1.SetSelected(Ents(14)(2), True)
+                 Main.btnDel.PerformClick()
+                 Xunit.Assert.Equal(4, Ents(14).Count)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ZoomsAndSelectAll_FitTheDrawingAndTheSelection()
+        OnUi(Sub()
+                 Laid()
+                 Dim a(3), b(3) As Double
+                 Main.CAD1.SetSelected(Ents(14)(4), True)
+                 Main.btnZoomSelected.PerformClick()
+                 Main.CAD1.GetCurrentZoom(a(0), a(1), a(2), a(3))
+                 Main.btnZoomAll.PerformClick()
+                 Main.CAD1.GetCurrentZoom(b(0), b(1), b(2), b(3))
+                 Xunit.Assert.True(b(2) - b(0) > a(2) - a(0))
+                 Xunit.Assert.True(b(2) >= 72)
+                 Main.btnSelectAll.PerformClick()
+                 Xunit.Assert.True(Main.CAD1.GetSelectionCount() >= 5)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ObjectInfo_DescribesTheSelectedPiece()
+        OnUi(Sub()
+                 Laid()
+                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Dim sInfo As String = ""
+                 WhenShown(Of Yardage70.frmObjectInfo)(Sub(f)
+                                                            sInfo = f.txtObjectInfo.Text
+                                                            f.cmdClose.PerformClick()
+                                                        End Sub)
+                 Main.btnObjectInfo.PerformClick()
+                 Xunit.Assert.Contains("101", sInfo)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Text_PlacesTheTypedTextWhereClicked()
+        OnUi(Sub()
+                 Laid()
+                 WhenShown(Of Yardage70.frmTextEditor)(Sub(f)
+                                                            f.txtText.Text = "Blue cotton, 45 in"
+                                                            f.btnApply.PerformClick()
+                                                        End Sub)
+                 Main.btnText.PerformClick()
+                 Xunit.Assert.Equal("Click to place the text insertion point", lstShown.Last())
+                 Dim m As New MouseEventArgs(MouseButtons.Left, 1, Main.CAD1.Width \ 2, Main.CAD1.Height \ 2, 0)
+                 Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                 Main.CAD1.GetType().GetMethod("OnMouseDown", fl).Invoke(Main.CAD1, {m})
+                 Main.CAD1.GetType().GetMethod("OnMouseUp", fl).Invoke(Main.CAD1, {m})
+                 Xunit.Assert.Single(Ents(7).Where(Function(h) Main.CAD1.GetTextString(h) = "Blue cotton, 45 in"))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub PrintMarks_Toggles()
+        OnUi(Sub()
+                 Example()
+                 Dim b As Boolean = Yardage70.modYCStructures.udtPrint.PrintMarks
+                 Main.btnPrintMarks.PerformClick()
+                 Xunit.Assert.Equal(Not b, Yardage70.modYCStructures.udtPrint.PrintMarks)
+                 Xunit.Assert.EndsWith(If(b, "OFF", "ON"), Main.btnPrintMarks.Caption)
+                 Main.btnPrintMarks.PerformClick()
+                 Xunit.Assert.Equal(b, Yardage70.modYCStructures.udtPrint.PrintMarks)
+             End Sub)
+    End Sub
+End Class

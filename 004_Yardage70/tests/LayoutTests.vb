@@ -1,0 +1,83 @@
+' The start and the layout jobs (new, setup, calculate), each run from its button as the program
+' joins it and checked by what it leaves in CAD1 and on the status bar.
+Public Class LayoutTests
+
+    <Xunit.Fact>
+    Public Sub Start_OpensInEvaluationModeWithTheExample()
+        OnUi(Sub()
+                 StartProgram()
+                 Xunit.Assert.True(Main.Visible)
+                 Xunit.Assert.False(bStartRetail)
+                 Xunit.Assert.EndsWith("Yardage Calculator v7 - Evaluation", Main.Text)
+                 Xunit.Assert.True(bStartActive)
+                 Xunit.Assert.Equal(5, iStartPieces)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub New_ClearsTheDrawingOnceConfirmed()
+        OnUi(Sub()
+                 Example()
+                 qAnswers.Enqueue(1)
+                 Main.btnNew.PerformClick()
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+                 qAnswers.Enqueue(2)
+                 Main.btnNew.PerformClick()
+                 Xunit.Assert.Equal(2, lstShown.Count)
+                 Xunit.Assert.True(Main.CAD1.IsDrawingEmpty())
+                 Xunit.Assert.Equal("Drawing Name: Drawing 1", Main.sbDrawingName.Caption)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Setup_RefusesAnEmptyDrawing()
+        OnUi(Sub()
+                 Example()
+                 qAnswers.Enqueue(2)
+                 Main.btnNew.PerformClick()
+                 Setup("60", False)
+                 Xunit.Assert.Equal("Please open a file before proceeding to layout setup", lstShown.Last())
+                 Xunit.Assert.Empty(Ents(-1, 48))
+                 Xunit.Assert.False(Main.btnCalculate.Enabled AndAlso Yardage70.modYCGlobals.gbLayoutSet)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Setup_DrawsTheFoldedFabric()
+        OnUi(Sub()
+                 Example()
+                 LayPieces()
+                 Setup("60", True)
+                 Xunit.Assert.True(Yardage70.modYCGlobals.gbLayoutSet)
+                 Xunit.Assert.True(Main.btnCalculate.Enabled)
+                 Dim x0, y0, x1, y1 As Double
+                 Dim lWalls As List(Of Long) = Ents(1, 48)
+                 Xunit.Assert.Equal(4, lWalls.Count)
+                 Main.CAD1.GetEntityExtents(lWalls(0), x0, y0, x1, y1)
+                 Xunit.Assert.Equal(-30, y0, 6)
+                 Main.CAD1.GetEntityExtents(lWalls(3), x0, y0, x1, y1)
+                 Xunit.Assert.Equal(72, x0, 6)
+                 Xunit.Assert.Single(Ents(7, 48))
+                 Xunit.Assert.Equal("Current Width: 60 in", Main.lblCurrWidth.Caption)
+                 Xunit.Assert.Equal("Spread Type: Folded", Main.lblSpreadType.Caption)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Calculate_TakesTheLengthFromTheRightmostPiece()
+        OnUi(Sub()
+                 Example()
+                 LayPieces()
+                 Setup("45", False)
+                 Main.btnCalculate.PerformClick()
+                 Xunit.Assert.Equal(48, Yardage70.modYCStructures.udtLayout.FLength, 6)
+                 Xunit.Assert.Equal("Current Length: 48 in / 1.33 yds", Main.lblCurrLengthIns.Caption)
+                 Dim x0, y0, x1, y1 As Double
+                 Dim lWalls As List(Of Long) = Ents(1, 48)
+                 Xunit.Assert.Equal(4, lWalls.Count)
+                 Main.CAD1.GetEntityExtents(lWalls(3), x0, y0, x1, y1)
+                 Xunit.Assert.Equal(48, x0, 6)
+                 Xunit.Assert.Equal(-45, y0, 6)
+             End Sub)
+    End Sub
+End Class

@@ -1,0 +1,91 @@
+' Stripes and plaids (frmStripes, frmSelectStripe) and the layout details of styles (frmLayoutDetails).
+Public Class StripeAndDetailTests
+
+    <Xunit.Fact>
+    Public Sub Stripes_AddsPreviewsAndDeletesAStripe()
+        OnUi(Sub()
+                 Example()
+                 Dim iPreview As Integer = -1
+                 Dim iRows As Integer = -1
+                 WhenShown(Of Yardage70.frmStripes)(Sub(f)
+                                                         f.txtStripeName.Text = "Gingham"
+                                                         f.txtRepeatLength.Text = "2" : f.txtRepeatWidth.Text = "2"
+                                                         f.txtNumHStripes.Text = "1" : f.txtNumVStripes.Text = "1"
+                                                         f.txtWidth0.Text = "0.5" : f.cboWidth0.Color = Color.Red
+                                                         f.txtLength0.Text = "0.5" : f.cboLength0.Color = Color.Blue
+                                                         f.btnSave.PerformClick()
+                                                         iRows = CInt(Scalar("SELECT COUNT(*) FROM Stripes WHERE StripeName = 'Gingham' AND RepeatWidth = 2"))
+                                                         Dim h As Long, b As Boolean = f.CAD1.First(h)
+                                                         iPreview = 0
+                                                         While b : iPreview += 1 : b = f.CAD1.Next(h) : End While
+                                                         f.lstStripes.SelectedItem = "Gingham"
+                                                         f.btnDelete.PerformClick()
+                                                         f.btnDone.PerformClick()
+                                                     End Sub)
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(0) : qAnswers.Enqueue(2)
+                 Main.btnStripes.PerformClick()
+                 Xunit.Assert.Equal(1, iRows)
+                 Xunit.Assert.Equal(2, iPreview)
+                 Xunit.Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Stripes")))
+                 Xunit.Assert.Same(Main.CAD1, Yardage70.modYCGlobals.gActiveCAD)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ShowStripes_DrawsTheChosenStripeOverTheFabric()
+        OnUi(Sub()
+                 Example()
+                 LayPieces()
+                 Setup("45", False)
+                 Scalar("INSERT INTO Stripes(StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Check', 4, 4, 1, 1, 1, -65536, 1, -16776961)")
+                 WhenShown(Of Yardage70.frmSelectStripe)(Sub(f)
+                                                              f.lstStripes.SelectedItem = "Check"
+                                                              f.btnSelect.PerformClick()
+                                                          End Sub)
+                 Main.btnShowStripes.PerformClick()
+                 Xunit.Assert.True(Yardage70.modYCGlobals.gbShowStripePlaid)
+                 Xunit.Assert.Same(Main.CAD1, Yardage70.modYCGlobals.gActiveCAD)
+                 Xunit.Assert.True(Ents(-1, 41).Count > 10)
+                 Main.btnShowStripes.PerformClick()
+                 Xunit.Assert.Empty(Ents(-1, 41))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ShowStripes_CancelledGivesTheDrawingBack()
+        OnUi(Sub()
+                 Example()
+                 LayPieces()
+                 Setup("45", False)
+                 WhenShown(Of Yardage70.frmSelectStripe)(Sub(f) f.btnCancel.PerformClick())
+                 Main.btnShowStripes.PerformClick()
+                 Xunit.Assert.Same(Main.CAD1, Yardage70.modYCGlobals.gActiveCAD)
+                 Xunit.Assert.Empty(Ents(-1, 41))
+                 Main.btnShowStripes.PerformClick()
+                 Main.btnCalculate.PerformClick()
+                 Xunit.Assert.Equal("Current Length: 48 in / 1.33 yds", Main.lblCurrLengthIns.Caption)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LayoutDetails_ShowsAndSavesTheYardageOfAStyle()
+        OnUi(Sub()
+                 Example()
+                 Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Shirt', 2, 1)")
+                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
+                 Dim sLength As String = ""
+                 WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
+                                                               f.tvStyles.SelectedNode = f.tvStyles.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "CLASSIC SHIRT").Nodes(0)
+                                                               sLength = f.lblLength.Text
+                                                               f.txtFabrics.Text = "Cotton lawn"
+                                                               f.btnSave.PerformClick()
+                                                               f.btnDone.PerformClick()
+                                                           End Sub)
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(0)
+                 Main.btnView.PerformClick()
+                 Xunit.Assert.Contains("48", sLength)
+                 Xunit.Assert.Equal("Cotton lawn", Scalar("SELECT Fabric FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
+                 Xunit.Assert.Equal("Yardage details for CLASSIC SHIRT have been saved.", lstShown.Last())
+             End Sub)
+    End Sub
+End Class
