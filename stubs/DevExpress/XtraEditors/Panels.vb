@@ -48,10 +48,7 @@ Namespace DevExpress.XtraEditors
         ' windows back first.
         Private bDisposing As Boolean
         Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
-            If Not value AndAlso Modal AndAlso Not bDisposing AndAlso DialogResult = DialogResult.None Then
-                DialogResult = DialogResult.Cancel
-                Return
-            End If
+            If Not value AndAlso Modal AndAlso Not bDisposing AndAlso DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
             MyBase.SetVisibleCore(value)
         End Sub
         ' A dialog that disposes itself while it is shown is disposed once its ShowDialog has
