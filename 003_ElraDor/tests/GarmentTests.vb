@@ -211,8 +211,8 @@ Public Class GarmentTests
 
     <Fact>
     Public Sub GarmentJumpsuitDraftsFromChartStyleAndEase()
-        Dim r() As GarmentShot = GarmentDraft("btnJumpsuits", "Jumpsuit", "cmbHipEase")
-        GarmentCheck(r, "Jumpsuit", "FrontCrotch", "BackCrotch", "Total Hip Width: 46", "Hip Ease")
+        Dim r() As GarmentShot = GarmentDraft("btnJumpsuits", "Classic", "cmbHipEase")
+        GarmentCheck(r, "Classic", "FrontCrotch", "BackCrotch", "Total Hip Width: 46", "Hip Ease")
     End Sub
 
     <Fact>
