@@ -7,9 +7,15 @@ Public Class frmReprint
     Private iResponse As Integer = 0
     Private sReprintFileName As String = ""
     Private sDeleteFileName As String = ""
+#If ELRADOR Then
+    ' Pattern drafting keeps its printed sets under Reprints\SE\ and builds this form too.
+    Private Const REPRINT_FOLDER As String = "\Contents\Reprints\SE\"
+#Else
+    Private Const REPRINT_FOLDER As String = "\Contents\Reprints\YC\"
+#End If
     Private Sub frmReprint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
-        GetReprintFiles(gsSystemPath & "\Contents\Reprints\YC\")
+        GetReprintFiles(gsSystemPath & REPRINT_FOLDER)
 
     End Sub
     Private Sub GetReprintFiles(Path As String)
@@ -79,7 +85,7 @@ Public Class frmReprint
                 ' deleted file's path.
                 sDeleteFileName = ""
                 sReprintFileName = ""
-                GetReprintFiles(gsSystemPath & "\Contents\Reprints\YC\")
+                GetReprintFiles(gsSystemPath & REPRINT_FOLDER)
 
             End If
         End If
@@ -88,7 +94,7 @@ Public Class frmReprint
 
     Private Sub lstPrintFiles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstPrintFiles.SelectedIndexChanged
         Dim bStatus As Boolean = False
-        Dim sRePrintPath As String = gsSystemPath & "\Contents\Reprints\YC\"
+        Dim sRePrintPath As String = gsSystemPath & REPRINT_FOLDER
         CADReprint.ClearDrawing()
 
 
