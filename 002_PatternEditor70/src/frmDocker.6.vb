@@ -577,17 +577,13 @@ Private Sub frmDocker_Load(sender As Object,
     End Sub
 
     Private Sub cmdSZDown0_Click(sender As Object, e As System.EventArgs) Handles cmdSZDown0.Click
-        If i <> 0 Then
-            i = CDbl(txtSZ0.Text) - 1
-        End If
+        i = CDbl(txtSZ0.Text) - 1
         txtSZ0.Text = CStr(i)
 
     End Sub
 
     Private Sub cmdSZDown1_Click(sender As Object, e As System.EventArgs) Handles cmdSZDown1.Click
-        If j <> 0 Then
-            j = CDbl(txtSZ1.Text) - 1
-        End If
+        j = CDbl(txtSZ1.Text) - 1
         txtSZ1.Text = CStr(j)
 
     End Sub

@@ -380,6 +380,7 @@ Partial Class frmMain
             gbShowDocker = False
             gsCmdLine = ""
             lblCmd.Text = ""
+            bDirectDistanceEntry = False
             Select Case glCurrUserTool
                 ' These tools have an operation running in the engine that must be aborted. Only
                 ' they are kept in glPrevUserTool, so SpaceBar can restart them after Escape.

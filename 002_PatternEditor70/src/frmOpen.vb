@@ -682,6 +682,7 @@ Public Class frmOpen
                         If gActiveCAD.GetLayerHasData(iIndex) = True Then
                             gbSloperExists = True
                             gbShowSloper = True
+                            frmMain.btnShowSloper.Enabled = True
                             frmMain.btnShowSloper.Glyph = My.Resources.HideSloper
                             Exit For
                         Else

@@ -120,8 +120,8 @@ Public Class frmTextEditor
                 Case bValue
                     udtText.TextColor = cboColorEdit.Color
                     udtText.FontName = cboFont.Text
-                    udtText.TextHeight = CDbl(cboHeight.Text)
-                    udtText.TextAngle = CDbl(txtRotation.Text)
+                    udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
+                    udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
                     Settings.UpdateSettings()
             End Select
 

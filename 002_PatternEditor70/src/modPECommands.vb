@@ -594,7 +594,7 @@ Friend Module modPECommands
                     gActiveCAD.SelectAll()
                     CADMouseEvents.ShowDocker()
                     frmMain.lblCmd.Text = My.Resources.str1150
-                Case 2136
+                Case 2136, 2138
                     glClickCount = 0
                     glEHandle0 = 0
                     gActiveCAD.MeasureDistanceTool()

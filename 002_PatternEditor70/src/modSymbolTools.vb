@@ -57,7 +57,7 @@ Module modSymbolTools
             For Each fileName As String In filePaths
                 Dim file As New System.IO.FileInfo(fileName)
                 Dim shortName = file.Name
-                If IsFileExtensionValid(file.Name) = True Then
+                If file.Extension.ToLower = ".sym" Then
                     frmDocker.lstSymbolFiles.Items.Add(shortName)
                     fileName = Nothing
                 End If

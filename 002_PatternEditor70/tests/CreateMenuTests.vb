@@ -104,4 +104,71 @@ Public Class CreateMenuTests
                  Xunit.Assert.Equal({255L, 0L, 0L}, {r, g, b})
              End Sub)
     End Sub
+
+    ' Text with several texts selected: the docker's height and angle go to each of them.
+    <Xunit.Fact>
+    Public Sub Text_ChangesTheSelectedTexts()
+        OnUi(Sub()
+                 Ready()
+                 Main.CAD1.AddText(4400, 4400, "A")
+                 Dim a As Long = Entities().Last()
+                 Main.CAD1.AddText(4400, 4410, "B")
+                 Dim b As Long = Entities().Last()
+                 Main.CAD1.SetSelected(a, True) : Main.CAD1.SetSelected(b, True)
+                 Main.btnText.PerformClick()
+                 Xunit.Assert.True(Docker.fraTEChange.Visible)
+                 Docker.cboTEChangeHeight.Text = "2"
+                 Docker.txtTEChangeRotation.Text = "90"
+                 Docker.cmdTEChangeApply.PerformClick()
+                 For Each h As Long In {a, b}
+                     Xunit.Assert.Equal({2.0, Math.Round(Math.PI / 2, 10)}, {Main.CAD1.GetTextHeight(h), Math.Round(Main.CAD1.GetTextAngle(h), 10)})
+                 Next
+             End Sub)
+    End Sub
+
+    ' The editor's height, angle, colour and centring go to the text placed.
+    <Xunit.Fact>
+    Public Sub Text_TakesTheEditorsHeightAngleColourAndCentring()
+        OnUi(Sub()
+                 Ready()
+                 Dim lBefore As List(Of Long) = Entities()
+                 Main.btnText.PerformClick()
+                 Pt(4450, 4450)
+                 Dim f As PatternEditor70.frmTextEditor = PatternEditor70.My.MyProject.Forms.frmTextEditor
+                 f.txtText.Text = "HEM"
+                 f.cboHeight.Text = "2" : f.txtRotation.Text = "90"
+                 f.cboColorEdit.Color = Color.FromArgb(0, 0, 200)
+                 ClickOn(f.optJustify2)
+                 f.btnApply.PerformClick()
+                 Dim h As Long = NewSince(lBefore).Single()
+                 Dim r, g, b As Long
+                 Main.CAD1.GetColorRGB(h, r, g, b)
+                 Xunit.Assert.Equal({0L, 0L, 200L}, {r, g, b})
+                 Xunit.Assert.Equal({2.0, Math.Round(Math.PI / 2, 10)}, {Main.CAD1.GetTextHeight(h), Math.Round(Main.CAD1.GetTextAngle(h), 10)})
+                 Dim sFile As String = ProgramFile("Contents", "text.las")
+                 Main.CAD1.SaveLAS(sFile)
+                 Xunit.Assert.Equal("67", IO.File.ReadAllLines(sFile).Last(Function(s) s.Contains(vbTab & "HEM" & vbTab)).Split(ControlChars.Tab)(13))
+                 PatternEditor70.modPEStructures.udtText.TextColor = Color.Black : PatternEditor70.modPEStructures.udtText.TextAngle = 0
+             End Sub)
+    End Sub
+
+    ' Save as default: the height and angle set are what the editor shows when it opens again.
+    <Xunit.Fact>
+    Public Sub Text_DefaultIsShownAgainAsSet()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnText.PerformClick()
+                 Pt(4450, 4450)
+                 Dim f As PatternEditor70.frmTextEditor = PatternEditor70.My.MyProject.Forms.frmTextEditor
+                 f.cboHeight.Text = "2" : f.txtRotation.Text = "90"
+                 f.chkDefault.Checked = True
+                 f.Close()
+                 Main.btnText.PerformClick()
+                 Pt(4450, 4450)
+                 f = PatternEditor70.My.MyProject.Forms.frmTextEditor
+                 Xunit.Assert.Equal({"2", "90"}, {f.cboHeight.Text, f.txtRotation.Text})
+                 f.Close()
+                 PatternEditor70.modPEStructures.udtText.TextHeight = 0.5 : PatternEditor70.modPEStructures.udtText.TextAngle = 0
+             End Sub)
+    End Sub
 End Class

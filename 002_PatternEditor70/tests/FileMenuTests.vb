@@ -56,7 +56,7 @@ Public Class FileMenuTests
     ' The open dialog answered as a user does: the folder picked in the tree (from the drive down),
     ' then the file in the file list, or the file in the recent list; then Open.
     ' (A DXF file is listed after a click on the dialog's show-all-files label.)
-    Private Shared Sub AnswerOpen(sFile As String, bRecent As Boolean)
+    Friend Shared Sub AnswerOpen(sFile As String, bRecent As Boolean)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                Dim f As PatternEditor70.frmOpen = Application.OpenForms.OfType(Of PatternEditor70.frmOpen)().FirstOrDefault()
@@ -122,6 +122,46 @@ Public Class FileMenuTests
                  AnswerOpen(sDxf, False)
                  Main.btnOpen.PerformClick()
                  Xunit.Assert.Equal({1L, 8L}, Entities().Select(Function(h) Main.CAD1.GetKind(h)))
+             End Sub)
+    End Sub
+
+    ' An image opens as a picture entity, 10 pixels to the inch.
+    <Xunit.Fact>
+    Public Sub Open_ImageFile()
+        OnUi(Sub()
+                 Ready()
+                 PatternEditor70.modPEGlobals.gbRetailMode = True
+                 Dim sFile As String = ProgramFile("Contents", "photo.png")
+                 Using b As New Bitmap(20, 10)
+                     b.Save(sFile, Imaging.ImageFormat.Png)
+                 End Using
+                 PatternEditor70.modPEGlobals.gbDrawingHasChanged = False
+                 iAnswer = 2
+                 AnswerOpen(sFile, False)
+                 Main.btnOpen.PerformClick()
+                 Dim h As Long = Entities().Single()
+                 Dim x0, y0, x1, y1 As Double
+                 Main.CAD1.GetEntityExtents(h, x0, y0, x1, y1)
+                 Xunit.Assert.Equal({10L, 2L, 1L}, {Main.CAD1.GetKind(h), CLng(x1 - x0), CLng(y1 - y0)})
+             End Sub)
+    End Sub
+
+    ' Save As with the png type chosen writes the drawing as a picture.
+    <Xunit.Fact>
+    Public Sub SaveAs_AnImage()
+        OnUi(Sub()
+                 Ready()
+                 PatternEditor70.modPEGlobals.gbRetailMode = True
+                 Dim sFile As String = ProgramFile("Contents", "shot.png")
+                 IO.File.Delete(sFile)
+                 PatternEditor70.modPEStructures.udtGlobal.LastSavePath = ProgramFile("Contents")
+                 Main.SD1.FilterIndex = 3
+                 AnswerFileDialog(Main.SD1, sFile)
+                 Main.btnSaveAs.PerformClick()
+                 Main.SD1.FilterIndex = 1
+                 Using b As New Bitmap(sFile)
+                     Xunit.Assert.Equal(800, b.Width)
+                 End Using
              End Sub)
     End Sub
 
@@ -199,4 +239,33 @@ Public Class FileMenuTests
         End While
         Return n
     End Function
+
+    ' Reprint's Delete (answered Yes) removes the layout picked from its folder and from the list.
+    <Xunit.Fact>
+    Public Sub ReprintDelete_RemovesTheLayoutPicked()
+        OnUi(Sub()
+                 Ready()
+                 Dim sFile As String = ProgramFile("Contents", "Reprints", "PE", "old.las")
+                 Dim c As New CADEngine.NET.CADControl
+                 c.AddLine(0, 0, 2, 2)
+                 c.SaveLAS(sFile)
+                 Dim iListed As Integer = -1
+                 Dim t As New Timer With {.Interval = 100}
+                 AddHandler t.Tick, Sub()
+                                        Dim f As PatternEditor70.frmReprint = Application.OpenForms.OfType(Of PatternEditor70.frmReprint)().FirstOrDefault()
+                                        If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                        t.Dispose()
+                                        f.lstPrintFiles.SelectedItem = "old.las"
+                                        iAnswer = 2
+                                        f.btnDelete.PerformClick()
+                                        iListed = f.lstPrintFiles.Items.Cast(Of Object)().Count(Function(x) x.ToString() = "old.las")
+                                        f.btnDone.PerformClick()
+                                    End Sub
+                 t.Start()
+                 PatternEditor70.modPEGlobals.gbRetailMode = True
+                 Main.btnReprint.PerformClick()
+                 Xunit.Assert.False(IO.File.Exists(sFile))
+                 Xunit.Assert.Equal(0, iListed)
+             End Sub)
+    End Sub
 End Class

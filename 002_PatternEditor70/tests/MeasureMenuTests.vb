@@ -53,6 +53,26 @@ Public Class MeasureMenuTests
              End Sub)
     End Sub
 
+    ' The calculator's circle buttons: a quarter arc of 15.71 has a radius of 10, and a radius of 10
+    ' a circumference of 62.75 to the nearest quarter.
+    <Xunit.Fact>
+    Public Sub CalculatorCircle_ArcToRadiusAndRadiusToCircumference()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnCalculator.PerformClick()
+                 Dim f As PatternEditor70.frmCalc = Forms.frmCalc
+                 For Each b As DevExpress.XtraEditors.SimpleButton In {f.btn1, f.btn5, f.btnPeriod, f.btn7, f.btn1}
+                     b.PerformClick()
+                 Next
+                 ClickOn(f.optQuarterCircle)
+                 f.cmdConvertCircle.PerformClick()
+                 Xunit.Assert.Equal("10", f.lblDisplay.Text)
+                 f.cmdConvertRadians.PerformClick()
+                 Xunit.Assert.Equal("62.75", f.lblDisplay.Text)
+                 f.Close()
+             End Sub)
+    End Sub
+
     ' Calculate and scale: a 10 long line scaled from 10 to 8.
     <Xunit.Fact>
     Public Sub CalcScale_ScalesTheSelectionByToOverFrom()

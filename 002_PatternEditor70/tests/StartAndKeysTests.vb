@@ -184,4 +184,43 @@ Public Class StartAndKeysTests
                  Editor.btnCancel.PerformClick()
              End Sub)
     End Sub
+
+    <Xunit.Fact>
+    Public Sub TextEditorHelp_ShowsTheHelpWindow()
+        OnUi(Sub()
+                 StartProgram()
+                 Editor.Show()
+                 Editor.btnHelp.PerformClick()
+                 Dim f As PatternEditor70.frmHelp = PatternEditor70.My.MyProject.Forms.frmHelp
+                 Xunit.Assert.True(f.Visible)
+                 f.tbDone.PerformClick()
+                 Editor.btnCancel.PerformClick()
+             End Sub)
+    End Sub
+
+    ' Each key of the number pad types its own character; Escape drops what was typed, so the
+    ' points of a line typed next in the drawing are each given once.
+    <Xunit.Fact>
+    Public Sub NumberPadKeys_TypeTheirCharactersAndEscapeDropsThem()
+        OnUi(Sub()
+                 StartProgram()
+                 Main.btnEscape.PerformClick()
+                 For Each b As DevExpress.XtraBars.BarButtonItem In {Main.btn1, Main.btn2, Main.btn3, Main.btn4, Main.btn5, Main.btn6, Main.btn7, Main.btn8, Main.btn9, Main.btn0, Main.btnDec, Main.btnComma}
+                     b.PerformClick()
+                 Next
+                 Xunit.Assert.Equal("1234567890.,", Main.lblCmd.Text)
+                 Main.btnEscape.PerformClick()
+                 Main.btnLine.PerformClick()
+                 Dim iBefore As Integer = Entities().Count
+                 For Each s As String In {"3600,3600", "3603,3600"}
+                     For Each c As Char In s : Key(Keys.None, c) : Next
+                     Key(Keys.Enter)
+                 Next
+                 Dim d As Double
+                 Xunit.Assert.Equal(iBefore + 1, Entities().Count)
+                 Xunit.Assert.True(Main.CAD1.EntityLength(Entities().Last(), d))
+                 Xunit.Assert.Equal(3.0, d, 6)
+                 Main.btnEscape.PerformClick()
+             End Sub)
+    End Sub
 End Class

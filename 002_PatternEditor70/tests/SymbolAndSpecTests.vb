@@ -23,6 +23,63 @@ Public Class SymbolAndSpecTests
              End Sub)
     End Sub
 
+    ' The place-symbol panel's buttons on the symbol selected: flip across and down, grow by the
+    ' percentage typed, turn by 45 degrees and tilt by a degree each way.
+    <Xunit.Fact>
+    Public Sub PlaceSymbolPanel_FlipsScalesTurnsAndTiltsTheSelectedSymbol()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnPlaceSymbol.PerformClick()
+                 Docker.cboYP.SelectedItem = "Circle"
+                 Docker.txtYPCopies.Text = "1" : Docker.txtYPDiam.Text = "1"
+                 If Docker.optYPDirection0.Enabled Then ClickOn(Docker.optYPDirection0)
+                 Docker.cmdYPApply.PerformClick()
+                 Dim lBefore As List(Of Long) = Entities()
+                 Pt(2350, 2350)
+                 Dim h As Long = NewSince(lBefore).Single()
+                 Main.CAD1.SetSelected(h, True)
+                 Dim sx, sy As Double
+                 Dim Scale As Func(Of Double()) = Function()
+                                                      Main.CAD1.GetSymScale(h, sx, sy)
+                                                      Return {Math.Round(sx, 6), Math.Round(sy, 6)}
+                                                  End Function
+                 Docker.cmdYPFlip0.PerformClick()
+                 Xunit.Assert.Equal({-1.0, 1.0}, Scale())
+                 Docker.cmdYPFlip1.PerformClick()
+                 Xunit.Assert.Equal({-1.0, -1.0}, Scale())
+                 ClickOn(Docker.optYPScale2)
+                 Docker.txtYP0.Text = "10"
+                 Docker.cmdYPScale.PerformClick()
+                 Xunit.Assert.Equal({1.1, 1.1}, Scale())
+                 Docker.cmdYPRotate.PerformClick()
+                 Xunit.Assert.Equal(45.0, Math.Round(Main.CAD1.GetSymAngle(h) * 180 / Math.PI, 6))
+                 Docker.cmdYPTilt0.PerformClick()
+                 Xunit.Assert.Equal(46.0, Math.Round(Main.CAD1.GetSymAngle(h) * 180 / Math.PI, 6))
+                 Docker.cmdYPTilt1.PerformClick() : Docker.cmdYPTilt1.PerformClick()
+                 Xunit.Assert.Equal(44.0, Math.Round(Main.CAD1.GetSymAngle(h) * 180 / Math.PI, 6))
+                 Main.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
+    ' The place-symbol panel's Delete (answered Yes) removes the symbol file chosen and its name.
+    <Xunit.Fact>
+    Public Sub PlaceSymbolPanel_DeletesTheSymbolFileChosen()
+        OnUi(Sub()
+                 Ready()
+                 Dim sFile As String = ProgramFile("Symbols", "Pocket.sym")
+                 Dim c As New CADEngine.NET.CADControl
+                 c.AddLine(0, 0, 1, 0)
+                 c.SaveLAS(sFile)
+                 Main.btnPlaceSymbol.PerformClick()
+                 Docker.cboYP.SelectedItem = "Pocket"
+                 iAnswer = 2
+                 Docker.cmdYPDelete.PerformClick()
+                 Xunit.Assert.False(IO.File.Exists(sFile))
+                 Xunit.Assert.DoesNotContain("Pocket", Docker.cboYP.Properties.Items.Cast(Of Object)().Select(Function(x) x.ToString()))
+                 Main.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
     ' The dimension between two points shows the measurement typed in the panel, at its height.
     <Xunit.Fact>
     Public Sub Specification_DimensionsWithTheTextTyped()

@@ -337,7 +337,8 @@ Public Class ToolsDesignHelpTests
              End Sub)
     End Sub
 
-    ' Square Line: the point clicked on the selected line, then a square line of the docker's length.
+    ' Square Line: the point clicked on the selected line, then a square line of the docker's length;
+    ' Flip turns it over.
     <Xunit.Fact>
     Public Sub SquareLine_AddsAPerpendicularLine()
         OnUi(Sub()
@@ -349,9 +350,12 @@ Public Class ToolsDesignHelpTests
                  Xunit.Assert.True(Dock.fraSQ.Visible)
                  Dock.txtSQ.Text = "2"
                  Dock.cmdSQApply.PerformClick()
-                 Dim l As PointF() = Ends(Live().Except(lBefore).Single())
+                 Dim h As Long = Live().Except(lBefore).Single()
+                 Dim l As PointF() = Ends(h)
                  Xunit.Assert.Equal(New PointF(2200, 2200), l(0))
                  Xunit.Assert.Equal(2200.0F, l(1).X) : Xunit.Assert.Equal(2.0F, Math.Abs(l(1).Y - 2200.0F))
+                 Dock.btnSQFlip.PerformClick()
+                 Xunit.Assert.Equal({New PointF(2200, 2200), New PointF(2200, 4400 - l(1).Y)}, Ends(h))
              End Sub)
     End Sub
     ' The lines added since lBefore that end at the same point, and their other ends.
@@ -403,6 +407,23 @@ Public Class ToolsDesignHelpTests
         UserClick(Dock.cmdSE1)
         Click(x1, y1) : Click(x2, y2)
         Dock.cmdSEApply.PerformClick()
+    End Sub
+
+    ' The selection panel's Window picks only what lies wholly inside the two corners given.
+    <Xunit.Fact>
+    Public Sub SelectionPanelWindow_PicksWhatLiesInside()
+        OnUi(Sub()
+                 Start()
+                 Line(3350, 3300, 3350, 3310)
+                 Dim a As Long = Line(3352, 3300, 3354, 3300), b As Long = Line(3353, 3301, 3358, 3301)
+                 Menu.btnSlashSpread.PerformClick()
+                 Click(3350, 3305)
+                 Xunit.Assert.True(Dock.fraSE.Visible)
+                 UserClick(Dock.cmdSE2)
+                 Click(3351.5, 3299.5) : Click(3355, 3302)
+                 Xunit.Assert.Equal({a}, Picked())
+                 Menu.btnEscape.PerformClick()
+             End Sub)
     End Sub
 
     ' Dart Transfer: the slash line (two points), the dart's ends; the selection then turns about
@@ -621,6 +642,112 @@ Public Class ToolsDesignHelpTests
                  f.tbPrint.PerformClick()
                  f.tbDone.PerformClick()
                  Xunit.Assert.True(IO.Directory.GetFiles(sOut).Length > iBefore)
+             End Sub)
+    End Sub
+
+    Private Shared Function Picked() As List(Of Long)
+        Dim l As New List(Of Long), x As Long
+        Dim b As Boolean = Cad.FirstSelected(x)
+        While b
+            l.Add(x) : b = Cad.NextSelected(x)
+        End While
+        Return l
+    End Function
+
+    ' Measure X/Y (engine command 2138): the point measured shows its x and y in the docker.
+    <Xunit.Fact>
+    Public Sub MeasureXY_ShowsTheXAndYMeasured()
+        OnUi(Sub()
+                 Start()
+                 EngineCommand(2138)
+                 Xunit.Assert.True(Dock.fraMX.Visible)
+                 Click(3, 4)
+                 Xunit.Assert.Equal({"3", "4"}, {Dock.lblMSDist2.Text, Dock.lblMSDist3.Text})
+                 Menu.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
+    ' Symbol create (engine command 1090): the selection becomes a symbol of the name typed, based
+    ' at the point clicked; Select symbols (engine command 1067) then picks it by that name.
+    <Xunit.Fact>
+    Public Sub SymbolCreateThenSelectByName()
+        OnUi(Sub()
+                 Start()
+                 Dim a As Long = Line(4500, 4500, 4502, 4500), b As Long = Line(4502, 4500, 4502, 4502)
+                 Cad.SetSelected(a, True) : Cad.SetSelected(b, True)
+                 Dim lBefore As List(Of Long) = Live()
+                 EngineCommand(1090)
+                 Click(4501, 4499)
+                 Xunit.Assert.True(Dock.fraSymCreate.Visible)
+                 Dock.txtSymCreate.Text = "CORNER"
+                 Dock.cmdSymCreate.PerformClick()
+                 Dim h As Long = Live().Except(lBefore).Single()
+                 Xunit.Assert.False(Cad.IsValid(a))
+                 Xunit.Assert.Equal("CORNER", Cad.GetSymbolName(h))
+                 Xunit.Assert.Equal(New PointF(4501, 4499), P(h, 0))
+                 Menu.btnEscape.PerformClick()
+                 EngineCommand(1067)
+                 Xunit.Assert.True(Dock.fraSymSelect.Visible)
+                 Dock.txtSymSelect.Text = "CORNER"
+                 Dock.cmdSymSelect.PerformClick()
+                 Xunit.Assert.Equal({h}, Picked())
+                 Menu.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
+    ' Save symbol (engine command 2228): the drawing is saved as a symbol file of the name typed,
+    ' which Place Symbol then lists and places.
+    <Xunit.Fact>
+    Public Sub SaveSymbol_WritesTheSymbolFileThatPlaceSymbolPlaces()
+        OnUi(Sub()
+                 Start()
+                 PatternEditor70.modPEGlobals.gbDrawingHasChanged = False
+                 Menu.btnNew.PerformClick()
+                 Line(0, 0, 2, 0) : Line(2, 0, 2, 1)
+                 Dim sFile As String = ProgramFile("Symbols", "TAB.sym")
+                 IO.File.Delete(sFile)
+                 EngineCommand(2228)
+                 Xunit.Assert.True(Dock.fraSY.Visible)
+                 Dock.txtSY.Text = "TAB"
+                 Dock.cmdSYApply.PerformClick()
+                 Dim c As New CADEngine.NET.CADControl
+                 c.LoadLAS(sFile)
+                 Dim h As Long
+                 c.First(h)
+                 Xunit.Assert.Equal("TAB", c.GetSymbolName(h))
+                 c.SelectAll() : c.ExplodeTool()
+                 Dim l As New List(Of String), b As Boolean = c.First(h)
+                 While b
+                     Dim x0, y0, x1, y1 As Double
+                     c.GetPoint(h, 0, x0, y0) : c.GetPoint(h, 1, x1, y1)
+                     If c.IsValid(h) AndAlso c.GetKind(h) = 1 Then l.Add(FormattableString.Invariant($"{x0},{y0} {x1},{y1}"))
+                     b = c.Next(h)
+                 End While
+                 Xunit.Assert.Equal({"0,0 2,0", "2,0 2,1"}, l)
+                 Menu.btnPlaceSymbol.PerformClick()
+                 Dock.cboYP.SelectedItem = "TAB"
+                 Dock.txtYPCopies.Text = "1"
+                 If Dock.optYPDirection0.Enabled Then UserClick(Dock.optYPDirection0)
+                 Dock.cmdYPApply.PerformClick()
+                 Dim lBefore As List(Of Long) = Live()
+                 Click(50, 50)
+                 h = Live().Except(lBefore).Single()
+                 Xunit.Assert.Equal("TAB", Cad.GetSymbolName(h))
+                 Xunit.Assert.Equal(New PointF(50, 50), P(h, 0))
+                 Menu.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
+    ' Reverse selection (engine command 1066): what was selected is let go and the rest is picked.
+    <Xunit.Fact>
+    Public Sub ReverseSelection_PicksTheOthers()
+        OnUi(Sub()
+                 Start()
+                 Dim a As Long = Line(4600, 4600, 4602, 4600)
+                 Cad.SetSelected(a, True)
+                 EngineCommand(1066)
+                 Xunit.Assert.Equal(Live().Where(Function(h) h <> a), Picked())
+                 Menu.btnEscape.PerformClick()
              End Sub)
     End Sub
 End Class

@@ -51,7 +51,24 @@ Public Class ToolsMenuTests
              End Sub)
     End Sub
 
-    ' Offset by 1: the line picked, then the side.
+    ' Shrink by the percentage stepped down from 11 to 10 with the arrow (both boxes, as they are
+    ' proportional).
+    <Xunit.Fact>
+    Public Sub ScaleShrink_ByThePercentageSteppedDown()
+        OnUi(Sub()
+                 Ready()
+                 Dim h As Long = PickedLine(1650, 1600, 1652, 1600)
+                 Main.btnScale.PerformClick()
+                 ClickOn(Docker.optScale1)
+                 Docker.txtSZ0.Text = "11"
+                 Docker.cmdSZDown0.PerformClick()
+                 Xunit.Assert.Equal({"10", "10"}, {Docker.txtSZ0.Text, Docker.txtSZ1.Text})
+                 Docker.cmdSZApply.PerformClick()
+                 Xunit.Assert.Equal(1.8, LengthOf(h), 6)
+             End Sub)
+    End Sub
+
+    ' Offset by the preset 1: the line picked, then the side.
     <Xunit.Fact>
     Public Sub Offset_CopiesTheLineAtTheDistance()
         OnUi(Sub()
@@ -59,7 +76,8 @@ Public Class ToolsMenuTests
                  Main.CAD1.AddLine(1700, 1700, 1703, 1700)
                  Dim lBefore As List(Of Long) = Entities()
                  Main.btnOffset.PerformClick()
-                 Docker.txtOF.Text = "1"
+                 ClickOn(Docker.chkOF7)
+                 Xunit.Assert.Equal("1", Docker.txtOF.Text)
                  Docker.cmdOFApply.PerformClick()
                  Pt(1701.5, 1700) : Pt(1701.5, 1705)
                  Main.btnEscape.PerformClick()

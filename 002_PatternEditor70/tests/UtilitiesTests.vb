@@ -87,4 +87,56 @@ Public Class UtilitiesTests
                  Main.btnEscape.PerformClick()
              End Sub)
     End Sub
+
+    ' A drawing opened with a sloper on layer 44: Show Sloper hides the sloper and shows it again.
+    <Xunit.Fact>
+    Public Sub ShowSloper_HidesAndShowsTheSloperLayers()
+        OnUi(Sub()
+                 Ready()
+                 PatternEditor70.modPEGlobals.gbRetailMode = True
+                 Dim sFile As String = ProgramFile("Contents", "sloper.las")
+                 Dim c As New CADEngine.NET.CADControl
+                 c.AddLine(0, 0, 3, 0) : c.SetLayer(c.GetLastHandle(), 44)
+                 c.SaveLAS(sFile)
+                 PatternEditor70.modPEGlobals.gbDrawingHasChanged = False
+                 iAnswer = 2
+                 FileMenuTests.AnswerOpen(sFile, False)
+                 Main.btnOpen.PerformClick()
+                 Main.btnShowSloper.PerformClick()
+                 Xunit.Assert.False(Main.CAD1.GetLayerDisplay(44))
+                 Main.btnShowSloper.PerformClick()
+                 Xunit.Assert.True(Main.CAD1.GetLayerDisplay(44))
+             End Sub)
+    End Sub
+
+    ' Reset Docker puts the docker back at its first place.
+    <Xunit.Fact>
+    Public Sub ResetDocker_PutsTheDockerBack()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnDecimalChart.PerformClick()
+                 Docker.Location = New Point(20, 30)
+                 Main.btnResetDocker.PerformClick()
+                 Xunit.Assert.Equal(New Point(500, 400), Docker.Location)
+                 Main.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
+    ' Touch mode shows the number pad and the touch bar and hides them again; Hide Toolbars hides
+    ' the bars and shows them again.
+    <Xunit.Fact>
+    Public Sub TouchModeAndHideToolbars_ShowAndHideTheBars()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnTablet.PerformClick()
+                 Xunit.Assert.Equal({True, True}, {Main.barNumberPad.Visible, Main.barTouchMode.Visible})
+                 Main.btnTablet.PerformClick()
+                 Xunit.Assert.Equal({False, False}, {Main.barNumberPad.Visible, Main.barTouchMode.Visible})
+                 Main.btnHide.PerformClick()
+                 Xunit.Assert.Equal({False, False, "Show Toolbars"}, {Main.barTools.Visible, Main.barFile.Visible, Main.btnHide.Caption})
+                 Main.btnHide.PerformClick()
+                 Xunit.Assert.Equal({True, True, "Hide Toolbars"}, {Main.barTools.Visible, Main.barFile.Visible, Main.btnHide.Caption})
+                 Main.barNumberPad.Visible = False : Main.barTouchMode.Visible = False
+             End Sub)
+    End Sub
 End Class
