@@ -46,6 +46,11 @@ Public Class frmReprint
 
     Private Sub btnDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDone.ItemClick
         Me.Dispose()
+#If ELRADOR Then
+        ' Pattern drafting shows it in place of the catalog, which is shown again.
+        gsFormFlag = gsPrevFormLoadedFlag
+        ShowForm(gsFormFlag)
+#End If
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.ItemClick

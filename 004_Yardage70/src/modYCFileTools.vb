@@ -371,7 +371,7 @@ Module modYCFileTools
             If bDrawingSaved = True Then
                 udtGlobal.LastSavePath = sPathName
                 udtGlobal.CurrPath = sPathName 'file now has a path
-                gsDrawingName = sFileName  'store file name for later use
+                gsDrawingName = sFileName + "." + sExt  'store file name for later use
                 frmYardageMain.sbDrawingName.Caption = "Drawing Name: " & sFileName
                 'store file name for use on title bars
                 gbStyleSaved = True

@@ -68,6 +68,47 @@ Public Class FileTests
              End Sub)
     End Sub
 
+    ' In centimetres the layout's yardage text gives the length as the status bar does.
+    <Xunit.Fact>
+    Public Sub Save_PutsTheYardageInCentimetres()
+        OnUi(Sub()
+                 Example(True)
+                 LayPieces()
+                 Setup("45", False)
+                 Main.btnUnits.PerformClick()
+                 Try
+                     WhenShown(Of Yardage70.frmSaveLayout)(Sub(f) f.btnCancel.PerformClick())
+                     Main.btnSave.PerformClick()
+                     Xunit.Assert.Equal("Fabric Length: 121.92 cm    Fabric Length: 1.22 m", Main.CAD1.GetTextString(Ents(7, 15)(0)))
+                 Finally
+                     Main.btnUnits.PerformClick()
+                 End Try
+             End Sub)
+    End Sub
+
+    ' Once saved as a layout, Save writes the same .lyt again without asking for a name.
+    <Xunit.Fact>
+    Public Sub Save_AfterSaveAsWritesTheLayoutInPlace()
+        OnUi(Sub()
+                 Example(True)
+                 LayPieces()
+                 Setup("45", False)
+                 If IO.File.Exists(Path("\Layouts\In Place.lyt")) Then IO.File.Delete(Path("\Layouts\In Place.lyt"))
+                 WhenShown(Of Yardage70.frmSaveLayout)(Sub(f)
+                                                            f.txtLayoutName.Text = "In Place"
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                 qAnswers.Enqueue(1)
+                 Main.btnSaveAs.PerformClick()
+                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Main.btnDel.PerformClick()
+                 qAnswers.Enqueue(1)
+                 Main.btnSave.PerformClick()
+                 Xunit.Assert.Equal("Add yardage details to a style record?", lstShown.Last())
+                 Xunit.Assert.Equal(4, IO.File.ReadAllLines(Path("\Layouts\In Place.lyt")).Count(Function(s) s.StartsWith("ENT" & vbTab & "14" & vbTab)))
+             End Sub)
+    End Sub
+
     <Xunit.Fact>
     Public Sub Open_LoadsTheChosenFileAndRemembersIt()
         OnUi(Sub()
@@ -85,6 +126,29 @@ Public Class FileTests
                  Xunit.Assert.Equal(5, Ents().Count)
                  Xunit.Assert.Equal("Opened.las", Yardage70.modYCGlobals.gsDrawingName)
                  Xunit.Assert.Equal(sDir & "\Opened.las", Scalar("SELECT Recent1 FROM YCRecentFiles WHERE ID = 0"))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub Open_FromTheRecentList()
+        OnUi(Sub()
+                 Example(True)
+                 Dim sFile As String = Path("\Layouts\Recent.las")
+                 IO.File.Copy(Path("\Examples\YCDemo_Blouse.las"), sFile, True)
+                 ' An earlier open left it first in the recent list.
+                 Yardage70.Settings.GetRecentFiles() : Yardage70.Settings.WriteRecentFiles(sFile)
+                 qAnswers.Enqueue(2)
+                 Main.btnNew.PerformClick()
+                 WhenShown(Of Yardage70.frmOpen)(Sub(f)
+                                                      ' The drive clicked in the folder tree first: the load picks C:\ alone.
+                                                      f.TreeView.SelectedNode = f.TreeView.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Computer").Nodes(0)
+                                                      f.lstRecentFiles.SelectedItem = sFile
+                                                      f.btnOpen.PerformClick()
+                                                  End Sub)
+                 Main.btnOpen.PerformClick()
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+                 Xunit.Assert.Equal("Drawing Name: Recent", Main.sbDrawingName.Caption)
+                 Xunit.Assert.Equal(sFile, Scalar("SELECT Recent1 FROM YCRecentFiles WHERE ID = 0"))
              End Sub)
     End Sub
 

@@ -75,6 +75,27 @@ Public Class JobTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub ReprintDelete_RemovesThePastPrint()
+        OnUi(Sub()
+                 Example()
+                 Dim sFile As String = IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Contents", "Reprints", "YC", "Old.las")
+                 Main.CAD1.SaveLAS(sFile)
+                 Dim lLeft As New List(Of String)
+                 WhenShown(Of Yardage70.frmReprint)(Sub(f)
+                                                         f.lstPrintFiles.SelectedItem = "Old.las"
+                                                         f.btnDelete.PerformClick()
+                                                         lLeft.AddRange(f.lstPrintFiles.Items.Cast(Of Object)().Select(Function(o) o.ToString()))
+                                                         f.btnDone.PerformClick()
+                                                     End Sub)
+                 qAnswers.Enqueue(2)
+                 Main.btnReprint.PerformClick()
+                 Xunit.Assert.Equal("This command cannot be undone.  Delete print layout Old.las ?", lstShown.Last())
+                 Xunit.Assert.False(IO.File.Exists(sFile))
+                 Xunit.Assert.DoesNotContain("Old.las", lLeft)
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
     Public Sub Units_ShowsTheYardageInCentimetres()
         OnUi(Sub()
                  Laid()
@@ -128,6 +149,10 @@ Public Class JobTests
                  Main.CAD1.GetSymScale(hFront, sx, sy)
                  Xunit.Assert.Equal(-1, sx * sy, 6)
                  Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(hFront, True)
+                 Main.btnFlipV.PerformClick()
+                 Main.CAD1.GetSymScale(hFront, sx, sy)
+                 Xunit.Assert.Equal({1.0, -1.0}, {sx, sy})
+                 Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(hFront, True)
                  Main.btnRotate.PerformClick()
                  Xunit.Assert.Equal(Math.PI / 4, Math.Abs(Main.CAD1.GetSymAngle(hFront)), 6)
              End Sub)
@@ -170,6 +195,83 @@ Public Class JobTests
                  Main.btnSelectAll.PerformClick()
                  Xunit.Assert.True(Main.CAD1.GetSelectionCount() >= 5)
              End Sub)
+    End Sub
+
+    ' Zoom Window from two clicks on the canvas, then Pan by dragging it 60 pixels to the right.
+    <Xunit.Fact>
+    Public Sub ZoomWindowAndPan_MoveTheView()
+        OnUi(Sub()
+                 Laid()
+                 Dim a(3), b(3), c(3) As Double
+                 Main.CAD1.GetCurrentZoom(a(0), a(1), a(2), a(3))
+                 Main.btnZoomWindow.PerformClick()
+                 Mouse("OnMouseDown", 100, 100) : Mouse("OnMouseUp", 100, 100)
+                 Mouse("OnMouseDown", 160, 140) : Mouse("OnMouseUp", 160, 140)
+                 Main.CAD1.GetCurrentZoom(b(0), b(1), b(2), b(3))
+                 Xunit.Assert.True(b(2) - b(0) < (a(2) - a(0)) / 2)
+                 Main.btnPan.PerformClick()
+                 Mouse("OnMouseDown", 100, 100) : Mouse("OnMouseMove", 101, 100) : Mouse("OnMouseMove", 161, 100) : Mouse("OnMouseUp", 161, 100)
+                 Main.CAD1.GetCurrentZoom(c(0), c(1), c(2), c(3))
+                 Xunit.Assert.Equal(b(2) - b(0), c(2) - c(0), 6)
+                 Xunit.Assert.Equal(b(1), c(1), 6)
+                 Xunit.Assert.True(c(0) < b(0))
+             End Sub)
+    End Sub
+
+    ' The canvas keys: Space repeats the last command on the new selection; Escape ends the tool
+    ' and drops the selection.
+    <Xunit.Fact>
+    Public Sub Keys_SpaceRepeatsTheCommandAndEscapeEndsIt()
+        OnUi(Sub()
+                 Laid()
+                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Main.btnCopy.PerformClick()
+                 Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(Ents(14)(1), True)
+                 Key(Keys.Space)
+                 Xunit.Assert.Equal(7, Ents(14).Count)
+                 Key(Keys.Escape)
+                 Xunit.Assert.False(Main.CAD1.IsAnythingSelected())
+                 Xunit.Assert.Equal(0, Yardage70.modYCGlobals.glCurrUserTool)
+             End Sub)
+    End Sub
+
+    ' Select Multiple Objects on: a click on a second piece adds it to the selection.
+    <Xunit.Fact>
+    Public Sub SelectMultiple_AddsEachClickedPiece()
+        OnUi(Sub()
+                 Laid()
+                 Main.btnSelect.PerformClick()
+                 Try
+                     ClickOn(Ents(14)(0)) : ClickOn(Ents(14)(1))
+                     Xunit.Assert.Equal(2, Main.CAD1.GetSelectionCount())
+                 Finally
+                     Main.btnSelect.PerformClick()
+                 End Try
+             End Sub)
+    End Sub
+
+    Private Shared Sub Key(k As Keys)
+        Main.CAD1.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Main.CAD1, {New KeyEventArgs(k)})
+    End Sub
+
+    ' A click on the canvas where piece h's outline crosses its middle height, rightmost (the
+    ' control shows its zoom window centred, with a 3% margin).
+    Private Shared Sub ClickOn(h As Long)
+        Dim x0, y0, x1, y1, w(3) As Double
+        Main.CAD1.GetEntityExtents(h, x0, y0, x1, y1)
+        Dim y As Double = (y0 + y1) / 2
+        Dim x As Double = Enumerable.Range(0, 201).Select(Function(i) x1 - (x1 - x0) * i / 200).First(Function(v) Main.CAD1.FindEntity(v, y) = h)
+        Main.CAD1.GetCurrentZoom(w(0), w(1), w(2), w(3))
+        Dim sz As Size = Main.CAD1.ClientSize
+        Dim s As Double = Math.Min(sz.Width / (w(2) - w(0)), sz.Height / (w(3) - w(1))) / 1.06
+        Dim px As Integer = CInt(sz.Width / 2 + (x - (w(0) + w(2)) / 2) * s), py As Integer = CInt(sz.Height / 2 - (y - (w(1) + w(3)) / 2) * s)
+        Mouse("OnMouseDown", px, py) : Mouse("OnMouseUp", px, py)
+    End Sub
+
+    ' The left mouse button at x, y in CAD1, as the mouse gives it.
+    Private Shared Sub Mouse(sEvent As String, x As Integer, y As Integer)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+        Main.CAD1.GetType().GetMethod(sEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Main.CAD1, {m})
     End Sub
 
     <Xunit.Fact>

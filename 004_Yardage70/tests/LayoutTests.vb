@@ -80,4 +80,46 @@ Public Class LayoutTests
                  Xunit.Assert.Equal(-45, y0, 6)
              End Sub)
     End Sub
+
+    ' After New, Calculate asks for a layout before it measures the pieces opened again.
+    <Xunit.Fact>
+    Public Sub Calculate_AsksForTheLayoutFirst()
+        OnUi(Sub()
+                 Example()
+                 LayPieces()
+                 Setup("45", False)
+                 qAnswers.Enqueue(2)
+                 Main.btnNew.PerformClick()
+                 Main.CAD1.LoadLAS(Path("\Examples\YCDemo_Blouse.las"))
+                 Main.btnCalculate.PerformClick()
+                 Xunit.Assert.Equal("Fabric layout must be created first.", lstShown.Last())
+                 Xunit.Assert.Empty(Ents(-1, 48))
+             End Sub)
+    End Sub
+
+    ' A saved layout that another program hands over through Settings, opened by the start in
+    ' retail mode: the test begins behind the licence check, with the state a passed check leaves.
+    ' Kept as saved (not edited), its fabric rectangle stays and is locked.
+    <Xunit.Fact>
+    Public Sub Start_OpensTheLayoutHandedOver()
+        OnUi(Sub()
+                 Example(True)
+                 LayPieces()
+                 Setup("45", False)
+                 Main.CAD1.SaveLAS(Path("\Layouts\Handed.lyt"))
+                 Main.CAD1.ClearDrawing()
+                 Scalar("UPDATE Settings SET OpenYC = 1, IsLayout = 1, OpenStyleName = 'Handed' WHERE ID = 0")
+                 Yardage70.Settings.LoadSettings()
+                 qAnswers.Enqueue(1)
+                 GetType(Yardage70.frmYardageMain).GetMethod("OpenStyle", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Main, Nothing)
+                 Xunit.Assert.StartsWith("You have a selected a saved layout.", lstShown.Last())
+                 Xunit.Assert.Equal(5, Ents(14).Count)
+                 Xunit.Assert.Equal(4, Ents(1, 48).Count)
+                 Xunit.Assert.True(Yardage70.modYCGlobals.gbLayoutSet)
+                 Xunit.Assert.Equal("Drawing Name: Handed.lyt", Main.sbDrawingName.Caption)
+                 Main.CAD1.SelectAll()
+                 Xunit.Assert.Equal(5, Main.CAD1.GetSelectionCount())
+                 Xunit.Assert.False(CBool(Scalar("SELECT OpenYC FROM Settings WHERE ID = 0")))
+             End Sub)
+    End Sub
 End Class

@@ -32,6 +32,33 @@ Public Class StripeAndDetailTests
     End Sub
 
     <Xunit.Fact>
+    Public Sub Stripes_EditsAStoredStripeAndClears()
+        OnUi(Sub()
+                 Example()
+                 Scalar("INSERT INTO Stripes(StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Check', 4, 4, 1, 1, 1, -65536, 1, -16776961)")
+                 Dim sWidth As String = "", sCleared As String = ""
+                 WhenShown(Of Yardage70.frmStripes)(Sub(f)
+                                                         f.lstStripes.SelectedItem = "Check"
+                                                         f.btnOpen.PerformClick()
+                                                         sWidth = f.txtRepeatWidth.Text
+                                                         f.txtRepeatWidth.Text = "3"
+                                                         f.btnSave.PerformClick()
+                                                         ' New clears the form for the next stripe.
+                                                         f.btnNew.PerformClick()
+                                                         sCleared = f.txtStripeName.Text & "|" & f.txtRepeatWidth.Text & "|" & f.CAD1.IsDrawingEmpty()
+                                                         f.btnDone.PerformClick()
+                                                     End Sub)
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(2) : qAnswers.Enqueue(0) : qAnswers.Enqueue(2)
+                 Main.btnStripes.PerformClick()
+                 Xunit.Assert.Equal("4", sWidth)
+                 Xunit.Assert.Equal("Stripe/plaid record has been saved.", lstShown(2))
+                 Xunit.Assert.Equal("|0|True", sCleared)
+                 Xunit.Assert.Equal(3.0, CDbl(Scalar("SELECT RepeatWidth FROM Stripes WHERE StripeName = 'Check'")))
+                 Xunit.Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Stripes")))
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
     Public Sub ShowStripes_DrawsTheChosenStripeOverTheFabric()
         OnUi(Sub()
                  Example()
@@ -86,6 +113,72 @@ Public Class StripeAndDetailTests
                  Xunit.Assert.Contains("48", sLength)
                  Xunit.Assert.Equal("Cotton lawn", Scalar("SELECT Fabric FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
                  Xunit.Assert.Equal("Yardage details for CLASSIC SHIRT have been saved.", lstShown.Last())
+             End Sub)
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub LayoutDetailsDelete_RemovesTheLayoutRecord()
+        OnUi(Sub()
+                 Example()
+                 Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Shirt', 2, 1)")
+                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
+                 Dim iLeft As Integer = -1
+                 WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
+                                                               f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
+                                                               f.btnDelete.PerformClick()
+                                                               iLeft = f.tvStyles.Nodes(0).Nodes.Count
+                                                               f.btnDone.PerformClick()
+                                                           End Sub)
+                 qAnswers.Enqueue(2)
+                 Main.btnView.PerformClick()
+                 Xunit.Assert.Equal("This command CANNOT be udone.  Delete layout Shirt Layout?", lstShown.Last())
+                 Xunit.Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Layouts")))
+                 Xunit.Assert.Equal(0, iLeft)
+             End Sub)
+    End Sub
+
+    ' A swatch picture chosen in the file dialog is shown and named for the style; the saved record
+    ' keeps its name. Clear takes the picture and its file away.
+    <Xunit.Fact>
+    Public Sub Swatch_AttachesAndClearsThePicture()
+        OnUi(Sub()
+                 Example()
+                 Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Shirt', 2, 1)")
+                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
+                 Dim sPick As String = IO.Path.Combine(IO.Path.GetTempPath(), "p004swatch.png")
+                 Using b As New Bitmap(300, 150) : b.Save(sPick, Imaging.ImageFormat.Png) : End Using
+                 Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Swatch.png")
+                 Dim szShown As Size, sName As String = "", bCleared As Boolean
+                 WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
+                                                               f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
+                                                               ' In the file dialog: the picture's name typed, then Open.
+                                                               lstUser.Add(Function(d As Form)
+                                                                               If d.GetType().Name <> "DialogForm" Then Return False
+                                                                               d.BeginInvoke(Sub()
+                                                                                                 Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                                                                                                 DirectCast(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(f.CD1), ComboBox).Text = sPick
+                                                                                                 DirectCast(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(f.CD1), Button).PerformClick()
+                                                                                             End Sub)
+                                                                               Return True
+                                                                           End Function)
+                                                               f.btnOpenSwatch.PerformClick()
+                                                               szShown = f.picSwatch.Image.Size
+                                                               f.btnSave.PerformClick()
+                                                               sName = CStr(Scalar("SELECT Swatch FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
+                                                               ' The resized copy is saved by a \ path through libgdiplus, which
+                                                               ' misses the folder here (the known limit), so its file is laid here.
+                                                               IO.File.WriteAllBytes(sSwatch, {0})
+                                                               f.btnClearSwatch.PerformClick()
+                                                               bCleared = f.picSwatch.Image Is Nothing
+                                                               f.btnDone.PerformClick()
+                                                           End Sub)
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(0) : qAnswers.Enqueue(2)
+                 Main.btnView.PerformClick()
+                 Xunit.Assert.Equal(New Size(300, 150), szShown)
+                 Xunit.Assert.Equal("CLASSIC SHIRT_Swatch.png", sName)
+                 Xunit.Assert.True(bCleared)
+                 Xunit.Assert.False(IO.File.Exists(sSwatch))
+                 Xunit.Assert.Equal("", Yardage70.modYCStructures.udtLayout.Swatch)
              End Sub)
     End Sub
 End Class
