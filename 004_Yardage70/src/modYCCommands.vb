@@ -279,6 +279,18 @@ Module modYCCommands
                     gActiveCAD.RedrawTool()
                     glCurrUserTool = 0
 
+                Case 1069
+                    ' Everything of the first selected object's colour is selected.
+                    Dim lHandle, lRed, lGreen, lBlue As Long
+                    bSuccess = gActiveCAD.FirstSelected(lHandle)
+                    gActiveCAD.GetColorRGB(lHandle, lRed, lGreen, lBlue)
+                    bSuccess = gActiveCAD.SetSelectionFilterByRGB(-1, -1, lRed, lGreen, lBlue, -1, -1)
+                    gActiveCAD.SetSelectionFilterActive(True)
+                    gActiveCAD.SelectAll()
+                    gActiveCAD.RedrawTool()
+                    gActiveCAD.SetSelectionFilterActive(False)
+                    glCurrUserTool = 0
+
                 Case 1082
                     ' The stripe layer stays locked outside this command; it is unlocked only
                     ' while stripes are erased or drawn.

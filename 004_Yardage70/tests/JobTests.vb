@@ -319,4 +319,21 @@ Public Class JobTests
                  Xunit.Assert.Equal(b, Yardage70.modYCStructures.udtPrint.PrintMarks)
              End Sub)
     End Sub
+
+    ' Color Select: with one red line selected, the other red line is selected as well, the blue one not.
+    <Xunit.Fact>
+    Public Sub ColorSelect_PicksTheSelectedObjectsColour()
+        OnUi(Sub()
+                 Example()
+                 Dim c As CADEngine.NET.CADControl = Main.CAD1
+                 c.ClearDrawing()
+                 For i As Integer = 0 To 2 : c.AddLine(0, i, 5, i) : Next
+                 Dim h As List(Of Long) = Ents()
+                 For i As Integer = 0 To 2 : c.SetColor(h(i), If(i = 1, Color.Blue, Color.Red)) : Next
+                 c.SetSelected(h(0), True)
+                 Main.btnColorSelect.PerformClick()
+                 Dim n As Long
+                 Xunit.Assert.Equal({h(0), h(2)}, c.SortSelected(n).Cast(Of Long)().ToArray())
+             End Sub)
+    End Sub
 End Class
