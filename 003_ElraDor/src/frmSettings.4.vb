@@ -631,6 +631,7 @@ Partial Public Class frmSettings
     Private Sub optInterface0_CheckedChanged(sender As Object, e As EventArgs) Handles optInterface1.CheckedChanged, optInterface0.CheckedChanged
         If bIsLoading Then Exit Sub
         udtGlobal.InterfaceStyle = CInt((CType(sender, CheckEdit).Tag))
+        udtDefault.InterfaceStyle = udtGlobal.InterfaceStyle
     End Sub
 
 

@@ -716,10 +716,10 @@ Module modEnumerations
         INSETPANEL = panelInset
     End Enum
     Friend Enum enumNumGores
-        eGores6 = 6
+        eGores6 = 1
     End Enum
     Friend Enum enumNumTiers
-        eTiers3 = 3
+        eTiers3 = 1
     End Enum
     Friend Enum enumNumBWaistDarts
         eOneWaistDart = 1

@@ -14,9 +14,9 @@ Module modEnums
         Jacket = gtJacket
         Vest = 40
         Jumpsuit = gtJumpsuit
-        DressSkirt = 41
+        DressSkirt = gtDress
         Shorts = 42
-        KnitSkirt = 43
+        KnitSkirt = gtSkirt
         DressPants = 44
         Capris = 45
         Bermuda = 46

@@ -277,7 +277,7 @@ Public Class GarmentTests
     <Fact>
     Public Sub GarmentTopsTabsToolbarAndGarmentSwitch()
         Dim lstShown As New List(Of String)
-        Dim r(2) As GarmentShot, iSleeveFlag As Integer, sSleeve As String = "", dCapEase As Double, bOverlay As Boolean, sSwitched As String = ""
+        Dim r(2) As GarmentShot, rCap As GarmentShot = Nothing, iSleeveFlag As Integer, sSleeve As String = "", dCapEase As Double, bOverlay As Boolean, sSwitched As String = ""
         Dim sDefaults As String = IO.Path.Combine(sGarmentHtml, "PMDefaults.htm")
         If IO.File.Exists(sDefaults) Then IO.File.Delete(sDefaults)
         GarmentTops(Sub(f)
@@ -292,6 +292,7 @@ Public Class GarmentTests
                         sSleeve = ElraDor.modStructures.udtStyleText.SleeveStyle
                         frm.cmdCapUp.PerformClick()
                         dCapEase = ElraDor.modStructures.udtSetting.SleeveCapEase
+                        rCap = GarmentShoot()
                         frm.tabAll.SelectedTabPageIndex = 0
                         frm.tabPatterns.SelectedTabPageIndex = 2
                         Application.DoEvents()
@@ -313,6 +314,7 @@ Public Class GarmentTests
         Assert.True(r(1).Entities > 0 AndAlso r(1).Width < r(0).Width, "The sleeve tab drew " & r(1).Entities & " entities " & r(1).Width & " wide.")
         Assert.Contains("Sleeve Style: " & sSleeve, r(1).Summary)
         Assert.Equal(0.1, dCapEase, 6)
+        Assert.NotEqual(r(1).Points, rCap.Points)
         Assert.True(IO.File.Exists(sDefaults), "The fit defaults page was not written.")
         Assert.True(bOverlay)
         Assert.NotEqual(r(0).Entities, r(2).Entities)
@@ -338,6 +340,235 @@ Public Class GarmentTests
         Assert.Contains("Style: Fitting Skirt", r(1).Summary)
         Assert.True(r(0).Entities > 20 AndAlso r(1).Entities > 10, r(0).Entities & " and " & r(1).Entities & " entities.")
         Assert.True(r(0).Height > r(1).Height + 10, "The pants are no longer than the skirt.")
+    End Sub
+
+    ' The Designer interface: each garment button of the home screen opens the designer, and Draft
+    ' drafts the designer's style into the garment form (LoadSloperControls ... LoadAccessoriesControls)
+    ' with the chart's girths. The designer's own garment menu switches the garment it designs.
+    ' Its galleries stay empty here: their pictures are opened by a path written with \, which
+    ' Mono does not map (LoadMainStyles logs it); nothing else may be logged.
+    <Fact>
+    Public Sub GarmentDesignerDraftsIntoEachGarmentForm()
+        Dim lst As New List(Of String), r As New List(Of GarmentShot), sSwitched As String = ""
+        GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
+        GarmentRun(Sub()
+                       GarmentChart(42, 34, 44)
+                       ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                       ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                       For Each sButton As String In {"btnFitGarments", "btnBlouses", "btnDresses", "btnJumpsuits", "btnPants", "btnSkirts", "btnAccessories"}
+                           ElraDor.modStartUp.ShowForm("frmWelcome")
+                           CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                           Application.DoEvents()
+                           Dim d As ElraDor.frmDesigner = ElraDor.My.MyProject.Forms.frmDesigner
+                           If sButton = "btnBlouses" Then
+                               d.btnDresses.PerformClick()
+                               sSwitched = ElraDor.modGlobals.giGarmentType & " " & d.Text
+                               d.btnBlouses.PerformClick()
+                           End If
+                           Dim sDesigner As String = d.Visible & " " & d.Text
+                           d.btnDraft.PerformClick()
+                           Application.DoEvents()
+                           lst.Add(sDesigner & ": " & ElraDor.modGlobals.gsFormFlag & " " & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible)
+                           r.Add(GarmentShoot())
+                       Next
+                   End Sub)
+        Assert.Equal({"True FitGarment - Designer: frmSlopers True", "True Top Designer: frmBlouses True", "True Dress - Designer: frmDresses True",
+                      "True Jumpsuit - Designer: frmJumpsuits True", "True Pants - Designer: frmPants True", "True Skirt - Designer: frmSkirts True",
+                      "True Accessories - Designer: frmAccessories True"}, lst)
+        Assert.Equal("3 Dress Designer", sSwitched)
+        Assert.Equal({"Fitting Top", "Classic", "Classic", "Classic", "Classic", "Classic", "Bath Wrap"}, r.Select(Function(x) x.Summary.Split({"Style Summary: "}, StringSplitOptions.None)(1).Trim()))
+        Assert.All(r, Sub(x) Assert.True(x.Entities > 20, x.Entities & " entities in CAD1."))
+        For i As Integer = 0 To 2
+            Assert.Contains("Total Chest Width: 44 ", r(i).Dimensions)
+        Next
+        For i As Integer = 3 To 5
+            Assert.Contains("Total Hip Width: 46 ", r(i).Dimensions)
+        Next
+        Dim sLog As String = If(IO.File.Exists(sGarmentError), IO.File.ReadAllText(sGarmentError), "")
+        Assert.All(Text.RegularExpressions.Regex.Matches(sLog, "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("LoadMainStyles", m.Groups(1).Value))
+    End Sub
+
+    ' The neck and arm nudges (open for a scoop neckline), the front yoke check box, the collar and
+    ' pocket tabs (each draws its component alone, the style tab the body again) and the summary
+    ' and dimensions tabs, which write their page.
+    <Fact>
+    Public Sub GarmentTopsNudgesCheckBoxAndComponentTabs()
+        Dim r As New Dictionary(Of String, GarmentShot), lstFlags As New List(Of Integer), lstPages As New List(Of Boolean)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Scoop")
+                        GarmentClick(frm.lstFNeckStyles)
+                        r("Scoop") = GarmentShoot()
+                        frm.seFNeckUpDown.Value = 0.5D
+                        GarmentClick(frm.seFNeckUpDown)
+                        r("Neck") = GarmentShoot()
+                        frm.seFArmUpDown.Value = 0.5D
+                        GarmentClick(frm.seFArmUpDown)
+                        r("Arm") = GarmentShoot()
+                        GarmentClick(frm.chkFYoke)
+                        r("Yoke") = GarmentShoot()
+                        For Each iTab As Integer In {3, 4, 0}
+                            frm.tabAll.SelectedTabPageIndex = iTab
+                            Application.DoEvents()
+                            lstFlags.Add(ElraDor.modGlobals.giComponentFlag)
+                            If iTab = 3 Then frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.Items.IndexOf("Binding") : GarmentClick(frm.lstCollarStyles)
+                            If iTab = 4 Then frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Patch") : Application.DoEvents()
+                            r("Tab" & iTab) = GarmentShoot()
+                        Next
+                        For Each iPage As Integer In {1, 3}
+                            Dim sPage As String = IO.Path.Combine(sGarmentHtml, If(iPage = 1, "Summary.htm", "Dimensions.htm"))
+                            IO.File.Delete(sPage)
+                            frm.tabPatterns.SelectedTabPageIndex = iPage
+                            Application.DoEvents()
+                            lstPages.Add(IO.File.Exists(sPage))
+                        Next
+                    End Sub)
+        Assert.Contains("Front Neckline: Scoop ", r("Scoop").Summary)
+        Assert.Contains("Front Neckline Shape Up: 0.5 clicks", r("Neck").Summary)
+        Assert.NotEqual(r("Scoop").Points, r("Neck").Points)
+        Assert.Contains("Front Armhole Shape Up: 0.5 clicks", r("Arm").Summary)
+        Assert.NotEqual(r("Neck").Points, r("Arm").Points)
+        Assert.Contains("Front Yoke: Yes ", r("Yoke").Summary)
+        Assert.True(r("Yoke").Entities > r("Arm").Entities, "The yoke added no pieces.")
+        Assert.Equal({2, 4, 1}, lstFlags)
+        Assert.True(r("Tab3").Entities > 0 AndAlso r("Tab3").Width < r("Yoke").Width / 2, "The collar tab drew " & r("Tab3").Entities & " entities " & r("Tab3").Width & " wide.")
+        Assert.Contains("Collar Style: Binding ", r("Tab3").Summary)
+        Assert.Contains("Pocket 1: Patch ", r("Tab4").Summary)
+        Assert.True(r("Tab4").Entities > 0 AndAlso r("Tab4").Width < r("Yoke").Width / 2, "The pocket tab drew " & r("Tab4").Entities & " entities " & r("Tab4").Width & " wide.")
+        Assert.Equal(r("Yoke").Entities, r("Tab0").Entities)
+        Assert.Equal({True, True}, lstPages)
+    End Sub
+
+    <Fact>
+    Public Sub GarmentPantsCrotchNudgeRedraws()
+        Dim r(1) As GarmentShot
+        GarmentSymbols("FrontCrotch", "BackCrotch")
+        GarmentRun(Sub()
+                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnPants", True)(0), Button).PerformClick()
+                       Application.DoEvents()
+                       Dim f As ElraDor.frmPants = Application.OpenForms("frmPants")
+                       GarmentStyle(f, "Classic")
+                       r(0) = GarmentShoot()
+                       f.seFPantUpDown.Value = 0.5D
+                       GarmentClick(f.seFPantUpDown)
+                       r(1) = GarmentShoot()
+                   End Sub)
+        Assert.DoesNotContain("Front Crotch Shape", r(0).Summary)
+        Assert.Contains("Front Crotch Shape Up: 0.5 clicks", r(1).Summary)
+        Assert.NotEqual(r(0).Points, r(1).Points)
+    End Sub
+
+    ' The toolbar's zoom window (two corners clicked in the pattern) and zoom all.
+    <Fact>
+    Public Sub GarmentTopsZoomWindowAndZoomAll()
+        Dim dWin(1)() As Double, r As GarmentShot = Nothing
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                        r = GarmentShoot()
+                        frm.tbZoomWin.PerformClick()
+                        For Each pt As Point In {New Point(cad.ClientSize.Width \ 4, cad.ClientSize.Height \ 4), New Point(cad.ClientSize.Width \ 2, cad.ClientSize.Height \ 2)}
+                            For Each sEvent As String In {"OnMouseDown", "OnMouseUp"}
+                                GetType(Control).GetMethod(sEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cad, New Object() {New MouseEventArgs(MouseButtons.Left, 1, pt.X, pt.Y, 0)})
+                            Next
+                        Next
+                        For i As Integer = 0 To 1
+                            If i = 1 Then frm.tbZoomAll.PerformClick()
+                            dWin(i) = New Double(3) {}
+                            cad.GetCurrentZoom(dWin(i)(0), dWin(i)(1), dWin(i)(2), dWin(i)(3))
+                        Next
+                    End Sub)
+        Assert.True(dWin(0)(2) - dWin(0)(0) < r.Width / 2, "Zoom window kept a window " & (dWin(0)(2) - dWin(0)(0)) & " wide.")
+        Assert.Equal(r.Width, dWin(1)(2) - dWin(1)(0), 6)
+        Assert.Equal(r.Height, dWin(1)(3) - dWin(1)(1), 6)
+    End Sub
+
+    ' Each other garment form as the home screen opens it: its summary, fit-defaults and dimensions
+    ' tabs write their page, the toolbar's overlay redraws with the sloper, zoom all fits the
+    ' pattern, the decimal and ease charts open, and its garment menu switches the garment.
+    <Fact>
+    Public Sub GarmentFormsTabsToolbarAndGarmentSwitch()
+        Dim lstShown As New List(Of String), lst As New List(Of String)
+        GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
+        GarmentRun(Sub()
+                       For Each sForm As String In {"FitGarments:frmSlopers", "Dresses:frmDresses", "Jumpsuits:frmJumpsuits", "Pants:frmPants", "Skirts:frmSkirts", "Accessories:frmAccessories"}
+                           ElraDor.modStartUp.ShowForm("frmWelcome")
+                           CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btn" & sForm.Split(":"c)(0), True)(0), Button).PerformClick()
+                           Application.DoEvents()
+                           Dim f As Form = Application.OpenForms(sForm.Split(":"c)(1))
+                           Dim fnItem As Func(Of String, DevExpress.XtraBars.BarItem) = Function(n) CType(f.GetType().GetProperty(n, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f), DevExpress.XtraBars.BarItem)
+                           Dim tab As DevExpress.XtraTab.XtraTabControl = GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(f, "tabPatterns")
+                           Dim sRow As String = f.Name & ":"
+                           For iPage As Integer = 1 To tab.TabPages.Count - 1
+                               Dim sPage As String = IO.Path.Combine(sGarmentHtml, {"", "Summary.htm", "PMDefaults.htm", "Dimensions.htm"}(iPage))
+                               IO.File.Delete(sPage)
+                               tab.SelectedTabPageIndex = iPage
+                               Application.DoEvents()
+                               sRow &= " " & IO.Path.GetFileNameWithoutExtension(sPage) & "=" & IO.File.Exists(sPage)
+                           Next
+                           tab.SelectedTabPageIndex = 0
+                           Dim r0 As GarmentShot = GarmentShoot(), bSloper As Boolean = ElraDor.modStructures.udtGlobal.ShowSloper
+                           fnItem("tbSloper").PerformClick()
+                           Application.DoEvents()
+                           Dim r1 As GarmentShot = GarmentShoot()
+                           sRow &= " overlay=" & (bSloper <> ElraDor.modStructures.udtGlobal.ShowSloper) & "/" & (r1.Entities > r0.Entities)
+                           fnItem("tbSloper").PerformClick()
+                           Application.DoEvents()
+                           Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, d(3) As Double
+                           cad.ZoomInTool()
+                           fnItem("tbZoomAll").PerformClick()
+                           cad.GetCurrentZoom(d(0), d(1), d(2), d(3))
+                           Dim r2 As GarmentShot = GarmentShoot()
+                           sRow &= " zoomall=" & (Math.Abs(d(2) - d(0) - r2.Width) < 0.000001 AndAlso Math.Abs(d(3) - d(1) - r2.Height) < 0.000001)
+                           lstShown.Clear()
+                           fnItem("tbDecimal").PerformClick()
+                           fnItem("tbEase").PerformClick()
+                           sRow &= " " & String.Join(",", lstShown)
+                           Dim sSwitch As String = If(f.Name = "frmDresses", "btnBlouses", "btnDresses")
+                           fnItem(sSwitch).PerformClick()
+                           Application.DoEvents()
+                           sRow &= " switch=" & ElraDor.modGlobals.gsFormFlag & "/" & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible
+                           lst.Add(sRow)
+                       Next
+                   End Sub, lstShown)
+        ' The fit garments and accessories draw no sloper under them.
+        Assert.Equal({"frmSlopers: Summary=True PMDefaults=True Dimensions=True overlay=True/False zoomall=True frmDecimal,frmEase switch=frmDresses/True",
+                      "frmDresses: Summary=True PMDefaults=True Dimensions=True overlay=True/True zoomall=True frmDecimal,frmEase switch=frmBlouses/True",
+                      "frmJumpsuits: Summary=True PMDefaults=True Dimensions=True overlay=True/True zoomall=True frmDecimal,frmEase switch=frmDresses/True",
+                      "frmPants: Summary=True PMDefaults=True Dimensions=True overlay=True/True zoomall=True frmDecimal,frmEase switch=frmDresses/True",
+                      "frmSkirts: Summary=True PMDefaults=True Dimensions=True overlay=True/True zoomall=True frmDecimal,frmEase switch=frmDresses/True",
+                      "frmAccessories: Summary=True overlay=True/False zoomall=True frmDecimal,frmEase switch=frmDresses/True"}, lst)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    ' An option group and a check box of each other garment form redraw the pattern: the lower
+    ' pockets (drawn from the dress's and the skirt's waist and hip), the fit garment's waist fit,
+    ' the kick pleat and the gusset.
+    <Fact>
+    Public Sub GarmentFormsOptionAndCheckBoxRedraw()
+        Dim lst As New List(Of String)
+        GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee")
+        GarmentRun(Sub()
+                       For Each sCase As String In {"FitGarments:frmSlopers:0:optWaistFit3:", "Dresses:frmDresses:4:optLPocket9:", "Dresses:frmDresses:6::chkFKickPleat",
+                                                    "Jumpsuits:frmJumpsuits:4:optLPocket9:", "Jumpsuits:frmJumpsuits:5::chkPantGusset", "Pants:frmPants:1:optLPocket3:",
+                                                    "Pants:frmPants:0::chkPantGusset", "Skirts:frmSkirts:1:optLPocket9:"}
+                           Dim s() As String = sCase.Split(":"c)
+                           ElraDor.modStartUp.ShowForm("frmWelcome")
+                           CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btn" & s(0), True)(0), Button).PerformClick()
+                           Application.DoEvents()
+                           Dim f As Form = Application.OpenForms(s(1))
+                           GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(f, "tabAll").SelectedTabPageIndex = CInt(s(2))
+                           Application.DoEvents()
+                           Dim c As DevExpress.XtraEditors.CheckEdit = GarmentControl(Of DevExpress.XtraEditors.CheckEdit)(f, s(3) & s(4))
+                           Dim r0 As GarmentShot = GarmentShoot()
+                           GarmentClick(c)
+                           Dim r1 As GarmentShot = GarmentShoot()
+                           lst.Add(f.Name & " " & c.Name & " " & (r0.Points <> r1.Points) & If(c.Name.StartsWith("optLPocket"), " " & r1.Summary.Contains(": " & c.Text & " "), ""))
+                       Next
+                   End Sub)
+        Assert.Equal({"frmSlopers optWaistFit3 True", "frmDresses optLPocket9 True True", "frmDresses chkFKickPleat True", "frmJumpsuits optLPocket9 True True",
+                      "frmJumpsuits chkPantGusset True", "frmPants optLPocket3 True True", "frmPants chkPantGusset True", "frmSkirts optLPocket9 True True"}, lst)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
 End Class

@@ -256,6 +256,7 @@ Public Class HomeChartsTests
                         f.tabAll.SelectedTabPage = f.tabAll.TabPages(2)
                         GetCollections()
                         f.btnSavePK1.PerformClick()
+                        Click(f.lnkUpdate)
                         ' Back up into a folder chosen in the folder tree.
                         f.tabAll.SelectedTabPage = f.tabAll.TabPages(4)
                         Dim nd As TreeNode = f.tvFolders.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Computer")
@@ -279,6 +280,7 @@ Public Class HomeChartsTests
         Assert.Equal({"False|True|Order zips"}, lstReminders)
         Assert.Equal({"False|"}, lstDeleted)
         Assert.Contains("An internet connection could not be found to check for updates.", hcShown)
+        Assert.Contains("An internet connection is required to access release notes.  Please connect to the internt and try again.", hcShown)
         Assert.Empty(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Licenses"))
         Assert.True(IO.File.Exists(IO.Path.Combine(sBackUp, "Databases", "JALTELIX7Charts.sdf")), "The databases were not backed up.")
         Assert.Contains("Product Key: 1-test", IO.File.ReadAllText(IO.Path.Combine(sDir, "BackUp", "JALTELIX7.txt")))
@@ -421,6 +423,55 @@ Public Class HomeChartsTests
         Assert.True(bCleared)
         Assert.True(bClientShown, "The client photo is not shown.")
         Assert.Equal({"Doe_Jane_Photo.png"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo FROM Clients"))
+    End Sub
+
+    ' The fit defaults saved for the chart change the next draft: frmDefaults' Done opens the Tops
+    ' again, drafted with the new chest ease.
+    <Fact>
+    Public Sub DefaultsChangeTheNextDraft()
+        Dim sDir As String = hcNewProgramFolder()
+        Dim sDims As String = IO.Path.Combine(sDir, "Contents", "HTML", "Dimensions.htm")
+        Dim lstWidth As New List(Of String)
+        Dim fnWidth As Func(Of String) = Function() Text.RegularExpressions.Regex.Match(Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(sDims), "<[^>]*>|&nbsp;|\s", ""), "TotalChestWidth:([\d.]+)").Groups(1).Value
+        hcRun(sDir, Sub()
+                        Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
+                        If w.btnInterface.Text <> "Classic" Then w.btnInterface.PerformClick()
+                        w.btnBlouses.PerformClick()
+                        lstWidth.Add(fnWidth())
+                        ElraDor.My.MyProject.Forms.frmBlouses.tbDefaults.PerformClick()
+                        Dim f As frmDefaults = ElraDor.My.MyProject.Forms.frmDefaults
+                        f.cmbChestEase.Text = "4"
+                        hcAnswer = 2
+                        f.btnSave.PerformClick()
+                        hcAnswer = 0
+                        IO.File.Delete(sDims)
+                        f.btnDone.PerformClick()
+                        Application.DoEvents()
+                        lstWidth.Add(ElraDor.My.MyProject.Forms.frmBlouses.Visible & " " & fnWidth())
+                    End Sub)
+        ' The sample chart's chest of 36, with the factory ease of 2, then with 4.
+        Assert.Equal({"38", "True 40"}, lstWidth)
+        Assert.Equal({"4"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT ChestEase FROM FitDefaults"))
+    End Sub
+
+    ' The interface chosen in frmSettings is saved, and the home screen's garments open in it.
+    <Fact>
+    Public Sub SettingsInterfaceIsSavedAndUsed()
+        Dim sDir As String = hcNewProgramFolder()
+        Dim sOpened As String = ""
+        hcRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnSettings.PerformClick()
+                        Dim f As frmSettings = ElraDor.My.MyProject.Forms.frmSettings
+                        Click(f.optInterface1)
+                        f.btnSave.PerformClick()
+                        ShowForm("frmWelcome")
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnBlouses.PerformClick()
+                        Application.DoEvents()
+                        sOpened = ElraDor.My.MyProject.Forms.frmMain.MdiChildren.Last(Function(c) c.Visible).Name
+                    End Sub)
+        ' The shipped settings hold the Designer interface (0).
+        Assert.Equal({"1"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT InterfaceStyle FROM Settings"))
+        Assert.Equal("frmBlouses", sOpened)
     End Sub
 
 End Class

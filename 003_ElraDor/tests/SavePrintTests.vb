@@ -543,6 +543,297 @@ Public Class SavePrintTests
         Assert.Equal("", spErrors(sDir))
     End Sub
 
+    ' A saved skirt with a length other than the form's first, opened from the catalog (its page's
+    ' link, then Open): the skirt form comes back with the style's length and its pattern drafted.
+    <Fact>
+    Public Sub spCatalogOpensAStyleToEdit()
+        Dim sDir As String = spNewFolder()
+        Dim sFirst As String = "", sSaved As String = "", sOpened As String = ""
+        Dim iEntities As Integer
+        spRun(sDir, 8, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           sFirst = F.frmSkirts.cmbLength.Text
+                           F.frmSkirts.cmbLength.SelectedIndex = F.frmSkirts.cmbLength.Properties.Items.Count - 1
+                           sSaved = F.frmSkirts.cmbLength.Text
+                           F.frmSkirts.tbSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSave.txtStyleName.Text = "Edit Skirt"
+                           F.frmSave.btnSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSaveNext.btnOpenStyle.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.GetOpenStyleName("Edit_Skirt", 8)
+                           Application.DoEvents()
+                           F.frmCatalog.btnOpen.PerformClick()
+                           Application.DoEvents()
+                           sOpened = ElraDor.modGlobals.gsFormFlag & "|" & F.frmSkirts.Visible & "|" & ElraDor.modStructures.udtStyle.StyleName & "|" & F.frmSkirts.cmbLength.Text
+                           iEntities = spCount(F.frmSkirts.CAD1)
+                       End Sub)
+        Assert.NotEqual(sFirst, sSaved)
+        Assert.Equal("frmSkirts|True|Edit_Skirt|" & sSaved, sOpened)
+        Assert.True(iEntities > 0, "Nothing drafted.")
+        Assert.Equal("", spErrors(sDir))
+    End Sub
+
+    ' The catalog's Pattern Editor and Yardage buttons hand the viewed style on through the
+    ' Settings row (the sibling programs are not in the test's folder, so none starts).
+    <Fact>
+    Public Sub spCatalogHandsTheStyleToPatternEditorAndYardage()
+        Dim sDir As String = spNewFolder()
+        Dim lstPE As List(Of String) = Nothing
+        spRun(sDir, 8, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           F.frmSkirts.tbSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSave.txtStyleName.Text = "Hand Skirt"
+                           F.frmSave.btnSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSaveNext.btnOpenStyle.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.GetOpenStyleName("Hand_Skirt", 8)
+                           F.frmCatalog.btnPE.PerformClick()
+                           Application.DoEvents()
+                           lstPE = spRows(sDir, "SELECT OpenPE, OpenYC, OpenStyleName, LastSavePath FROM Settings")
+                           F.frmCatalog.btnYC.PerformClick()
+                           Application.DoEvents()
+                       End Sub)
+        Dim sPath As String = sDir & "\Patterns\Skirts\"
+        Assert.Equal({"True|False|Hand_Skirt|" & sPath}, lstPE)
+        Assert.Equal({"False|True|Hand_Skirt|" & sPath}, spRows(sDir, "SELECT OpenPE, OpenYC, OpenStyleName, LastSavePath FROM Settings"))
+        Assert.Equal("", spErrors(sDir))
+    End Sub
+
+    ' A saved style with a layout that Yardage saved for it: the catalog's Yardage page shows the
+    ' layout, a swatch is opened for it and the fabric typed, Save writes both to the layout's row.
+    ' (The swatch's copy in Layouts\Images is written by Image.Save, which under Mono does not map
+    ' the program's backslash path: the screen and the row are checked.)
+    <Fact>
+    Public Sub spCatalogSavesTheYardageLayoutDetail()
+        Dim sDir As String = spNewFolder()
+        Dim sPhoto As String = IO.Path.Combine(sDir, "Drawings", "Images", "Classic Shirt.png")
+        Dim sShown As String = ""
+        Dim bSwatch As Boolean
+        spRun(sDir, 8, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           F.frmSkirts.tbSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSave.txtStyleName.Text = "Lay Skirt"
+                           F.frmSave.btnSave.PerformClick()
+                           Application.DoEvents()
+                           ' The layout row and flag as Yardage leaves them.
+                           spRows(sDir, "INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, sSpreadType) VALUES ('Lay_Skirt_45', 8, 'Lay_Skirt', 90, 45, 0.5, 0.5, 'Single')")
+                           spRows(sDir, "UPDATE StyleOptions SET LayoutSaved = 1")
+                           F.frmSaveNext.btnOpenStyle.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.GetOpenStyleName("Lay_Skirt", 8)
+                           F.frmCatalog.tabAll.SelectedTabPage = F.frmCatalog.tabAll.TabPages(5)
+                           Application.DoEvents()
+                           sShown = F.frmCatalog.cmbLayouts.Text & "|" & F.frmCatalog.lblLength.Text & "|" & F.frmCatalog.lblLengthYds.Text & "|" & F.frmCatalog.lblWidth.Text
+                           hcAnswerFileDialog(F.frmCatalog.CD1, sPhoto)
+                           F.frmCatalog.btnOpenSwatch.PerformClick()
+                           Application.DoEvents()
+                           bSwatch = F.frmCatalog.picSwatch.Image IsNot Nothing
+                           F.frmCatalog.txtFabrics.Text = "Cotton denim"
+                           F.frmCatalog.btnSaveLayout.PerformClick()
+                           Application.DoEvents()
+                           ' The flag stays in udtStyle, which the run does not put back, for the tests that follow.
+                           ElraDor.modStructures.udtStyle.LayoutSaved = False
+                       End Sub)
+        Assert.Equal("Lay_Skirt_45|90|2.5|45", sShown)
+        Assert.True(bSwatch, "The swatch is not shown.")
+        Assert.Contains(spShown, Function(m) m = "Update yardage details for Lay_Skirt_45?")
+        Assert.Equal({"Lay_Skirt_45_Swatch.png|Cotton denim"}, spRows(sDir, "SELECT Swatch, Fabric FROM Layouts"))
+    End Sub
+
+    ' A saved skirt with a layout that Yardage saved for it: the catalog's Yardage Summary page
+    ' and its Print, a print job of the summary written for the layout. (The Guide Sheet page's
+    ' Print stops where the guide sheet opens the style's pictures by a path written with \.)
+    <Fact>
+    Public Sub spCatalogPrintsTheYardageSummary()
+        Dim sDir As String = spNewFolder()
+        Dim iJobs, iYardage As Integer
+        spRun(sDir, 8, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           F.frmSkirts.tbSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSave.txtStyleName.Text = "Yard Skirt"
+                           F.frmSave.btnSave.PerformClick()
+                           Application.DoEvents()
+                           spRows(sDir, "INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, sSpreadType, Fabric) VALUES ('Yard_Skirt_60', 8, 'Yard_Skirt', 72, 60, 0.5, 0.5, 'Single', 'Wool crepe')")
+                           spRows(sDir, "UPDATE StyleOptions SET LayoutSaved = 1")
+                           F.frmSaveNext.btnOpenStyle.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.GetOpenStyleName("Yard_Skirt", 8)
+                           iJobs = spPrintJobs().Length
+                           F.frmCatalog.tabAll.SelectedTabPage = F.frmCatalog.tabAll.TabPages(6)
+                           Application.DoEvents()
+                           F.frmCatalog.btnPrintYardage.PerformClick()
+                           Application.DoEvents()
+                           iYardage = spPrintJobs().Length
+                           ' The flag stays in udtStyle, which the run does not put back, for the tests that follow.
+                           ElraDor.modStructures.udtStyle.LayoutSaved = False
+                       End Sub)
+        Dim sYardage As String = spText(IO.Path.Combine(sDir, "Contents", "HTML", "YCSummary.htm"))
+        Assert.Contains("Yardage Summary: Yard_Skirt", sYardage)
+        Assert.Contains("Layout Name: Yard_Skirt_60 Fabric Width: 60 in Fabric Length: 72 in Fabric Length: 2 yds", sYardage)
+        Assert.Contains("Fabric Description: Wool crepe", sYardage)
+        Assert.True(iYardage > iJobs, "The summary is not printed.")
+        Assert.Equal("", spErrors(sDir))
+    End Sub
+
+    ' A saved style's front photo (the catalog's Photos page, Open, a file chosen) kept with the
+    ' style by Update, then Clear. (The photo's copy under Summaries is written by Image.Save,
+    ' which under Mono does not map the program's backslash path: the screen and the row are
+    ' checked.)
+    <Fact>
+    Public Sub spCatalogKeepsAndClearsAStylePhoto()
+        Dim sDir As String = spNewFolder()
+        Dim sPhoto As String = IO.Path.Combine(sDir, "Drawings", "Images", "Classic Shirt.png")
+        Dim bShown, bCleared As Boolean
+        Dim lstKept As List(Of String) = Nothing
+        spRun(sDir, 8, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           F.frmSkirts.tbSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSave.txtStyleName.Text = "Photo Skirt"
+                           F.frmSave.btnSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSaveNext.btnOpenStyle.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.GetOpenStyleName("Photo_Skirt", 8)
+                           F.frmCatalog.tabAll.SelectedTabPage = F.frmCatalog.tabAll.TabPages(3)
+                           Application.DoEvents()
+                           hcAnswerFileDialog(F.frmCatalog.CD1, sPhoto)
+                           F.frmCatalog.btnOpen0.PerformClick()
+                           Application.DoEvents()
+                           bShown = F.frmCatalog.picFront.Image IsNot Nothing
+                           F.frmCatalog.btnUpdate.PerformClick()
+                           Application.DoEvents()
+                           lstKept = spRows(sDir, "SELECT FrontView FROM StyleOptions")
+                           F.frmCatalog.btnClear0.PerformClick()
+                           Application.DoEvents()
+                           bCleared = F.frmCatalog.picFront.Image Is Nothing AndAlso ElraDor.modStructures.udtStyle.FrontView = ""
+                       End Sub)
+        Assert.True(bShown, "The photo is not shown.")
+        Assert.Equal({"Photo_Skirt_FrontView.png"}, lstKept)
+        Assert.Contains("This style has been updated.", spShown)
+        Assert.True(bCleared, "The photo is not cleared.")
+    End Sub
+
+    ' The catalog's Reprint (frmReprint) on a printed set kept in Contents\Reprints\SE, where Print
+    ' keeps it: the set is listed, previewed, printed again (a page per tile) and deleted.
+    <Fact>
+    Public Sub spCatalogReprintListsPreviewsPrintsAndDeletes()
+        Dim sDir As String = spNewFolder()
+        ' A set of two lines, 20 in wide: three tiles across.
+        Dim sSet As String = IO.Path.Combine(sDir, "Contents", "Reprints", "SE", "Rep_Skirt.las")
+        Using cad As New CADEngine.NET.CADControl
+            cad.AddLine(0, 0, 20, 0)
+            cad.AddLine(0, 0, 0, 5)
+            cad.SaveLAS(sSet)
+        End Using
+        For Each s As String In If(IO.Directory.Exists(spCadPrintouts), IO.Directory.GetFiles(spCadPrintouts, "Rep_Skirt_p*.png"), New String() {})
+            IO.File.Delete(s)
+        Next
+        Dim sListed As String = "", sAfter As String = ""
+        Dim bShown As Boolean
+        Dim iPreview As Integer
+        spRun(sDir, 0, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           F.frmWelcome.btnStyleCatalog.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.btnReprint.PerformClick()
+                           Application.DoEvents()
+                           bShown = F.frmReprint.Visible
+                           sListed = String.Join(",", F.frmReprint.lstPrintFiles.Items.Cast(Of Object)().Select(Function(x) x.ToString()))
+                           F.frmReprint.lstPrintFiles.SelectedIndex = 0
+                           Application.DoEvents()
+                           iPreview = spCount(F.frmReprint.CADReprint)
+                           F.frmReprint.btnPrint.PerformClick()
+                           Application.DoEvents()
+                           F.frmReprint.btnDelete.PerformClick()
+                           Application.DoEvents()
+                           sAfter = F.frmReprint.lstPrintFiles.Items.Count.ToString()
+                           F.frmReprint.btnDone.PerformClick()
+                           Application.DoEvents()
+                           sAfter &= "|" & ElraDor.modGlobals.gsFormFlag & "|" & F.frmCatalog.Visible
+                       End Sub)
+        Assert.True(bShown, "frmReprint is not shown.")
+        Assert.Equal("Rep_Skirt.las", sListed)
+        Assert.Equal(2, iPreview)
+        Assert.Equal(3, IO.Directory.GetFiles(spCadPrintouts, "Rep_Skirt_p*.png").Length)
+        Assert.Contains(spShown, Function(m) m.StartsWith("This command cannot be undone.  Delete print layout Rep_Skirt.las"))
+        Assert.False(IO.File.Exists(sSet), "The set is not deleted.")
+        Assert.Equal("0|frmCatalog|True", sAfter)
+        Assert.Equal("", spErrors(sDir))
+    End Sub
+
+    ' The Designer interface's skirt designer: the Gathered style picked (the gallery's click
+    ' routine: the gallery's pictures are opened by a path written with \, so under Mono it holds
+    ' no items), the wizard's next page and back to the first, then Reset (answered Yes) puts the
+    ' Classic style and its sketch back.
+    <Fact>
+    Public Sub spDesignerWizardPagesAndReset()
+        Dim sDir As String = spNewFolder()
+        Dim lst As New List(Of String)
+        Dim iFirst, iPicked, iReset As Integer
+        spRun(sDir, 0, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                           ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                           F.frmWelcome.btnSkirts.PerformClick()
+                           Application.DoEvents()
+                           iFirst = spCount(F.frmDesigner.CAD2)
+                           lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modStructures.udtStyle.LStyle)
+                           ElraDor.modDesignerForm.DesignerGalleryItemClick("Style", 4, "Gathered")
+                           Application.DoEvents()
+                           iPicked = spCount(F.frmDesigner.CAD2)
+                           lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modStructures.udtStyle.LStyle)
+                           F.frmDesigner.btnNext.PerformClick()
+                           Application.DoEvents()
+                           lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modControlArrays.navBack.Enabled)
+                           F.frmDesigner.btnBack.PerformClick()
+                           Application.DoEvents()
+                           lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modControlArrays.navBack.Enabled & " " & ElraDor.modStructures.udtStyle.LStyle)
+                           F.frmDesigner.btnReset.PerformClick()
+                           Application.DoEvents()
+                           iReset = spCount(F.frmDesigner.CAD2)
+                           lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modStructures.udtStyle.LStyle)
+                       End Sub)
+        Assert.Equal({"Style 1", "Style 4", "Waist Fit True", "Style False 4", "Style 1"}, lst)
+        Assert.NotEqual(iFirst, iPicked)
+        Assert.Equal(iFirst, iReset)
+        Assert.Contains("Reset all style options?", spShown)
+    End Sub
+
+    ' The skirt designer switched to dresses from its garment menu: the designer's title, garment
+    ' type and first wizard page follow it, and Draft then drafts a dress.
+    <Fact>
+    Public Sub spDesignerSwitchesGarmentType()
+        Dim sDir As String = spNewFolder()
+        Dim sDress As String = "", sDrafted As String = ""
+        Dim iEntities As Integer
+        spRun(sDir, 0, Sub()
+                           Dim F = ElraDor.My.MyProject.Forms
+                           ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                           ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                           F.frmWelcome.btnSkirts.PerformClick()
+                           Application.DoEvents()
+                           F.frmDesigner.btnNext.PerformClick()
+                           Application.DoEvents()
+                           F.frmDesigner.btnDresses.PerformClick()
+                           Application.DoEvents()
+                           sDress = F.frmDesigner.Text & "|" & ElraDor.modGlobals.giGarmentType & "|" & ElraDor.modGlobals.gsCurrentNav
+                           F.frmDesigner.btnDraft.PerformClick()
+                           Application.DoEvents()
+                           sDrafted = ElraDor.modGlobals.gsFormFlag & "|" & F.frmDresses.Visible
+                           iEntities = spCount(F.frmDresses.CAD1)
+                       End Sub)
+        Assert.Equal("Dress Designer|3|Style", sDress)
+        Assert.Equal("frmDresses|True", sDrafted)
+        Assert.True(iEntities > 0, "Nothing drafted.")
+    End Sub
+
     ' Wild styles from the home screen: the style's link views it, Open drafts it in its garment form.
     <Fact>
     Public Sub spWildStylesOpensAStyleInItsGarmentForm()

@@ -61,14 +61,19 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As String)
                 Dim i As Integer = If(String.IsNullOrEmpty(value), -1, FindStringExact(value))
+                sNewText = value
                 If i <> SelectedIndex Then SelectedIndex = i
+                sNewText = Nothing
                 If MyBase.Text <> value Then MyBase.Text = value
             End Set
         End Property
 
         ' Clearing the list raises no SelectedIndexChanged: the callers fill their lists again and
-        ' read the selection only once an item is chosen.
+        ' read the selection only once an item is chosen. A Text outside the list is the text
+        ' already when SelectedIndexChanged is raised, as it is the edit value.
+        Private sNewText As String
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            If SelectedIndex = -1 AndAlso sNewText IsNot Nothing Then MyBase.Text = sNewText
             If MyBase.Items.Count > 0 Then MyBase.OnSelectedIndexChanged(e)
         End Sub
 
