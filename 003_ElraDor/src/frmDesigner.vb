@@ -414,6 +414,7 @@ Public Class frmDesigner
 
         ' Menu Tags hold garment type numbers compared with giGarmentType.
         giGarmentType = CInt(e.Item.Tag)
+        udtDefault.GarmentType = giGarmentType
         sGarmentType = GetGarmentTypeForDesigner(giGarmentType)
         Me.Text = GetGarmentTypeForDesigner(giGarmentType) & " Designer"
 

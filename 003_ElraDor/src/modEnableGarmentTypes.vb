@@ -740,14 +740,15 @@ Module modEnableGarmentTypes
         udtStyle.ShoulderPlacket = False             'Initialize to false for faster program parsing.
         udtSetting.StretchType = ONE
 
-        ' While gbLoadStyle is True, the style name, the three views, the notes, the swatch and
-        ' the fabric text are left as they are.
+        ' While gbLoadStyle is True, the style name, the three views, the notes, the layout flag,
+        ' the swatch and the fabric text are left as they are.
         If Not gbLoadStyle Then
             ResetStyleName(True)
             udtStyle.FrontView = ""
             udtStyle.SideView = ""
             udtStyle.BackView = ""
             udtStyle.Notes = ""
+            udtStyle.LayoutSaved = False
             udtLayout.Swatch = ""
             udtLayout.FabricDesc = ""
         End If

@@ -636,8 +636,6 @@ Public Class SavePrintTests
                            F.frmCatalog.txtFabrics.Text = "Cotton denim"
                            F.frmCatalog.btnSaveLayout.PerformClick()
                            Application.DoEvents()
-                           ' The flag stays in udtStyle, which the run does not put back, for the tests that follow.
-                           ElraDor.modStructures.udtStyle.LayoutSaved = False
                        End Sub)
         Assert.Equal("Lay_Skirt_45|90|2.5|45", sShown)
         Assert.True(bSwatch, "The swatch is not shown.")
@@ -648,10 +646,12 @@ Public Class SavePrintTests
     ' A saved skirt with a layout that Yardage saved for it: the catalog's Yardage Summary page
     ' and its Print, a print job of the summary written for the layout. (The Guide Sheet page's
     ' Print stops where the guide sheet opens the style's pictures by a path written with \.)
+    ' Then Home, a new skirt saved and viewed: it has no layout.
     <Fact>
     Public Sub spCatalogPrintsTheYardageSummary()
         Dim sDir As String = spNewFolder()
         Dim iJobs, iYardage As Integer
+        Dim sNext As String = ""
         spRun(sDir, 8, Sub()
                            Dim F = ElraDor.My.MyProject.Forms
                            F.frmSkirts.tbSave.PerformClick()
@@ -670,14 +670,25 @@ Public Class SavePrintTests
                            F.frmCatalog.btnPrintYardage.PerformClick()
                            Application.DoEvents()
                            iYardage = spPrintJobs().Length
-                           ' The flag stays in udtStyle, which the run does not put back, for the tests that follow.
-                           ElraDor.modStructures.udtStyle.LayoutSaved = False
+                           F.frmCatalog.btnHome.PerformClick()
+                           Application.DoEvents()
+                           F.frmSkirts.tbSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSave.txtStyleName.Text = "Next Skirt"
+                           F.frmSave.btnSave.PerformClick()
+                           Application.DoEvents()
+                           F.frmSaveNext.btnOpenStyle.PerformClick()
+                           Application.DoEvents()
+                           F.frmCatalog.GetOpenStyleName("Next_Skirt", 8)
+                           sNext = ElraDor.modStructures.udtStyle.LayoutSaved & "|" & F.frmCatalog.cmbLayouts.Properties.Items.Count
                        End Sub)
         Dim sYardage As String = spText(IO.Path.Combine(sDir, "Contents", "HTML", "YCSummary.htm"))
         Assert.Contains("Yardage Summary: Yard_Skirt", sYardage)
         Assert.Contains("Layout Name: Yard_Skirt_60 Fabric Width: 60 in Fabric Length: 72 in Fabric Length: 2 yds", sYardage)
         Assert.Contains("Fabric Description: Wool crepe", sYardage)
         Assert.True(iYardage > iJobs, "The summary is not printed.")
+        Assert.Equal("False|0", sNext)
+        Assert.Equal({"Next_Skirt|False", "Yard_Skirt|True"}, spRows(sDir, "SELECT StyleName, LayoutSaved FROM StyleOptions ORDER BY StyleName"))
         Assert.Equal("", spErrors(sDir))
     End Sub
 
@@ -807,14 +818,21 @@ Public Class SavePrintTests
     End Sub
 
     ' The skirt designer switched to dresses from its garment menu: the designer's title, garment
-    ' type and first wizard page follow it, and Draft then drafts a dress.
+    ' type and first wizard page follow it, the chart's fit and design defaults for dresses are
+    ' loaded in place of those for skirts, and Draft then drafts a dress.
     <Fact>
     Public Sub spDesignerSwitchesGarmentType()
         Dim sDir As String = spNewFolder()
-        Dim sDress As String = "", sDrafted As String = ""
+        Dim sDress As String = "", sDrafted As String = "", sDefaults As String = ""
         Dim iEntities As Integer
         spRun(sDir, 0, Sub()
                            Dim F = ElraDor.My.MyProject.Forms
+                           ' The chart's defaults as frmDefaults saves them, one row a garment.
+                           Dim sName As String = "'" & ElraDor.modGlobals.gsFirstName.Replace("'", "''") & "', '" & ElraDor.modGlobals.gsLastName.Replace("'", "''") & "', "
+                           For Each sRow As String In {"8, 1.25, 0.375", "3, 3.5, 0.75"}
+                               spRows(sDir, "INSERT INTO FitDefaults(FirstName, LastName, GarmentType, ChestEase, WaistEase) VALUES (" & sName & sRow & ")")
+                               spRows(sDir, "INSERT INTO Defaults(FirstName, LastName, GarmentType, Hem, Seams) VALUES (" & sName & sRow & ")")
+                           Next
                            ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
                            ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
                            F.frmWelcome.btnSkirts.PerformClick()
@@ -824,12 +842,19 @@ Public Class SavePrintTests
                            F.frmDesigner.btnDresses.PerformClick()
                            Application.DoEvents()
                            sDress = F.frmDesigner.Text & "|" & ElraDor.modGlobals.giGarmentType & "|" & ElraDor.modGlobals.gsCurrentNav
+                           With ElraDor.modDefaultStructures.udtDefault
+                               sDefaults = .ChestEase & "|" & .WaistEase & "|" & .HemWidth & "|" & .SeamAll
+                           End With
+                           ' The rows hold only the values checked: the garment form drafts from its own full defaults.
+                           spRows(sDir, "DELETE FROM FitDefaults")
+                           spRows(sDir, "DELETE FROM Defaults")
                            F.frmDesigner.btnDraft.PerformClick()
                            Application.DoEvents()
                            sDrafted = ElraDor.modGlobals.gsFormFlag & "|" & F.frmDresses.Visible
                            iEntities = spCount(F.frmDresses.CAD1)
                        End Sub)
         Assert.Equal("Dress Designer|3|Style", sDress)
+        Assert.Equal("3.5|0.75|3.5|0.75", sDefaults)
         Assert.Equal("frmDresses|True", sDrafted)
         Assert.True(iEntities > 0, "Nothing drafted.")
     End Sub
