@@ -5,59 +5,24 @@ Imports Xunit
 ' screen, the home screen's garment button, then a style and an option chosen through the form.
 Public Class GarmentTests
 
-    Private Shared ReadOnly sGarmentError As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "error.txt")
-    Private Shared ReadOnly sGarmentHtml As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Contents", "HTML")
+    ' The test's own copy of the program folder (xunit makes the class anew for each test).
+    Private Shared sGarmentDir As String
 
-    ' Runs a on a program thread of its own after the start, answering the program's messages and
-    ' reminders with their first button and closing the decimal and ease charts; lstShown gets
-    ' their text or name.
-    Private Shared Sub GarmentRun(a As Action, Optional lstShown As List(Of String) = Nothing)
-        Dim exFail As Exception = Nothing
-        If lstShown Is Nothing Then lstShown = New List(Of String)
-        Dim lst As List(Of String) = lstShown
-        IO.File.Delete(sGarmentError)
-        Dim oUi As New Threading.Thread(
-            Sub()
-                Dim tDialogs As New Timer With {.Interval = 50}
-                Try
-                    ElraDor.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
-                    AddHandler tDialogs.Tick, Sub()
-                                                  For Each dlg As ElraDor.frmDialog In Application.OpenForms.OfType(Of ElraDor.frmDialog)().ToArray()
-                                                      If dlg.Visible Then lst.Add(dlg.lblInfo.Text) : dlg.btn0.PerformClick()
-                                                  Next
-                                                  For Each frmChart As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is ElraDor.frmDecimal OrElse TypeOf x Is ElraDor.frmEase).ToArray()
-                                                      If frmChart.Visible Then lst.Add(frmChart.Name) : frmChart.Close()
-                                                  Next
-                                                  For Each rem1 As ElraDor.frmReminder In Application.OpenForms.OfType(Of ElraDor.frmReminder)().ToArray()
-                                                      If rem1.Visible Then
-                                                          lst.Add("Reminder")
-                                                          If rem1.btn0.Visible Then rem1.btn0.PerformClick() Else rem1.btn1.PerformClick()
-                                                      End If
-                                                  Next
-                                              End Sub
-                    tDialogs.Start()
-                    Dim tApp As Type = GetType(ElraDor.frmDialog).Assembly.GetType("ElraDor.My.MyApplication")
-                    Dim oApp As Object = Activator.CreateInstance(tApp, True)
-                    tApp.GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oApp, New Object() {Nothing, Nothing})
-                    Application.DoEvents()
-                    ElraDor.My.MyProject.Forms.frmLicense1.btnEvaluate.PerformClick()
-                    Application.DoEvents()
-                    ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Classic
-                    ElraDor.modStructures.udtGlobal.InterfaceStyle = 1
-                    a()
-                    Application.DoEvents()
-                Catch ex As Exception
-                    exFail = ex
-                Finally
-                    tDialogs.Dispose()
-                    ElraDor.My.MyProject.Forms.frmMain.Close()
-                End Try
-            End Sub)
-        oUi.SetApartmentState(Threading.ApartmentState.STA)
-        oUi.Start()
-        Assert.True(oUi.Join(TimeSpan.FromMinutes(3)), "The program did not come back.")
-        If exFail IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(exFail).Throw()
+    Public Sub New()
+        sGarmentDir = tsNewFolder()
     End Sub
+
+    Private Shared ReadOnly Property sGarmentError As String
+        Get
+            Return IO.Path.Combine(sGarmentDir, "error.txt")
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property sGarmentHtml As String
+        Get
+            Return IO.Path.Combine(sGarmentDir, "Contents", "HTML")
+        End Get
+    End Property
 
     ' What a draft left: CAD1's entity count, width and height, the sketch symbols in CAD2 and CAD3,
     ' and the text of Summary.htm and Dimensions.htm.
@@ -95,7 +60,9 @@ Public Class GarmentTests
         Return r
     End Function
 
+    ' A page the draft did not write (the accessories write no dimensions) reads as "".
     Private Shared Function GarmentPage(sName As String) As String
+        If Not IO.File.Exists(IO.Path.Combine(sGarmentHtml, sName)) Then Return ""
         Dim s As String = IO.File.ReadAllText(IO.Path.Combine(sGarmentHtml, sName))
         Return Text.RegularExpressions.Regex.Replace(Text.RegularExpressions.Regex.Replace(s, "<[^>]*>", " "), "(\s|&nbsp;)+", " ")
     End Function
@@ -103,7 +70,7 @@ Public Class GarmentTests
     ' The sketch symbols a draft places, as a library in the program's drawings folder, each a
     ' plain line (the shipped data holds no sketch libraries).
     Private Shared Sub GarmentSymbols(ParamArray sNames() As String)
-        Dim sDraw As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Drawings", "JALTELIX7")
+        Dim sDraw As String = IO.Path.Combine(sGarmentDir, "Drawings", "JALTELIX7")
         IO.Directory.CreateDirectory(sDraw)
         Dim sb As New Text.StringBuilder("LAS" & vbTab & "1" & vbLf)
         For Each s As String In sNames
@@ -125,17 +92,11 @@ Public Class GarmentTests
         Return CType(f.Controls.Find(sName, True)(0), T)
     End Function
 
-    ' A click on a list item or an option button, as the mouse gives it.
-    Private Shared Sub GarmentClick(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     Private Shared Sub GarmentStyle(f As Form, sStyle As String)
         Dim lst As ListBox = GarmentControl(Of ListBox)(f, "lstMainStyles")
         lst.SelectedIndex = lst.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf(sStyle)
         Assert.True(lst.SelectedIndex >= 0, sStyle & " is not in the style list.")
-        GarmentClick(lst)
+        tsClick(lst)
     End Sub
 
     ' Picks the first item of a combo that differs from its current text; returns that text.
@@ -155,22 +116,22 @@ Public Class GarmentTests
     Private Shared Function GarmentDraft(sButton As String, sStyle As String, sCombo As String) As GarmentShot()
         Dim r(2) As GarmentShot
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
-        GarmentRun(Sub()
-                       GarmentChart(34, 26, 36)
-                       ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0).Select()
-                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
-                       Application.DoEvents()
-                       Dim f As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag)
-                       Assert.True(f.Visible)
-                       GarmentStyle(f, sStyle)
-                       r(0) = GarmentShoot()
-                       GarmentChart(42, 34, 44)
-                       GarmentStyle(f, sStyle)
-                       r(1) = GarmentShoot()
-                       Dim sValue As String = GarmentCombo(f, sCombo)
-                       r(2) = GarmentShoot()
-                       r(2).Summary &= " [" & sValue & "]"
-                   End Sub)
+        tsRun(sGarmentDir, Sub()
+                               GarmentChart(34, 26, 36)
+                               ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0).Select()
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               Dim f As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag)
+                               Assert.True(f.Visible)
+                               GarmentStyle(f, sStyle)
+                               r(0) = GarmentShoot()
+                               GarmentChart(42, 34, 44)
+                               GarmentStyle(f, sStyle)
+                               r(1) = GarmentShoot()
+                               Dim sValue As String = GarmentCombo(f, sCombo)
+                               r(2) = GarmentShoot()
+                               r(2).Summary &= " [" & sValue & "]"
+                           End Sub, tsStart.Evaluation, True)
         Return r
     End Function
 
@@ -236,14 +197,14 @@ Public Class GarmentTests
     ' Opens the tops form from the home screen with the Classic style chosen, then runs a.
     Private Shared Sub GarmentTops(a As Action(Of Form), Optional lstShown As List(Of String) = Nothing)
         GarmentSymbols("Classic")
-        GarmentRun(Sub()
-                       GarmentChart(36, 28, 38)
-                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnBlouses", True)(0), Button).PerformClick()
-                       Application.DoEvents()
-                       Dim f As Form = Application.OpenForms("frmBlouses")
-                       GarmentStyle(f, "Classic")
-                       a(f)
-                   End Sub, lstShown)
+        tsRun(sGarmentDir, Sub()
+                               GarmentChart(36, 28, 38)
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnBlouses", True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               Dim f As Form = Application.OpenForms("frmBlouses")
+                               GarmentStyle(f, "Classic")
+                               a(f)
+                           End Sub, tsStart.Evaluation, True, lstShown:=lstShown)
     End Sub
 
     <Fact>
@@ -251,7 +212,7 @@ Public Class GarmentTests
         Dim r(1) As GarmentShot
         GarmentTops(Sub(f)
                         r(0) = GarmentShoot()
-                        GarmentClick(GarmentControl(Of CheckBox)(f, "optClosure4"))
+                        tsClick(GarmentControl(Of CheckBox)(f, "optClosure4"))
                         r(1) = GarmentShoot()
                         Assert.Equal(4, ElraDor.modStructures.udtStyle.UClosure)
                     End Sub)
@@ -286,7 +247,7 @@ Public Class GarmentTests
                         frm.tabAll.SelectedTabPageIndex = 2
                         Application.DoEvents()
                         frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.Items.IndexOf("Set In")
-                        GarmentClick(frm.lstSleeveStyles)
+                        tsClick(frm.lstSleeveStyles)
                         iSleeveFlag = ElraDor.modGlobals.giComponentFlag
                         r(1) = GarmentShoot()
                         sSleeve = ElraDor.modStructures.udtStyleText.SleeveStyle
@@ -327,15 +288,15 @@ Public Class GarmentTests
     Public Sub GarmentFitPantsAndSkirtDraft()
         Dim r(1) As GarmentShot
         GarmentSymbols("FittingTop")
-        GarmentRun(Sub()
-                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnFitGarments", True)(0), Button).PerformClick()
-                       Application.DoEvents()
-                       Dim f As Form = Application.OpenForms("frmSlopers")
-                       GarmentStyle(f, "Fitting Pants")
-                       r(0) = GarmentShoot()
-                       GarmentStyle(f, "Fitting Skirt")
-                       r(1) = GarmentShoot()
-                   End Sub)
+        tsRun(sGarmentDir, Sub()
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnFitGarments", True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               Dim f As Form = Application.OpenForms("frmSlopers")
+                               GarmentStyle(f, "Fitting Pants")
+                               r(0) = GarmentShoot()
+                               GarmentStyle(f, "Fitting Skirt")
+                               r(1) = GarmentShoot()
+                           End Sub, tsStart.Evaluation, True)
         Assert.Contains("Style: Fitting Pants", r(0).Summary)
         Assert.Contains("Style: Fitting Skirt", r(1).Summary)
         Assert.True(r(0).Entities > 20 AndAlso r(1).Entities > 10, r(0).Entities & " and " & r(1).Entities & " entities.")
@@ -351,27 +312,27 @@ Public Class GarmentTests
     Public Sub GarmentDesignerDraftsIntoEachGarmentForm()
         Dim lst As New List(Of String), r As New List(Of GarmentShot), sSwitched As String = ""
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
-        GarmentRun(Sub()
-                       GarmentChart(42, 34, 44)
-                       ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
-                       ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
-                       For Each sButton As String In {"btnFitGarments", "btnBlouses", "btnDresses", "btnJumpsuits", "btnPants", "btnSkirts", "btnAccessories"}
-                           ElraDor.modStartUp.ShowForm("frmWelcome")
-                           CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
-                           Application.DoEvents()
-                           Dim d As ElraDor.frmDesigner = ElraDor.My.MyProject.Forms.frmDesigner
-                           If sButton = "btnBlouses" Then
-                               d.btnDresses.PerformClick()
-                               sSwitched = ElraDor.modGlobals.giGarmentType & " " & d.Text
-                               d.btnBlouses.PerformClick()
-                           End If
-                           Dim sDesigner As String = d.Visible & " " & d.Text
-                           d.btnDraft.PerformClick()
-                           Application.DoEvents()
-                           lst.Add(sDesigner & ": " & ElraDor.modGlobals.gsFormFlag & " " & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible)
-                           r.Add(GarmentShoot())
-                       Next
-                   End Sub)
+        tsRun(sGarmentDir, Sub()
+                               GarmentChart(42, 34, 44)
+                               ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                               ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                               For Each sButton As String In {"btnFitGarments", "btnBlouses", "btnDresses", "btnJumpsuits", "btnPants", "btnSkirts", "btnAccessories"}
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                                   Application.DoEvents()
+                                   Dim d As ElraDor.frmDesigner = ElraDor.My.MyProject.Forms.frmDesigner
+                                   If sButton = "btnBlouses" Then
+                                       d.btnDresses.PerformClick()
+                                       sSwitched = ElraDor.modGlobals.giGarmentType & " " & d.Text
+                                       d.btnBlouses.PerformClick()
+                                   End If
+                                   Dim sDesigner As String = d.Visible & " " & d.Text
+                                   d.btnDraft.PerformClick()
+                                   Application.DoEvents()
+                                   lst.Add(sDesigner & ": " & ElraDor.modGlobals.gsFormFlag & " " & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible)
+                                   r.Add(GarmentShoot())
+                               Next
+                           End Sub, tsStart.Evaluation, True)
         Assert.Equal({"True FitGarment - Designer: frmSlopers True", "True Top Designer: frmBlouses True", "True Dress - Designer: frmDresses True",
                       "True Jumpsuit - Designer: frmJumpsuits True", "True Pants - Designer: frmPants True", "True Skirt - Designer: frmSkirts True",
                       "True Accessories - Designer: frmAccessories True"}, lst)
@@ -397,21 +358,21 @@ Public Class GarmentTests
         GarmentTops(Sub(f)
                         Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
                         frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Scoop")
-                        GarmentClick(frm.lstFNeckStyles)
+                        tsClick(frm.lstFNeckStyles)
                         r("Scoop") = GarmentShoot()
                         frm.seFNeckUpDown.Value = 0.5D
-                        GarmentClick(frm.seFNeckUpDown)
+                        tsClick(frm.seFNeckUpDown)
                         r("Neck") = GarmentShoot()
                         frm.seFArmUpDown.Value = 0.5D
-                        GarmentClick(frm.seFArmUpDown)
+                        tsClick(frm.seFArmUpDown)
                         r("Arm") = GarmentShoot()
-                        GarmentClick(frm.chkFYoke)
+                        tsClick(frm.chkFYoke)
                         r("Yoke") = GarmentShoot()
                         For Each iTab As Integer In {3, 4, 0}
                             frm.tabAll.SelectedTabPageIndex = iTab
                             Application.DoEvents()
                             lstFlags.Add(ElraDor.modGlobals.giComponentFlag)
-                            If iTab = 3 Then frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.Items.IndexOf("Binding") : GarmentClick(frm.lstCollarStyles)
+                            If iTab = 3 Then frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.Items.IndexOf("Binding") : tsClick(frm.lstCollarStyles)
                             If iTab = 4 Then frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Patch") : Application.DoEvents()
                             r("Tab" & iTab) = GarmentShoot()
                         Next
@@ -443,16 +404,16 @@ Public Class GarmentTests
     Public Sub GarmentPantsCrotchNudgeRedraws()
         Dim r(1) As GarmentShot
         GarmentSymbols("FrontCrotch", "BackCrotch")
-        GarmentRun(Sub()
-                       CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnPants", True)(0), Button).PerformClick()
-                       Application.DoEvents()
-                       Dim f As ElraDor.frmPants = Application.OpenForms("frmPants")
-                       GarmentStyle(f, "Classic")
-                       r(0) = GarmentShoot()
-                       f.seFPantUpDown.Value = 0.5D
-                       GarmentClick(f.seFPantUpDown)
-                       r(1) = GarmentShoot()
-                   End Sub)
+        tsRun(sGarmentDir, Sub()
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnPants", True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               Dim f As ElraDor.frmPants = Application.OpenForms("frmPants")
+                               GarmentStyle(f, "Classic")
+                               r(0) = GarmentShoot()
+                               f.seFPantUpDown.Value = 0.5D
+                               tsClick(f.seFPantUpDown)
+                               r(1) = GarmentShoot()
+                           End Sub, tsStart.Evaluation, True)
         Assert.DoesNotContain("Front Crotch Shape", r(0).Summary)
         Assert.Contains("Front Crotch Shape Up: 0.5 clicks", r(1).Summary)
         Assert.NotEqual(r(0).Points, r(1).Points)
@@ -490,47 +451,47 @@ Public Class GarmentTests
     Public Sub GarmentFormsTabsToolbarAndGarmentSwitch()
         Dim lstShown As New List(Of String), lst As New List(Of String)
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
-        GarmentRun(Sub()
-                       For Each sForm As String In {"FitGarments:frmSlopers", "Dresses:frmDresses", "Jumpsuits:frmJumpsuits", "Pants:frmPants", "Skirts:frmSkirts", "Accessories:frmAccessories"}
-                           ElraDor.modStartUp.ShowForm("frmWelcome")
-                           CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btn" & sForm.Split(":"c)(0), True)(0), Button).PerformClick()
-                           Application.DoEvents()
-                           Dim f As Form = Application.OpenForms(sForm.Split(":"c)(1))
-                           Dim fnItem As Func(Of String, DevExpress.XtraBars.BarItem) = Function(n) CType(f.GetType().GetProperty(n, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f), DevExpress.XtraBars.BarItem)
-                           Dim tab As DevExpress.XtraTab.XtraTabControl = GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(f, "tabPatterns")
-                           Dim sRow As String = f.Name & ":"
-                           For iPage As Integer = 1 To tab.TabPages.Count - 1
-                               Dim sPage As String = IO.Path.Combine(sGarmentHtml, {"", "Summary.htm", "PMDefaults.htm", "Dimensions.htm"}(iPage))
-                               IO.File.Delete(sPage)
-                               tab.SelectedTabPageIndex = iPage
-                               Application.DoEvents()
-                               sRow &= " " & IO.Path.GetFileNameWithoutExtension(sPage) & "=" & IO.File.Exists(sPage)
-                           Next
-                           tab.SelectedTabPageIndex = 0
-                           Dim r0 As GarmentShot = GarmentShoot(), bSloper As Boolean = ElraDor.modStructures.udtGlobal.ShowSloper
-                           fnItem("tbSloper").PerformClick()
-                           Application.DoEvents()
-                           Dim r1 As GarmentShot = GarmentShoot()
-                           sRow &= " overlay=" & (bSloper <> ElraDor.modStructures.udtGlobal.ShowSloper) & "/" & (r1.Entities > r0.Entities)
-                           fnItem("tbSloper").PerformClick()
-                           Application.DoEvents()
-                           Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, d(3) As Double
-                           cad.ZoomInTool()
-                           fnItem("tbZoomAll").PerformClick()
-                           cad.GetCurrentZoom(d(0), d(1), d(2), d(3))
-                           Dim r2 As GarmentShot = GarmentShoot()
-                           sRow &= " zoomall=" & (Math.Abs(d(2) - d(0) - r2.Width) < 0.000001 AndAlso Math.Abs(d(3) - d(1) - r2.Height) < 0.000001)
-                           lstShown.Clear()
-                           fnItem("tbDecimal").PerformClick()
-                           fnItem("tbEase").PerformClick()
-                           sRow &= " " & String.Join(",", lstShown)
-                           Dim sSwitch As String = If(f.Name = "frmDresses", "btnBlouses", "btnDresses")
-                           fnItem(sSwitch).PerformClick()
-                           Application.DoEvents()
-                           sRow &= " switch=" & ElraDor.modGlobals.gsFormFlag & "/" & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible
-                           lst.Add(sRow)
-                       Next
-                   End Sub, lstShown)
+        tsRun(sGarmentDir, Sub()
+                               For Each sForm As String In {"FitGarments:frmSlopers", "Dresses:frmDresses", "Jumpsuits:frmJumpsuits", "Pants:frmPants", "Skirts:frmSkirts", "Accessories:frmAccessories"}
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btn" & sForm.Split(":"c)(0), True)(0), Button).PerformClick()
+                                   Application.DoEvents()
+                                   Dim f As Form = Application.OpenForms(sForm.Split(":"c)(1))
+                                   Dim fnItem As Func(Of String, DevExpress.XtraBars.BarItem) = Function(n) CType(f.GetType().GetProperty(n, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f), DevExpress.XtraBars.BarItem)
+                                   Dim tab As DevExpress.XtraTab.XtraTabControl = GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(f, "tabPatterns")
+                                   Dim sRow As String = f.Name & ":"
+                                   For iPage As Integer = 1 To tab.TabPages.Count - 1
+                                       Dim sPage As String = IO.Path.Combine(sGarmentHtml, {"", "Summary.htm", "PMDefaults.htm", "Dimensions.htm"}(iPage))
+                                       IO.File.Delete(sPage)
+                                       tab.SelectedTabPageIndex = iPage
+                                       Application.DoEvents()
+                                       sRow &= " " & IO.Path.GetFileNameWithoutExtension(sPage) & "=" & IO.File.Exists(sPage)
+                                   Next
+                                   tab.SelectedTabPageIndex = 0
+                                   Dim r0 As GarmentShot = GarmentShoot(), bSloper As Boolean = ElraDor.modStructures.udtGlobal.ShowSloper
+                                   fnItem("tbSloper").PerformClick()
+                                   Application.DoEvents()
+                                   Dim r1 As GarmentShot = GarmentShoot()
+                                   sRow &= " overlay=" & (bSloper <> ElraDor.modStructures.udtGlobal.ShowSloper) & "/" & (r1.Entities > r0.Entities)
+                                   fnItem("tbSloper").PerformClick()
+                                   Application.DoEvents()
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, d(3) As Double
+                                   cad.ZoomInTool()
+                                   fnItem("tbZoomAll").PerformClick()
+                                   cad.GetCurrentZoom(d(0), d(1), d(2), d(3))
+                                   Dim r2 As GarmentShot = GarmentShoot()
+                                   sRow &= " zoomall=" & (Math.Abs(d(2) - d(0) - r2.Width) < 0.000001 AndAlso Math.Abs(d(3) - d(1) - r2.Height) < 0.000001)
+                                   lstShown.Clear()
+                                   fnItem("tbDecimal").PerformClick()
+                                   fnItem("tbEase").PerformClick()
+                                   sRow &= " " & String.Join(",", lstShown)
+                                   Dim sSwitch As String = If(f.Name = "frmDresses", "btnBlouses", "btnDresses")
+                                   fnItem(sSwitch).PerformClick()
+                                   Application.DoEvents()
+                                   sRow &= " switch=" & ElraDor.modGlobals.gsFormFlag & "/" & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible
+                                   lst.Add(sRow)
+                               Next
+                           End Sub, tsStart.Evaluation, True, lstShown:=lstShown)
         ' The fit garments and accessories draw no sloper under them.
         Assert.Equal({"frmSlopers: Summary=True PMDefaults=True Dimensions=True overlay=True/False zoomall=True frmDecimal,frmEase switch=frmDresses/True",
                       "frmDresses: Summary=True PMDefaults=True Dimensions=True overlay=True/True zoomall=True frmDecimal,frmEase switch=frmBlouses/True",
@@ -548,24 +509,24 @@ Public Class GarmentTests
     Public Sub GarmentFormsOptionAndCheckBoxRedraw()
         Dim lst As New List(Of String)
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee")
-        GarmentRun(Sub()
-                       For Each sCase As String In {"FitGarments:frmSlopers:0:optWaistFit3:", "Dresses:frmDresses:4:optLPocket9:", "Dresses:frmDresses:6::chkFKickPleat",
-                                                    "Jumpsuits:frmJumpsuits:4:optLPocket9:", "Jumpsuits:frmJumpsuits:5::chkPantGusset", "Pants:frmPants:1:optLPocket3:",
-                                                    "Pants:frmPants:0::chkPantGusset", "Skirts:frmSkirts:1:optLPocket9:"}
-                           Dim s() As String = sCase.Split(":"c)
-                           ElraDor.modStartUp.ShowForm("frmWelcome")
-                           CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btn" & s(0), True)(0), Button).PerformClick()
-                           Application.DoEvents()
-                           Dim f As Form = Application.OpenForms(s(1))
-                           GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(f, "tabAll").SelectedTabPageIndex = CInt(s(2))
-                           Application.DoEvents()
-                           Dim c As DevExpress.XtraEditors.CheckEdit = GarmentControl(Of DevExpress.XtraEditors.CheckEdit)(f, s(3) & s(4))
-                           Dim r0 As GarmentShot = GarmentShoot()
-                           GarmentClick(c)
-                           Dim r1 As GarmentShot = GarmentShoot()
-                           lst.Add(f.Name & " " & c.Name & " " & (r0.Points <> r1.Points) & If(c.Name.StartsWith("optLPocket"), " " & r1.Summary.Contains(": " & c.Text & " "), ""))
-                       Next
-                   End Sub)
+        tsRun(sGarmentDir, Sub()
+                               For Each sCase As String In {"FitGarments:frmSlopers:0:optWaistFit3:", "Dresses:frmDresses:4:optLPocket9:", "Dresses:frmDresses:6::chkFKickPleat",
+                                                            "Jumpsuits:frmJumpsuits:4:optLPocket9:", "Jumpsuits:frmJumpsuits:5::chkPantGusset", "Pants:frmPants:1:optLPocket3:",
+                                                            "Pants:frmPants:0::chkPantGusset", "Skirts:frmSkirts:1:optLPocket9:"}
+                                   Dim s() As String = sCase.Split(":"c)
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btn" & s(0), True)(0), Button).PerformClick()
+                                   Application.DoEvents()
+                                   Dim f As Form = Application.OpenForms(s(1))
+                                   GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(f, "tabAll").SelectedTabPageIndex = CInt(s(2))
+                                   Application.DoEvents()
+                                   Dim c As DevExpress.XtraEditors.CheckEdit = GarmentControl(Of DevExpress.XtraEditors.CheckEdit)(f, s(3) & s(4))
+                                   Dim r0 As GarmentShot = GarmentShoot()
+                                   tsClick(c)
+                                   Dim r1 As GarmentShot = GarmentShoot()
+                                   lst.Add(f.Name & " " & c.Name & " " & (r0.Points <> r1.Points) & If(c.Name.StartsWith("optLPocket"), " " & r1.Summary.Contains(": " & c.Text & " "), ""))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
         Assert.Equal({"frmSlopers optWaistFit3 True", "frmDresses optLPocket9 True True", "frmDresses chkFKickPleat True", "frmJumpsuits optLPocket9 True True",
                       "frmJumpsuits chkPantGusset True", "frmPants optLPocket3 True True", "frmPants chkPantGusset True", "frmSkirts optLPocket9 True True"}, lst)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")

@@ -3,7 +3,7 @@ Imports ElraDor
 
 ' The home screen, measurement charts, clients, defaults and settings, each job run through the
 ' program's own forms behind a passed licence check, in a fresh copy of the databases
-' (HomeChartsHarness.vb).
+' (TestSetup.vb).
 Public Class HomeChartsTests
 
     Private Shared Function ListText(lst As DevExpress.XtraEditors.ListBoxControl) As String
@@ -14,9 +14,11 @@ Public Class HomeChartsTests
         lst.SelectedIndex = lst.Items.IndexOf(lst.Items.Cast(Of Object).First(Function(o) o.ToString() = sText))
     End Sub
 
-    ' A click on a control that has no PerformClick (a check box), as the mouse gives it.
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+    ' Presses b (a button or a bar item) with the program's messages answered Yes.
+    Private Shared Sub ClickAnsweringYes(b As Object)
+        tsAnswer = 2
+        b.PerformClick()
+        tsAnswer = 0
     End Sub
 
     ' Fills the names, the ten required boxes and the bra size of frmMeasure.
@@ -29,12 +31,12 @@ Public Class HomeChartsTests
 
     <Fact>
     Public Sub MeasurementChartsSaveOpenDeleteNotesPrintAndMail()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim tStart As DateTime = DateTime.Now.AddSeconds(-1)
         Dim sList0 As String = "", sList1 As String = "", sList2 As String = "", sOpened As String = "", sNotes As String = ""
         Dim iPrintsFilled As Integer, iPrintsBlank As Integer, sReport As String = ""
         Dim lstInvalid As New List(Of String), lstDoe As New List(Of String)
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         ElraDor.My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
                         Dim f As frmMeasure = ElraDor.My.MyProject.Forms.frmMeasure
                         sList0 = ListText(f.lstCharts)
@@ -42,13 +44,13 @@ Public Class HomeChartsTests
                         f.btnNew.PerformClick()
                         FillChart(f, "Jane", "Doe", "", "28")
                         f.btnSave.PerformClick()
-                        lstInvalid.AddRange(hcShown)
-                        lstInvalid.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT LastName FROM Charts WHERE LastName = 'Doe'"))
+                        lstInvalid.AddRange(tsShown)
+                        lstInvalid.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT LastName FROM Charts WHERE LastName = 'Doe'"))
                         ' Filled in, with two optional measurements, it is inserted; with the waist changed, updated.
                         f.txtChest.Text = "36"
                         f.txtShortLength.Text = "18" : f.txtUnderBust.Text = "30.5"
                         f.btnSave.PerformClick()
-                        lstDoe.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT Chest, Waist FROM Charts WHERE LastName = 'Doe'"))
+                        lstDoe.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Chest, Waist FROM Charts WHERE LastName = 'Doe'"))
                         f.txtWaist.Text = "29"
                         f.btnSave.PerformClick()
                         f.btnNew.PerformClick()
@@ -59,7 +61,7 @@ Public Class HomeChartsTests
                         SelectItem(f.lstCharts, "Doe Jane")
                         f.btnOpen.PerformClick()
                         sOpened = f.txtFirstName.Text & " " & f.txtLastName.Text & " " & f.txtChest.Text & " " & f.txtWaist.Text
-                        hcWhenShown(Of frmNotes)(Sub(n)
+                        tsWhenShown(Of frmNotes)(Sub(n)
                                                      n.txtNotes.Text = "Petite length"
                                                      n.btnAdd.PerformClick()
                                                  End Sub)
@@ -67,24 +69,24 @@ Public Class HomeChartsTests
                         sNotes = f.rtfNotes.Text
                         ' Printed filled in (the preview's Print button).
                         f.btnPrint.PerformClick()
-                        iPrintsFilled = hcPrintouts(tStart).Length
+                        iPrintsFilled = tsPrintouts(tStart).Length
                         ' E-mailed: no mail server here, so the form writes Charts\chart.txt.
-                        hcWhenShown(Of frmEmail)(Sub(m)
+                        tsWhenShown(Of frmEmail)(Sub(m)
                                                      m.txtEmail.Text = "jane@example.com" : m.txtTelephone.Text = "555 0100"
                                                      m.btnSend.PerformClick()
                                                      m.Close()
                                                  End Sub)
                         f.btnSend.PerformClick()
                         ' Lee Ann deleted (answered Yes).
-                        hcAnswer = 2
+                        tsAnswer = 2
                         SelectItem(f.lstCharts, "Lee Ann")
                         f.btnDelete.PerformClick()
-                        hcAnswer = 0
+                        tsAnswer = 0
                         sList2 = ListText(f.lstCharts)
                         ' A new chart with no names prints the blank chart.
                         f.btnNew.PerformClick()
                         f.btnPrint.PerformClick()
-                        iPrintsBlank = hcPrintouts(tStart).Length - iPrintsFilled
+                        iPrintsBlank = tsPrintouts(tStart).Length - iPrintsFilled
                         ' The chart, printed again, edited as a report.
                         SelectItem(f.lstCharts, "Doe Jane")
                         f.btnOpen.PerformClick()
@@ -101,7 +103,7 @@ Public Class HomeChartsTests
         Assert.Equal("Jane Doe 36 29", sOpened)
         Assert.Contains("Petite length", sNotes)
         Assert.Equal({"Jane|Doe|36|29|Petite length|True", "Sample|Measurements|36|28||False"},
-                     hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, Chest, Waist, GeneralNotes, CustomNotes FROM Charts ORDER BY FirstName"))
+                     tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, Chest, Waist, GeneralNotes, CustomNotes FROM Charts ORDER BY FirstName"))
         Assert.Equal("Doe Jane,Measurements Sample", sList2)
         Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Charts", "Jane_Doe_Chart.pdf")))
         Assert.StartsWith("%PDF", IO.File.ReadAllText(IO.Path.Combine(sDir, "Charts", "Ann_Lee_Chart.pdf")))
@@ -109,31 +111,29 @@ Public Class HomeChartsTests
         Assert.True(iPrintsFilled > 0, "The chart was not printed.")
         Assert.True(iPrintsBlank > 0, "The blank chart was not printed.")
         Assert.Contains("Chest", IO.File.ReadAllText(IO.Path.Combine(sDir, "Contents", "HTML", "Blank_Chart.htm")))
-        Assert.Equal({"Doe|18|30.5"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT LastName, ShortLength, UnderBust FROM OptionalData"))
+        Assert.Equal({"Doe|18|30.5"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT LastName, ShortLength, UnderBust FROM OptionalData"))
         Assert.StartsWith("True", sReport)
         Assert.Contains("Jane", sReport)
     End Sub
 
     <Fact>
     Public Sub ClientsSaveOpenDeleteAndPrint()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim tStart As DateTime = DateTime.Now.AddSeconds(-1)
         Dim sList As String = "", sOpened As String = "", sAfterDelete As String = "", iPrints As Integer
         Dim lstInvalid As New List(Of String)
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         ElraDor.My.MyProject.Forms.frmWelcome.btnClients.PerformClick()
                         Dim f As frmClients = ElraDor.My.MyProject.Forms.frmClients
                         ' No last name: refused.
                         f.txtFirstName.Text = "Jane"
                         f.btnSave.PerformClick()
-                        lstInvalid.AddRange(hcShown)
+                        lstInvalid.AddRange(tsShown)
                         f.txtLastName.Text = "Doe" : f.txtCity.Text = "Springfield" : f.txtEmail.Text = "jane@example.com"
                         f.btnSave.PerformClick()
                         f.txtCity.Text = "Shelbyville"
                         f.btnSave.PerformClick()
-                        hcAnswer = 2
-                        f.btnNew.PerformClick()
-                        hcAnswer = 0
+                        ClickAnsweringYes(f.btnNew)
                         f.txtFirstName.Text = "Ann" : f.txtLastName.Text = "Lee" : f.txtCity.Text = "Ogdenville"
                         f.btnSave.PerformClick()
                         sList = ListText(f.lstClients)
@@ -141,12 +141,10 @@ Public Class HomeChartsTests
                         f.btnOpen.PerformClick()
                         sOpened = f.txtFirstName.Text & " " & f.txtLastName.Text & " " & f.txtCity.Text
                         f.btnPrint.PerformClick()
-                        iPrints = hcPrintouts(tStart).Length
+                        iPrints = tsPrintouts(tStart).Length
                         SelectItem(f.lstClients, "Lee Ann")
                         f.btnOpen.PerformClick()
-                        hcAnswer = 2
-                        f.btnDelete.PerformClick()
-                        hcAnswer = 0
+                        ClickAnsweringYes(f.btnDelete)
                         sAfterDelete = ListText(f.lstClients) & "|" & f.txtFirstName.Text
                     End Sub)
 
@@ -154,7 +152,7 @@ Public Class HomeChartsTests
         Assert.Equal("Doe Jane,Lee Ann", sList)
         Assert.Equal("Jane Doe Shelbyville", sOpened)
         Assert.True(iPrints > 0, "The client was not printed.")
-        Assert.Equal({"Jane|Doe|Shelbyville|jane@example.com"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, City, Email FROM Clients"))
+        Assert.Equal({"Jane|Doe|Shelbyville|jane@example.com"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, City, Email FROM Clients"))
         Assert.Equal("Doe Jane|", sAfterDelete)
         Assert.Contains("Shelbyville", IO.File.ReadAllText(IO.Path.Combine(sDir, "Contents", "HTML", "Client.htm")))
         Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Charts", "Jane_Doe_Client.pdf")))
@@ -162,7 +160,7 @@ Public Class HomeChartsTests
 
     <Fact>
     Public Sub HomeScreenOpensScreensGarmentsSiblingsAndSavesInterface()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         ' The sibling programs in the program folder, as small scripts that note their start.
         For Each sExe As String In {"PatternEditor70", "Yardage70"}
             IO.File.WriteAllText(IO.Path.Combine(sDir, sExe & ".exe"), "#!/bin/sh" & vbLf & "echo started > """ & IO.Path.Combine(sDir, sExe & ".started") & """" & vbLf)
@@ -170,7 +168,7 @@ Public Class HomeChartsTests
         Next
         Dim lstOpened As New List(Of String)
         Dim iBefore As Integer, sInterface As String = "", sClassic As String = "", sDesigner As String = ""
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
                         For Each b As Button In {w.btnMeasurements, w.btnClients, w.btnSettings, w.btnReport, w.btnStyleCatalog, w.btnWildStyles}
                             ShowForm("frmWelcome")
@@ -203,7 +201,7 @@ Public Class HomeChartsTests
                     End Sub)
         Assert.Equal({"frmMeasure", "frmClients", "frmSettings", "frmReport", "frmCatalog", "frmWildStyles", "frmHelp"}, lstOpened)
         Assert.Equal(If(iBefore = 0, "Classic", "Designer"), sInterface)
-        Assert.Equal({"0"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT InterfaceStyle FROM Settings"))
+        Assert.Equal({"0"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT InterfaceStyle FROM Settings"))
         Assert.Equal("frmBlouses", sClassic)
         Assert.Equal("frmDesigner", sDesigner)
         For i As Integer = 1 To 50
@@ -212,23 +210,23 @@ Public Class HomeChartsTests
         Next
         Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "PatternEditor70.started")), "The Pattern Editor was not started.")
         Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Yardage70.started")), "Yardage was not started.")
-        Assert.Equal({"False|False"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT OpenPE, OpenYC FROM Settings"))
+        Assert.Equal({"False|False"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT OpenPE, OpenYC FROM Settings"))
     End Sub
 
     <Fact>
     Public Sub SettingsSaveRemindersBackupKeyCollectionsAndDeactivate()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim sBackUp As String = IO.Path.Combine(IO.Path.GetTempPath(), "elrador_bk_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(sBackUp)
         Dim sFont As String = "", sLanguage As String = "", sAddedOn As String = ""
         Dim lstReminders As New List(Of String), lstDeleted As New List(Of String)
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         ElraDor.My.MyProject.Forms.frmWelcome.btnSettings.PerformClick()
                         Dim f As frmSettings = ElraDor.My.MyProject.Forms.frmSettings
                         ' Settings: centimetres, the widest line, the second mark style, another font and language.
-                        Click(f.optUnits1)
-                        Click(f.optLineWidth3)
-                        Click(f.optMarks1)
+                        tsClick(f.optUnits1)
+                        tsClick(f.optLineWidth3)
+                        tsClick(f.optMarks1)
                         f.cboFont.SelectedIndex = If(f.cboFont.SelectedIndex = 0, 1, 0)
                         sFont = f.cboFont.Text
                         f.cmbLanguage.SelectedIndex = f.cmbLanguage.Properties.Items.Count - 1
@@ -240,23 +238,21 @@ Public Class HomeChartsTests
                         f.btnSave.PerformClick()
                         f.tabAll.SelectedTabPage = f.tabAll.TabPages(3)
                         f.cmbReminder1.SelectedIndex = 0
-                        Click(f.chkOn1)
+                        tsClick(f.chkOn1)
                         f.btnAdd1.PerformClick()
                         f.txtReminder1.Text = "Order zips"
                         f.btnAdd1.PerformClick()
                         f.btnSave.PerformClick()
-                        lstReminders.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT AddNotes, Reminder1, RemText1 FROM Config"))
-                        hcAnswer = 2
-                        f.btnDelete1.PerformClick()
-                        hcAnswer = 0
+                        lstReminders.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT AddNotes, Reminder1, RemText1 FROM Config"))
+                        ClickAnsweringYes(f.btnDelete1)
                         f.btnSave.PerformClick()
-                        lstDeleted.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT Reminder1, RemText1 FROM Config"))
+                        lstDeleted.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Reminder1, RemText1 FROM Config"))
                         ' Updates: no connection here. The collection update (its button is hidden) is
                         ' refused by the licence server.
                         f.tabAll.SelectedTabPage = f.tabAll.TabPages(2)
                         GetCollections()
                         f.btnSavePK1.PerformClick()
-                        Click(f.lnkUpdate)
+                        tsClick(f.lnkUpdate)
                         ' Back up into a folder chosen in the folder tree.
                         f.tabAll.SelectedTabPage = f.tabAll.TabPages(4)
                         Dim nd As TreeNode = f.tvFolders.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Computer")
@@ -268,20 +264,18 @@ Public Class HomeChartsTests
                         f.btnBackUp.PerformClick()
                         ' Deactivation.
                         f.tabAll.SelectedTabPage = f.tabAll.TabPages(5)
-                        Click(f.optLock1)
-                        hcAnswer = 2
-                        f.btnLock.PerformClick()
-                        hcAnswer = 0
+                        tsClick(f.optLock1)
+                        ClickAnsweringYes(f.btnLock)
                     End Sub)
-        Assert.Equal({"1|2|1|" & sFont & "|" & sLanguage}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT Units, LineWidth, PrintMarkStyle, FontName, Language FROM Settings"))
-        Assert.Contains("Settings have been saved.", hcShown)
-        Assert.Contains("Please enter reminder text.", hcShown)
-        Assert.Contains("Reminders have been saved.", hcShown)
+        Assert.Equal({"1|2|1|" & sFont & "|" & sLanguage}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Units, LineWidth, PrintMarkStyle, FontName, Language FROM Settings"))
+        Assert.Contains("Settings have been saved.", tsShown)
+        Assert.Contains("Please enter reminder text.", tsShown)
+        Assert.Contains("Reminders have been saved.", tsShown)
         Assert.Equal({"False|True|Order zips"}, lstReminders)
         Assert.Equal({"False|"}, lstDeleted)
-        Assert.Contains("An internet connection could not be found to check for updates.", hcShown)
-        Assert.Contains("An internet connection is required to access release notes.  Please connect to the internt and try again.", hcShown)
-        Assert.Empty(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Licenses"))
+        Assert.Contains("An internet connection could not be found to check for updates.", tsShown)
+        Assert.Contains("An internet connection is required to access release notes.  Please connect to the internt and try again.", tsShown)
+        Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Licenses"))
         Assert.True(IO.File.Exists(IO.Path.Combine(sBackUp, "Databases", "JALTELIX7Charts.sdf")), "The databases were not backed up.")
         Assert.Contains("Product Key: 1-test", IO.File.ReadAllText(IO.Path.Combine(sDir, "BackUp", "JALTELIX7.txt")))
         Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "JALTELIX7.ini")), "The licence store was not deleted.")
@@ -293,11 +287,11 @@ Public Class HomeChartsTests
     ' the form's default instance.
     <Fact>
     Public Sub DefaultsSaveReloadPrintAndFactoryReset()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim tStart As DateTime = DateTime.Now.AddSeconds(-1)
         Dim sFactory As String = "", sReloaded As String = "", sAfterReset As String = "", iPrints As Integer
         Dim lstSaved As New List(Of String), lstDesign As New List(Of String)
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         ' From the Classic Tops screen's toolbar, as the user reaches it.
                         Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
                         If w.btnInterface.Text <> "Classic" Then w.btnInterface.PerformClick()
@@ -307,24 +301,22 @@ Public Class HomeChartsTests
                         sFactory = f.cmbChestEase.Text
                         f.cmbChestEase.Text = "3.5"
                         f.cmbSeams.Text = "0.375"
-                        hcAnswer = 2
-                        f.btnSave.PerformClick()
-                        hcAnswer = 0
-                        lstSaved.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, GarmentType, ChestEase FROM FitDefaults"))
-                        lstDesign.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, GarmentType, Seams FROM Defaults"))
+                        ClickAnsweringYes(f.btnSave)
+                        lstSaved.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, GarmentType, ChestEase FROM FitDefaults"))
+                        lstDesign.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, LastName, GarmentType, Seams FROM Defaults"))
                         f.btnPrint.PerformClick()
-                        iPrints = hcPrintouts(tStart).Length
+                        iPrints = tsPrintouts(tStart).Length
                         f.Close()
                         ' Opened again (the save-style reminder turned off): the saved defaults come back
                         ' (asked, answered Yes).
                         udtReminders.SaveFiles = False
                         udtGlobal.OpenFitDefaultsFlag = True
-                        hcAnswer = 2
+                        tsAnswer = 2
                         ElraDor.My.MyProject.Forms.frmBlouses.tbDefaults.PerformClick()
                         f = ElraDor.My.MyProject.Forms.frmDefaults
                         sReloaded = f.cmbChestEase.Text & " " & f.cmbSeams.Text
                         f.btnReset.PerformClick()
-                        hcAnswer = 0
+                        tsAnswer = 0
                         sAfterReset = f.cmbChestEase.Text
                     End Sub)
         Assert.NotEqual("3.5", sFactory)
@@ -333,16 +325,16 @@ Public Class HomeChartsTests
         Assert.True(iPrints > 0, "The defaults were not printed.")
         Assert.Equal("3.5 0.375", sReloaded)
         Assert.Equal(sFactory, sAfterReset)
-        Assert.Empty(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM FitDefaults"))
-        Assert.Empty(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Defaults"))
+        Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM FitDefaults"))
+        Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Defaults"))
     End Sub
 
     <Fact>
     Public Sub AdminModeStaysBehindItsCode()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim sLocked As String = "", sOpen As String = "", sCm As String = "", sInCm As String = ""
         Dim lstCode As New Queue(Of String)(New String() {"1234", "1961"})
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         Dim m As frmMain = ElraDor.My.MyProject.Forms.frmMain
                         ElraDor.My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
                         Dim f As frmMeasure = ElraDor.My.MyProject.Forms.frmMeasure
@@ -384,11 +376,11 @@ Public Class HomeChartsTests
     ' program's backslash paths, so only the names and the screen are checked here.
     <Fact>
     Public Sub PhotosOfChartAndClient()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim sPhoto As String = IO.Path.Combine(sDir, "Drawings", "Images", "Classic Shirt.png")
         Dim bShown As Boolean, bCleared As Boolean, bClientShown As Boolean
         Dim lstChart As New List(Of String)
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         ElraDor.My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
                         Dim f As frmMeasure = ElraDor.My.MyProject.Forms.frmMeasure
                         f.btnNew.PerformClick()
@@ -398,22 +390,20 @@ Public Class HomeChartsTests
                         f.btnOpen.PerformClick()
                         ' The second photo slot, from a file chosen in the open dialog.
                         f.tabMeas.SelectedTabPage = f.tabMeas.TabPages(2)
-                        hcAnswerFileDialog(f.CD1, sPhoto)
+                        tsAnswerFileDialog(f.CD1, sPhoto)
                         f.btnOpen1.PerformClick()
                         bShown = f.picPhoto2.Image IsNot Nothing
                         f.tabMeas.SelectedTabPage = f.tabMeas.TabPages(0)
                         f.btnSave.PerformClick()
-                        lstChart.AddRange(hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo1, Photo2 FROM Charts WHERE LastName = 'Doe'"))
+                        lstChart.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo1, Photo2 FROM Charts WHERE LastName = 'Doe'"))
                         f.tabMeas.SelectedTabPage = f.tabMeas.TabPages(2)
-                        hcAnswer = 2
-                        f.btnClear1.PerformClick()
-                        hcAnswer = 0
+                        ClickAnsweringYes(f.btnClear1)
                         bCleared = f.picPhoto2.Image Is Nothing
                         ' The client's photo.
                         ShowForm("frmClients")
                         Dim c As frmClients = ElraDor.My.MyProject.Forms.frmClients
                         c.txtFirstName.Text = "Jane" : c.txtLastName.Text = "Doe"
-                        hcAnswerFileDialog(c.CD1, sPhoto)
+                        tsAnswerFileDialog(c.CD1, sPhoto)
                         c.btnOpenPic.PerformClick()
                         bClientShown = c.picPhoto.Image IsNot Nothing
                         c.btnSave.PerformClick()
@@ -422,18 +412,18 @@ Public Class HomeChartsTests
         Assert.Equal({"|Doe_Jane_Photo2.png"}, lstChart)
         Assert.True(bCleared)
         Assert.True(bClientShown, "The client photo is not shown.")
-        Assert.Equal({"Doe_Jane_Photo.png"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo FROM Clients"))
+        Assert.Equal({"Doe_Jane_Photo.png"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo FROM Clients"))
     End Sub
 
     ' The fit defaults saved for the chart change the next draft: frmDefaults' Done opens the Tops
     ' again, drafted with the new chest ease.
     <Fact>
     Public Sub DefaultsChangeTheNextDraft()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim sDims As String = IO.Path.Combine(sDir, "Contents", "HTML", "Dimensions.htm")
         Dim lstWidth As New List(Of String)
         Dim fnWidth As Func(Of String) = Function() Text.RegularExpressions.Regex.Match(Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(sDims), "<[^>]*>|&nbsp;|\s", ""), "TotalChestWidth:([\d.]+)").Groups(1).Value
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
                         If w.btnInterface.Text <> "Classic" Then w.btnInterface.PerformClick()
                         w.btnBlouses.PerformClick()
@@ -441,9 +431,7 @@ Public Class HomeChartsTests
                         ElraDor.My.MyProject.Forms.frmBlouses.tbDefaults.PerformClick()
                         Dim f As frmDefaults = ElraDor.My.MyProject.Forms.frmDefaults
                         f.cmbChestEase.Text = "4"
-                        hcAnswer = 2
-                        f.btnSave.PerformClick()
-                        hcAnswer = 0
+                        ClickAnsweringYes(f.btnSave)
                         IO.File.Delete(sDims)
                         f.btnDone.PerformClick()
                         Application.DoEvents()
@@ -451,18 +439,18 @@ Public Class HomeChartsTests
                     End Sub)
         ' The sample chart's chest of 36, with the factory ease of 2, then with 4.
         Assert.Equal({"38", "True 40"}, lstWidth)
-        Assert.Equal({"4"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT ChestEase FROM FitDefaults"))
+        Assert.Equal({"4"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT ChestEase FROM FitDefaults"))
     End Sub
 
     ' The interface chosen in frmSettings is saved, and the home screen's garments open in it.
     <Fact>
     Public Sub SettingsInterfaceIsSavedAndUsed()
-        Dim sDir As String = hcNewProgramFolder()
+        Dim sDir As String = tsNewFolder()
         Dim sOpened As String = ""
-        hcRun(sDir, Sub()
+        tsRun(sDir, Sub()
                         ElraDor.My.MyProject.Forms.frmWelcome.btnSettings.PerformClick()
                         Dim f As frmSettings = ElraDor.My.MyProject.Forms.frmSettings
-                        Click(f.optInterface1)
+                        tsClick(f.optInterface1)
                         f.btnSave.PerformClick()
                         ShowForm("frmWelcome")
                         ElraDor.My.MyProject.Forms.frmWelcome.btnBlouses.PerformClick()
@@ -470,7 +458,7 @@ Public Class HomeChartsTests
                         sOpened = ElraDor.My.MyProject.Forms.frmMain.MdiChildren.Last(Function(c) c.Visible).Name
                     End Sub)
         ' The shipped settings hold the Designer interface (0).
-        Assert.Equal({"1"}, hcRows(sDir, "JALTELIX7Charts.sdf", "SELECT InterfaceStyle FROM Settings"))
+        Assert.Equal({"1"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT InterfaceStyle FROM Settings"))
         Assert.Equal("frmBlouses", sOpened)
     End Sub
 
