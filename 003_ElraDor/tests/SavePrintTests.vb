@@ -66,7 +66,7 @@ Public Class SavePrintTests
 
     ' Toolbar Save on a drafted skirt, a style name, the RTF summary, Save: the pattern set and the
     ' two views under Patterns\Skirts, the style's rows, the summary, then frmSaveNext and its Print.
-    <Fact(Skip:="Under Mono the program's images opened by a path written with \ go to libgdiplus, which MONO_IOMAP does not cover (README).")>
+    <Fact>
     Public Sub spSaveWritesPatternsRecordAndSummary()
         Dim sDir As String = tsNewFolder()
         Dim iSet As Integer
@@ -101,7 +101,9 @@ Public Class SavePrintTests
         Assert.Contains("Skirt", IO.File.ReadAllText(sSummary))
         Assert.True(bNext, "frmSaveNext is not shown.")
         Assert.Equal("frmPrint|True|True", sPrint)
-        Assert.Equal("", tsErrors(sDir))
+        ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
+        ' frmPrint_Load logs it, and nothing else may be logged.
+        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
     End Sub
 
     ' frmSaveNext's Pattern Editor and Yardage buttons hand the saved style on through the Settings
@@ -178,7 +180,7 @@ Public Class SavePrintTests
 
     ' frmPrint's options rebuild the set: Square adds the test square and unchecking it rebuilds
     ' the set without it; Flip turns the set over (same entities, mirrored top to bottom).
-    <Fact(Skip:="Under Mono the program's images opened by a path written with \ go to libgdiplus, which MONO_IOMAP does not cover (README).")>
+    <Fact>
     Public Sub spPrintOptionsRebuildTheSet()
         Dim sDir As String = tsNewFolder()
         Dim iBase, iSquare, iUnsquare As Integer
@@ -205,7 +207,9 @@ Public Class SavePrintTests
         Assert.True(iSquare > iBase, "No square.")
         Assert.Equal(iBase, iUnsquare)
         Assert.NotEqual(dBefore, dFlipped)
-        Assert.Equal("", tsErrors(sDir))
+        ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
+        ' frmPrint_Load logs it, and nothing else may be logged.
+        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
     End Sub
 
     Private Shared Function spFirstExtents(cad As CADEngine.NET.CADControl) As Double()
