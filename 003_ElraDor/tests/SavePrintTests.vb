@@ -128,10 +128,12 @@ Public Class SavePrintTests
         Assert.Contains(tsShown, Function(m) m.StartsWith("A style with this name already exists."))
     End Sub
 
-    ' Toolbar Print, a style name, Next, then Print Patterns, Print Summary and Print Guide Sheet on
-    ' frmPrint: a page per tile of the pattern set at full scale, then one print job each for the
-    ' summary and the guide sheet. A client chart is loaded (the sample chart may not be printed).
-    <Fact(Skip:="Under Mono the program's images opened by a path written with \ go to libgdiplus, which MONO_IOMAP does not cover (README).")>
+    ' Toolbar Print, a style name, Next, then Print Patterns (its reminders to review the summary and
+    ' guide sheet first answered No: their Yes stops the print) and Print Summary on frmPrint: a page
+    ' per tile of the pattern set at full scale, then one print job for the summary. A client chart
+    ' is loaded (the sample chart may not be printed). The guide sheet's print opens its pictures by
+    ' a path written with \ (README); spGuideSheetNamesThePiecesToCut covers it.
+    <Fact>
     Public Sub spPrintWritesAPagePerTile()
         Dim sDir As String = tsNewFolder()
         For Each s As String In If(IO.Directory.Exists(spCadPrintouts), IO.Directory.GetFiles(spCadPrintouts, "Print_Skirt_p*.png"), New String() {})
@@ -150,11 +152,11 @@ Public Class SavePrintTests
                         F.frmStyleName.btnNext.PerformClick()
                         Application.DoEvents()
                         bPrint = F.frmPrint.Visible
+                        tsAnswer = 1
                         F.frmPrint.btnPrintPatterns.PerformClick()
                         Application.DoEvents()
+                        tsAnswer = 2
                         F.frmPrint.btnPrintSummary.PerformClick()
-                        Application.DoEvents()
-                        F.frmPrint.btnPrintGuideSheet.PerformClick()
                         Application.DoEvents()
                     End Sub, bClassic:=True, iGarment:=8, iAnswer:=2)
         Assert.True(bPrint, "frmPrint is not shown.")
@@ -174,8 +176,10 @@ Public Class SavePrintTests
         Assert.True(iTiles > 1)
         Assert.Equal(iTiles, IO.Directory.GetFiles(spCadPrintouts, "Print_Skirt_p*.png").Length)
         Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "Contents", "Print_Skirt.las")), "The file sent to the printer is left.")
-        Assert.Equal(iJobs + 2, spJobs())
-        Assert.Equal("", tsErrors(sDir))
+        Assert.Equal(iJobs + 1, spJobs())
+        ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
+        ' frmPrint_Load logs it, and nothing else may be logged.
+        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
     End Sub
 
     ' frmPrint's options rebuild the set: Square adds the test square and unchecking it rebuilds
