@@ -1,19 +1,24 @@
 ' Place symbol and the specification (dimension), from their bar items with their docker panels.
 Public Class SymbolAndSpecTests
 
+    ' Place Symbol with the 1 inch circle chosen in its panel, then a click at x, y: the symbol placed.
+    Private Shared Function PlaceCircle(x As Integer, y As Integer) As Long
+        Main.btnPlaceSymbol.PerformClick()
+        Docker.cboYP.SelectedItem = "Circle"
+        Docker.txtYPCopies.Text = "1" : Docker.txtYPDiam.Text = "1"
+        If Docker.optYPDirection0.Enabled Then ClickOn(Docker.optYPDirection0)
+        Docker.cmdYPApply.PerformClick()
+        Dim lBefore As List(Of Long) = Entities()
+        Pt(x, y)
+        Return NewSince(lBefore).Single()
+    End Function
+
     ' A 1 inch circle placed where the drawing is clicked, kept as a symbol of its own.
     <Xunit.Fact>
     Public Sub PlaceSymbol_DrawsTheCircleChosen()
         OnUi(Sub()
                  Ready()
-                 Main.btnPlaceSymbol.PerformClick()
-                 Docker.cboYP.SelectedItem = "Circle"
-                 Docker.txtYPCopies.Text = "1" : Docker.txtYPDiam.Text = "1"
-                 If Docker.optYPDirection0.Enabled Then ClickOn(Docker.optYPDirection0)
-                 Docker.cmdYPApply.PerformClick()
-                 Dim lBefore As List(Of Long) = Entities()
-                 Pt(2300, 2300)
-                 Dim h As Long = NewSince(lBefore).Single()
+                 Dim h As Long = PlaceCircle(2300, 2300)
                  Xunit.Assert.Equal(14L, Main.CAD1.GetKind(h))
                  Xunit.Assert.StartsWith("Circle", Main.CAD1.GetSymbolName(h))
                  Dim x0, y0, x1, y1 As Double
@@ -29,14 +34,7 @@ Public Class SymbolAndSpecTests
     Public Sub PlaceSymbolPanel_FlipsScalesTurnsAndTiltsTheSelectedSymbol()
         OnUi(Sub()
                  Ready()
-                 Main.btnPlaceSymbol.PerformClick()
-                 Docker.cboYP.SelectedItem = "Circle"
-                 Docker.txtYPCopies.Text = "1" : Docker.txtYPDiam.Text = "1"
-                 If Docker.optYPDirection0.Enabled Then ClickOn(Docker.optYPDirection0)
-                 Docker.cmdYPApply.PerformClick()
-                 Dim lBefore As List(Of Long) = Entities()
-                 Pt(2350, 2350)
-                 Dim h As Long = NewSince(lBefore).Single()
+                 Dim h As Long = PlaceCircle(2350, 2350)
                  Main.CAD1.SetSelected(h, True)
                  Dim sx, sy As Double
                  Dim Scale As Func(Of Double()) = Function()

@@ -52,6 +52,12 @@ Public Class SavePrintTests
         Application.DoEvents()
     End Sub
 
+    ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
+    ' frmPrint_Load logs it, and nothing else may be logged.
+    Private Shared Sub spOnlyPrintPictureErrors(sDir As String)
+        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
+    End Sub
+
     ' frmSaveNext's Open Style, then the saved skirt sStyle viewed in the catalog.
     Private Shared Sub spViewStyle(sStyle As String)
         ElraDor.My.MyProject.Forms.frmSaveNext.btnOpenStyle.PerformClick()
@@ -101,9 +107,7 @@ Public Class SavePrintTests
         Assert.Contains("Skirt", IO.File.ReadAllText(sSummary))
         Assert.True(bNext, "frmSaveNext is not shown.")
         Assert.Equal("frmPrint|True|True", sPrint)
-        ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
-        ' frmPrint_Load logs it, and nothing else may be logged.
-        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
+        spOnlyPrintPictureErrors(sDir)
     End Sub
 
     ' frmSaveNext's Pattern Editor and Yardage buttons hand the saved style on through the Settings
@@ -177,9 +181,7 @@ Public Class SavePrintTests
         Assert.Equal(iTiles, IO.Directory.GetFiles(spCadPrintouts, "Print_Skirt_p*.png").Length)
         Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "Contents", "Print_Skirt.las")), "The file sent to the printer is left.")
         Assert.Equal(iJobs + 1, spJobs())
-        ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
-        ' frmPrint_Load logs it, and nothing else may be logged.
-        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
+        spOnlyPrintPictureErrors(sDir)
     End Sub
 
     ' frmPrint's options rebuild the set: Square adds the test square and unchecking it rebuilds
@@ -211,9 +213,7 @@ Public Class SavePrintTests
         Assert.True(iSquare > iBase, "No square.")
         Assert.Equal(iBase, iUnsquare)
         Assert.NotEqual(dBefore, dFlipped)
-        ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
-        ' frmPrint_Load logs it, and nothing else may be logged.
-        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
+        spOnlyPrintPictureErrors(sDir)
     End Sub
 
     Private Shared Function spFirstExtents(cad As CADEngine.NET.CADControl) As Double()
