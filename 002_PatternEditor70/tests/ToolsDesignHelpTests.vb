@@ -203,8 +203,6 @@ Public Class ToolsDesignHelpTests
     Public Sub Help_ShowsTopicsArticlesAndVideos()
         OnUi(Sub()
                  Start()
-                 IO.Directory.CreateDirectory(IO.Path.Combine(PatternEditor70.modPEGlobals.gsSystemPath, "Movies", "PE"))
-                 IO.File.WriteAllText(IO.Path.Combine(PatternEditor70.modPEGlobals.gsSystemPath, "Movies", "PE", "Points.mp4"), "")
                  PatternEditor70.My.MyProject.Forms.frmMain.btnHelp.PerformClick()
                  Dim f As PatternEditor70.frmHelp = PatternEditor70.My.MyProject.Forms.frmHelp
                  Xunit.Assert.True(f.Visible)

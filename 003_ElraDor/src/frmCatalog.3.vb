@@ -160,7 +160,7 @@ Partial Public Class frmCatalog
         Dim sFileName As String = ""
         ' The image folder is fixed from giGarmentType at entry. The record loads below do not
         ' change which folder is searched.
-        Dim sImagePath As String = GetGarmentTypeForSummaries(giGarmentType) & "\Images\"
+        Dim sImagePath As String = GetGarmentTypeForSummaries(giGarmentType) & "\Photos\"
         Try
             'Show selected style that was in design settings form before PE
             Application.DoEvents()
@@ -296,6 +296,7 @@ Partial Public Class frmCatalog
         Me.Dispose()
         UpdateSettings()
         OpenPatterns()
+        gbOpenFromDesigner = False
         ResetStyleName(False)
     End Sub
     Private Sub btnDelete_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.ItemClick
@@ -407,6 +408,7 @@ Partial Public Class frmCatalog
 
                     'Delete style database record
                     DeleteStyleRecord()
+                    LoadOpenStylesNavBar()
                     'Reset screen
                     ResetStyleName(True)
                     'Clear textboxes

@@ -388,7 +388,7 @@ Partial Public Class frmCatalog
 
     Private Sub btnClearPhoto_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClear0.Click,
         btnClear1.Click, btnClear2.Click, btnClearSwatch.Click
-        Dim sPath As String = gsSystemPath & "\Summaries\" & GetGarmentTypeForSave(giGarmentType) & "\Images\"
+        Dim sPath As String = gsSystemPath & "\Summaries\" & GetGarmentTypeForSave(giGarmentType) & "\Photos\"
         Try
             ' The file is deleted from disk, so the user must confirm first.
             sMsg = "This command cannot be undone. Clear photo?"

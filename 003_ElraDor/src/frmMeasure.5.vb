@@ -252,6 +252,7 @@ Partial Public Class frmMeasure
                 If CheckForValidData() = True Then
                     Call GetMeasures()
                     Call GetOptionalMeasures()
+                    udtMeas.Units = udtGlobal.iUnits
                     ' An existing record is updated in place; only a brand-new chart also writes
                     ' settings and config.
                     If CheckForMeasurementRecord() = True Then
@@ -281,7 +282,6 @@ Partial Public Class frmMeasure
                     Exit Sub
                 End If
 
-                udtMeas.Units = udtGlobal.iUnits
                 bChartSaved = True
                 gbChartLoadedFlag = True
                 ' The summary is cleared first and reloaded only if the regenerated HTML file

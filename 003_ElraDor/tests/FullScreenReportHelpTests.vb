@@ -269,6 +269,18 @@ Public Class FullScreenReportHelpTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' In evaluation mode the home screen's Report button opens the editor on the sample summary.
+    <Fact>
+    Public Sub frReportEditorShowsTheSampleInEvaluation()
+        Dim sDir As String = tsNewFolder()
+        Dim sText As String = ""
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnReport.PerformClick() : Application.DoEvents()
+                        sText = ElraDor.My.MyProject.Forms.frmReport.rtfEdit.Text
+                    End Sub, iStart:=tsStart.Evaluation)
+        Assert.Contains("Style Summary: Sample", sText)
+    End Sub
+
     Private Shared Function frNode(tv As TreeView, sText As String) As TreeNode
         Dim all As Func(Of TreeNodeCollection, IEnumerable(Of TreeNode)) = Nothing
         all = Function(nc) nc.Cast(Of TreeNode)().SelectMany(Function(n) {n}.Concat(all(n.Nodes)))
@@ -304,8 +316,6 @@ Public Class FullScreenReportHelpTests
         Dim sDir As String = tsNewFolder()
         Dim lst As New List(Of String)
         Dim sHTML As String = IO.Path.Combine(sDir, "Contents", "HTML")
-        Dim sMovie As String = IO.Path.Combine(sDir, "Movies", "IntroToPM.mp4")
-        IO.File.WriteAllText(sMovie, "movie")
         ' The program runs from its folder, where the help centre finds the media player's program
         ' file (Program Files is the working folder under Mono).
         Dim sCwd As String = Environment.CurrentDirectory

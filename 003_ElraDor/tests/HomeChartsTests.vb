@@ -116,6 +116,33 @@ Public Class HomeChartsTests
         Assert.Contains("Jane", sReport)
     End Sub
 
+    ' Centimetres chosen in Settings, then a new chart saved (New, the boxes filled in, Save): it is
+    ' listed among the centimetre charts and opens again in centimetres.
+    <Fact>
+    Public Sub MeasurementChartSavedInCentimetres()
+        Dim sDir As String = tsNewFolder()
+        Dim sList As String = "", sOpened As String = ""
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        F.frmWelcome.btnSettings.PerformClick()
+                        tsClick(F.frmSettings.optUnits1)
+                        F.frmSettings.btnSave.PerformClick()
+                        F.frmSettings.btnDone.PerformClick()
+                        F.frmWelcome.btnMeasurements.PerformClick()
+                        F.frmMeasure.btnNew.PerformClick()
+                        FillChart(F.frmMeasure, "Kim", "Roe", "91.44", "71.12")
+                        F.frmMeasure.btnSave.PerformClick()
+                        sList = ListText(F.frmMeasure.lstCharts)
+                        F.frmMeasure.btnNew.PerformClick()
+                        SelectItem(F.frmMeasure.lstCharts, "Roe Kim")
+                        F.frmMeasure.btnOpen.PerformClick()
+                        sOpened = F.frmMeasure.txtChest.Text & " " & F.frmMeasure.txtWaist.Text
+                    End Sub)
+        Assert.Contains("Roe Kim", sList)
+        Assert.Equal({"36|28|1"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Chest, Waist, Units FROM Charts WHERE LastName = 'Roe'"))
+        Assert.Equal("91.4 71.1", sOpened)
+    End Sub
+
     <Fact>
     Public Sub ClientsSaveOpenDeleteAndPrint()
         Dim sDir As String = tsNewFolder()

@@ -366,7 +366,8 @@ Public Class SavePrintTests
     End Sub
 
     ' A saved style in the catalog: frmSaveNext's Open Style shows the catalog, the style's link
-    ' views it, Update saves its notes, Print Summary prints it, Delete removes its files and rows.
+    ' views it, Update saves its notes, Print Summary prints it, Delete removes its files, rows and
+    ' link.
     <Fact>
     Public Sub spCatalogViewsPrintsAndDeletesAStyle()
         Dim sDir As String = tsNewFolder()
@@ -374,6 +375,7 @@ Public Class SavePrintTests
         Dim bCatalog As Boolean
         Dim sViewed As String = "", sNotes As String = ""
         Dim lstBefore As List(Of String) = Nothing
+        Dim lstListed As New List(Of String)
         tsRun(sDir, Sub()
                         Dim F = ElraDor.My.MyProject.Forms
                         spSaveSkirt("Cat Skirt")
@@ -400,6 +402,9 @@ Public Class SavePrintTests
                         Application.DoEvents()
                         F.frmCatalog.btnDelete.PerformClick()
                         Application.DoEvents()
+                        For Each g As DevExpress.XtraNavBar.NavBarGroup In F.frmCatalog.navbarGarments.Groups
+                            lstListed.AddRange(g.ItemLinks.Select(Function(l) CStr(l.Item.Tag)))
+                        Next
                     End Sub, bClassic:=True, iGarment:=8, iAnswer:=2)
         Assert.Equal({"Cat_Skirt"}, lstBefore)
         Assert.True(bCatalog, "The catalog is not shown.")
@@ -408,16 +413,18 @@ Public Class SavePrintTests
         Assert.True(spPrintJobs().Length > iJobs, "The summary is not printed.")
         Assert.Contains(tsShown, Function(m) m.Contains("Delete style: Cat_Skirt?"))
         Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT StyleName FROM StyleOptions"))
+        Assert.Empty(lstListed)
         Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "Patterns", "Skirts", "Cat_Skirt.las")))
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
     ' A saved skirt with a length other than the form's first, opened from the catalog (its page's
-    ' link, then Open): the skirt form comes back with the style's length and its pattern drafted.
+    ' link, then Open) with the Designer interface chosen: the skirt form comes back with the
+    ' style's length and its pattern drafted; the home screen's garments then open the designer.
     <Fact>
     Public Sub spCatalogOpensAStyleToEdit()
         Dim sDir As String = tsNewFolder()
-        Dim sFirst As String = "", sSaved As String = "", sOpened As String = ""
+        Dim sFirst As String = "", sSaved As String = "", sOpened As String = "", sNext As String = ""
         Dim iEntities As Integer
         tsRun(sDir, Sub()
                         Dim F = ElraDor.My.MyProject.Forms
@@ -427,15 +434,26 @@ Public Class SavePrintTests
                         spSaveSkirt("Edit Skirt")
                         spViewStyle("Edit_Skirt")
                         Application.DoEvents()
+                        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
                         F.frmCatalog.btnOpen.PerformClick()
                         Application.DoEvents()
                         sOpened = ElraDor.modGlobals.gsFormFlag & "|" & F.frmSkirts.Visible & "|" & ElraDor.modStructures.udtStyle.StyleName & "|" & F.frmSkirts.cmbLength.Text
                         iEntities = spCount(F.frmSkirts.CAD1)
+                        ' Home, its reminders to save first answered No, then a garment.
+                        tsAnswer = 1
+                        F.frmSkirts.tbHome.PerformClick()
+                        Application.DoEvents()
+                        F.frmWelcome.btnDresses.PerformClick()
+                        Application.DoEvents()
+                        sNext = ElraDor.modGlobals.gsFormFlag & "|" & F.frmDesigner.Visible
                     End Sub, bClassic:=True, iGarment:=8, iAnswer:=2)
         Assert.NotEqual(sFirst, sSaved)
         Assert.Equal("frmSkirts|True|Edit_Skirt|" & sSaved, sOpened)
+        Assert.Equal("frmDesigner|True", sNext)
         Assert.True(iEntities > 0, "Nothing drafted.")
-        Assert.Equal("", tsErrors(sDir))
+        ' The designer's gallery pictures are opened by a path written with \ (README).
+        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("LoadMainStyles", m.Groups(1).Value))
     End Sub
 
     ' The catalog's Pattern Editor and Yardage buttons hand the viewed style on through the

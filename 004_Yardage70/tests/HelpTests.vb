@@ -41,8 +41,6 @@ Public Class HelpTests
     Public Sub Videos_PlaysTheChosenVideo()
         OnUi(Sub()
                  Example()
-                 IO.Directory.CreateDirectory(Path("\Movies"))
-                 IO.File.WriteAllText(Path("\Movies\PMYardageCalculator.mp4"), "")
                  Main.btnHelp.PerformClick()
                  Dim f As Yardage70.frmHelp = Yardage70.My.MyProject.Forms.frmHelp
                  Try
