@@ -345,7 +345,7 @@ Public Class frmEmail
             iResponse = CustomBox(sMsg, 1)
 
             Dim applpath As String = sChartsPath
-            System.Diagnostics.Process.Start("explorer.exe", applpath)
+            System.Diagnostics.Process.Start("explorer.exe", IO.Path.GetFullPath(applpath))
 
             If File.Exists(sChartTXTFile) Then
                 ' Starting a file path opens it with the program associated with .txt files.
@@ -416,7 +416,7 @@ Public Class frmEmail
             sBody = sBody & txtNotes.Text & System.Environment.NewLine
 
             Dim applpath As String = sSummaryPath
-            System.Diagnostics.Process.Start("explorer.exe", applpath)
+            System.Diagnostics.Process.Start("explorer.exe", IO.Path.GetFullPath(applpath))
 
             Dim sSummaryTXTFile As String = sSummaryPath & "summary.txt"
             If File.Exists(sSummaryTXTFile) Then
@@ -437,6 +437,7 @@ Public Class frmEmail
             sMsg = sMsg & "Please check your email including any spam or junk mail folders to retrieve a reply." & vbCrLf & vbCrLf
             sMsg = sMsg & "Please allow 24 hours for a reply.  If you do not receive a reply within 24 hours, please contact us again." & vbCrLf & vbCrLf
             sMsg = sMsg & "Check your Task Bar at the bottom of your screen for the Notepad file."
+            iResponse = CustomBox(sMsg, 1)
 
             If File.Exists(sSummaryTXTFile) Then
                 System.Diagnostics.Process.Start(sSummaryTXTFile)
@@ -480,10 +481,10 @@ Public Class frmEmail
         Select Case gsSendFlag
             Case "frmSummary"
                 Dim applpath As String = sSummaryPath
-                System.Diagnostics.Process.Start("explorer.exe", applpath)
+                System.Diagnostics.Process.Start("explorer.exe", IO.Path.GetFullPath(applpath))
             Case "frmMeasure"
                 Dim applpath As String = sChartsPath
-                System.Diagnostics.Process.Start("explorer.exe", applpath)
+                System.Diagnostics.Process.Start("explorer.exe", IO.Path.GetFullPath(applpath))
             ' With no known mode, the program's root folder is opened.
             Case Else
                 Dim applpath As String = gsSystemPath

@@ -564,6 +564,56 @@ Public Class SavePrintTests
         Assert.True(bCleared, "The photo is not cleared.")
     End Sub
 
+    ' The catalog's Email with no mail server: Send writes Summaries\summary.txt for the user to
+    ' send, says what to do and shows the summaries folder in the folder view (the stand-in
+    ' explorer.exe, which Mono finds in the folder the program starts from; closed afterwards).
+    <Fact>
+    Public Sub spCatalogMailWritesTheSummaryForTheUserToSend()
+        Dim sDir As String = tsNewFolder()
+        Dim d As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While Not IO.File.Exists(IO.Path.Combine(d.FullName, "bin", "Program", "explorer.exe"))
+            d = d.Parent
+        End While
+        IO.File.Copy(IO.Path.Combine(d.FullName, "bin", "Program", "explorer.exe"), IO.Path.Combine(sDir, "explorer.exe"))
+        Dim sStart As String = Environment.CurrentDirectory
+        Dim lstViews As New List(Of String)
+        Environment.CurrentDirectory = sDir
+        Try
+            tsRun(sDir, Sub()
+                            ElraDor.My.MyProject.Forms.frmWelcome.btnStyleCatalog.PerformClick()
+                            Application.DoEvents()
+                            tsOnDialog = Sub(dlg As Form)
+                                             Dim m As frmEmail = dlg
+                                             m.txtEmail.Text = "jane@example.com" : m.txtTelephone.Text = "555 0100" : m.txtChart.Text = "Jane Doe"
+                                             m.txtStyleName.Text = "Cat Skirt" : m.txtNotes.Text = "Please check the waist"
+                                             m.btnSend.PerformClick()
+                                             m.Close()
+                                         End Sub
+                            ElraDor.My.MyProject.Forms.frmCatalog.btnEmail.PerformClick()
+                        End Sub)
+        Finally
+            Environment.CurrentDirectory = sStart
+            ' The folder views started on this test's folder (their command lines), each closed.
+            For i As Integer = 1 To 50
+                For Each p As Process In Process.GetProcesses()
+                    Dim sCmd As String = ""
+                    Try
+                        sCmd = IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(vbNullChar, " ").Trim()
+                    Catch
+                    End Try
+                    If sCmd.Contains(sDir) Then lstViews.Add(sCmd.Substring(sCmd.IndexOf("explorer.exe"))) : p.Kill()
+                Next
+                If lstViews.Count > 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        End Try
+        Dim sSummary As String = IO.File.ReadAllText(IO.Path.Combine(sDir, "Summaries", "summary.txt"))
+        Assert.Contains("Style Name:  Cat Skirt", sSummary)
+        Assert.Contains("Please check the waist", sSummary)
+        Assert.Contains(tsShown, Function(m) m.StartsWith("To send your style summary, attach this Notepad file - summary.txt"))
+        Assert.Equal({"explorer.exe " & sDir & "/Summaries/"}, lstViews)
+    End Sub
+
     ' The catalog's Reprint (frmReprint) on a printed set kept in Contents\Reprints\SE, where Print
     ' keeps it: the set is listed, previewed, printed again (a page per tile) and deleted.
     <Fact>
