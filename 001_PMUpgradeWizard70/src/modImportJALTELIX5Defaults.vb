@@ -31,10 +31,10 @@ Module modImportJALTELIX5Defaults
 				If tblJALTELIX5Default.Rows.Count <> 0 Then
 					For Each drJALTELIX5Default In tblJALTELIX5Default.Rows
 						drJALTELIX5Default = tblJALTELIX5Default.Rows(idx)
+						udtDefault = New Defaults
 						
-						' This method never resets udtDefault between rows. A DBNull column leaves
-						' that field as it stood before this row, so only non-null columns are
-						' guaranteed to come from the current record.
+						' udtDefault starts afresh for each row, so a DBNull column leaves that
+						' field empty.
 						If Not IsDBNull(drJALTELIX5Default.Item("FirstName")) Then udtDefault.FirstName = CStr(drJALTELIX5Default.Item("FirstName"))
 						If Not IsDBNull(drJALTELIX5Default.Item("LastName")) Then udtDefault.LastName = CStr(drJALTELIX5Default.Item("LastName"))
 						If Not IsDBNull(drJALTELIX5Default.Item("GarmentType")) Then udtDefault.GarmentType = CInt(drJALTELIX5Default.Item("GarmentType"))

@@ -47,19 +47,17 @@ Module modImportJALTELIX5Styles
             If Sizes.Rows.Count = 0 Then
 
             Else
-                ' udtStyle is not cleared between rows. Each field is set only when its column is
-                ' not NULL, so a NULL column leaves the value from the previous row, or whatever
-                ' was there before the import. Clear or reset udtStyle here if a NULL must mean
-                ' "no value".
+                ' udtStyle starts afresh for each row. Each field is set only when its column is
+                ' not NULL, so a NULL column leaves the field empty.
                 For Each pDr In Sizes.Rows
                     ' i advances once per row, so Rows(i) is the same row the loop already holds.
                     ' Any Continue For added to this loop must still increment i, or later rows
                     ' will be read out of step.
                     pDr = Sizes.Rows(i)
+                    udtStyle = New NewStyle
 
                     ' StyleName and GarmentType together appear to identify the style for the
-                    ' checks and saves below. A NULL name keeps the previous row's name, which
-                    ' could make this row check or save under that earlier style.
+                    ' checks and saves below.
                     If Not System.DBNull.Value.Equals(pDr("StyleName")) Then _
                         udtStyle.StyleName = CType(pDr("StyleName"), String)
 
@@ -407,6 +405,10 @@ Module modImportJALTELIX5Styles
             Else
                 For Each pDr In Sizes.Rows
                     pDr = Sizes.Rows(i)
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    udtMeas = New Measures
+                    gdCapDiff = 0
 
                     ' The name and garment type go into udtStyle, not udtSetting.
                     ' CheckForStyleRecord below must see this row's style, not the last one left
@@ -417,8 +419,8 @@ Module modImportJALTELIX5Styles
                     If Not System.DBNull.Value.Equals(pDr("GarmentType")) Then _
                         udtStyle.GarmentType = CType(pDr("GarmentType"), Integer)
 
-                    ' udtSetting is shared and not reset between rows, so a NULL column keeps the
-                    ' previous row's value, as in LoadJALTELIX5StyleRecord.
+                    ' udtSetting starts afresh for each row, so a NULL column leaves the field
+                    ' empty, as in LoadJALTELIX5StyleRecord.
                     If Not System.DBNull.Value.Equals(pDr("BustCupAdj")) Then _
                         udtSetting.BustCupAdj = CType(pDr("BustCupAdj"), Double)
 
@@ -775,6 +777,7 @@ Module modImportJALTELIX5Styles
             Else
                 For Each pDr In Sizes.Rows
                     pDr = Sizes.Rows(i)
+                    udtStyle = New NewStyle
 
                     ' As in the other loaders, name and garment type go into udtStyle so the
                     ' checks below match this row's style.
@@ -903,6 +906,8 @@ Module modImportJALTELIX5Styles
             Else
                 For Each pDr In Sizes.Rows
                     pDr = Sizes.Rows(i)
+                    udtStyle = New NewStyle
+                    udtStyleText = New NewStyleText
 
                     If Not System.DBNull.Value.Equals(pDr("StyleName")) Then _
                         udtStyle.StyleName = CType(pDr("StyleName"), String)

@@ -44,6 +44,8 @@ Module modImportPM6Measurements
                     ' keeps Ds.Rows(RecordCounter) on the row For Each is on. Any early skip added
                     ' to the loop must also raise the counter.
                     Dr = Ds.Rows(RecordCounter)
+                    udtMeas = New Measures
+                    udtNotes = New NewNotes
 
                     'meas info
                     If Not IsDBNull(Dr.Item("FirstName")) Then udtMeas.FirstName = CStr(Dr.Item("FirstName"))
@@ -176,6 +178,7 @@ Module modImportPM6Measurements
                     ' As in the chart import, this needs RecordCounter to stay in step with the
                     ' For Each row.
                     Dr = Ds.Rows(RecordCounter)
+                    udtClient = New NewClient
 
                     If Not IsDBNull(Dr.Item("LastName")) Then udtClient.LastName = CStr(Dr.Item("LastName"))
                     If Not IsDBNull(Dr.Item("FirstName")) Then udtClient.FirstName = CStr(Dr.Item("FirstName"))

@@ -100,10 +100,9 @@ Module modImportPMB5Defaults
                 ' For Each already supplied. Moving or dropping the increment would make it read a
                 ' different row or run past the last one.
                 dr = dt.Rows.Item(i)
+                udtDefault = New Defaults
                 ' Each column is copied only when it is not NULL. A NULL column leaves the field
-                ' holding whatever the previous row put there, or its starting value on the first
-                ' row. Values can therefore carry over from one client or garment type to the
-                ' next.
+                ' empty.
                 If Not System.DBNull.Value.Equals(dr("FirstName")) Then udtDefault.FirstName = CStr(dr("FirstName"))
                 If Not System.DBNull.Value.Equals(dr("LastName")) Then udtDefault.LastName = CStr(dr("LastName"))
                 ' CInt rounds a tie to the nearest even integer, so a stored 2.5 becomes 2 and 3.5
@@ -235,8 +234,7 @@ Module modImportPMB5Defaults
                 If Not System.DBNull.Value.Equals(dr("PantLengthOption")) Then udtDefault.PantLengthOption = CInt(dr("PantLengthOption"))
                 If Not System.DBNull.Value.Equals(dr("Notes")) Then udtDefault.Notes = CStr(dr("Notes"))
                 ' Rows with the last name "Temp" are still read into udtDefault above, though
-                ' nothing is written for them. Their values can therefore carry into later rows
-                ' whose columns are NULL.
+                ' nothing is written for them.
                 If udtDefault.LastName <> "Temp" Then
                     ' The design record and the fit record are checked separately, so a client
                     ' whose design row already exists can still get a missing fit row added.

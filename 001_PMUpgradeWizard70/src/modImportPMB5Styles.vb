@@ -45,11 +45,10 @@ Module modImportPMB5Styles
                     ' supplied. The two must stay in step, or rows would be read out of order or
                     ' past the end of the table.
                     dr70 = dt70.Rows(idx)
+                    udtStyle = New NewStyle
 
                     ' Each field is overwritten only when its column is not null. A null column
-                    ' leaves udtStyle holding the value from the previous row, or whatever it held
-                    ' before this routine ran, and that value is what gets checked and saved for
-                    ' this row.
+                    ' leaves the field empty, as udtStyle starts afresh for each row.
                     If Not DBNull.Value.Equals(dr70.Item("StyleName")) Then _
                         udtStyle.StyleName = dr70.Item("StyleName")
 
@@ -446,10 +445,12 @@ Module modImportPMB5Styles
             Else
                 For Each dr70 In dt70.Rows
                     dr70 = dt70.Rows(idx)
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    udtMeas = New Measures
+                    gdCapDiff = 0
 
-                    ' Style identity goes into udtStyle, not udtSetting. A null name leaves the
-                    ' previous row's name in place, so these settings would be checked and saved
-                    ' against that style instead.
+                    ' Style identity goes into udtStyle, not udtSetting.
                     If Not DBNull.Value.Equals(dr70.Item("StyleName")) Then _
                         udtStyle.StyleName = dr70.Item("StyleName")
 
@@ -869,10 +870,10 @@ Module modImportPMB5Styles
             Else
                 For Each dr70 In dt70.Rows
                     dr70 = dt70.Rows(idx)
+                    udtStyle = New NewStyle
+                    udtStyleText = New NewStyleText
 
-                    ' Style identity goes into udtStyle, not udtStyleText. A null name leaves the
-                    ' previous row's name in place, so this text would be checked and saved
-                    ' against that style.
+                    ' Style identity goes into udtStyle, not udtStyleText.
                     If Not DBNull.Value.Equals(dr70.Item("StyleName")) Then _
                         udtStyle.StyleName = dr70.Item("StyleName")
 

@@ -34,11 +34,11 @@ Module modImportPMC5Defaults
                 ' i advances once at the end of each pass, so Rows(i) is the same row For Each has
                 ' just supplied.
                 dr = dt.Rows(i)
+                udtDefault = New Defaults
 
-                ' Each field is set only when its column is not null, and udtDefault is never
-                ' reset between rows. A null column keeps the value from the previous row or from
-                ' whatever set udtDefault before this call. A value that cannot convert to the
-                ' field's type throws, and the import stops at that row.
+                ' Each field is set only when its column is not null, and udtDefault starts
+                ' afresh for each row, so a null column leaves its field empty. A value that
+                ' cannot convert to the field's type throws, and the import stops at that row.
                 If Not IsDBNull(dr.Item("FirstName")) Then udtDefault.FirstName = dr.Item("FirstName")
                 If Not IsDBNull(dr.Item("LastName")) Then udtDefault.LastName = dr.Item("LastName")
                 If Not IsDBNull(dr.Item("GarmentType")) Then udtDefault.GarmentType = dr.Item("GarmentType")
@@ -172,8 +172,7 @@ Module modImportPMC5Defaults
                 If Not IsDBNull(dr.Item("Notes")) Then udtDefault.Notes = dr.Item("Notes")
 
 
-                ' Rows whose last name is Temp are read but never saved. Because LastName carries
-                ' over when null, a row with a null LastName is judged by the previous row's name.
+                ' Rows whose last name is Temp are read but never saved.
                 If udtDefault.LastName <> "Temp" Then
                     ' The garment type is converted before the checks and saves, so any change the
                     ' conversion makes is already in place when they run.

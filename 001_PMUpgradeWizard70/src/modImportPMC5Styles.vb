@@ -43,9 +43,9 @@ Module modImportPMC5Styles
                     ' loop already holds. If any path reached Next without the increment at the
                     ' bottom, every later iteration would read the wrong row.
                     dr = dt.Rows(iRowCnt)
+                    udtStyle = New NewStyle
                     ' Each field is written only when its column is not null. A null column leaves
-                    ' the field with the value from the previous row, or from before this routine
-                    ' ran, so values can carry forward from one style to the next. A column
+                    ' the field empty, as udtStyle starts afresh for each row. A column
                     ' missing from the source table makes dr(...) throw, which ends the whole
                     ' import through the Catch below.
                     If Not IsDBNull(dr("StyleName")) Then
@@ -399,17 +399,17 @@ Module modImportPMC5Styles
                     ' Same re-read as in LoadPMC5StyleRecord; iRowCnt must advance exactly once
                     ' per row.
                     dr = dt.Rows(iRowCnt)
-                    ' Only StyleName and GarmentType of udtStyle are refreshed from this table.
-                    ' The other udtStyle fields keep whatever the last StyleOptions row, or an
-                    ' earlier caller, left there.
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    gdCapDiff = 0
+                    ' Only StyleName and GarmentType of udtStyle are read from this table.
                     If Not IsDBNull(dr("StyleName")) Then
                         udtStyle.StyleName = dr("StyleName")
                     End If
                     If Not IsDBNull(dr("GarmentType")) Then
                         udtStyle.GarmentType = dr("GarmentType")
                     End If
-                    ' As in LoadPMC5StyleRecord, a null column leaves the udtSetting field
-                    ' unchanged, so a value can carry over from the previous row.
+                    ' As in LoadPMC5StyleRecord, a null column leaves the udtSetting field empty.
                     If Not IsDBNull(dr("FNeckDepth")) Then
                         udtSetting.FNeckDepth = dr("FNeckDepth")
                     End If
@@ -524,7 +524,6 @@ Module modImportPMC5Styles
                     End If
                     If Not IsDBNull(dr("CapDiff")) Then
                         ' CapDiff goes into the separate gdCapDiff rather than a udtSetting field.
-                        ' A null CapDiff leaves that variable at its earlier value.
                         gdCapDiff = dr("CapDiff")
                     End If
                     If Not IsDBNull(dr("CfExtension")) Then
@@ -742,8 +741,10 @@ Module modImportPMC5Styles
                     ' Same re-read as above; iRowCnt advances once per row at the bottom of the
                     ' loop.
                     dr = dt.Rows(iRowCnt)
-                    ' Only the name and garment type of udtStyle are refreshed here. The
-                    ' udtSetting fields below keep their previous value when a column is null.
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    ' Only the name and garment type of udtStyle are read here. The udtSetting
+                    ' fields below stay empty when a column is null.
                     If Not IsDBNull(dr("StyleName")) Then
                         udtStyle.StyleName = dr("StyleName")
                     End If
@@ -865,9 +866,10 @@ Module modImportPMC5Styles
                     ' Same re-read as above; iRowCnt advances once per row at the bottom of the
                     ' loop.
                     dr = dt.Rows(iRowCnt)
-                    ' udtStyle takes only the name and garment type from this row. The
-                    ' udtStyleText fields follow the same rule: a null column keeps the previous
-                    ' value.
+                    udtStyle = New NewStyle
+                    udtStyleText = New NewStyleText
+                    ' udtStyle takes only the name and garment type from this row. A null
+                    ' udtStyleText column leaves its field empty.
                     If Not IsDBNull(dr("StyleName")) Then
                         udtStyle.StyleName = dr("StyleName")
                     End If

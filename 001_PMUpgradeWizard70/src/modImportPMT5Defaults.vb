@@ -31,13 +31,14 @@ Module modImportPMT5Defaults
                 Exit Sub
             End If
 
-            ' udtDefault is not reset between rows. A column that is null in one row keeps the
-            ' value from the previous row, or whatever udtDefault held before the import.
+            ' udtDefault starts afresh for each row, so a column that is null leaves its field
+            ' empty.
             For Each aRow In dt.Rows
 
                 ' aRow is reloaded by index, so i must advance exactly once per pass. Without that
                 ' increment, every pass would read the first row.
                 aRow = dt.Rows(i)
+                udtDefault = New Defaults
 
                 ' Each field is copied only when the column is not DBNull. A value that cannot be
                 ' converted to the field's type throws, which ends the loop in the Catch, so later
@@ -475,8 +476,7 @@ Module modImportPMT5Defaults
                      udtDefault.PantLengthOption = aRow("PantLengthOption")
                 End If
                 
-                ' Rows whose last name is "Temp" are read but never saved. If this row's LastName
-                ' is null, the test uses the last name carried over from an earlier row.
+                ' Rows whose last name is "Temp" are read but never saved.
                 If udtDefault.LastName <> "Temp" Then
                     ' Called before both saves, so whatever it changes in udtDefault is in place
                     ' when they run.

@@ -52,10 +52,10 @@ Module modImportPMT5Styles
 				For Each Row In PmT5Rs.Rows
 
 					Row = PmT5Rs.Rows(i)
+					udtStyle = New NewStyle
 
 					' Each field is written only when its column is not DBNull. A null column
-					' leaves the value the structure already held, which after the first row is
-					' the previous style's value. Every column named here must exist in the table.
+					' leaves the field empty. Every column named here must exist in the table.
 					' A missing column throws, and the catch below then ends the import for every
 					' remaining row. A value that can't be converted to the field's type does the
 					' same.
@@ -133,8 +133,7 @@ Module modImportPMT5Styles
 					If Not (DBNull.Value.Equals(Row.Item("WaistFit"))) Then udtStyle.WaistFit = Row.Item("WaistFit")
 
 					' Runs once per row, after GarmentType is read and before the record check and
-					' save. It gets this row's garment type, or the previous row's when the column
-					' was null.
+					' save.
 					Call ConvertGarmentType(udtStyle.GarmentType)
 
 					' Saves only when CheckForStyleRecord reports no record. Otherwise the options
@@ -145,8 +144,6 @@ Module modImportPMT5Styles
                     ' no file here is skipped without any log entry.
                     Dim Path As String = gsPMPath & "\Summaries\Photos\"
 
-					' A null FrontView column keeps the previous row's file name. Such a row is
-					' then handled with the previous style's photo, under this row's style name.
 					If udtStyle.FrontView <> "" Then
 						If File.Exists(Path & udtStyle.FrontView) Then
 							If Not (CheckForStylePhotos()) Then
@@ -215,15 +212,15 @@ Module modImportPMT5Styles
                     ' Rows(i) is the row the For Each already holds, as long as i is raised once
                     ' per pass.
                     Row = PmT5Rs.Rows(i)
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    gdCapDiff = 0
 
-                    ' These two overwrite what LoadPMT5StyleRecord left in udtStyle. A null
-                    ' StyleName keeps the previous row's name, so the settings would be checked
-                    ' and saved under that style.
                     If Not (DBNull.Value.Equals(Row.Item("StyleName"))) Then udtStyle.StyleName = Row.Item("StyleName")
                     If Not (DBNull.Value.Equals(Row.Item("GarmentType"))) Then udtStyle.GarmentType = Row.Item("GarmentType")
 
-                    ' Same DBNull rule as the options import. A null column keeps the last value
-                    ' read, so a style can take measurements from the style read before it.
+                    ' Same DBNull rule as the options import: a null column leaves the field
+                    ' empty.
                     If Not (DBNull.Value.Equals(Row.Item("FNeckDepth"))) Then udtSetting.FNeckDepth = Row.Item("FNeckDepth")
                     If Not (DBNull.Value.Equals(Row.Item("BNeckDepth"))) Then udtSetting.BNeckDepth = Row.Item("BNeckDepth")
                     If Not (DBNull.Value.Equals(Row.Item("NeckWidth"))) Then udtSetting.NeckWidth = Row.Item("NeckWidth")
@@ -366,6 +363,8 @@ Module modImportPMT5Styles
                 For Each Row In PmT5Rs.Rows
 
                     Row = PmT5Rs.Rows(i)
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
 
                     If Not (DBNull.Value.Equals(Row.Item("StyleName"))) Then udtStyle.StyleName = Row.Item("StyleName")
                     If Not (DBNull.Value.Equals(Row.Item("GarmentType"))) Then udtStyle.GarmentType = Row.Item("GarmentType")
@@ -441,9 +440,11 @@ Module modImportPMT5Styles
                 For Each Row In PmT5Rs.Rows
 
                     Row = PmT5Rs.Rows(i)
+                    udtStyle = New NewStyle
+                    udtStyleText = New NewStyleText
 
                     ' After this routine, udtStyle holds the last text row's name and garment
-                    ' type. Its other fields hold whatever the options import left in them.
+                    ' type.
                     If Not (DBNull.Value.Equals(Row.Item("StyleName"))) Then udtStyle.StyleName = Row.Item("StyleName")
                     If Not (DBNull.Value.Equals(Row.Item("GarmentType"))) Then udtStyle.GarmentType = Row.Item("GarmentType")
 

@@ -37,12 +37,11 @@ Module modImportPMV5Defaults
                     ' while i is incremented once per pass at the bottom of the loop. Dropping or
                     ' moving that increment would process the first row again and again.
                     dr = dt.Rows(i)
+                    udtDefault = New Defaults
 
-                    ' udtDefault is reused across rows and only non-null columns are copied. A
-                    ' null column therefore keeps the value from the previous row, including a
-                    ' skipped Temp row. For example, if row 1 has Hem 2 and row 2 has Hem null,
-                    ' row 2 is saved with Hem 2. Values are converted implicitly to the field
-                    ' types, and a value that cannot be converted throws into the Catch.
+                    ' udtDefault starts afresh for each row and only non-null columns are copied,
+                    ' so a null column leaves its field empty. Values are converted implicitly to
+                    ' the field types, and a value that cannot be converted throws into the Catch.
                     If Not IsDBNull(dr("FirstName")) Then udtDefault.FirstName = dr("FirstName")
                     If Not IsDBNull(dr("LastName")) Then udtDefault.LastName = dr("LastName")
                     If Not IsDBNull(dr("GarmentType")) Then udtDefault.GarmentType = dr("GarmentType")

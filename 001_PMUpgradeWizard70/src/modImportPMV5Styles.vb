@@ -57,6 +57,7 @@ Module modImportPMV5Styles
                     ' before that increment, such as a Continue For, would leave y behind, and
                     ' every later row would read the wrong record.
                     dr = dt.Rows(y)
+                    udtStyle = New NewStyle
 
                     'Assign the values to the User Defined Type
                     If Not DBNull.Value.Equals(dr.Item("StyleName")) Then udtStyle.StyleName = dr.Item("StyleName")
@@ -229,15 +230,16 @@ Module modImportPMV5Styles
             If dt.Rows.Count <> 0 Then
                 For Each dr In dt.Rows
                     dr = dt.Rows(y)
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    gdCapDiff = 0
 
                     'Assign the values to the User Defined Type
                     If Not DBNull.Value.Equals(dr.Item("StyleName")) Then udtStyle.StyleName = dr.Item("StyleName")
-                    ' A null StyleName or GarmentType keeps the previous row's value, so this
-                    ' row's settings would be checked and saved against the previous style.
                     If Not DBNull.Value.Equals(dr.Item("GarmentType")) Then udtStyle.GarmentType = dr.Item("GarmentType")
 
-                    ' As in the style import, nothing here clears udtSetting, so a null column
-                    ' keeps the value left by the previous row.
+                    ' udtSetting starts afresh for each row, so a null column leaves its field
+                    ' empty.
                     If Not DBNull.Value.Equals(dr.Item("FNeckDepth")) Then udtSetting.FNeckDepth = dr.Item("FNeckDepth")
                     If Not DBNull.Value.Equals(dr.Item("BNeckDepth")) Then udtSetting.BNeckDepth = dr.Item("BNeckDepth")
                     If Not DBNull.Value.Equals(dr.Item("NeckWidth")) Then udtSetting.NeckWidth = dr.Item("NeckWidth")
@@ -277,7 +279,7 @@ Module modImportPMV5Styles
                     If Not DBNull.Value.Equals(dr.Item("SleevePleatWidth")) Then udtSetting.SleevePleatWidth = dr.Item("SleevePleatWidth")
                     If Not DBNull.Value.Equals(dr.Item("SleeveCapEase")) Then udtSetting.SleeveCapEase = dr.Item("SleeveCapEase")
                     ' CapDiff is the one value not stored in udtSetting. It lands in the shared
-                    ' gdCapDiff and is overwritten by every row that has it.
+                    ' gdCapDiff.
                     If Not DBNull.Value.Equals(dr.Item("CapDiff")) Then gdCapDiff = dr.Item("CapDiff")
                     If Not DBNull.Value.Equals(dr.Item("CfExtension")) Then udtSetting.CfExtension = dr.Item("CfExtension")
                     If Not DBNull.Value.Equals(dr.Item("CbExtension")) Then udtSetting.CbExtension = dr.Item("CbExtension")
@@ -369,8 +371,9 @@ Module modImportPMV5Styles
         End Try
     End Sub
     ''' <summary>
-    ''' Imports StyleSettings2 rows, a second group of pattern settings, into udtSetting under the
-    ''' same rules as StyleSettings. Null columns keep the previous row's values. A row is saved
+    ''' Imports StyleSettings2 rows, a second group of pattern settings, into udtSetting. udtSetting
+    ''' is not started afresh here, as the bra settings that LoadPMV5StyleSettings read are saved
+    ''' with these rows, so null columns keep the previous row's values. A row is saved
     ''' only when the style exists and has no StyleSettings2 record yet, and both checks always run
     ''' because the condition uses And.
     ''' </summary>
@@ -391,11 +394,10 @@ Module modImportPMV5Styles
             If dt.Rows.Count <> 0 Then
                 For Each dr In dt.Rows
                     dr = dt.Rows(y)
+                    udtStyle = New NewStyle
 
                     'Assign the values to the User Defined Type
                     If Not DBNull.Value.Equals(dr.Item("StyleName")) Then udtStyle.StyleName = dr.Item("StyleName")
-                    ' A null StyleName here attaches this row to the previous row's style, as in
-                    ' the settings import.
                     If Not DBNull.Value.Equals(dr.Item("GarmentType")) Then udtStyle.GarmentType = dr.Item("GarmentType")
 
                     If Not DBNull.Value.Equals(dr.Item("FChestLevel")) Then udtSetting.FChestLevel = dr.Item("FChestLevel")
@@ -445,8 +447,8 @@ Module modImportPMV5Styles
     End Sub
     ''' <summary>
     ''' Imports StyleText rows, the descriptive texts, into udtStyleText. A row is saved only when
-    ''' its style record exists and no text record does yet. Null columns keep the previous row's
-    ''' text, since udtStyleText is not cleared between rows.
+    ''' its style record exists and no text record does yet. Null columns leave their text empty,
+    ''' since udtStyleText starts afresh for each row.
     ''' </summary>
     Friend Sub LoadPMV5StyleText()
         Dim cnn As New SqlCeConnection(gsChartsFrom)
@@ -465,11 +467,11 @@ Module modImportPMV5Styles
             If dt.Rows.Count <> 0 Then
                 For Each dr In dt.Rows
                     dr = dt.Rows(y)
+                    udtStyle = New NewStyle
+                    udtStyleText = New NewStyleText
 
                     'Assign the values to the User Defined Type
                     If Not DBNull.Value.Equals(dr.Item("StyleName")) Then udtStyle.StyleName = dr.Item("StyleName")
-                    ' A null StyleName or GarmentType keeps the previous row's value, so the text
-                    ' would be filed under the previous style.
                     If Not DBNull.Value.Equals(dr.Item("GarmentType")) Then udtStyle.GarmentType = dr.Item("GarmentType")
                     'StyleText record settings
                     If Not DBNull.Value.Equals(dr.Item("UStyle")) Then udtStyleText.UStyle = dr.Item("UStyle")

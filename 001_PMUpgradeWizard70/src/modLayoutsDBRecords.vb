@@ -168,10 +168,12 @@ Module modLayoutsDBRecords
             If dtLayouts.Rows.Count = 0 Then
                 Exit Sub
             Else
-                ' A null column leaves the previous row's value in place, because the shared
-                ' structures are never cleared between rows.
+                ' The shared structures start afresh for each row, so a null column leaves its
+                ' field empty.
                 For Each drLayouts In dtLayouts.Rows
                     drLayouts = dtLayouts.Rows(i)
+                    udtLayout = New newLayoutDetails
+                    udtStyle = New NewStyle
                     If Not DBNull.Value.Equals(drLayouts("LayoutName")) Then udtLayout.LayoutName = drLayouts("LayoutName")
                     If Not DBNull.Value.Equals(drLayouts("StyleName")) Then udtStyle.StyleName = drLayouts("StyleName")
                     If Not DBNull.Value.Equals(drLayouts("GarmentType")) Then udtStyle.GarmentType = drLayouts("GarmentType")

@@ -40,9 +40,9 @@ Module modPM6DesignDefaultsDBRecords
                     ' the For Each just returned. If the increment is moved or removed, this line
                     ' reads a different row or runs past the end.
                     Dr = Dt.Rows(iRow)
+                    udtDefault = New Defaults
                     ' Each field is copied only when its column is not DBNull. A null column
-                    ' leaves that field of udtDefault unchanged. After the first row, that is the
-                    ' previous row's value, and it is then written out for this row.
+                    ' leaves that field of udtDefault empty.
                     If Not DBNull.Value.Equals(Dr("FirstName")) Then
                         udtDefault.FirstName = CStr(Dr("FirstName"))
                     End If

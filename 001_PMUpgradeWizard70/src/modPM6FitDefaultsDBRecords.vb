@@ -15,6 +15,7 @@ Module modPM6FitDefaultsDBRecords
             If FitDefaultsTable.Rows.Count Then
                 For Each drFitDefault In FitDefaultsTable.Rows
                     drFitDefault = FitDefaultsTable.Rows(iRow)
+                    udtDefault = New Defaults
                     With udtDefault
                         If Not DBNull.Value.Equals(drFitDefault.Item("FirstName")) Then udtDefault.FirstName = CStr(drFitDefault.Item("FirstName"))
                         If Not DBNull.Value.Equals(drFitDefault.Item("LastName")) Then udtDefault.LastName = CStr(drFitDefault.Item("LastName"))

@@ -6,8 +6,6 @@ Module modPM6StylesDBRecords
     ''' <summary>
     ''' Copies each StyleOptions row from the older charts database into the shared udtStyle, saves
     ''' the style if it is not yet stored, then adds or updates its front, back and side photos.
-    ''' Because udtStyle is shared and nulls are skipped, values can carry over from one row to the
-    ''' next.
     ''' </summary>
     Friend Sub LoadStyleRecord()
         Dim SQLConnect As New SqlCeConnection(gsChartsFrom)
@@ -27,10 +25,10 @@ Module modPM6StylesDBRecords
             If Ds.Rows.Count <> 0 Then
                 For Each Rs In Ds.Rows
                     Rs = Ds.Rows(I) 'This Rs line is extraneous since it's defined above in the For EAch Rs...
+                    udtStyle = New NewStyle
 
-                    ' A field is copied only when its column is not DBNull. On a null, udtStyle
-                    ' keeps the value from the previous row (or from before the call, for the
-                    ' first row), and that value is saved with this style. Rs.Item throws if the
+                    ' A field is copied only when its column is not DBNull; on a null it stays
+                    ' empty, as udtStyle starts afresh for each row. Rs.Item throws if the
                     ' column is missing from the older table, and so does a value that cannot
                     ' convert to the field's type. Either failure ends the import of all remaining
                     ' rows.
@@ -280,9 +278,8 @@ Module modPM6StylesDBRecords
     ''' <summary>
     ''' Copies each StyleSettings row from the older charts database into udtSetting and saves it
     ''' only for a style that already has a style record and no settings record yet. Only StyleName
-    ''' and GarmentType are taken into udtStyle; every other udtStyle field keeps what was left
-    ''' there before. The save condition uses And, which does not short-circuit, so both checks run
-    ''' on every row.
+    ''' and GarmentType are taken into udtStyle. The save condition uses And, which does not
+    ''' short-circuit, so both checks run on every row.
     ''' </summary>
     Friend Sub LoadStyleSettings()
         Dim SQLConnect As New SqlCeConnection(gsChartsFrom)
@@ -299,12 +296,15 @@ Module modPM6StylesDBRecords
             If Ds.Rows.Count <> 0 Then
                 For Each Rs In Ds.Rows
                     Rs = Ds.Rows(I) 'This Rs line is extraneous since it's defined above in the For EAch Rs...
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    udtMeas = New Measures
+                    gdCapDiff = 0
 
                     If Not Rs.Item("StyleName") Is DBNull.Value Then udtStyle.StyleName = Rs.Item("StyleName")
                     If Not Rs.Item("GarmentType") Is DBNull.Value Then udtStyle.GarmentType = Rs.Item("GarmentType")
                     ' The same null rule applies as in LoadStyleRecord: a null column leaves the
-                    ' previous row's setting in udtSetting, and that value is saved with this
-                    ' style.
+                    ' setting empty.
                     If Not Rs.Item("FNeckDepth") Is DBNull.Value Then udtSetting.FNeckDepth = Rs.Item("FNeckDepth")
                     If Not Rs.Item("BNeckDepth") Is DBNull.Value Then udtSetting.BNeckDepth = Rs.Item("BNeckDepth")
                     If Not Rs.Item("NeckWidth") Is DBNull.Value Then udtSetting.NeckWidth = Rs.Item("NeckWidth")
@@ -348,8 +348,7 @@ Module modPM6StylesDBRecords
                     If Not Rs.Item("SleeveCuffLength") Is DBNull.Value Then udtSetting.SleeveCuffLength = Rs.Item("SleeveCuffLength")
                     If Not Rs.Item("SleevePleatWidth") Is DBNull.Value Then udtSetting.SleevePleatWidth = Rs.Item("SleevePleatWidth")
                     If Not Rs.Item("SleeveCapEase") Is DBNull.Value Then udtSetting.SleeveCapEase = Rs.Item("SleeveCapEase")
-                    ' CapDiff goes into the shared gdCapDiff rather than udtSetting. After the
-                    ' loop it still holds the value from the last row that had one.
+                    ' CapDiff goes into the shared gdCapDiff rather than udtSetting.
                     If Not Rs.Item("CapDiff") Is DBNull.Value Then gdCapDiff = Rs.Item("CapDiff")
                     If Not Rs.Item("CfExtension") Is DBNull.Value Then udtSetting.CfExtension = Rs.Item("CfExtension")
                     If Not Rs.Item("CbExtension") Is DBNull.Value Then udtSetting.CbExtension = Rs.Item("CbExtension")
@@ -364,8 +363,7 @@ Module modPM6StylesDBRecords
                     If Not Rs.Item("BShoulderDartLength") Is DBNull.Value Then udtSetting.BShoulderDartLength = Rs.Item("BShoulderDartLength")
                     If Not Rs.Item("ShoulderDartPos") Is DBNull.Value Then udtSetting.ShoulderDartPos = Rs.Item("ShoulderDartPos")
                     ' The bust point columns go into the measurement record udtMeas, not
-                    ' udtSetting: BustPtVert as BustShld and BustPtHorz as BustApex. They
-                    ' overwrite whatever measurements were held there.
+                    ' udtSetting: BustPtVert as BustShld and BustPtHorz as BustApex.
                     If Not Rs.Item("BustPtVert") Is DBNull.Value Then udtMeas.BustShld = Rs.Item("BustPtVert")
                     If Not Rs.Item("BustPtHorz") Is DBNull.Value Then udtMeas.BustApex = Rs.Item("BustPtHorz")
                     If Not Rs.Item("DartOverride") Is DBNull.Value Then udtSetting.DartOverride = Rs.Item("DartOverride")
@@ -441,7 +439,7 @@ Module modPM6StylesDBRecords
     ''' <summary>
     ''' Copies each StyleSettings2 row into udtSetting and udtAccess. The row is saved only when the
     ''' style record exists and no StyleSettings2 record does; as elsewhere, both checks run because
-    ''' And does not short-circuit. Only StyleName and GarmentType change in udtStyle.
+    ''' And does not short-circuit. Only StyleName and GarmentType are taken into udtStyle.
     ''' </summary>
     Friend Sub LoadStyleSettings2()
         Dim SQLConnect As New SqlCeConnection(gsChartsFrom)
@@ -458,6 +456,9 @@ Module modPM6StylesDBRecords
             If Ds.Rows.Count <> 0 Then
                 For Each Rs In Ds.Rows
                     Rs = Ds.Rows(I) 'This Rs line is extraneous since it's defined above in the For EAch Rs...
+                    udtStyle = New NewStyle
+                    udtSetting = New NewStyleSetting
+                    udtAccess = New NewAccessorySetting
 
                     If Not Rs.Item("StyleName") Is DBNull.Value Then udtStyle.StyleName = Rs.Item("StyleName")
                     If Not Rs.Item("GarmentType") Is DBNull.Value Then udtStyle.GarmentType = Rs.Item("GarmentType")
@@ -567,6 +568,8 @@ Module modPM6StylesDBRecords
             If Ds.Rows.Count <> 0 Then
                 For Each Rs In Ds.Rows
                     Rs = Ds.Rows(I) 'This Rs line is extraneous since it's defined above in the For EAch Rs...
+                    udtStyle = New NewStyle
+                    udtStyleText = New NewStyleText
 
                     If Not Rs.Item("StyleName") Is DBNull.Value Then udtStyle.StyleName = Rs.Item("StyleName")
                     If Not Rs.Item("GarmentType") Is DBNull.Value Then udtStyle.GarmentType = Rs.Item("GarmentType")

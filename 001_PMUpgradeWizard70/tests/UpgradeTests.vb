@@ -281,6 +281,16 @@ Public Class UpgradeTests
         Xunit.Assert.True(IO.File.Exists(IO.Path.Combine(sSys, "Summaries", sFolder, "Images", "Knit Top_Front.png")))
         Xunit.Assert.True(IO.File.Exists(IO.Path.Combine(sSys, "Patterns", "Tops", "Knit Top.las")))
         Xunit.Assert.True(IO.File.Exists(IO.Path.Combine(sSys, "Charts", "Photos", "ANN.PNG")))
+        ' The second row of each table leaves columns empty: its new row keeps them empty and takes
+        ' none of the first row's values.
+        Xunit.Assert.Equal(1, Count(sCharts, "Charts", "FirstName = @p0 AND COALESCE(Notes, '') = '' AND COALESCE(Photo1, '') = '' AND Image1Data IS NULL AND COALESCE(Bicep, 0) = 0", "Bea"))
+        Xunit.Assert.Equal(1, Count(sCharts, "Clients", "FirstName = @p0 AND COALESCE(Email, '') = '' AND COALESCE(Phone, '') = ''", "Bea"))
+        Xunit.Assert.Equal(1, Count(sCharts, "StyleOptions", "StyleName = @p0 AND COALESCE(FrontView, '') = '' AND COALESCE(Description, '') = ''", "Flared Skirt"))
+        Xunit.Assert.Equal(0, Count(IO.Path.Combine(sSys, "Databases", "PM7Photos.sdf"), "StylePhotos", "StyleName = @p0", "Flared Skirt"))
+        Xunit.Assert.Equal(1, Count(sCharts, "StyleSettings", "StyleName = @p0 AND COALESCE(FNeckDepth, 0) = 0", "Flared Skirt"))
+        Xunit.Assert.Equal(1, Count(sCharts, "StyleText", "StyleName = @p0 AND COALESCE(FNeckline, '') = ''", "Flared Skirt"))
+        Xunit.Assert.Equal(1, Count(sCharts, "Defaults", "FirstName = @p0 AND COALESCE(Hem, 0) = 0 AND COALESCE(Notes, '') = ''", "Bea"))
+        Xunit.Assert.Equal(1, Count(sCharts, "FitDefaults", "FirstName = @p0 AND COALESCE(NeckSplit, 0) = 0", "Bea"))
     End Sub
 #End Region
 
@@ -365,7 +375,8 @@ Public Class UpgradeTests
                  Xunit.Assert.Equal(6.5, CDbl(Scalar(sCharts, "SELECT LPocketHeight FROM StyleSettings2 WHERE StyleName = @p0", "Flared Skirt")))
                  Xunit.Assert.Equal(45.0, CDbl(Scalar(sCharts, "SELECT Width FROM Layouts WHERE LayoutName = @p0", "Top Layout")))
                  Xunit.Assert.IsType(Of Byte())(Scalar(sCharts, "SELECT SwatchImage FROM Layouts WHERE LayoutName = @p0", "Top Layout"))
-                 Xunit.Assert.Equal(1, Count(sCharts, "Layouts", "LayoutName = @p0", "Skirt Layout"))
+                 Xunit.Assert.Equal(1, Count(sCharts, "Layouts", "LayoutName = @p0 AND COALESCE(Length, 0) = 0 AND COALESCE(Swatch, '') = '' AND SwatchImage IS NULL", "Skirt Layout"))
+                 Xunit.Assert.Equal(1, Count(sCharts, "StyleSettings2", "StyleName = @p0 AND COALESCE(FChestLevel, 0) = 0", "Flared Skirt"))
                  Xunit.Assert.True(IO.File.Exists(IO.Path.Combine(sSys, "Layouts", "Images", "SW.PNG")))
              End Sub)
     End Sub
