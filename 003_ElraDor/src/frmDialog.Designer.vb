@@ -66,6 +66,7 @@ Partial Class frmDialog
         Me.btn3.TabIndex = 4
         Me.btn3.Tag = "3"
         Me.btn3.Text = "CANCEL"
+        Me.btn3.Visible = False
         '
         'frmDialog
         '

@@ -5,6 +5,18 @@ Public Class frmDialog
     End Sub
 
     ''' <summary>
+    ''' The dialog fits its text: the label takes the height of the wrapped text, and the buttons
+    ''' stand below it.
+    ''' </summary>
+    Private Sub lblInfo_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lblInfo.TextChanged
+        lblInfo.Height = TextRenderer.MeasureText(lblInfo.Text, lblInfo.Font, New Size(lblInfo.Width, 0), TextFormatFlags.WordBreak).Height
+        For Each btn As Control In New Control() {btn0, btn1, btn2, btn3}
+            btn.Top = lblInfo.Bottom + 12
+        Next
+        Me.ClientSize = New Size(Me.ClientSize.Width, btn0.Bottom + 12)
+    End Sub
+
+    ''' <summary>
     ''' The four buttons share this handler: the answer CustomBox returns is the button's Tag,
     ''' 0 for OK, 1 for NO, 2 for YES and 3 for CANCEL.
     ''' </summary>

@@ -78,15 +78,29 @@ Namespace DevExpress.XtraBars
     Public Class BarItemImageOptions
         Friend mOwner As BarItem
         Private mImage As Image
+        ' The image that the links show: none where no pixel of the image is visible (missing art),
+        ' so that the caption shows, as it does for an item without a glyph.
+        Friend mGlyph As Image
         Public Property Image As Image
             Get
                 Return mImage
             End Get
             Set(value As Image)
                 mImage = value
+                mGlyph = If(HasVisiblePixel(value), value, Nothing)
                 If mOwner IsNot Nothing Then mOwner.UpdateLinks()
             End Set
         End Property
+        Private Shared Function HasVisiblePixel(img As Image) As Boolean
+            Dim bmp As Bitmap = TryCast(img, Bitmap)
+            If bmp Is Nothing Then Return img IsNot Nothing
+            For x As Integer = 0 To bmp.Width - 1
+                For y As Integer = 0 To bmp.Height - 1
+                    If bmp.GetPixel(x, y).A > 0 Then Return True
+                Next
+            Next
+            Return False
+        End Function
         Public Property ImageIndex As Integer = -1
         Public Property LargeImage As Image
         Public Property Location As Object
@@ -214,7 +228,7 @@ Namespace DevExpress.XtraBars
             tsi.Enabled = mEnabled
             tsi.Visible = link.Visible AndAlso (mVisibility = BarItemVisibility.Always OrElse mVisibility = BarItemVisibility.OnlyInRuntime)
             tsi.ToolTipText = If(mHint <> "", mHint, tsi.Text.Replace("&", ""))
-            tsi.Image = ImageOptions.Image
+            tsi.Image = ImageOptions.mGlyph
             tsi.Alignment = If(Alignment = BarItemLinkAlignment.Right, ToolStripItemAlignment.Right, ToolStripItemAlignment.Left)
             Dim font As Font = AppearanceFont(ItemAppearance.Normal)
             If font IsNot Nothing Then tsi.Font = font

@@ -302,6 +302,9 @@ Namespace DevExpress.XtraBars
             mStrip.Text = Text
             mStrip.Tag = Me
             mStrip.Dock = System.Windows.Forms.DockStyle.Fill
+            ' Mono lays out no strip before its window is made, so items that an earlier layout put in
+            ' the overflow keep their places there: the strip is laid out again once its window is made.
+            AddHandler mStrip.HandleCreated, Sub() mStrip.PerformLayout()
             Dim font As Font = AppearanceFont(BarAppearance.Normal)
             If font IsNot Nothing Then mStrip.Font = font
             For Each info As LinkPersistInfo In LinksPersistInfo

@@ -43,6 +43,14 @@ Namespace DevExpress.XtraEditors
             Appearance.Attach(Me)
         End Sub
 
+        ' Mono sizes a form without a control box as one without a caption while its text is empty,
+        ' and keeps that size when the text brings the caption, which then covers the bottom of the
+        ' client area: until the window is made, its client size is laid out again for the caption.
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If Not IsHandleCreated Then ClientSize = ClientSize
+        End Sub
+
         ' Mono leaves the other windows disabled when a dialog ends by Hide or Dispose rather than
         ' by Close: a hidden dialog ends as Close ends it, and a disposed one gives the other
         ' windows back first.

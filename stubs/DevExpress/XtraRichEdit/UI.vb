@@ -16,9 +16,22 @@ Namespace DevExpress.XtraRichEdit.UI
         Friend Sub New(controller As RichEditBarController)
             mController = controller
         End Sub
+        ' The captions of the commands, for the items that the form gives none.
+        Private Shared ReadOnly CommandCaptions As New Dictionary(Of String, String) From {
+            {"CutItem", "Cut"}, {"CopyItem", "Copy"}, {"PasteItem", "Paste"}, {"UndoItem", "Undo"},
+            {"ToggleFontBoldItem", "Bold"}, {"ToggleFontItalicItem", "Italic"}, {"ToggleFontUnderlineItem", "Underline"},
+            {"ChangeFontColorItem", "Font Color"}, {"ShowFontFormItem", "Font"}, {"InsertPageBreakItem", "Page Break"},
+            {"InsertPictureItem", "Picture"}, {"InsertSymbolItem", "Symbol"}, {"ToggleTableAutoFitItem", "AutoFit"},
+            {"ToggleTableAutoFitContentsItem", "AutoFit Contents"}, {"ToggleTableAutoFitWindowItem", "AutoFit Window"},
+            {"ChangeSectionPageMarginsItem", "Margins"}, {"SetNormalSectionPageMarginsItem", "Normal"},
+            {"SetNarrowSectionPageMarginsItem", "Narrow"}, {"SetModerateSectionPageMarginsItem", "Moderate"},
+            {"SetWideSectionPageMarginsItem", "Wide"}, {"ChangeSectionPageOrientationItem", "Orientation"},
+            {"SetPortraitPageOrientationItem", "Portrait"}, {"SetLandscapePageOrientationItem", "Landscape"},
+            {"ChangeSectionPaperKindItem", "Paper Size"}, {"ZoomInItem", "Zoom In"}, {"ZoomOutItem", "Zoom Out"}}
         Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
             MyBase.InsertItem(index, item)
             RichEditBarController.Owners(item) = mController
+            If item.Caption = "" AndAlso CommandCaptions.ContainsKey(item.GetType().Name) Then item.Caption = CommandCaptions(item.GetType().Name)
             ' The font name list offers the fonts installed here.
             Dim cbo As RepositoryItemComboBox = TryCast(TryCast(item, ChangeFontNameItem)?.Edit, RepositoryItemComboBox)
             If cbo IsNot Nothing AndAlso cbo.Items.Count = 0 Then
