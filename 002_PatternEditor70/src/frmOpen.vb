@@ -104,7 +104,7 @@ Public Class frmOpen
 
         Try
             ' GetLogicalDrives returns roots in the form "C:\", which is why the test below
-            ' compares the tag with "c:\".
+            ' compares the tag with "c:\"; a system without drive letters has the one root "/".
             strAllDrives = System.IO.Directory.GetLogicalDrives      ' get logical drives on PC
             Dim desktopNode As TreeNode = TreeView.Nodes.Add("Desktop")  'add a node called Desktop into tree
             desktopNode.Tag = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) ' Set the tag property of that node to the desktop path on the client machine.
@@ -129,7 +129,7 @@ Public Class frmOpen
                 nodex = nodeComp.Nodes.Add(strAllDrives(i))
                 nodex.Tag = strAllDrives(i)
                 SetTVIcon(nodex)
-                If LCase(nodex.Tag) = "c:\" Then
+                If LCase(nodex.Tag) = "c:\" Or nodex.Tag = "/" Then
                     ' Setting SelectedNode raises AfterSelect, which fills this drive's subfolders
                     ' and the file list before Expand runs.
                     TreeView.SelectedNode = nodex

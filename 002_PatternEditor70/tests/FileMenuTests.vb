@@ -54,7 +54,7 @@ Public Class FileMenuTests
     End Sub
 
     ' The open dialog answered as a user does: the folder picked in the tree (from the drive down),
-    ' then the file in the file list, or the file in the recent list; then Open.
+    ' then the file in the file list; or at once the file in the recent list; then Open.
     ' (A DXF file is listed after a click on the dialog's show-all-files label.)
     Friend Shared Sub AnswerOpen(sFile As String, bRecent As Boolean)
         Dim t As New Timer With {.Interval = 100}
@@ -63,15 +63,15 @@ Public Class FileMenuTests
                                If f Is Nothing OrElse Not f.Visible Then Exit Sub
                                t.Dispose()
                                If sFile.EndsWith(".dxf") Then ClickOn(f.lblShowFiles)
-                               Dim n As TreeNode = f.TreeView.Nodes.Cast(Of TreeNode)().First(Function(x) CStr(x.Tag) = "Computer").Nodes(0)
-                               f.TreeView.SelectedNode = n
-                               For Each sPart As String In IO.Path.GetDirectoryName(sFile).Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
-                                   n = n.Nodes.Cast(Of TreeNode)().First(Function(x) x.Text = sPart)
-                                   f.TreeView.SelectedNode = n
-                               Next
                                If bRecent Then
                                    f.lstRecentFiles.SelectedItem = f.lstRecentFiles.Items.Cast(Of String)().First(Function(x) Norm(x) = sFile)
                                Else
+                                   Dim n As TreeNode = f.TreeView.Nodes.Cast(Of TreeNode)().First(Function(x) CStr(x.Tag) = "Computer").Nodes(0)
+                                   f.TreeView.SelectedNode = n
+                                   For Each sPart As String In IO.Path.GetDirectoryName(sFile).Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+                                       n = n.Nodes.Cast(Of TreeNode)().First(Function(x) x.Text = sPart)
+                                       f.TreeView.SelectedNode = n
+                                   Next
                                    f.lvwFiles.Items.Cast(Of ListViewItem)().First(Function(x) x.Text = IO.Path.GetFileName(sFile)).Selected = True
                                End If
                                f.btnOpen.PerformClick()
@@ -79,8 +79,8 @@ Public Class FileMenuTests
         t.Start()
     End Sub
 
-    ' Opened from the folder list and again from the recent list, the drawing replaces the one
-    ' shown, and Save writes back to the file opened.
+    ' Opened from the folder list and again from the recent list of a new dialog (no folder
+    ' picked), the drawing replaces the one shown, and Save writes back to the file opened.
     <Xunit.Fact>
     Public Sub Open_FromTheFolderAndTheRecentList_ThenSaveWritesBack()
         OnUi(Sub()
@@ -93,6 +93,7 @@ Public Class FileMenuTests
                  For Each bRecent As Boolean In {False, True}
                      PatternEditor70.modPEGlobals.gbDrawingHasChanged = False
                      iAnswer = 2
+                     If bRecent Then PatternEditor70.My.MyProject.Forms.frmOpen.Dispose() : Main.CAD1.ClearDrawing()
                      AnswerOpen(sFile, bRecent)
                      Main.btnOpen.PerformClick()
                      Xunit.Assert.Equal({1L, 3L}, Entities().Select(Function(h) Main.CAD1.GetKind(h)))

@@ -66,7 +66,7 @@ Public Class frmOpen
                 SetTVIcon(nodeSub)
 
                 'Check if this drive is C:
-                If LCase(nodeSub.Tag) = "c:\" Then
+                If LCase(nodeSub.Tag) = "c:\" Or nodeSub.Tag = "/" Then
                     ' Selecting the node raises AfterSelect, which fills it with its folders
                     ' before it is expanded.
                     TreeView.SelectedNode = nodeSub

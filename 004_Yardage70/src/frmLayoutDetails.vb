@@ -67,7 +67,7 @@ Public Class frmLayoutDetails
                 sLength = Math.Round((udtLayout.FLength) / 36, 2).ToString
         End Select
 
-        udtLayout.DisplayWidth = udtLayout.FWidth * udtGlobal.dUnits
+        udtLayout.DisplayWidth = Math.Round(udtLayout.FWidth * udtGlobal.dUnits, 2)
         udtLayout.DisplayTopSelvage = udtLayout.TopSelvage * udtGlobal.dUnits
         udtLayout.DisplayBottomSelvage = udtLayout.BottomSelvage * udtGlobal.dUnits
         udtLayout.DisplayLength = Math.Round(udtLayout.FLength * udtGlobal.dUnits, 3)

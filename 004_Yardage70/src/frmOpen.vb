@@ -72,7 +72,7 @@ Public Class frmOpen
 
                 ' Selecting C:\ fires AfterSelect, which fills its subfolders and the file list
                 ' before Expand runs.
-                If LCase(nNode.Tag) = "c:\" Then
+                If LCase(nNode.Tag) = "c:\" Or nNode.Tag = "/" Then
                     TreeView.SelectedNode = nNode
                     TreeView.SelectedNode.EnsureVisible()
                     TreeView.SelectedNode.Expand()

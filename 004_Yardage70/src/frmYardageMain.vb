@@ -279,6 +279,7 @@ Public Class frmYardageMain
 
             ' DISPLAY WIDTH TO THE USER
             Width = System.Math.Round(udtLayout.FWidth * udtGlobal.dUnits, 2)
+            udtLayout.DisplayWidth = Width
             ' With spread type 1 the displayed width is doubled after rounding. For example,
             ' FWidth 30 shows 60 in, or 152.4 cm.
             If udtLayout.SpreadType = 1 Then ' DRESS SELECTED
@@ -458,7 +459,7 @@ Public Class frmYardageMain
             If glCurrUserTool > 0 Then TrackUndo()
         End If
     End Sub
-    Private Sub CAD1_EscapeKey() Handles CAD1.EscapeKey
+    Private Sub CAD1_EscapeKey() Handles CAD1.EscapeKey, btnESC.ItemClick
         'This event is called when the ESC key is pressed.
         Dim retval As Boolean
         ' Tool 2241 needs AbortOperation before the general clear below.
@@ -478,7 +479,7 @@ Public Class frmYardageMain
     Private Sub CAD1_DrawingModified() Handles CAD1.DrawingModified
         gbDrawingHasChanged = True
     End Sub
-    Private Sub CAD1_SpaceBar() Handles CAD1.SpaceBar
+    Private Sub CAD1_SpaceBar() Handles CAD1.SpaceBar, btnSPC.ItemClick
         ' The space bar repeats the last tool recorded at selection. Zero means there is none, and
         ' nothing happens.
         glCurrUserTool = glPrevUserTool
@@ -509,7 +510,7 @@ Public Class frmYardageMain
         End Select
 
     End Sub
-    Private Sub CAD1_EnterKey() Handles CAD1.EnterKey
+    Private Sub CAD1_EnterKey() Handles CAD1.EnterKey, btnEnt.ItemClick
         CAD1.ProcessEnterKey()
     End Sub
     Private Sub CAD1_UserToolLButtonDown(x As Double, y As Double) Handles CAD1.UserToolLButtonDown

@@ -68,7 +68,8 @@ Public Class FileTests
              End Sub)
     End Sub
 
-    ' In centimetres the layout's yardage text gives the length as the status bar does.
+    ' In centimetres the layout's yardage text gives the length as the status bar does, and the
+    ' width in centimetres as Setup then shows it.
     <Xunit.Fact>
     Public Sub Save_PutsTheYardageInCentimetres()
         OnUi(Sub()
@@ -80,6 +81,12 @@ Public Class FileTests
                      WhenShown(Of Yardage70.frmSaveLayout)(Sub(f) f.btnCancel.PerformClick())
                      Main.btnSave.PerformClick()
                      Xunit.Assert.Equal("Fabric Length: 121.92 cm    Fabric Length: 1.22 m", Main.CAD1.GetTextString(Ents(7, 15)(0)))
+                     Xunit.Assert.StartsWith("Fabric Width: 114.3 cm", Main.CAD1.GetTextString(Ents(7, 15)(1)))
+                     WhenShown(Of Yardage70.frmSetup)(Sub(f)
+                                                           f.btnCancel.PerformClick()
+                                                           Xunit.Assert.Equal("114.3", f.txtFWidth.Text)
+                                                       End Sub)
+                     Main.btnSetup.PerformClick()
                  Finally
                      Main.btnUnits.PerformClick()
                  End Try
@@ -140,8 +147,6 @@ Public Class FileTests
                  qAnswers.Enqueue(2)
                  Main.btnNew.PerformClick()
                  WhenShown(Of Yardage70.frmOpen)(Sub(f)
-                                                      ' The drive clicked in the folder tree first: the load picks C:\ alone.
-                                                      f.TreeView.SelectedNode = f.TreeView.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Computer").Nodes(0)
                                                       f.lstRecentFiles.SelectedItem = sFile
                                                       f.btnOpen.PerformClick()
                                                   End Sub)

@@ -219,7 +219,7 @@ Public Class JobTests
     End Sub
 
     ' The canvas keys: Space repeats the last command on the new selection; Escape ends the tool
-    ' and drops the selection.
+    ' and drops the selection, and so does the side toolbar's Escape.
     <Xunit.Fact>
     Public Sub Keys_SpaceRepeatsTheCommandAndEscapeEndsIt()
         OnUi(Sub()
@@ -231,6 +231,10 @@ Public Class JobTests
                  Xunit.Assert.Equal(7, Ents(14).Count)
                  Key(Keys.Escape)
                  Xunit.Assert.False(Main.CAD1.IsAnythingSelected())
+                 Xunit.Assert.Equal(0, Yardage70.modYCGlobals.glCurrUserTool)
+                 Main.btnText.PerformClick()
+                 Main.btnESC.PerformClick()
+                 Xunit.Assert.Equal(0L, Main.CAD1.GetCurrentToolId())
                  Xunit.Assert.Equal(0, Yardage70.modYCGlobals.glCurrUserTool)
              End Sub)
     End Sub

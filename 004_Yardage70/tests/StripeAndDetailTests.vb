@@ -99,11 +99,12 @@ Public Class StripeAndDetailTests
         OnUi(Sub()
                  Example()
                  Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Shirt', 2, 1)")
-                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
-                 Dim sLength As String = ""
+                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45.123, 0, 0, 0, 'Flat', '', '')")
+                 Dim sLength As String = "", sWidth As String = ""
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "CLASSIC SHIRT").Nodes(0)
                                                                sLength = f.lblLength.Text
+                                                               sWidth = f.lblWidth.Text
                                                                f.txtFabrics.Text = "Cotton lawn"
                                                                f.btnSave.PerformClick()
                                                                f.btnDone.PerformClick()
@@ -111,6 +112,7 @@ Public Class StripeAndDetailTests
                  qAnswers.Enqueue(2) : qAnswers.Enqueue(0)
                  Main.btnView.PerformClick()
                  Xunit.Assert.Contains("48", sLength)
+                 Xunit.Assert.Equal("45.12", sWidth)
                  Xunit.Assert.Equal("Cotton lawn", Scalar("SELECT Fabric FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
                  Xunit.Assert.Equal("Yardage details for CLASSIC SHIRT have been saved.", lstShown.Last())
              End Sub)
