@@ -196,6 +196,39 @@ Public Class FullScreenReportHelpTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' Job 4's clicks in full screen: each click on the drawing gives the tool one point, so two
+    ' clicks with the line tool draw one line, also after a length typed into the command line and
+    ' sent with Enter; the distance measured between two clicks stays on the command line after
+    ' the second.
+    <Fact>
+    Public Sub frFullScreenEachClickPlacesOnePoint()
+        Dim lst As New List(Of String)
+        tsRun(tsNewFolder(), Sub()
+                                 Dim F = ElraDor.My.MyProject.Forms
+                                 F.frmSkirts.tbFullScreen.PerformClick() : Application.DoEvents()
+                                 Dim fs As ElraDor.frmFullScreen = F.frmFullScreen
+                                 Dim cad As CADEngine.NET.CADControl = fs.CADAll
+                                 Dim click As Action(Of Integer) = Sub(x)
+                                                                       For Each sEvent As String In {"OnMouseDown", "OnMouseUp"}
+                                                                           GetType(Control).GetMethod(sEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cad, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, 5, 0)})
+                                                                       Next
+                                                                   End Sub
+                                 Dim n As Integer = frEntities(cad).Count
+                                 fs.tbLI.PerformClick() : click(5) : click(45) : Application.DoEvents()
+                                 lst.Add("line " & (frEntities(cad).Count - n) & " " & cad.GetKind(cad.GetLastHandle()))
+                                 fs.tbLI.PerformClick() : click(5)
+                                 GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cad, New Object() {New KeyPressEventArgs("3"c)})
+                                 GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cad, New Object() {New KeyEventArgs(Keys.Enter)})
+                                 n = frEntities(cad).Count
+                                 fs.tbLI.PerformClick() : click(5) : click(45) : Application.DoEvents()
+                                 lst.Add("line after typed " & (frEntities(cad).Count - n))
+                                 fs.tbMS.PerformClick() : click(5) : click(45) : Application.DoEvents()
+                                 lst.Add(fs.lblCmd.Text)
+                             End Sub, bClassic:=True, iGarment:=8)
+        Assert.Equal({"line 1 1", "line after typed 1"}, lst.Take(2))
+        Assert.StartsWith("Segment: ", lst(2))
+    End Sub
+
     Private Shared Function frAllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(frAllControls(x)))
     End Function

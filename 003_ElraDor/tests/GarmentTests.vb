@@ -194,6 +194,49 @@ Public Class GarmentTests
         GarmentCheck(r, "Bath Wrap", "SpaWrap", "", "", "")
     End Sub
 
+    ' The seam allowance drafted round each pants piece follows its outline: every point of the
+    ' lines in the seam colour on the piece's layer lies near the piece's own lines, within the
+    ' allowance and the hem's width (the hem allowance is drawn in that colour too, out to the seam
+    ' allowance at its sides); none cuts across the piece.
+    <Fact>
+    Public Sub GarmentPantsSeamLinesFollowEachPiece()
+        Dim lstFar As New List(Of String)
+        GarmentSymbols("FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               GarmentChart(34, 26, 36)
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnPants", True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               GarmentStyle(Application.OpenForms(ElraDor.modGlobals.gsFormFlag), "Classic")
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               Dim dReach As Double = ElraDor.modStructures.udtSetting.SeamAll + ElraDor.modStructures.udtSetting.HemWidth + 0.03
+                               ' The front and the back.
+                               For Each iLayer As Integer In {108, 112}
+                                   Dim lstPiece As New List(Of PointF), lstSeam As New List(Of PointF)
+                                   Dim h As Long
+                                   Dim ok As Boolean = cad.First(h)
+                                   While ok
+                                       If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) Then
+                                           Dim r, g, b As Long, dLen, x0, y0, x, y As Double
+                                           cad.GetColorRGB(h, r, g, b)
+                                           Dim c As Color = ElraDor.modAAConvert.colSeams
+                                           cad.EntityLength(h, dLen)
+                                           cad.GetPoint(h, 0, x0, y0)
+                                           ' Points 0.05 apart along the entity.
+                                           Dim n As Integer = CInt(Math.Ceiling(dLen / 0.05))
+                                           For i As Integer = 0 To n
+                                               cad.LocatePointAlongAnEntity(h, x0, y0, dLen * i / Math.Max(1, n), x, y)
+                                               If r = c.R AndAlso g = c.G AndAlso b = c.B Then lstSeam.Add(New PointF(x, y)) Else lstPiece.Add(New PointF(x, y))
+                                           Next
+                                       End If
+                                       ok = cad.Next(h)
+                                   End While
+                                   Assert.NotEmpty(lstSeam)
+                                   lstFar.AddRange(lstSeam.Where(Function(p) lstPiece.Min(Function(q) Math.Sqrt((p.X - q.X) ^ 2 + (p.Y - q.Y) ^ 2)) > dReach).Select(Function(p) iLayer & ": " & p.ToString()))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstFar)
+    End Sub
+
     ' Opens the tops form from the home screen with the Classic style chosen, then runs a.
     Private Shared Sub GarmentTops(a As Action(Of Form), Optional lstShown As List(Of String) = Nothing)
         GarmentSymbols("Classic")

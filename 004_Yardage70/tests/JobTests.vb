@@ -254,18 +254,49 @@ Public Class JobTests
         Main.CAD1.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Main.CAD1, {New KeyEventArgs(k)})
     End Sub
 
-    ' A click on the canvas where piece h's outline crosses its middle height, rightmost (the
-    ' control shows its zoom window centred, with a 3% margin).
+    ' A click on the canvas where piece h's outline crosses its middle height, rightmost.
     Private Shared Sub ClickOn(h As Long)
+        Dim p As Point = PointOn(h)
+        Mouse("OnMouseDown", p.X, p.Y) : Mouse("OnMouseUp", p.X, p.Y)
+    End Sub
+
+    ' The pixel of the canvas where piece h's outline crosses its middle height, rightmost, and the
+    ' pixels to a unit (the control shows its zoom window centred, with a 3% margin).
+    Private Shared Function PointOn(h As Long, Optional ByRef s As Double = 0) As Point
         Dim x0, y0, x1, y1, w(3) As Double
         Main.CAD1.GetEntityExtents(h, x0, y0, x1, y1)
         Dim y As Double = (y0 + y1) / 2
         Dim x As Double = Enumerable.Range(0, 201).Select(Function(i) x1 - (x1 - x0) * i / 200).First(Function(v) Main.CAD1.FindEntity(v, y) = h)
         Main.CAD1.GetCurrentZoom(w(0), w(1), w(2), w(3))
         Dim sz As Size = Main.CAD1.ClientSize
-        Dim s As Double = Math.Min(sz.Width / (w(2) - w(0)), sz.Height / (w(3) - w(1))) / 1.06
-        Dim px As Integer = CInt(sz.Width / 2 + (x - (w(0) + w(2)) / 2) * s), py As Integer = CInt(sz.Height / 2 - (y - (w(1) + w(3)) / 2) * s)
-        Mouse("OnMouseDown", px, py) : Mouse("OnMouseUp", px, py)
+        s = Math.Min(sz.Width / (w(2) - w(0)), sz.Height / (w(3) - w(1))) / 1.06
+        Return New Point(CInt(sz.Width / 2 + (x - (w(0) + w(2)) / 2) * s), CInt(sz.Height / 2 - (y - (w(1) + w(3)) / 2) * s))
+    End Function
+
+    ' Laying a piece on the fabric: a click selects it, and a drag that starts on it moves it down
+    ' below the fabric line (the drawing marked changed); Calculate then takes the length from it.
+    <Xunit.Fact>
+    Public Sub Drag_LaysThePieceOnTheFabric()
+        OnUi(Sub()
+                 Example()
+                 Setup("45", False)
+                 Main.btnCalculate.PerformClick()
+                 Xunit.Assert.Equal(0, Yardage70.modYCStructures.udtLayout.FLength, 6)
+                 Dim h As Long = Ents(14)(0), x0, y0, x1, y1, s As Double
+                 Main.CAD1.GetEntityExtents(h, x0, y0, x1, y1)
+                 ClickOn(h)
+                 Yardage70.modYCGlobals.gbDrawingHasChanged = False
+                 Dim p As Point = PointOn(h, s), iDown As Integer = CInt(Math.Ceiling((y1 + 1) * s))
+                 Mouse("OnMouseDown", p.X, p.Y) : Mouse("OnMouseMove", p.X, p.Y + 10) : Mouse("OnMouseMove", p.X, p.Y + iDown) : Mouse("OnMouseUp", p.X, p.Y + iDown)
+                 Dim a0, b0, a1, b1 As Double
+                 Main.CAD1.GetEntityExtents(h, a0, b0, a1, b1)
+                 Xunit.Assert.Equal(x1, a1, 6)
+                 Xunit.Assert.Equal(y1 - iDown / s, b1, 6)
+                 Xunit.Assert.True(b1 < 0)
+                 Xunit.Assert.True(Yardage70.modYCGlobals.gbDrawingHasChanged)
+                 Main.btnCalculate.PerformClick()
+                 Xunit.Assert.Equal(Math.Round(x1, 2), Yardage70.modYCStructures.udtLayout.FLength, 6)
+             End Sub)
     End Sub
 
     ' The left mouse button at x, y in CAD1, as the mouse gives it.

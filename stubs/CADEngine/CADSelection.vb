@@ -258,15 +258,31 @@ Namespace CADEngine.NET
             Next
         End Sub
 
-        ''' <summary>Offsets the closed outline that the selected entities form by distance, outwards, and adds it
-        ''' as lines on the seam-allowance layer and colour. Returns the area the new outline encloses.</summary>
+        ''' <summary>Offsets the outlines that the selected entities form by distance, outwards, and adds them
+        ''' as lines on the seam-allowance layer and colour. Returns the area the new outlines enclose.</summary>
         Private Function SeamAllowance(distance As Double, mitre As Boolean) As Double
-            Dim closed As Boolean
-            Dim poly As List(Of DPt) = ChainSelected(closed)
-            If poly.Count < 2 OrElse (closed AndAlso poly.Count < 3) Then Return 0
-            If SignedArea(poly) < 0 Then poly.Reverse()
+            Dim shut As New List(Of Boolean), all As New List(Of DPt)
+            Dim polys As List(Of List(Of DPt)) = ChainSelected(shut)
+            Dim keep As CADEntity = mDefault.Clone()
+            mDefault.Layer = mSALayer : mDefault.Color = mSAColor
+            For k As Integer = 0 To polys.Count - 1
+                Dim closed As Boolean = shut(k)
+                Dim res As List(Of DPt) = OffsetOutline(polys(k), closed, distance, mitre)
+                For i As Integer = 0 To res.Count - If(closed, 1, 2)
+                    Dim p As DPt = res(i), q As DPt = res((i + 1) Mod res.Count)
+                    If Dist(p, q) > 0.0000001 Then AddLine(p.X, p.Y, q.X, q.Y)
+                Next
+                all.AddRange(res)
+            Next
+            mDefault.Layer = keep.Layer : mDefault.Color = keep.Color
+            Return Math.Abs(SignedArea(all))
+        End Function
+
+        ''' <summary>The outline (anticlockwise) offset by distance to its right, outwards.</summary>
+        Private Shared Function OffsetOutline(poly As List(Of DPt), closed As Boolean, distance As Double, mitre As Boolean) As List(Of DPt)
             Dim n As Integer = poly.Count
             Dim res As New List(Of DPt)
+            If n < 2 OrElse (closed AndAlso n < 3) Then Return res
             For i As Integer = 0 To n - 1
                 Dim a As DPt = poly((i + n - 1) Mod n), b As DPt = poly(i), c As DPt = poly((i + 1) Mod n)
                 Dim n1 As DPt = Normal(a, b), n2 As DPt = Normal(b, c)
@@ -285,14 +301,7 @@ Namespace CADEngine.NET
                     res.Add(New DPt(b.X + n2.X * distance, b.Y + n2.Y * distance))
                 End If
             Next
-            Dim keep As CADEntity = mDefault.Clone()
-            mDefault.Layer = mSALayer : mDefault.Color = mSAColor
-            For i As Integer = 0 To res.Count - If(closed, 1, 2)
-                Dim p As DPt = res(i), q As DPt = res((i + 1) Mod res.Count)
-                If Dist(p, q) > 0.0000001 Then AddLine(p.X, p.Y, q.X, q.Y)
-            Next
-            mDefault.Layer = keep.Layer : mDefault.Color = keep.Color
-            Return Math.Abs(SignedArea(res))
+            Return res
         End Function
 
         Private Shared Function Normal(a As DPt, b As DPt) As DPt
@@ -309,9 +318,12 @@ Namespace CADEngine.NET
             Return s / 2
         End Function
 
-        ''' <summary>Joins the selected entities end to end into one outline (curves as chords); closed tells
-        ''' whether it ends where it began.</summary>
-        Private Function ChainSelected(ByRef closed As Boolean) As List(Of DPt)
+        ''' <summary>Joins the selected entities (curves as chords) where they meet end to end, each outline grown at
+        ''' both ends; a part that meets none within a small tolerance begins an outline of its own, and no gap is
+        ''' bridged. The outlines come in turn round the piece, each from the end nearest the last one's end, and run
+        ''' anticlockwise round it; closed tells for each whether it ends where it began.</summary>
+        Private Function ChainSelected(closed As List(Of Boolean)) As List(Of List(Of DPt))
+            Const tol As Double = 0.01
             Dim parts As New List(Of List(Of DPt))
             For Each e As CADEntity In Selected()
                 If e.Kind = Kind.KIND_SYMBOL Then
@@ -322,28 +334,55 @@ Namespace CADEngine.NET
                     parts.Add(Outline(e))
                 End If
             Next
-            If parts.Count = 0 Then Return New List(Of DPt)
-            Dim chain As New List(Of DPt)(parts(0))
-            parts.RemoveAt(0)
+            Dim chains As New List(Of List(Of DPt))
             Do While parts.Count > 0
-                Dim tail As DPt = chain(chain.Count - 1), bi As Integer = -1, rev As Boolean, bd As Double = Double.MaxValue
-                For i As Integer = 0 To parts.Count - 1
-                    Dim d0 As Double = Dist(tail, parts(i)(0)), d1 As Double = Dist(tail, parts(i)(parts(i).Count - 1))
-                    If d0 < bd Then bd = d0 : bi = i : rev = False
-                    If d1 < bd Then bd = d1 : bi = i : rev = True
-                Next
-                Dim p As List(Of DPt) = parts(bi)
-                If rev Then p.Reverse()
-                chain.AddRange(p.Skip(1))
-                parts.RemoveAt(bi)
+                Dim chain As New List(Of DPt)(parts(0))
+                parts.RemoveAt(0)
+                Dim i As Integer = 0
+                Do While i < parts.Count
+                    Dim p As List(Of DPt) = parts(i)
+                    If Dist(chain(chain.Count - 1), p(p.Count - 1)) < tol OrElse Dist(chain(0), p(0)) < tol Then p.Reverse()
+                    If Dist(chain(chain.Count - 1), p(0)) < tol Then
+                        chain.AddRange(p.Skip(1))
+                    ElseIf Dist(chain(0), p(p.Count - 1)) < tol Then
+                        chain.InsertRange(0, p.Take(p.Count - 1))
+                    Else
+                        i += 1
+                        Continue Do
+                    End If
+                    parts.RemoveAt(i)
+                    i = 0
+                Loop
+                chains.Add(chain)
             Loop
-            closed = chain.Count > 1 AndAlso Dist(chain(0), chain(chain.Count - 1)) < 0.0001
-            If closed Then chain.RemoveAt(chain.Count - 1)
-            Dim clean As New List(Of DPt)
-            For Each p As DPt In chain
-                If clean.Count = 0 OrElse Dist(clean(clean.Count - 1), p) > 0.000001 Then clean.Add(p)
+            Dim ordered As New List(Of List(Of DPt))
+            Do While chains.Count > 0
+                Dim c As List(Of DPt) = chains(0)
+                If ordered.Count > 0 Then
+                    Dim tail As DPt = ordered.Last().Last()
+                    c = chains.OrderBy(Function(x) Math.Min(Dist(tail, x(0)), Dist(tail, x(x.Count - 1)))).First()
+                    If Dist(tail, c(c.Count - 1)) < Dist(tail, c(0)) Then c.Reverse()
+                End If
+                ordered.Add(c)
+                chains.Remove(c)
+            Loop
+            If SignedArea(ordered.SelectMany(Function(x) x).ToList()) < 0 Then
+                ordered.Reverse()
+                ordered.ForEach(Sub(x) x.Reverse())
+            End If
+            Dim result As New List(Of List(Of DPt))
+            For Each chain As List(Of DPt) In ordered
+                Dim shut As Boolean = chain.Count > 2 AndAlso Dist(chain(0), chain(chain.Count - 1)) < tol
+                If shut Then chain.RemoveAt(chain.Count - 1)
+                If shut AndAlso SignedArea(chain) < 0 Then chain.Reverse()
+                Dim clean As New List(Of DPt)
+                For Each p As DPt In chain
+                    If clean.Count = 0 OrElse Dist(clean(clean.Count - 1), p) > 0.000001 Then clean.Add(p)
+                Next
+                result.Add(clean)
+                closed.Add(shut)
             Next
-            Return clean
+            Return result
         End Function
 
         Public Function CreateSeamAllowanceFromSelected(distance As Double, mitre As Boolean) As Boolean

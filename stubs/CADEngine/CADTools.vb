@@ -44,6 +44,8 @@ Namespace CADEngine.NET
         Private mMouse As DPt
         Private mDown As Point
         Private mDragging As Boolean
+        Private mMoving As Boolean
+        Private mMoveFrom As DPt
         Private mIgnoreMouse As Integer
         Private mNumCopies As Integer = 1
         Private mFilletR As Double, mCham1 As Double, mCham2 As Double
@@ -62,7 +64,6 @@ Namespace CADEngine.NET
 
         Private Sub Prompt(s As String)
             mPrompt = s
-            RaiseEvent NewCommandLine()
             RaiseEvent NewMessage()
         End Sub
 
@@ -104,8 +105,9 @@ Namespace CADEngine.NET
             mIntercept = intercept
         End Sub
 
+        ''' <summary>The text typed into the command line (NewCommandLine tells when it changes).</summary>
         Public Function GetCommandLine() As String
-            Return mPrompt & If(mTyped <> "", " " & mTyped, "")
+            Return mTyped
         End Function
 
         ''' <summary>Enter: sends what was typed (x,y or a distance) for the running tool, or ends a tool that
@@ -114,7 +116,8 @@ Namespace CADEngine.NET
             If mJustPlaced Then mJustPlaced = False : Exit Sub
             If mTyped <> "" Then
                 Dim t As String = mTyped
-                mTyped = ""
+                ' Sent: the mouse message that the host set aside while it was typed is taken again.
+                mTyped = "" : mIgnoreMouse = 0
                 Dim f() As String = t.Split(","c)
                 Dim a, b As Double
                 If f.Length = 2 AndAlso Double.TryParse(f(0), Globalization.NumberStyles.Float, Inv, a) AndAlso Double.TryParse(f(1), Globalization.NumberStyles.Float, Inv, b) Then
@@ -668,7 +671,7 @@ Namespace CADEngine.NET
         End Sub
 
         Private Sub PaintTool(g As Graphics, v As ViewMap)
-            If mToolId = 0 AndAlso mDragging AndAlso MouseButtons = MouseButtons.Left Then
+            If mToolId = 0 AndAlso mDragging AndAlso Not mMoving AndAlso MouseButtons = MouseButtons.Left Then
                 Dim m As PointF = v.ToScreen(mMouse)
                 g.DrawRectangle(Pens.Gray, Math.Min(mDown.X, m.X), Math.Min(mDown.Y, m.Y), Math.Abs(m.X - mDown.X), Math.Abs(m.Y - mDown.Y))
             End If
@@ -688,6 +691,9 @@ Namespace CADEngine.NET
             MyBase.OnMouseDown(e)
             If mAutoFocus Then Focus()
             mDown = e.Location : mDragging = False
+            ' A drag that starts on a selected entity moves the selection; one that starts elsewhere selects by window.
+            mMoveFrom = View().ToWorld(e.X, e.Y)
+            mMoving = e.Button = MouseButtons.Left AndAlso (mToolId = 0 OrElse mToolId = T_SELECT) AndAlso Selected().Any(Function(s) DistToEntity(s, mMoveFrom) <= PickTolerance())
         End Sub
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
@@ -700,6 +706,7 @@ Namespace CADEngine.NET
                 mWin = {mWin(0) - dx, mWin(1) - dy, mWin(2) - dx, mWin(3) - dy}
                 p = View().ToWorld(e.X, e.Y)
             End If
+            If mMoving AndAlso mDragging AndAlso e.Button = MouseButtons.Left Then MoveSelected(mMoveFrom.X, mMoveFrom.Y, p.X, p.Y) : mMoveFrom = p
             mMouse = p
             If mToolId <> 0 OrElse mDragging Then Invalidate()
         End Sub
@@ -713,6 +720,11 @@ Namespace CADEngine.NET
                 Exit Sub
             End If
             If e.Button <> MouseButtons.Left OrElse mToolId = T_AUTOPAN Then Exit Sub
+            If mDragging AndAlso mMoving Then
+                Dim b As DPt = v.ToWorld(e.X, e.Y)
+                MoveSelected(mMoveFrom.X, mMoveFrom.Y, b.X, b.Y)
+                Exit Sub
+            End If
             If mDragging AndAlso (mToolId = 0 OrElse mToolId = T_SELECT) Then
                 Dim a As DPt = v.ToWorld(mDown.X, mDown.Y), b As DPt = v.ToWorld(e.X, e.Y)
                 Dim found As Boolean = If(e.X >= mDown.X, SelectWindow(a.X, a.Y, b.X, b.Y), SelectCrossing(a.X, a.Y, b.X, b.Y))
