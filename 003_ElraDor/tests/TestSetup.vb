@@ -218,12 +218,13 @@ Friend Module TestSetup
         Application.DoEvents()
     End Sub
 
-    ' Runs a on the next form of type T once it is shown (a modal dialog the program opens).
+    ' Runs a on the next form of type T once it is shown (a modal dialog the program opens), and
+    ' once no message is up (a message its Load shows is answered first).
     Friend Sub tsWhenShown(Of T As Form)(a As Action(Of T))
         Dim tWait As New Timer With {.Interval = 100}
         AddHandler tWait.Tick, Sub()
                                    Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Exit Sub
+                                   If f Is Nothing OrElse Application.OpenForms.OfType(Of ElraDor.frmDialog)().Any(Function(d) d.Visible) Then Exit Sub
                                    tWait.Dispose()
                                    a(f)
                                End Sub
