@@ -617,6 +617,7 @@ Partial Class frmDocker
         Me.lstOM.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lstOM.Appearance.Options.UseFont = True
         Me.lstOM.ImageList = Me.imgOMColorList
+        Me.lstOM.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageListBoxItem() {New DevExpress.XtraEditors.Controls.ImageListBoxItem("Notes", 0), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Pattern", 1), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Folded area", 2), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Fusible", 3), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Nibble", 4), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Placement", 5), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Special", 6), New DevExpress.XtraEditors.Controls.ImageListBoxItem("Lines", 7)})
         Me.lstOM.Location = New System.Drawing.Point(14, 56)
         Me.lstOM.Name = "lstOM"
         Me.lstOM.Size = New System.Drawing.Size(120, 161)

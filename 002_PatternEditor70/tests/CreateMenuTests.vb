@@ -31,6 +31,7 @@ Public Class CreateMenuTests
                  l = Drawn(Main.btnPoint, False, 30, 31)
                  Xunit.Assert.Equal(2L, Main.CAD1.GetKind(l.Single()))
                  Xunit.Assert.Equal(New PointF(30, 31), PointOf(l.Single(), 0))
+                 Xunit.Assert.Equal(8L, Main.CAD1.GetLayer(l.Single()))
              End Sub)
     End Sub
 

@@ -44,6 +44,13 @@ Public Class ToolsDesignHelpTests
         CType(GetType(CADEngine.NET.CADControl).GetField("NewCommandEvent", f).GetValue(Cad), [Delegate]).DynamicInvoke(id)
     End Sub
 
+    ' A command chosen from the control's own menu, the one a right click shows when no tool is running.
+    Private Shared Sub ControlMenu(sName As String)
+        Dim f As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim m As ContextMenuStrip = CType(GetType(CADEngine.NET.CADControl).GetMethod("CommandMenu", f).Invoke(Cad, Nothing), ContextMenuStrip)
+        m.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = sName).PerformClick()
+    End Sub
+
     Private Shared Function Line(x1 As Double, y1 As Double, x2 As Double, y2 As Double) As Long
         Cad.AddLine(x1, y1, x2, y2)
         Return Live().Last()
@@ -120,7 +127,7 @@ Public Class ToolsDesignHelpTests
              End Sub)
     End Sub
 
-    ' Seam allowance (engine command 2219) around two selected lines, at the docker's distance.
+    ' Seam allowance, from the control's menu, around two selected lines, at the docker's distance.
     <Xunit.Fact>
     Public Sub SeamAllowance_AddsTheAllowanceAroundTheSelection()
         OnUi(Sub()
@@ -128,7 +135,7 @@ Public Class ToolsDesignHelpTests
                  Dim a As Long = Line(500, 500, 510, 500), b As Long = Line(510, 500, 510, 510)
                  Cad.SetSelected(a, True) : Cad.SetSelected(b, True)
                  Dim lBefore As List(Of Long) = Live()
-                 EngineCommand(2219)
+                 ControlMenu("Seam Allowances")
                  Xunit.Assert.True(Dock.fraSL.Visible)
                  Dock.txtSL.Text = "1"
                  Dock.cmdSLApply.PerformClick()
@@ -136,6 +143,21 @@ Public Class ToolsDesignHelpTests
                  Xunit.Assert.NotEmpty(l)
                  Xunit.Assert.All(l, Sub(h) Xunit.Assert.Equal(1L, Cad.GetLayer(h)))
                  Xunit.Assert.Contains(New PointF(500, 499), l.SelectMany(Function(h) {P(h, 0), P(h, 1)}))
+             End Sub)
+    End Sub
+
+    ' Object Manager, from the control's menu: the entry chosen hides its layer, and shows it again.
+    <Xunit.Fact>
+    Public Sub ObjectManager_HidesAndShowsTheLayerChosen()
+        OnUi(Sub()
+                 Start()
+                 ControlMenu("Object Manager")
+                 Xunit.Assert.True(Dock.fraOM.Visible)
+                 Dock.lstOM.SelectedIndex = Dock.lstOM.Items.IndexOf("Pattern")
+                 Dock.cmdOMHide.PerformClick()
+                 Xunit.Assert.False(Cad.GetLayerDisplay(PEServices70.Layer.Pattern))
+                 Dock.cmdOMShow.PerformClick()
+                 Xunit.Assert.True(Cad.GetLayerDisplay(PEServices70.Layer.Pattern))
              End Sub)
     End Sub
 
@@ -696,7 +718,7 @@ Public Class ToolsDesignHelpTests
     End Sub
 
     ' Save symbol (engine command 2228): the drawing is saved as a symbol file of the name typed,
-    ' which Place Symbol then lists and places.
+    ' which Place Symbol then lists and places, with its lines, in a new drawing.
     <Xunit.Fact>
     Public Sub SaveSymbol_WritesTheSymbolFileThatPlaceSymbolPlaces()
         OnUi(Sub()
@@ -724,6 +746,8 @@ Public Class ToolsDesignHelpTests
                      b = c.Next(h)
                  End While
                  Xunit.Assert.Equal({"0,0 2,0", "2,0 2,1"}, l)
+                 PatternEditor70.modPEGlobals.gbDrawingHasChanged = False
+                 Menu.btnNew.PerformClick()
                  Menu.btnPlaceSymbol.PerformClick()
                  Dock.cboYP.SelectedItem = "TAB"
                  Dock.txtYPCopies.Text = "1"
@@ -734,6 +758,9 @@ Public Class ToolsDesignHelpTests
                  h = Live().Except(lBefore).Single()
                  Xunit.Assert.Equal("TAB", Cad.GetSymbolName(h))
                  Xunit.Assert.Equal(New PointF(50, 50), P(h, 0))
+                 Dim a(3) As Double
+                 Cad.GetEntityExtents(h, a(0), a(1), a(2), a(3))
+                 Xunit.Assert.Equal({50.0, 50.0, 52.0, 51.0}, a.Select(Function(v) Math.Round(v, 6)))
                  Menu.btnEscape.PerformClick()
              End Sub)
     End Sub

@@ -55,6 +55,7 @@ Namespace CADEngine.NET
         Private mIntercept As Boolean
         Private mJustPlaced As Boolean
         Private mMeasured As Double
+        Private mPointPen As CADEntity
 
         Private Sub StartTool(id As Integer, sPrompt As String, Optional user As Boolean = False)
             mToolId = id : mUserTool = user
@@ -215,6 +216,8 @@ Namespace CADEngine.NET
         End Sub
 
         Public Sub PointTool()
+            ' The point takes the layer and pen current now: the host may put others back before the click.
+            mPointPen = mDefault.Clone()
             StartTool(T_POINT, "Point: location")
         End Sub
 
@@ -392,7 +395,10 @@ Namespace CADEngine.NET
                         Prompt(If(mPts.Count = 1, "Point on the curve", "End point"))
                     End If
                 Case T_POINT
+                    Dim keep As CADEntity = mDefault
+                    mDefault = mPointPen
                     AddPoint(p.X, p.Y)
+                    mDefault = keep
                     Complete()
                 Case T_LINDIM
                     mPts.Add(p)
@@ -716,7 +722,7 @@ Namespace CADEngine.NET
             If mIgnoreMouse > 0 Then mIgnoreMouse -= 1 : Exit Sub
             Dim v As ViewMap = View()
             If e.Button = MouseButtons.Right Then
-                If mToolId <> 0 Then ProcessEnterKey() Else ViewMenu().Show(Me, e.Location)
+                If mToolId <> 0 Then ProcessEnterKey() Else CommandMenu().Show(Me, e.Location)
                 Exit Sub
             End If
             If e.Button <> MouseButtons.Left OrElse mToolId = T_AUTOPAN Then Exit Sub
@@ -741,14 +747,21 @@ Namespace CADEngine.NET
             ZoomBy(If(e.Delta > 0, 0.8, 1.25))
         End Sub
 
-        ''' <summary>The view commands offered on a right click; the host is told through NewCommand.</summary>
-        Private Function ViewMenu() As ContextMenuStrip
+        ''' <summary>The commands offered on a right click with no tool running: the zooms, and the commands that
+        ''' the host programs take only from the control, each named as the programs name it. The host is
+        ''' told through NewCommand.</summary>
+        Private Shared ReadOnly mMenuCommands() As (Id As Integer, Name As String) = {
+            (2270, "Zoom All"), (2271, "Zoom In"), (2272, "Zoom Out"), (2273, "Zoom Window"), (2274, "Zoom Previous"),
+            (2277, "Zoom Selected"), (2191, "Redraw"), (2034, "Construction Points"), (1066, "Reverse Selection"),
+            (2214, "Selection Filter"), (2162, "Object Manager"), (2219, "Seam Allowances"), (2150, "Notches"),
+            (2195, "Rounding"), (2137, "Mitre"), (2082, "Fold Out"), (2002, "Align Horizontal"), (2003, "Align Vertical"),
+            (2231, "Snap Mid Point"), (2138, "Measure X/Y"), (1090, "Symbol Create"), (1067, "Select Symbol"), (2228, "Save Symbol")}
+
+        Private Function CommandMenu() As ContextMenuStrip
             Dim m As New ContextMenuStrip
-            For Each kv In {New KeyValuePair(Of String, Integer)("Zoom all", 2270), New KeyValuePair(Of String, Integer)("Zoom in", 2271),
-                            New KeyValuePair(Of String, Integer)("Zoom out", 2272), New KeyValuePair(Of String, Integer)("Zoom window", 2273),
-                            New KeyValuePair(Of String, Integer)("Zoom previous", 2274), New KeyValuePair(Of String, Integer)("Zoom selected", 2277)}
-                Dim id As Integer = kv.Value
-                m.Items.Add(kv.Key, Nothing, Sub() RaiseEvent NewCommand(id))
+            For Each c In mMenuCommands
+                Dim id As Integer = c.Id
+                m.Items.Add(c.Name, Nothing, Sub() RaiseEvent NewCommand(id))
             Next
             Return m
         End Function

@@ -41,7 +41,8 @@
 ' Trailing fields from "text" on may be left off; they then take the defaults above.
 ' LoadDXFDefs reads a .las/.sym file for its definitions only: each BLOCK becomes a definition, and
 ' the file's ENT lines outside any BLOCK, if there are some, form one more definition named after
-' the file (its name without folder and extension, e.g. Symbols\Notch.sym gives "Notch").
+' the file (its name without folder and extension, e.g. Symbols\Notch.sym gives "Notch"), unless
+' the file holds a BLOCK of that name, which is then the definition.
 ' Example:
 '   LAS	1
 '   BLOCK	Front	0
@@ -201,13 +202,16 @@ Namespace CADEngine.NET
             Try
                 If Not File.Exists(fileName) Then Return False
                 Dim l As List(Of CADEntity) = Nothing
+                Dim sName As String = Path.GetFileNameWithoutExtension(fileName), had As SymDef = Nothing
+                mDefs.TryGetValue(sName, had)
                 If IsDxf(fileName) Then
                     l = ReadDXF(fileName)
                 Else
                     ReadLAS(fileName, True, 0, 0, l)
                 End If
-                If l.Count > 0 Then
-                    Dim sd As New SymDef With {.Name = Path.GetFileNameWithoutExtension(fileName)}
+                ' A block of the file's name in the file is the definition: a saved symbol holds it and an insert of it.
+                If l.Count > 0 AndAlso (Not mDefs.ContainsKey(sName) OrElse mDefs(sName) Is had) Then
+                    Dim sd As New SymDef With {.Name = sName}
                     sd.Ents.AddRange(l)
                     For Each e As CADEntity In l
                         If e.Handle <= 0 Then e.Handle = mNextHandle : mNextHandle += 1

@@ -28,18 +28,20 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ' An item of an image list box: its value (shown as its text) and
-    ' the index of its image in the list box's ImageList.
-    Public Class ImageListBoxItem
-        Public Property Value As Object
-        Public Property ImageIndex As Integer = -1
-        Public Sub New(oValue As Object, Optional iImageIndex As Integer = -1)
-            Value = oValue : ImageIndex = iImageIndex
-        End Sub
-        Public Overrides Function ToString() As String
-            Return If(Value Is Nothing, "", Value.ToString())
-        End Function
-    End Class
+    Namespace Controls
+        ' An item of an image list box: its value (shown as its text) and
+        ' the index of its image in the list box's ImageList.
+        Public Class ImageListBoxItem
+            Public Property Value As Object
+            Public Property ImageIndex As Integer = -1
+            Public Sub New(oValue As Object, Optional iImageIndex As Integer = -1)
+                Value = oValue : ImageIndex = iImageIndex
+            End Sub
+            Public Overrides Function ToString() As String
+                Return If(Value Is Nothing, "", Value.ToString())
+            End Function
+        End Class
+    End Namespace
 
     Public Class ImageListBoxItemCollection
         Implements IEnumerable
@@ -48,11 +50,14 @@ Namespace DevExpress.XtraEditors
             colItems = col
         End Sub
         Public Function Add(oValue As Object, Optional iImageIndex As Integer = -1) As Integer
-            Return colItems.Add(If(TypeOf oValue Is ImageListBoxItem, oValue, New ImageListBoxItem(oValue, iImageIndex)))
+            Return colItems.Add(If(TypeOf oValue Is Controls.ImageListBoxItem, oValue, New Controls.ImageListBoxItem(oValue, iImageIndex)))
         End Function
-        Default Public ReadOnly Property Item(index As Integer) As ImageListBoxItem
+        Public Sub AddRange(items() As Controls.ImageListBoxItem)
+            colItems.AddRange(items)
+        End Sub
+        Default Public ReadOnly Property Item(index As Integer) As Controls.ImageListBoxItem
             Get
-                Return DirectCast(colItems(index), ImageListBoxItem)
+                Return DirectCast(colItems(index), Controls.ImageListBoxItem)
             End Get
         End Property
         Public ReadOnly Property Count As Integer
