@@ -123,7 +123,7 @@ Module modHelp
         If System.IO.File.Exists(sImageName) = True Then
 
             'check for a new image size
-            objImage = New Bitmap(sImageName)
+            objImage = New Bitmap(IO.Path.GetFullPath(sImageName))
 
             sBodyText = sBodyText & "<tr>" & vbCrLf
             sBodyText = sBodyText & "<td colspan=""3"">" & vbCrLf
@@ -165,7 +165,7 @@ Module modHelp
         If My.Computer.FileSystem.FileExists(sImageName) = True Then
 
             'check for a new image size
-            Dim objImage As New Bitmap(sImageName)
+            Dim objImage As New Bitmap(IO.Path.GetFullPath(sImageName))
 
             sBodyText = sBodyText & "<td align=""center"" colspan=""3"">" & vbCrLf
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt=""brivomex.com"" width=""" & objImage.Width / iResize & """ height=""" & objImage.Height / iResize & """ /></div>" & vbCrLf

@@ -773,7 +773,7 @@ Partial Class frmMain
             ' editor stays open.
             If File.Exists(gsSystemPath & "\Yardage70.exe") = True Then
                 Settings.UpdateSettings()
-                Process.Start(gsSystemPath & "\Yardage70.exe")
+                Process.Start(IO.Path.GetFullPath(gsSystemPath & "\Yardage70.exe"))
                 ' End stops this process at once without running form closing events, so unsaved
                 ' drawing changes get no prompt.
                 KillTempFiles()

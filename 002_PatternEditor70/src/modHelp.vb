@@ -1210,7 +1210,7 @@ Module modHelp
             ' readable image, the constructor throws. Nothing here catches that, so the page is
             ' not written.
             Dim pImage As System.Drawing.Image
-            pImage = New System.Drawing.Bitmap(sImageName)
+            pImage = New System.Drawing.Bitmap(IO.Path.GetFullPath(sImageName))
 
             'Add a green border at top
             sBodyText += "<tr>" & vbNewLine
@@ -1256,7 +1256,7 @@ Module modHelp
             Dim pImage As System.Drawing.Image
             ' This is loaded only for its dimensions, and it throws if the file is not a readable
             ' image.
-            pImage = New System.Drawing.Bitmap(sImageName)
+            pImage = New System.Drawing.Bitmap(IO.Path.GetFullPath(sImageName))
 
             ' This leaves sBorderImage on the green border after returning, which is why both page
             ' builders reset it before writing their headers.

@@ -139,7 +139,7 @@ Module modPrintHTML
             If File.Exists(PictureName) Then
                 ' The logo is added only when requested and the file exists. A missing file is
                 ' skipped without notice.
-                picShape = sub_document.Shapes.InsertPicture(sub_document.CreatePosition(sub_document.Range.End.ToInt()), Image.FromFile(PictureName))
+                picShape = sub_document.Shapes.InsertPicture(sub_document.CreatePosition(sub_document.Range.End.ToInt()), Image.FromFile(IO.Path.GetFullPath(PictureName)))
                 ' The offset is in the document's current unit, and CLng rounds it to a whole
                 ' unit. Example: A4 in millimetres gives 210 - 1.5 = 208.5, which becomes 208.
                 picShape.Offset = New PointF(CLng(docSection.Page.Width - 1.5), CLng(docSection.Page.Height - 0.5))

@@ -212,19 +212,19 @@ Partial Public Class frmCatalog
             ' picture box blank without an error.
             If udtStyle.FrontView <> "" Then
                 If File.Exists(sImagePath & udtStyle.FrontView) Then
-                    picFront.Load(sImagePath & udtStyle.FrontView)
+                    picFront.Load(IO.Path.GetFullPath(sImagePath & udtStyle.FrontView))
                 End If
             End If
 
             If udtStyle.BackView <> "" Then
                 If File.Exists(sImagePath & udtStyle.BackView) Then
-                    picBack.Load(sImagePath & udtStyle.BackView)
+                    picBack.Load(IO.Path.GetFullPath(sImagePath & udtStyle.BackView))
                 End If
             End If
 
             If udtStyle.SideView <> "" Then
                 If File.Exists(sImagePath & udtStyle.SideView) Then
-                    picSide.Load(sImagePath & udtStyle.SideView)
+                    picSide.Load(IO.Path.GetFullPath(sImagePath & udtStyle.SideView))
                 End If
             End If
 
@@ -504,7 +504,7 @@ Partial Public Class frmCatalog
             'If the designer is running in retail mode, load the pattern file.
             'Otherwise, load the demo style created in Utilities\DemoPatterns.
             If File.Exists(gsSystemPath & "\PatternEditor70.exe") Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\PatternEditor70.exe")
+                System.Diagnostics.Process.Start(IO.Path.GetFullPath(gsSystemPath & "\PatternEditor70.exe"))
             End If
         Catch exc As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -541,7 +541,7 @@ Partial Public Class frmCatalog
             'If the designer is running in retail mode, load the pattern file.
             'Otherwise, load the demo style created in Utilities\DemoPatterns.
             If File.Exists(gsSystemPath & "\Yardage70.exe") Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\Yardage70.exe")
+                System.Diagnostics.Process.Start(IO.Path.GetFullPath(gsSystemPath & "\Yardage70.exe"))
             End If
         Catch exc As System.Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -593,16 +593,16 @@ Partial Public Class frmCatalog
         Select Case iIndex
             Case 1 'picFrontView
                 sFileName = udtStyle.StyleName & "_FrontView" & sExt
-                picFront.Image.Save(sPath & sFileName, ImageFormat.Png)
+                picFront.Image.Save(IO.Path.GetFullPath(sPath & sFileName), ImageFormat.Png)
             Case 2 'picBackView
                 sFileName = udtStyle.StyleName & "_BackView" & sExt
-                picBack.Image.Save(sPath & sFileName, ImageFormat.Png)
+                picBack.Image.Save(IO.Path.GetFullPath(sPath & sFileName), ImageFormat.Png)
             Case 3 'picSideView
                 sFileName = udtStyle.StyleName & "_SideView" & sExt
-                picSide.Image.Save(sPath & sFileName, ImageFormat.Png)
+                picSide.Image.Save(IO.Path.GetFullPath(sPath & sFileName), ImageFormat.Png)
             Case 4 'picSwatch
                 sFileName = udtStyle.StyleName & "_Swatch" & sExt
-                picSwatch.Image.Save(sPath & sFileName, ImageFormat.Png)
+                picSwatch.Image.Save(IO.Path.GetFullPath(sPath & sFileName), ImageFormat.Png)
         End Select
         sMsg = "Photos have been saved to \Contents\Customers\SummaryPhotos\"
         iResponse = CustomBox(sMsg, 1)

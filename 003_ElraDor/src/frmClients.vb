@@ -74,7 +74,7 @@ Public Class frmClients
             ' it.
             If udtClient.Photo <> "" Then
                 If File.Exists(sPhotosPath & udtClient.Photo) Then
-                    picPhoto.Load(sPhotosPath & udtClient.Photo)
+                    picPhoto.Load(IO.Path.GetFullPath(sPhotosPath & udtClient.Photo))
                 End If
                 picPhoto.SizeMode = PictureBoxSizeMode.Zoom
             End If

@@ -484,11 +484,11 @@ Partial Public Class frmMeasure
         sActualName = sPath & gsLastName & "_" & gsFirstName & "_Photo" & iTag & sExt
         Select Case iTag
             Case 1
-                picPhoto1.Image.Save(sActualName, Imaging.ImageFormat.Png)
+                picPhoto1.Image.Save(IO.Path.GetFullPath(sActualName), Imaging.ImageFormat.Png)
             Case 2
-                picPhoto2.Image.Save(sActualName, Imaging.ImageFormat.Png)
+                picPhoto2.Image.Save(IO.Path.GetFullPath(sActualName), Imaging.ImageFormat.Png)
             Case 3
-                picPhoto3.Image.Save(sActualName, Imaging.ImageFormat.Png)
+                picPhoto3.Image.Save(IO.Path.GetFullPath(sActualName), Imaging.ImageFormat.Png)
         End Select
 
         sMsg = "Photos have been saved to Contents\Customers\ChartsPhotos\"

@@ -94,19 +94,19 @@ Public Class frmPrint
             ' sImagePath is assigned only in tabAll_SelectedPageChanged. Each picture loads only
             ' when its name is not empty and the file exists under that path.
             If udtStyle.FrontView <> "" And IO.File.Exists(sImagePath + udtStyle.FrontView) = True Then
-                picFront.Load(sImagePath & udtStyle.FrontView)
+                picFront.Load(IO.Path.GetFullPath(sImagePath & udtStyle.FrontView))
             End If
 
             If udtStyle.SideView <> "" And IO.File.Exists(sImagePath + udtStyle.SideView) = True Then
-                picSide.Load(sImagePath & udtStyle.SideView)
+                picSide.Load(IO.Path.GetFullPath(sImagePath & udtStyle.SideView))
             End If
 
             If udtStyle.BackView <> "" And IO.File.Exists(sImagePath + udtStyle.BackView) = True Then
-                picBack.Load(sImagePath & udtStyle.BackView)
+                picBack.Load(IO.Path.GetFullPath(sImagePath & udtStyle.BackView))
             End If
 
             If udtLayout.Swatch <> "" And IO.File.Exists(sImagePath + udtLayout.Swatch) = True Then
-                picSwatch.Load(sImagePath & udtLayout.Swatch)
+                picSwatch.Load(IO.Path.GetFullPath(sImagePath & udtLayout.Swatch))
             End If
 
             ' The summary HTML is generated and shown only once per form instance.

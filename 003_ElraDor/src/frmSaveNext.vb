@@ -157,7 +157,7 @@ Public Class frmSaveNext
             ' If the executable is missing nothing starts and no message is shown, but the dialogs
             ' still close.
             If System.IO.File.Exists(gsSystemPath & "\PatternEditor70.exe") Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\PatternEditor70.exe")
+                System.Diagnostics.Process.Start(IO.Path.GetFullPath(gsSystemPath & "\PatternEditor70.exe"))
             End If
 
             Me.Dispose()
@@ -192,7 +192,7 @@ Public Class frmSaveNext
             UpdateConfigSettings()
 
             If System.IO.File.Exists(gsSystemPath & "\Yardage70.exe") Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\Yardage70.exe")
+                System.Diagnostics.Process.Start(IO.Path.GetFullPath(gsSystemPath & "\Yardage70.exe"))
             End If
 
             Me.Dispose()

@@ -292,7 +292,7 @@ Partial Public Class frmSettings
         If gbRetailMode = False Then Exit Sub
         Try
             Dim UpgradeFile As String = gsSystemPath & "\" & "PMUpgradeWizard70.exe"
-            If File.Exists(UpgradeFile) Then Process.Start(UpgradeFile)
+            If File.Exists(UpgradeFile) Then Process.Start(IO.Path.GetFullPath(UpgradeFile))
             ' End skips the form's closing events, so the window state and settings must be saved
             ' here, before the Finally runs.
             udtGlobal.WindowState = Me.WindowState

@@ -144,7 +144,7 @@ Public Class frmWelcome
             UpdateSettings()
 
             If System.IO.File.Exists(gsSystemPath & "\PatternEditor70.exe") Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\PatternEditor70.exe")
+                System.Diagnostics.Process.Start(IO.Path.GetFullPath(gsSystemPath & "\PatternEditor70.exe"))
             End If
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -158,7 +158,7 @@ Public Class frmWelcome
             UpdateSettings()
 
             If System.IO.File.Exists(gsSystemPath & "\Yardage70.exe") Then
-                System.Diagnostics.Process.Start(gsSystemPath & "\Yardage70.exe")
+                System.Diagnostics.Process.Start(IO.Path.GetFullPath(gsSystemPath & "\Yardage70.exe"))
             End If
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -166,7 +166,7 @@ Public Class frmWildStyles
             ' The sketch file name is the style name, e.g. "<StyleName>.png" in Drawings\Images.
             sFilePath = gsSystemPath & "\Drawings\Images\" & udtStyle.StyleName & ".png"
             If System.IO.File.Exists(sFilePath) Then
-                picFront.Load(sFilePath)
+                picFront.Load(IO.Path.GetFullPath(sFilePath))
             End If
             txtStyleDescription.Text = udtStyle.Description
 

@@ -76,7 +76,7 @@ Module modCollections
                     If System.IO.File.Exists(sImagePath & sImageName) Then
                         ' The bitmap is loaded only for its size. iRatio stays 1.0 here, so
                         ' thumbnails keep their natural size.
-                        Dim load As New Bitmap(sImagePath & sImageName)
+                        Dim load As New Bitmap(IO.Path.GetFullPath(sImagePath & sImageName))
                         ' The click handler calls getstylename on the object the hosting browser
                         ' exposes as window.external. The argument order must match that method.
                         sBodyText = sBodyText & "<div align=" & Chr(34) & "center" & Chr(34) & ">" & _
@@ -172,7 +172,7 @@ Module modCollections
 
                     'Image thumbmail and link
                     If System.IO.File.Exists(sImagePath & sImageName) Then
-                        Dim load As New Bitmap(sImagePath & sImageName)
+                        Dim load As New Bitmap(IO.Path.GetFullPath(sImagePath & sImageName))
 
                         ' The width check runs second and wins when both sides are too large. For
                         ' example, width 300 gives (100 / 200) + 1 = 1.5, which draws the image

@@ -347,7 +347,7 @@ Partial Module modDesignSettingsHTML
 
                         ' Width and height come from the file's actual pixel size, so a replaced
                         ' image changes the size shown on the page.
-                        Dim objImage As New Bitmap(sImageName)
+                        Dim objImage As New Bitmap(IO.Path.GetFullPath(sImageName))
                         sImageTitle = "Front View"
 
                         sBodyText = sBodyText & "<tr>" & vbCrLf
@@ -363,7 +363,7 @@ Partial Module modDesignSettingsHTML
                         sImageName = sImagePath & "Temp_Back.png"
                     End If
                     If File.Exists(sImageName) Then
-                        Dim objImage As New Bitmap(sImageName)
+                        Dim objImage As New Bitmap(IO.Path.GetFullPath(sImageName))
                         sImageTitle = "Back View"
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """" & "alt="""" width=""" & CStr(objImage.Width / dImage) & """ height=""" & CStr(objImage.Height / dImage) & """ /></div>" & vbCrLf

@@ -466,7 +466,7 @@ Partial Module modDesignSettingsHTML
                 sImageName = sImagePath & udtLayout.Swatch
                 ' The swatch is shown at its own pixel size, with no scaling.
                 If System.IO.File.Exists(sImagePath & udtLayout.Swatch) Then
-                    Dim bm As New Bitmap(sImageName)
+                    Dim bm As New Bitmap(IO.Path.GetFullPath(sImageName))
                     sBodyText = sBodyText & "<td>"
                     sBodyText = sBodyText & "<br />"
                     sBodyText = sBodyText & "<br />"
@@ -482,7 +482,7 @@ Partial Module modDesignSettingsHTML
             ' without one simply gets no picture row.
             sImageName = sImagePath & udtLayout.LayoutName & ".png"
             If System.IO.File.Exists(sImageName) Then
-                Dim bmp As New Bitmap(sImageName)
+                Dim bmp As New Bitmap(IO.Path.GetFullPath(sImageName))
                 dZoom = 1
                 If bmp.Width > 700 Then
                     ' This reduces to width / 700, so any wider picture is scaled to exactly 700
@@ -511,7 +511,7 @@ Partial Module modDesignSettingsHTML
 
         dZoom = 1
         If System.IO.File.Exists(sImageName) Then
-            Dim bm As New Bitmap(sImageName)
+            Dim bm As New Bitmap(IO.Path.GetFullPath(sImageName))
             sBodyText = sBodyText & "<tr>" & vbCrLf
             If bm.Width > 500 Then
                 ' This is the same scaling rule with a 500 pixel limit, so a 1000 pixel wide

@@ -550,7 +550,7 @@ Module modDesignerDB
         If System.IO.File.Exists(sFilePath & sImageName & ".png") Then
             ' Image.FromFile keeps the file open for as long as the image lives, so these PNGs
             ' stay locked while the gallery holds them.
-            thisImage = Image.FromFile(sFilePath & sImageName & ".png")
+            thisImage = Image.FromFile(IO.Path.GetFullPath(sFilePath & sImageName & ".png"))
 
             GallItem = New GalleryItem(thisImage, sImageTitle, sDescription)
             GallItem.Tag = iTag
@@ -907,7 +907,7 @@ Module modDesignerDB
         Dim iIndex As Integer = GetGalleryItemIndex(GalleryGrp, iItemTag)
 
         If System.IO.File.Exists(sFilePath & sImageName) Then
-            thisImage = Image.FromFile(sFilePath & sImageName)
+            thisImage = Image.FromFile(IO.Path.GetFullPath(sFilePath & sImageName))
 
             If System.IO.File.Exists(sFilePath & sImageName) Then
                 GalleryGrp.Items(iIndex).ImageOptions.Image = thisImage

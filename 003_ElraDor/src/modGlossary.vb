@@ -1328,7 +1328,7 @@ Module modGlossary
         If File.Exists(sImageName) Then
             ' The bitmap is opened only to read its pixel size for the width and height
             ' attributes. The page refers to the file by its path.
-            Dim bmp As New Bitmap(sImageName)
+            Dim bmp As New Bitmap(IO.Path.GetFullPath(sImageName))
             ' 700 pixels is the widest width this routine writes. Images that are 700 or narrower
             ' keep dScale 1 and are shown at native size.
             If bmp.Width > 700 Then
@@ -1369,7 +1369,7 @@ Module modGlossary
         ' Same existence check as PlaceGlossaryImageBelow, because New Bitmap throws on a missing
         ' file. Without the file, only the blank lines and divider are written.
         If File.Exists(sImageName) Then
-            Dim bmp As New Bitmap(sImageName)
+            Dim bmp As New Bitmap(IO.Path.GetFullPath(sImageName))
             ' No scaling is applied here, so an image wider than 700 pixels is written at its full
             ' width.
             sBodyText = sBodyText + "<div align=" & Chr(34) & "center" & Chr(34) & "><img src=" + Chr(34) + sImageName + Chr(34) +

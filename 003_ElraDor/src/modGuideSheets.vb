@@ -578,7 +578,7 @@ Module modGuideSheets
             sImageTitle = "Front View"
             sImageName = udtImagePath.Temp & "Temp_Front.png"
             If File.Exists(sImageName) Then
-                Dim oBMP As New Bitmap(sImageName)
+                Dim oBMP As New Bitmap(IO.Path.GetFullPath(sImageName))
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td align=""center"" colspan=""1"">" & vbCrLf
                 sBodyText = sBodyText & "<div>" & "<img src=""" & sImageName & """alt=""" & """ width=""" & CStr(oBMP.Width / dDiv) & """ height=""" & CStr(oBMP.Height / dDiv) & """ " & "/>" & "</div>" & vbCrLf
@@ -591,7 +591,7 @@ Module modGuideSheets
                 sImageTitle = "Back View"
                 sImageName = udtImagePath.Temp & "Temp_Back.png"
                 If File.Exists(sImageName) Then
-                    Dim oBMP As New Bitmap(sImageName)
+                    Dim oBMP As New Bitmap(IO.Path.GetFullPath(sImageName))
                     sBodyText = sBodyText & "<td align=""center"" colspan=""1"">" & vbCrLf
                     sBodyText = sBodyText & "<div>" & "<img src=""" & sImageName & """alt=""" & """ width=""" & CStr(oBMP.Width / dDiv) & """ height=""" & CStr(oBMP.Height / dDiv) & """ " & "/>" & "</div>" & vbCrLf
                     InsertBlankLine(sBodyText)
@@ -660,7 +660,7 @@ Module modGuideSheets
         Dim dDiv As Double = 1.0
         If gbPrintImages Then
             If File.Exists(sImageName) Then
-                Dim oBMP As New Bitmap(sImageName)
+                Dim oBMP As New Bitmap(IO.Path.GetFullPath(sImageName))
                 InsertBlankRow(sBodyText)
                 ' The formula works out to width / 700. For example, a 1400 by 600 picture gives a
                 ' factor of 2 and is written as 700 by 300.
@@ -694,8 +694,8 @@ Module modGuideSheets
         Dim dDiv As Double = 1.0
         If gbPrintImages Then
             If File.Exists(sImageName1) And File.Exists(sImageName2) Then
-                Dim oBMP1 As New Bitmap(sImageName1)
-                Dim oBMP2 As New Bitmap(sImageName2)
+                Dim oBMP1 As New Bitmap(IO.Path.GetFullPath(sImageName1))
+                Dim oBMP2 As New Bitmap(IO.Path.GetFullPath(sImageName2))
                 ' Scaling starts only when the combined width is over 680. A single factor is then
                 ' used for both pictures.
                 If oBMP1.Width + oBMP2.Width > 680 Then
@@ -749,9 +749,9 @@ Module modGuideSheets
         Dim dDiv As Double = 1
         If gbPrintImages Then
             If File.Exists(sImageName1) And File.Exists(sImageName2) And File.Exists(sImageName3) Then
-                Dim oBMP1 As New Bitmap(sImageName1)
-                Dim oBMP2 As New Bitmap(sImageName2)
-                Dim oBMP3 As New Bitmap(sImageName3)
+                Dim oBMP1 As New Bitmap(IO.Path.GetFullPath(sImageName1))
+                Dim oBMP2 As New Bitmap(IO.Path.GetFullPath(sImageName2))
+                Dim oBMP3 As New Bitmap(IO.Path.GetFullPath(sImageName3))
                 ' Scaling starts only when the combined width is over 680. The last picture wider
                 ' than 230 sets the single factor used for all three.
                 If oBMP1.Width + oBMP2.Width + oBMP3.Width > 680 Then

@@ -282,7 +282,7 @@ Partial Module modHelp
         ' A missing file adds nothing, not even the blank row, so no empty gap is left in the
         ' page.
         If File.Exists(sImageName) Then
-            Dim MyImage As New Bitmap(sImageName)
+            Dim MyImage As New Bitmap(IO.Path.GetFullPath(sImageName))
             InsertBlankRow(sBodyText)
             ' This factor works out to Width / 400. For example, 1000 x 750 gives 2.5, drawn at
             ' 400 x 300. Images 400 px wide or less keep factor 1 and their own size.
@@ -311,7 +311,7 @@ Partial Module modHelp
         Dim dFactor As Double = 1.0
         ' A missing file adds nothing, not even the blank row.
         If File.Exists(sImageName) Then
-            Dim MyImage As New Bitmap(sImageName)
+            Dim MyImage As New Bitmap(IO.Path.GetFullPath(sImageName))
             InsertBlankRow(sBodyText)
             If MyImage.Width > 600 Then
                 ' This factor works out to Width / 600. For example, 1500 x 900 gives 2.5, drawn

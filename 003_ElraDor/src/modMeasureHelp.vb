@@ -376,7 +376,7 @@ Module modMeasureHelp
         ' right after the instruction text.
         If System.IO.File.Exists(sImageName) Then
             bExists = True
-            bmp = New Bitmap(sImageName)
+            bmp = New Bitmap(IO.Path.GetFullPath(sImageName))
             sBodyText = sBodyText & "<tr>" & vbCrLf
 
             ' The factor works out to Width / 700, so any wider picture is shown exactly 700 wide

@@ -362,7 +362,7 @@ Module modMeasuresDB
                 If picMeasPhoto(1).Image IsNot Nothing Then
                     'Replace image file in common folder an DB record with photo
                     If udtMeas.Photo1 <> "" And FileInUse(sCmnPath & udtMeas.Photo1) = False Then
-                        picMeasPhoto(1).Image.Save(sCmnPath & udtMeas.Photo1, System.Drawing.Imaging.ImageFormat.Png)
+                        picMeasPhoto(1).Image.Save(IO.Path.GetFullPath(sCmnPath & udtMeas.Photo1), System.Drawing.Imaging.ImageFormat.Png)
                         SaveMeasImageToDB("Image1Data", udtMeas.Photo1)
                     End If
                 Else 'no image in PictureBox, so delete the DB record
@@ -374,7 +374,7 @@ Module modMeasuresDB
                 If picMeasPhoto(2).Image IsNot Nothing Then
                     'Replace image file in common folder an DB record with photo
                     If udtMeas.Photo2 <> "" And FileInUse(sCmnPath & udtMeas.Photo2) = False Then
-                        picMeasPhoto(2).Image.Save(sCmnPath & udtMeas.Photo2, System.Drawing.Imaging.ImageFormat.Png)
+                        picMeasPhoto(2).Image.Save(IO.Path.GetFullPath(sCmnPath & udtMeas.Photo2), System.Drawing.Imaging.ImageFormat.Png)
                         SaveMeasImageToDB("Image2Data", udtMeas.Photo2)
                     End If
                 Else 'no image in PictureBox, so delete the DB record
@@ -386,7 +386,7 @@ Module modMeasuresDB
                 If picMeasPhoto(3).Image IsNot Nothing Then
                     'Replace image file in common folder an DB record with photo
                     If udtMeas.Photo3 <> "" And FileInUse(sCmnPath & udtMeas.Photo3) = False Then
-                        picMeasPhoto(3).Image.Save(sCmnPath & udtMeas.Photo3, System.Drawing.Imaging.ImageFormat.Png)
+                        picMeasPhoto(3).Image.Save(IO.Path.GetFullPath(sCmnPath & udtMeas.Photo3), System.Drawing.Imaging.ImageFormat.Png)
                         SaveMeasImageToDB("Image3Data", udtMeas.Photo3)
                     End If
                 Else 'no image in PictureBox, so delete the DB record

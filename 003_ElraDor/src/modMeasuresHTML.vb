@@ -1349,7 +1349,7 @@ Module modMeasuresHTML
         If File.Exists(sImageName) Then
             ' The image is loaded only to read its pixel size. The page refers to the file by path
             ' and does not embed it.
-            imgPicture = New Bitmap(sImageName)
+            imgPicture = New Bitmap(IO.Path.GetFullPath(sImageName))
 
             If imgPicture.Width > 700 Then
                 ' The sum simplifies to Width / 700, so any image wider than 700 pixels is shown

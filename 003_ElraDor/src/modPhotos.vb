@@ -16,11 +16,11 @@ Module modPhotos
 
         Try
             ' The picture box shows the original file; only the saved copy is resized.
-            picPhoto(senderTag).Load(sFileName)
+            picPhoto(senderTag).Load(IO.Path.GetFullPath(sFileName))
             picPhoto(senderTag).SizeMode = PictureBoxSizeMode.Zoom
 
             'Create a Bitmap from the Picture
-            Dim theBitmap As New Drawing.Bitmap(sFileName)
+            Dim theBitmap As New Drawing.Bitmap(IO.Path.GetFullPath(sFileName))
 
             If theBitmap.Width > 240 Then
                 iNewWidth = 240
@@ -48,11 +48,11 @@ Module modPhotos
         Dim iNewHeight As Integer = 0
 
         Try
-            picMeasPhoto(CInt(senderTag)).Load(sFileName)
+            picMeasPhoto(CInt(senderTag)).Load(IO.Path.GetFullPath(sFileName))
             picMeasPhoto(CInt(senderTag)).SizeMode = PictureBoxSizeMode.Zoom
 
             'Create a Bitmap from the Picture
-            Dim theBitmap As New Drawing.Bitmap(sFileName)
+            Dim theBitmap As New Drawing.Bitmap(IO.Path.GetFullPath(sFileName))
 
             If theBitmap.Width > 240 Then
                 iNewWidth = 240
@@ -78,7 +78,7 @@ Module modPhotos
                 ' beside the folder under a joined name.
                 fName = destFolder & destFileName
 
-                iSourceImage = Drawing.Image.FromFile(sourceFileName)
+                iSourceImage = Drawing.Image.FromFile(IO.Path.GetFullPath(sourceFileName))
 
                 ' Extension tests are case-sensitive: .jpg and .jpeg are matched in either case,
                 ' but .gif, .bmp and .png only in lower case; any other ending writes nothing and
@@ -86,19 +86,19 @@ Module modPhotos
                 If fName.EndsWith(".jpg") Or fName.EndsWith(".jpeg") Or fName.EndsWith(".JPG") Or fName.EndsWith(".JPEG") Then
                     ' The resized copy is skipped whenever FileInUse returns True for the target.
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(fName, ImageFormat.Jpeg)
+                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Jpeg)
                     End If
                 ElseIf fName.EndsWith(".gif") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(fName, ImageFormat.Gif)
+                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Gif)
                     End If
                 ElseIf fName.EndsWith(".bmp") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(fName, ImageFormat.Bmp)
+                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Bmp)
                     End If
                 ElseIf fName.EndsWith(".png") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(fName, ImageFormat.Png)
+                        newImage.ResizePhoto(iSourceImage, New Drawing.Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Png)
                     End If
                 End If
             End If
@@ -224,7 +224,7 @@ Module modPhotos
     Public Sub LoadStyleImageFromFile(ByVal sFile As String, ByVal iImage As Integer)
 
         Try
-            picPhoto(iImage).Load(sFile)
+            picPhoto(iImage).Load(IO.Path.GetFullPath(sFile))
             picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom 'Resizes image to fit in picturebox
 
         Catch se As SqlCeException

@@ -191,7 +191,7 @@ Module modPrintHTML
          If bWatermark Then
             ' A missing logo file is skipped silently and the footer still prints.
             If File.Exists(sWM) Then
-               Dim shape = footer.Shapes.InsertPicture(footer.CreatePosition(footer.Range.End.ToInt()), Image.FromFile(sWM))
+               Dim shape = footer.Shapes.InsertPicture(footer.CreatePosition(footer.Range.End.ToInt()), Image.FromFile(IO.Path.GetFullPath(sWM)))
                ' The 1.5 and 0.5 are in the current document unit and CLng rounds to whole units,
                ' e.g. Letter in inches (8.5 x 11) gives (7, 10).
                shape.Offset = New PointF(CLng(section.Page.Width - (1.5)), CLng(section.Page.Height - (0.5)))

@@ -928,7 +928,7 @@ Module modSettingsHelp
             ' constructor throws if the file exists but is not an image format GDI+ can read, and
             ' nothing here catches that exception. The exception would then surface in the caller
             ' before the page is written.
-            bmImage = New System.Drawing.Bitmap(sImageName)
+            bmImage = New System.Drawing.Bitmap(IO.Path.GetFullPath(sImageName))
 
             ' The row is appended to whatever sBodyText already holds, so it follows the
             ' description text that was built before this call.

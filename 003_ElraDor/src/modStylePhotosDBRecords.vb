@@ -89,7 +89,7 @@ Module modStylePhotosDBRecords
                     ' With no view name, or with the file in use, nothing is written. The flag is
                     ' still cleared below, so that change is dropped.
                     If udtStyle.FrontView <> "" And Not FileInUse(sUpdateImagePath & udtStyle.FrontView) Then
-                        picPhoto(1).Image.Save(sUpdateImagePath & udtStyle.FrontView, System.Drawing.Imaging.ImageFormat.Png)
+                        picPhoto(1).Image.Save(IO.Path.GetFullPath(sUpdateImagePath & udtStyle.FrontView), System.Drawing.Imaging.ImageFormat.Png)
                         SaveStyleImageToDB("Image1Data", udtStyle.FrontView)
                     End If
                 Else
@@ -99,7 +99,7 @@ Module modStylePhotosDBRecords
             If gbUpdateStylePhoto(2) Then
                 If picPhoto(2).Image IsNot Nothing Then
                     If udtStyle.BackView <> "" And Not FileInUse(sUpdateImagePath & udtStyle.BackView) Then
-                        picPhoto(2).Image.Save(sUpdateImagePath & udtStyle.BackView, System.Drawing.Imaging.ImageFormat.Png)
+                        picPhoto(2).Image.Save(IO.Path.GetFullPath(sUpdateImagePath & udtStyle.BackView), System.Drawing.Imaging.ImageFormat.Png)
                         SaveStyleImageToDB("Image2Data", udtStyle.BackView)
                     End If
                 Else
@@ -109,7 +109,7 @@ Module modStylePhotosDBRecords
             If gbUpdateStylePhoto(3) Then
                 If picPhoto(3).Image IsNot Nothing Then
                     If udtStyle.SideView <> "" And Not FileInUse(sUpdateImagePath & udtStyle.SideView) Then
-                        picPhoto(3).Image.Save(sUpdateImagePath & udtStyle.SideView, System.Drawing.Imaging.ImageFormat.Png)
+                        picPhoto(3).Image.Save(IO.Path.GetFullPath(sUpdateImagePath & udtStyle.SideView), System.Drawing.Imaging.ImageFormat.Png)
                         SaveStyleImageToDB("Image3Data", udtStyle.SideView)
                     End If
                 Else

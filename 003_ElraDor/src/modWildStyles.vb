@@ -85,7 +85,7 @@ Module modWildStyles
                         If File.Exists(sImagePath & sImageFile) Then
                             ' When the drawing file is missing, the cell still gets the name and
                             ' spacer divs but no image or clickable link.
-                            Dim oBitmap As New Bitmap(sImagePath & sImageFile)
+                            Dim oBitmap As New Bitmap(IO.Path.GetFullPath(sImagePath & sImageFile))
                             ' This reduces to height / 285. A drawing 400 high and 150 wide gets
                             ' 400 / 285 = 1.404 and is shown about 107 by 285.
                             If oBitmap.Height > 285 Then dImageFactor = (oBitmap.Height - 285) / 285 + 1

@@ -306,8 +306,6 @@ Public Class GarmentTests
     ' The Designer interface: each garment button of the home screen opens the designer, and Draft
     ' drafts the designer's style into the garment form (LoadSloperControls ... LoadAccessoriesControls)
     ' with the chart's girths. The designer's own garment menu switches the garment it designs.
-    ' Its galleries stay empty here: their pictures are opened by a path written with \, which
-    ' Mono does not map (LoadMainStyles logs it); nothing else may be logged.
     <Fact>
     Public Sub GarmentDesignerDraftsIntoEachGarmentForm()
         Dim lst As New List(Of String), r As New List(Of GarmentShot), sSwitched As String = ""
@@ -345,8 +343,7 @@ Public Class GarmentTests
         For i As Integer = 3 To 5
             Assert.Contains("Total Hip Width: 46 ", r(i).Dimensions)
         Next
-        Dim sLog As String = If(IO.File.Exists(sGarmentError), IO.File.ReadAllText(sGarmentError), "")
-        Assert.All(Text.RegularExpressions.Regex.Matches(sLog, "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("LoadMainStyles", m.Groups(1).Value))
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
     ' The neck and arm nudges (open for a scoop neckline), the front yoke check box, the collar and

@@ -372,13 +372,12 @@ Public Class HomeChartsTests
         Assert.Equal("CM:", sCm)
     End Sub
 
-    ' The photo files themselves are written by Image.Save, which under Mono does not map the
-    ' program's backslash paths, so only the names and the screen are checked here.
+    ' A chart's photo and a client's: each shown, kept in the row and written under Charts\Photos.
     <Fact>
     Public Sub PhotosOfChartAndClient()
         Dim sDir As String = tsNewFolder()
         Dim sPhoto As String = IO.Path.Combine(sDir, "Drawings", "Images", "Classic Shirt.png")
-        Dim bShown As Boolean, bCleared As Boolean, bClientShown As Boolean
+        Dim bShown As Boolean, bCleared As Boolean, bClientShown As Boolean, bWritten As Boolean
         Dim lstChart As New List(Of String)
         tsRun(sDir, Sub()
                         ElraDor.My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
@@ -396,6 +395,7 @@ Public Class HomeChartsTests
                         f.tabMeas.SelectedTabPage = f.tabMeas.TabPages(0)
                         f.btnSave.PerformClick()
                         lstChart.AddRange(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo1, Photo2 FROM Charts WHERE LastName = 'Doe'"))
+                        bWritten = IO.File.Exists(IO.Path.Combine(sDir, "Charts", "Photos", "Doe_Jane_Photo2.png"))
                         f.tabMeas.SelectedTabPage = f.tabMeas.TabPages(2)
                         ClickAnsweringYes(f.btnClear1)
                         bCleared = f.picPhoto2.Image Is Nothing
@@ -410,9 +410,11 @@ Public Class HomeChartsTests
                     End Sub)
         Assert.True(bShown, "The chart photo is not shown.")
         Assert.Equal({"|Doe_Jane_Photo2.png"}, lstChart)
+        Assert.True(bWritten, "The chart photo is not written.")
         Assert.True(bCleared)
         Assert.True(bClientShown, "The client photo is not shown.")
         Assert.Equal({"Doe_Jane_Photo.png"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Photo FROM Clients"))
+        Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Charts", "Photos", "Doe_Jane_Photo.png")), "The client photo is not written.")
     End Sub
 
     ' The fit defaults saved for the chart change the next draft: frmDefaults' Done opens the Tops

@@ -52,12 +52,6 @@ Public Class SavePrintTests
         Application.DoEvents()
     End Sub
 
-    ' frmPrint's pictures are opened by a path written with \, which Mono does not map (README);
-    ' frmPrint_Load logs it, and nothing else may be logged.
-    Private Shared Sub spOnlyPrintPictureErrors(sDir As String)
-        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("frmPrint_Load", m.Groups(1).Value))
-    End Sub
-
     ' frmSaveNext's Open Style, then the saved skirt sStyle viewed in the catalog.
     Private Shared Sub spViewStyle(sStyle As String)
         ElraDor.My.MyProject.Forms.frmSaveNext.btnOpenStyle.PerformClick()
@@ -107,7 +101,7 @@ Public Class SavePrintTests
         Assert.Contains("Skirt", IO.File.ReadAllText(sSummary))
         Assert.True(bNext, "frmSaveNext is not shown.")
         Assert.Equal("frmPrint|True|True", sPrint)
-        spOnlyPrintPictureErrors(sDir)
+        Assert.Equal("", tsErrors(sDir))
     End Sub
 
     ' frmSaveNext's Pattern Editor and Yardage buttons hand the saved style on through the Settings
@@ -135,8 +129,8 @@ Public Class SavePrintTests
     ' Toolbar Print, a style name, Next, then Print Patterns (its reminders to review the summary and
     ' guide sheet first answered No: their Yes stops the print) and Print Summary on frmPrint: a page
     ' per tile of the pattern set at full scale, then one print job for the summary. A client chart
-    ' is loaded (the sample chart may not be printed). The guide sheet's print opens its pictures by
-    ' a path written with \ (README); spGuideSheetNamesThePiecesToCut covers it.
+    ' is loaded (the sample chart may not be printed). spGuideSheetNamesThePiecesToCut prints the
+    ' guide sheet.
     <Fact>
     Public Sub spPrintWritesAPagePerTile()
         Dim sDir As String = tsNewFolder()
@@ -181,7 +175,7 @@ Public Class SavePrintTests
         Assert.Equal(iTiles, IO.Directory.GetFiles(spCadPrintouts, "Print_Skirt_p*.png").Length)
         Assert.False(IO.File.Exists(IO.Path.Combine(sDir, "Contents", "Print_Skirt.las")), "The file sent to the printer is left.")
         Assert.Equal(iJobs + 1, spJobs())
-        spOnlyPrintPictureErrors(sDir)
+        Assert.Equal("", tsErrors(sDir))
     End Sub
 
     ' frmPrint's options rebuild the set: Square adds the test square and unchecking it rebuilds
@@ -213,7 +207,7 @@ Public Class SavePrintTests
         Assert.True(iSquare > iBase, "No square.")
         Assert.Equal(iBase, iUnsquare)
         Assert.NotEqual(dBefore, dFlipped)
-        spOnlyPrintPictureErrors(sDir)
+        Assert.Equal("", tsErrors(sDir))
     End Sub
 
     Private Shared Function spFirstExtents(cad As CADEngine.NET.CADControl) As Double()
@@ -225,7 +219,7 @@ Public Class SavePrintTests
 
     ' Toolbar Guide Sheet on a drafted skirt: GuideSheet.htm names the style and its pieces to cut,
     ' and Print sends it to the printer.
-    <Fact(Skip:="Under Mono the program's images opened by a path written with \ go to libgdiplus, which MONO_IOMAP does not cover (README).")>
+    <Fact>
     Public Sub spGuideSheetNamesThePiecesToCut()
         Dim sDir As String = tsNewFolder()
         Dim iJobs As Integer = spPrintJobs().Length
@@ -461,9 +455,8 @@ Public Class SavePrintTests
     End Sub
 
     ' A saved style with a layout that Yardage saved for it: the catalog's Yardage page shows the
-    ' layout, a swatch is opened for it and the fabric typed, Save writes both to the layout's row.
-    ' (The swatch's copy in Layouts\Images is written by Image.Save, which under Mono does not map
-    ' the program's backslash path: the screen and the row are checked.)
+    ' layout, a swatch is opened for it (its copy written in Layouts\Images) and the fabric typed,
+    ' Save writes both to the layout's row.
     <Fact>
     Public Sub spCatalogSavesTheYardageLayoutDetail()
         Dim sDir As String = tsNewFolder()
@@ -492,12 +485,12 @@ Public Class SavePrintTests
         Assert.True(bSwatch, "The swatch is not shown.")
         Assert.Contains(tsShown, Function(m) m = "Update yardage details for Lay_Skirt_45?")
         Assert.Equal({"Lay_Skirt_45_Swatch.png|Cotton denim"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Swatch, Fabric FROM Layouts"))
+        Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Layouts", "Images", "Lay_Skirt_45_Swatch.png")), "The swatch is not written.")
     End Sub
 
     ' A saved skirt with a layout that Yardage saved for it: the catalog's Yardage Summary page
-    ' and its Print, a print job of the summary written for the layout. (The Guide Sheet page's
-    ' Print stops where the guide sheet opens the style's pictures by a path written with \.)
-    ' Then Home, a new skirt saved and viewed: it has no layout.
+    ' and its Print, a print job of the summary written for the layout. Then Home, a new skirt
+    ' saved and viewed: it has no layout.
     <Fact>
     Public Sub spCatalogPrintsTheYardageSummary()
         Dim sDir As String = tsNewFolder()
@@ -532,9 +525,7 @@ Public Class SavePrintTests
     End Sub
 
     ' A saved style's front photo (the catalog's Photos page, Open, a file chosen) kept with the
-    ' style by Update, then Clear. (The photo's copy under Summaries is written by Image.Save,
-    ' which under Mono does not map the program's backslash path: the screen and the row are
-    ' checked.)
+    ' style by Update, then Clear.
     <Fact>
     Public Sub spCatalogKeepsAndClearsAStylePhoto()
         Dim sDir As String = tsNewFolder()
@@ -612,10 +603,24 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
-    ' The Designer interface's skirt designer: the Gathered style picked (the gallery's click
-    ' routine: the gallery's pictures are opened by a path written with \, so under Mono it holds
-    ' no items), the wizard's next page and back to the first, then Reset (answered Yes) puts the
-    ' Classic style and its sketch back.
+    ' Tops / Jackets on the home screen, in the Designer interface that ships: the designer's style
+    ' gallery holds the styles of tops with their pictures, and nothing is logged.
+    <Fact>
+    Public Sub spDesignerGalleryHoldsTheTops()
+        Dim sDir As String = tsNewFolder()
+        Dim lstStyles As List(Of String) = Nothing
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnBlouses.PerformClick()
+                        Application.DoEvents()
+                        lstStyles = ElraDor.My.MyProject.Forms.frmDesigner.galleryStyle.Gallery.Groups.SelectMany(Function(g) g.Items).Where(Function(x) x.Image IsNot Nothing).Select(Function(x) x.Caption).ToList()
+                    End Sub)
+        Assert.Equal({"Classic", "Raglan", "Kimono", "Dolman"}, lstStyles)
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
+    ' The Designer interface's skirt designer: the Gathered style picked in its gallery, the
+    ' wizard's next page and back to the first, then Reset (answered Yes) puts the Classic style
+    ' and its sketch back.
     <Fact>
     Public Sub spDesignerWizardPagesAndReset()
         Dim sDir As String = tsNewFolder()
@@ -629,7 +634,7 @@ Public Class SavePrintTests
                         Application.DoEvents()
                         iFirst = spCount(F.frmDesigner.CAD2)
                         lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modStructures.udtStyle.LStyle)
-                        ElraDor.modDesignerForm.DesignerGalleryItemClick("Style", 4, "Gathered")
+                        F.frmDesigner.galleryStyle.Gallery.Groups(0).Items.First(Function(x) x.Caption = "Gathered").PerformClick()
                         Application.DoEvents()
                         iPicked = spCount(F.frmDesigner.CAD2)
                         lst.Add(ElraDor.modGlobals.gsCurrentNav & " " & ElraDor.modStructures.udtStyle.LStyle)

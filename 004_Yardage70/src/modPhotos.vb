@@ -10,11 +10,11 @@ Module modPhotos
         Dim x As Integer = 0
         Dim y As Integer = 0
         Try
-            frmLayoutDetails.picSwatch.Load(sFileName)
+            frmLayoutDetails.picSwatch.Load(IO.Path.GetFullPath(sFileName))
             frmLayoutDetails.picSwatch.SizeMode = PictureBoxSizeMode.Zoom
             'test of resize original photo here
             Dim testImage As Bitmap
-            testImage = New Bitmap(sFileName)
+            testImage = New Bitmap(IO.Path.GetFullPath(sFileName))
             If testImage.Width > 240 Then
                 x = 240
                 y = testImage.Height * (240 / testImage.Width)
@@ -34,22 +34,22 @@ Module modPhotos
         Try
             If Directory.Exists(destFolder) = True Then
                 fName = destFolder & destFileName
-                iSourceImage = Image.FromFile(sourceFileName)
+                iSourceImage = Image.FromFile(IO.Path.GetFullPath(sourceFileName))
                 If fName.EndsWith(".jpg") = True Or fName.EndsWith(".jpeg") = True Or fName.EndsWith(".JPG") = True Or fName.EndsWith(".JPEG") = True Then
                     If FileInUse(fName) = False Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Jpeg)
+                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Jpeg)
                     End If
                 ElseIf fName.EndsWith(".gif") = True Then
                     If FileInUse(fName) = False Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Gif)
+                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Gif)
                     End If
                 ElseIf fName.EndsWith(".bmp") = True Then
                     If FileInUse(fName) = False Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Bmp)
+                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Bmp)
                     End If
                 ElseIf fName.EndsWith(".png") = True Then
                     If FileInUse(fName) = False Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Png)
+                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(IO.Path.GetFullPath(fName), ImageFormat.Png)
                     End If
                 End If
 

@@ -133,7 +133,7 @@ Module modPrintHTML
 
         If bWatermark Then
             If IO.File.Exists(filePath) Then
-                Dim newPic As DevExpress.XtraRichEdit.API.Native.Shape = subDoc.Shapes.InsertPicture(subDoc.CreatePosition(subDoc.Range.[End].ToInt()), Image.FromFile(filePath))
+                Dim newPic As DevExpress.XtraRichEdit.API.Native.Shape = subDoc.Shapes.InsertPicture(subDoc.CreatePosition(subDoc.Range.[End].ToInt()), Image.FromFile(IO.Path.GetFullPath(filePath)))
                 ' The offset is the page size less 1.5 and 0.5 in document units, truncated to
                 ' whole numbers by CLng.
                 newPic.Offset = New PointF(CLng(sec.Page.Width - 1.5), CLng(sec.Page.Height - 0.5))

@@ -678,7 +678,7 @@ Module modYCHelp
         ' The Bitmap is loaded only to read the image's pixel width and height for the size
         ' attributes.
         If System.IO.File.Exists(sImageName) Then
-            Dim bmpImage As Bitmap = New Bitmap(sImageName)
+            Dim bmpImage As Bitmap = New Bitmap(IO.Path.GetFullPath(sImageName))
 
             sBodyText &= "<tr>" & vbCrLf
             sBodyText &= "<td colspan=""3"">" & vbCrLf
@@ -714,7 +714,7 @@ Module modYCHelp
     Friend Sub PlaceHalfSizeHelpImageBelow(sImageName As String, iResize As Double)
 
         If System.IO.File.Exists(sImageName) Then
-            Dim bmpImage As Bitmap = New Bitmap(sImageName)
+            Dim bmpImage As Bitmap = New Bitmap(IO.Path.GetFullPath(sImageName))
             ' Still set after this returns, which is why each page builder resets sBorderImage
             ' before drawing its heading.
             sBorderImage = "images/grdGreenLg.png"

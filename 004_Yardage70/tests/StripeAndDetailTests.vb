@@ -137,8 +137,8 @@ Public Class StripeAndDetailTests
              End Sub)
     End Sub
 
-    ' A swatch picture chosen in the file dialog is shown and named for the style; the saved record
-    ' keeps its name. Clear takes the picture and its file away.
+    ' A swatch picture chosen in the file dialog is shown, and its copy is written in Layouts\Images
+    ' named for the style; the saved record keeps its name. Clear takes the picture and its file away.
     <Xunit.Fact>
     Public Sub Swatch_AttachesAndClearsThePicture()
         OnUi(Sub()
@@ -148,7 +148,7 @@ Public Class StripeAndDetailTests
                  Dim sPick As String = IO.Path.Combine(IO.Path.GetTempPath(), "p004swatch.png")
                  Using b As New Bitmap(300, 150) : b.Save(sPick, Imaging.ImageFormat.Png) : End Using
                  Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Swatch.png")
-                 Dim szShown As Size, sName As String = "", bCleared As Boolean
+                 Dim szShown As Size, sName As String = "", bCleared As Boolean, bWritten As Boolean
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
                                                                ' In the file dialog: the picture's name typed, then Open.
@@ -165,9 +165,7 @@ Public Class StripeAndDetailTests
                                                                szShown = f.picSwatch.Image.Size
                                                                f.btnSave.PerformClick()
                                                                sName = CStr(Scalar("SELECT Swatch FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
-                                                               ' The resized copy is saved by a \ path through libgdiplus, which
-                                                               ' misses the folder here (the known limit), so its file is laid here.
-                                                               IO.File.WriteAllBytes(sSwatch, {0})
+                                                               bWritten = IO.File.Exists(sSwatch)
                                                                f.btnClearSwatch.PerformClick()
                                                                bCleared = f.picSwatch.Image Is Nothing
                                                                f.btnDone.PerformClick()
@@ -176,6 +174,7 @@ Public Class StripeAndDetailTests
                  Main.btnView.PerformClick()
                  Xunit.Assert.Equal(New Size(300, 150), szShown)
                  Xunit.Assert.Equal("CLASSIC SHIRT_Swatch.png", sName)
+                 Xunit.Assert.True(bWritten, "The swatch is not written.")
                  Xunit.Assert.True(bCleared)
                  Xunit.Assert.False(IO.File.Exists(sSwatch))
                  Xunit.Assert.Equal("", Yardage70.modYCStructures.udtLayout.Swatch)

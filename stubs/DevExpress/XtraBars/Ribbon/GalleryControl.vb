@@ -240,9 +240,13 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
     End Class
 
-    ''' <summary>Holds a GalleryControl's client area in the designer.</summary>
+    ''' <summary>Holds a GalleryControl's client area in the designer. The gallery paints and clicks its
+    ''' items itself, so the client is not shown over them.</summary>
     Public Class GalleryControlClient
         Inherits Control
+        Public Sub New()
+            Visible = False
+        End Sub
         Public Property GalleryControl As GalleryControl
     End Class
 
