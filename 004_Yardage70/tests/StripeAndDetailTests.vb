@@ -99,11 +99,12 @@ Public Class StripeAndDetailTests
         OnUi(Sub()
                  Example()
                  Scalar("INSERT INTO StyleOptions(StyleName, GarmentType, LayoutSaved) VALUES ('Classic Shirt', 2, 1)")
-                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
-                 Dim sLength As String = ""
+                 Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45.123, 0, 0, 0, 'Flat', '', '')")
+                 Dim sLength As String = "", sWidth As String = ""
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "CLASSIC SHIRT").Nodes(0)
                                                                sLength = f.lblLength.Text
+                                                               sWidth = f.lblWidth.Text
                                                                f.txtFabrics.Text = "Cotton lawn"
                                                                f.btnSave.PerformClick()
                                                                f.btnDone.PerformClick()
@@ -111,6 +112,7 @@ Public Class StripeAndDetailTests
                  qAnswers.Enqueue(2) : qAnswers.Enqueue(0)
                  Main.btnView.PerformClick()
                  Xunit.Assert.Contains("48", sLength)
+                 Xunit.Assert.Equal("45.12", sWidth)
                  Xunit.Assert.Equal("Cotton lawn", Scalar("SELECT Fabric FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
                  Xunit.Assert.Equal("Yardage details for CLASSIC SHIRT have been saved.", lstShown.Last())
              End Sub)
@@ -137,8 +139,8 @@ Public Class StripeAndDetailTests
              End Sub)
     End Sub
 
-    ' A swatch picture chosen in the file dialog is shown and named for the style; the saved record
-    ' keeps its name. Clear takes the picture and its file away.
+    ' A swatch picture chosen in the file dialog is shown, and its copy is written in Layouts\Images
+    ' named for the style; the saved record keeps its name. Clear takes the picture and its file away.
     <Xunit.Fact>
     Public Sub Swatch_AttachesAndClearsThePicture()
         OnUi(Sub()
@@ -148,7 +150,7 @@ Public Class StripeAndDetailTests
                  Dim sPick As String = IO.Path.Combine(IO.Path.GetTempPath(), "p004swatch.png")
                  Using b As New Bitmap(300, 150) : b.Save(sPick, Imaging.ImageFormat.Png) : End Using
                  Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Swatch.png")
-                 Dim szShown As Size, sName As String = "", bCleared As Boolean
+                 Dim szShown As Size, sName As String = "", bCleared As Boolean, bWritten As Boolean
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
                                                                ' In the file dialog: the picture's name typed, then Open.
@@ -165,9 +167,7 @@ Public Class StripeAndDetailTests
                                                                szShown = f.picSwatch.Image.Size
                                                                f.btnSave.PerformClick()
                                                                sName = CStr(Scalar("SELECT Swatch FROM Layouts WHERE LayoutName = 'Shirt Layout'"))
-                                                               ' The resized copy is saved by a \ path through libgdiplus, which
-                                                               ' misses the folder here (the known limit), so its file is laid here.
-                                                               IO.File.WriteAllBytes(sSwatch, {0})
+                                                               bWritten = IO.File.Exists(sSwatch)
                                                                f.btnClearSwatch.PerformClick()
                                                                bCleared = f.picSwatch.Image Is Nothing
                                                                f.btnDone.PerformClick()
@@ -176,6 +176,7 @@ Public Class StripeAndDetailTests
                  Main.btnView.PerformClick()
                  Xunit.Assert.Equal(New Size(300, 150), szShown)
                  Xunit.Assert.Equal("CLASSIC SHIRT_Swatch.png", sName)
+                 Xunit.Assert.True(bWritten, "The swatch is not written.")
                  Xunit.Assert.True(bCleared)
                  Xunit.Assert.False(IO.File.Exists(sSwatch))
                  Xunit.Assert.Equal("", Yardage70.modYCStructures.udtLayout.Swatch)

@@ -44,6 +44,8 @@ Namespace CADEngine.NET
         Private mMouse As DPt
         Private mDown As Point
         Private mDragging As Boolean
+        Private mMoving As Boolean
+        Private mMoveFrom As DPt
         Private mIgnoreMouse As Integer
         Private mNumCopies As Integer = 1
         Private mFilletR As Double, mCham1 As Double, mCham2 As Double
@@ -53,6 +55,7 @@ Namespace CADEngine.NET
         Private mIntercept As Boolean
         Private mJustPlaced As Boolean
         Private mMeasured As Double
+        Private mPointPen As CADEntity
 
         Private Sub StartTool(id As Integer, sPrompt As String, Optional user As Boolean = False)
             mToolId = id : mUserTool = user
@@ -62,7 +65,6 @@ Namespace CADEngine.NET
 
         Private Sub Prompt(s As String)
             mPrompt = s
-            RaiseEvent NewCommandLine()
             RaiseEvent NewMessage()
         End Sub
 
@@ -104,8 +106,9 @@ Namespace CADEngine.NET
             mIntercept = intercept
         End Sub
 
+        ''' <summary>The text typed into the command line (NewCommandLine tells when it changes).</summary>
         Public Function GetCommandLine() As String
-            Return mPrompt & If(mTyped <> "", " " & mTyped, "")
+            Return mTyped
         End Function
 
         ''' <summary>Enter: sends what was typed (x,y or a distance) for the running tool, or ends a tool that
@@ -114,7 +117,8 @@ Namespace CADEngine.NET
             If mJustPlaced Then mJustPlaced = False : Exit Sub
             If mTyped <> "" Then
                 Dim t As String = mTyped
-                mTyped = ""
+                ' Sent: the mouse message that the host set aside while it was typed is taken again.
+                mTyped = "" : mIgnoreMouse = 0
                 Dim f() As String = t.Split(","c)
                 Dim a, b As Double
                 If f.Length = 2 AndAlso Double.TryParse(f(0), Globalization.NumberStyles.Float, Inv, a) AndAlso Double.TryParse(f(1), Globalization.NumberStyles.Float, Inv, b) Then
@@ -212,6 +216,8 @@ Namespace CADEngine.NET
         End Sub
 
         Public Sub PointTool()
+            ' The point takes the layer and pen current now: the host may put others back before the click.
+            mPointPen = mDefault.Clone()
             StartTool(T_POINT, "Point: location")
         End Sub
 
@@ -389,7 +395,10 @@ Namespace CADEngine.NET
                         Prompt(If(mPts.Count = 1, "Point on the curve", "End point"))
                     End If
                 Case T_POINT
+                    Dim keep As CADEntity = mDefault
+                    mDefault = mPointPen
                     AddPoint(p.X, p.Y)
+                    mDefault = keep
                     Complete()
                 Case T_LINDIM
                     mPts.Add(p)
@@ -668,7 +677,7 @@ Namespace CADEngine.NET
         End Sub
 
         Private Sub PaintTool(g As Graphics, v As ViewMap)
-            If mToolId = 0 AndAlso mDragging AndAlso MouseButtons = MouseButtons.Left Then
+            If mToolId = 0 AndAlso mDragging AndAlso Not mMoving AndAlso MouseButtons = MouseButtons.Left Then
                 Dim m As PointF = v.ToScreen(mMouse)
                 g.DrawRectangle(Pens.Gray, Math.Min(mDown.X, m.X), Math.Min(mDown.Y, m.Y), Math.Abs(m.X - mDown.X), Math.Abs(m.Y - mDown.Y))
             End If
@@ -688,6 +697,9 @@ Namespace CADEngine.NET
             MyBase.OnMouseDown(e)
             If mAutoFocus Then Focus()
             mDown = e.Location : mDragging = False
+            ' A drag that starts on a selected entity moves the selection; one that starts elsewhere selects by window.
+            mMoveFrom = View().ToWorld(e.X, e.Y)
+            mMoving = e.Button = MouseButtons.Left AndAlso (mToolId = 0 OrElse mToolId = T_SELECT) AndAlso Selected().Any(Function(s) DistToEntity(s, mMoveFrom) <= PickTolerance())
         End Sub
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
@@ -700,6 +712,7 @@ Namespace CADEngine.NET
                 mWin = {mWin(0) - dx, mWin(1) - dy, mWin(2) - dx, mWin(3) - dy}
                 p = View().ToWorld(e.X, e.Y)
             End If
+            If mMoving AndAlso mDragging AndAlso e.Button = MouseButtons.Left Then MoveSelected(mMoveFrom.X, mMoveFrom.Y, p.X, p.Y) : mMoveFrom = p
             mMouse = p
             If mToolId <> 0 OrElse mDragging Then Invalidate()
         End Sub
@@ -709,10 +722,15 @@ Namespace CADEngine.NET
             If mIgnoreMouse > 0 Then mIgnoreMouse -= 1 : Exit Sub
             Dim v As ViewMap = View()
             If e.Button = MouseButtons.Right Then
-                If mToolId <> 0 Then ProcessEnterKey() Else ViewMenu().Show(Me, e.Location)
+                If mToolId <> 0 Then ProcessEnterKey() Else CommandMenu().Show(Me, e.Location)
                 Exit Sub
             End If
             If e.Button <> MouseButtons.Left OrElse mToolId = T_AUTOPAN Then Exit Sub
+            If mDragging AndAlso mMoving Then
+                Dim b As DPt = v.ToWorld(e.X, e.Y)
+                MoveSelected(mMoveFrom.X, mMoveFrom.Y, b.X, b.Y)
+                Exit Sub
+            End If
             If mDragging AndAlso (mToolId = 0 OrElse mToolId = T_SELECT) Then
                 Dim a As DPt = v.ToWorld(mDown.X, mDown.Y), b As DPt = v.ToWorld(e.X, e.Y)
                 Dim found As Boolean = If(e.X >= mDown.X, SelectWindow(a.X, a.Y, b.X, b.Y), SelectCrossing(a.X, a.Y, b.X, b.Y))
@@ -729,14 +747,21 @@ Namespace CADEngine.NET
             ZoomBy(If(e.Delta > 0, 0.8, 1.25))
         End Sub
 
-        ''' <summary>The view commands offered on a right click; the host is told through NewCommand.</summary>
-        Private Function ViewMenu() As ContextMenuStrip
+        ''' <summary>The commands offered on a right click with no tool running: the zooms, and the commands that
+        ''' the host programs take only from the control, each named as the programs name it. The host is
+        ''' told through NewCommand.</summary>
+        Private Shared ReadOnly mMenuCommands() As (Id As Integer, Name As String) = {
+            (2270, "Zoom All"), (2271, "Zoom In"), (2272, "Zoom Out"), (2273, "Zoom Window"), (2274, "Zoom Previous"),
+            (2277, "Zoom Selected"), (2191, "Redraw"), (2034, "Construction Points"), (1066, "Reverse Selection"),
+            (2214, "Selection Filter"), (2162, "Object Manager"), (2219, "Seam Allowances"), (2150, "Notches"),
+            (2195, "Rounding"), (2137, "Mitre"), (2082, "Fold Out"), (2002, "Align Horizontal"), (2003, "Align Vertical"),
+            (2231, "Snap Mid Point"), (2138, "Measure X/Y"), (1090, "Symbol Create"), (1067, "Select Symbol"), (2228, "Save Symbol")}
+
+        Private Function CommandMenu() As ContextMenuStrip
             Dim m As New ContextMenuStrip
-            For Each kv In {New KeyValuePair(Of String, Integer)("Zoom all", 2270), New KeyValuePair(Of String, Integer)("Zoom in", 2271),
-                            New KeyValuePair(Of String, Integer)("Zoom out", 2272), New KeyValuePair(Of String, Integer)("Zoom window", 2273),
-                            New KeyValuePair(Of String, Integer)("Zoom previous", 2274), New KeyValuePair(Of String, Integer)("Zoom selected", 2277)}
-                Dim id As Integer = kv.Value
-                m.Items.Add(kv.Key, Nothing, Sub() RaiseEvent NewCommand(id))
+            For Each c In mMenuCommands
+                Dim id As Integer = c.Id
+                m.Items.Add(c.Name, Nothing, Sub() RaiseEvent NewCommand(id))
             Next
             Return m
         End Function
