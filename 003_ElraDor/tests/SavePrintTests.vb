@@ -446,8 +446,7 @@ Public Class SavePrintTests
         Assert.Equal("frmSkirts|True|Edit_Skirt|" & sSaved, sOpened)
         Assert.Equal("frmDesigner|True", sNext)
         Assert.True(iEntities > 0, "Nothing drafted.")
-        ' The designer's gallery pictures are opened by a path written with \ (README).
-        Assert.All(Text.RegularExpressions.Regex.Matches(tsErrors(sDir), "Error \d+: (\w+)").Cast(Of Text.RegularExpressions.Match)(), Sub(m) Assert.Equal("LoadMainStyles", m.Groups(1).Value))
+        Assert.Equal("", tsErrors(sDir))
     End Sub
 
     ' The catalog's Pattern Editor and Yardage buttons hand the viewed style on through the
@@ -543,12 +542,14 @@ Public Class SavePrintTests
     End Sub
 
     ' A saved style's front photo (the catalog's Photos page, Open, a file chosen) kept with the
-    ' style by Update, then Clear.
+    ' style by Update under Summaries\Skirts\Photos, shown again when the style is viewed again,
+    ' then removed by Clear.
     <Fact>
     Public Sub spCatalogKeepsAndClearsAStylePhoto()
         Dim sDir As String = tsNewFolder()
         Dim sPhoto As String = IO.Path.Combine(sDir, "Drawings", "Images", "Classic Shirt.png")
-        Dim bShown, bCleared As Boolean
+        Dim sKept As String = IO.Path.Combine(sDir, "Summaries", "Skirts", "Photos", "Photo_Skirt_FrontView.png")
+        Dim bShown, bKept, bShownAgain, bCleared As Boolean
         Dim lstKept As List(Of String) = Nothing
         tsRun(sDir, Sub()
                         Dim F = ElraDor.My.MyProject.Forms
@@ -563,6 +564,11 @@ Public Class SavePrintTests
                         F.frmCatalog.btnUpdate.PerformClick()
                         Application.DoEvents()
                         lstKept = tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FrontView FROM StyleOptions")
+                        bKept = IO.File.Exists(sKept)
+                        F.frmCatalog.GetOpenStyleName("Photo_Skirt", 8)
+                        F.frmCatalog.tabAll.SelectedTabPage = F.frmCatalog.tabAll.TabPages(3)
+                        Application.DoEvents()
+                        bShownAgain = F.frmCatalog.picFront.Image IsNot Nothing
                         F.frmCatalog.btnClear0.PerformClick()
                         Application.DoEvents()
                         bCleared = F.frmCatalog.picFront.Image Is Nothing AndAlso ElraDor.modStructures.udtStyle.FrontView = ""
@@ -570,7 +576,10 @@ Public Class SavePrintTests
         Assert.True(bShown, "The photo is not shown.")
         Assert.Equal({"Photo_Skirt_FrontView.png"}, lstKept)
         Assert.Contains("This style has been updated.", tsShown)
+        Assert.True(bKept, "The photo is not kept.")
+        Assert.True(bShownAgain, "The kept photo is not shown again.")
         Assert.True(bCleared, "The photo is not cleared.")
+        Assert.False(IO.File.Exists(sKept), "The photo is not removed.")
     End Sub
 
     ' The catalog's Email with no mail server: Send writes Summaries\summary.txt for the user to
