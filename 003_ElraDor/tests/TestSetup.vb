@@ -164,8 +164,10 @@ Friend Module TestSetup
 
     ' The program thread's timer: answers what the program shows, as a user does.
     Private Sub tsAnswerDialogs(sender As Object, e As EventArgs)
-        ' A dialog waits while a message is up, as a user reads it first.
-        Dim bMessage As Boolean = Application.OpenForms.OfType(Of ElraDor.frmDialog)().Any(Function(d) d.Visible)
+        ' A dialog waits while a message is up, as a user reads it first: until the message's
+        ' ShowDialog has returned (Modal), for Mono ends that modal loop only at the loop's next
+        ' window message, and the timers that run before it run inside that loop.
+        Dim bMessage As Boolean = Application.OpenForms.OfType(Of ElraDor.frmDialog)().Any(Function(d) d.Visible OrElse d.Modal)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             ' Only this run's windows (a test before may have left its own).
             If Not f.Visible OrElse f.InvokeRequired Then Continue For
@@ -219,12 +221,13 @@ Friend Module TestSetup
     End Sub
 
     ' Runs a on the next form of type T once it is shown (a modal dialog the program opens), and
-    ' once no message is up (a message its Load shows is answered first).
+    ' once no message is up (a message its Load shows is answered first, and its ShowDialog has
+    ' returned: the dialog timer can answer it in the same pass of the timers as this one's tick).
     Friend Sub tsWhenShown(Of T As Form)(a As Action(Of T))
         Dim tWait As New Timer With {.Interval = 100}
         AddHandler tWait.Tick, Sub()
                                    Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing OrElse Application.OpenForms.OfType(Of ElraDor.frmDialog)().Any(Function(d) d.Visible) Then Exit Sub
+                                   If f Is Nothing OrElse Application.OpenForms.OfType(Of ElraDor.frmDialog)().Any(Function(d) d.Visible OrElse d.Modal) Then Exit Sub
                                    tWait.Dispose()
                                    a(f)
                                End Sub
