@@ -153,14 +153,15 @@ Public Class StripeAndDetailTests
                  Dim szShown As Size, sName As String = "", bCleared As Boolean, bWritten As Boolean
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
-                                                               ' In the file dialog: the picture's name typed, then Open, again at the
-                                                               ' next tick until the dialog takes it (it may still be filling its list).
+                                                               ' In the file dialog: the picture's name typed, then Open.
                                                                lstUser.Add(Function(d As Form)
                                                                                If d.GetType().Name <> "DialogForm" Then Return False
-                                                                               Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-                                                                               DirectCast(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(f.CD1), ComboBox).Text = sPick
-                                                                               DirectCast(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(f.CD1), Button).PerformClick()
-                                                                               Return d.DialogResult = DialogResult.OK
+                                                                               d.BeginInvoke(Sub()
+                                                                                                 Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+                                                                                                 DirectCast(GetType(FileDialog).GetField("fileNameComboBox", fl).GetValue(f.CD1), ComboBox).Text = sPick
+                                                                                                 DirectCast(GetType(FileDialog).GetField("openSaveButton", fl).GetValue(f.CD1), Button).PerformClick()
+                                                                                             End Sub)
+                                                                               Return True
                                                                            End Function)
                                                                f.btnOpenSwatch.PerformClick()
                                                                szShown = f.picSwatch.Image.Size
