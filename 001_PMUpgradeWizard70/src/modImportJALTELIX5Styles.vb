@@ -765,6 +765,7 @@ Module modImportJALTELIX5Styles
         Dim pDr As DataRow
         Dim Sizes As DataTable = New DataTable
         Dim sdaSizes As SqlCeDataAdapter
+        Dim udtSettingBefore As NewStyleSetting = udtSetting
 
         Try
             sSQL = "SELECT * FROM StyleSettings2"
@@ -778,6 +779,7 @@ Module modImportJALTELIX5Styles
                 For Each pDr In Sizes.Rows
                     pDr = Sizes.Rows(i)
                     udtStyle = New NewStyle
+                    udtSetting = udtSettingBefore
 
                     ' As in the other loaders, name and garment type go into udtStyle so the
                     ' checks below match this row's style.
@@ -787,8 +789,9 @@ Module modImportJALTELIX5Styles
                     If Not System.DBNull.Value.Equals(pDr("GarmentType")) Then _
                         udtStyle.GarmentType = CType(pDr("GarmentType"), Integer)
 
-                    ' These fields share udtSetting with LoadJALTELIX5StyleSettings but are distinct
-                    ' members, so this import does not overwrite the values read there.
+                    ' Each row starts from udtSetting as LoadJALTELIX5StyleSettings left it, whose
+                    ' bra settings are saved with these rows, so an empty column never takes the
+                    ' previous row's value.
                     If Not System.DBNull.Value.Equals(pDr("FChestLevel")) Then _
                     udtSetting.FChestLevel = CType(pDr("FChestLevel"), Double)
 

@@ -371,9 +371,9 @@ Module modImportPMV5Styles
         End Try
     End Sub
     ''' <summary>
-    ''' Imports StyleSettings2 rows, a second group of pattern settings, into udtSetting. udtSetting
-    ''' is not started afresh here, as the bra settings that LoadPMV5StyleSettings read are saved
-    ''' with these rows, so null columns keep the previous row's values. A row is saved
+    ''' Imports StyleSettings2 rows, a second group of pattern settings, into udtSetting. Each row
+    ''' starts from udtSetting as LoadPMV5StyleSettings left it, as the bra settings read there are
+    ''' saved with these rows, so null columns never keep the previous row's values. A row is saved
     ''' only when the style exists and has no StyleSettings2 record yet, and both checks always run
     ''' because the condition uses And.
     ''' </summary>
@@ -384,6 +384,7 @@ Module modImportPMV5Styles
         Dim dr As DataRow
         Dim y As Integer = 0
         Dim da As SqlCeDataAdapter
+        Dim udtSettingBefore As NewStyleSetting = udtSetting
 
         Try
             'Get the records from the Settings DB
@@ -395,6 +396,7 @@ Module modImportPMV5Styles
                 For Each dr In dt.Rows
                     dr = dt.Rows(y)
                     udtStyle = New NewStyle
+                    udtSetting = udtSettingBefore
 
                     'Assign the values to the User Defined Type
                     If Not DBNull.Value.Equals(dr.Item("StyleName")) Then udtStyle.StyleName = dr.Item("StyleName")

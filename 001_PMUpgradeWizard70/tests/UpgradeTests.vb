@@ -288,6 +288,8 @@ Public Class UpgradeTests
         Xunit.Assert.Equal(1, Count(sCharts, "StyleOptions", "StyleName = @p0 AND COALESCE(FrontView, '') = '' AND COALESCE(Description, '') = ''", "Flared Skirt"))
         Xunit.Assert.Equal(0, Count(IO.Path.Combine(sSys, "Databases", "PM7Photos.sdf"), "StylePhotos", "StyleName = @p0", "Flared Skirt"))
         Xunit.Assert.Equal(1, Count(sCharts, "StyleSettings", "StyleName = @p0 AND COALESCE(FNeckDepth, 0) = 0", "Flared Skirt"))
+        ' The v5 upgrade of PMB loads no StyleSettings2.
+        Xunit.Assert.Equal(If(sProgram = "PMB7", 0, 1), Count(sCharts, "StyleSettings2", "StyleName = @p0 AND COALESCE(FChestLevel, 0) = 0", "Flared Skirt"))
         Xunit.Assert.Equal(1, Count(sCharts, "StyleText", "StyleName = @p0 AND COALESCE(FNeckline, '') = ''", "Flared Skirt"))
         Xunit.Assert.Equal(1, Count(sCharts, "Defaults", "FirstName = @p0 AND COALESCE(Hem, 0) = 0 AND COALESCE(Notes, '') = ''", "Bea"))
         Xunit.Assert.Equal(1, Count(sCharts, "FitDefaults", "FirstName = @p0 AND COALESCE(NeckSplit, 0) = 0", "Bea"))
@@ -376,7 +378,6 @@ Public Class UpgradeTests
                  Xunit.Assert.Equal(45.0, CDbl(Scalar(sCharts, "SELECT Width FROM Layouts WHERE LayoutName = @p0", "Top Layout")))
                  Xunit.Assert.IsType(Of Byte())(Scalar(sCharts, "SELECT SwatchImage FROM Layouts WHERE LayoutName = @p0", "Top Layout"))
                  Xunit.Assert.Equal(1, Count(sCharts, "Layouts", "LayoutName = @p0 AND COALESCE(Length, 0) = 0 AND COALESCE(Swatch, '') = '' AND SwatchImage IS NULL", "Skirt Layout"))
-                 Xunit.Assert.Equal(1, Count(sCharts, "StyleSettings2", "StyleName = @p0 AND COALESCE(FChestLevel, 0) = 0", "Flared Skirt"))
                  Xunit.Assert.True(IO.File.Exists(IO.Path.Combine(sSys, "Layouts", "Images", "SW.PNG")))
              End Sub)
     End Sub
