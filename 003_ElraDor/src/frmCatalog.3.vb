@@ -551,6 +551,7 @@ Partial Public Class frmCatalog
         End Try
     End Sub
     Private Sub btnEmail_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEmail.ItemClick
+        gsSendFlag = "frmSummary"
         ' The email form is shown modally, so this screen waits until it closes.
         frmEmail.ShowDialog()
     End Sub

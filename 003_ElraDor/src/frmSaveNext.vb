@@ -118,6 +118,7 @@ Public Class frmSaveNext
         frmSave.Dispose()
         Me.Dispose()
 
+        gsSendFlag = "frmSummary"
         ' ShowDialog blocks, so the drafting form opens only after the email dialog closes.
         frmEmail.ShowDialog()
 

@@ -582,9 +582,11 @@ Public Class SavePrintTests
         Assert.False(IO.File.Exists(sKept), "The photo is not removed.")
     End Sub
 
-    ' The catalog's Email with no mail server: Send writes Summaries\summary.txt for the user to
-    ' send, says what to do and shows the summaries folder in the folder view (the stand-in
-    ' explorer.exe, which Mono finds in the folder the program starts from; closed afterwards).
+    ' The catalog's Email on a saved style viewed there, with no mail server: the form opens as
+    ' Send Summary with the style's name filled, its link shows the summaries folder in the folder
+    ' view (the stand-in explorer.exe, which Mono finds in the folder the program starts from;
+    ' closed afterwards), and Send writes Summaries\summary.txt for the user to send, says what to
+    ' do and shows that folder again.
     <Fact>
     Public Sub spCatalogMailWritesTheSummaryForTheUserToSend()
         Dim sDir As String = tsNewFolder()
@@ -595,20 +597,23 @@ Public Class SavePrintTests
         IO.File.Copy(IO.Path.Combine(d.FullName, "bin", "Program", "explorer.exe"), IO.Path.Combine(sDir, "explorer.exe"))
         Dim sStart As String = Environment.CurrentDirectory
         Dim lstViews As New List(Of String)
+        Dim sMode As String = ""
         Environment.CurrentDirectory = sDir
         Try
             tsRun(sDir, Sub()
-                            ElraDor.My.MyProject.Forms.frmWelcome.btnStyleCatalog.PerformClick()
-                            Application.DoEvents()
+                            spSaveSkirt("Cat Skirt")
+                            spViewStyle("Cat_Skirt")
                             tsOnDialog = Sub(dlg As Form)
                                              Dim m As frmEmail = dlg
-                                             m.txtEmail.Text = "jane@example.com" : m.txtTelephone.Text = "555 0100" : m.txtChart.Text = "Jane Doe"
-                                             m.txtStyleName.Text = "Cat Skirt" : m.txtNotes.Text = "Please check the waist"
+                                             sMode = m.Text & "|" & m.txtStyleName.Text & "|" & m.lnkOpen.Text
+                                             tsClick(m.lnkOpen)
+                                             m.txtEmail.Text = "jane@example.com" : m.txtTelephone.Text = "555 0100"
+                                             m.txtNotes.Text = "Please check the waist"
                                              m.btnSend.PerformClick()
                                              m.Close()
                                          End Sub
                             ElraDor.My.MyProject.Forms.frmCatalog.btnEmail.PerformClick()
-                        End Sub)
+                        End Sub, bClassic:=True, iGarment:=8, iAnswer:=2)
         Finally
             Environment.CurrentDirectory = sStart
             ' The folder views started on this test's folder (their command lines), each closed.
@@ -621,15 +626,16 @@ Public Class SavePrintTests
                     End Try
                     If sCmd.Contains(sDir) Then lstViews.Add(sCmd.Substring(sCmd.IndexOf("explorer.exe"))) : p.Kill()
                 Next
-                If lstViews.Count > 0 Then Exit For
+                If lstViews.Count > 1 Then Exit For
                 Threading.Thread.Sleep(100)
             Next
         End Try
+        Assert.Equal("Send Summary|Cat_Skirt|Open Summaries Folder", sMode)
         Dim sSummary As String = IO.File.ReadAllText(IO.Path.Combine(sDir, "Summaries", "summary.txt"))
-        Assert.Contains("Style Name:  Cat Skirt", sSummary)
+        Assert.Contains("Style Name:  Cat_Skirt", sSummary)
         Assert.Contains("Please check the waist", sSummary)
         Assert.Contains(tsShown, Function(m) m.StartsWith("To send your style summary, attach this Notepad file - summary.txt"))
-        Assert.Equal({"explorer.exe " & sDir & "/Summaries/"}, lstViews)
+        Assert.Equal({"explorer.exe " & sDir & "/Summaries/", "explorer.exe " & sDir & "/Summaries/"}, lstViews)
     End Sub
 
     ' The catalog's Reprint (frmReprint) on a printed set kept in Contents\Reprints\SE, where Print
