@@ -44,7 +44,7 @@ Partial Module modConstants
     Friend Const LINGERIE As Integer = gtFoundation
     Friend Const SWIMWEAR As Integer = gtSwimwear
     Friend Const JUMPSUITSBODYSUITSLEOTARDS As Integer = 32
-    Friend Const cSkirtPattern As Integer = 33
+    Friend Const cSkirtPattern As Integer = gtSloper
     Friend Const SHORTS_LEN_OPTION As Integer = PantLenShorts
     Friend Const BERMUDA_LEN_OPTION As Integer = PantLenBermuda
     Friend Const KNEE_LEN_OPTION As Integer = PantLenKnee

@@ -1,7 +1,8 @@
 ''' <summary>
-''' Front body side, stored in giFBodySide (BodySideLeft 0, BodySideRight 1).
+''' Front body side, stored in giFBodySide: the plain front piece 0 (drafted as the right front, as
+''' DrawBlouse starts it), its mirrored left half 1.
 ''' </summary>
 Module modFBPieceConstants
-    Friend Const ciLeft As Integer = BodySideLeft
-    Friend Const ciRight As Integer = BodySideRight
+    Friend Const ciLeft As Integer = 1
+    Friend Const ciRight As Integer = 0
 End Module

@@ -4,5 +4,5 @@
 Module modGarmentSpecs
     Friend Const ciFittedWaistLine As Integer = WaistFitted
     Friend Const ciStraight As Integer = WaistUnFitted
-    Friend Const ciBaseballWaistLine As Integer = 7
+    Friend Const ciBaseballWaistLine As Integer = WaistSemiFitted
 End Module

@@ -168,8 +168,8 @@ Module modSkirtHemlineShapes
                         End Select
                 End Select
 
-            ' Garment types 2, 4 and 7 ignore length and hem shape.
-            Case 2, 4, 7
+            ' Garment types 2, 4, 5 and 7 ignore length and hem shape.
+            Case 2, 4, 5, 7
                 CfHem.x = 0
                 CfHem.y = FrontFinLength - udtSetting.CfExtension
                 If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
@@ -312,7 +312,7 @@ Module modSkirtHemlineShapes
                                 End If
                         End Select
                 End Select
-            Case 2, 4, 7
+            Case 2, 4, 5, 7
                 CbHem.x = -gdBodyWidth
                 CbHem.y = BackFinLength - udtSetting.CbExtension
                 If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out

@@ -572,4 +572,100 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c or the hem's that
+    ' meet no other end: where the outline is open. bLeft: their points lie left of centre front
+    ' (x 0), or the piece is mirrored.
+    Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean) As List(Of String)
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+        Dim lstEnds As New List(Of PointF), h As Long, ok As Boolean = cad.First(h)
+        bLeft = True
+        While ok
+            Dim r, g, b As Long, x, y As Double
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso {c, ElraDor.modAAConvert.colHemline}.Any(Function(k) k.R = r AndAlso k.G = g AndAlso k.B = b) Then
+                Dim i As Integer = 0
+                While cad.GetPoint(h, i, x, y)
+                    bLeft = bLeft AndAlso x < 0.001
+                    If i = 0 Then lstEnds.Add(New PointF(x, y))
+                    i += 1
+                End While
+                cad.GetPoint(h, i - 1, x, y)
+                lstEnds.Add(New PointF(x, y))
+            End If
+            ok = cad.Next(h)
+        End While
+        Return lstEnds.Where(Function(p) lstEnds.Where(Function(q) Math.Abs(p.X - q.X) < 0.01 AndAlso Math.Abs(p.Y - q.Y) < 0.01).Count() < 2).Select(Function(p) iLayer & ": " & p.ToString()).ToList()
+    End Function
+
+    ' Tops Classic: the front lies on the armhole's side of centre front, hip curve and hem
+    ' included, and the front and back are closed, side seams from the underarm to the waist
+    ' drawn.
+    <Fact>
+    Public Sub GarmentTopsClassicFrontAndBackAreWhole()
+        Dim lstOpen As New List(Of String), bLeft, bBack As Boolean
+        GarmentTops(Sub(f)
+                        lstOpen.AddRange(GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft))
+                        lstOpen.AddRange(GarmentOpenEnds(104, ElraDor.modLayerConstants.colUBack, bBack))
+                    End Sub)
+        Assert.True(bLeft, "The front has points right of centre front.")
+        Assert.Empty(lstOpen)
+    End Sub
+
+    ' The Fitting Top's back hem runs straight across the back: no hem line runs from the back's
+    ' unset hem point.
+    <Fact>
+    Public Sub GarmentFitTopHasNoStrayHemLine()
+        Dim lstStray As New List(Of String)
+        GarmentSymbols("FittingTop", "FittingTopBack")
+        tsRun(sGarmentDir, Sub()
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnFitGarments", True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               GarmentStyle(Application.OpenForms("frmSlopers"), "Fitting Top")
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
+                               While ok
+                                   Dim r, g, b As Long, x0, y0, x1, y1 As Double
+                                   cad.GetColorRGB(h, r, g, b)
+                                   If cad.GetLayer(h) = 104 AndAlso cad.GetKind(h) = 1 AndAlso r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B Then
+                                       cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                       If Math.Abs(y0 - y1) > 0.01 OrElse Math.Abs(x0 - x1) < 1 Then lstStray.Add(x0 & "," & y0 & " " & x1 & "," & y1)
+                                   End If
+                                   ok = cad.Next(h)
+                               End While
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstStray)
+    End Sub
+
+    ' Each shipped wild style, opened as the catalog page's click opens it (GetStyleName, then
+    ' Open): no error, and the layers that hold a hem line, front and back for every garment whose
+    ' form draws its hem (the dresses' bodices end at the waist seam, the palazzo's legs and the
+    ' bath wrap have none).
+    <Fact>
+    Public Sub GarmentWildStylesDraftWhole()
+        Dim lst As New List(Of String)
+        GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
+        tsRun(sGarmentDir, Sub()
+                               Dim F = ElraDor.My.MyProject.Forms
+                               For Each sRow As String In tsRows(sGarmentDir, "JALTELIX7Styles.sdf", "SELECT StyleName, GarmentType FROM StyleOptions ORDER BY GarmentType, StyleName DESC")
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   F.frmWelcome.btnWildStyles.PerformClick()
+                                   Application.DoEvents()
+                                   F.frmWildStyles.GetStyleName(sRow.Split("|"c)(0), CInt(sRow.Split("|"c)(1)))
+                                   F.frmWildStyles.btnOpen.PerformClick()
+                                   Application.DoEvents()
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), h As Long
+                                   Dim ok As Boolean = cad.First(h)
+                                   While ok
+                                       Dim r, g, b As Long
+                                       cad.GetColorRGB(h, r, g, b)
+                                       If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
+                                       ok = cad.Next(h)
+                                   End While
+                                   lst.Add(sRow.Split("|"c)(0) & ": " & String.Join(",", lstHem))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal({"Basic Fitting Top: 100,104,119", "Basic Fitting Pants: 108,112", "Raglan Tee: 100,104", "Classic Shirt: 100,104", "Summer Sundress: ", "Classic Sheath: ",
+                      "Classic Jumpsuit: 108,112", "Palazzo Pants: ", "Classic Trousers: 108,112", "Six Gore Skirt: 109,112,113", "Classic Skirt: 108,112", "Bath Wrap: "}, lst)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
 End Class
