@@ -635,17 +635,17 @@ Public Class GarmentTests
         Assert.Empty(lstStray)
     End Sub
 
-    ' Each shipped wild style, opened as the catalog page's click opens it (GetStyleName, then
-    ' Open): no error, and the layers that hold a hem line, front and back for every garment whose
-    ' form draws its hem (the dresses' bodices end at the waist seam, the palazzo's legs and the
-    ' bath wrap have none).
+    ' Each shipped wild style in the catalog's order, opened in one session as the catalog page's
+    ' click opens it (GetStyleName, then Open): no error, and the layers that hold a hem line, front
+    ' and back for every garment whose form draws its hem (the dresses' bodices end at the waist
+    ' seam, the palazzo's legs and the bath wrap have none).
     <Fact>
     Public Sub GarmentWildStylesDraftWhole()
         Dim lst As New List(Of String)
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
         tsRun(sGarmentDir, Sub()
                                Dim F = ElraDor.My.MyProject.Forms
-                               For Each sRow As String In tsRows(sGarmentDir, "JALTELIX7Styles.sdf", "SELECT StyleName, GarmentType FROM StyleOptions ORDER BY GarmentType, StyleName DESC")
+                               For Each sRow As String In tsRows(sGarmentDir, "JALTELIX7Styles.sdf", "SELECT StyleName, GarmentType FROM StyleOptions ORDER BY GarmentType, StyleName")
                                    ElraDor.modStartUp.ShowForm("frmWelcome")
                                    F.frmWelcome.btnWildStyles.PerformClick()
                                    Application.DoEvents()
@@ -663,8 +663,8 @@ Public Class GarmentTests
                                    lst.Add(sRow.Split("|"c)(0) & ": " & String.Join(",", lstHem))
                                Next
                            End Sub, tsStart.Evaluation, True)
-        Assert.Equal({"Basic Fitting Top: 100,104,119", "Basic Fitting Pants: 108,112", "Raglan Tee: 100,104", "Classic Shirt: 100,104", "Summer Sundress: ", "Classic Sheath: ",
-                      "Classic Jumpsuit: 108,112", "Palazzo Pants: ", "Classic Trousers: 108,112", "Six Gore Skirt: 109,112,113", "Classic Skirt: 108,112", "Bath Wrap: "}, lst)
+        Assert.Equal({"Basic Fitting Pants: 108,112", "Basic Fitting Top: 100,104,119", "Classic Shirt: 100,104", "Raglan Tee: 100,104", "Classic Sheath: ", "Summer Sundress: ",
+                      "Classic Jumpsuit: 108,112", "Classic Trousers: 108,112", "Palazzo Pants: ", "Classic Skirt: 108,112", "Six Gore Skirt: 109,112,113", "Bath Wrap: "}, lst)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
