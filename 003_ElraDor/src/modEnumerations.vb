@@ -997,7 +997,7 @@ Module modEnumerations
         eStraight = 1
     End Enum
     Friend Enum enumCollarRollType
-        eRoll = 1
+        eRoll = 3
     End Enum
     Friend Enum enumShawlStyle
         eStandard = 1

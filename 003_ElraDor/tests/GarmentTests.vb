@@ -668,4 +668,41 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The Designer's Gored skirt with "6 Gores" picked in its Number of Gores gallery drafts its
+    ' front, side front, back and side back gores, each with its hem, as the Classic form's 6 Gores
+    ' code does.
+    <Fact>
+    Public Sub GarmentDesignerSixGoreSkirtDraftsItsGores()
+        Dim lstHem As New SortedSet(Of Long), sGroup As String = ""
+        GarmentSymbols("Classic", "SkirtSymbols")
+        tsRun(sGarmentDir, Sub()
+                               ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                               ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnSkirts", True)(0), Button).PerformClick()
+                               Application.DoEvents()
+                               Dim d As ElraDor.frmDesigner = ElraDor.My.MyProject.Forms.frmDesigner
+                               Dim Pick = Sub(sCaption As String) d.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().First(Function(x) x.Caption = sCaption).PerformClick()
+                               Pick("Gored")
+                               For i As Integer = 1 To 20
+                                   sGroup = d.galleryStyle.Gallery.Groups(0).Caption
+                                   If sGroup = "Number of Gores" Then Exit For
+                                   d.btnNext.PerformClick()
+                                   Application.DoEvents()
+                               Next
+                               Pick("6 Gores")
+                               d.btnDraft.PerformClick()
+                               Application.DoEvents()
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
+                               While ok
+                                   Dim r, g, b As Long
+                                   cad.GetColorRGB(h, r, g, b)
+                                   If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
+                                   ok = cad.Next(h)
+                               End While
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal("Number of Gores", sGroup)
+        Assert.Equal("108,109,112,113", String.Join(",", lstHem))
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
 End Class
