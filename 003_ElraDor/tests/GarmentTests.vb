@@ -635,6 +635,19 @@ Public Class GarmentTests
         Assert.Empty(lstStray)
     End Sub
 
+    ' The layers of CAD1 that hold a hem line, in order.
+    Private Shared Function GarmentHemLayers() As String
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), h As Long
+        Dim ok As Boolean = cad.First(h)
+        While ok
+            Dim r, g, b As Long
+            cad.GetColorRGB(h, r, g, b)
+            If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
+            ok = cad.Next(h)
+        End While
+        Return String.Join(",", lstHem)
+    End Function
+
     ' Each shipped wild style in the catalog's order, opened in one session as the catalog page's
     ' click opens it (GetStyleName, then Open): no error, and the layers that hold a hem line, front
     ' and back for every garment whose form draws its hem (the dresses' bodices end at the waist
@@ -652,15 +665,7 @@ Public Class GarmentTests
                                    F.frmWildStyles.GetStyleName(sRow.Split("|"c)(0), CInt(sRow.Split("|"c)(1)))
                                    F.frmWildStyles.btnOpen.PerformClick()
                                    Application.DoEvents()
-                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), h As Long
-                                   Dim ok As Boolean = cad.First(h)
-                                   While ok
-                                       Dim r, g, b As Long
-                                       cad.GetColorRGB(h, r, g, b)
-                                       If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
-                                       ok = cad.Next(h)
-                                   End While
-                                   lst.Add(sRow.Split("|"c)(0) & ": " & String.Join(",", lstHem))
+                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentHemLayers())
                                Next
                            End Sub, tsStart.Evaluation, True)
         Assert.Equal({"Basic Fitting Pants: 108,112", "Basic Fitting Top: 100,104,119", "Classic Shirt: 100,104", "Raglan Tee: 100,104", "Classic Sheath: ", "Summer Sundress: ",
@@ -673,7 +678,7 @@ Public Class GarmentTests
     ' code does.
     <Fact>
     Public Sub GarmentDesignerSixGoreSkirtDraftsItsGores()
-        Dim lstHem As New SortedSet(Of Long), sGroup As String = ""
+        Dim sHem As String = "", sGroup As String = ""
         GarmentSymbols("Classic", "SkirtSymbols")
         tsRun(sGarmentDir, Sub()
                                ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
@@ -692,16 +697,10 @@ Public Class GarmentTests
                                Pick("6 Gores")
                                d.btnDraft.PerformClick()
                                Application.DoEvents()
-                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
-                               While ok
-                                   Dim r, g, b As Long
-                                   cad.GetColorRGB(h, r, g, b)
-                                   If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
-                                   ok = cad.Next(h)
-                               End While
+                               sHem = GarmentHemLayers()
                            End Sub, tsStart.Evaluation, True)
         Assert.Equal("Number of Gores", sGroup)
-        Assert.Equal("108,109,112,113", String.Join(",", lstHem))
+        Assert.Equal("108,109,112,113", sHem)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
