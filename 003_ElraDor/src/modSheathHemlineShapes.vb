@@ -346,8 +346,8 @@ Module modSheathHemlineShapes
 						HemAllowance = udtSetting.HemWidth
                 End Select
 			' Pant-skirt. Length 2 raises all offsets by RaiseWaist and length 1 lowers them by
-			' Blousing. Any other length drops both centers by half of HipDepth (HipDepth 8 gives
-			' -4) and leaves both side offsets unassigned. HemAllowance is always SeamAll.
+			' Blousing. Any other length drops all four by half of HipDepth (HipDepth 8 gives -4).
+			' HemAllowance is always SeamAll.
 			Case 5 'pantskirt
 				Select Case udtStyle.ULength
 					Case 2
@@ -362,7 +362,9 @@ Module modSheathHemlineShapes
 						SideBackFinLength = -udtSetting.Blousing
 					Case Else
 						FrontFinLength = -(udtSetting.HipDepth / 2.0)
+						SideFrontFinLength = -(udtSetting.HipDepth / 2.0)
 						BackFinLength = -(udtSetting.HipDepth / 2.0)
+						SideBackFinLength = -(udtSetting.HipDepth / 2.0)
 				End Select
 				HemAllowance = udtSetting.SeamAll
 			' All remaining garment types hang from FinLength. Shaped hems add FrontHemDepth or

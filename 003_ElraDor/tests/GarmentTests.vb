@@ -635,6 +635,30 @@ Public Class GarmentTests
         Assert.Empty(lstStray)
     End Sub
 
+    ' A jumpsuit drafted after a top in the same session: its bodice's side hem is worked out
+    ' from the jumpsuit's own lengths, not the top's, so no line runs above the front's neck
+    ' point (and its seam allowance).
+    <Fact>
+    Public Sub GarmentJumpsuitAfterTopStaysBelowTheNeck()
+        Dim lstHigh As New List(Of String)
+        GarmentSymbols("Classic", "FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               For Each sButton As String In {"btnBlouses", "btnJumpsuits"}
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                                   Application.DoEvents()
+                                   GarmentStyle(Application.OpenForms(ElraDor.modGlobals.gsFormFlag), "Classic")
+                               Next
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
+                               While ok
+                                   Dim x0, y0, x1, y1 As Double
+                                   If cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso y1 > ElraDor.modGlobals.gdpFNeckPt.Y + 1 Then lstHigh.Add(cad.GetLayer(h) & ": " & x0 & "," & y0 & " " & x1 & "," & y1)
+                                   ok = cad.Next(h)
+                               End While
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstHigh)
+    End Sub
+
     ' Each shipped wild style in the catalog's order, opened in one session as the catalog page's
     ' click opens it (GetStyleName, then Open): no error, and the layers that hold a hem line, front
     ' and back for every garment whose form draws its hem (the dresses' bodices end at the waist
