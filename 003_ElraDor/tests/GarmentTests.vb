@@ -660,9 +660,10 @@ Public Class GarmentTests
     End Sub
 
     ' Each shipped wild style in the catalog's order, opened in one session as the catalog page's
-    ' click opens it (GetStyleName, then Open): no error, and the layers that hold a hem line, front
+    ' click opens it (GetStyleName, then Open): no error, the layers that hold a hem line, front
     ' and back for every garment whose form draws its hem (the dresses' bodices end at the waist
-    ' seam, the palazzo's legs and the bath wrap have none).
+    ' seam, the palazzo's legs and the bath wrap have none), and after "/" those that hold an arc
+    ' (the fitting top's sleeve cap on 119 among them).
     <Fact>
     Public Sub GarmentWildStylesDraftWhole()
         Dim lst As New List(Of String)
@@ -676,19 +677,21 @@ Public Class GarmentTests
                                    F.frmWildStyles.GetStyleName(sRow.Split("|"c)(0), CInt(sRow.Split("|"c)(1)))
                                    F.frmWildStyles.btnOpen.PerformClick()
                                    Application.DoEvents()
-                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), h As Long
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), lstArc As New SortedSet(Of Long), h As Long
                                    Dim ok As Boolean = cad.First(h)
                                    While ok
                                        Dim r, g, b As Long
                                        cad.GetColorRGB(h, r, g, b)
                                        If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
+                                       If cad.GetKind(h) = 8 Then lstArc.Add(cad.GetLayer(h))
                                        ok = cad.Next(h)
                                    End While
-                                   lst.Add(sRow.Split("|"c)(0) & ": " & String.Join(",", lstHem))
+                                   lst.Add(sRow.Split("|"c)(0) & ": " & String.Join(",", lstHem) & " / " & String.Join(",", lstArc))
                                Next
                            End Sub, tsStart.Evaluation, True)
-        Assert.Equal({"Basic Fitting Pants: 108,112", "Basic Fitting Top: 100,104,119", "Classic Shirt: 100,104", "Raglan Tee: 100,104", "Classic Sheath: ", "Summer Sundress: ",
-                      "Classic Jumpsuit: 108,112", "Classic Trousers: 108,112", "Palazzo Pants: ", "Classic Skirt: 108,112", "Six Gore Skirt: 109,112,113", "Bath Wrap: "}, lst)
+        Assert.Equal({"Basic Fitting Pants: 108,112 / 108,112", "Basic Fitting Top: 100,104,119 / 100,104,119", "Classic Shirt: 100,104 / 100,104", "Raglan Tee: 100,104 / 100,104",
+                      "Classic Sheath:  / 100,104", "Summer Sundress:  / 104", "Classic Jumpsuit: 108,112 / 100,104,108,112", "Classic Trousers: 108,112 / 108,112",
+                      "Palazzo Pants:  / 108,112", "Classic Skirt: 108,112 / 108,112", "Six Gore Skirt: 109,112,113 / ", "Bath Wrap:  / 100"}, lst)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
