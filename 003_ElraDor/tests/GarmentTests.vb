@@ -635,23 +635,52 @@ Public Class GarmentTests
         Assert.Empty(lstStray)
     End Sub
 
-    ' The layers of CAD1 that hold a hem line, in order.
-    Private Shared Function GarmentHemLayers() As String
+    ' The layers of CAD1 that hold a hem line (with bArcs, an arc), in order.
+    Private Shared Function GarmentHemLayers(Optional bArcs As Boolean = False) As String
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), h As Long
         Dim ok As Boolean = cad.First(h)
         While ok
             Dim r, g, b As Long
             cad.GetColorRGB(h, r, g, b)
-            If r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then lstHem.Add(cad.GetLayer(h))
+            If bArcs Then
+                If cad.GetKind(h) = 8 Then lstHem.Add(cad.GetLayer(h))
+            ElseIf r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then
+                lstHem.Add(cad.GetLayer(h))
+            End If
             ok = cad.Next(h)
         End While
         Return String.Join(",", lstHem)
     End Function
 
+    ' A jumpsuit drafted after a top in the same session: its bodice's side hem is worked out
+    ' from the jumpsuit's own lengths, not the top's, so no line runs above the front's neck
+    ' point (and its seam allowance).
+    <Fact>
+    Public Sub GarmentJumpsuitAfterTopStaysBelowTheNeck()
+        Dim lstHigh As New List(Of String)
+        GarmentSymbols("Classic", "FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               For Each sButton As String In {"btnBlouses", "btnJumpsuits"}
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                                   Application.DoEvents()
+                                   GarmentStyle(Application.OpenForms(ElraDor.modGlobals.gsFormFlag), "Classic")
+                               Next
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
+                               While ok
+                                   Dim x0, y0, x1, y1 As Double
+                                   If cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso y1 > ElraDor.modGlobals.gdpFNeckPt.Y + 1 Then lstHigh.Add(cad.GetLayer(h) & ": " & x0 & "," & y0 & " " & x1 & "," & y1)
+                                   ok = cad.Next(h)
+                               End While
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstHigh)
+    End Sub
+
     ' Each shipped wild style in the catalog's order, opened in one session as the catalog page's
-    ' click opens it (GetStyleName, then Open): no error, and the layers that hold a hem line, front
+    ' click opens it (GetStyleName, then Open): no error, the layers that hold a hem line, front
     ' and back for every garment whose form draws its hem (the dresses' bodices end at the waist
-    ' seam, the palazzo's legs and the bath wrap have none).
+    ' seam, the palazzo's legs and the bath wrap have none), and after "/" those that hold an arc
+    ' (the fitting top's sleeve cap on 119 among them).
     <Fact>
     Public Sub GarmentWildStylesDraftWhole()
         Dim lst As New List(Of String)
@@ -665,11 +694,12 @@ Public Class GarmentTests
                                    F.frmWildStyles.GetStyleName(sRow.Split("|"c)(0), CInt(sRow.Split("|"c)(1)))
                                    F.frmWildStyles.btnOpen.PerformClick()
                                    Application.DoEvents()
-                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentHemLayers())
+                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentHemLayers() & " / " & GarmentHemLayers(True))
                                Next
                            End Sub, tsStart.Evaluation, True)
-        Assert.Equal({"Basic Fitting Pants: 108,112", "Basic Fitting Top: 100,104,119", "Classic Shirt: 100,104", "Raglan Tee: 100,104", "Classic Sheath: ", "Summer Sundress: ",
-                      "Classic Jumpsuit: 108,112", "Classic Trousers: 108,112", "Palazzo Pants: ", "Classic Skirt: 108,112", "Six Gore Skirt: 109,112,113", "Bath Wrap: "}, lst)
+        Assert.Equal({"Basic Fitting Pants: 108,112 / 108,112", "Basic Fitting Top: 100,104,119 / 100,104,119", "Classic Shirt: 100,104 / 100,104", "Raglan Tee: 100,104 / 100,104",
+                      "Classic Sheath:  / 100,104", "Summer Sundress:  / 104", "Classic Jumpsuit: 108,112 / 100,104,108,112", "Classic Trousers: 108,112 / 108,112",
+                      "Palazzo Pants:  / 108,112", "Classic Skirt: 108,112 / 108,112", "Six Gore Skirt: 109,112,113 / ", "Bath Wrap:  / 100"}, lst)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
