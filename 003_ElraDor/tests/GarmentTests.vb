@@ -666,24 +666,33 @@ Public Class GarmentTests
                                    Application.DoEvents()
                                    GarmentStyle(Application.OpenForms(ElraDor.modGlobals.gsFormFlag), "Classic")
                                Next
-                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
-                               While ok
-                                   Dim x0, y0, x1, y1 As Double
-                                   If cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso y1 > ElraDor.modGlobals.gdpFNeckPt.Y + 1 Then lstHigh.Add(cad.GetLayer(h) & ": " & x0 & "," & y0 & " " & x1 & "," & y1)
-                                   ok = cad.Next(h)
-                               End While
+                               lstHigh = GarmentAboveTheNeck()
                            End Sub, tsStart.Evaluation, True)
         Assert.Empty(lstHigh)
     End Sub
+
+    ' The entities of CAD1 that reach more than 1 above the front's neck point.
+    Private Shared Function GarmentAboveTheNeck() As List(Of String)
+        Dim lstHigh As New List(Of String)
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
+        While ok
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso y1 > ElraDor.modGlobals.gdpFNeckPt.Y + 1 Then lstHigh.Add(cad.GetLayer(h) & ": " & x0 & "," & y0 & " " & x1 & "," & y1)
+            ok = cad.Next(h)
+        End While
+        Return lstHigh
+    End Function
 
     ' Each shipped wild style in the catalog's order, opened in one session as the catalog page's
     ' click opens it (GetStyleName, then Open): no error, the layers that hold a hem line, front
     ' and back for every garment whose form draws its hem (the dresses' bodices end at the waist
     ' seam, the palazzo's legs and the bath wrap have none), and after "/" those that hold an arc
-    ' (the fitting top's sleeve cap on 119 among them).
+    ' (the fitting top's sleeve cap on 119 among them); no line of the jumpsuit reaches
+    ' above its neck (the classic jumpsuit's side dart turns over, and its mitred seam allowance
+    ' corner stays near the piece).
     <Fact>
     Public Sub GarmentWildStylesDraftWhole()
-        Dim lst As New List(Of String)
+        Dim lst As New List(Of String), lstHigh As New List(Of String)
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
         tsRun(sGarmentDir, Sub()
                                Dim F = ElraDor.My.MyProject.Forms
@@ -695,11 +704,13 @@ Public Class GarmentTests
                                    F.frmWildStyles.btnOpen.PerformClick()
                                    Application.DoEvents()
                                    lst.Add(sRow.Split("|"c)(0) & ": " & GarmentHemLayers() & " / " & GarmentHemLayers(True))
+                                   If sRow.EndsWith("|5") Then lstHigh.AddRange(GarmentAboveTheNeck())
                                Next
                            End Sub, tsStart.Evaluation, True)
         Assert.Equal({"Basic Fitting Pants: 108,112 / 108,112", "Basic Fitting Top: 100,104,119 / 100,104,119", "Classic Shirt: 100,104 / 100,104", "Raglan Tee: 100,104 / 100,104",
                       "Classic Sheath:  / 100,104", "Summer Sundress:  / 104", "Classic Jumpsuit: 108,112 / 100,104,108,112", "Classic Trousers: 108,112 / 108,112",
                       "Palazzo Pants:  / 108,112", "Classic Skirt: 108,112 / 108,112", "Six Gore Skirt: 109,112,113 / ", "Bath Wrap:  / 100"}, lst)
+        Assert.Empty(lstHigh)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 

@@ -278,7 +278,8 @@ Namespace CADEngine.NET
             Return Math.Abs(SignedArea(all))
         End Function
 
-        ''' <summary>The outline (anticlockwise) offset by distance to its right, outwards.</summary>
+        ''' <summary>The outline (anticlockwise) offset by distance to its right, outwards. A mitred corner
+        ''' reaches at most four times the distance from its point; a sharper one is bevelled.</summary>
         Private Shared Function OffsetOutline(poly As List(Of DPt), closed As Boolean, distance As Double, mitre As Boolean) As List(Of DPt)
             Dim n As Integer = poly.Count
             Dim res As New List(Of DPt)
@@ -293,7 +294,7 @@ Namespace CADEngine.NET
                 If cosH < 0.000001 OrElse Math.Sqrt(bx * bx + by * by) < 0.000001 Then
                     res.Add(New DPt(b.X + n1.X * distance, b.Y + n1.Y * distance))
                     res.Add(New DPt(b.X + n2.X * distance, b.Y + n2.Y * distance))
-                ElseIf mitre OrElse cosH > 0.5 Then
+                ElseIf (mitre AndAlso cosH > 0.0625) OrElse cosH > 0.5 Then
                     Dim f As Double = distance / (2 * cosH)
                     res.Add(New DPt(b.X + bx * f, b.Y + by * f))
                 Else
