@@ -577,12 +577,11 @@ Public Class GarmentTests
     ' (x 0), or the piece is mirrored.
     Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean) As List(Of String)
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-        Dim lstEnds As New List(Of PointF), h As Long, ok As Boolean = cad.First(h)
+        Dim lstEnds As New List(Of PointF)
         bLeft = True
-        While ok
-            Dim r, g, b As Long, x, y As Double
-            cad.GetColorRGB(h, r, g, b)
-            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso {c, ElraDor.modAAConvert.colHemline}.Any(Function(k) k.R = r AndAlso k.G = g AndAlso k.B = b) Then
+        For Each h As Long In GarmentHandles(cad)
+            Dim x, y As Double
+            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)) Then
                 Dim i As Integer = 0
                 While cad.GetPoint(h, i, x, y)
                     bLeft = bLeft AndAlso x < 0.001
@@ -592,8 +591,7 @@ Public Class GarmentTests
                 cad.GetPoint(h, i - 1, x, y)
                 lstEnds.Add(New PointF(x, y))
             End If
-            ok = cad.Next(h)
-        End While
+        Next
         Return lstEnds.Where(Function(p) lstEnds.Where(Function(q) Math.Abs(p.X - q.X) < 0.01 AndAlso Math.Abs(p.Y - q.Y) < 0.01).Count() < 2).Select(Function(p) iLayer & ": " & p.ToString()).ToList()
     End Function
 
@@ -621,35 +619,41 @@ Public Class GarmentTests
                                CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnFitGarments", True)(0), Button).PerformClick()
                                Application.DoEvents()
                                GarmentStyle(Application.OpenForms("frmSlopers"), "Fitting Top")
-                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
-                               While ok
-                                   Dim r, g, b As Long, x0, y0, x1, y1 As Double
-                                   cad.GetColorRGB(h, r, g, b)
-                                   If cad.GetLayer(h) = 104 AndAlso cad.GetKind(h) = 1 AndAlso r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B Then
-                                       cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
-                                       If Math.Abs(y0 - y1) > 0.01 OrElse Math.Abs(x0 - x1) < 1 Then lstStray.Add(x0 & "," & y0 & " " & x1 & "," & y1)
-                                   End If
-                                   ok = cad.Next(h)
-                               End While
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 104 AndAlso GarmentIsHem(cad, k))
+                                   Dim x0, y0, x1, y1 As Double
+                                   cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                   If Math.Abs(y0 - y1) > 0.01 OrElse Math.Abs(x0 - x1) < 1 Then lstStray.Add(x0 & "," & y0 & " " & x1 & "," & y1)
+                               Next
                            End Sub, tsStart.Evaluation, True)
         Assert.Empty(lstStray)
     End Sub
 
-    ' The layers of CAD1 that hold a hem line (with bArcs, an arc), in order.
-    Private Shared Function GarmentHemLayers(Optional bArcs As Boolean = False) As String
-        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, lstHem As New SortedSet(Of Long), h As Long
-        Dim ok As Boolean = cad.First(h)
+    ' The entities of cad, in order.
+    Private Shared Function GarmentHandles(cad As CADEngine.NET.CADControl) As List(Of Long)
+        Dim lst As New List(Of Long), h As Long, ok As Boolean = cad.First(h)
         While ok
-            Dim r, g, b As Long
-            cad.GetColorRGB(h, r, g, b)
-            If bArcs Then
-                If cad.GetKind(h) = 8 Then lstHem.Add(cad.GetLayer(h))
-            ElseIf r = ElraDor.modAAConvert.colHemline.R AndAlso g = ElraDor.modAAConvert.colHemline.G AndAlso b = ElraDor.modAAConvert.colHemline.B AndAlso cad.GetKind(h) = 1 Then
-                lstHem.Add(cad.GetLayer(h))
-            End If
+            lst.Add(h)
             ok = cad.Next(h)
         End While
-        Return String.Join(",", lstHem)
+        Return lst
+    End Function
+
+    Private Shared Function GarmentInColour(cad As CADEngine.NET.CADControl, h As Long, c As Color) As Boolean
+        Dim r, g, b As Long
+        cad.GetColorRGB(h, r, g, b)
+        Return r = c.R AndAlso g = c.G AndAlso b = c.B
+    End Function
+
+    ' A line in the hem's colour.
+    Private Shared Function GarmentIsHem(cad As CADEngine.NET.CADControl, h As Long) As Boolean
+        Return cad.GetKind(h) = 1 AndAlso GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)
+    End Function
+
+    ' The layers of CAD1 that hold an entity that pick takes, in order.
+    Private Shared Function GarmentLayers(pick As Func(Of CADEngine.NET.CADControl, Long, Boolean)) As String
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+        Return String.Join(",", GarmentHandles(cad).Where(Function(h) pick(cad, h)).Select(Function(h) cad.GetLayer(h)).Distinct().OrderBy(Function(l) l))
     End Function
 
     ' A jumpsuit drafted after a top in the same session: its bodice's side hem is worked out
@@ -674,12 +678,11 @@ Public Class GarmentTests
     ' The entities of CAD1 that reach more than 1 above the front's neck point.
     Private Shared Function GarmentAboveTheNeck() As List(Of String)
         Dim lstHigh As New List(Of String)
-        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, h As Long, ok As Boolean = cad.First(h)
-        While ok
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+        For Each h As Long In GarmentHandles(cad)
             Dim x0, y0, x1, y1 As Double
             If cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso y1 > ElraDor.modGlobals.gdpFNeckPt.Y + 1 Then lstHigh.Add(cad.GetLayer(h) & ": " & x0 & "," & y0 & " " & x1 & "," & y1)
-            ok = cad.Next(h)
-        End While
+        Next
         Return lstHigh
     End Function
 
@@ -703,7 +706,7 @@ Public Class GarmentTests
                                    F.frmWildStyles.GetStyleName(sRow.Split("|"c)(0), CInt(sRow.Split("|"c)(1)))
                                    F.frmWildStyles.btnOpen.PerformClick()
                                    Application.DoEvents()
-                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentHemLayers() & " / " & GarmentHemLayers(True))
+                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentLayers(AddressOf GarmentIsHem) & " / " & GarmentLayers(Function(cad, h) cad.GetKind(h) = 8))
                                    If sRow.EndsWith("|5") Then lstHigh.AddRange(GarmentAboveTheNeck())
                                Next
                            End Sub, tsStart.Evaluation, True)
@@ -738,7 +741,7 @@ Public Class GarmentTests
                                Pick("6 Gores")
                                d.btnDraft.PerformClick()
                                Application.DoEvents()
-                               sHem = GarmentHemLayers()
+                               sHem = GarmentLayers(AddressOf GarmentIsHem)
                            End Sub, tsStart.Evaluation, True)
         Assert.Equal("Number of Gores", sGroup)
         Assert.Equal("108,109,112,113", sHem)
