@@ -141,6 +141,9 @@ Public Class frmWildStyles
             LoadFitDefaultsRecord(giGarmentType)
             LoadDesignDefaultsRecord(giGarmentType)
 
+            'Load the style record in the global structure.
+            LoadWildStylesRecord()
+
             'Calculate the horizontal and vertical differences for the pattern pieces in the style.
             'And convert the measurements to fractions.
             Select Case giGarmentType
@@ -156,9 +159,6 @@ Public Class frmWildStyles
                 Case 8
                     GetSkirtLength()
             End Select
-
-            'Load the style record in the global structure.
-            LoadWildStylesRecord()
 
             'Load in style sketch and description
             LoadDrawingSymbolFiles()

@@ -572,16 +572,17 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
-    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c or the hem's that
-    ' meet no other end: where the outline is open. bLeft: their points lie left of centre front
-    ' (x 0), or the piece is mirrored.
-    Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean) As List(Of String)
+    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c, the hem's or the
+    ' fold's that meet no other end: where the outline is open (bWaist: only those within 1 of the
+    ' piece's top, its waist). bLeft: their points lie left of centre front (x 0), or the piece is
+    ' mirrored.
+    Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean, Optional bWaist As Boolean = False) As List(Of String)
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
         Dim lstEnds As New List(Of PointF)
         bLeft = True
         For Each h As Long In GarmentHandles(cad)
             Dim x, y As Double
-            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)) Then
+            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso {c, ElraDor.modAAConvert.colHemline, ElraDor.modAAConvert.colMirror}.Any(Function(k) GarmentInColour(cad, h, k)) Then
                 Dim i As Integer = 0
                 While cad.GetPoint(h, i, x, y)
                     bLeft = bLeft AndAlso x < 0.001
@@ -592,7 +593,8 @@ Public Class GarmentTests
                 lstEnds.Add(New PointF(x, y))
             End If
         Next
-        Return lstEnds.Where(Function(p) lstEnds.Where(Function(q) Math.Abs(p.X - q.X) < 0.01 AndAlso Math.Abs(p.Y - q.Y) < 0.01).Count() < 2).Select(Function(p) iLayer & ": " & p.ToString()).ToList()
+        Dim dTop As Double = If(bWaist AndAlso lstEnds.Count > 0, lstEnds.Max(Function(p) p.Y) - 1, Double.MinValue)
+        Return lstEnds.Where(Function(p) p.Y > dTop AndAlso lstEnds.Where(Function(q) Math.Abs(p.X - q.X) < 0.01 AndAlso Math.Abs(p.Y - q.Y) < 0.01).Count() < 2).Select(Function(p) iLayer & ": " & p.ToString()).ToList()
     End Function
 
     ' Tops Classic: the front lies on the armhole's side of centre front, hip curve and hem
@@ -692,10 +694,12 @@ Public Class GarmentTests
     ' seam, the palazzo's legs and the bath wrap have none), and after "/" those that hold an arc
     ' (the fitting top's sleeve cap on 119 among them); no line of the jumpsuit reaches
     ' above its neck (the classic jumpsuit's side dart turns over, and its mitred seam allowance
-    ' corner stays near the piece).
+    ' corner stays near the piece). Each skirt, dress skirt (its tab) and pant leg piece is closed
+    ' at its waist, and each length the form shows, chosen again, drafts the same pattern: the
+    ' style was drafted at the length its row gives.
     <Fact>
     Public Sub GarmentWildStylesDraftWhole()
-        Dim lst As New List(Of String), lstHigh As New List(Of String)
+        Dim lst As New List(Of String), lstHigh As New List(Of String), lstWaist As New List(Of String), lstLength As New List(Of String)
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
         tsRun(sGarmentDir, Sub()
                                Dim F = ElraDor.My.MyProject.Forms
@@ -708,11 +712,28 @@ Public Class GarmentTests
                                    Application.DoEvents()
                                    lst.Add(sRow.Split("|"c)(0) & ": " & GarmentLayers(AddressOf GarmentIsHem) & " / " & GarmentLayers(Function(cad, h) cad.GetKind(h) = 8))
                                    If sRow.EndsWith("|5") Then lstHigh.AddRange(GarmentAboveTheNeck())
+                                   Dim frmOpen As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag), bLeft As Boolean
+                                   Dim tab As DevExpress.XtraTab.XtraTabControl = GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(frmOpen, "tabAll")
+                                   If sRow.EndsWith("|3") Then tab.SelectedTabPageIndex = 5 : Application.DoEvents()
+                                   Dim colLower() As Color = {ElraDor.modLayerConstants.colLFront, ElraDor.modLayerConstants.colLSFront, ElraDor.modLayerConstants.colLBack, ElraDor.modLayerConstants.colLSBack}
+                                   For i As Integer = 0 To 3
+                                       lstWaist.AddRange(GarmentOpenEnds({108, 109, 112, 113}(i), colLower(i), bLeft, True).Select(Function(s) sRow & " " & s))
+                                   Next
+                                   For Each c As DevExpress.XtraEditors.CheckEdit In {"optSkirtLength", "optPantLength", "optSheathLength", "optSlvLength"}.SelectMany(Function(s) Enumerable.Range(1, 6).SelectMany(Function(i) frmOpen.Controls.Find(s & i, True))).OfType(Of DevExpress.XtraEditors.CheckEdit)().Where(Function(x) x.Checked).ToList()
+                                       tab.SelectedTabPage = tab.TabPages.First(Function(p) p.Contains(c))
+                                       Application.DoEvents()
+                                       Dim dPoints As Double = GarmentShoot().Points
+                                       tsClick(c)
+                                       If GarmentShoot().Points <> dPoints Then lstLength.Add(sRow & " " & c.Text)
+                                   Next
+                                   tab.SelectedTabPageIndex = 0
                                Next
                            End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstWaist)
+        Assert.Empty(lstLength)
         Assert.Equal({"Basic Fitting Pants: 108,112 / 108,112", "Basic Fitting Top: 100,104,119 / 100,104,119", "Classic Shirt: 100,104 / 100,104", "Raglan Tee: 100,104 / 100,104",
-                      "Classic Sheath:  / 100,104", "Summer Sundress:  / 104", "Classic Jumpsuit: 108,112 / 100,104,108,112", "Classic Trousers: 108,112 / 108,112",
-                      "Palazzo Pants:  / 108,112", "Classic Skirt: 108,112 / 108,112", "Six Gore Skirt: 109,112,113 / ", "Bath Wrap:  / 100"}, lst)
+                      "Classic Sheath:  / 100,104", "Summer Sundress:  / 100,104", "Classic Jumpsuit: 108,112 / 100,104,108,112", "Classic Trousers: 108,112 / 108,112",
+                      "Palazzo Pants:  / 108,112", "Classic Skirt: 108,112 / 108,112", "Six Gore Skirt: 109,112,113 / 129,139", "Bath Wrap:  / 100"}, lst)
         Assert.Empty(lstHigh)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
