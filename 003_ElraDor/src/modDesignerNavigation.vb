@@ -734,8 +734,9 @@ Module modDesignerNavigation
                 Case "Hemline Treatment"
                     gsCurrentNav = gsPreviousNav
                     ' Jumpsuits load the "Hemline" column for this step, while tops and dresses
-                    ' load "HemlineTreatment".
-                    LoadStyleOptions(galleryStyle, sDBTable, gsCurrentNav, "Hemline")
+                    ' load "HemlineTreatment"; the group is named "Hemline", as UpdateDesignerStyle
+                    ' reads the jumpsuit's pick.
+                    LoadStyleOptions(galleryStyle, sDBTable, "Hemline", "Hemline")
                     SetJumpsuitStylesVisible()
                 Case "Pant Style"
                     gsCurrentNav = gsPreviousNav
@@ -942,9 +943,8 @@ Module modDesignerNavigation
                         SetPantStylesVisible("Closure")
                     End If
                 Case "Hemline Treatment"
-                    ' Like "Pant Length", this step keys the gallery by the gsCurrentNav left
-                    ' behind by the previous step.
-                    LoadStyleOptions(galleryStyle, sDBTable, gsCurrentNav, "Hemline")
+                    ' The group is named "Hemline", as UpdateDesignerStyle reads the pants' pick.
+                    LoadStyleOptions(galleryStyle, sDBTable, "Hemline", "Hemline")
                     SetPantStylesVisible("Hemline")
                 Case "Skort Panel"
                     gsCurrentNav = "Skort Panel"

@@ -44,14 +44,16 @@ Friend Module modPantsNavigation
 
     End Sub
     ''' <summary>
-    ''' The pocket is reset to No Pocket on every style change, including during a load. The Selects
-    ''' below each handle one option group, so a style can appear in several of them.
+    ''' The pocket is reset to No Pocket on every style change; a loaded style keeps its own. The
+    ''' Selects below each handle one option group, so a style can appear in several of them.
     ''' </summary>
     Friend Sub EnableInitialPantStyleSettings()
 
-        udtStyle.LPocket = 0
-        udtStyleText.LPocket = "No Pocket"
-        LPockets(udtStyle.LPocket).Checked = True
+        If Not gbLoadStyle Then
+            udtStyle.LPocket = 0
+            udtStyleText.LPocket = "No Pocket"
+            LPockets(udtStyle.LPocket).Checked = True
+        End If
 
         With udtStyleText
             Select Case .LStyle

@@ -738,6 +738,15 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The Designer, opened from the home screen's garment button sButton.
+    Private Shared Function GarmentDesigner(sButton As String) As ElraDor.frmDesigner
+        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+        CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+        Application.DoEvents()
+        Return ElraDor.My.MyProject.Forms.frmDesigner
+    End Function
+
     ' The Designer's Gored skirt with "6 Gores" picked in its Number of Gores gallery drafts its
     ' front, side front, back and side back gores, each with its hem, as the Classic form's 6 Gores
     ' code does.
@@ -746,11 +755,7 @@ Public Class GarmentTests
         Dim sHem As String = "", sGroup As String = ""
         GarmentSymbols("Classic", "SkirtSymbols")
         tsRun(sGarmentDir, Sub()
-                               ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
-                               ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
-                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnSkirts", True)(0), Button).PerformClick()
-                               Application.DoEvents()
-                               Dim d As ElraDor.frmDesigner = ElraDor.My.MyProject.Forms.frmDesigner
+                               Dim d As ElraDor.frmDesigner = GarmentDesigner("btnSkirts")
                                Dim Pick = Sub(sCaption As String) d.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().First(Function(x) x.Caption = sCaption).PerformClick()
                                Pick("Gored")
                                For i As Integer = 1 To 20
@@ -766,6 +771,29 @@ Public Class GarmentTests
                            End Sub, tsStart.Evaluation, True)
         Assert.Equal("Number of Gores", sGroup)
         Assert.Equal("108,109,112,113", sHem)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    ' The Designer's pants with "Cuffs" picked in the hemline step and "Slash" in the integrated
+    ' pocket step: both picks reach the style the pants form drafts (its hemline, and the pocket
+    ' the form keeps while a style is loaded).
+    <Fact>
+    Public Sub GarmentDesignerPantsCuffsAndPocketReachTheStyle()
+        Dim sStyle As String = ""
+        GarmentSymbols("FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               Dim d As ElraDor.frmDesigner = GarmentDesigner("btnPants")
+                               For i As Integer = 1 To 20
+                                   d.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().FirstOrDefault(Function(x) x.Caption = "Cuffs" OrElse x.Caption = "Slash")?.PerformClick()
+                                   If Not d.btnNext.Enabled Then Exit For
+                                   d.btnNext.PerformClick()
+                                   Application.DoEvents()
+                               Next
+                               d.btnDraft.PerformClick()
+                               Application.DoEvents()
+                               sStyle = ElraDor.modGlobals.gsFormFlag & " " & ElraDor.modStructures.udtStyle.PantsHemline & " " & ElraDor.modStructures.udtStyleText.PantsHemline & " " & ElraDor.modStructures.udtStyle.LPocket
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal("frmPants 5 Cuffs 8", sStyle)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
