@@ -842,8 +842,8 @@ Module modEnumerations
         WfFlat = 1
     End Enum
     Friend Enum SleeveConstants
-        SLEEVE_TANKTOP = 1
-        SLEEVE_SLIP = 2
+        SLEEVE_TANKTOP = 61
+        SLEEVE_SLIP = 62
         SLEEVE_NONE = 0
     End Enum
     Friend Enum PanelConstants
@@ -961,10 +961,10 @@ Module modEnumerations
         Pyramid = 2
     End Enum
     Friend Enum eSleeve
-        Puff = 1
-        BellCuffPuff = 2
-        ShortBellSleeve = 3
-        Bishop = 4
+        Puff = PuffSlv
+        BellCuffPuff = 59
+        ShortBellSleeve = 60
+        Bishop = BishopSlv
     End Enum
     Friend Enum enumLDarts
         Darted = 1
@@ -1029,10 +1029,10 @@ Module modEnumerations
     Friend Enum enumArmholeSeam
         eShoulder = 1
         ePrimarySeam = 2
-        eFacing = 3
-        eDolman = 4
-        eRaglan = 5
-        eKimono = 6
+        eFacing = SleevelessArm
+        eDolman = DolmanArm
+        eRaglan = RaglanArm
+        eKimono = KimonoArm
         eNoSeam = 0
     End Enum
     Friend Enum enumPeplumStyle
@@ -1093,20 +1093,20 @@ Module modEnumerations
         eNone = 0
     End Enum
     Friend Enum enArmhole
-        CAP = 1
-        CUFF = 2
-        FLAT = 3
+        CAP = CasualArm
+        CUFF = TShirtArm
+        FLAT = ClassicArm
     End Enum
     Friend Enum enSleeveHemShape
-        ARC = 1
+        ARC = slvHemGathered
     End Enum
     Friend Enum ArmholeTypeEnum
-        enmBoatneck = 1
-        enmCurved = 2
-        enmScye = 3
+        enmBoatneck = TShirtArm
+        enmCurved = ClassicArm
+        enmScye = CasualArm
     End Enum
     Friend Enum SleeveStyleEnum
-        enmRibbedCuff = 1
+        enmRibbedCuff = 63
     End Enum
     Friend NotInheritable Class APMSection
         Friend Enum Pattern

@@ -629,6 +629,50 @@ Public Class GarmentTests
         Assert.Empty(lstStray)
     End Sub
 
+    ' The tops form's sleeve tab, sSleeve picked in its sleeve list.
+    Private Shared Sub GarmentSleeve(f As Form, sSleeve As String)
+        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+        frm.tabAll.SelectedTabPageIndex = 2
+        Application.DoEvents()
+        frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.Items.IndexOf(sSleeve)
+        tsClick(frm.lstSleeveStyles)
+    End Sub
+
+    ' The width of a level line, 0 for any other.
+    Private Shared Function GarmentWidth(cad As CADEngine.NET.CADControl, h As Long) As Double
+        Dim x0, y0, x1, y1 As Double
+        cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+        Return If(Math.Abs(y0 - y1) < 0.001, Math.Abs(x1 - x0), 0)
+    End Function
+
+    ' A Fit/Flare sleeve with its straight hem: the lower sleeve (layer 120) meets the upper one
+    ' (119) at an elbow seam as wide as the upper sleeve's; only a gathered hem widens it.
+    <Fact>
+    Public Sub GarmentTopsStraightHemSleeveKeepsItsElbow()
+        Dim dElbow() As Double = Nothing, iHem As Integer
+        GarmentTops(Sub(f)
+                        GarmentSleeve(f, "Fit/Flare")
+                        iHem = ElraDor.modStructures.udtStyle.SleeveHemShape
+                        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                        dElbow = {119, 120}.Select(Function(l) GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = l AndAlso cad.GetKind(h) = 1).Select(Function(h) GarmentWidth(cad, h)).Where(Function(w) w > 2).Min()).ToArray()
+                    End Sub)
+        Assert.Equal(1, iHem)
+        Assert.Equal(dElbow(0), dElbow(1), 3)
+    End Sub
+
+    ' A set-in sleeve on an extended shoulder (a shoulder length above 3/8 gives armhole type 2):
+    ' drafting the sleeve keeps the armhole type the shoulder gave it.
+    <Fact>
+    Public Sub GarmentTopsExtendedShoulderKeepsItsArmhole()
+        Dim iArmhole As Integer
+        GarmentTops(Sub(f)
+                        GarmentSleeve(f, "Set In")
+                        GarmentCombo(f, "cmbShoulderLength")
+                        iArmhole = ElraDor.modStructures.udtStyle.ArmholeType
+                    End Sub)
+        Assert.Equal(2, iArmhole)
+    End Sub
+
     ' The entities of cad, in order.
     Private Shared Function GarmentHandles(cad As CADEngine.NET.CADControl) As List(Of Long)
         Dim lst As New List(Of Long), h As Long, ok As Boolean = cad.First(h)
