@@ -299,7 +299,7 @@ Module modEnumerations
         P_HALF_CIRCLE = HalfCircleSlv
         P_VICTORIAN = 49
         P_SMOOTH = 50
-        P_DRAPED = 51
+        P_DRAPED = DrapedSlv
         P_OVERSIZED = OversizedSlv
         P_TWOPC_CAP = 52
         P_OFF_SHOULDER = OffShoulderSlv
@@ -357,7 +357,7 @@ Module modEnumerations
         Side_Drape_Collar = SideDrapeCol
         Flat_Jabot = FlatJabotCol
         Vee_Jabot = VeeJabotCol
-        Triangular_Tie = 66
+        Triangular_Tie = VeeTieCol
         Flat_Ties = FlatTieCol
         Single_stitched = 67
         Full_V_Face = 68
@@ -382,7 +382,7 @@ Module modEnumerations
         Frill = 85
         Fur = 86
         Rows_of_Lace = 87
-        Flounce_Collar = 88
+        Flounce_Collar = FlounceCol
         Inset_Cowl = InsetCowlCol
         Drape_Front = 89
         American_Staff = 90
@@ -393,8 +393,8 @@ Module modEnumerations
         Flat_Raglan_Neck = 95
         Legionnaire = 96
         Archers_Stand = 97
-        Mandarin_Back = 98
-        Henley_Tab = 99
+        Mandarin_Back = BowTieCol
+        Henley_Tab = HenleyCol
         Tab_Collar = TabCol
         Hood = 100
         Double_Hood_with_Visor = 101
@@ -531,7 +531,7 @@ Module modEnumerations
         Sides = 29
         Pullover = 30
         DNA = 31
-        ctZipper = 32
+        ctZipper = SideZipper
         ctNC = 33
         ctLongSeparatingZipper = 34
         ctLongRightZipper3 = 35
@@ -623,11 +623,11 @@ Module modEnumerations
         eArmhole = YokeSeamArmscye
     End Enum
     Friend Enum YokeType
-        yskExposedArmEase = 7
-        yskEaseAtChestYoke = 8
+        yskExposedArmEase = YokeSeamArmscye
+        yskEaseAtChestYoke = YokeSeamChest
         yskTuxedo = YokeSeamTuxedo
-        yskEaseAtNeck = 9
-        yskVShapedEase = 10
+        yskEaseAtNeck = YokeSeamNeck
+        yskVShapedEase = YokeSeamShoulder
     End Enum
     Friend Enum enumYokeStyleType
         YokeStyle_Chevron = 6
@@ -898,15 +898,15 @@ Module modEnumerations
         Vendor = 4
     End Enum
     Friend Enum BackClosure
-        Gusset = 1
+        Gusset = BGusset
     End Enum
     Friend Enum LeotardLegs
-        CornerstoneOpen = 1
+        CornerstoneOpen = leoLittleBoy
     End Enum
     Friend Enum SleeveHemShapes
-        Round = 1
-        Exaggerated = 2
-        Bell = 3
+        Round = slvHemNotched
+        Exaggerated = slvHemPointed
+        Bell = slvHemWingTip
     End Enum
     Friend Enum SleevePlackets
         NoPlacket = 0
@@ -929,32 +929,32 @@ Module modEnumerations
         C_ZipperFly = 1
     End Enum
     Friend Enum CuffType
-        ctHem = 1
+        ctHem = 0
     End Enum
     Friend Enum ZipperMountType
-        eSeparating = 1
+        eSeparating = ZipTypeSeparating
     End Enum
     Friend Enum LegLeotardStyle
-        llsLittleBoy = 1
+        llsLittleBoy = leoLittleBoy
     End Enum
     Friend Enum eClosureType
-        Hook_and_Bar = 1
-        Hook_and_Eye = 2
-        Lacing = 3
+        Hook_and_Bar = 41
+        Hook_and_Eye = 42
+        Lacing = 43
         Zipper_Standard = 4
-        Self_Fabric_Ties = 5
+        Self_Fabric_Ties = 44
         None = 0
     End Enum
     Friend Enum eSleeveHemShape
-        P_TAPERED_CIRCLE_MIDARM = 1
-        P_GATHERED_DOLMAN = 2
-        P_TAPERED_DOLMAN = 3
-        P_TAPERED_DOLMAN_MIDARM = 4
+        P_TAPERED_CIRCLE_MIDARM = slvHemGodet
+        P_GATHERED_DOLMAN = slvHemNotched
+        P_TAPERED_DOLMAN = slvHemPointed
+        P_TAPERED_DOLMAN_MIDARM = slvHemWingTip
         P_CUFFED_DOLMAN = 5
         P_BOWER = 6
     End Enum
     Friend Enum eLeotardLeg
-        P_LITTLEBOY = 1
+        P_LITTLEBOY = leoLittleBoy
     End Enum
     Friend Enum eHemline
         Bell = 1
@@ -1124,7 +1124,7 @@ Module modEnumerations
     End Class
     Friend NotInheritable Class ActivewearLib
         Friend Enum eSeamHem
-            Ribbing = 1
+            Ribbing = SkirtHemRibbing
         End Enum
     End Class
 End Module

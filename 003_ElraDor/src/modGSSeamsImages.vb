@@ -184,8 +184,8 @@ Friend Module modGSSeamsImages
                         PlaceImageWithCaptionAbove(sImageName, "")
 
                     Case "Dolman", "Kimono"
-                        ' The sleeve finish defaults to "Seam" and becomes "Hem" for a hemmed
-                        ' cuff. It is set here each time because the field is shared.
+                        ' The sleeve finish defaults to "Seam" and becomes "Hem" for a sleeve
+                        ' with no cuff. It is set here each time because the field is shared.
                         sSleeveHem = "Seam"
                         If udtStyle.SleeveCuff = CuffType.ctHem Then sSleeveHem = "Hem"
 
@@ -207,7 +207,7 @@ Friend Module modGSSeamsImages
                             Case Else
 
                                 If udtStyleText.KimonoStyle = "Squared" Then
-                                    ' Example: KimonoStyle "Squared" with a hemmed cuff gives
+                                    ' Example: KimonoStyle "Squared" with no cuff gives
                                     ' sName & sSideClosure & "DolmanSquaredHem.png". The
                                     ' KimonoStyle text is used unchanged.
                                     sImageName1 = sName & sSideClosure & "Dolman" & udtStyleText.KimonoStyle & sSleeveHem & ".png"
@@ -517,7 +517,7 @@ Friend Module modGSSeamsImages
                 End If
             Case "Dolman"
                 ' DolmanSleeveStyle 2 is the squared shape; every other value takes the rounded
-                ' pictures. A hemmed cuff adds "Hem" to the name.
+                ' pictures. A sleeve with no cuff adds "Hem" to the name.
                 Select Case udtStyle.DolmanSleeveStyle
                     Case 2
                         'Square

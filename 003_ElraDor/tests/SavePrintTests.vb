@@ -242,6 +242,32 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' Toolbar Guide Sheet on a top with a straight-hem sleeve: the Set In (shirt) sleeve is sewn in
+    ' the side and underarm seam, the Darted Cap sleeve has its underarm seam stitched before it is
+    ' set in, and neither gets the godet steps.
+    <Fact>
+    Public Sub spGuideSheetSewsAStraightHemSleevesUnderarmSeam()
+        Dim sDir As String = tsNewFolder()
+        Dim lst As New List(Of String)
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        F.frmBlouses.tabAll.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        For Each sSleeve As String In {"Set In", "Darted Cap"}
+                            F.frmBlouses.lstSleeveStyles.SelectedIndex = F.frmBlouses.lstSleeveStyles.Items.IndexOf(sSleeve)
+                            tsClick(F.frmBlouses.lstSleeveStyles)
+                            F.frmBlouses.tbGuideSheet.PerformClick()
+                            Application.DoEvents()
+                            F.frmGuideSheet.Close()
+                            lst.Add(spText(IO.Path.Combine(sDir, "Contents", "HTML", "GuideSheet.htm")))
+                        Next
+                    End Sub, bClassic:=True, iGarment:=2, iAnswer:=2)
+        Assert.Contains("Sew Side and Underarm Seams", lst(0))
+        Assert.Contains("Stitch the underarm seam along the seam line.", lst(1))
+        Assert.DoesNotContain("Godet", lst(0) & lst(1))
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     ' Toolbar Full Screen: the pattern set opened in the full-screen CAD view; Save writes it to
     ' FullScreen.las with the same entities; Done returns to the garment form.
     <Fact>
