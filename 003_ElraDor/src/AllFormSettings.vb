@@ -325,7 +325,7 @@ Module AllFormSettings
         PantStyleBtns(7).Enabled = True
 
         ' With no waistline, only pant styles 1 to 7 are offered. The test relies on enum order,
-        ' so any style after Tapered falls back to Classic.
+        ' so any style after Booty Shorts (7) falls back to Classic.
         If udtStyle.ULength = enumGarmentLength.Length_None Then
             PantStyleBtns(8).Enabled = False
             PantStyleBtns(9).Enabled = False

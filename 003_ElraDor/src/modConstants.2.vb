@@ -73,8 +73,8 @@ Partial Module modConstants
     Friend Const L_SECTION As Integer = 10
     Friend Const NO_DARTS As Integer = FNoDart
     Friend Const giDartType_None As Integer = FNoDart
-    Friend Const giDartType_SmallDart As Integer = 16
-    Friend Const giDartType_MiniDart As Integer = 17
+    Friend Const giDartType_SmallDart As Integer = UNecklineDart
+    Friend Const giDartType_MiniDart As Integer = UNeckPrincess
     Friend Const giClosure_None As Integer = NoClosure
     Friend Const giClosure_NoneWithLine As Integer = 19
     Friend Const BZIPPER As Integer = BBackZipper
@@ -181,49 +181,50 @@ Partial Module modConstants
     Friend Const giNeck_Shelley As Integer = ShelleyNeck
     Friend Const giNeck_Band As Integer = BandNeck
     Friend Const giNeck_Sally As Integer = SallyNeck
-    ' udtStyle.WaistFit codes beside WaistFitted 1 to WaistUnFitted 3
-    Friend Const KnitGatheredYokeFz As Integer = 4
-    Friend Const WEST_FRONT As Integer = 5
-    ' udtStyle.LWaist codes (skirt and pants waists)
-    Friend Const Straight As Integer = Waistband
-    Friend Const Elastic As Integer = 25
-    Friend Const FullFacingWB As Integer = WaistFacing
-    Friend Const FacedCasing As Integer = WaistFacedElastic
-    Friend Const LayeredPantsWB As Integer = 20
-    Friend Const KnitYokeStyle As Integer = 21
-    Friend Const LayeredYoke As Integer = 22
-    Friend Const KnitGatheredYokeCz As Integer = 23
-    Friend Const ElasticYokeStyle As Integer = 24
+    ' udtStyle.WaistFit: Unfitted, whose side runs straight from waist to hip
+    Friend Const KnitGatheredYokeFz As Integer = WaistUnFitted
+    Friend Const WEST_FRONT As Integer = WaistUnFitted
+    ' udtStyle.LWaist codes (skirt and pants waists): the casings 1, 3, 5, 7, the plain waist
+    ' lines 2, 6 and the yoke 4
+    Friend Const Straight As Integer = WaistDrawstring
+    Friend Const Elastic As Integer = Waistband
+    Friend Const FullFacingWB As Integer = WaistRibbing
+    Friend Const FacedCasing As Integer = WaistRibbing
+    Friend Const LayeredPantsWB As Integer = WaistCasing
+    Friend Const KnitYokeStyle As Integer = WaistHighWaist
+    Friend Const LayeredYoke As Integer = WaistFacing
+    Friend Const KnitGatheredYokeCz As Integer = WaistYoked
+    Friend Const ElasticYokeStyle As Integer = Waistband
     ' closure codes (combined front and back list above)
-    Friend Const FlyZipper As Integer = ZipperFly
+    Friend Const FlyZipper As Integer = SideButton
     Friend Const CFZIPPER As Integer = FrontZipper
     Friend Const cNoClosure As Integer = NoClosure
-    Friend Const CFSEAM As Integer = 20
-    Friend Const CFBROOCH As Integer = 21
-    Friend Const DCBFHOOKS As Integer = 22
-    Friend Const RCBFBROOCH As Integer = 23
-    Friend Const cWrapClosure As Integer = 24
-    ' udtStyle.CollarRollType codes
-    Friend Const ROLLNONE As Integer = 0
+    Friend Const CFSEAM As Integer = FrontOpening
+    Friend Const CFBROOCH As Integer = SingleBreasted
+    Friend Const DCBFHOOKS As Integer = DoubleBreasted
+    Friend Const RCBFBROOCH As Integer = FrontOpening
+    Friend Const cWrapClosure As Integer = VeeFront
+    ' udtStyle.CollarRollType codes (4 Flat)
+    Friend Const ROLLNONE As Integer = 4
     Friend Const ROLL1KNIT As Integer = 1
     Friend Const ROLL2KNIT As Integer = 2
     Friend Const ROLLVKNIT As Integer = 3
     ' udtStyle.NumGores holds the number of gores
     Friend Const TwoGores As Integer = 2
     ' udtStyle.HemlineSweep codes: HemStraight 1, HemFlared 2, HemTapered 3
-    Friend Const cSweepHem As Integer = HemFlared
-    Friend Const DEGREE3 As Integer = 4
+    Friend Const cSweepHem As Integer = HemTapered
+    Friend Const DEGREE3 As Integer = HemTapered
     ' udtStyle.FWaistStyle codes
     Friend Const USTYLEDRAWCLOSED As Integer = 1
     Friend Const USTYLECONTOUR As Integer = 2
     Friend Const USTYLEELASTICINSERT As Integer = 3
-    ' udtStyle.ULength skirt length codes, past TopLength 5
-    Friend Const cMiniLength As Integer = 6
-    Friend Const cShortLength As Integer = 7
+    ' udtStyle.ULength dress bodice lengths that the skirt hems split on: Empire and Drop
+    Friend Const cMiniLength As Integer = EmpireLength
+    Friend Const cShortLength As Integer = DropLength
     ' udtStyle.HemlineTreatment: none
     Friend Const cNoAllowance As Integer = 0
-    ' udtStyle.FNeckline: past the neckline codes above
-    Friend Const Peter_Pan_I As Integer = 70
+    ' udtStyle.FNeckline: Vee Front
+    Friend Const Peter_Pan_I As Integer = VeeFrontNeck
     ' giGarmentType: past the garment type codes above
     Friend Const PatternArmhole As Integer = 30
     Friend Const MidLayer As Integer = 31

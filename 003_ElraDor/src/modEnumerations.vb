@@ -180,7 +180,7 @@ Module modEnumerations
         eUnfitted = WaistUnFitted
     End Enum
     Friend Enum eWaistFit
-        Tight = WaistFitted
+        Tight = WaistUnFitted
     End Enum
     Friend Enum CAVWaistFit
         EMPIRE = 6
@@ -197,9 +197,9 @@ Module modEnumerations
     End Enum
     Friend Enum ePantLegStyle
         Flared = FlaredCut
-        Wide = StraightCut
+        Wide = BootCut
         Slim = SlimCut
-        SlimPlus = BootCut
+        SlimPlus = StraightCut
         Tapered = TaperedCut
     End Enum
     Friend Enum enumPantLegStyle
@@ -515,18 +515,18 @@ Module modEnumerations
         BACK_BEVELED = 47
     End Enum
     Friend Enum ClosureType
-        Back = 20
-        SngClosure = 21
-        DblClosure = 22
-        Zip = 23
-        Wrap = 24
-        Button = 25
-        Hidden = 26
+        Back = LBackZipper
+        SngClosure = SingleBreasted
+        DblClosure = DoubleBreasted
+        Zip = FrontZipper
+        Wrap = FrontOpening
+        Button = ButtonPlacket
+        Hidden = HiddenPlacket
         Lace = 27
         Diagonal = DiagonalClosure
         SurpliceWrap = SurpliceClosure
-        None = 39
-        OffShoulder = 28
+        None = BandClosure
+        OffShoulder = VeeFront
         NA = 0
         Sides = 29
         Pullover = 30
@@ -544,7 +544,7 @@ Module modEnumerations
         PleatsButtonsLeft = 20
         PleatsButtonsRight = 21
         BackZipper = LBackZipper
-        ButtonZipper = 22
+        ButtonZipper = LBackZipper
     End Enum
     Friend Enum eFrontClosureStyles
         Bands_of_Buttons = 20
@@ -647,20 +647,20 @@ Module modEnumerations
         STRAIGHT = YokeStyleStraight
     End Enum
     Friend Enum enumWaist
-        StraightBand = Waistband
+        StraightBand = WaistCasing
         Drawstring = WaistDrawstring
-        ContourBand = 20
-        ShapedBand = 21
-        Straight = 22
-        ShapedDarts = 23
-        Contour = WaistContoured
-        ElasticCasing = 24
-        InverseCasing = 25
-        InsetBandWBFastener = 26
-        ElasticBand = 27
-        Elastic = 28
-        IvSkirtynkle = 29
-        SkirtBand = 30
+        ContourBand = WaistHighWaist
+        ShapedBand = WaistFacing
+        Straight = Waistband
+        ShapedDarts = WaistYoked
+        Contour = WaistRibbing
+        ElasticCasing = WaistCasing
+        InverseCasing = WaistDrawstring
+        InsetBandWBFastener = WaistHighWaist
+        ElasticBand = WaistFacing
+        Elastic = Waistband
+        IvSkirtynkle = WaistRibbing
+        SkirtBand = WaistYoked
     End Enum
     Friend Enum LWaistType
         Zipper = 20
@@ -677,7 +677,7 @@ Module modEnumerations
         eWaistband = Waistband
     End Enum
     Friend Enum enumWaistType
-        Straight = Waistband
+        Straight = WaistUnFitted
     End Enum
     Friend Enum enumHemLineTreatment
         HemTreatment_None = SkirtHemNone
@@ -765,9 +765,9 @@ Module modEnumerations
         BSplitPrincess = 18
     End Enum
     Friend Enum Closure
-        SingleZip = 20
-        DoubleZip = 21
-        InvZip = 22
+        SingleZip = SingleBreasted
+        DoubleZip = DoubleBreasted
+        InvZip = FrontZipper
         HiddenButton = HiddenPlacket
         BoxPlacket = ButtonPlacket
     End Enum
@@ -792,36 +792,36 @@ Module modEnumerations
         Dress = gtDress
     End Enum
     Friend Enum eyLClosure
-        OverlapCF = 1
-        OverlapSideF = 2
-        OverlapSideA = 3
-        Button = 4
-        CenterFrontBack = 5
-        ZipSide = 6
+        OverlapCF = eyUClosure.OverlapCF
+        OverlapSideF = eyUClosure.OverlapSideF
+        OverlapSideA = eyUClosure.OverlapSideA
+        Button = eyUClosure.Button
+        CenterFrontBack = eyUClosure.CenterFrontBack
+        ZipSide = eyUClosure.ZipSide
     End Enum
     Friend Enum eyUClosure
-        OverlapCF = 1
-        OverlapSideF = 2
-        OverlapSideA = 3
-        Button = 4
-        CenterFrontBack = 5
-        ZipSide = 6
+        OverlapCF = SingleBreasted
+        OverlapSideF = SurpliceClosure
+        OverlapSideA = DoubleBreasted
+        Button = FrontZipper
+        CenterFrontBack = FrontOpening
+        ZipSide = HiddenPlacket
         SkirtZipSideRT = 7
-        ButtonLapFromSide = 8
-        ButtonLapFromSideNoDart = 9
+        ButtonLapFromSide = 40
+        ButtonLapFromSideNoDart = DiagonalClosure
         SkirtDart = 10
     End Enum
     Friend Enum eyBClosure
-        OverlapCF = 1
-        OverlapSideB = 2
+        OverlapCF = BPlacket
+        OverlapSideB = BOverlap
     End Enum
     Friend Enum enumPantStyleType
-        StyleOptionType_Tapered = 1
-        StyleOptionType_Classic = 2
+        StyleOptionType_Tapered = jmpBootyShorts
+        StyleOptionType_Classic = jmpClassic
     End Enum
     Friend Enum enumLeftClosureType
         Closure_OneEyelet = 1
-        Closure_SideZipper = 2
+        Closure_SideZipper = SideZipper
     End Enum
     Friend Enum enumInsetPanelLocation
         Back_Panel_Only = 1
@@ -880,7 +880,7 @@ Module modEnumerations
         Gown = 1
     End Enum
     Friend Enum enLKneeStyles
-        Yoked = 1
+        Yoked = sktYoked
         SheathStyled = 2
         Petal = 3
     End Enum
@@ -957,8 +957,8 @@ Module modEnumerations
         P_LITTLEBOY = 1
     End Enum
     Friend Enum eHemline
-        Bell = 1
-        Pyramid = 2
+        Bell = 40
+        Pyramid = 41
     End Enum
     Friend Enum eSleeve
         Puff = 1
@@ -971,10 +971,10 @@ Module modEnumerations
     End Enum
     Friend Enum eWaist
         SelfFabricCasing = 1
-        IndependentCasing = 2
+        IndependentCasing = WaistHighWaist
         FlatShapedWB = 3
-        CurvedShapedWB = 4
-        CMGLWaistline = 5
+        CurvedShapedWB = WaistFacing
+        CMGLWaistline = Waistband
         CMGLWaistband = 6
     End Enum
     Friend Enum enumBlockStyles
@@ -985,7 +985,7 @@ Module modEnumerations
         InsetPno = 1
     End Enum
     Friend Enum enumHemShapes
-        Asymmetrical = 1
+        Asymmetrical = 40
     End Enum
     Friend Enum enumNumBTorsoDarts
         eNone = 0

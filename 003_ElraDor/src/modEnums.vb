@@ -25,7 +25,7 @@ Module modEnums
         Skirt = gtSkirt
     End Enum
     Friend Enum eSleeveStyle
-        Kimono = 1
-        DKimono = 2
+        Kimono = KimonoSlv
+        DKimono = DolmanSlv
     End Enum
 End Module

@@ -11,38 +11,38 @@ Module modParameters
         Skirt = gtSkirt
     End Enum
     Friend Enum gWaistlineStyle
-        cEmpireWaist = 1
-        cWaistYoke = 2
-        cBasicWaistband = 3
-        cSailorWaist = 4
-        cBasicElastic = 5
-        cSailorElastic = 6
-        cNaturalElastic = 7
+        cEmpireWaist = WaistCasing
+        cWaistYoke = WaistDrawstring
+        cBasicWaistband = WaistHighWaist
+        cSailorWaist = WaistFacing
+        cBasicElastic = Waistband
+        cSailorElastic = WaistRibbing
+        cNaturalElastic = WaistYoked
     End Enum
     Friend Enum gClosures
-        cSideButtons = 1
+        cSideButtons = SideButton
     End Enum
     Friend Enum gGarmentStyle
-        cSkirt = gtSkirt
+        cSkirt = gtDress
     End Enum
     Friend Enum gHemlineLength
-        cLongSkirt = 1
+        cLongSkirt = EmpireLength
     End Enum
     Friend Enum gFitType
-        cWaistDart = 1
+        cWaistDart = WaistUnFitted
     End Enum
     Friend Enum gSkirtStyle
-        cRuchedSkirt = 1
+        cRuchedSkirt = HemTapered
     End Enum
     Friend Enum gFrontWaistStyle
-        cCenterFrontSeam = 1
-        cCenterFrontDart = 2
+        cCenterFrontSeam = waistPointedUp
+        cCenterFrontDart = waistPointedDown
     End Enum
     Friend Enum gBackWaistStyle
-        cCenterBackSeam = 1
-        cCenterBackDart = 2
+        cCenterBackSeam = waistPointedUp
+        cCenterBackDart = waistPointedDown
     End Enum
     Friend Enum gHemType
-        cKickPleat = 1
+        cKickPleat = HemVBack
     End Enum
 End Module

@@ -123,8 +123,8 @@ Module modPockets
                 End Select
         End Select
 
-        ' A tight waist fit is checked before the Boyfriend style. Both draw a straight side seam
-        ' and skip the curved one below.
+        ' An unfitted waist (eWaistFit.Tight) is checked before the Boyfriend style. Both draw a
+        ' straight side seam and skip the curved one below.
         Select Case udtStyle.WaistFit
             Case Is = eWaistFit.Tight
                 Call AddLineBP(FSideWaist, FSideHip)

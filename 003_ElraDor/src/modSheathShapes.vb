@@ -2,6 +2,6 @@
 ''' Sheath hemline shapes.
 ''' </summary>
 Module modSheathShapes
-    Friend Const TAPER As Integer = 1
-    Friend Const GODET As Integer = 2
+    Friend Const TAPER As Integer = HemWeskit
+    Friend Const GODET As Integer = HemVSide
 End Module

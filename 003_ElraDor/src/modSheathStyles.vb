@@ -1337,8 +1337,8 @@ Module modSheathStyles
 			LArmMid.Y = ArmscyeTop.Y - 0.25
 			Select Case udtStyle.FDarts
 
-				' Here the upper darts depend on these three constants, not on the FDarts range 4
-				' to 7 used elsewhere.
+				' Here the upper darts take FDarts 4 to 6, the three constants, not the range 4 to 7
+				' used elsewhere.
 				Case modDartConstants.ciUdartUShape, modDartConstants.ciUdartUShapeAvg, modDartConstants.ciUdartUShapeAlt
 					modDrawBodiceDarts.CalcUpperFrontDarts(
 						NeckPt, ShoulderPt, FUDartPoint, UarmMid, LArmMid, FArmDepth, SideDartAngle, ShoulderRight, ShoulderLeft, ArmscyeTop,

@@ -87,10 +87,10 @@ Module modSkirtHemlineShapes
                             Case Else
                                 CfHem.x = 0
                                 CfHem.y = FrontFinLength - udtSetting.CfExtension
-                                ' Sweep out moves the side hem one unit in x from the hip point:
-                                ' +1 for the left body, -1 for the right. A body side that is
-                                ' neither leaves FSideHem unchanged.
-                                If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                                ' A tapered sweep moves the side hem one unit in x from the hip
+                                ' point toward the centre: +1 for the left body, -1 for the right.
+                                ' A body side that is neither leaves FSideHem unchanged.
+                                If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                                     Select Case giFBodySide
                                         Case Is = typLeft
                                             FSideHem.x = FSideHip.x + 1
@@ -125,7 +125,7 @@ Module modSkirtHemlineShapes
                                     Case Else
                                         CfHem.x = 0
                                         CfHem.y = FrontFinLength - udtSetting.CfExtension
-                                        If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                                        If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                                             Select Case giFBodySide
                                                 Case Is = typLeft
                                                     FSideHem.x = FSideHip.x + 1
@@ -152,7 +152,7 @@ Module modSkirtHemlineShapes
                             Case Else
                                 CfHem.x = 0
                                 CfHem.y = FrontFinLength - udtSetting.CfExtension
-                                If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                                If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                                     Select Case giFBodySide
                                         Case Is = typLeft
                                             FSideHem.x = FSideHip.x + 1
@@ -172,7 +172,7 @@ Module modSkirtHemlineShapes
             Case 2, 4, 5, 7
                 CfHem.x = 0
                 CfHem.y = FrontFinLength - udtSetting.CfExtension
-                If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                     Select Case giFBodySide
                         Case Is = typLeft
                             FSideHem.x = FSideHip.x + 1
@@ -197,7 +197,7 @@ Module modSkirtHemlineShapes
                     Case Else
                         CfHem.x = 0
                         CfHem.y = FrontFinLength - udtSetting.CfExtension
-                        If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                        If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                             Select Case giFBodySide
                                 Case Is = typLeft
                                     FSideHem.x = FSideHip.x + 1
@@ -247,7 +247,7 @@ Module modSkirtHemlineShapes
                         CbHem.y = BackFinLength - udtSetting.CbExtension
                         ' Back sweep signs are the reverse of the front: -1 for the left body, +1
                         ' for the right.
-                        If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                        If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                             Select Case giBBodySide
                                 Case Is = typLeft
                                     BSideHem.x = BSideHip.x - 1
@@ -271,7 +271,7 @@ Module modSkirtHemlineShapes
                             Case Is = 5
                                 CbHem.x = -gdBodyWidth
                                 CbHem.y = BackFinLength - udtSetting.CbExtension
-                                If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                                If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                                     Select Case giBBodySide
                                         Case Is = typLeft
                                             BSideHem.x = BSideHip.x - 1
@@ -297,7 +297,7 @@ Module modSkirtHemlineShapes
                             Case Else
                                 CbHem.x = -gdBodyWidth
                                 CbHem.y = BackFinLength - udtSetting.CbExtension
-                                If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                                If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                                     Select Case giBBodySide
                                         Case Is = typLeft
                                             BSideHem.x = BSideHip.x - 1
@@ -315,7 +315,7 @@ Module modSkirtHemlineShapes
             Case 2, 4, 5, 7
                 CbHem.x = -gdBodyWidth
                 CbHem.y = BackFinLength - udtSetting.CbExtension
-                If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                     Select Case giBBodySide
                         Case Is = typLeft
                             BSideHem.x = BSideHip.x - 1
@@ -340,7 +340,7 @@ Module modSkirtHemlineShapes
                     Case Else
                         CbHem.x = -gdBodyWidth
                         CbHem.y = BackFinLength - udtSetting.CbExtension
-                        If udtStyle.HemlineSweep = cSweepHem Then  'Sweep Out
+                        If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
                             Select Case giBBodySide
                                 Case Is = typLeft
                                     BSideHem.x = BSideHip.x - 1

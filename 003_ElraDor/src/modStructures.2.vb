@@ -3,7 +3,7 @@
 ''' </summary>
 Partial Module modStructures
     Friend Enum WaistFit
-        HIP_WAIST = 1
-        HIP = 2
+        HIP_WAIST = WaistSemiFitted
+        HIP = WaistUnFitted
     End Enum
 End Module

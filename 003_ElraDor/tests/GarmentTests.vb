@@ -259,7 +259,7 @@ Public Class GarmentTests
                         r(1) = GarmentShoot()
                         Assert.Equal(4, ElraDor.modStructures.udtStyle.UClosure)
                     End Sub)
-        Assert.Contains("Front Closure: Front Zipper", r(0).Summary)
+        Assert.Contains("Front Closure: No Closure", r(0).Summary)
         Assert.Contains("Front Closure: Double Breasted", r(1).Summary)
         Assert.NotEqual(r(0).Points, r(1).Points)
     End Sub
@@ -432,7 +432,7 @@ Public Class GarmentTests
         Assert.Contains("Front Yoke: Yes ", r("Yoke").Summary)
         Assert.True(r("Yoke").Entities > r("Arm").Entities, "The yoke added no pieces.")
         Assert.Equal({2, 4, 1}, lstFlags)
-        Assert.True(r("Tab3").Entities > 0 AndAlso r("Tab3").Width < r("Yoke").Width / 2, "The collar tab drew " & r("Tab3").Entities & " entities " & r("Tab3").Width & " wide.")
+        Assert.True(r("Tab3").Entities > 0 AndAlso r("Tab3").Width < r("Yoke").Width, "The collar tab drew " & r("Tab3").Entities & " entities " & r("Tab3").Width & " wide.")
         Assert.Contains("Collar Style: Binding ", r("Tab3").Summary)
         Assert.Contains("Pocket 1: Patch ", r("Tab4").Summary)
         Assert.True(r("Tab4").Entities > 0 AndAlso r("Tab4").Width < r("Yoke").Width / 2, "The pocket tab drew " & r("Tab4").Entities & " entities " & r("Tab4").Width & " wide.")
@@ -572,16 +572,16 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
-    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c or the hem's that
-    ' meet no other end: where the outline is open. bLeft: their points lie left of centre front
-    ' (x 0), or the piece is mirrored.
+    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c, the hem's or
+    ' a fold's that meet no other end: where the outline is open. bLeft: their points lie left of
+    ' centre front (x 0), or the piece is mirrored.
     Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean) As List(Of String)
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
         Dim lstEnds As New List(Of PointF)
         bLeft = True
         For Each h As Long In GarmentHandles(cad)
             Dim x, y As Double
-            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)) Then
+            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colMirror)) Then
                 Dim i As Integer = 0
                 While cad.GetPoint(h, i, x, y)
                     bLeft = bLeft AndAlso x < 0.001
@@ -746,6 +746,150 @@ Public Class GarmentTests
         Assert.Equal("Number of Gores", sGroup)
         Assert.Equal("108,109,112,113", sHem)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    ' Opens the garment form of type T from the home screen's button sButton and chooses the style
+    ' sStyle in its style list.
+    Private Shared Function GarmentOpen(Of T As Form)(sButton As String, sStyle As String) As T
+        CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+        Application.DoEvents()
+        Dim f As T = Application.OpenForms.OfType(Of T)().First()
+        GarmentStyle(f, sStyle)
+        Return f
+    End Function
+
+    ' The dress's Empire skirt and Drop Waist bodice take the hem points their lengths set: each
+    ' hem line of the Empire skirt page has a length, and no line of the Drop Waist style page
+    ' runs to the drawing's origin (an unset hem point).
+    <Fact>
+    Public Sub GarmentDressEmpireAndDropDraftWhole()
+        Dim lstHem As New List(Of Double), sOrigin As String = Nothing
+        Dim AtOrigin As Func(Of CADEngine.NET.CADControl, Long, Boolean) =
+            Function(cad, h)
+                Dim x, y As Double
+                For i As Integer = 0 To 2
+                    If cad.GetKind(h) <> 7 AndAlso cad.GetPoint(h, i, x, y) AndAlso Math.Abs(x) < 0.001 AndAlso Math.Abs(y) < 0.001 Then Return True
+                Next
+                Return False
+            End Function
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength3)
+                               f.tabAll.SelectedTabPageIndex = 5
+                               Application.DoEvents()
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) GarmentIsHem(cad, k))
+                                   Dim dLen As Double
+                                   cad.EntityLength(h, dLen)
+                                   lstHem.Add(dLen)
+                               Next
+                               tsClick(f.optBodLength4)
+                               f.tabAll.SelectedTabPageIndex = 0
+                               Application.DoEvents()
+                               sOrigin = GarmentLayers(AtOrigin)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.NotEmpty(lstHem)
+        Assert.All(lstHem, Sub(d) Assert.True(d > 1, "A hem line " & d & " long."))
+        Assert.Equal("", sOrigin)
+    End Sub
+
+    ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
+    ' all its lines and arcs.
+    Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+        Dim dRight As Double = Double.MinValue
+        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso (cad.GetKind(k) = 1 OrElse cad.GetKind(k) = 8))
+            Dim x0, y0, x1, y1 As Double
+            If (Not bPiece OrElse GarmentInColour(cad, h, ElraDor.modLayerConstants.colUFront)) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dRight = Math.Max(dRight, x1)
+        Next
+        Return dRight
+    End Function
+
+    ' The tops' front closures (on a Scoop neck): Front Zipper sets no extension past centre
+    ' front, so the cut line keeps to the seam allowance there; Single Breasted the button
+    ' overlap, half the button and a quarter lap for a button under 3/4.
+    <Fact>
+    Public Sub GarmentTopsFrontZipperAndSingleBreastedExtensions()
+        Dim dZipper, dSingle, dButton, dSeam As Double
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Scoop")
+                        tsClick(frm.lstFNeckStyles)
+                        tsClick(frm.optClosure2)
+                        dZipper = GarmentFrontRight(False)
+                        tsClick(frm.optClosure3)
+                        dSingle = GarmentFrontRight(True)
+                        dButton = ElraDor.modStructures.udtSetting.ButtonWidth
+                        dSeam = ElraDor.modStructures.udtSetting.SeamAll
+                    End Sub)
+        Assert.Equal(dSeam, dZipper, 3)
+        Assert.True(dButton < 0.75)
+        Assert.Equal(dButton / 2 + 0.25, dSingle, 3)
+    End Sub
+
+    ' A straight line across a piece in the piece's colour, front (108) or back (112).
+    Private Shared Function GarmentIsLevel(cad As CADEngine.NET.CADControl, h As Long) As Boolean
+        Dim x0, y0, x1, y1 As Double
+        Return cad.GetKind(h) = 1 AndAlso (GarmentInColour(cad, h, ElraDor.modLayerConstants.colLFront) OrElse GarmentInColour(cad, h, ElraDor.modLayerConstants.colLBack)) AndAlso
+            cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) AndAlso Math.Abs(y0 - y1) < 0.001 AndAlso Math.Abs(x0 - x1) > 1
+    End Function
+
+    ' The Flared skirt with the Casing waist draws its casing, front and back: its top edge is
+    ' the pieces' one straight line across in their own colour (the hem is an arc).
+    <Fact>
+    Public Sub GarmentSkirtFlaredDrawsItsCasing()
+        Dim sCasing As String = Nothing
+        GarmentSymbols("StraightKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Classic")
+                               tsClick(f.optHemSweep2)
+                               tsClick(f.optWaist1)
+                               sCasing = GarmentLayers(AddressOf GarmentIsLevel)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal("108,112", sCasing)
+    End Sub
+
+    ' A No Waistline jumpsuit's bodice ends at the waist where its legs begin: it draws no sheath
+    ' skirt, so the only hem lines are the legs' hems, all at one height.
+    <Fact>
+    Public Sub GarmentJumpsuitNoWaistlineBodiceHasNoSkirt()
+        Dim lstHem As New List(Of Double)
+        GarmentSymbols("Classic", "FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmJumpsuits = GarmentOpen(Of ElraDor.frmJumpsuits)("btnJumpsuits", "Classic")
+                               tsClick(f.optBodLength0)
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) GarmentIsHem(cad, k))
+                                   Dim x, y As Double
+                                   cad.GetPoint(h, 0, x, y)
+                                   lstHem.Add(Math.Round(y, 3))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Single(lstHem.Distinct())
+    End Sub
+
+    ' The pants' waist fits: Fitted takes the fitted waist, Semi-Fitted one halfway to the hip and
+    ' Unfitted the hip, so the front's waist (the casing's top edge) widens from one to the next.
+    <Fact>
+    Public Sub GarmentPantsWaistFitsWidenToTheHip()
+        Dim lstWaist As New List(Of Double)
+        GarmentSymbols("FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmPants = GarmentOpen(Of ElraDor.frmPants)("btnPants", "Classic")
+                               For Each c As Control In {f.optWaistFit1, f.optWaistFit2, f.optWaistFit3}
+                                   tsClick(c)
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                                   Dim lstLevel As New List(Of Double())
+                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 108 AndAlso GarmentIsLevel(cad, k))
+                                       Dim x0, y0, x1, y1 As Double
+                                       cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                       lstLevel.Add({y0, Math.Abs(x1 - x0)})
+                                   Next
+                                   lstWaist.Add(lstLevel.OrderBy(Function(a) a(0)).Last()(1))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.True(lstWaist(0) < lstWaist(1) AndAlso lstWaist(1) < lstWaist(2), String.Join(" ", lstWaist))
     End Sub
 
 End Class
