@@ -574,11 +574,12 @@ Public Class GarmentTests
 
     ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c, the hem's or
     ' a fold's that meet no other end: where the outline is open (bWaist: only those within 1 of
-    ' the piece's top, its waist). bLeft: their points lie left of centre front (x 0), or the piece
-    ' is mirrored.
+    ' the piece's top, its waist, that lie on no marking line either, as a cut-on facing's centre
+    ' front fold is drawn). bLeft: their points lie left of centre front (x 0), or the piece is
+    ' mirrored.
     Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean, Optional bWaist As Boolean = False) As List(Of String)
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-        Dim lstEnds As New List(Of PointF)
+        Dim lstEnds As New List(Of PointF), lstMarks As New List(Of PointF())
         bLeft = True
         For Each h As Long In GarmentHandles(cad)
             Dim x, y As Double
@@ -591,10 +592,15 @@ Public Class GarmentTests
                 End While
                 cad.GetPoint(h, i - 1, x, y)
                 lstEnds.Add(New PointF(x, y))
+            ElseIf bWaist AndAlso cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = 1 AndAlso GarmentInColour(cad, h, ElraDor.modAAConvert.colMarking) Then
+                Dim x1, y1 As Double
+                cad.GetPoint(h, 0, x, y) : cad.GetPoint(h, 1, x1, y1)
+                lstMarks.Add({New PointF(x, y), New PointF(x1, y1)})
             End If
         Next
         Dim dTop As Double = If(bWaist AndAlso lstEnds.Count > 0, lstEnds.Max(Function(p) p.Y) - 1, Double.MinValue)
-        Return lstEnds.Where(Function(p) p.Y > dTop AndAlso lstEnds.Where(Function(q) Math.Abs(p.X - q.X) < 0.01 AndAlso Math.Abs(p.Y - q.Y) < 0.01).Count() < 2).Select(Function(p) iLayer & ": " & p.ToString()).ToList()
+        Dim Apart = Function(p As PointF, q As PointF) Math.Sqrt((p.X - q.X) ^ 2 + (p.Y - q.Y) ^ 2)
+        Return lstEnds.Where(Function(p) p.Y > dTop AndAlso lstEnds.Where(Function(q) Math.Abs(p.X - q.X) < 0.01 AndAlso Math.Abs(p.Y - q.Y) < 0.01).Count() < 2 AndAlso Not lstMarks.Any(Function(m) Apart(p, m(0)) + Apart(p, m(1)) - Apart(m(0), m(1)) < 0.01)).Select(Function(p) iLayer & ": " & p.ToString()).ToList()
     End Function
 
     ' Tops Classic: the front lies on the armhole's side of centre front, hip curve and hem
