@@ -2,9 +2,9 @@ Partial Module modComboBoxes
 
 	''' <summary>
 	''' Refills every skirt drop-down for the current unit system and shows each current setting in
-	''' it. Settings are held in centimetres; the imperial branches multiply by udtGlobal.dUnits for
-	''' display. Every range is worked out from the current measurements and settings, so later
-	''' edits to those values only show up after this runs again.
+	''' it. Settings are held in inches; the Imperial branches (the centimetre code) multiply by
+	''' udtGlobal.dUnits for display. Every range is worked out from the current measurements and
+	''' settings, so later edits to those values only show up after this runs again.
 	''' </summary>
 	Friend Sub LoadSkirtComboBoxes()
 		Try

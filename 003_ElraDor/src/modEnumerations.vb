@@ -92,8 +92,10 @@ Module modEnumerations
         eDesigner = giInterfaceDesigner
     End Enum
     Friend Enum UnitsType
-        CM = 1
-        Imperial = 0
+        ' The skirt lists' CM branches list inch values and their Imperial branches scale by
+        ' dUnits, so CM holds the inch code (0) and Imperial the centimetre one (1).
+        CM = 0
+        Imperial = 1
     End Enum
     Friend Enum enumUnits
         Inches = 0
@@ -104,8 +106,8 @@ Module modEnumerations
         Metric = 1
     End Enum
     Friend Enum UnitsEnum
-        enmScreenUnits = 1
-        enmPrinterUnits = 2
+        enmScreenUnits = 0
+        enmPrinterUnits = 1
     End Enum
     Friend Enum REMINDER
         eDesignNotes = remAddNotes
@@ -1119,7 +1121,9 @@ Module modEnumerations
     End Class
     Friend NotInheritable Class General
         Friend Enum Units
-            Metric = 1
+            ' GetSeamsByUnits returns the seam allowance as it is under Metric and converts it to
+            ' centimetre text otherwise, so Metric holds the inch code.
+            Metric = 0
         End Enum
     End Class
     Friend NotInheritable Class ActivewearLib

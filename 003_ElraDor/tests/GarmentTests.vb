@@ -609,6 +609,30 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
+    ' The Skirts form's front hem depth list in the units chosen in Settings: 1 to 25 in inches,
+    ' 2.5 to 61.5 in centimetres (the program started again after the choice was saved).
+    <Fact>
+    Public Sub GarmentSkirtListsReadInTheSettingsUnits()
+        Dim lst As New List(Of String)
+        GarmentSymbols("StraightKnee")
+        For Each bCm As Boolean In {False, True}
+            tsRun(sGarmentDir, Sub()
+                                   Dim F = ElraDor.My.MyProject.Forms
+                                   If bCm Then
+                                       F.frmWelcome.btnSettings.PerformClick()
+                                       tsClick(F.frmSettings.optUnits1)
+                                       F.frmSettings.btnSave.PerformClick()
+                                       F.frmSettings.btnDone.PerformClick()
+                                   End If
+                                   F.frmWelcome.btnSkirts.PerformClick()
+                                   Application.DoEvents()
+                                   Dim items = F.frmSkirts.cmbFHemDepth.Properties.Items
+                                   lst.Add(items(0) & " to " & items(items.Count - 1))
+                               End Sub, tsStart.Evaluation, True)
+        Next
+        Assert.Equal({"1 to 25", "2.5 to 61.5"}, lst)
+    End Sub
+
     ' The Fitting Top's back hem runs straight across the back: no hem line runs from the back's
     ' unset hem point.
     <Fact>
