@@ -459,18 +459,18 @@ Module modEnumerations
         VNeck = modConstants.VNeck
     End Enum
     Friend Enum enumFrontNeckline
-        StraightVeeNeckline = 71
+        StraightVeeNeckline = VNeck
         StraightNeckline = StraightNeck
         ScoopNeckline = ScoopNeck
         JewelNeckline = JewelNeck
-        UncoNeckline = 72
+        UncoNeckline = SurpliceNeck
         StandNeckline1 = 73
         StandNeckline2 = 74
     End Enum
     Friend Enum enumNeckline
         eJewel = JewelNeck
-        eStraightVee = 71
-        eStraight = StraightNeck
+        eStraightVee = VNeck
+        eStraight = BStraightNeck
         eScoop = ScoopNeck
     End Enum
     Friend Enum enumFLineOpts
@@ -592,7 +592,7 @@ Module modEnumerations
         CenterDart = UCenterDart
         Neckline = UNecklineDart
         NoFrontDart = FNoDart
-        Shoulder = UShoulderDart
+        Shoulder = UShoulderPrincess
     End Enum
     Friend Enum enumBackVertical
         NoBackDart = BNoDart
@@ -616,7 +616,7 @@ Module modEnumerations
     End Enum
     Friend Enum enumYokeLocation
         YokeLocation_Armscye = YokeSeamArmscye
-        YokeLocation_FrontLine = 7
+        YokeLocation_FrontLine = YokeSeamTuxedo
         YokeLocation_Chest = YokeSeamChest
         YokeLocation_Waist = 8
         YokeLocation_Waistline = 9
@@ -625,16 +625,16 @@ Module modEnumerations
         eArmhole = YokeSeamArmscye
     End Enum
     Friend Enum YokeType
-        yskExposedArmEase = 7
-        yskEaseAtChestYoke = 8
+        yskExposedArmEase = YokeSeamArmscye
+        yskEaseAtChestYoke = YokeSeamChest
         yskTuxedo = YokeSeamTuxedo
-        yskEaseAtNeck = 9
-        yskVShapedEase = 10
+        yskEaseAtNeck = YokeSeamNeck
+        yskVShapedEase = YokeSeamShoulder
     End Enum
     Friend Enum enumYokeStyleType
-        YokeStyle_Chevron = 6
+        YokeStyle_Chevron = YokeStyleTieFront
         YokeStyle_Straight = YokeStyleStraight
-        YokeStyle_Tiered = 7
+        YokeStyle_Tiered = YokeStyleVee
         YokeStyle_Gathered = 8
     End Enum
     Friend Enum enumYokeStyle
@@ -728,7 +728,7 @@ Module modEnumerations
     End Enum
     Friend Enum enumNumFTorsoDarts
         eNone = 0
-        eOneCenterFrontVeeDart = 1
+        eOneCenterFrontVeeDart = UCenterDart
     End Enum
     Friend Enum enumFWaistStyle
         eStraight = waistStraight
@@ -788,7 +788,7 @@ Module modEnumerations
         Breakpoint = 7
     End Enum
     Friend Enum eyFNeckline
-        VeeBelow = 1
+        VeeBelow = 75
     End Enum
     Friend Enum eyGarmentType
         Dress = gtDress
@@ -826,8 +826,8 @@ Module modEnumerations
         Closure_SideZipper = 2
     End Enum
     Friend Enum enumInsetPanelLocation
-        Back_Panel_Only = 1
-        Front_Panel_Only = 2
+        Back_Panel_Only = insetSide
+        Front_Panel_Only = insetFront
     End Enum
     Friend Enum enumTopStyleType
         StyleOptionType_Classic = 1
@@ -849,7 +849,7 @@ Module modEnumerations
         SLEEVE_NONE = 0
     End Enum
     Friend Enum PanelConstants
-        BODICE = 1
+        BODICE = panelInset
     End Enum
     Friend Enum SkirtLengthConstants
         SKIRT_NONE = 0
@@ -914,7 +914,7 @@ Module modEnumerations
         NoPlacket = 0
     End Enum
     Friend Enum TaperType
-        Knot = 1
+        Knot = BKnottedNeck
     End Enum
     Friend Enum TrainType
         Rectangle = 1
@@ -980,14 +980,14 @@ Module modEnumerations
         CMGLWaistband = 6
     End Enum
     Friend Enum enumBlockStyles
-        Princess = 1
-        UpperPrincess = 2
+        Princess = 40
+        UpperPrincess = 41
     End Enum
     Friend Enum enumInsetPanels
-        InsetPno = 1
+        InsetPno = 40
     End Enum
     Friend Enum enumHemShapes
-        Asymmetrical = 1
+        Asymmetrical = 40
     End Enum
     Friend Enum enumNumBTorsoDarts
         eNone = 0

@@ -314,7 +314,7 @@ Module modResetComponentOptions
             Select Case udtStyle.UClosure
                 Case enumClosure.Surplice
                     ' This validation runs last, on the final closure. Surplice is kept only with
-                    ' the Unco neckline or the Wrap Dress style.
+                    ' the Surplice neckline or the Wrap Dress style.
                     If udtStyle.FNeckline <> enumFrontNeckline.UncoNeckline And udtStyleText.UStyle <> "Wrap Dress" Then
                         udtStyle.UClosure = enumClosure.SingleButtonsBasic
                         udtStyleText.UClosure = "Single Breasted"

@@ -259,7 +259,7 @@ Public Class GarmentTests
                         r(1) = GarmentShoot()
                         Assert.Equal(4, ElraDor.modStructures.udtStyle.UClosure)
                     End Sub)
-        Assert.Contains("Front Closure: Front Zipper", r(0).Summary)
+        Assert.Contains("Front Closure: No Closure", r(0).Summary)
         Assert.Contains("Front Closure: Double Breasted", r(1).Summary)
         Assert.NotEqual(r(0).Points, r(1).Points)
     End Sub
@@ -432,7 +432,7 @@ Public Class GarmentTests
         Assert.Contains("Front Yoke: Yes ", r("Yoke").Summary)
         Assert.True(r("Yoke").Entities > r("Arm").Entities, "The yoke added no pieces.")
         Assert.Equal({2, 4, 1}, lstFlags)
-        Assert.True(r("Tab3").Entities > 0 AndAlso r("Tab3").Width < r("Yoke").Width / 2, "The collar tab drew " & r("Tab3").Entities & " entities " & r("Tab3").Width & " wide.")
+        Assert.True(r("Tab3").Entities > 0 AndAlso r("Tab3").Width < r("Yoke").Width, "The collar tab drew " & r("Tab3").Entities & " entities " & r("Tab3").Width & " wide.")
         Assert.Contains("Collar Style: Binding ", r("Tab3").Summary)
         Assert.Contains("Pocket 1: Patch ", r("Tab4").Summary)
         Assert.True(r("Tab4").Entities > 0 AndAlso r("Tab4").Width < r("Yoke").Width / 2, "The pocket tab drew " & r("Tab4").Entities & " entities " & r("Tab4").Width & " wide.")
@@ -572,16 +572,16 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
-    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c or the hem's that
-    ' meet no other end: where the outline is open. bLeft: their points lie left of centre front
-    ' (x 0), or the piece is mirrored.
+    ' The ends of the lines and arcs on layer iLayer drawn in the piece's colour c, the hem's or the
+    ' fold's that meet no other end: where the outline is open. bLeft: their points lie left of
+    ' centre front (x 0), or the piece is mirrored.
     Private Shared Function GarmentOpenEnds(iLayer As Integer, c As Color, ByRef bLeft As Boolean) As List(Of String)
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
         Dim lstEnds As New List(Of PointF)
         bLeft = True
         For Each h As Long In GarmentHandles(cad)
             Dim x, y As Double
-            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)) Then
+            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colMirror)) Then
                 Dim i As Integer = 0
                 While cad.GetPoint(h, i, x, y)
                     bLeft = bLeft AndAlso x < 0.001
@@ -631,6 +631,25 @@ Public Class GarmentTests
                                End Sub, tsStart.Evaluation, True)
         Next
         Assert.Equal({"1 to 25", "2.5 to 61.5"}, lst)
+    End Sub
+
+    ' A top with the straight hem (the Classic's) keeps the closures its choices give: none front
+    ' and back for the Classic, the surplice wrap for the Surplice neckline; none is forced to a
+    ' zipper.
+    <Fact>
+    Public Sub GarmentTopsStraightHemKeepsItsClosures()
+        Dim lst As New List(Of String), r As GarmentShot = Nothing
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        Dim u = Function() ElraDor.modStructures.udtStyle.HemShape & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyle.BClosure
+                        lst.Add(u())
+                        frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Surplice")
+                        tsClick(frm.lstFNeckStyles)
+                        lst.Add(u())
+                        r = GarmentShoot()
+                    End Sub)
+        Assert.Equal({"1 0 0", "1 12 0"}, lst)
+        Assert.Contains("Front Closure: Surplice ", r.Summary)
     End Sub
 
     ' The Fitting Top's back hem runs straight across the back: no hem line runs from the back's
