@@ -9,7 +9,7 @@ Module modEnumerations
         PANTFITTED = 40
         Skirt = gtSkirt
         Swimsuit = gtSwimwear
-        Shorts = 41
+        Shorts = gtPants
         Tunic = 42
         Dress = gtDress
         SweaterSet = gtAccessories
@@ -29,7 +29,7 @@ Module modEnumerations
         Blouse = gtTop
         gSloper = gtSloper
         gBlouse = gtTop
-        gDressSkirt = 42
+        gDressSkirt = gtDress
         gJumpsuit = gtJumpsuit
         gPants = gtPants
         gSkirt = gtSkirt
@@ -53,7 +53,7 @@ Module modEnumerations
     Friend Enum enumGarments
         eSkirt = gtSkirt
         ePant = gtPants
-        eSuit = 40
+        eSuit = gtAccessories
     End Enum
     Friend Enum eGarment
         Pants = gtPants
@@ -71,11 +71,11 @@ Module modEnumerations
     End Enum
     Friend Enum GarmentTypeNum
         JumpSuit = gtJumpsuit
-        Costume = 40
-        Bodice = 41
+        Costume = gtDress
+        Bodice = gtTop
         Sportogs = 42
         Knit = 43
-        Bottoms = 44
+        Bottoms = gtSkirt
     End Enum
     Friend Enum ModelType
         Panties = 40
@@ -85,7 +85,7 @@ Module modEnumerations
         Historic_P1910 = 41
     End Enum
     Friend Enum GarmentTypeConstants
-        GARMENT_DRESS = 40
+        GARMENT_DRESS = gtDress
         GARMENT_SLIP = 41
     End Enum
     Friend Enum enumInterface

@@ -633,6 +633,50 @@ Public Class GarmentTests
         Assert.Equal({"1 to 25", "2.5 to 61.5"}, lst)
     End Sub
 
+    ' The Designer as the home screen's garment button sButton opens it in the Designer interface.
+    Private Shared Function GarmentDesigner(sButton As String) As ElraDor.frmDesigner
+        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+        CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+        Application.DoEvents()
+        Return ElraDor.My.MyProject.Forms.frmDesigner
+    End Function
+
+    ' The Designer's dress: Sundress, a single-breasted closure, the Gored skirt and the Maxi
+    ' length are recorded as they are picked and redraw the sketch (the Sundress's straight vee
+    ' back, the gores' princess lines, the long skirt), and Draft drafts them.
+    <Fact>
+    Public Sub GarmentDesignerDressRecordsAndDraftsItsPicks()
+        Dim lst As New List(Of String), r As GarmentShot = Nothing
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim d As ElraDor.frmDesigner = GarmentDesigner("btnDresses")
+                               For Each sPick As String In {"Style:Sundress", "Front Closure:Single Breasted", "Dress Skirt Style:Gored", "Skirt Length:Maxi"}
+                                   Dim s() As String = sPick.Split(":"c)
+                                   For i As Integer = 1 To 30
+                                       If d.galleryStyle.Gallery.Groups.Count > 0 AndAlso d.galleryStyle.Gallery.Groups(0).Caption = s(0) Then Exit For
+                                       d.btnNext.PerformClick()
+                                       Application.DoEvents()
+                                   Next
+                                   d.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().First(Function(x) x.Caption = s(1)).PerformClick()
+                                   lst.Add(String.Join(",", GarmentShoot().Front))
+                               Next
+                               Dim u = ElraDor.modStructures.udtStyle, t = ElraDor.modStructures.udtStyleText
+                               lst.Add(u.UStyle & " " & t.UStyle & ", " & u.UClosure & " " & u.LClosure & " " & t.UClosure & ", " & u.LStyle & " " & t.LStyle & ", " & u.SkirtLenOption & " " & t.SkirtLenOption)
+                               d.btnDraft.PerformClick()
+                               Application.DoEvents()
+                               r = GarmentShoot()
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Contains("SundressBackVNeck", lst(0))
+        Assert.Contains("PrincessShort", lst(2))
+        Assert.Contains("StraightLong", lst(3))
+        Assert.Equal("2 Sundress, 3 3 Single Breasted, 5 Gored, 4 Maxi", lst(4))
+        For Each sLine As String In {"Style: Sundress ", "Front Closure: Single Breasted ", "Skirt Style: Gored ", "Skirt Length: Maxi "}
+            Assert.Contains(sLine, r.Summary)
+        Next
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
     ' A top with the straight hem (the Classic's) keeps the closures its choices give: none front
     ' and back for the Classic, the surplice wrap for the Surplice neckline; none is forced to a
     ' zipper.
@@ -768,11 +812,7 @@ Public Class GarmentTests
         Dim sHem As String = "", sGroup As String = ""
         GarmentSymbols("Classic", "SkirtSymbols")
         tsRun(sGarmentDir, Sub()
-                               ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
-                               ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
-                               CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find("btnSkirts", True)(0), Button).PerformClick()
-                               Application.DoEvents()
-                               Dim d As ElraDor.frmDesigner = ElraDor.My.MyProject.Forms.frmDesigner
+                               Dim d As ElraDor.frmDesigner = GarmentDesigner("btnSkirts")
                                Dim Pick = Sub(sCaption As String) d.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().First(Function(x) x.Caption = sCaption).PerformClick()
                                Pick("Gored")
                                For i As Integer = 1 To 20
