@@ -229,6 +229,26 @@ Public Class FullScreenReportHelpTests
         Assert.StartsWith("Segment: ", lst(2))
     End Sub
 
+    ' Full screen's right-click menu (the CAD control's own, with no tool running): Zoom In
+    ' narrows the view and Zoom All brings the whole set back.
+    <Fact>
+    Public Sub frFullScreenMenuZooms()
+        Dim w(2) As Double
+        tsRun(tsNewFolder(), Sub()
+                                 ElraDor.My.MyProject.Forms.frmSkirts.tbFullScreen.PerformClick() : Application.DoEvents()
+                                 Dim cad As CADEngine.NET.CADControl = ElraDor.My.MyProject.Forms.frmFullScreen.CADAll
+                                 Dim m As ContextMenuStrip = CType(GetType(CADEngine.NET.CADControl).GetMethod("CommandMenu", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cad, Nothing), ContextMenuStrip)
+                                 For i As Integer = 0 To 2
+                                     If i > 0 Then m.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = {"", "Zoom In", "Zoom All"}(i)).PerformClick() : Application.DoEvents()
+                                     Dim a0, b0, a1, b1 As Double
+                                     cad.GetCurrentZoom(a0, b0, a1, b1)
+                                     w(i) = a1 - a0
+                                 Next
+                             End Sub, bClassic:=True, iGarment:=8)
+        Assert.True(w(1) < w(0), "Zoom In kept the width " & w(1))
+        Assert.Equal(w(0), w(2), 6)
+    End Sub
+
     Private Shared Function frAllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(frAllControls(x)))
     End Function
