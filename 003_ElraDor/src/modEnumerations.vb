@@ -9,7 +9,7 @@ Module modEnumerations
         PANTFITTED = 40
         Skirt = gtSkirt
         Swimsuit = gtSwimwear
-        Shorts = 41
+        Shorts = gtPants
         Tunic = 42
         Dress = gtDress
         SweaterSet = gtAccessories
@@ -29,7 +29,7 @@ Module modEnumerations
         Blouse = gtTop
         gSloper = gtSloper
         gBlouse = gtTop
-        gDressSkirt = 42
+        gDressSkirt = gtDress
         gJumpsuit = gtJumpsuit
         gPants = gtPants
         gSkirt = gtSkirt
@@ -53,7 +53,7 @@ Module modEnumerations
     Friend Enum enumGarments
         eSkirt = gtSkirt
         ePant = gtPants
-        eSuit = 40
+        eSuit = gtAccessories
     End Enum
     Friend Enum eGarment
         Pants = gtPants
@@ -71,11 +71,11 @@ Module modEnumerations
     End Enum
     Friend Enum GarmentTypeNum
         JumpSuit = gtJumpsuit
-        Costume = 40
-        Bodice = 41
+        Costume = gtDress
+        Bodice = gtTop
         Sportogs = 42
         Knit = 43
-        Bottoms = 44
+        Bottoms = gtSkirt
     End Enum
     Friend Enum ModelType
         Panties = 40
@@ -85,15 +85,17 @@ Module modEnumerations
         Historic_P1910 = 41
     End Enum
     Friend Enum GarmentTypeConstants
-        GARMENT_DRESS = 40
+        GARMENT_DRESS = gtDress
         GARMENT_SLIP = 41
     End Enum
     Friend Enum enumInterface
         eDesigner = giInterfaceDesigner
     End Enum
     Friend Enum UnitsType
-        CM = 1
-        Imperial = 0
+        ' The skirt lists' CM branches list inch values and their Imperial branches scale by
+        ' dUnits, so CM holds the inch code (0) and Imperial the centimetre one (1).
+        CM = 0
+        Imperial = 1
     End Enum
     Friend Enum enumUnits
         Inches = 0
@@ -104,8 +106,8 @@ Module modEnumerations
         Metric = 1
     End Enum
     Friend Enum UnitsEnum
-        enmScreenUnits = 1
-        enmPrinterUnits = 2
+        enmScreenUnits = 0
+        enmPrinterUnits = 1
     End Enum
     Friend Enum REMINDER
         eDesignNotes = remAddNotes
@@ -457,18 +459,18 @@ Module modEnumerations
         VNeck = modConstants.VNeck
     End Enum
     Friend Enum enumFrontNeckline
-        StraightVeeNeckline = 71
+        StraightVeeNeckline = VNeck
         StraightNeckline = StraightNeck
         ScoopNeckline = ScoopNeck
         JewelNeckline = JewelNeck
-        UncoNeckline = 72
+        UncoNeckline = SurpliceNeck
         StandNeckline1 = 73
         StandNeckline2 = 74
     End Enum
     Friend Enum enumNeckline
         eJewel = JewelNeck
-        eStraightVee = 71
-        eStraight = StraightNeck
+        eStraightVee = VNeck
+        eStraight = BStraightNeck
         eScoop = ScoopNeck
     End Enum
     Friend Enum enumFLineOpts
@@ -590,7 +592,7 @@ Module modEnumerations
         CenterDart = UCenterDart
         Neckline = UNecklineDart
         NoFrontDart = FNoDart
-        Shoulder = UShoulderDart
+        Shoulder = UShoulderPrincess
     End Enum
     Friend Enum enumBackVertical
         NoBackDart = BNoDart
@@ -614,7 +616,7 @@ Module modEnumerations
     End Enum
     Friend Enum enumYokeLocation
         YokeLocation_Armscye = YokeSeamArmscye
-        YokeLocation_FrontLine = 7
+        YokeLocation_FrontLine = YokeSeamTuxedo
         YokeLocation_Chest = YokeSeamChest
         YokeLocation_Waist = 8
         YokeLocation_Waistline = 9
@@ -630,9 +632,9 @@ Module modEnumerations
         yskVShapedEase = YokeSeamShoulder
     End Enum
     Friend Enum enumYokeStyleType
-        YokeStyle_Chevron = 6
+        YokeStyle_Chevron = YokeStyleTieFront
         YokeStyle_Straight = YokeStyleStraight
-        YokeStyle_Tiered = 7
+        YokeStyle_Tiered = YokeStyleVee
         YokeStyle_Gathered = 8
     End Enum
     Friend Enum enumYokeStyle
@@ -726,7 +728,7 @@ Module modEnumerations
     End Enum
     Friend Enum enumNumFTorsoDarts
         eNone = 0
-        eOneCenterFrontVeeDart = 1
+        eOneCenterFrontVeeDart = UCenterDart
     End Enum
     Friend Enum enumFWaistStyle
         eStraight = waistStraight
@@ -786,7 +788,7 @@ Module modEnumerations
         Breakpoint = 7
     End Enum
     Friend Enum eyFNeckline
-        VeeBelow = 1
+        VeeBelow = 75
     End Enum
     Friend Enum eyGarmentType
         Dress = gtDress
@@ -824,8 +826,8 @@ Module modEnumerations
         Closure_SideZipper = SideZipper
     End Enum
     Friend Enum enumInsetPanelLocation
-        Back_Panel_Only = 1
-        Front_Panel_Only = 2
+        Back_Panel_Only = insetSide
+        Front_Panel_Only = insetFront
     End Enum
     Friend Enum enumTopStyleType
         StyleOptionType_Classic = 1
@@ -847,7 +849,7 @@ Module modEnumerations
         SLEEVE_NONE = 0
     End Enum
     Friend Enum PanelConstants
-        BODICE = 1
+        BODICE = panelInset
     End Enum
     Friend Enum SkirtLengthConstants
         SKIRT_NONE = 0
@@ -912,7 +914,7 @@ Module modEnumerations
         NoPlacket = 0
     End Enum
     Friend Enum TaperType
-        Knot = 1
+        Knot = BKnottedNeck
     End Enum
     Friend Enum TrainType
         Rectangle = 1
@@ -978,11 +980,11 @@ Module modEnumerations
         CMGLWaistband = 6
     End Enum
     Friend Enum enumBlockStyles
-        Princess = 1
-        UpperPrincess = 2
+        Princess = 40
+        UpperPrincess = 41
     End Enum
     Friend Enum enumInsetPanels
-        InsetPno = 1
+        InsetPno = 40
     End Enum
     Friend Enum enumHemShapes
         Asymmetrical = 40
@@ -1119,7 +1121,9 @@ Module modEnumerations
     End Class
     Friend NotInheritable Class General
         Friend Enum Units
-            Metric = 1
+            ' GetSeamsByUnits returns the seam allowance as it is under Metric and converts it to
+            ' centimetre text otherwise, so Metric holds the inch code.
+            Metric = 0
         End Enum
     End Class
     Friend NotInheritable Class ActivewearLib
