@@ -617,6 +617,93 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
+    ' The Skirts form's front hem depth list in the units chosen in Settings: 1 to 25 in inches,
+    ' 2.5 to 61.5 in centimetres (the program started again after the choice was saved).
+    <Fact>
+    Public Sub GarmentSkirtListsReadInTheSettingsUnits()
+        Dim lst As New List(Of String)
+        GarmentSymbols("StraightKnee")
+        For Each bCm As Boolean In {False, True}
+            tsRun(sGarmentDir, Sub()
+                                   Dim F = ElraDor.My.MyProject.Forms
+                                   If bCm Then
+                                       F.frmWelcome.btnSettings.PerformClick()
+                                       tsClick(F.frmSettings.optUnits1)
+                                       F.frmSettings.btnSave.PerformClick()
+                                       F.frmSettings.btnDone.PerformClick()
+                                   End If
+                                   F.frmWelcome.btnSkirts.PerformClick()
+                                   Application.DoEvents()
+                                   Dim items = F.frmSkirts.cmbFHemDepth.Properties.Items
+                                   lst.Add(items(0) & " to " & items(items.Count - 1))
+                               End Sub, tsStart.Evaluation, True)
+        Next
+        Assert.Equal({"1 to 25", "2.5 to 61.5"}, lst)
+    End Sub
+
+    ' The Designer as the home screen's garment button sButton opens it in the Designer interface.
+    Private Shared Function GarmentDesigner(sButton As String) As ElraDor.frmDesigner
+        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+        CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+        Application.DoEvents()
+        Return ElraDor.My.MyProject.Forms.frmDesigner
+    End Function
+
+    ' The Designer's dress: Sundress, a single-breasted closure, the Gored skirt and the Maxi
+    ' length are recorded as they are picked and redraw the sketch (the Sundress's straight vee
+    ' back, the gores' princess lines, the long skirt), and Draft drafts them.
+    <Fact>
+    Public Sub GarmentDesignerDressRecordsAndDraftsItsPicks()
+        Dim lst As New List(Of String), r As GarmentShot = Nothing
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim d As ElraDor.frmDesigner = GarmentDesigner("btnDresses")
+                               For Each sPick As String In {"Style:Sundress", "Front Closure:Single Breasted", "Dress Skirt Style:Gored", "Skirt Length:Maxi"}
+                                   Dim s() As String = sPick.Split(":"c)
+                                   For i As Integer = 1 To 30
+                                       If d.galleryStyle.Gallery.Groups.Count > 0 AndAlso d.galleryStyle.Gallery.Groups(0).Caption = s(0) Then Exit For
+                                       d.btnNext.PerformClick()
+                                       Application.DoEvents()
+                                   Next
+                                   d.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().First(Function(x) x.Caption = s(1)).PerformClick()
+                                   lst.Add(String.Join(",", GarmentShoot().Front))
+                               Next
+                               Dim u = ElraDor.modStructures.udtStyle, t = ElraDor.modStructures.udtStyleText
+                               lst.Add(u.UStyle & " " & t.UStyle & ", " & u.UClosure & " " & u.LClosure & " " & t.UClosure & ", " & u.LStyle & " " & t.LStyle & ", " & u.SkirtLenOption & " " & t.SkirtLenOption)
+                               d.btnDraft.PerformClick()
+                               Application.DoEvents()
+                               r = GarmentShoot()
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Contains("SundressBackVNeck", lst(0))
+        Assert.Contains("PrincessShort", lst(2))
+        Assert.Contains("StraightLong", lst(3))
+        Assert.Equal("2 Sundress, 3 3 Single Breasted, 5 Gored, 4 Maxi", lst(4))
+        For Each sLine As String In {"Style: Sundress ", "Front Closure: Single Breasted ", "Skirt Style: Gored ", "Skirt Length: Maxi "}
+            Assert.Contains(sLine, r.Summary)
+        Next
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    ' A top with the straight hem (the Classic's) keeps the closures its choices give: none front
+    ' and back for the Classic, the surplice wrap for the Surplice neckline; none is forced to a
+    ' zipper.
+    <Fact>
+    Public Sub GarmentTopsStraightHemKeepsItsClosures()
+        Dim lst As New List(Of String), r As GarmentShot = Nothing
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        Dim u = Function() ElraDor.modStructures.udtStyle.HemShape & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyle.BClosure
+                        lst.Add(u())
+                        frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Surplice")
+                        tsClick(frm.lstFNeckStyles)
+                        lst.Add(u())
+                        r = GarmentShoot()
+                    End Sub)
+        Assert.Equal({"1 0 0", "1 12 0"}, lst)
+        Assert.Contains("Front Closure: Surplice ", r.Summary)
+    End Sub
+
     ' The Fitting Top's back hem runs straight across the back: no hem line runs from the back's
     ' unset hem point.
     <Fact>
