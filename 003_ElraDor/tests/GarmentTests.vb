@@ -875,15 +875,6 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
-    ' The Designer, opened from the home screen's garment button sButton.
-    Private Shared Function GarmentDesigner(sButton As String) As ElraDor.frmDesigner
-        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
-        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
-        CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
-        Application.DoEvents()
-        Return ElraDor.My.MyProject.Forms.frmDesigner
-    End Function
-
     ' The Designer's Gored skirt with "6 Gores" picked in its Number of Gores gallery drafts its
     ' front, side front, back and side back gores, each with its hem, as the Classic form's 6 Gores
     ' code does.
