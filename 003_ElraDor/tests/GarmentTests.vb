@@ -1007,9 +1007,8 @@ Public Class GarmentTests
 
     ' A straight line across a piece in the piece's colour, front (108) or back (112).
     Private Shared Function GarmentIsLevel(cad As CADEngine.NET.CADControl, h As Long) As Boolean
-        Dim x0, y0, x1, y1 As Double
         Return cad.GetKind(h) = 1 AndAlso (GarmentInColour(cad, h, ElraDor.modLayerConstants.colLFront) OrElse GarmentInColour(cad, h, ElraDor.modLayerConstants.colLBack)) AndAlso
-            cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) AndAlso Math.Abs(y0 - y1) < 0.001 AndAlso Math.Abs(x0 - x1) > 1
+            GarmentWidth(cad, h) > 1
     End Function
 
     ' The Flared skirt with the Casing waist draws its casing, front and back: its top edge is
@@ -1059,9 +1058,9 @@ Public Class GarmentTests
                                    Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
                                    Dim lstLevel As New List(Of Double())
                                    For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 108 AndAlso GarmentIsLevel(cad, k))
-                                       Dim x0, y0, x1, y1 As Double
-                                       cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
-                                       lstLevel.Add({y0, Math.Abs(x1 - x0)})
+                                       Dim x0, y0 As Double
+                                       cad.GetPoint(h, 0, x0, y0)
+                                       lstLevel.Add({y0, GarmentWidth(cad, h)})
                                    Next
                                    lstWaist.Add(lstLevel.OrderBy(Function(a) a(0)).Last()(1))
                                Next
