@@ -653,9 +653,9 @@ Module modLoadControls
             If Not FTorsoDartBtns(udtStyle.NumFTorsoDarts) Is Nothing Then FTorsoDartBtns(udtStyle.NumFTorsoDarts).Checked = True
             If Not BTorsoDartBtns(udtStyle.NumBTorsoDarts) Is Nothing Then BTorsoDartBtns(udtStyle.NumBTorsoDarts).Checked = True
             If Not ULengthBtns(udtStyle.ULength) Is Nothing Then ULengthBtns(udtStyle.ULength).Checked = True
-            ' HemBtns takes PantsHemline here, as in the pant loader. Blouses, dresses and skirts
-            ' index the same array with HemlineTreatment.
-            If Not HemBtns(udtStyle.PantsHemline) Is Nothing Then HemBtns(udtStyle.PantsHemline).Checked = True
+            ' PantHemBtns takes PantsHemline here, as in the pant loader. Blouses, dresses and skirts
+            ' index HemBtns with HemlineTreatment.
+            If Not PantHemBtns(udtStyle.PantsHemline) Is Nothing Then PantHemBtns(udtStyle.PantsHemline).Checked = True
             If Not GodetStyleBtns(udtStyle.GodetStyle) Is Nothing Then GodetStyleBtns(udtStyle.GodetStyle).Checked = True
             If Not MidriffBtns(udtStyle.MidriffStyle) Is Nothing Then MidriffBtns(udtStyle.MidriffStyle).Checked = True
             lstCollarStyles.SelectedItem = udtStyleText.CollarStyle
@@ -704,7 +704,7 @@ Module modLoadControls
             If Not PantStyleBtns(udtStyle.LStyle) Is Nothing Then PantStyleBtns(udtStyle.LStyle).Checked = True
             If Not CrotchCutBtns(udtStyle.CrotchCut) Is Nothing Then CrotchCutBtns(udtStyle.CrotchCut).Checked = True
             If Not PantLegStyleBtns(udtStyle.PantLegStyle) Is Nothing Then PantLegStyleBtns(udtStyle.PantLegStyle).Checked = True
-            If Not HemBtns(udtStyle.PantsHemline) Is Nothing Then HemBtns(udtStyle.PantsHemline).Checked = True
+            If Not PantHemBtns(udtStyle.PantsHemline) Is Nothing Then PantHemBtns(udtStyle.PantsHemline).Checked = True
             If Not PantLengthBtns(udtStyle.PantLenOption) Is Nothing Then PantLengthBtns(udtStyle.PantLenOption).Checked = True
             If Not PanelStyleBtns(udtStyle.PanelStyle) Is Nothing Then PanelStyleBtns(udtStyle.PanelStyle).Checked = True
             If Not InsetPanelBtns(udtStyle.InsetPanel) Is Nothing Then InsetPanelBtns(udtStyle.InsetPanel).Checked = True
@@ -803,15 +803,15 @@ Module modLoadControls
             cmbPktOpen.Text = (Math.Round(udtSetting.PktOpen * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             cmbPktDepth.Text = (Math.Round(udtSetting.PktDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             cmbPktBag.Text = (Math.Round(udtSetting.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            lstMainStyles.SelectedItem = udtStyleText.UStyle     'fires the indexchange sub re size pant style...do here rather than in populate boxes at start
+            lstMainStyles.SelectedItem = udtStyleText.LStyle     'fires the indexchange sub re size pant style...do here rather than in populate boxes at start
             If Not WaistBtns(udtStyle.LWaist) Is Nothing Then WaistBtns(udtStyle.LWaist).Checked = True 'textstyle is null until a btn is picked
             If Not LClosureBtns(udtStyle.LClosure) Is Nothing Then LClosureBtns(udtStyle.LClosure).Checked = True
             If Not WaistFitBtns(udtStyle.WaistFit) Is Nothing Then WaistFitBtns(udtStyle.WaistFit).Checked = True
             If Not CrotchCutBtns(udtStyle.CrotchCut) Is Nothing Then CrotchCutBtns(udtStyle.CrotchCut).Checked = True
             If Not PantLegStyleBtns(udtStyle.PantLegStyle) Is Nothing Then PantLegStyleBtns(udtStyle.PantLegStyle).Checked = True
-            ' HemBtns is indexed with PantsHemline here, unlike the blouse, dress and skirt
+            ' PantHemBtns is indexed with PantsHemline here, unlike HemBtns in the blouse, dress and skirt
             ' loaders.
-            If Not HemBtns(udtStyle.PantsHemline) Is Nothing Then HemBtns(udtStyle.PantsHemline).Checked = True
+            If Not PantHemBtns(udtStyle.PantsHemline) Is Nothing Then PantHemBtns(udtStyle.PantsHemline).Checked = True
             If Not GodetStyleBtns(udtStyle.GodetStyle) Is Nothing Then GodetStyleBtns(udtStyle.GodetStyle).Checked = True
             If Not PantLengthBtns(udtStyle.PantLenOption) Is Nothing Then PantLengthBtns(udtStyle.PantLenOption).Checked = True
             If Not LPockets(udtStyle.LPocket) Is Nothing Then LPockets(udtStyle.LPocket).Checked = True
@@ -905,7 +905,7 @@ Module modLoadControls
             cmbPktOpen.Text = (Math.Round(udtSetting.PktOpen * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             cmbPktDepth.Text = (Math.Round(udtSetting.PktDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             cmbPktBag.Text = (Math.Round(udtSetting.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            lstMainStyles.SelectedItem = udtStyleText.UStyle     'fires the indexchange sub re size pant style
+            lstMainStyles.SelectedItem = udtStyleText.LStyle     'fires the indexchange sub re size pant style
             If Not WaistBtns(udtStyle.LWaist) Is Nothing Then WaistBtns(udtStyle.LWaist).Checked = True 'textstyle is null until a btn is picked
             If Not LClosureBtns(udtStyle.LClosure) Is Nothing Then LClosureBtns(udtStyle.LClosure).Checked = True
             If Not WaistFitBtns(udtStyle.WaistFit) Is Nothing Then WaistFitBtns(udtStyle.WaistFit).Checked = True

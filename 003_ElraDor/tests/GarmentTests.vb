@@ -833,10 +833,10 @@ Public Class GarmentTests
     ' above its neck (the classic jumpsuit's side dart turns over, and its mitred seam allowance
     ' corner stays near the piece). Each skirt, dress skirt (its tab) and pant leg piece is closed
     ' at its waist, and each length the form shows, chosen again, drafts the same pattern: the
-    ' style was drafted at the length its row gives.
+    ' style was drafted at the length its row gives. The pants and skirts lists show each style.
     <Fact>
     Public Sub GarmentWildStylesDraftWhole()
-        Dim lst As New List(Of String), lstHigh As New List(Of String), lstWaist As New List(Of String), lstLength As New List(Of String)
+        Dim lst As New List(Of String), lstHigh As New List(Of String), lstWaist As New List(Of String), lstLength As New List(Of String), lstList As New List(Of String)
         GarmentSymbols("Classic", "FittingTop", "FittingTopBack", "FrontCrotch", "BackCrotch", "StraightKnee", "SpaWrap")
         tsRun(sGarmentDir, Sub()
                                Dim F = ElraDor.My.MyProject.Forms
@@ -852,6 +852,7 @@ Public Class GarmentTests
                                    Dim frmOpen As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag), bLeft As Boolean
                                    Dim tab As DevExpress.XtraTab.XtraTabControl = GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(frmOpen, "tabAll")
                                    If sRow.EndsWith("|3") Then tab.SelectedTabPageIndex = 5 : Application.DoEvents()
+                                   If sRow.EndsWith("|6") OrElse sRow.EndsWith("|8") Then lstList.Add(GarmentControl(Of DevExpress.XtraEditors.ImageListBoxControl)(frmOpen, "lstMainStyles").Text)
                                    Dim colLower() As Color = {ElraDor.modLayerConstants.colLFront, ElraDor.modLayerConstants.colLSFront, ElraDor.modLayerConstants.colLBack, ElraDor.modLayerConstants.colLSBack}
                                    For i As Integer = 0 To 3
                                        lstWaist.AddRange(GarmentOpenEnds({108, 109, 112, 113}(i), colLower(i), bLeft, True).Select(Function(s) sRow & " " & s))
@@ -872,6 +873,7 @@ Public Class GarmentTests
                       "Classic Sheath:  / 100,104", "Summer Sundress:  / 100,104", "Classic Jumpsuit: 108,112 / 100,104,108,112", "Classic Trousers: 108,112 / 108,112",
                       "Palazzo Pants:  / 108,112", "Classic Skirt: 108,112 / 108,112", "Six Gore Skirt: 109,112,113 / 129,139", "Bath Wrap:  / 100"}, lst)
         Assert.Empty(lstHigh)
+        Assert.Equal({"Classic", "Palazzo", "Classic", "Gored"}, lstList)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
@@ -903,8 +905,8 @@ Public Class GarmentTests
     End Sub
 
     ' The Designer's pants with "Cuffs" picked in the hemline step and "Slash" in the integrated
-    ' pocket step: both picks reach the style the pants form drafts (its hemline, and the pocket
-    ' the form keeps while a style is loaded).
+    ' pocket step: both picks reach the style the pants form drafts (its hemline, shown on its
+    ' button, and the pocket the form keeps while a style is loaded).
     <Fact>
     Public Sub GarmentDesignerPantsCuffsAndPocketReachTheStyle()
         Dim sStyle As String = ""
@@ -919,9 +921,9 @@ Public Class GarmentTests
                                Next
                                d.btnDraft.PerformClick()
                                Application.DoEvents()
-                               sStyle = ElraDor.modGlobals.gsFormFlag & " " & ElraDor.modStructures.udtStyle.PantsHemline & " " & ElraDor.modStructures.udtStyleText.PantsHemline & " " & ElraDor.modStructures.udtStyle.LPocket
+                               sStyle = ElraDor.modGlobals.gsFormFlag & " " & ElraDor.modStructures.udtStyle.PantsHemline & " " & ElraDor.modStructures.udtStyleText.PantsHemline & " " & ElraDor.modStructures.udtStyle.LPocket & " " & ElraDor.My.MyProject.Forms.frmPants.optHem5.Checked
                            End Sub, tsStart.Evaluation, True)
-        Assert.Equal("frmPants 5 Cuffs 8", sStyle)
+        Assert.Equal("frmPants 5 Cuffs 8 True", sStyle)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
