@@ -310,7 +310,6 @@ Partial Module modPatterns
 				End Select
 
 			Case Else
-				' A collar style with no case here draws nothing.
 				Select Case udtStyle.CollarStyle
 					Case 1  '---Convertible Collar
 						Call ConvertibleCollar()
@@ -320,6 +319,23 @@ Partial Module modPatterns
 					Case 2  '---Shirt Collar
 						Call ShirtCollar()
 						If udtStyle.CollarBand Then Call CollarStand()
+
+					Case 50  '---Dress Shirt Collar
+						Call DressShirtCollar()
+						If udtStyle.CollarBand Then Call CollarStand()
+
+					Case 41  '---Wing Tip Collar
+						Call WingCollar()
+						If udtStyle.CollarBand Then Call CollarStand()
+
+					Case 40  '---Pleated Collar
+						Call PleatedCollar()
+
+					Case 42  '---Bow Tie Collar
+						Call TieCollar()
+
+					Case 43  '---Square Collar
+						Call SquareCollar()
 
 					Case 3  '---Cross-Over Collar
 						Call CrossOverCollar()

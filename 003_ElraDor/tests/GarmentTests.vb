@@ -1068,4 +1068,26 @@ Public Class GarmentTests
         Assert.True(lstWaist(0) < lstWaist(1) AndAlso lstWaist(1) < lstWaist(2), String.Join(" ", lstWaist))
     End Sub
 
+    ' Issue 43. The collars the collar dispatcher had no case for (Dress Shirt, Wing Tip,
+    ' Pleated, Bow Tie, Square), each picked in the tops form's collar list, draw a closed collar
+    ' piece.
+    <Fact>
+    Public Sub GarmentTopsEachCollarDrawsItsPiece()
+        Dim lst As New List(Of String)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        tsClick(frm.optClosure3)
+                        frm.tabAll.SelectedTabPageIndex = 3
+                        Application.DoEvents()
+                        For Each sCollar As String In {"Dress Shirt", "Wing Tip", "Pleated", "Bow Tie", "Square"}
+                            frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.Items.IndexOf(sCollar)
+                            tsClick(frm.lstCollarStyles)
+                            Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, bLeft As Boolean
+                            ' The ends on the centre back (x 0) meet its fold line.
+                            lst.Add(sCollar & " " & ElraDor.modStructures.udtStyle.CollarStyle & " " & (GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 116).Count() > 10) & String.Join(" ", GarmentOpenEnds(116, ElraDor.modLayerConstants.colUCollar, bLeft).Where(Function(e) Not e.Contains("{X=0,"))))
+                        Next
+                    End Sub)
+        Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
+    End Sub
+
 End Class
