@@ -808,7 +808,7 @@ Module modEnumerations
         Button = FrontZipper
         CenterFrontBack = FrontOpening
         ZipSide = HiddenPlacket
-        SkirtZipSideRT = 7
+        SkirtZipSideRT = ButtonPlacket
         ButtonLapFromSide = 40
         ButtonLapFromSideNoDart = DiagonalClosure
         SkirtDart = 10

@@ -1090,4 +1090,21 @@ Public Class GarmentTests
         Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
     End Sub
 
+    ' Issue 43. The tops' Button Placket draws its placket: the fold one overlap (half the button
+    ' and a quarter lap for a button under 3/4) past centre front, the cut edge three overlaps
+    ' past, and the front closed at its centre-front hem corner.
+    <Fact>
+    Public Sub GarmentTopsButtonPlacketDrawsItsPlacket()
+        Dim dEdge, dOverlap As Double, lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        tsClick(CType(f, ElraDor.frmBlouses).optClosure5)
+                        dEdge = GarmentFrontRight(True)
+                        dOverlap = ElraDor.modStructures.udtSetting.ButtonWidth / 2 + 0.25
+                        Dim bLeft As Boolean
+                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                    End Sub)
+        Assert.Equal(3 * dOverlap, dEdge, 3)
+        Assert.Empty(lstOpen)
+    End Sub
+
 End Class
