@@ -24,7 +24,7 @@ Module modDrawBodiceDarts
             Case enumDart.wcSideDart
                 LocateMid(SideTop, SideBottom, MidPt)
                 Locate(DartPoint, MidPt, udtSetting.UFDartLength, DartPt)
-                ' The plain side dart draws straight lines without truing the dart end.
+                ' The French dart draws straight lines without truing the dart end.
                 AddLineBP(DartPt, SideTop)
                 AddLineBP(DartPt, SideBottom)
             Case enumDart.wShoulderDart

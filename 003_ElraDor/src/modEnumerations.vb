@@ -581,7 +581,7 @@ Module modEnumerations
     Friend Enum enumDart
         NoDart = FNoDart
         wSideDart = USideDart
-        wcSideDart = 16
+        wcSideDart = UFrenchDart
         wShoulderDart = UShoulderDart
         wArmscyeDart = UArmscyeDart
         wShoulderDartPleat = 17

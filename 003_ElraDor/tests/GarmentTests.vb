@@ -1107,4 +1107,19 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
+    ' Issue 43. The tops' front darts draw closed fronts: the French dart its two legs across the
+    ' split side seam.
+    <Fact>
+    Public Sub GarmentTopsFrontDartsDraftClosed()
+        Dim lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        For Each sDart As String In {"optFDarts2"}
+                            tsClick(GarmentControl(Of Control)(f, sDart))
+                            Dim bLeft As Boolean
+                            lstOpen.AddRange(GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft).Select(Function(s) sDart & " " & s))
+                        Next
+                    End Sub)
+        Assert.Empty(lstOpen)
+    End Sub
+
 End Class
