@@ -464,7 +464,7 @@ Module modEnumerations
         ScoopNeckline = ScoopNeck
         JewelNeckline = JewelNeck
         UncoNeckline = SurpliceNeck
-        StandNeckline1 = 73
+        StandNeckline1 = VeeFrontNeck
         StandNeckline2 = 74
     End Enum
     Friend Enum enumNeckline
@@ -543,7 +543,7 @@ Module modEnumerations
         NoClosure = modConstants.NoClosure
         Surplice = SurpliceClosure
         FrontZipperBasic = FrontZipper
-        PleatsButtonsLeft = 20
+        PleatsButtonsLeft = VeeFront
         PleatsButtonsRight = 21
         BackZipper = LBackZipper
         ButtonZipper = LBackZipper

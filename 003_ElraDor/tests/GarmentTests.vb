@@ -1122,4 +1122,24 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
+    ' Issue 43. The Vee Front neckline sets its wrap closure; another neckline chosen after it
+    ' resets the closure (to Single Breasted, as the form shows), so the Scoop front is drawn
+    ' closed, with no wrap front round it.
+    <Fact>
+    Public Sub GarmentTopsNecklineChangeResetsItsClosure()
+        Dim lst As New List(Of String), lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        For Each sNeck As String In {"Vee Front", "Scoop"}
+                            frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf(sNeck)
+                            tsClick(frm.lstFNeckStyles)
+                            lst.Add(sNeck & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyleText.UClosure)
+                        Next
+                        Dim bLeft As Boolean
+                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                    End Sub)
+        Assert.Equal({"Vee Front 10 Vee Front", "Scoop 3 Single Breasted"}, lst)
+        Assert.Empty(lstOpen)
+    End Sub
+
 End Class
