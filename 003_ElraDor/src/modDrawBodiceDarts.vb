@@ -204,7 +204,7 @@ Module modDrawBodiceDarts
                 ' dart leg.
                 LinePt(DartPoint, ShoulderRight, LegLength, SideDartAngle, ShoulderLeft)
 
-            ' Pleat styles rotate the shoulder but leave ShoulderLeft as the caller passed it.
+            ' Neckline and centre front darts rotate the shoulder but leave ShoulderLeft as passed.
             Case enumDart.wShoulderDartPleat, enumDart.wFrontShoulderDartPleat, enumDart.wFrontArmscyeShoulderDart
                 ArmscyeTop.X = ArmscyeBottom.X
                 ArmscyeTop.Y = ArmscyeBottom.Y

@@ -584,8 +584,8 @@ Module modEnumerations
         wcSideDart = UFrenchDart
         wShoulderDart = UShoulderDart
         wArmscyeDart = UArmscyeDart
-        wShoulderDartPleat = 17
-        wFrontShoulderDartPleat = 18
+        wShoulderDartPleat = UNecklineDart
+        wFrontShoulderDartPleat = UCenterDart
         wFrontArmscyeShoulderDart = 19
     End Enum
     Friend Enum enumFrontVertical

@@ -1108,12 +1108,12 @@ Public Class GarmentTests
     End Sub
 
     ' Issue 43. The tops' front darts draw closed fronts: the French dart its two legs across the
-    ' split side seam.
+    ' split side seam, the Neckline and Center Front darts an armhole closed where the dart left it.
     <Fact>
     Public Sub GarmentTopsFrontDartsDraftClosed()
         Dim lstOpen As New List(Of String)
         GarmentTops(Sub(f)
-                        For Each sDart As String In {"optFDarts2"}
+                        For Each sDart As String In {"optFDarts2", "optFDarts6", "optFDarts7"}
                             tsClick(GarmentControl(Of Control)(f, sDart))
                             Dim bLeft As Boolean
                             lstOpen.AddRange(GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft).Select(Function(s) sDart & " " & s))
