@@ -24,7 +24,7 @@ Module modDrawBodiceDarts
             Case enumDart.wcSideDart
                 LocateMid(SideTop, SideBottom, MidPt)
                 Locate(DartPoint, MidPt, udtSetting.UFDartLength, DartPt)
-                ' The plain side dart draws straight lines without truing the dart end.
+                ' The French dart draws straight lines without truing the dart end.
                 AddLineBP(DartPt, SideTop)
                 AddLineBP(DartPt, SideBottom)
             Case enumDart.wShoulderDart
@@ -204,7 +204,7 @@ Module modDrawBodiceDarts
                 ' dart leg.
                 LinePt(DartPoint, ShoulderRight, LegLength, SideDartAngle, ShoulderLeft)
 
-            ' Pleat styles rotate the shoulder but leave ShoulderLeft as the caller passed it.
+            ' Neckline and centre front darts rotate the shoulder but leave ShoulderLeft as passed.
             Case enumDart.wShoulderDartPleat, enumDart.wFrontShoulderDartPleat, enumDart.wFrontArmscyeShoulderDart
                 ArmscyeTop.X = ArmscyeBottom.X
                 ArmscyeTop.Y = ArmscyeBottom.Y

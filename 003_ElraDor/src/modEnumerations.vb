@@ -464,7 +464,7 @@ Module modEnumerations
         ScoopNeckline = ScoopNeck
         JewelNeckline = JewelNeck
         UncoNeckline = SurpliceNeck
-        StandNeckline1 = 73
+        StandNeckline1 = VeeFrontNeck
         StandNeckline2 = 74
     End Enum
     Friend Enum enumNeckline
@@ -543,7 +543,7 @@ Module modEnumerations
         NoClosure = modConstants.NoClosure
         Surplice = SurpliceClosure
         FrontZipperBasic = FrontZipper
-        PleatsButtonsLeft = 20
+        PleatsButtonsLeft = VeeFront
         PleatsButtonsRight = 21
         BackZipper = LBackZipper
         ButtonZipper = LBackZipper
@@ -581,11 +581,11 @@ Module modEnumerations
     Friend Enum enumDart
         NoDart = FNoDart
         wSideDart = USideDart
-        wcSideDart = 16
+        wcSideDart = UFrenchDart
         wShoulderDart = UShoulderDart
         wArmscyeDart = UArmscyeDart
-        wShoulderDartPleat = 17
-        wFrontShoulderDartPleat = 18
+        wShoulderDartPleat = UNecklineDart
+        wFrontShoulderDartPleat = UCenterDart
         wFrontArmscyeShoulderDart = 19
     End Enum
     Friend Enum enumFrontVertical
@@ -808,7 +808,7 @@ Module modEnumerations
         Button = FrontZipper
         CenterFrontBack = FrontOpening
         ZipSide = HiddenPlacket
-        SkirtZipSideRT = 7
+        SkirtZipSideRT = ButtonPlacket
         ButtonLapFromSide = 40
         ButtonLapFromSideNoDart = DiagonalClosure
         SkirtDart = 10

@@ -1070,4 +1070,78 @@ Public Class GarmentTests
         Assert.True(lstWaist(0) < lstWaist(1) AndAlso lstWaist(1) < lstWaist(2), String.Join(" ", lstWaist))
     End Sub
 
+    ' Issue 43. The collars the collar dispatcher had no case for (Dress Shirt, Wing Tip,
+    ' Pleated, Bow Tie, Square), each picked in the tops form's collar list, draw a closed collar
+    ' piece.
+    <Fact>
+    Public Sub GarmentTopsEachCollarDrawsItsPiece()
+        Dim lst As New List(Of String)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        tsClick(frm.optClosure3)
+                        frm.tabAll.SelectedTabPageIndex = 3
+                        Application.DoEvents()
+                        For Each sCollar As String In {"Dress Shirt", "Wing Tip", "Pleated", "Bow Tie", "Square"}
+                            frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.Items.IndexOf(sCollar)
+                            tsClick(frm.lstCollarStyles)
+                            Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, bLeft As Boolean
+                            ' The ends on the centre back (x 0) meet its fold line.
+                            lst.Add(sCollar & " " & ElraDor.modStructures.udtStyle.CollarStyle & " " & (GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 116).Count() > 10) & String.Join(" ", GarmentOpenEnds(116, ElraDor.modLayerConstants.colUCollar, bLeft).Where(Function(e) Not e.Contains("{X=0,"))))
+                        Next
+                    End Sub)
+        Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
+    End Sub
+
+    ' Issue 43. The tops' Button Placket draws its placket: the fold one overlap (half the button
+    ' and a quarter lap for a button under 3/4) past centre front, the cut edge three overlaps
+    ' past, and the front closed at its centre-front hem corner.
+    <Fact>
+    Public Sub GarmentTopsButtonPlacketDrawsItsPlacket()
+        Dim dEdge, dOverlap As Double, lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        tsClick(CType(f, ElraDor.frmBlouses).optClosure5)
+                        dEdge = GarmentFrontRight(True)
+                        dOverlap = ElraDor.modStructures.udtSetting.ButtonWidth / 2 + 0.25
+                        Dim bLeft As Boolean
+                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                    End Sub)
+        Assert.Equal(3 * dOverlap, dEdge, 3)
+        Assert.Empty(lstOpen)
+    End Sub
+
+    ' Issue 43. The tops' front darts draw closed fronts: the French dart its two legs across the
+    ' split side seam, the Neckline and Center Front darts an armhole closed where the dart left it.
+    <Fact>
+    Public Sub GarmentTopsFrontDartsDraftClosed()
+        Dim lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        For Each sDart As String In {"optFDarts2", "optFDarts6", "optFDarts7"}
+                            tsClick(GarmentControl(Of Control)(f, sDart))
+                            Dim bLeft As Boolean
+                            lstOpen.AddRange(GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft).Select(Function(s) sDart & " " & s))
+                        Next
+                    End Sub)
+        Assert.Empty(lstOpen)
+    End Sub
+
+    ' Issue 43. The Vee Front neckline sets its wrap closure; another neckline chosen after it
+    ' resets the closure (to Single Breasted, as the form shows), so the Scoop front is drawn
+    ' closed, with no wrap front round it.
+    <Fact>
+    Public Sub GarmentTopsNecklineChangeResetsItsClosure()
+        Dim lst As New List(Of String), lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
+                        For Each sNeck As String In {"Vee Front", "Scoop"}
+                            frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf(sNeck)
+                            tsClick(frm.lstFNeckStyles)
+                            lst.Add(sNeck & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyleText.UClosure)
+                        Next
+                        Dim bLeft As Boolean
+                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                    End Sub)
+        Assert.Equal({"Vee Front 10 Vee Front", "Scoop 3 Single Breasted"}, lst)
+        Assert.Empty(lstOpen)
+    End Sub
+
 End Class
