@@ -1070,7 +1070,7 @@ Public Class GarmentTests
         Assert.True(lstWaist(0) < lstWaist(1) AndAlso lstWaist(1) < lstWaist(2), String.Join(" ", lstWaist))
     End Sub
 
-    ' Issue 43. The collars the collar dispatcher had no case for (Dress Shirt, Wing Tip,
+    ' The collars the collar dispatcher had no case for (Dress Shirt, Wing Tip,
     ' Pleated, Bow Tie, Square), each picked in the tops form's collar list, draw a closed collar
     ' piece.
     <Fact>
@@ -1092,7 +1092,7 @@ Public Class GarmentTests
         Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
     End Sub
 
-    ' Issue 43. The tops' Button Placket draws its placket: the fold one overlap (half the button
+    ' The tops' Button Placket draws its placket: the fold one overlap (half the button
     ' and a quarter lap for a button under 3/4) past centre front, the cut edge three overlaps
     ' past, and the front closed at its centre-front hem corner.
     <Fact>
@@ -1109,7 +1109,7 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
-    ' Issue 43. The tops' front darts draw closed fronts: the French dart its two legs across the
+    ' The tops' front darts draw closed fronts: the French dart its two legs across the
     ' split side seam, the Neckline and Center Front darts an armhole closed where the dart left it.
     <Fact>
     Public Sub GarmentTopsFrontDartsDraftClosed()
@@ -1124,7 +1124,7 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
-    ' Issue 43. The Vee Front neckline sets its wrap closure; another neckline chosen after it
+    ' The Vee Front neckline sets its wrap closure; another neckline chosen after it
     ' resets the closure (to Single Breasted, as the form shows), so the Scoop front is drawn
     ' closed, with no wrap front round it.
     <Fact>
