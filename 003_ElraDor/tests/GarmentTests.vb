@@ -92,8 +92,9 @@ Public Class GarmentTests
         Return CType(f.Controls.Find(sName, True)(0), T)
     End Function
 
-    Private Shared Sub GarmentStyle(f As Form, sStyle As String)
-        Dim lst As ListBox = GarmentControl(Of ListBox)(f, "lstMainStyles")
+    ' Picks sStyle in the form's list sList (its style list unless named) and clicks it.
+    Private Shared Sub GarmentStyle(f As Form, sStyle As String, Optional sList As String = "lstMainStyles")
+        Dim lst As ListBox = GarmentControl(Of ListBox)(f, sList)
         lst.SelectedIndex = lst.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf(sStyle)
         Assert.True(lst.SelectedIndex >= 0, sStyle & " is not in the style list.")
         tsClick(lst)
@@ -692,11 +693,9 @@ Public Class GarmentTests
     Public Sub GarmentTopsStraightHemKeepsItsClosures()
         Dim lst As New List(Of String), r As GarmentShot = Nothing
         GarmentTops(Sub(f)
-                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
                         Dim u = Function() ElraDor.modStructures.udtStyle.HemShape & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyle.BClosure
                         lst.Add(u())
-                        frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Surplice")
-                        tsClick(frm.lstFNeckStyles)
+                        GarmentStyle(f, "Surplice", "lstFNeckStyles")
                         lst.Add(u())
                         r = GarmentShoot()
                     End Sub)
@@ -729,8 +728,7 @@ Public Class GarmentTests
         Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
         frm.tabAll.SelectedTabPageIndex = 2
         Application.DoEvents()
-        frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.Items.IndexOf(sSleeve)
-        tsClick(frm.lstSleeveStyles)
+        GarmentStyle(f, sSleeve, "lstSleeveStyles")
     End Sub
 
     ' The width of a level line, 0 for any other.
@@ -993,8 +991,7 @@ Public Class GarmentTests
         Dim dZipper, dSingle, dButton, dSeam As Double
         GarmentTops(Sub(f)
                         Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
-                        frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf("Scoop")
-                        tsClick(frm.lstFNeckStyles)
+                        GarmentStyle(f, "Scoop", "lstFNeckStyles")
                         tsClick(frm.optClosure2)
                         dZipper = GarmentFrontRight(False)
                         tsClick(frm.optClosure3)
@@ -1082,8 +1079,7 @@ Public Class GarmentTests
                         frm.tabAll.SelectedTabPageIndex = 3
                         Application.DoEvents()
                         For Each sCollar As String In {"Dress Shirt", "Wing Tip", "Pleated", "Bow Tie", "Square"}
-                            frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.Items.IndexOf(sCollar)
-                            tsClick(frm.lstCollarStyles)
+                            GarmentStyle(f, sCollar, "lstCollarStyles")
                             Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, bLeft As Boolean
                             ' The ends on the centre back (x 0) meet its fold line.
                             lst.Add(sCollar & " " & ElraDor.modStructures.udtStyle.CollarStyle & " " & (GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 116).Count() > 10) & String.Join(" ", GarmentOpenEnds(116, ElraDor.modLayerConstants.colUCollar, bLeft).Where(Function(e) Not e.Contains("{X=0,"))))
@@ -1131,10 +1127,8 @@ Public Class GarmentTests
     Public Sub GarmentTopsNecklineChangeResetsItsClosure()
         Dim lst As New List(Of String), lstOpen As New List(Of String)
         GarmentTops(Sub(f)
-                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
                         For Each sNeck As String In {"Vee Front", "Scoop"}
-                            frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.Items.IndexOf(sNeck)
-                            tsClick(frm.lstFNeckStyles)
+                            GarmentStyle(f, sNeck, "lstFNeckStyles")
                             lst.Add(sNeck & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyleText.UClosure)
                         Next
                         Dim bLeft As Boolean
