@@ -6,7 +6,7 @@ Imports System.Reflection
 ''' The saved styles of the charts database: one row per style name and garment type in each of
 ''' StyleOptions (udtStyle), StyleSettings and StyleSettings2 (udtSetting) and StyleText
 ''' (udtStyleText). A column is read into and written from the field of the same name; the columns
-''' below go by another name in the structures.
+''' below go by another name in the structures, where the table's structure has that field.
 ''' </summary>
 Module modStyleDBRecords
 
@@ -48,7 +48,8 @@ Module modStyleDBRecords
         For Each sPair As String In sRenamedColumns
             If sPair.StartsWith(sColumn & "=", StringComparison.OrdinalIgnoreCase) Then sField = sPair.Substring(sColumn.Length + 1)
         Next
-        Return oRecord.GetType().GetField(sField, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase)
+        Return If(oRecord.GetType().GetField(sField, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase),
+                  oRecord.GetType().GetField(sColumn, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase))
     End Function
 
     ''' <summary>

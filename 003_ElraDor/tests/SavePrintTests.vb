@@ -52,11 +52,12 @@ Public Class SavePrintTests
         Application.DoEvents()
     End Sub
 
-    ' frmSaveNext's Open Style, then the saved skirt sStyle viewed in the catalog.
-    Private Shared Sub spViewStyle(sStyle As String)
+    ' frmSaveNext's Open Style, then the saved style sStyle (a skirt unless iGarment says) viewed
+    ' in the catalog.
+    Private Shared Sub spViewStyle(sStyle As String, Optional iGarment As Integer = 8)
         ElraDor.My.MyProject.Forms.frmSaveNext.btnOpenStyle.PerformClick()
         Application.DoEvents()
-        ElraDor.My.MyProject.Forms.frmCatalog.GetOpenStyleName(sStyle, 8)
+        ElraDor.My.MyProject.Forms.frmCatalog.GetOpenStyleName(sStyle, iGarment)
     End Sub
 
     Private Shared Function spText(sFile As String) As String
@@ -472,6 +473,47 @@ Public Class SavePrintTests
         Assert.Equal("frmSkirts|True|Edit_Skirt|" & sSaved, sOpened)
         Assert.Equal("frmDesigner|True", sNext)
         Assert.True(iEntities > 0, "Nothing drafted.")
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
+    ' A top with a Set In sleeve of Elbow length, saved, then opened from the catalog: its sleeve
+    ' (layer 119) is drawn as long as before the save, not at the default length.
+    <Fact>
+    Public Sub spCatalogOpensATopWithItsSleeveLength()
+        Dim sDir As String = tsNewFolder()
+        Dim dHeight(1) As Double
+        Dim SleeveHeight As Func(Of Double) = Function()
+                                                 Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                                                 Dim y0 As Double = Double.MaxValue, y1 As Double = Double.MinValue, h As Long, a, b, c, d As Double
+                                                 Dim ok As Boolean = cad.First(h)
+                                                 While ok
+                                                     If cad.GetLayer(h) = 119 AndAlso cad.GetEntityExtents(h, a, b, c, d) Then y0 = Math.Min(y0, b) : y1 = Math.Max(y1, d)
+                                                     ok = cad.Next(h)
+                                                 End While
+                                                 Return y1 - y0
+                                             End Function
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        F.frmBlouses.tabAll.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        F.frmBlouses.lstSleeveStyles.SelectedIndex = F.frmBlouses.lstSleeveStyles.Items.IndexOf("Set In")
+                        tsClick(F.frmBlouses.lstSleeveStyles)
+                        tsClick(F.frmBlouses.optSlvLength2)
+                        dHeight(0) = SleeveHeight()
+                        F.frmBlouses.tbSave.PerformClick()
+                        Application.DoEvents()
+                        F.frmSave.txtStyleName.Text = "Elbow Top"
+                        F.frmSave.btnSave.PerformClick()
+                        Application.DoEvents()
+                        spViewStyle("Elbow_Top", 2)
+                        F.frmCatalog.btnOpen.PerformClick()
+                        Application.DoEvents()
+                        F.frmBlouses.tabAll.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        dHeight(1) = SleeveHeight()
+                    End Sub, bClassic:=True, iGarment:=2, iAnswer:=2)
+        Assert.True(dHeight(0) > 0, "No sleeve drawn.")
+        Assert.Equal(dHeight(0), dHeight(1), 3)
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
