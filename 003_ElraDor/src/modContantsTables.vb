@@ -96,7 +96,7 @@ Module modContantsTables
         If (udtStyleText.FNeckline = "Plunge") Then udtStyle.FNeckline = 40
         If (udtStyleText.FNeckline = "Bell") Then udtStyle.FNeckline = 41
         If (udtStyleText.FNeckline = "Curved Shelley") Then udtStyle.FNeckline = 42
-        If (udtStyleText.FNeckline = "DiagonalClosure Keyhole") Then udtStyle.FNeckline = 43
+        If (udtStyleText.FNeckline = "Diagonal Keyhole") Then udtStyle.FNeckline = 43
         If (udtStyleText.FNeckline = "Double Pointed") Then udtStyle.FNeckline = 44
         If (udtStyleText.FNeckline = "Inverted Triangle") Then udtStyle.FNeckline = 45
         If (udtStyleText.FNeckline = "Heart") Then udtStyle.FNeckline = 46

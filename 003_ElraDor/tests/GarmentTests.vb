@@ -1138,4 +1138,25 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
+    ' The Diagonal Keyhole neckline, listed behind the licence check (the program not in release
+    ' mode), picked in the front neckline list: it takes its code, 43, and the front is drafted
+    ' closed, its neckline drawn as the keyhole's two arcs where the Classic's has one.
+    <Fact>
+    Public Sub GarmentTopsDiagonalKeyholeDraftsClosed()
+        Dim iNeck As Integer, lstArcs As New List(Of Integer), lstOpen As New List(Of String)
+        GarmentTops(Sub(f)
+                        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, bLeft As Boolean
+                        ElraDor.modGlobals.gbReleaseMode = False
+                        For Each sPick As String() In {({"Classic", "lstMainStyles"}), ({"Diagonal Keyhole", "lstFNeckStyles"})}
+                            GarmentStyle(f, sPick(0), sPick(1))
+                            lstArcs.Add(GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 100 AndAlso cad.GetKind(h) = 8 AndAlso GarmentInColour(cad, h, ElraDor.modLayerConstants.colUFront)).Count())
+                        Next
+                        iNeck = ElraDor.modStructures.udtStyle.FNeckline
+                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                    End Sub)
+        Assert.Equal(43, iNeck)
+        Assert.Equal(lstArcs(0) + 1, lstArcs(1))
+        Assert.Empty(lstOpen)
+    End Sub
+
 End Class
