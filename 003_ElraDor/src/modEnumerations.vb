@@ -465,7 +465,7 @@ Module modEnumerations
         JewelNeckline = JewelNeck
         UncoNeckline = SurpliceNeck
         StandNeckline1 = VeeFrontNeck
-        StandNeckline2 = 74
+        StandNeckline2 = DiagonalNeck
     End Enum
     Friend Enum enumNeckline
         eJewel = JewelNeck
@@ -544,7 +544,7 @@ Module modEnumerations
         Surplice = SurpliceClosure
         FrontZipperBasic = FrontZipper
         PleatsButtonsLeft = VeeFront
-        PleatsButtonsRight = 21
+        PleatsButtonsRight = DiagonalClosure
         BackZipper = LBackZipper
         ButtonZipper = LBackZipper
     End Enum

@@ -1159,4 +1159,24 @@ Public Class GarmentTests
         Assert.Empty(lstOpen)
     End Sub
 
+    ' The Diagonal Keyhole neckline (listed behind the licence check) sets the Diagonal closure;
+    ' Scoop chosen after it resets the closure, as the form shows, so the front is drawn with the
+    ' Single Breasted overlap, not the diagonal one.
+    <Fact>
+    Public Sub GarmentTopsDiagonalClosureResetByNextNeckline()
+        Dim lst As New List(Of String), dRight, dButton As Double
+        GarmentTops(Sub(f)
+                        ElraDor.modGlobals.gbReleaseMode = False
+                        GarmentStyle(f, "Classic")
+                        For Each sNeck As String In {"Diagonal Keyhole", "Scoop"}
+                            GarmentStyle(f, sNeck, "lstFNeckStyles")
+                            lst.Add(sNeck & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyleText.UClosure)
+                        Next
+                        dRight = GarmentFrontRight(True)
+                        dButton = ElraDor.modStructures.udtSetting.ButtonWidth
+                    End Sub)
+        Assert.Equal({"Diagonal Keyhole 11 Diagonal", "Scoop 3 Single Breasted"}, lst)
+        Assert.Equal(dButton / 2 + 0.25, dRight, 3)
+    End Sub
+
 End Class
