@@ -17,7 +17,8 @@ Module modStyleDBRecords
         "CollarShawlType=ShawlType", "CollarShawl=ShawlType", "SheathLengthOption=SheathLenOption",
         "SheathLength=SheathLenOption", "SkirtLengthOption=SkirtLenOption", "SkirtLength=SkirtLenOption",
         "SleeveLengthOption=SleeveLenOption", "SleeveLength=SleeveLenOption", "SFBoxPleat=SsBoxPleat",
-        "Collar=CollarStyle", "ArmDepth=ArmDropSetting", "PktBag=BagDepth", "DetachableSleeve=SleeveDetachable"}
+        "Collar=CollarStyle", "ArmDepth=ArmDropSetting", "PktBag=BagDepth", "DetachableSleeve=SleeveDetachable",
+        "Waistband=WaistbandWidth"}
 
     Private ReadOnly sStyleTables() As String = {"StyleOptions", "StyleSettings", "StyleSettings2", "StyleText"}
 

@@ -60,6 +60,18 @@ Public Class SavePrintTests
         ElraDor.My.MyProject.Forms.frmCatalog.GetOpenStyleName(sStyle, iGarment)
     End Sub
 
+    ' The height of what is drawn on layer iLayer.
+    Private Shared Function spLayerHeight(iLayer As Integer) As Double
+        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+        Dim y0 As Double = Double.MaxValue, y1 As Double = Double.MinValue, h As Long, a, b, c, d As Double
+        Dim ok As Boolean = cad.First(h)
+        While ok
+            If cad.GetLayer(h) = iLayer AndAlso cad.GetEntityExtents(h, a, b, c, d) Then y0 = Math.Min(y0, b) : y1 = Math.Max(y1, d)
+            ok = cad.Next(h)
+        End While
+        Return y1 - y0
+    End Function
+
     Private Shared Function spText(sFile As String) As String
         Dim s As String = Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(sFile), "<[^>]*>", " ")
         Return Text.RegularExpressions.Regex.Replace(s.Replace("&nbsp;", " "), "\s+", " ")
@@ -482,16 +494,6 @@ Public Class SavePrintTests
     Public Sub spCatalogOpensATopWithItsSleeveLength()
         Dim sDir As String = tsNewFolder()
         Dim dHeight(1) As Double
-        Dim SleeveHeight As Func(Of Double) = Function()
-                                                 Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                                                 Dim y0 As Double = Double.MaxValue, y1 As Double = Double.MinValue, h As Long, a, b, c, d As Double
-                                                 Dim ok As Boolean = cad.First(h)
-                                                 While ok
-                                                     If cad.GetLayer(h) = 119 AndAlso cad.GetEntityExtents(h, a, b, c, d) Then y0 = Math.Min(y0, b) : y1 = Math.Max(y1, d)
-                                                     ok = cad.Next(h)
-                                                 End While
-                                                 Return y1 - y0
-                                             End Function
         tsRun(sDir, Sub()
                         Dim F = ElraDor.My.MyProject.Forms
                         F.frmBlouses.tabAll.SelectedTabPageIndex = 2
@@ -499,7 +501,7 @@ Public Class SavePrintTests
                         F.frmBlouses.lstSleeveStyles.SelectedIndex = F.frmBlouses.lstSleeveStyles.Items.IndexOf("Set In")
                         tsClick(F.frmBlouses.lstSleeveStyles)
                         tsClick(F.frmBlouses.optSlvLength2)
-                        dHeight(0) = SleeveHeight()
+                        dHeight(0) = spLayerHeight(119)
                         F.frmBlouses.tbSave.PerformClick()
                         Application.DoEvents()
                         F.frmSave.txtStyleName.Text = "Elbow Top"
@@ -510,9 +512,43 @@ Public Class SavePrintTests
                         Application.DoEvents()
                         F.frmBlouses.tabAll.SelectedTabPageIndex = 2
                         Application.DoEvents()
-                        dHeight(1) = SleeveHeight()
+                        dHeight(1) = spLayerHeight(119)
                     End Sub, bClassic:=True, iGarment:=2, iAnswer:=2)
         Assert.True(dHeight(0) > 0, "No sleeve drawn.")
+        Assert.Equal(dHeight(0), dHeight(1), 3)
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
+    ' Pants with a Waistline Width of 2, saved, then opened from the catalog: the form shows 2 and
+    ' the waistband (layer 135) is drawn as high as before the save, not at the default width.
+    <Fact>
+    Public Sub spCatalogOpensPantsWithTheirWaistbandWidth()
+        Dim sDir As String = tsNewFolder()
+        Dim sWidth(1) As String, dHeight(1) As Double
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        tsClick(F.frmPants.optWaist2)
+                        F.frmPants.tabAll.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        F.frmPants.cmbWaistband.SelectedIndex = F.frmPants.cmbWaistband.Properties.Items.IndexOf(2.0)
+                        Application.DoEvents()
+                        sWidth(0) = F.frmPants.cmbWaistband.Text
+                        dHeight(0) = spLayerHeight(135)
+                        F.frmPants.tbSave.PerformClick()
+                        Application.DoEvents()
+                        F.frmSave.txtStyleName.Text = "Wide Band Pants"
+                        F.frmSave.btnSave.PerformClick()
+                        Application.DoEvents()
+                        spViewStyle("Wide_Band_Pants", 6)
+                        F.frmCatalog.btnOpen.PerformClick()
+                        Application.DoEvents()
+                        F.frmPants.tabAll.SelectedTabPageIndex = 2
+                        Application.DoEvents()
+                        sWidth(1) = F.frmPants.cmbWaistband.Text
+                        dHeight(1) = spLayerHeight(135)
+                    End Sub, bClassic:=True, iGarment:=6, iAnswer:=2)
+        Assert.Equal({"2", "2"}, sWidth)
+        Assert.True(dHeight(0) > 0, "No waistband drawn.")
         Assert.Equal(dHeight(0), dHeight(1), 3)
         Assert.Equal("", tsErrors(sDir))
     End Sub
