@@ -15,9 +15,10 @@ Public Class Photo
         ' height.
         newPhoto = New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         gImage = Graphics.FromImage(newPhoto)
-        isourcePhoto.SetResolution(96, 96)
+        newPhoto.SetResolution(96, 96)
         gImage.InterpolationMode = InterpolationMode.HighQualityBicubic
-        gImage.DrawImage(newPhoto, 0, 0, newSize.Width, newSize.Height)
+        gImage.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        gImage.Dispose()
 
         Return newPhoto
 
