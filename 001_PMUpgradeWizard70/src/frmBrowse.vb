@@ -329,6 +329,7 @@ Public Class frmBrowse
         End If
 
         bGood = False
+        If lstFiles.SelectedItem Is Nothing Then Exit Sub
         sFile = lstFiles.SelectedItem.ToString()
         sText = ""
 
@@ -479,11 +480,11 @@ Public Class frmBrowse
             iResponse = CustomBox(sMsg, 1)
             Exit Sub
         End If
-        ' The version comes from the folder path itself. Any "6" in gsPMPath means version 6, and
-        ' it is checked before "5", so a path containing both counts as 6. For example,
+        ' The version comes from the folder path itself. Any "6" in gsPMPath, other than the one in
+        ' "(x86)", means version 6, and it is checked before "5", so a path containing both counts as 6. For example,
         ' "C:\PM5\Boutique6" gives 6. A path with neither digit, such as the "Computer" node's
         ' Tag, is rejected here.
-        iVersion6X = InstrCount(gsPMPath, "6")
+        iVersion6X = InstrCount(gsPMPath.Replace("(x86)", ""), "6")
         iVersion5X = InstrCount(gsPMPath, "5")
 
         If iVersion6X > 0 Then
