@@ -83,8 +83,8 @@ Public Class frmUpgrade
     End Sub
 
     Private Sub btnUpgrade_Click(sender As Object, e As EventArgs) Handles btnUpgrade.Click
-        Dim sBackupAndPaths As String = gsPMPath & "\Databases\"
-        Dim sXMLBackupAndPaths As String = gsPMPath & "\"
+        Dim sBackupAndPaths As String = txtFolder.Text & "\Databases\"
+        Dim sXMLBackupAndPaths As String = txtFolder.Text & "\"
         Dim sChartsFrom As String = ""
         Dim sFoundPath As String = ""
         Dim bChartsFile As Boolean = False
