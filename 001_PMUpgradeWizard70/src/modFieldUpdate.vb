@@ -94,8 +94,9 @@ Module modFieldUpdate
             ' not on this file.
             If File.Exists(gsSystemPath & "\BackUp\Databases\" & sDBName) Then
 
-                Dim engine As New SqlCeEngine(gsChartsFrom)
-                engine.Upgrade(gsChartsFrom)
+                Using engine As New SqlCeEngine(gsChartsFrom)
+                    engine.Upgrade(gsChartsFrom)
+                End Using
 
             End If
 

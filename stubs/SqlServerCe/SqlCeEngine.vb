@@ -5,6 +5,7 @@ Imports Mono.Data.Sqlite
 Namespace System.Data.SqlServerCe
 
     Public Class SqlCeEngine
+        Implements IDisposable
 
         Private ReadOnly msConnectionString As String
 
@@ -23,6 +24,10 @@ Namespace System.Data.SqlServerCe
         ''' <summary>Gives the empty pages of the file back, in place.</summary>
         Public Sub Shrink()
             Run(msConnectionString, "VACUUM")
+        End Sub
+
+        ''' <summary>Each job opens and closes its own connection, so nothing is held between calls.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
 
         Private Sub Run(ByVal sConnectionString As String, ByVal sSQL As String)
