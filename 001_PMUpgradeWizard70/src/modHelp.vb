@@ -18,7 +18,7 @@ Module modHelp
         sBodyText = ""
         sBodyText = sBodyText & "<html>"
         sBodyText = sBodyText & "<head>"
-        sBodyText = sBodyText & "<title>PatternMaster Help</b><br /></title>"
+        sBodyText = sBodyText & "<title>PatternMaster Help</title>"
         sBodyText = sBodyText & "<meta http-equiv=""Content-Type"" content=""text/html; charset=iso-8859-1"">"
         sBodyText = sBodyText & "<link href=""help.css"" rel=""stylesheet"" type=""text/css"">"
         sBodyText = sBodyText & "</head>"
@@ -142,6 +142,7 @@ Module modHelp
 
             sBodyText = sBodyText & "<td colspan=""3"">" & vbCrLf
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & CInt(objImage.Width / iResize) & """ height=""" & CInt(objImage.Height / iResize) & """ /></div>" & vbCrLf
+            objImage.Dispose()
             sBodyText = sBodyText & "</td>" & vbCrLf
 
             sBodyText = sBodyText & "</tr>" & vbCrLf
@@ -169,6 +170,7 @@ Module modHelp
 
             sBodyText = sBodyText & "<td align=""center"" colspan=""3"">" & vbCrLf
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt=""brivomex.com"" width=""" & objImage.Width / iResize & """ height=""" & objImage.Height / iResize & """ /></div>" & vbCrLf
+            objImage.Dispose()
         End If
 
         sBodyText = sBodyText & "</td>" & vbCrLf
