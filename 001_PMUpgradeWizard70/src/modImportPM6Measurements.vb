@@ -18,7 +18,7 @@ Module modImportPM6Measurements
         sPhotoFrom = gsSystemPath & "\Charts\Photos\"
         sPhotoTo = gsPMPath & "\Charts\Photos\"
 
-        Dim ChartsCeConn As New SqlCeConnection(gsChartsFrom)
+        Using ChartsCeConn As New SqlCeConnection(gsChartsFrom)
         Dim ChartsSQL As String = ""
 
         Using Ds As DataTable = New DataTable()
@@ -145,6 +145,7 @@ Module modImportPM6Measurements
                 Call GeneralError(currentMethod.Name, ex)
             End Try
 
+        End Using
         End Using
 
     End Sub
