@@ -37,7 +37,7 @@ Module modImportPMB5Styles
             Call da70.Fill(dt70)
 
             ' An empty table skips the loop entirely, so nothing is checked, saved or
-            ' photographed. The yoke correction after the loop still runs.
+            ' photographed.
             If dt70.Rows.Count = 0 Then
             Else
                 For Each dr70 In dt70.Rows
@@ -326,6 +326,15 @@ Module modImportPMB5Styles
                     If Not DBNull.Value.Equals(dr70.Item("WaistFit")) Then _
                         udtStyle.WaistFit = dr70.Item("WaistFit")
 
+                    'Set yoke options properly for this row before it is saved:
+                    If udtStyle.YokeStyle < 0 Then
+                        udtStyle.YokeStyle = 1
+                    End If
+
+                    If udtStyle.YokeSeam < 0 Then
+                        udtStyle.YokeSeam = 1
+                    End If
+
                     ' A style already present in the new store is left as it is; only missing
                     ' styles are copied. The photo steps below run either way, so photos are
                     ' carried over even for styles that were not saved here.
@@ -384,20 +393,6 @@ Module modImportPMB5Styles
                     idx += 1
 
                 Next
-            End If
-
-            'Set yoke options properly here:
-            If udtStyle.YokeStyle < 0 Then
-                ' This sits after the loop, so it adjusts only the yoke values left by the last
-                ' row, or those held beforehand when the table is empty. Rows already passed to
-                ' SaveStyleRecord are not revisited. A negative value becomes 1; zero or more is
-                ' kept.
-                udtStyle.YokeStyle = 1
-            End If
-
-            If udtStyle.YokeSeam < 0 Then
-                ' Same rule for YokeSeam: below zero becomes 1, zero or more is kept.
-                udtStyle.YokeSeam = 1
             End If
 
         Catch ex As Exception
