@@ -22,8 +22,9 @@ Module modImportPMC5Defaults
 
         Try
             sSQL = "SELECT * FROM Defaults"
-            Dim DA As New SqlCeDataAdapter(sSQL, cnODBC)
-            DA.Fill(dt)
+            Using DA As New SqlCeDataAdapter(sSQL, cnODBC)
+                DA.Fill(dt)
+            End Using
 
             ' An empty table saves nothing; the Finally block still disposes dt.
             If dt.Rows.Count = 0 Then
@@ -202,9 +203,10 @@ Module modImportPMC5Defaults
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, Ex)
         Finally
-            ' Only the DataTable is released here; this runs on the early return as well as after
-            ' an error.
+            ' The DataTable and connection are released here; this runs on the early return as well
+            ' as after an error.
             dt.Dispose()
+            cnODBC.Dispose()
         End Try
     End Sub
 
