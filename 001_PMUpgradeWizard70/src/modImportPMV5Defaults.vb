@@ -11,7 +11,7 @@ Module modImportPMV5Defaults
         ' again when done.
         Dim conWizFrom As SqlServerCe.SqlCeConnection = New SqlServerCe.SqlCeConnection(gsChartsFrom)
         Dim sSQL As String = ""
-        Dim da As SqlServerCe.SqlCeDataAdapter
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
 
         Using dt As DataTable = New DataTable
 
@@ -190,6 +190,9 @@ Module modImportPMV5Defaults
 
                 GeneralError(currentMethodName, ex)
 
+            Finally
+                If da IsNot Nothing Then da.Dispose()
+                conWizFrom.Dispose()
             End Try
         End Using
     End Sub
