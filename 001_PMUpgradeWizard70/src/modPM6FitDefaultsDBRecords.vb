@@ -10,8 +10,11 @@ Module modPM6FitDefaultsDBRecords
         Dim iRow As Integer
         Try
             sSQL = "SELECT * FROM FitDefaults"
-            Dim Adapter As New SqlCeDataAdapter(sSQL, ChartConnection)
-            Adapter.Fill(FitDefaultsTable)
+            Using Adapter As New SqlCeDataAdapter(sSQL, ChartConnection)
+                Using Adapter.SelectCommand
+                    Adapter.Fill(FitDefaultsTable)
+                End Using
+            End Using
             If FitDefaultsTable.Rows.Count Then
                 For Each drFitDefault In FitDefaultsTable.Rows
                     drFitDefault = FitDefaultsTable.Rows(iRow)
@@ -111,6 +114,7 @@ Module modPM6FitDefaultsDBRecords
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         Finally
+            cmdInsert.Dispose()
             ChartConnection.Close()
         End Try
         Call UpdatePMB6FitDefaultsRecord()
@@ -161,6 +165,7 @@ Module modPM6FitDefaultsDBRecords
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         Finally
+            cmdUpdate.Dispose()
             ChartConnection.Close()
         End Try
     End Sub
