@@ -121,14 +121,16 @@ Module modPhotos
 
             If System.IO.File.Exists(destFileName) = True Then
 
-                Dim cnTemp As New SqlCeConnection(gsPhotosTo)
+                Using cnTemp As New SqlCeConnection(gsPhotosTo)
 
-                Dim cmd As New SqlCeCommand("UPDATE StylePhotos SET " & sField & " = @Image1Data WHERE StyleName = @StyleName AND GarmentType = " & udtStyle.GarmentType, cnTemp)
+                Using cmd As New SqlCeCommand("UPDATE StylePhotos SET " & sField & " = @Image1Data WHERE StyleName = @StyleName AND GarmentType = " & udtStyle.GarmentType, cnTemp)
                 cmd.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = System.IO.File.ReadAllBytes(destFileName)
                 cmd.Parameters.AddWithValue("@StyleName", If(udtStyle.StyleName, ""))
                 cnTemp.Open()
                 cmd.ExecuteNonQuery()
                 cnTemp.Close()
+                End Using
+                End Using
             End If
         Catch sqlException As SqlCeException
             Dim ThisMethod As MethodBase = MethodInfo.GetCurrentMethod()
@@ -150,15 +152,17 @@ Module modPhotos
 
             If System.IO.File.Exists(destFileName) = True Then
 
-                Dim cnTemp As New SqlCeConnection(gsChartsTo)
+                Using cnTemp As New SqlCeConnection(gsChartsTo)
 
-                Dim cmd As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE FirstName = @FirstName AND LastName = @LastName", cnTemp)
+                Using cmd As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE FirstName = @FirstName AND LastName = @LastName", cnTemp)
                 cmd.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = System.IO.File.ReadAllBytes(destFileName)
                 cmd.Parameters.AddWithValue("@FirstName", If(udtMeas.FirstName, ""))
                 cmd.Parameters.AddWithValue("@LastName", If(udtMeas.LastName, ""))
                 cnTemp.Open()
                 cmd.ExecuteNonQuery()
                 cnTemp.Close()
+                End Using
+                End Using
             End If
 
         Catch sqlException As SqlCeException
@@ -180,14 +184,16 @@ Module modPhotos
 
             If System.IO.File.Exists(destFileName) = True Then
 
-                Dim cnTemp As New SqlCeConnection(gsChartsTo)
+                Using cnTemp As New SqlCeConnection(gsChartsTo)
 
-                Dim cmd As New SqlCeCommand("UPDATE Layouts SET " & sField & " = @Image1Data WHERE LayoutName = @LayoutName AND GarmentType = " & udtStyle.GarmentType, cnTemp)
+                Using cmd As New SqlCeCommand("UPDATE Layouts SET " & sField & " = @Image1Data WHERE LayoutName = @LayoutName AND GarmentType = " & udtStyle.GarmentType, cnTemp)
                 cmd.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = System.IO.File.ReadAllBytes(destFileName)
                 cmd.Parameters.AddWithValue("@LayoutName", If(udtLayout.LayoutName, ""))
                 cnTemp.Open()
                 cmd.ExecuteNonQuery()
                 cnTemp.Close()
+                End Using
+                End Using
             End If
 
         Catch sqlException As SqlCeException
