@@ -97,6 +97,8 @@ Module modSaveJALTELIXDesign5Defaults
         Finally
             ' Runs even when Open fails; closing a connection that never opened is allowed.
             cnChartsTo.Close()
+            sqlCeCommand.Dispose()
+            cnChartsTo.Dispose()
         End Try
 
         ' Runs after the Finally whether or not the insert succeeded. If no row was inserted, the
@@ -216,6 +218,8 @@ Module modSaveJALTELIXDesign5Defaults
             GeneralError(sErrStr, exErr)
         Finally
             cnChartsTo.Close()
+            sqlCeCommand.Dispose()
+            cnChartsTo.Dispose()
         End Try
 
     End Sub
