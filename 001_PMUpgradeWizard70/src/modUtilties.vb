@@ -864,14 +864,14 @@ Module modUtilties
         '  03/31/2020  Initial version
         '************************************************************************
         ' Create a new stacktrace
-        Dim st As StackTrace = New StackTrace()
+        Dim st As StackTrace = New StackTrace(True)
         ' Get the current function name
         Dim sCurrentMethod As String = st.GetFrame(0).GetMethod().Name
         ' Get the function name of the calling function
         Dim sCallingMethod As String = st.GetFrame(1).GetMethod().Name
         ' Get the line number
-        Dim sLineNumber As String = " Line: " + st.GetFrame(0).GetFileLineNumber().ToString()
+        Dim sLineNumber As String = " Line: " + st.GetFrame(1).GetFileLineNumber().ToString()
         ' Return function names
-        MeAndMyCaller = "Method: " + sCallingMethod + Environment.NewLine + " Line: " + sLineNumber
+        MeAndMyCaller = "Method: " + sCallingMethod + Environment.NewLine + sLineNumber
     End Function
 End Module
