@@ -677,10 +677,9 @@ Module CADMouseEvents
                             gActiveCAD.Last(glEHandle0)    'Check which entity was mirrored
 
                             GetPointBP(glEHandle0, 0, gdpP0)
-                            ' This test is exact, unlike the 3-decimal rounding in tool 2240. A
-                            ' point that differs by 0.0001 counts as different, and point 0 is
-                            ' kept.
-                            If gdpP0.X = gdpP1.X And gdpP0.Y = gdpP1.Y Then GetPointBP(glEHandle0, 1, gdpP0)
+                            ' This test uses the same 3-decimal rounding as tool 2240. A point
+                            ' that differs by 0.0001 counts as equal, and point 1 is taken.
+                            If Round(gdpP0.X, 3) = Round(gdpP1.X, 3) And Round(gdpP0.Y, 3) = Round(gdpP1.Y, 3) Then GetPointBP(glEHandle0, 1, gdpP0)
                             gActiveCAD.SetSelected(glEHandle0, True)
                             TruePleats()
                         End If
@@ -1182,7 +1181,7 @@ Module CADMouseEvents
                         Case 2220, 2221, 2222
                             If CmdID = glCurrSnapTool Then
                                 frmMain.lblCmd.Text = ""
-                                glCurrZoomTool = 0
+                                glCurrSnapTool = 0
                             End If
                     End Select
 
