@@ -136,6 +136,7 @@ Module Settings
         udtGlobal.formDockerPt = New Point(udtGlobal.formDockerX, udtGlobal.formDockerY)
         udtGlobal.formTextPt = New Point(udtGlobal.formTextX, udtGlobal.formTextY)
         udtGlobal.formTapeMeasPt = New Point(udtGlobal.formTapeMeasX, udtGlobal.formTapeMeasY)
+        udtGlobal.formHelpPt = New Point(udtGlobal.formHelpX, udtGlobal.formHelpY)
 
         ' ShowToolbars is forced on at every load and is not read from either table.
         udtGlobal.ShowToolbars = True
@@ -198,6 +199,8 @@ Module Settings
         Finally
             'CLOSE AND DISPOSE OF CONNECTIONS
             gConn.Close()
+            gCmd.Dispose()
+            gConn.Dispose()
 
         End Try
 
@@ -354,6 +357,8 @@ Module Settings
         Finally
             'CLOSE AND DISPOSE OF CONNECTIONS
             gConn.Close()
+            gCmd.Dispose()
+            gConn.Dispose()
 
         End Try
 
