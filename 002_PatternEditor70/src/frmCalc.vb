@@ -46,9 +46,14 @@ Public Class frmCalc
         btnEquals.Focus()
     End Sub
 
+    Private Function DisplayValue() As Double
+        If lblDisplay.Text = "" Then Return 0
+        Return Convert.ToDouble(lblDisplay.Text)
+    End Function
+
     Private Sub btnPeriod_Click(sender As Object, e As EventArgs) Handles btnPeriod.Click
 
-        If lblDisplay.Text.IndexOf(".") > 0 Then
+        If lblDisplay.Text.IndexOf(".") >= 0 Then
             btnEquals.Focus()
         Else
             lblDisplay.Text = lblDisplay.Text & "."
@@ -58,7 +63,7 @@ Public Class frmCalc
     End Sub
 
     Private Sub btnPlus_Click(sender As Object, e As EventArgs) Handles btnPlus.Click
-        Operand1 = Convert.ToDouble(lblDisplay.Text)
+        Operand1 = DisplayValue()
         MathOperator = "+"
         clearDisplay = True
         btnEquals.Focus()
@@ -66,7 +71,7 @@ Public Class frmCalc
 
     Private Sub btnEquals_Click(sender As Object, e As EventArgs) Handles btnEquals.Click
         Dim ResultValue As Double = 0
-        Operand2 = Convert.ToDouble(lblDisplay.Text)
+        Operand2 = DisplayValue()
         Try
             Select Case MathOperator
                 Case "+"
@@ -94,21 +99,21 @@ Public Class frmCalc
     End Sub
 
     Private Sub btnMinus_Click(sender As Object, e As EventArgs) Handles btnMinus.Click
-        Operand1 = Convert.ToDouble(lblDisplay.Text)
+        Operand1 = DisplayValue()
         MathOperator = "-"
         clearDisplay = True
         btnEquals.Focus()
     End Sub
 
     Private Sub btnMultiply_Click(sender As Object, e As EventArgs) Handles btnMultiply.Click
-        Operand1 = Convert.ToDouble(lblDisplay.Text)
+        Operand1 = DisplayValue()
         MathOperator = "*"
         clearDisplay = True
         btnEquals.Focus()
     End Sub
 
     Private Sub btnDivide_Click(sender As Object, e As EventArgs) Handles btnDivide.Click
-        Operand1 = Convert.ToDouble(lblDisplay.Text)
+        Operand1 = DisplayValue()
         MathOperator = "/"
         clearDisplay = True
         btnEquals.Focus()
