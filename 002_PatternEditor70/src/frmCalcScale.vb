@@ -50,6 +50,9 @@ Public Class frmCalcScale
             '   Calculate old dimension in measurement selected by user in options
             dOldDimension = (CDbl(txtScaleTo.Text) / udtGlobal.dUnits)
             dNewDimension = (CDbl(txtScaleFrom.Text) / udtGlobal.dUnits)
+            If dNewDimension = 0 Then
+                Exit Sub
+            End If
 
             ' Direction 2 means the target is larger, so the percentage is added.
             If dNewDimension < dOldDimension Then
