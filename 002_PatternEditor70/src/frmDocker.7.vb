@@ -199,8 +199,13 @@ Partial Public Class frmDocker
         ' Only response 2 from the style-2 box deletes the file. The symbol list is reloaded so
         ' the deleted name leaves the combo.
         If iResponse = 2 Then
-            Kill(sPath)
-            Call LoadSymbols()
+            Try
+                Kill(sPath)
+                Call LoadSymbols()
+            Catch myException As Exception
+                Dim myMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+                GeneralError(myMethod, myException)
+            End Try
         End If
     End Sub
     Private Sub cmdYPAlign_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdYPAlign.Click
