@@ -68,9 +68,7 @@ Partial Public Class frmDocker
             ' A caption that does not parse as Double throws here. The error is only logged and
             ' the offset text is left unchanged.
             dOF = CType(CType(sender, CheckEdit).Text, Double)
-            If txtOF.Text <> "" Then
-                txtOF.Text = CType(dOF, String)
-            End If
+            txtOF.Text = CType(dOF, String)
         Catch ex As Exception
             Dim sProcName As String
             sProcName = MethodBase.GetCurrentMethod().Name
