@@ -163,7 +163,9 @@ Public Class frmHelp
     Private Sub tvVideos_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tvVideos.AfterSelect
         Dim sMoviePath As String = ""
         Dim MoviePath As String = gsSystemPath & "\Movies\"
-        Dim fvMedia As FileVersionInfo = FileVersionInfo.GetVersionInfo(Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
+        Dim sWMPPath As String = Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe")
+        Dim fvMedia As FileVersionInfo = Nothing
+        If IO.File.Exists(sWMPPath) = True Then fvMedia = FileVersionInfo.GetVersionInfo(sWMPPath)
 
         Dim bWMPIs11 As Boolean = False
 
@@ -174,7 +176,7 @@ Public Class frmHelp
 
         ' A major version above 10 means version 11 or later; only then is the embedded player
         ' used.
-        If fvMedia.FileMajorPart > 10 Then bWMPIs11 = True
+        If fvMedia IsNot Nothing AndAlso fvMedia.FileMajorPart > 10 Then bWMPIs11 = True
 
         sMoviePath = MoviePath & modArticles.GetVideoName(iVideoIndex)
 
@@ -232,6 +234,7 @@ Public Class frmHelp
             ' Entering Articles resets sArticleName to the first article, so Print uses that file
             ' until another article is selected.
             sArticleName = sArticlePath & "getfit.htm"
+            sArticleSelected = ""
             If IO.File.Exists(sArticleName) = True Then
                 webArticles.Navigate(sArticleName)
             End If
