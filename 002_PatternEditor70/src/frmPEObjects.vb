@@ -184,10 +184,11 @@ Public Class frmPEObjects
 
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
-                            ' The colour applies to the flag text inserted next. Only the font is
-                            ' set again before later inserts.
+                            ' The colour applies to the flag text inserted next. It is set back
+                            ' to the box colour right after the flag.
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
 
                         End If
 
@@ -303,6 +304,7 @@ Public Class frmPEObjects
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
 
                         End If
                         ' Cleared after each arc, so the field no longer holds this arc's length
@@ -642,6 +644,7 @@ Public Class frmPEObjects
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
 
                         End If
 
@@ -766,6 +769,7 @@ Public Class frmPEObjects
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
 
                         End If
                         ' Cleared after each arc, so the field no longer holds this arc's length
@@ -777,13 +781,13 @@ Public Class frmPEObjects
                         GetLayerName(lEHandle, sELayer)
                         GetPointBP(lEHandle, 0, dpP0)
                         GetPointBP(lEHandle, 1, dpP1)
+                        dCircleRadius = LINELENGTH(dpP0, dpP1)
                         dpP0.X = dpP0.X * udtGlobal.dUnits
                         dpP0.Y = dpP0.Y * udtGlobal.dUnits
                         dpP1.X = dpP1.X * udtGlobal.dUnits
                         dpP1.Y = dpP1.Y * udtGlobal.dUnits
                         bReturnVal = gActiveCAD.EntityLength(lEHandle, dELength)
                         dELength = dELength * udtGlobal.dUnits
-                        dCircleRadius = LINELENGTH(dpP0, dpP1)
                         dCircleRadius = dCircleRadius * udtGlobal.dUnits
 
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
