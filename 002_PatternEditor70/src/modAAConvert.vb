@@ -179,8 +179,13 @@ Module modAAConvert
             bRet = gCAD.GetLayerHasData(iLayerNum)
 
             If bRet Then
+               bRet = gCAD.SetSelectionFilter(-1, iLayerNum, -1, -1, -1)
+               gCAD.SetSelectionFilterActive(True)
+               bRet = gCAD.SelectAll()
                bRet = gCAD.EraseSelected()
                gCAD.PurgeErased()
+               gCAD.ClearSelectionFilter()
+               gCAD.SetSelectionFilterActive(False)
             End If
 
          Next
@@ -260,7 +265,7 @@ Module modAAConvert
 
       Try
 
-         For iLayerNum = 100 To 300
+         For iLayerNum = 100 To XDataMFD - 1
 
             bRet = gCAD.DeSelectAll()
 
@@ -319,9 +324,9 @@ Module modAAConvert
 
       Try
 
-         ' Copies go to layers 201 and above, which are inside this range. A layer created earlier
-         ' in this loop can therefore be visited again later in the same pass.
-         For lLayerNum = 100 To 300
+         ' Copies go to layers 201 and above, which are outside this range, so a layer created
+         ' earlier in this loop is not visited again in the same pass.
+         For lLayerNum = 100 To XDataMFD - 1
 
             bRet = gCAD.DeSelectAll()
 
