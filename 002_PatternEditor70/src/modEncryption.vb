@@ -25,7 +25,7 @@ Module modEncryption
         vstrTextToBeEncrypted = StripNullCharacters(vstrTextToBeEncrypted)
 
         'Change the string into a byte array.
-        bytInput = Encoding.ASCII.GetBytes(vstrTextToBeEncrypted.ToCharArray)
+        bytInput = Encoding.UTF8.GetBytes(vstrTextToBeEncrypted.ToCharArray)
 
         'Insist that the key is 32 characters long (256 Bit encryption).
         'Pad the key with X's if it is too short.
@@ -110,7 +110,7 @@ Module modEncryption
         ' Define the DecryptStream used to decode the encrypted data.
         Try
 
-            Dim vobjCryptoStream As CryptoStream = New CryptoStream(msDecrypt, rm.CreateDecryptor(bytKey, bytIV), CryptoStreamMode.Read)
+            Using objDecryptor As ICryptoTransform = rm.CreateDecryptor(bytKey, bytIV), vobjCryptoStream As CryptoStream = New CryptoStream(msDecrypt, objDecryptor, CryptoStreamMode.Read)
 
             ' Read the decoded data from the stream.
             vobjCryptoStream.Read(bytDecrypted, 0, bytDecrypted.Length)
@@ -119,13 +119,16 @@ Module modEncryption
             vobjCryptoStream.Flush()
             msDecrypt.Close()
             vobjCryptoStream.Close()
+            End Using
         Catch ex As Exception
             Dim ThisMethod As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(ThisMethod, ex)
+        Finally
+            rm.Dispose()
         End Try
 
         'Change the byte array back into a string.
-        Return StripNullCharacters(Encoding.ASCII.GetString(bytDecrypted))
+        Return StripNullCharacters(Encoding.UTF8.GetString(bytDecrypted))
 
     End Function
 
@@ -140,7 +143,7 @@ Module modEncryption
         Dim strTemp As String = vstrStringWithNulls
 
         While intZeroPosition > 0
-            intZeroPosition = InStr(intZeroPosition, vstrStringWithNulls, vbNullChar)
+            intZeroPosition = InStr(intZeroPosition, strTemp, vbNullChar)
             If intZeroPosition > 0 Then
                 strTemp = Left(strTemp, intZeroPosition - 1) & Right(strTemp, Len(strTemp) - intZeroPosition)
             End If
