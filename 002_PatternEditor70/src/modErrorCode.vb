@@ -20,7 +20,7 @@ Module modErrorCode
 		errorText = errorText & "Error " & CStr(Err.Number) & ": " & routineName & vbCrLf
 		errorText = errorText & "Error: " & theError.Message & vbCrLf
 		If theError.InnerException IsNot Nothing Then
-			errorText = errorText & "Error - Inner: " & theError.InnerException.Message
+			errorText = errorText & "Error - Inner: " & theError.InnerException.Message & vbCrLf
 		End If
 		errorText = errorText & "Source: " & theError.Source & vbCrLf
 
