@@ -122,7 +122,7 @@ Module modFieldUpdate
 
             Dim ThisMethod As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 
-            Exit Sub
+            Throw
         Finally
             cnMain.Close()
         End Try
