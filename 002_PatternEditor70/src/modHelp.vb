@@ -86,8 +86,10 @@ Module modHelp
         Select Case sHelpItem
             Case "Print Screen"
                 ' Builds and writes the separate print page to gsPrintHelpHTML. That routine
-                ' restarts sBodyText from empty.
+                ' restarts sBodyText from empty, so the tool page built so far is kept aside.
+                Dim sToolPage As String = sBodyText
                 GeneratePrintScreenHelpHTML()
+                sBodyText = sToolPage
 
             Case Else
                 ' The module field itself is passed ByRef, so the parameter inside GetHelpItem and
@@ -344,7 +346,6 @@ Module modHelp
 
             Case "Flip Vertical (FV)"
                 sImageName = sImagePath & "flipv.png"
-                sBodyText += "<ol>" & vbNewLine
                 sBodyText += "<div>Flip Vertical (FV) changes the orientation of objects from left to right or right to left around a vertical axis.</div>" & vbNewLine
                 sBodyText += "<ol>" & vbNewLine
                 sBodyText += "<li>Select the objects to be flipped.  </li>" & vbNewLine
@@ -1236,6 +1237,7 @@ Module modHelp
             ' 450.5, which becomes 450. The width always comes out at 700 when scaling applies, or
             ' at the natural width otherwise.
             sBodyText += "<div><img src=""" & sImageName & """" & "class=""center""" & "alt=""""" & " width=""" & CStr(CInt(pImage.Width / iResize)) & """" & " height=""" & CStr(CInt(pImage.Height / iResize)) & """" & " /></div>" & vbNewLine
+            pImage.Dispose()
             sBodyText += "</td>" & vbNewLine
             sBodyText += "</tr>" & vbNewLine
 
@@ -1282,6 +1284,7 @@ Module modHelp
             ' The src is the full file path, so the picture loads from the help image folder, not
             ' from a path relative to the HTML file.
             sBodyText += "<div><img src=""" & sImageName & """" & "class=""center""" & "alt=""""" & " width=""" & CStr(CInt(pImage.Width / iResize)) & """" & " height=""" & CStr(CInt(pImage.Height / iResize)) & """" & " /></div>" & vbNewLine
+            pImage.Dispose()
             sBodyText += "</td>" & vbNewLine
             sBodyText += "</tr>" & vbNewLine
 
