@@ -130,9 +130,9 @@ Module modPECalculations
             'vectors.
             CrossProd = v1x * v2y - v1y * v2x
 
-            ' Math.Atan keeps the result within −π/2..π/2. It is positive when P0→P2 lies
+            ' Math.Atan2 keeps the result within −π..π. It is positive when P0→P2 lies
             ' counterclockwise of P0→P1, and a zero DotProd gives ±π/2.
-            CalcAngle = Math.Atan(CrossProd / DotProd)
+            CalcAngle = Math.Atan2(CrossProd, DotProd)
         Catch exc As Exception
             Dim errName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(errName, exc)
