@@ -412,7 +412,7 @@ Module modPEDesignTools
             ' at or left of dpAv.X, is not crossed. dpAv.Y is never assigned and keeps its
             ' default.
             dpMinB2.X = dpAv.X + 0.1
-            dpMinB2.Y = dpAv.Y - 0.1
+            dpMinB2.Y = dpMinWin.Y
 
             SelectCrossingBP(dpMinB2, dpMaxWin)
 
