@@ -253,9 +253,9 @@ Module modPEDockerEvents
     End Sub
 
     ''' <summary>
-    ''' Walks every selected entity. For each one it enters the symbol definition named by
-    ''' GetSymbolName, changes each entity in the definition whose flag is set, and returns with
-    ''' SetEntitySection before moving on.
+    ''' Walks every selected entity. For each symbol it enters the definition named by
+    ''' GetSymbolName, changes each entity in the definition whose flag is set (a width or style
+    ''' of -1 is left as it is), and returns with SetEntitySection before moving on.
     ''' </summary>
     Friend Sub ChangeSymbolProperties(ByVal iCHWidth As Integer, ByVal iCHStyle As Integer, ByVal iCHColor As System.Drawing.Color, ByVal bChangeColor As Boolean, ByVal bChangeWidth As Boolean, ByVal bChangeStyle As Boolean)
 
@@ -274,18 +274,20 @@ Module modPEDockerEvents
         Try
             bBoolRtnEnt = modPEGlobals.gActiveCAD.FirstSelected(lEHandle2)
             Do Until bBoolRtnEnt = False
-                'for every symbol selected modify entities
-                sSymName = modPEGlobals.gActiveCAD.GetSymbolName(lEHandle2)
-                'enter symbol definition
-                bBoolRtn = modPEGlobals.gActiveCAD.SetDefSection(sSymName)
-                bRtn = modPEGlobals.gActiveCAD.First(lEHandle1)
-                Do Until bRtn = False
-                    If bChangeColor = True Then modPEGlobals.gActiveCAD.SetColor(lEHandle1, iCHColor)
-                    If bChangeStyle = True Then modPEGlobals.gActiveCAD.SetLineType(lEHandle1, iCHStyle)
-                    If bChangeWidth = True Then modPEGlobals.gActiveCAD.SetLineWidth(lEHandle1, iCHWidth)
-                    bRtn = modPEGlobals.gActiveCAD.Next(lEHandle1)
-                Loop
-                bBoolRtn = modPEGlobals.gActiveCAD.SetEntitySection()
+                If modPEGlobals.gActiveCAD.GetKind(lEHandle2) = 14 Then 'symbol
+                    'for every symbol selected modify entities
+                    sSymName = modPEGlobals.gActiveCAD.GetSymbolName(lEHandle2)
+                    'enter symbol definition
+                    bBoolRtn = modPEGlobals.gActiveCAD.SetDefSection(sSymName)
+                    bRtn = bBoolRtn AndAlso modPEGlobals.gActiveCAD.First(lEHandle1)
+                    Do Until bRtn = False
+                        If bChangeColor = True Then modPEGlobals.gActiveCAD.SetColor(lEHandle1, iCHColor)
+                        If bChangeStyle = True AndAlso iCHStyle <> -1 Then modPEGlobals.gActiveCAD.SetLineType(lEHandle1, iCHStyle)
+                        If bChangeWidth = True AndAlso iCHWidth <> -1 Then modPEGlobals.gActiveCAD.SetLineWidth(lEHandle1, iCHWidth)
+                        bRtn = modPEGlobals.gActiveCAD.Next(lEHandle1)
+                    Loop
+                    bBoolRtn = modPEGlobals.gActiveCAD.SetEntitySection()
+                End If
                 bBoolRtnEnt = modPEGlobals.gActiveCAD.NextSelected(lEHandle2)
             Loop
 
