@@ -183,7 +183,11 @@ Module modPEFileTools
 						gActiveCAD.EnablePrintScale(True)
 						gActiveCAD.EnableTileSelect(True)
 						gActiveCAD.EnablePieceSelect(True)
-						gActiveCAD.SetPrintReferenceMarkStyle(udtPrint.PrintMarkStyle)
+						If udtPrint.PrintMarks = True Then
+							gActiveCAD.SetPrintReferenceMarkStyle(udtPrint.PrintMarkStyle)
+						Else
+							gActiveCAD.SetPrintReferenceMarkStyle(-1)
+						End If
 						gActiveCAD.PrintFile(sFullPath)
 
 					Case 1
@@ -287,6 +291,12 @@ Module modPEFileTools
 									Else
 										bRetVal = gActiveCAD.SaveLAS(udtGlobal.CurrPath & gsDrawingName)
 										If bRetVal = True Then gbDrawingHasChanged = False
+									End If
+									If gbDrawingHasChanged Then
+										'not saved, cancel close
+										gbProgramClosing = False
+										glCurrUserTool = 0
+										Exit Sub
 									End If
 									gbProgramClosing = True
 									' End stops the process at once, so settings must be written
@@ -534,8 +544,8 @@ Module modPEFileTools
 
 			frmMain.lblCmd.Text = ""
 
-			' This flag is cleared whatever the save result was.
-			gbDrawingHasChanged = False
+			' This flag is cleared only when the save reported success.
+			If bRetVal = True Then gbDrawingHasChanged = False
 
 		Catch ex As Exception
 
