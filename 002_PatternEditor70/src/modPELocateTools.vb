@@ -43,7 +43,8 @@ Module modPELocateTools
             gActiveCAD.RedrawTool()
             ' Remembers the finished tool, clears the current tool and blanks the command prompt.
             ' The other tools end the same way.
-            glPrevUserTool = glCurrUserTool : glCurrUserTool = 0 : frmMain.lblCmd.Text = ""
+            If glCurrUserTool <> 0 Then glPrevUserTool = glCurrUserTool
+            glCurrUserTool = 0 : frmMain.lblCmd.Text = ""
 
         Catch excep As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, excep)
@@ -255,6 +256,7 @@ Module modPELocateTools
                         modPEFunctionCalls.GetPointBP(gTempEHandles(i), 1, dpBulge)
                         dLength = LENGTHOFARC(dpFirst, dpBulge, dpSecond)
                     End If
+                    If i = iCount - 1 Then Exit For
                     Select Case NewDistance
                         ' The comparison is strictly greater, so a distance equal to the length
                         ' stays on this entity and lands at its end.
@@ -288,6 +290,7 @@ Module modPELocateTools
                         modPEFunctionCalls.GetPointBP(gTempEHandles(i), 1, dpBulge)
                         dLength = LENGTHOFARC(dpFirst, dpBulge, dpSecond)
                     End If
+                    If i = 0 Then Exit For
                     Select Case NewDistance
                         Case Is > dLength
                             If CDbl(System.Math.Round(dpFirst.X, 3)) = CDbl(System.Math.Round(dpLastPoint.X, 3)) And CDbl(System.Math.Round(dpFirst.Y, 3)) = CDbl(System.Math.Round(dpLastPoint.Y, 3)) Then
