@@ -272,6 +272,8 @@ Module modPENotchTools
                 Bool = gActiveCAD.SymbolCreate(SDName, p5.X, p5.Y)
                 gActiveCAD.SetDoNotExplodeDef(SDName, True)
                 .RedrawTool()
+                gActiveCAD.SetLayer(-1&, Obj.Layer)
+                gActiveCAD.SetColor(-1&, Obj.Color)
 
             End With
         Catch ex As Exception
