@@ -351,10 +351,12 @@ Module modPEUtilities
                 frmDialog.btn0.Visible = True
                 frmDialog.btn1.Visible = False
                 frmDialog.btn2.Visible = False
+                frmDialog.btn3.Visible = False
             Case 2
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
                 frmDialog.btn2.Visible = True
+                frmDialog.btn3.Visible = False
             Case 3
                 frmDialog.btn0.Visible = False
                 frmDialog.btn1.Visible = True
