@@ -543,7 +543,7 @@ Module modSymbolTools
                                 bRet = gActiveCAD.Last(lEHandle)
                                 bRet = gActiveCAD.SetCurrentEntity(lEHandle)
                                 bRet = gActiveCAD.SetSelected(lEHandle, True)
-                                dpP1.X = dpP2.X + dSymOffset
+                                dpP1.X = dpP1.X + (dSymLength + dSymOffset)
                                 dpP2.X = dpP2.X + (dSymLength + dSymOffset)
                         End Select
                 End Select
@@ -737,14 +737,9 @@ Module modSymbolTools
                     If k = 14 Then
                         'get the current scale of the symbol
                         b = gActiveCAD.GetSymScale(lEntity, dpScale.X, dpScale.Y)
-                        ' Only the sign is written. X becomes 1 when it is exactly -1, and -1
-                        ' otherwise, so a symbol at X scale 1.5 becomes -1. The Y scale is passed
-                        ' back as read.
-                        If dpScale.X = -1 Then
-                            dpScale.X = 1
-                        Else
-                            dpScale.X = -1
-                        End If
+                        ' The sign of X is reversed and its size kept, so a symbol at X scale 1.5
+                        ' becomes -1.5. The Y scale is passed back as read.
+                        dpScale.X = -dpScale.X
                         SetSymbolScaleBP(lEntity, dpScale)
                     End If
                     b = gActiveCAD.NextSelected(lEntity)
@@ -780,13 +775,9 @@ Module modSymbolTools
                     If k = 14 Then
                         'get the current scale of the symbol
                         b = gActiveCAD.GetSymScale(lEntity, dpScale.X, dpScale.Y)
-                        ' Only the sign is written. Y becomes 1 when it is exactly -1, and -1
-                        ' otherwise. The X scale is passed back as read.
-                        If dpScale.Y = -1 Then
-                            dpScale.Y = 1
-                        Else
-                            dpScale.Y = -1
-                        End If
+                        ' The sign of Y is reversed and its size kept. The X scale is passed back
+                        ' as read.
+                        dpScale.Y = -dpScale.Y
                         SetSymbolScaleBP(lEntity, dpScale)
                     End If
                     b = gActiveCAD.NextSelected(lEntity)
