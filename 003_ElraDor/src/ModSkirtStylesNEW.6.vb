@@ -564,7 +564,7 @@ Partial Module modSkirtStylesNEW
 
             If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
             dpP0.X = CbWaistPt.X + 4
-            dpP0.Y = CfWaistPt.Y - 4
+            dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Skirt Back"
             Call DrawText(dpP0, 112)
             ' The back is moved out by 1.5 times its own width so it clears the front piece.
