@@ -9,10 +9,11 @@ Public Class Photo
         Dim resizedPhoto As New Bitmap(CType(isourcePhoto, Image), newSize.Width, newSize.Height)
         Dim canva As Graphics = Graphics.FromImage(resizedPhoto)
 
-        ' This changes the resolution of the caller's source bitmap.
-        isourcePhoto.SetResolution(96.0F, 96.0F)
+        ' This sets the resolution of the resized bitmap.
+        resizedPhoto.SetResolution(96.0F, 96.0F)
         canva.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        canva.DrawImage(CType(resizedPhoto, Image), 0, 0, newSize.Width, newSize.Height)
+        canva.DrawImage(CType(isourcePhoto, Image), 0, 0, newSize.Width, newSize.Height)
+        canva.Dispose()
 
         Return resizedPhoto
 
