@@ -49,8 +49,8 @@ Partial Public Class frmAccessories
         udtSetting.UPocketWidth = dPocketWidth
         ' The defaults are written to the combos as displayed text and then read back below
         ' through the same unit division as typed sizes.
-        cmbPocketHeight(c1).Text = dPocketHeight.ToString()
-        cmbPocketWidth(c1).Text = dPocketWidth.ToString()
+        cmbPocketHeight(c1).Text = (dPocketHeight * udtGlobal.dUnits).ToString()
+        cmbPocketWidth(c1).Text = (dPocketWidth * udtGlobal.dUnits).ToString()
         ' Both slots are recomputed, not only the one that changed, so the drawing always gets
         ' current values for pocket and flap. Each division by dUnits turns displayed text into
         ' stored size, e.g. "6" with dUnits 2 gives 3. Non-numeric text throws
@@ -99,8 +99,8 @@ Partial Public Class frmAccessories
         GetDefaultFlapSizes(sFlap, dFlapHeight, dFlapWidth)
         udtSetting.UFLapHeight = dFlapHeight
         udtSetting.UFlapWidth = dFlapWidth
-        cmbPocketHeight(c1).Text = dFlapHeight.ToString()
-        cmbPocketWidth(c1).Text = dFlapWidth.ToString()
+        cmbPocketHeight(c1).Text = (dFlapHeight * udtGlobal.dUnits).ToString()
+        cmbPocketWidth(c1).Text = (dFlapWidth * udtGlobal.dUnits).ToString()
         udtSetting.PktHeight1 = CType(cmbPocketHeight(1).Text, Double) / udtGlobal.dUnits
         udtSetting.PktHeight5 = CType(cmbPocketHeight(5).Text, Double) / udtGlobal.dUnits
         udtSetting.PktWidth1 = CType(cmbPocketWidth(1).Text, Double) / udtGlobal.dUnits
