@@ -487,6 +487,8 @@ Partial Public Class frmBlouses
 
     Private Sub cmbPktHeight(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPktHeight3.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight1.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
 
+        If bIsLoading Then Exit Sub
+
         Dim i As Integer = CType(sender, ComboBoxEdit).Tag
         udtSetting.UPocketHeight = CType(cmbPocketHeight(i).Text, Double) / udtGlobal.dUnits
         SetStyleOptions("PktSize")
@@ -494,6 +496,8 @@ Partial Public Class frmBlouses
     End Sub
 
     Private Sub cmbFlapHeight(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight8.SelectedIndexChanged
+
+        If bIsLoading Then Exit Sub
 
         Dim i As Integer = CType(sender, ComboBoxEdit).Tag
         udtSetting.UFLapHeight = CType(cmbPocketHeight(i).Text, Double) / udtGlobal.dUnits
