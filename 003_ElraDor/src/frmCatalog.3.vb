@@ -84,6 +84,7 @@ Partial Public Class frmCatalog
             ' The fit and design defaults above were loaded with the garment type passed in from
             ' the previous screen. It is only cleared now, and the open-with-style branch then
             ' replaces it with LastSavedGarmentType.
+            giTempGarmentType = giGarmentType
             giGarmentType = GarmentTypes.None
             udtStyle.GarmentType = GarmentTypes.None
 
@@ -116,9 +117,8 @@ Partial Public Class frmCatalog
                 If File.Exists(sHTMLCatalog) Then
                     webCatalog.Navigate(sHTMLCatalog)
                 End If
-                ' giGarmentType was already set to None a few lines up, so giTempGarmentType
-                ' receives None on this path.
-                giTempGarmentType = giGarmentType
+                ' giTempGarmentType keeps the garment type saved before giGarmentType was set to
+                ' None a few lines up.
                 giGarmentType = GarmentTypes.None
                 ResetStyleName(True)
                 sTabSelected = "Catalog"
@@ -264,6 +264,8 @@ Partial Public Class frmCatalog
                 If File.Exists(sHTMLYardageSummary) Then
                     webYardage.Navigate(sHTMLYardageSummary)
                 End If
+            Else
+                webYardage.Navigate("about:blank")
             End If
 
             ' btnPrint, btnPE and btnYC are not enabled here. The load path enables them
