@@ -26,7 +26,9 @@ Public Class frmChange
         If Obj.Color = Color.White Or (Obj.Color.R = 255 And Obj.Color.G = 255 And Obj.Color.B = 255) Then
             iResponse = CustomBox("Please choose a color other than white.", 1)
             Obj.Color = Color.Black
+            Dim bPrevChangeColor As Boolean = bChangeColor
             cboColorEdit.EditValue = Color.Black
+            bChangeColor = bPrevChangeColor
         Else
             bChangeColor = True
         End If
@@ -37,8 +39,10 @@ Public Class frmChange
             srcChkBtn = CType(sender, DevExpress.XtraEditors.CheckButton)
             ' Each width button's Tag holds 0 to 4, and one is added, so widths run 1 to 5. For
             ' example, btnWidth2 with Tag "2" sets width 3.
-            If srcChkBtn IsNot Nothing Then Obj.Width = CInt((srcChkBtn).Tag) + 1
-            bChangeWidth = True
+            If srcChkBtn IsNot Nothing AndAlso srcChkBtn.Checked Then
+                Obj.Width = CInt((srcChkBtn).Tag) + 1
+                bChangeWidth = True
+            End If
         End If
     End Sub
     Private Sub cmdApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
@@ -47,7 +51,7 @@ Public Class frmChange
 
     End Sub
     Friend Sub ChangePropertiesEvent()
-        Dim bRet As Boolean, uID As Long, ObjKind As Long
+        Dim bRet As Boolean, uID As Long, ObjKind As Long, bHasSymbol As Boolean
 
         ' With nothing selected, the pending colour, width and flags are kept for the next Apply.
         If gActiveCAD.IsAnythingSelected = False Then Exit Sub
@@ -62,7 +66,7 @@ Public Class frmChange
                         Do While bRet
                             ObjKind = .GetKind(uID)
                             If ObjKind = eGeType.Symbol Then
-                                Call ChangeSymbolProperties()
+                                bHasSymbol = True
                             Else
                                 ' A width of -1 leaves the line width unchanged.
                                 If Obj.Width <> -1 Then
@@ -79,13 +83,14 @@ Public Class frmChange
                     Do While bRet
                         ObjKind = .GetKind(uID)
                         If ObjKind = eGeType.Symbol Then
-                            Call ChangeSymbolProperties()
+                            bHasSymbol = True
                         Else
                             .SetColor(uID, Obj.Color)
                         End If
                         bRet = .NextSelected(uID)
                     Loop
                 End If
+                If bHasSymbol Then Call ChangeSymbolProperties()
                 bRet = .DeSelectAll()
                 .RedrawTool()
             End With
@@ -116,7 +121,7 @@ Public Class frmChange
                 ' Switch to the symbol's def section
                 bRet = gActiveCAD.SetDefSection(gText)
                 ' Go through each object in the symbol def section and change its attributes
-                bRet = gActiveCAD.First(uSubID)
+                If bRet Then bRet = gActiveCAD.First(uSubID)
                 Do While bRet
                     If bChangeColor Then gActiveCAD.SetColor(uSubID, Obj.Color)
                     If bChangeWidth Then gActiveCAD.SetLineWidth(uSubID, Obj.Width)
