@@ -80,6 +80,10 @@ Public Class frmClients
             End If
             ' Replaces the default date with the stored one.
             txtDate.Text = udtClient.DateEntered
+            ' Shows the stored active state without triggering the immediate database write.
+            bIsLoading = True
+            chkChartActive.Checked = udtClient.ChartActive
+            bIsLoading = False
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
