@@ -10,6 +10,8 @@ Imports DevExpress.Utils
 Partial Public Class frmDefaults
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private ReadOnly garmentTypeCodes As Integer() = {1, 2, 3, 5, 6, 8}
+
     ''' <summary>
     ''' Loads the saved or current defaults for giGarmentType, fills the editors, and ticks the
     ''' matching garment box. bIsLoading stays True throughout so the change handlers below don't
@@ -69,9 +71,9 @@ Partial Public Class frmDefaults
 
             gbSaveDefaults = False
 
-            ' The combo index is the garment type minus one. Because bIsLoading is still True,
-            ' this does not reload records through cmbGarmentType_SelectedIndexChanged.
-            cmbGarmentType.SelectedIndex = giGarmentType - 1
+            ' The combo index is the position of the garment type code in garmentTypeCodes. Because
+            ' bIsLoading is still True, this does not reload records through cmbGarmentType_SelectedIndexChanged.
+            cmbGarmentType.SelectedIndex = Array.IndexOf(garmentTypeCodes, giGarmentType)
 
             ' Empty notes leave rtfNotes as it is.
             If udtDefault.FitNotes <> "" Then
@@ -115,6 +117,7 @@ Partial Public Class frmDefaults
 
             bIsLoading = False
         Catch ex As Exception
+            bIsLoading = False
             Cursor = Cursors.Default
             frmMain.Cursor = Cursors.Default
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
@@ -147,12 +150,12 @@ Partial Public Class frmDefaults
         End If
 
         ' This is the inverse of the load mapping: index 0 becomes type 1.
-        udtDefault.GarmentType = cmbGarmentType.SelectedIndex + 1
+        udtDefault.GarmentType = garmentTypeCodes(cmbGarmentType.SelectedIndex)
 
         LoadFitDefaultsRecord(udtDefault.GarmentType)
         LoadDesignDefaultsRecord(udtDefault.GarmentType)
 
-        modDefaultSettingsHTML.GarmentDefaultSettingsHTML(giGarmentType)
+        modDefaultSettingsHTML.GarmentDefaultSettingsHTML(udtDefault.GarmentType)
         webDefaults.Navigate(sDefaultsHTML)
 
         ' Selecting page 1 also raises tabPref_SelectedPageChanged when that page wasn't already
@@ -224,6 +227,7 @@ Partial Public Class frmDefaults
 
         ' Only direct children of scrollGarments are checked, and any checked CheckEdit among them
         ' counts as a selection.
+        bGarmentSelected = False
         For Each ctlChild In scrollGarments.Controls
             If TypeOf ctlChild Is CheckEdit Then
                 If CType(ctlChild, CheckEdit).Checked Then bGarmentSelected = True
@@ -804,7 +808,7 @@ Partial Public Class frmDefaults
 
         If e.Page Is tabPref.TabPages(0) Then
         ElseIf e.Page Is tabPref.TabPages(1) Then
-            GarmentDefaultSettingsHTML(giGarmentType)
+            GarmentDefaultSettingsHTML(udtDefault.GarmentType)
             webDefaults.Navigate(sDefaultsHTML)
         End If
     End Sub
