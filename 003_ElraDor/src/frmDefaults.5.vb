@@ -192,7 +192,7 @@ Partial Public Class frmDefaults
 
     ''' <summary>
     ''' Stores the chosen sheath option and converts its length. Each CheckEdit Tag must match the
-    ''' Case order: 0 mini, 1 knee, 2 midi, 3 maxi, 4 floor.
+    ''' Case order: 1 short, 2 mini, 3 knee, 4 midi, 5 maxi, 6 floor.
     ''' </summary>
     Private Sub optSheathLength(sender As Object, e As EventArgs) Handles optSheathLength6.Click, optSheathLength5.Click, optSheathLength4.Click, optSheathLength3.Click, optSheathLength2.Click, optSheathLength1.Click
 
@@ -211,30 +211,33 @@ Partial Public Class frmDefaults
             Me.webDefault.Navigate(sSettingsHTML)
         End If
 
-        ' There are six option buttons but only tags 0 to 4 have a case. Any other tag keeps the
-        ' option and name but leaves SheathFinLength unchanged.
+        ' The six option buttons carry tags 1 to 6, one case each.
         Select Case udtDefault.SheathLenOption
 
-            Case 0
+            Case 1
+
+                udtDefault.SheathFinLength = CInt(cmbSheathBlouse.Text) / udtGlobal.dUnits
+
+            Case 2
 
                 ' CInt rounds before dividing, so fractions are lost: "38.5" becomes 38 (banker's
                 ' rounding), and with dUnits = 2 that gives 19. Empty or non-numeric text throws
                 ' InvalidCastException.
                 udtDefault.SheathFinLength = CInt(cmbSheathMini.Text) / udtGlobal.dUnits
 
-            Case 1
+            Case 3
 
                 udtDefault.SheathFinLength = CInt(cmbSheathKnee.Text) / udtGlobal.dUnits
 
-            Case 2
+            Case 4
 
                 udtDefault.SheathFinLength = CInt(cmbSheathMidi.Text) / udtGlobal.dUnits
 
-            Case 3
+            Case 5
 
                 udtDefault.SheathFinLength = CInt(cmbSheathMaxi.Text) / udtGlobal.dUnits
 
-            Case 4
+            Case 6
 
                 udtDefault.SheathFinLength = CInt(cmbSheathFloor.Text) / udtGlobal.dUnits
 
