@@ -3,6 +3,8 @@ Public Class frmDesigner
     Private bIsLoading As Boolean = True
     Private sMsg As String = ""
     Private iResponse As Integer = 0
+    Private ReadOnly fntCheckedCaption As New Font("Verdana", 10.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+    Private ReadOnly fntUncheckedCaption As New Font("Verdana", 10.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
     ''' <summary>
     ''' Set when the form is built, from the garment type at that moment; the garment menu updates
     ''' it.
@@ -273,9 +275,9 @@ Public Class frmDesigner
             e.Item.AppearanceCaption.Pressed.ForeColor = Color.White
             e.Item.AppearanceCaption.Hovered.ForeColor = Color.White
 
-            e.Item.AppearanceCaption.Normal.Font = New Font("Verdana", 10.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-            e.Item.AppearanceCaption.Pressed.Font = New Font("Verdana", 10.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-            e.Item.AppearanceCaption.Hovered.Font = New Font("Verdana", 10.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            e.Item.AppearanceCaption.Normal.Font = fntCheckedCaption
+            e.Item.AppearanceCaption.Pressed.Font = fntCheckedCaption
+            e.Item.AppearanceCaption.Hovered.Font = fntCheckedCaption
 
         Else
 
@@ -283,9 +285,9 @@ Public Class frmDesigner
             e.Item.AppearanceCaption.Pressed.ForeColor = Color.Black
             e.Item.AppearanceCaption.Hovered.ForeColor = Color.Black
 
-            e.Item.AppearanceCaption.Normal.Font = New Font("Verdana", 10.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
-            e.Item.AppearanceCaption.Pressed.Font = New Font("Verdana", 10.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
-            e.Item.AppearanceCaption.Hovered.Font = New Font("Verdana", 10.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+            e.Item.AppearanceCaption.Normal.Font = fntUncheckedCaption
+            e.Item.AppearanceCaption.Pressed.Font = fntUncheckedCaption
+            e.Item.AppearanceCaption.Hovered.Font = fntUncheckedCaption
 
         End If
 
