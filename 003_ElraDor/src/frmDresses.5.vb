@@ -192,7 +192,7 @@ Partial Public Class frmDresses
     Private Sub cmbSleeveCap_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbSleeveCap.SelectedIndexChanged
         If bIsLoading = False Then
             giComponentFlag = 3
-            udtSetting.SleeveCapHeight = CDbl(cmbSleeveCapHeight.Text) / udtGlobal.dUnits
+            udtSetting.SleeveCapHeight = CDbl(cmbSleeveCap.Text) / udtGlobal.dUnits
             EnableSettingsByStyle()
             ' Set after EnableSettingsByStyle so the label shows gdCapDiff as it stands after the
             ' redraw. Math.Round rounds halves to even, so 1.25 shows as 1.2.
