@@ -312,13 +312,14 @@ Public Class frmHelp
         If bIsLoading = True Then Exit Sub
 
         ' Reads the version of wmplayer.exe under Program Files, once a video is chosen.
-        Dim fvi As FileVersionInfo = FileVersionInfo.GetVersionInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
+        Dim sWmpPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe")
+        Dim fvi As FileVersionInfo = If(File.Exists(sWmpPath), FileVersionInfo.GetVersionInfo(sWmpPath), Nothing)
 
         'get the index of the selected movie
         iMovieIndex = CInt(tvVideos.SelectedNode.Tag)
 
         'see if they are running vista or windows 7
-        If fvi.FileMajorPart > 10 Then bUseVS = True
+        If fvi IsNot Nothing AndAlso fvi.FileMajorPart > 10 Then bUseVS = True
 
         'get the movie name
         sFileName = sFolder & GetVideoName(iMovieIndex)
@@ -403,6 +404,7 @@ Public Class frmHelp
 
             'load the getting started article into the article tab
             sArticleName = gsSystemPath & "\Help\Articles\gettingstartedarticle.htm"
+            sArticleSelected = ""
             If File.Exists(sArticleName) Then webArticles.Navigate(sArticleName)
 
         ElseIf e.Page Is tabAll.TabPages(5) Then
