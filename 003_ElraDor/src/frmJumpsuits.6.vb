@@ -379,6 +379,7 @@ Partial Public Class frmJumpsuits
 	Private Sub cmbPktHeight(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPktHeight1.SelectedIndexChanged, _
 		cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
 		Dim I As Integer
+		If bIsLoading Then Exit Sub
 		I = DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag()
 		' The text is divided by dUnits, the reverse of how the size combos are shown.
 		udtSetting.UPocketHeight = cmbPocketHeight(I).Text / udtGlobal.dUnits
@@ -389,6 +390,7 @@ Partial Public Class frmJumpsuits
 	Private Sub cmbFlapHeight(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPktHeight8.SelectedIndexChanged, _
 		cmbPktHeight7.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight5.SelectedIndexChanged
 		Dim I As Integer
+		If bIsLoading Then Exit Sub
 		I = DirectCast(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag()
 		udtSetting.UFLapHeight = cmbPocketHeight(I).Text / udtGlobal.dUnits
 		SetStyleOptions("FlapSize")
