@@ -213,6 +213,8 @@ Public Class frmMain
                 Exit Sub
         End Select
 
+        sTextFile = GetGarmentType(giGarmentType)
+
         If Not CAD2 Is Nothing Then
             CAD2.SetPreviewMode(False)
             Select Case giGarmentType
