@@ -406,7 +406,7 @@ Partial Public Class frmMeasure
         ' the chart's unit, then reloads the list.
         If udtGlobal.iUnits = 0 Then
             udtGlobal.iUnits = 1
-            udtGlobal.dUnits = 2.5
+            udtGlobal.dUnits = 2.54
             btnUnits.Text = "CM"
         Else
             udtGlobal.iUnits = 0
