@@ -117,16 +117,23 @@ Partial Public Class frmMeasure
                     ' CustomBox with style 2 returns 2 when the user confirms; any other result
                     ' leaves the chart untouched.
                     If iResponse = 2 Then
-                        ' Records are deleted only when the list text splits into first and last
-                        ' names; otherwise nothing is removed and no message is shown.
-                        If GetFirstLastName(sCustomerName, gsFirstName, gsLastName) = True Then
-                            Call DeleteMeasurementRecord()
-                            Call DeleteOptionalMeasurementRecord()
-                            Call ClearChart()
-                            Call ClearOptionalChart()
-                            If udtGlobal.MeasLabelDefaults = True Then Call SetDefaultMeasurementLabels()
-                            webChartSummary.Navigate("about:blank")
-                        End If
+                        Dim aSelected(lstCharts.SelectedItems.Count - 1) As Object
+                        For i As Integer = 0 To aSelected.Length - 1
+                            aSelected(i) = lstCharts.SelectedItems(i)
+                        Next
+                        For Each oItem As Object In aSelected
+                            sCustomerName = oItem.ToString
+                            ' Records are deleted only when the list text splits into first and last
+                            ' names; otherwise nothing is removed and no message is shown.
+                            If sCustomerName <> "Measurements Sample" AndAlso GetFirstLastName(sCustomerName, gsFirstName, gsLastName) = True Then
+                                Call DeleteMeasurementRecord()
+                                Call DeleteOptionalMeasurementRecord()
+                                Call ClearChart()
+                                Call ClearOptionalChart()
+                                If udtGlobal.MeasLabelDefaults = True Then Call SetDefaultMeasurementLabels()
+                                webChartSummary.Navigate("about:blank")
+                            End If
+                        Next
                     End If
                 End If
             Else
