@@ -21,8 +21,7 @@ Public Class frmNotes
         gsHelpFlag = Me.Name
         grpNotes.Text = "Notes for " & gsFirstName & " " & gsLastName
 
-        ' With saved notes, a row is ticked only when its label is non-empty. A row with text but
-        ' an empty label therefore loads unticked, and the next Add blanks it.
+        ' With saved notes, a row is ticked when its label or its text is non-empty.
         If udtNotes.CustomNotes = True Then
             lblNote1.Text = udtNotes.Note1
             lblNote2.Text = udtNotes.Note2
@@ -45,16 +44,16 @@ Public Class frmNotes
             txtNote9.Text = udtNotes.NoteText9
             txtNote10.Text = udtNotes.NoteText10
             txtNotes.Text = udtNotes.GeneralNotes
-            If udtNotes.Note1 <> "" Then chkOn1.Checked = True
-            If udtNotes.Note2 <> "" Then chkOn2.Checked = True
-            If udtNotes.Note3 <> "" Then chkOn3.Checked = True
-            If udtNotes.Note4 <> "" Then chkOn4.Checked = True
-            If udtNotes.Note5 <> "" Then chkOn5.Checked = True
-            If udtNotes.Note6 <> "" Then chkOn6.Checked = True
-            If udtNotes.Note7 <> "" Then chkOn7.Checked = True
-            If udtNotes.Note8 <> "" Then chkOn8.Checked = True
-            If udtNotes.Note9 <> "" Then chkOn9.Checked = True
-            If udtNotes.Note10 <> "" Then chkOn10.Checked = True
+            If udtNotes.Note1 <> "" OrElse udtNotes.NoteText1 <> "" Then chkOn1.Checked = True
+            If udtNotes.Note2 <> "" OrElse udtNotes.NoteText2 <> "" Then chkOn2.Checked = True
+            If udtNotes.Note3 <> "" OrElse udtNotes.NoteText3 <> "" Then chkOn3.Checked = True
+            If udtNotes.Note4 <> "" OrElse udtNotes.NoteText4 <> "" Then chkOn4.Checked = True
+            If udtNotes.Note5 <> "" OrElse udtNotes.NoteText5 <> "" Then chkOn5.Checked = True
+            If udtNotes.Note6 <> "" OrElse udtNotes.NoteText6 <> "" Then chkOn6.Checked = True
+            If udtNotes.Note7 <> "" OrElse udtNotes.NoteText7 <> "" Then chkOn7.Checked = True
+            If udtNotes.Note8 <> "" OrElse udtNotes.NoteText8 <> "" Then chkOn8.Checked = True
+            If udtNotes.Note9 <> "" OrElse udtNotes.NoteText9 <> "" Then chkOn9.Checked = True
+            If udtNotes.Note10 <> "" OrElse udtNotes.NoteText10 <> "" Then chkOn10.Checked = True
         Else
             ' Defaults fill labels only. No row is ticked, so the fields stay disabled until the
             ' user ticks them.
@@ -117,6 +116,8 @@ Public Class frmNotes
             ' With CustomNotes False, the next Load takes the defaults path instead of restoring
             ' notes.
             udtNotes.CustomNotes = False
+            udtMeas.Notes = ""
+            frmMeasure.rtfNotes.Text = ""
         End If
         ' This second prompt is asked even when the first was declined.
         If udtGlobal.LabelDefaults = True Then ' clear labels
@@ -166,12 +167,9 @@ Public Class frmNotes
                 udtNotes.DNote10 = udtNotes.Note10
             End If
         End If
-        ' This runs whatever was answered above: the measurement's notes and the rtfNotes box are
-        ' emptied either way.
-        udtMeas.Notes = ""
+        ' This runs whatever was answered above.
         UpdateConfigSettings()
         UpdateMeasurementChart()
-        frmMeasure.rtfNotes.Text = ""
         ' The caption is reset only when the notes were actually cleared.
         If udtNotes.CustomNotes = False Then
             frmMeasure.btnNotes.Caption = "Add Notes"
