@@ -319,12 +319,11 @@ Public Class frmOpen
         Dim strPathName As String = TreeView.SelectedNode.Tag
 
         Try
-            Me.Hide()
-
             If lvwFiles.SelectedItems.Count = 0 Then
                 i = CustomBox("Please select a PatternMaster .las file to open.", 1)
                 Exit Sub
             Else
+                Me.Hide()
                 filename = strPathName & "\" & lvwFiles.SelectedItems(0).Text
             End If
 
