@@ -8,6 +8,7 @@ Partial Public Class frmPants
     'POCKET/FLAP SIZE
     '**********************************************************************
     Private Sub cmbFlapHeight(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight8.SelectedIndexChanged
+        If bIsLoading = True Then Exit Sub
         Dim row As Integer = CType(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag, Integer)
         ' The Tag of each combo holds its row index into cmbPocketHeight; dividing by
         ' udtGlobal.dUnits turns the shown value into stored units. Text that is not a number
