@@ -91,8 +91,9 @@ Public Class frmPrint
             CAD2.DelayZoomAllTool(100)
             CAD3.DelayZoomAllTool(100)
 
-            ' sImagePath is assigned only in tabAll_SelectedPageChanged. Each picture loads only
-            ' when its name is not empty and the file exists under that path.
+            ' The style's photos are kept in its Photos folder and the swatch in Layouts\Images, as the
+            ' catalog stores them. Each picture loads only when its name is not empty and the file exists.
+            sImagePath = GetGarmentTypeForSummaries(giGarmentType) & "\Photos\"
             If udtStyle.FrontView <> "" And IO.File.Exists(sImagePath + udtStyle.FrontView) = True Then
                 picFront.Load(IO.Path.GetFullPath(sImagePath & udtStyle.FrontView))
             End If
@@ -105,8 +106,8 @@ Public Class frmPrint
                 picBack.Load(IO.Path.GetFullPath(sImagePath & udtStyle.BackView))
             End If
 
-            If udtLayout.Swatch <> "" And IO.File.Exists(sImagePath + udtLayout.Swatch) = True Then
-                picSwatch.Load(IO.Path.GetFullPath(sImagePath & udtLayout.Swatch))
+            If udtLayout.Swatch <> "" And IO.File.Exists(gsSystemPath & "\Layouts\Images\" & udtLayout.Swatch) = True Then
+                picSwatch.Load(IO.Path.GetFullPath(gsSystemPath & "\Layouts\Images\" & udtLayout.Swatch))
             End If
 
             ' The summary HTML is generated and shown only once per form instance.
