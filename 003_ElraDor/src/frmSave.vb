@@ -130,6 +130,16 @@ Public Class frmSave
                 If txtShortDesc.Text <> "" Then
                     udtStyle.ShortDesc = txtShortDesc.Text
                 End If
+                Dim bStyleExists As Boolean = CheckForStyleRecord()
+                If bStyleExists Then
+                    sMsg = "A style with this name already exists. Do you wish to replace the existing style?"
+                    iResponse = CustomBox(sMsg, 2)
+                    ' Only a response of 2 replaces the existing style. Any other answer leaves
+                    ' before anything is written.
+                    If iResponse <> 2 Then
+                        Exit Sub
+                    End If
+                End If
                 Cursor = Cursors.WaitCursor
                 udtGlobal.ShowSloper = chkSloper.Checked
                 udtGlobal.LastSavedGarmentType = giGarmentType
@@ -144,14 +154,8 @@ Public Class frmSave
                     PrintRectangle()
                 End If
                 Call SavePatterns()
-                If CheckForStyleRecord() Then
-                    sMsg = "A style with this name already exists. Do you wish to replace the existing style?"
-                    iResponse = CustomBox(sMsg, 2)
-                    ' Only a response of 2 replaces the existing record. Any other answer keeps
-                    ' it.
-                    If iResponse = 2 Then
-                        Call UpdateStyleRecord()
-                    End If
+                If bStyleExists Then
+                    Call UpdateStyleRecord()
                 Else 'save new record
                     Call SaveStyleRecord()
                 End If
@@ -215,8 +219,8 @@ Public Class frmSave
         Catch ex As Exception
             Cursor = Cursors.Default
             Dim sMethod As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
-            ' Errors here are logged without a dialog.
-            Call GeneralErrorNoDialog(sMethod, ex)
+            ' Errors here are logged and shown to the user.
+            Call GeneralError(sMethod, ex)
         Finally
             Cursor = Cursors.Default
         End Try
@@ -258,7 +262,9 @@ Public Class frmSave
     ''' values must change together.
     ''' </summary>
     Private Sub optFormat1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optFormat1.CheckedChanged, optFormat2.CheckedChanged, optFormat3.CheckedChanged
-        iSummaryFormat = CInt(DirectCast(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        If DirectCast(sender, DevExpress.XtraEditors.CheckEdit).Checked Then
+            iSummaryFormat = CInt(DirectCast(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        End If
     End Sub
 
     Private Sub chkSloper_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSloper.CheckedChanged
@@ -271,6 +277,7 @@ Public Class frmSave
 
     Private Sub chkSquare_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSquare.CheckedChanged
         If bIsLoading = False Then
+            udtGlobal.PrintSquare = chkSquare.Checked
             ' Unchecking rebuilds and reopens the style so the drawn square is gone from the
             ' patterns.
             If chkSquare.Checked Then
