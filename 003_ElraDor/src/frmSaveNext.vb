@@ -222,7 +222,7 @@ Public Class frmSaveNext
         ' The End in Finally stops the program even if saving fails. GeneralErrorNoDialog reports
         ' errors without a dialog that could hold up the exit.
         Try
-            udtGlobal.WindowState = Me.WindowState
+            udtGlobal.WindowState = frmMain.WindowState
             'close any open child forms and write properties
             'Then save the user settings to the ini file.
             If gbShowHelp = True Then
