@@ -50,7 +50,6 @@ Partial Public Class frmSettings
             End If
             If udtText.TextHeight <> 0 Then
                 cboHeight.Text = CDbl(udtText.TextHeight * udtGlobal.dUnits).ToString
-                cboHeight.Text = udtText.TextHeight.ToString
             Else
                 ' With no saved height, the text shown depends on units (".2" for 0, ".5" for 1),
                 ' but TextHeight is stored as 0.2 in both cases. Any other iUnits leaves the combo
@@ -96,7 +95,6 @@ Partial Public Class frmSettings
             End If
             If udtText.TextHeight <> 0 Then
                 cboHeight.Text = CDbl(udtText.TextHeight * udtGlobal.dUnits).ToString
-                cboHeight.Text = udtText.TextHeight.ToString
             Else
                 Select Case udtGlobal.iUnits
                     Case 0
