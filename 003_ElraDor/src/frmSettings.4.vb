@@ -16,6 +16,12 @@ Partial Public Class frmSettings
             Exit Sub
         End If
 
+        If Not Path.IsPathRooted(sBackUpPath) Then
+            sMsg = "Please choose a drive or folder for the back up location."
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End If
+
         ' This rejects any target whose path text contains the program folder path. That keeps the
         ' program folders from being copied into a folder beneath themselves.
         If InStr(sBackUpPath, gsSystemPath) > 0 Then
@@ -34,10 +40,11 @@ Partial Public Class frmSettings
 
             If File.Exists(strFileName) Then
                 File.Copy(strFileName, targetFileName, True)
-                Dim engine As New SqlCeEngine(gsChartsData)
-                ' Shrink reclaims empty pages in place. The Databases folder copied below
-                ' therefore carries the shrunk file.
-                engine.Shrink()
+                Using engine As New SqlCeEngine(gsChartsData)
+                    ' Shrink reclaims empty pages in place. The Databases folder copied below
+                    ' therefore carries the shrunk file.
+                    engine.Shrink()
+                End Using
             End If
 
             Dim copyFrom As String = ""
