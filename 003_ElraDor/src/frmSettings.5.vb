@@ -217,7 +217,7 @@ Partial Public Class frmSettings
             btnSave.Enabled = False
             btnBackUp.Enabled = False
             btnLock.Enabled = False
-            btnDownload.Enabled = True
+            btnDownload.Enabled = False
             lblProgram.Text = "PatternMaster " & udtGlobal.ProgramShortName
             lblPK1.Text = udtGlobal.LicenseID.ToString
             lblPK2.Text = udtGlobal.LicensePW
