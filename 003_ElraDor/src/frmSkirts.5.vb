@@ -139,6 +139,8 @@ Partial Public Class frmSkirts
 
         Dim iIndex As Integer
 
+        If bIsLoading Then Exit Sub
+
         iIndex = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag
         ' Text is converted to Double and divided by dUnits; for example "10" with dUnits 2 stores
         ' 5. Non-numeric text throws here.
