@@ -296,8 +296,12 @@ Partial Public Class frmSlopers
 
     Private Sub cmbSideWaistPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSideWaistPoint.SelectedIndexChanged
 
-        udtSetting.SideWaistPoint = cmbSideWaistPoint.Text / udtGlobal.dUnits
-        EnableSettingsByStyle("")
+        If bIsLoading Then
+            ' Do Nothing
+        Else
+            udtSetting.SideWaistPoint = cmbSideWaistPoint.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
 
     End Sub
 
