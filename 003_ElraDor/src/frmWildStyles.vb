@@ -315,12 +315,15 @@ Public Class frmWildStyles
             'call CalcHitInfo method passing in client coordinates
             info = navbarGarments.CalcHitInfo(clientPoint)
 
-            sCaption = info.Group.Caption
-            giGarmentType = GetGarmentTypeForWildStyles(sCaption)
+            If info.Group IsNot Nothing Then
+                sCaption = info.Group.Caption
+                giGarmentType = GetGarmentTypeForWildStyles(sCaption)
+            End If
 
             'Expand the groups when a group caption was clicked
             If info.HitTest = NavBarHitTest.GroupCaption Then
                 ExpandNavBar()
+                giGarmentType = GetGarmentTypeForWildStyles(sCaption)
 
                 'Reload images
                 GenerateWildStylesHTML()
