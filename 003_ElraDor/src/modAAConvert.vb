@@ -356,6 +356,8 @@ Module modAAConvert
                                 Case XDataSideBoth, XDataSideNA
                                     sLeftRight = " - " & lCHNum.ToString
                                     lCHNum = lCHNum + 1
+                                    sPieceText = "Pattern: " & sPatternNameOrig & sLeftRight
+                                    gActiveCAD.SetTextString(lCurrentEHandle, sPieceText)
                             End Select
                         End If 'name
                     Else
@@ -1196,8 +1198,8 @@ AllDone:
             '   do the loop to highlight all entities with short segments
             '   only these kinds of entity can have short segments
 
-            bResults = gActiveCAD.First(lEHandle)
             bResults = gActiveCAD.DeSelectAll
+            bResults = gActiveCAD.First(lEHandle)
 
             Do While bResults
                 lKind = gActiveCAD.GetKind(lEHandle)
@@ -1267,9 +1269,9 @@ AllDone:
                 lKind = gActiveCAD.GetKind(lEHandle)
                 If lKind = EntPM_SYMREF Then ' case Symbol Reference:
                     bResults = gActiveCAD.GetEntityExtents(lEHandle, ptP0.X, ptP0.Y, ptP1.X, ptP1.Y)
-                    ' A reference counts as empty when its extents match in absolute value on both
-                    ' axes, as with a zero-size box such as (4, 4) to (4, 4).
-                    If Math.Abs(ptP0.X) = Math.Abs(ptP1.X) And Math.Abs(ptP0.Y) = Math.Abs(ptP1.Y) Then
+                    ' A reference counts as empty when its extents match on both axes, as with a
+                    ' zero-size box such as (4, 4) to (4, 4).
+                    If ptP0.X = ptP1.X And ptP0.Y = ptP1.Y Then
                         bRes = gActiveCAD.SetSelected(lEHandle, True)
                         iCount = iCount + 1
                     End If
