@@ -225,6 +225,7 @@ Module modArmholeCalculations
                     Locate(P0, ArmscyeTop, 0.25, P2)
                     P2.Y = P2.Y - 0.05
                     AddArcBP(P0, P2, ArmscyeTop)  'SleeveCapPt
+                    gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
                 Else
                     Select Case udtStyle.ArmholeType
                         Case 0  'No Change
@@ -308,13 +309,13 @@ Module modArmholeCalculations
 
 			FrontMipoint = FrontMipoint - gdCapIncrement
 
-			' With equal lengths neither branch runs, so RadiusDropArmHole stays 0 and each width
-			' equals a full length.
+			' With equal lengths the second branch runs, so RadiusDropArmHole is taken from
+			' FrontLength.
 			If BackLength > FrontLength Then
 				RadiusDropArmHole = (BackLength * FrontMipoint) + udtSetting.SleeveCapHeight
 			End If
 
-			If FrontLength > BackLength Then
+			If FrontLength >= BackLength Then
 				RadiusDropArmHole = (FrontLength * FrontMipoint) + udtSetting.SleeveCapHeight
 			End If
 
