@@ -113,7 +113,7 @@ Module modArmholeFacings
         ' the inner edge of the facing.
         LinePt(UarmMid, ShoulderPt, 0.25, -gdRAngle, P2)
         Locate(UarmMid, P2, udtSetting.FacingWidth, P2)
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
         AddLineBP(P3, P0)
@@ -324,7 +324,7 @@ Module modArmholeFacings
         End If
         CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeTop)
         AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
         ' P3 is levelled with TARMTIP, which is FacingWidth below the neck point. The closing
