@@ -50,7 +50,7 @@ Module modCADCommands
                     CADAll.RedrawTool()
                     glCurrUserTool = NO_Tool
                 Case uiDeSelect
-                    ReturnVal = CADAll.SelectAll()
+                    ReturnVal = CADAll.DeSelectAll()
                     CADAll.RedrawTool()
                     glCurrUserTool = NO_Tool
                 Case uiExplode
