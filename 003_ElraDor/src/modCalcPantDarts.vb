@@ -243,9 +243,9 @@ Module modCalcPantDarts
         ' with unscaled extensions.
         FCrotchExt = FCrotchExt * udtSetting.StretchReduction
         BCrotchExt = BCrotchExt * udtSetting.StretchReduction
-        FGrain = (FHip + FCrotchExt) / 2 * udtSetting.StretchReduction
-        ' gdBodyWidth cancels out, so this equals (BHip + BCrotchExt) / 2 times StretchReduction.
-        BGrain = (gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2 * udtSetting.StretchReduction
+        FGrain = (FHip + FCrotchExt) / 2
+        ' gdBodyWidth cancels out, so this equals (BHip + BCrotchExt) / 2.
+        BGrain = (gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2
 
         ' For garment types 1 and 6 this replaces the FCwd and BCwd set in the fitted branch.
         Select Case giGarmentType
@@ -546,6 +546,10 @@ Module modCalcPantDarts
 
         FWaistLenBefore = LINELENGTH(CfWaistPt, FSideWaist)
         BWaistLenBefore = LINELENGTH(CbWaistPt, BSideWaist)
+        FMidHip.X = CfWaistPt.X
+        FMidHip.Y = FSideHip.Y
+        BMidHip.X = CbWaistPt.X
+        BMidHip.Y = BSideHip.Y
         ' center front drop
         If udtSetting.CfDrop > 0 Then
             Locate(CfWaistPt, FMidHip, udtSetting.CfDrop, CfWaistPt)
@@ -572,7 +576,7 @@ Module modCalcPantDarts
     Friend Function JEANSCROTCH() As Double
 
         If udtMeas.HipCir = 0 Then JEANSCROTCH = 0.0
-        If udtMeas.HipCir < 32 Then JEANSCROTCH = 1.375
+        If udtMeas.HipCir <> 0 And udtMeas.HipCir < 32 Then JEANSCROTCH = 1.375
         If udtMeas.HipCir >= 32 And udtMeas.HipCir < 33 Then JEANSCROTCH = 1.5
         If udtMeas.HipCir >= 33 And udtMeas.HipCir < 34 Then JEANSCROTCH = 1.625
         If udtMeas.HipCir >= 34 And udtMeas.HipCir < 35 Then JEANSCROTCH = 1.75
