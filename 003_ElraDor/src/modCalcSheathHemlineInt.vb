@@ -49,12 +49,13 @@ Module modCalcSheathHemlineInt
         ' back dart less than or equal to back dart length.
         '****************************************************************
 
+        gbBDartHemInt = False
+
         'If Bdart point is below dart points then X,Y id on Hemline.
 
         Select Case udtStyle.BWaistStyle
             Case 1
-                ' This flag is only ever set here, not reset, so whatever value it held before the
-                ' call stands when neither case sets it.
+                ' This flag is cleared on entry, so it stays False when neither case sets it.
                 If BLDartPoint.Y < CbHem.Y Then gbBDartHemInt = True
 
             Case 2, 3
@@ -109,7 +110,7 @@ Module modCalcSheathHemlineInt
     End Sub
 
     Friend Sub CalcFrontSideHemInt(ByVal FSideWaist As Point2d, _
-                               ByVal FSideHip As Point2d, ByVal FSideHem As Point2d)
+                               ByVal FSideHip As Point2d, ByRef FSideHem As Point2d)
 
         '****************************************************************
         ' This subroutine calculates the side seam point on the hemline.
@@ -141,7 +142,7 @@ Module modCalcSheathHemlineInt
     End Sub
 
     Friend Sub CalcBackSideHemInt(ByVal BSideWaist As Point2d, _
-                                  ByVal BSideHip As Point2d, ByVal BSideHem As Point2d)
+                                  ByVal BSideHip As Point2d, ByRef BSideHem As Point2d)
 
         '****************************************************************
         ' This subroutine calculates the side seam point on the hemline.
