@@ -83,9 +83,10 @@ Module modChangeDesignerSettings
                 ' 6.5 + 1 = 11.7 gives 12.
                 iResult = CInt(gdBNeckLength + gdFNeckLength + 1)
 
-                ' Width is kept only from that minimum up to 12; otherwise it resets to 10.
+                ' Width is kept only from that minimum up to 12; otherwise it resets to 10, or to
+                ' the minimum when that is larger.
                 If udtSetting.CollarBandWidth < iResult Or udtSetting.CollarBandWidth > 12 Then
-                    udtSetting.CollarBandWidth = 10
+                    udtSetting.CollarBandWidth = Math.Max(10, iResult)
                 End If
                 If udtSetting.CollarBandHeight < 10 Then udtSetting.CollarBandHeight = 14
             Case Else
