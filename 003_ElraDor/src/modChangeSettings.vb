@@ -473,7 +473,7 @@ Module modChangeSettings
                     End Select
                     ' The lower bound is checked even while a style loads. The upper bound is
                     ' checked only when no style is loading. Both replace the depth with 5.
-                    If (Not modGlobals.gbLoadStyle And modStructures.udtSetting.FNeckDepth > 8) Or modStructures.udtSetting.FNeckDepth < 5 Then modStructures.udtSetting.FNeckDepth = 5
+                    If (Not modGlobals.gbLoadStyle And modStructures.udtSetting.FNeckDepth > 8) Or modStructures.udtSetting.FNeckDepth < 3 Then modStructures.udtSetting.FNeckDepth = 5
                 Case 24, 25
                     modControlArrays.cmbFNeckDepth.Properties.Items.Clear()
                     Select Case modStructures.udtGlobal.iUnits
@@ -708,7 +708,7 @@ Module modChangeSettings
                             Loop
                         Case 1
                             sngIncre = 0
-                            Do Until sngIncre > 5
+                            Do Until sngIncre > 2.5
                                 modControlArrays.cmbBNeckDepth.Properties.Items.Add(sngIncre)
                                 sngIncre += 0.5
                             Loop
@@ -958,12 +958,12 @@ Module modChangeSettings
                                     sngIncre += 0.5
                                 Loop
                         End Select
+                        If sngIncre < 3 Then
+                            modStructures.udtSetting.RaiseWaist = sngIncre
+                        Else
+                            modStructures.udtSetting.RaiseWaist = 3
+                        End If
                 End Select
-                If sngIncre < 3 Then
-                    modStructures.udtSetting.RaiseWaist = sngIncre
-                Else
-                    modStructures.udtSetting.RaiseWaist = 3
-                End If
             Case 2
                 Select Case giGarmentType  'V1.20.00
                     Case 3
