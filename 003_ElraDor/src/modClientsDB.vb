@@ -274,6 +274,8 @@ Module modClientsDB
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            cnn.Close()
         End Try
 
         ' The list is reloaded whether or not the delete succeeded.
