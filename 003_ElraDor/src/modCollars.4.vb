@@ -492,13 +492,13 @@ Partial Module modCollars
 		
 		dpP0.x = P0.x + System.Math.Abs(P0.x * 2) + modStructures.udtSetting.SeamAll
 		dpP0.y = P0.y
-		dpP1.x = P0.x + System.Math.Abs(P0.x * 2)
+		dpP1.x = P0.x + System.Math.Abs(P0.x * 2) + modStructures.udtSetting.SeamAll
 		dpP1.y = CfNeckPt.y
 		modFunctionCalls.AddLineBP(dpP0, dpP1)
 		
 		dpP0.x = P0.x - modStructures.udtSetting.SeamAll
 		dpP0.y = CfNeckPt.y
-		dpP1.x = P0.x + System.Math.Abs(P0.x * 2)
+		dpP1.x = P0.x + System.Math.Abs(P0.x * 2) + modStructures.udtSetting.SeamAll
 		dpP1.y = CfNeckPt.y
 		modFunctionCalls.AddLineBP(dpP0, dpP1)
 		
