@@ -86,8 +86,8 @@ Partial Module modCollars
 
         AddArcBP(CbNeckPt, dpP1, ShldNeckPt)
 
-        LocatePtArc(CbNeckPt, dpP1, ShldNeckPt, 0.25, P0)
         LocatePtArc(ShldNeckPt, dpP1, CbNeckPt, 0.25, P0)
+        LocatePtArc(CbNeckPt, dpP1, ShldNeckPt, 0.25, P0)
         LinePt(P0, CbNeckPt, 0.25, gdRAngle, P2)
         Locate(P0, P2, udtSetting.CollarWidth, P2)
         P2.X = P2.X - 0.1
@@ -388,7 +388,7 @@ Partial Module modCollars
         dpP0.X = P1.X - 2
         dpP0.Y = udtSetting.CollarWidth - 3
         dpP1.X = P1.X - 0.5
-        dpP1.Y = dpP1.Y - 0.25
+        dpP1.Y = P1.Y - 0.25
         AddArcBP(dpP0, dpP1, P1)
 
         dpP0.X = 0
