@@ -716,6 +716,7 @@ Partial Module modCollars
 
         Dim dLength As Double
         Dim dLA As Double
+        Dim dExt As Double
 
         dLA = 0
 
@@ -754,6 +755,7 @@ Partial Module modCollars
             Case Else
                 ' Only this branch adds FExtension to the length.
                 dLength = gdBNeckLength + gdFNeckLength + FExtension
+                dExt = FExtension
 
         End Select
 
@@ -811,7 +813,7 @@ Partial Module modCollars
         'Dart leg locations
         'Locations are at the Neckbase and CB Neck
 
-        dpP0.X = dLength - FExtension
+        dpP0.X = dLength - dExt
         dpP0.Y = -StandWidth
 
         DrawDiamondMarking(dpP0)
