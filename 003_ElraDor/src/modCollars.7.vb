@@ -780,10 +780,10 @@ Partial Module modCollars
         dpP1.Y = StandWidth
         If udtSetting.CollarBandHeight = 0 Then
             AddLineBP(dpP0, P2CbPoint)
-            dStyleLineLength = LINELENGTH(dpP0, CfStylePt)
+            dStyleLineLength = LINELENGTH(dpP0, P2CbPoint)
         Else
             AddArcBP(dpP0, dpP1, P2CbPoint)
-            dStyleLineLength = LENGTHOFARC(dpP0, dpP1, CfStylePt)
+            dStyleLineLength = LENGTHOFARC(dpP0, dpP1, P2CbPoint)
         End If
 
         'main Shoulder Line
