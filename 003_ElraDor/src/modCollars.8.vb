@@ -61,7 +61,7 @@ Partial Module modCollars
         Select Case udtStyle.BClosure
             Case 1, 5
                 BExtension = 0
-            Case 2, 3
+            Case 2, 3, 4
                 BExtension = (udtSetting.ButtonWidth / 2) + dExtension
         End Select
         'The below subroutine will draw the seam extension if ON
