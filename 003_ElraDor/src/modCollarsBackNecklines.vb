@@ -267,6 +267,7 @@ Module modCollarsBackNecklines
         ' LinePt reads CfStylePt and writes its result back into it, so the Locate result serves
         ' only as input here.
         LinePt(CfNeckPt, CfStylePt, udtSetting.CollarWidth, -gdRAngle, CfStylePt)
+        GetExtensions(FExtension, BExtension)
         DrawCollarCB(dCollarHeight, "CB")
         'drawcollarcb adds "CB" text
 
@@ -381,6 +382,7 @@ Module modCollarsBackNecklines
 
         LinePt(CfNeckPt, CfStylePt, udtSetting.CollarWidth, -gdRAngle, CfStylePt)
         '(DRAW VERTICAL)
+        GetExtensions(FExtension, BExtension)
         DrawCollarCB(dCollarHeight, "CB")
         'JEWEL LINE  STRAIGHT LINE ON RIGHT
         dpP0.X = 0
@@ -452,7 +454,7 @@ Module modCollarsBackNecklines
         dpP0.X = CbNeckPt.X + 0.25
         dpP0.Y = CbNeckPt.Y
         dBJewelNeckLength = LENGTHOFARC(CbNeckPt, dpP0, gdpBNeckPt)
-        ' Only one half is drafted; the tie end is added past CF.
+        ' Only one half is drafted; the tie end is added past CB.
         dCollarLength = dBJewelNeckLength + gdFNeckLength
 
         dCollarHeight = udtSetting.CollarWidth
@@ -556,6 +558,7 @@ Module modCollarsBackNecklines
         ShldNeckPt.X = dBJewelNeckLength
         ShldNeckPt.Y = 0
 
+        GetExtensions(FExtension, BExtension)
         DrawCollarCB(DStand, "CB")
         'DrawCollarCB adds "CB" text to layer
 
