@@ -126,7 +126,7 @@ Module modCollarsNavigation
                     cmbCollar.Enabled = True
                     cmbCollarSpread.Enabled = True
 
-                Case 13, 14, 25, 34, 43
+                Case 13, 14, 34, 43
                     EnableBackClosures(True)
 
                     cmbCollar.Enabled = True
@@ -134,7 +134,7 @@ Module modCollarsNavigation
                     ' This group enables all back closures, then takes button 4 off again.
                     BClosureBtns(4).Enabled = False
 
-                    Select Case udtStyle.UClosure
+                    Select Case udtStyle.BClosure
                         Case 4
                             ResetBackClosureOption()
 
@@ -958,7 +958,7 @@ Module modCollarsNavigation
 
                         Case 0, 2, 6
 
-                            If (udtStyle.BClosure = 0) Or (udtStyle.BClosure = 1) And (udtStyle.BClosure = 0) Then
+                            If (udtStyle.BClosure = 0) Or (udtStyle.BClosure = 1) Then
                                 lstCollarStyles.Items.Add("Binding", ctMaxSteps)
                             End If
                     End Select
