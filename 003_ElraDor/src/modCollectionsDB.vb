@@ -91,6 +91,7 @@ Module modCollectionsDB
 
             Dim da As New SqlCeDataAdapter(sCommand, oConn)
             da.Fill(dt)
+            da.Dispose()
 
             For Each dr In dt.Rows
                 dr = dt.Rows(iRowIndex)
@@ -100,6 +101,9 @@ Module modCollectionsDB
         Catch ex As Exception
             Dim StrProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(StrProcName, ex)
+        Finally
+            dt.Dispose()
+            oConn.Dispose()
         End Try
     End Sub
 
