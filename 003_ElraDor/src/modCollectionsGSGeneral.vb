@@ -49,11 +49,11 @@ Module modCollectionsGSGeneral
                 AppendListItem("Stitch from shoulder edge to neck edge along the seamline.", sBodyText)
 
                 ' Only reached when the sleeve is not 22 or 23. These two kaftans also close the
-                ' LEFT sideseam here, so the sideseam step only has to finish the remaining side.
+                ' RIGHT sideseam here, so the sideseam step only has to finish the remaining side.
                 Select Case udtStyleText.UStyle
                     Case "Kaftan Asymmetrical", "Kaftan One Shoulder"
-                        AppendListItem("With RIGHT sides together, pin the FRONT to the BACK matching the LEFT sideseams.", sBodyText)
-                        AppendListItem("Stitch the LEFT sideseam from the hemline to the armhole.", sBodyText)
+                        AppendListItem("With RIGHT sides together, pin the FRONT to the BACK matching the RIGHT sideseams.", sBodyText)
+                        AppendListItem("Stitch the RIGHT sideseam from the hemline to the armhole.", sBodyText)
                 End Select
         End Select
 
@@ -162,8 +162,7 @@ Module modCollectionsGSGeneral
                 Select Case udtStyle.UClosure
                     Case 6
                         Select Case udtSetting.ZipperType
-                            Case 2  'Zipper Side Left InSeam
-                            Case 3  'Zipper Side Left Exposed
+                            Case 2, 3  'Zipper Side Left InSeam, Zipper Side Left Exposed
                                 AppendListItem("With RIGHT sides together, BASTE the front to the back along the LEFT sideseam from the hemline to the armhole.", sBodyText)
                                 AppendListItem("Apply desired seam finish that allows the seam to be pressed open.", sBodyText)
                                 AppendListItem("Press the sideseam open.", sBodyText)
