@@ -46,8 +46,8 @@ Partial Module modComboBoxes
                         Next dZ
                         cmbTrainLength.Text = udtSetting.TrainLength.ToString
                     Case UNITS_Centimeters
-                        ' With dUnits at 2.54 this gives 13, 16, 19, 22, 25.
-                        For dZ = CInt(5 * udtGlobal.dUnits) To CInt(10 * udtGlobal.dUnits) Step 3
+                        ' Whole-centimetre stops 3 apart over the same span as the inch list, converted.
+                        For dZ = CInt(udtSetting.HipDepth * udtGlobal.dUnits) To CInt(gdSideseam * 2 * udtGlobal.dUnits) Step 3
                             .Add(dZ)
                         Next dZ
                         ' The value is shown as whole centimetres: a TrainLength of 30 becomes
@@ -479,6 +479,7 @@ Partial Module modComboBoxes
 
             With cmbFYokeDepth.Properties.Items
                 .Clear()
+                cmbBYokeDepth.Properties.Items.Clear()
                 Select Case udtGlobal.iUnits
                     Case UNITS_Inches
                         For dZ = 2 To 5 Step 0.5
@@ -605,6 +606,7 @@ Partial Module modComboBoxes
             End With
 
             With cmbSkirtGathers
+                .Properties.Items.Clear()
                 Select Case udtGlobal.iUnits
                     Case UNITS_Inches
                         For dZ = 1.5 To 5 Step 0.5
