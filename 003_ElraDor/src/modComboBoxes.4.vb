@@ -83,7 +83,7 @@ Partial Module modComboBoxes
             ' depends on that drift.
             dLoop += 0.08
           End While
-          cmbBraSize.Text = udtSetting.BustCupAdj.ToString
+          cmbBraSize.Text = Math.Round(udtSetting.BustCupAdj * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
       End Select
 
       cmbYokeGathers.Properties.Items.Clear()
