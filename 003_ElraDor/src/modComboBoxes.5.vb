@@ -284,7 +284,7 @@ Partial Module modComboBoxes
 					cmbRuffleWidth.Text = udtSetting.RuffleWidth.ToString
 				Case 1
 					cmbRuffleWidth.Properties.Items.Clear()
-					For ldSpan = 3.75 To System.Math.Round(((giInseam - 3) * udtGlobal.dUnits), 2) Step 1.25
+					For ldSpan = 3.75 To System.Math.Round(((giInseam - 4) * udtGlobal.dUnits), 2) Step 1.25
 						cmbRuffleWidth.Properties.Items.Add(System.Math.Round(ldSpan, 1))
 					Next
 					cmbRuffleWidth.Text = (System.Math.Round(udtSetting.RuffleWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
