@@ -129,6 +129,7 @@ Partial Module modComboBoxes
                 End Select
             Next iPck
 
+            cmbLPocketHeight.Properties.Items.Clear()
             Select Case udtGlobal.iUnits
             Case 0
                 dPock = 2
