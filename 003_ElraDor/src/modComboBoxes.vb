@@ -137,10 +137,8 @@ Module modComboBoxes
                         Row = Row + 0.25
                     Loop Until Row > 7.5
 
-                    ' CInt rounds the scaled width to a whole number first (ties go to the even
-                    ' number), so the outer Math.Round has nothing left to round. For example, 2.0
-                    ' * 2.54 = 5.08 gives "5".
-                    modControlArrays.cmbHemWidth.Text = Math.Round(CInt(udtSetting.HemWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
+                    ' The scaled width is rounded to RoundUnits decimals, so its fraction is kept.
+                    modControlArrays.cmbHemWidth.Text = Math.Round(udtSetting.HemWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
 
             modControlArrays.cmbFacings.Properties.Items.Clear()
@@ -161,9 +159,9 @@ Module modComboBoxes
                         modControlArrays.cmbFacings.Properties.Items.Add(Row)
                         Row = Row + 0.25
                     Loop Until Row > 15.0
-                    ' Whole-number rounding happens here as for the hem width, so any fraction of
-                    ' the scaled facing width is lost.
-                    modControlArrays.cmbFacings.Text = Math.Round(CInt(udtSetting.FacingWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
+                    ' As for the hem width, the scaled facing width is rounded to RoundUnits
+                    ' decimals.
+                    modControlArrays.cmbFacings.Text = Math.Round(udtSetting.FacingWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
 
             modControlArrays.cmbStretch.Properties.Items.Clear()
@@ -298,7 +296,7 @@ Module modComboBoxes
                         modControlArrays.cmbHemWidth.Properties.Items.Add(Row)
                         Row = Row + 0.25
                     Loop Until Row > 7.5
-                    ' As in LoadEaseComboBoxes, CInt leaves only a whole-number width.
+                    ' Here CInt leaves only a whole-number width.
                     modControlArrays.cmbHemWidth.Text = Math.Round(CInt(udtSetting.HemWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
             End Select
 
