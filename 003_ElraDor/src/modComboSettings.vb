@@ -177,6 +177,7 @@ Module modComboSettings
             udtSetting.NeckPoint = 0
             cmbNeckPoint.Enabled = False
         Else
+            If bEnabled Then cmbNeckPoint.Enabled = True
             If gbLoadStyle = False Then udtSetting.NeckPoint = udtDefault.NeckPoint
         End If
         cmbNeckPoint.Text = (Math.Round(udtSetting.NeckPoint * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
