@@ -188,7 +188,7 @@ Module modControlArrays
         cmbPleatWidth = ElraDor.frmPants.cmbPleatWidth
 
         cmbPanelWidth = ElraDor.frmPants.cmbPanelWidth
-        cmbPantFlare = ElraDor.frmPants.cmbFlare
+        cmbFlare = ElraDor.frmPants.cmbFlare
 
         cmbWaistEase = ElraDor.frmPants.cmbWaistEase
         cmbHipEase = ElraDor.frmPants.cmbHipEase
@@ -230,7 +230,7 @@ Module modControlArrays
         LClosureBtns(2) = ElraDor.frmPants.optClosure2
         LClosureBtns(3) = ElraDor.frmPants.optClosure3
         LClosureBtns(4) = ElraDor.frmPants.optClosure4
-        LClosureBtns(5) = ElraDor.frmPants.optClosure6 'Order seems odd : but it works
+        LClosureBtns(5) = ElraDor.frmPants.optClosure5
         LClosureBtns(6) = ElraDor.frmPants.optClosure6
         ' Closure styles 15 and 16 keep their own numbers rather than following on from 6. The
         ' array needs at least 17 slots, 0 to 16.
