@@ -508,6 +508,8 @@ Module modDartCalculations
 			'difference between chest size & U/B will be on the front chest
 			XX = ((udtMeas.ChestCir + BackMeasChestEase) / 4) - BChest
 			If XX < 0 Then XX = 0
+		Else
+			BChest = (udtMeas.ChestCir + BackMeasChestEase) / 4
 		End If
 
 		FChest = (udtMeas.ChestCir + BackMeasChestEase) / 4 + XX
@@ -640,9 +642,10 @@ Module modDartCalculations
 		ChestPt.X = gdpFShldPt.X + 0.375 - udtSetting.FChestWidth
 		ChestPt.Y = gdpFShldPt.Y - (gdpFShldPt.Y - FArmDepth.Y) / 2 + udtSetting.FChestLevel
 
-		' This overwrites module FChest, BChest, FWaist, BWaist, Depth and DartLength. Later uses
-		' of FChest in this routine see ChestCir / 4.
+		' This overwrites module FChest, BChest, FWaist, BWaist, Depth and DartLength. GetHip
+		' straight after sets FChest and BChest back to the values used above.
 		CalcWaistDartAngle(WaistLeftDart, WaistRightDart, SideDartAngle)
+		GetHip(FHip, BHip)
 
 		' Half of the waist dart angle is used to open the side dart.
 		SideDartAngle /= 2
