@@ -330,7 +330,7 @@ Friend Module modDartsNavigation
                     UFDartBtns(5).Enabled = True
                     UFDartBtns(9).Enabled = True
                     Select Case udtStyle.FDarts
-                        Case 0, 1, 2, 9
+                        Case 0, 1, 2, 4, 5, 9
                         Case Else
                             ResetFrontDartOption()
                     End Select
