@@ -324,7 +324,7 @@ Module modDefaultComboBoxes
                     cmbFlareDepth.Text = udtDefault.FlareDepth.ToString
                 Case 1 'METRIC
                     Q = 0
-                    Do While Q <= gdSideseam
+                    Do While Q <= CInt(gdSideseam * udtGlobal.dUnits)
                         cmbFlareDepth.Properties.Items.Add(Q)
                         Q += 1
                     Loop
