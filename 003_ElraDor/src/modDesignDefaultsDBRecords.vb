@@ -705,6 +705,8 @@ Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim currentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(currentMethod, ex)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
@@ -732,6 +734,8 @@ Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim currentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(currentMethod, ex)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
