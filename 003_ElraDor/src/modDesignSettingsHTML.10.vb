@@ -110,6 +110,7 @@ Partial Friend Module modDesignSettingsHTML
             sBodyText += "<td>" & vbNewLine
             sBodyText += "<div class=""textData"">" & Math.Round(udtSetting.PktWidth3 * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
             sBodyText += "</td>" & vbNewLine
+            sBodyText += "</tr>" & vbNewLine
         End If
         If udtStyle.Pocket4 > 0 Then
             sBodyText += "<tr>" & vbNewLine
