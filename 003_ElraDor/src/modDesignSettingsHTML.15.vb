@@ -65,6 +65,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<td>" & vbCrLf
         sBodyText = sBodyText & "<div class=""textData"">" & udtStyle.NumBTorsoDarts & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
+        sBodyText = sBodyText & "</tr>" & vbCrLf
 
         ' FDarts values 0 and 11 never get dart length rows. Any other value shows them only when
         ' NumFTorsoDarts is above zero.
@@ -335,6 +336,7 @@ Partial Module modDesignSettingsHTML
                     Else
                         sImageName = sImagePath & "Temp_Front.png"
                     End If
+                    Dim bRowOpen As Boolean = False
                     ' A missing front sketch skips the section header as well as the image.
                     If File.Exists(sImageName) Then
                         sBodyText = sBodyText & "<tr>" & vbCrLf
@@ -351,8 +353,10 @@ Partial Module modDesignSettingsHTML
                         sImageTitle = "Front View"
 
                         sBodyText = sBodyText & "<tr>" & vbCrLf
+                        bRowOpen = True
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """" & "alt="""" width=""" & CStr(objImage.Width / dImage) & """ height=""" & CStr(objImage.Height / dImage) & """ /></div>" & vbCrLf
+                        objImage.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
@@ -365,12 +369,19 @@ Partial Module modDesignSettingsHTML
                     If File.Exists(sImageName) Then
                         Dim objImage As New Bitmap(IO.Path.GetFullPath(sImageName))
                         sImageTitle = "Back View"
+                        If Not bRowOpen Then
+                            sBodyText = sBodyText & "<tr>" & vbCrLf
+                            bRowOpen = True
+                        End If
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """" & "alt="""" width=""" & CStr(objImage.Width / dImage) & """ height=""" & CStr(objImage.Height / dImage) & """ /></div>" & vbCrLf
+                        objImage.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
-                    sBodyText = sBodyText & "</td>" & vbCrLf
-                    sBodyText = sBodyText & "</tr>" & vbCrLf
+                    If bRowOpen Then
+                        sBodyText = sBodyText & "</tr>" & vbCrLf
+                    End If
             End Select
         Catch ex As Exception
             ' Errors are logged without a dialog and the caller carries on. Any rows appended
