@@ -119,7 +119,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<div class=""textLabel"">Back Waist Style:</div>" & vbNewLine
         sBodyText += "</td>" & vbNewLine
         sBodyText += "<td>" & vbNewLine
-        sBodyText += "<div class=""textData"">" & udtStyleText.FWaistStyle & "</div>" & vbNewLine
+        sBodyText += "<div class=""textData"">" & udtStyleText.BWaistStyle & "</div>" & vbNewLine
         sBodyText += "</td>" & vbNewLine
         sBodyText += "</tr>" & vbNewLine
 
