@@ -108,7 +108,7 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "<div class=""textLabel"">Kimono/Dolman Style:</div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "<td>" & vbCrLf
-            sBodyText &= "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText &= "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
         End If
@@ -202,7 +202,6 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
         End If
-        sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td>" & vbCrLf
         sBodyText &= "<div class=""textLabel"">Leg Style:</div>" & vbCrLf
@@ -378,7 +377,6 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<div class=""textData"">" & udtStyleText.LStyle & "</div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
-        sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td>" & vbCrLf
         sBodyText &= "<div class=""textLabel"">Leg Style:</div>" & vbCrLf
