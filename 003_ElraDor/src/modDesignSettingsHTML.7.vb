@@ -95,7 +95,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<div class=""textLabel"">Skirt Wrap Shape:</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
-            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtWrapShape & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtWrapShape & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If
@@ -130,7 +130,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<div class=""textLabel"">Flounce Style:</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
-            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtFlounce & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtFlounce & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If
@@ -354,14 +354,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
             Case 6
-                sBodyText = sBodyText & "<tr>" & vbCrLf
-                sBodyText = sBodyText & "<td>" & vbCrLf
-                sBodyText = sBodyText & "<div class=""textLabel"">Godet Style:</div>" & vbCrLf
-                sBodyText = sBodyText & "</td>" & vbCrLf
-                sBodyText = sBodyText & "<td>" & vbCrLf
-                sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.GodetStyle & "</div>" & vbCrLf
-                sBodyText = sBodyText & "</td>" & vbCrLf
-                sBodyText = sBodyText & "</tr>" & vbCrLf
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td>" & vbCrLf
                 sBodyText = sBodyText & "<div class=""textLabel"">Godet Height:</div>" & vbCrLf
