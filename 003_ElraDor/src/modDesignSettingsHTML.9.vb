@@ -290,9 +290,9 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=""textLabel"">Notch Angle:</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
-            ' NotchAngle and LapelAngle pass through the same dUnits conversion and rounding as
-            ' the length fields.
-            sBodyText += "<div class=""textData"">" & Math.Round(udtSetting.NotchAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            ' NotchAngle and LapelAngle are degrees, so they skip the dUnits conversion but are
+            ' rounded like the length fields.
+            sBodyText += "<div class=""textData"">" & Math.Round(udtSetting.NotchAngle, udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
 
@@ -310,7 +310,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=""textLabel"">Lapel Angle:</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
-            sBodyText += "<div class=""textData"">" & Math.Round(udtSetting.LapelAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText += "<div class=""textData"">" & Math.Round(udtSetting.LapelAngle, udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
 
