@@ -22,7 +22,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<head>" & vbNewLine
         sBodyText = sBodyText & "<meta http-equiv=""X-UA-Compatible"" content=""IE=edge,chrome=1"" >"
         sBodyText = sBodyText & "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbNewLine
-        sBodyText = sBodyText & "<title>Style Summary: " & udtStyle.StyleName & "</title>" & vbNewLine
+        sBodyText = sBodyText & "<title>Style Summary: " & System.Net.WebUtility.HtmlEncode(udtStyle.StyleName) & "</title>" & vbNewLine
         sBodyText = sBodyText & "<link href=summary.css rel=""stylesheet"" type=""text/css"">" & vbNewLine
         sBodyText = sBodyText & "</head>" & vbNewLine
         sBodyText = sBodyText & "<body>" & vbNewLine
@@ -32,7 +32,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<table>" & vbNewLine
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textHeader"">Style Summary: " & udtStyle.StyleName & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textHeader"">Style Summary: " & System.Net.WebUtility.HtmlEncode(udtStyle.StyleName) & "</div>" & vbNewLine
         sBodyText = sBodyText & gsBlueDividerSM & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
@@ -134,7 +134,7 @@ Partial Module modDesignSettingsHTML
                     sBodyText = sBodyText & "<div>&nbsp;</div>" & vbNewLine
                     sBodyText = sBodyText & "<div class=""textLabel"">&nbsp;Style Description:</div>" & vbNewLine
                     sBodyText = sBodyText & "<br />"
-                    sBodyText = sBodyText & "&nbsp;&nbsp;" & udtStyle.Description & "<br />"
+                    sBodyText = sBodyText & "&nbsp;&nbsp;" & System.Net.WebUtility.HtmlEncode(udtStyle.Description) & "<br />"
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "</tr>" & vbNewLine
                 End If
@@ -144,7 +144,7 @@ Partial Module modDesignSettingsHTML
                     sBodyText = sBodyText & "<div>&nbsp;</div>" & vbNewLine
                     sBodyText = sBodyText & "<div class=""textLabel"">&nbsp;Notes:</div>" & vbNewLine
                     sBodyText = sBodyText & "<br />"
-                    sBodyText = sBodyText & "&nbsp;&nbsp;" & udtStyle.Notes & "<br />"
+                    sBodyText = sBodyText & "&nbsp;&nbsp;" & System.Net.WebUtility.HtmlEncode(udtStyle.Notes) & "<br />"
                     sBodyText = sBodyText & "<div>&nbsp;</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "</tr>" & vbNewLine
