@@ -71,6 +71,8 @@ Module modDesignerDB
                     'Create image filename string
                     If Not DBNull.Value.Equals(DRStyles(sGarmentType & "Image")) Then
                         sImageFile = CStr(DRStyles(sGarmentType & "Image"))
+                    Else
+                        sImageFile = "Blank"
                     End If
 
                     If Not System.IO.File.Exists(sFilePath & sImageFile & ".png") Then
@@ -191,6 +193,8 @@ Module modDesignerDB
                     'Create image filename string
                     If Not DBNull.Value.Equals(DROptions(sColumn & "Image")) Then
                         sImageFile = CStr(DROptions(sColumn & "Image"))
+                    Else
+                        sImageFile = "Blank"
                     End If
 
                     ' The prefix depends on garment type and navigation entry. It is added before
@@ -910,7 +914,11 @@ Module modDesignerDB
             thisImage = Image.FromFile(IO.Path.GetFullPath(sFilePath & sImageName))
 
             If System.IO.File.Exists(sFilePath & sImageName) Then
+                Dim oldImage As Image = GalleryGrp.Items(iIndex).ImageOptions.Image
                 GalleryGrp.Items(iIndex).ImageOptions.Image = thisImage
+                If oldImage IsNot Nothing AndAlso oldImage IsNot thisImage Then
+                    oldImage.Dispose()
+                End If
             End If
         End If
 
