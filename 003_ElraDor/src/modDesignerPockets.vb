@@ -36,6 +36,11 @@ Module modDesignerPockets
             SetGalleryItemVisible(GalleryGrp, 7, bNotVisible)
             SetGalleryItemVisible(GalleryGrp, 9, bNotVisible)
             SetGalleryItemVisible(GalleryGrp, 6, bNotVisible)
+            Select Case udtStyle.LPocket
+                Case 3, 5, 6, 7, 9, 10
+                    udtStyle.LPocket = 0
+                    udtStyleText.LPocket = "No Pocket"
+            End Select
             ' This must stay after every reset so that the checked gallery item matches the stored
             ' pocket. Pocket numbers go through GetGalleryItemIndex and are not used as item
             ' positions directly.
