@@ -1206,9 +1206,8 @@ Line10:
                         ' after that colon. For "Size: M" the reversed text is "M :eziS", the
                         ' colon is at position 3, and Left keeps 1 character, giving "M". If there
                         ' is no colon, or the colon is the last character, the length passed to
-                        ' Left is negative and raises an ArgumentException. That ends the loop in
-                        ' the Catch, so CreateBlocks is not reached.
-                        Dim sTrimmed As String = Left(sReversed, InStr(1, sReversed, ":", CompareMethod.Binary) - 2)
+                        ' Left is held at 0, so the name is empty.
+                        Dim sTrimmed As String = Left(sReversed, Math.Max(0, InStr(1, sReversed, ":", CompareMethod.Binary) - 2))
                         sPatternName = StrReverse(sTrimmed)
                         ' gnBlockCount is never reset in this method, so it keeps counting up from
                         ' whatever value it had before the call.
