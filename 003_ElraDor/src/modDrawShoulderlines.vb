@@ -281,10 +281,9 @@ Module modDrawShoulderlines
                     Case Else
                         AddLineBP(NeckPt, ShoulderRight)
                 End Select
-                ' Math.Round with no digits rounds to a whole number, half to even (4.5 gives 4,
-                ' 5.5 gives 6). LegLength keeps three decimals, so the ease test below compares a
-                ' three-decimal back length with a whole-number front length.
-                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                ' Rounded to three decimals, like LegLength, so the ease test below compares a
+                ' three-decimal back length with a three-decimal front length.
+                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
                 If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 1 Then
                     Locate(NeckPt, ShoulderRight, 0.5, P1)
                     FilledEaseCircleMarking(P1) 'Add fullness circle
@@ -329,9 +328,8 @@ Module modDrawShoulderlines
             Case 4 'U dart
                 AddLineBP(NeckPt, ShoulderRight)
                 AddLineBP(ShoulderLeft, ShoulderPt)
-                ' Rounded to a whole number here too, unlike the three-decimal rounding in Case
-                ' Else.
-                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                ' Rounded to three decimals here too, like the rounding in Case Else.
+                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
                 If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 1 Then
                     Locate(ShoulderPt, ShoulderLeft, 0.5, P0)
                     Locate(NeckPt, ShoulderRight, 0.5, P1)
@@ -366,8 +364,7 @@ Module modDrawShoulderlines
                     Case Else
                         AddLineBP(NeckPt, ShoulderPt) 'right side
                 End Select
-                ' Three decimals here, unlike the whole-number rounding in the Lapped and U dart
-                ' cases.
+                ' Three decimals here, as in the Lapped and U dart cases.
                 gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderPt), 3)
                 ' Dolman styles get the line but no ease circles.
                 If udtStyleText.UStyle = "Dolman" Then
