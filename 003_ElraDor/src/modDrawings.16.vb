@@ -518,7 +518,7 @@ Partial Module modDrawings
                                 SymbolName = "TaperedLong"
                                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 2
-                                SymbolName = "FittedLowerSide"
+                                SymbolName = "SemiFittedLowerSide"
                                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 SymbolName = "TaperedKnee"
                                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
