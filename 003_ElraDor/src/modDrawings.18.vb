@@ -85,10 +85,10 @@ Partial Module modDrawings
 								End Select
 							Case 2 ' Pleated Flare
 								Select Case iLength
-									Case 1 ' Knee
+									Case 2 ' Knee
 										SymbolName = "FlaredPleatedKnee"
 										Call PlaceDrawingSymbolBP(SymbolName, dpP0)
-									Case 2
+									Case 3
 										SymbolName = "FlaredPleatedLong"
 										Call PlaceDrawingSymbolBP(SymbolName, dpP0)
 								End Select
