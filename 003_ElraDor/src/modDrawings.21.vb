@@ -279,7 +279,7 @@ Partial Module modDrawings
                         ' At length 5, each skort trim uses one fixed drawing instead of a
                         ' per-leg-style ankle drawing.
                         Case 5
-                            SymbolName = "SlimGodet"
+                            SymbolName = "StraightGodetAnkle"
                             Call PlaceDrawingSymbolBP(SymbolName, dpP0)
                     End Select
                 Case 4
