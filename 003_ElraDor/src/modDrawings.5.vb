@@ -790,10 +790,10 @@ Partial Module modDrawings
 
 
 
-        ' The front crotch goes on every style except briefs and booty shorts, including styles
-        ' with no branch above.
+        ' Every style except briefs and booty shorts gets the front crotch once. The styles of the
+        ' first branch above already placed it, so this skips them too.
         Select Case udtStyleText.LStyle
-            Case "Briefs", "Booty Shorts"
+            Case "Briefs", "Booty Shorts", "Classic", "No Sideseam", "Stretch Yoke", "Chevron", "Puzzle", "Bike Pants"
             Case Else
 
                 SymbolName = "FrontCrotch"
