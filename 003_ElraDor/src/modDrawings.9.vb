@@ -374,7 +374,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
@@ -421,7 +421,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
