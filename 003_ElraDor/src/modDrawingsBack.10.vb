@@ -864,7 +864,7 @@ Partial Module modDrawingsBack
                                     ' When this test fails, neither the straight hem nor the
                                     ' no-cuff mark is drawn for this side. The cuff symbol below
                                     ' is drawn regardless.
-                                    If Not (udtStyle.SleeveSeam = 6 Or udtStyle.SleeveCuff = 11 Or udtStyle.SleeveCuff = 7) And Not udtStyleText.UStyle = "Shoulder Drape" And Not udtStyle.SleeveCuff = 23 Then
+                                    If Not (udtStyle.SleeveSeam = 6 Or udtStyle.SleeveCuff = 11 Or udtStyle.SleeveCuff = 22 Or udtStyle.SleeveCuff = 7) And Not udtStyleText.UStyle = "Shoulder Drape" And Not udtStyle.SleeveCuff = 23 Then
                                         Select Case iLength
                                             Case 1
                                                 SymbolName = "StraightHemShortR"
