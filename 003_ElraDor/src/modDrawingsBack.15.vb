@@ -63,7 +63,7 @@ Partial Module modDrawingsBack
 							Case "Ballet"
 								' Only necklines 2 and 3 have off-shoulder armscye symbols; any
 								' other value leaves the Ballet armhole undrawn.
-								Select Case udtStyle.FNeckline
+								Select Case udtStyle.BNeckline
 									Case 2
 										SymbolName = "OffShoulderScoopArmscye"
 										PlaceBackDrawingSymbolBP(SymbolName, dpP0)
@@ -408,13 +408,13 @@ Partial Module modDrawingsBack
         ' Begin drawing the back torso princess darts.
         Select Case giGarmentType
             ' Garment type 5 uses the jumpsuit torso routine and is gated on NumBTorsoDarts. Every
-            ' other type is gated on NumFTorsoDarts.
+            ' other type is also gated on NumBTorsoDarts.
             Case 5
                 ' draw torso dart if necessary
                 If udtStyle.NumBTorsoDarts > 0 Then GetJumpsuitBackTorsoDartsDrawing()
             Case Else
                 ' Draw back torso darts only if necessary.
-                If udtStyle.NumFTorsoDarts > 0 Then
+                If udtStyle.NumBTorsoDarts > 0 Then
                     Select Case udtStyleText.UStyle
                         ' Wrap Dress uses the general back torso dart routine, as
                         ' GetBackDartsDrawing does, instead of the dress-specific one.
