@@ -178,7 +178,7 @@ Friend Sub GetSideShapeBackDrawing()
                                 SymbolName = "TaperedLong"
                                 Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                             Case 2
-                                SymbolName = "FittedLowerSide"
+                                SymbolName = "SemiFittedLowerSide"
                                 Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 SymbolName = "TaperedKnee"
                                 Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
