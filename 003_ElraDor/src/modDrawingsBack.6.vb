@@ -154,6 +154,8 @@ Partial Module modDrawingsBack
                                 Case 2 'Knee
                                     SymbolName = "FlaredKnee"
                                     Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                    SymbolName = "FlaredKneeHem"
+                                    Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 Case 3 'Long
                                     SymbolName = "FlaredKnee"
                                     Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
