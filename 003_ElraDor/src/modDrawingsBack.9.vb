@@ -552,7 +552,7 @@ Partial Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
 
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
@@ -616,7 +616,7 @@ Partial Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
 
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
