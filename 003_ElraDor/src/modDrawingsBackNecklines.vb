@@ -359,7 +359,7 @@ Module modDrawingsBackNecklines
                     SymbolName = "CfPleatForJeweled"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case Else
-                    SymbolName = "FOpen" & udtStyleText.FNeckline
+                    SymbolName = "FOpen" & RemoveSpaces(udtStyleText.FNeckline)
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
         End If
