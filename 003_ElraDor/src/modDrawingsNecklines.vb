@@ -561,15 +561,15 @@ Module modDrawingsNecklines
                     Case ClosureType.Back, ClosureType.Lace, ClosureType.None
                         SymbolName = "PantCrotch" : PlaceDrawingSymbolBP(SymbolName, dpP0)
                 End Select
-                ' Neckline 30 on a jumpsuit adds the crotch, and at empire lengths the back empire
-                ' piece too, whatever the closure.
+                ' Neckline 30 on a jumpsuit adds the crotch where the closure above did not, and at
+                ' empire lengths the back empire piece too, whatever the closure.
                 If udtStyle.FNeckline = 30 Then
                     Select Case udtStyle.ULength
                         Case 1
-                            SymbolName = "PantCrotch" : PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            If udtStyle.UClosure <> ClosureType.Back And udtStyle.UClosure <> ClosureType.Lace And udtStyle.UClosure <> ClosureType.None Then SymbolName = "PantCrotch" : PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 2, 3
                             SymbolName = "BackEmpire" : PlaceDrawingSymbolBP(SymbolName, dpP0)
-                            SymbolName = "PantCrotch" : PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            If udtStyle.UClosure <> ClosureType.Back And udtStyle.UClosure <> ClosureType.Lace And udtStyle.UClosure <> ClosureType.None Then SymbolName = "PantCrotch" : PlaceDrawingSymbolBP(SymbolName, dpP0)
                     End Select
                 End If
                 If udtStyle.CollarStyle <> 33 Then GetNecklineExtensionDrawing()
@@ -643,6 +643,7 @@ Module modDrawingsNecklines
                 ' For closure codes 0 and 6, GetNeckClosure has set sClosure to Back, so this
                 ' piece is BackFor followed by sNeck.
                 SymbolName = sClosure & "For" & sNeck : PlaceDrawingSymbolBP(SymbolName, dpP0) 'Scooped, Boat, Sweetheart Necks
+                SymbolName = ""
                 ' Band, hood, shirt and darted collars also get a triangle extension. It is the
                 ' plain form for codes 2 and 3 and the FOpen form for 0, 6 and 17.
                 Select Case udtStyle.CollarStyle
@@ -951,9 +952,10 @@ Module modDrawingsNecklines
                 Case 13, 14 : SymbolName = "RaglanFlat"
                 Case 38
                     Select Case udtStyle.FNeckline
-                        Case 1 : SymbolName = "RaglanHenleyJewel"
+                        Case 1, 31 : SymbolName = "RaglanHenleyJewel"
                         Case 2 : SymbolName = "RaglanHenleyScoop"
                         Case 3, 16 : SymbolName = "RaglanHenleyVNeck"
+                        Case Else : SymbolName = "RaglanJewelNeck"
                     End Select
                 Case 21 : SymbolName = "RaglanItalianCollar"
                 Case 29
