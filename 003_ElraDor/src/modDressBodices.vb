@@ -395,9 +395,9 @@ Module modDressBodices
             Call DrawBustPt(BustAdj)
 
             'Draw the shoulder line (no mirror)
+            Call DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
             bReturnVal = gActiveCAD.Last(glEHandle0)
             Call SetDoNotCopyXData(glEHandle0)
-            Call DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
             Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
             Call DrawFrontUpperDarts(NeckPt, FUDartPoint, SideTop, SideBottom,
             ShoulderLeft, ShoulderRight, ArmscyeTop, ArmscyeBottom, SideDartCenter, SideDartPt, FArmDepth)
@@ -433,6 +433,7 @@ Module modDressBodices
             giFBodySide = 1
             Call DrawBustPt(BustAdj)
             ArmscyeTop.X = -(ArmscyeTop.X)
+            ArmscyeBottom.X = -(ArmscyeBottom.X)
             FArmDepth.X = -(FArmDepth.X)
             SideTop.X = -(SideTop.X)
             SideBottom.X = -(SideBottom.X)
@@ -675,7 +676,6 @@ Module modDressBodices
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 1
-            FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
             Call DrawBustPt(BustAdj)
 
             'Shoulder and Neckline
@@ -981,6 +981,8 @@ Module modDressBodices
             ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 0.25
+            ArmscyeBottom.X = ArmscyeTop.X
+            ArmscyeBottom.Y = ArmscyeTop.Y
 
 
             Call DrawBustPt(BustAdj)
@@ -1063,9 +1065,9 @@ Module modDressBodices
         Depth = udtMeas.Cb / 2
 
         'Back Darts
-        Call CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         BArmDepth.X = (-(gdBodyWidth - BChest))
         BArmDepth.Y = Depth
+        Call CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
 
         'support for shoe length
         BSideWaist.Y = 0 - udtSetting.Blousing
@@ -1286,7 +1288,7 @@ Module modDressBodices
             Select Case udtStyle.FDarts
                 Case 1, 2 'German and Stole
                     Call DrawFrontUpperDarts(gdpFNeckPt, RFUDartPoint, SideTop, SideBottom,
-                     ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, SideDartCenter, SideDartPt, FArmDepth)
+                     ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, SideDartCenter, SideDartPt, RFArmDepth)
                     Call AddLineBP(RFArmDepth, SideTop)
                     Call AddLineBP(SideBottom, RFSideWaist)
                 Case Else
@@ -1355,6 +1357,7 @@ Module modDressBodices
         giBBodySide = 0
 
         Call GetDressWaistLength(FrontFinLength, BackFinLength)
+        Call GetBackDartPoint(BUDartPoint, BLDartPoint)
         Call GetChest(FChest, BChest)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
@@ -1438,7 +1441,7 @@ Module modDressBodices
         ' opens toward more negative X.
         LUArmMid.X = LShoulderPt.X + 0.125
         LUArmMid.Y = LShoulderPt.Y - 0.75
-        LArmscyeTop.X = (LUArmMid.X + 0.25) + udtSetting.BChestWidth
+        LArmscyeTop.X = (LUArmMid.X + 0.25) - udtSetting.BChestWidth
         LArmscyeTop.Y = ArmscyeTop.Y
         LLArmMid.X = LArmscyeTop.X
         LLArmMid.Y = LArmscyeTop.Y - 0.25
