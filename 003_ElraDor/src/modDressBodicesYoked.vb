@@ -988,7 +988,7 @@ Module modDressBodicesYoked
 
         Select Case udtStyle.YokeStyle
             Case CAVYokeStyle.DEEP_HIGH, CAVYokeStyle.DEEP_LOW
-                dpCbYoke.Y = dpYokeSide.Y - udtSetting.FYokeDepth
+                dpCbYoke.Y = dpYokeSide.Y - udtSetting.BYokeDepth
         End Select
         gActiveCAD.SetLayer(-1, CAVLayers.UBACK)
         gActiveCAD.SetColor(-1, colUBack)
@@ -1007,7 +1007,7 @@ Module modDressBodicesYoked
                 dpP0.Y = dpYokeSide.Y
                 AddLineBP(dpCbYoke, dpYokeSide)
         End Select
-        If udtStyle.WaistFit = CAVWaistFit.EMPIRE Then BSideWaist.X = BArmDepth.X
+        If udtStyle.WaistFit = CAVWaistFit.EMPIRE Then BSideWaist.X = dpYokeSide.X
         gdpBSideWaist.X = BSideWaist.X
         gdpBSideWaist.Y = BSideWaist.Y
         AddLineBP(BSideWaist, dpYokeSide)
