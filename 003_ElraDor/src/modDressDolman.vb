@@ -263,8 +263,8 @@ Module modDressDolman
             Depth = udtMeas.Cf / 3 * 2
 
             Dim LVar As modStructures.Point2d
-            ' FArmDepth is passed here before this routine assigns it at 224, so the side bust
-            ' dart sees the arm depth left by an earlier routine.
+            ' CalcSheathSideBustDart sets FArmDepth itself before the side bust dart uses it; this
+            ' routine's arm depth is set after the call.
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
@@ -1689,8 +1689,8 @@ Module modDressDolman
                     Locate(FArmDepth, FSideWaist, udtSetting.SeamAll, dpP0)
                     DrawDiamondMarking(dpP0)
                     Locate(FArmDepth, FSideWaist, 3, P0)
-                    Locate(FArmDepth, BottomWristPt, 3, P1)
-                    LocateMid(P0, P1, P2)
+                    Locate(FArmDepth, BottomWristPt, 3, dpP1)
+                    LocateMid(P0, dpP1, P2)
                     LegLength = LINELENGTH(FArmDepth, P2)
                     Locate(P2, FArmDepth, LegLength + 3, P0)
                     DrawMarkings(FArmDepth, P0)
@@ -1965,8 +1965,8 @@ Module modDressDolman
             HemAllowance = udtSetting.SeamAll
 
             Depth = udtMeas.Cb / 2
-            ' FArmDepth is passed before it is assigned at 1799, so this call uses the value left
-            ' by an earlier routine.
+            ' CalcSheathSideBustDart sets FArmDepth itself before it uses it; this routine's arm
+            ' depth is set after the call.
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.X = -FChest
@@ -2016,8 +2016,8 @@ Module modDressDolman
             AddLineBP(ShoulderLeft, P0)
             AddArcBP(P0, P2, LVar)
             FilledRectangleMarking(P0)
-            ' P1 is not assigned in this routine before this point, so the mark uses the last
-            ' value held in the field.
+            ' P1 is the notch 2 along the right dart leg from the bust point.
+            Locate(FUDartPoint, WaistRightDart, 2, P1)
             FilledRectangleMarking(P1)
             AddLineBP(ShoulderLeft, ShoulderPt)
             AddLineBP(ShoulderPt, TopWristPt)
@@ -2216,6 +2216,7 @@ Module modDressDolman
             AddLineBP(ShoulderLeft, P0)
             AddArcBP(P0, P2, LVar)
             FilledRectangleMarking(P0)
+            Locate(FUDartPoint, WaistRightDart, 2, P1)
             FilledRectangleMarking(P1)
             AddLineBP(ShoulderLeft, ShoulderPt)
             AddLineBP(ShoulderPt, TopWristPt)
