@@ -223,8 +223,8 @@ Module modDressDrawingsBack
                 Select Case modStructures.udtStyle.LStyle
                     Case 8, 9, 10, 11
                     Case Else
-                        ' This test reads the front torso dart count, not the back one.
-                        If modStructures.udtStyle.NumFTorsoDarts = 1 Then
+                        ' This test reads the back torso dart count.
+                        If modStructures.udtStyle.NumBTorsoDarts = 1 Then
                             GetBackTorsoDartsDrawingForDresses(bUpperDarts:=True, bLowerDarts:=True)
                         End If
                 End Select
