@@ -501,7 +501,7 @@ Module modDressDropSkirts
                             End If
                         End If
 
-                        If udtStyle.FKickPleat = True Then DrawFrontKickPleat(CbHem.Y)
+                        If udtStyle.FKickPleat = True Then DrawFrontKickPleat(CfHem.Y)
                 End Select
         End Select
 
@@ -2507,7 +2507,7 @@ Module modDressDropSkirts
         SetDoNotCopyXData(glEHandle0)
 
         SkirtBackHemShapes(CbHem, BSideHem)
-        gdFHemline = LINELENGTH(CbHem, BSideHem) + gdFHemlineExt
+        gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
         dpP.X = -(gdBodyWidth - BHip)
         dpP.Y = BSideHip.Y
         FilledRectangleMarking(dpP)
@@ -2654,7 +2654,7 @@ Module modDressDropSkirts
             ' For centre back at -20, the side at -10 and BTorsoDartPosition 3, LegLength is 10 -
             ' 1.5 = 8.5 and the side gore line lands at -14.25.
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
 
         BCenterHem.X = WaistLeftDart.X
@@ -2815,9 +2815,9 @@ Module modDressDropSkirts
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
             Else
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                AddLineBP(FSideWaist, FSidePivot)
+                AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
@@ -3055,8 +3055,8 @@ Module modDressDropSkirts
         dpP1.X = BSideHem.X - 3.0
         dpP1.Y = BSideHem.Y - 0.25
         DrawHemlineCurve(BSideHem, dpP1, dpP)
-        ' gdBHemline is set from the side back arc, the centre back arc and the extension.
-        gdBHemline = LENGTHOFARC(BSideHem, dpP1, dpP) + gdHemLength + gdBHemlineExt
+        ' The side back arc is added to the arcs and extension already held in gdBHemline.
+        gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, dpP)
 
         If udtSetting.SeamAll > 0.0 Then
             DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, dpP, 0)
