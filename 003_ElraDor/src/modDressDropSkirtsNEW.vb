@@ -439,7 +439,7 @@ Module modDressDropSkirtsNEW
                                     Case Else
                                         If udtStyle.HemlineTreatment > 0 And udtStyleText.HemlineTreatment <> "Godets" Then
                                             dpP1.X = 0.0
-                                            dpP1.Y = -(udtSetting.CfExtension + udtSetting.SeamAll)
+                                            dpP1.Y = CfHem.Y - (udtSetting.CfExtension + udtSetting.SeamAll)
                                             Call DrawHemlineSeam(CfHem, dpP1)
                                         Else
                                             dpP1.X = 0.0
@@ -520,7 +520,7 @@ Module modDressDropSkirtsNEW
                             End If
                         End If
                         If udtStyle.FKickPleat Then
-                            Call DrawFrontKickPleat(CbHem.Y)
+                            Call DrawFrontKickPleat(CfHem.Y)
                         End If
                     ' Closure 12 draws the same extension rectangle as the branch above. It always
                     ' uses DrawHemline and always draws the hem allowance corner when SeamAll is
@@ -1960,6 +1960,7 @@ Module modDressDropSkirtsNEW
                 Select Case udtStyle.ULength
                     Case 3
                         FrontFinLength = -udtSetting.FinLength
+                        CfWaistPt.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
                         FSideWaist.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         Select Case udtStyle.NumTiers
@@ -2674,7 +2675,7 @@ Module modDressDropSkirtsNEW
         Call SetDoNotCopyXData(glEHandle0)
 
         Call SkirtBackHemShapes(CbHem, BSideHem)
-        gdFHemline = LINELENGTH(CbHem, BSideHem) + gdFHemlineExt
+        gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
         PtE.X = -(gdBodyWidth - BHip)
         PtE.Y = BSideHip.Y
 
@@ -2824,9 +2825,9 @@ Module modDressDropSkirtsNEW
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - udtSetting.BTorsoDartPosition / 2
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - LegLength / 2
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
@@ -2981,9 +2982,9 @@ Module modDressDropSkirtsNEW
                 Call LinePT(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 Call AddLineBP(FSidePivot, FPanelHem)
             Else
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                Call AddLineBP(FSideWaist, FSidePivot)
+                Call AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 Call LinePT(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 Call AddLineBP(FSidePivot, FPanelHem)
@@ -3077,8 +3078,8 @@ Module modDressDropSkirtsNEW
     End Sub
 
     ''' <summary>
-    ''' Back flared ten-gored: gdHemLength holds the center back hem curve and is added into each
-    ''' later gdBHemline total.
+    ''' Back flared ten-gored: gdHemLength holds the center back hem curve and is added once into
+    ''' the gdBHemline total.
     ''' </summary>
     Friend Sub NEWDropSkirtFlaredTenGoredBack()
 
@@ -3098,7 +3099,7 @@ Module modDressDropSkirtsNEW
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - udtSetting.BTorsoDartPosition / 2
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - LegLength / 2
             WaistRightDart.Y = CfWaistPt.Y
 
@@ -3215,7 +3216,7 @@ Module modDressDropSkirtsNEW
         dpP1.X = BSideHem.X - 3
         dpP1.Y = BSideHem.Y - 0.25
         Call DrawHemlineCurve(BSideHem, dpP1, Pt0)
-        gdBHemline = LENGTHOFARC(BSideHem, dpP1, Pt0) + gdHemLength + gdBHemlineExt
+        gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, Pt0)
         If udtSetting.SeamAll > 0.0 Then
             Call DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, Pt0, 0.0)
             Call AddSeams(112, colLBack, True)
