@@ -186,10 +186,10 @@ Module modDressHalters
                     AddLineBP(SideTop, FSideWaist)
                     SideTopLength = LINELENGTH(FArmDepth, SideTop)
                     SideBottomLength = LINELENGTH(SideBottom, FSideWaist)
-                    ' The front side seam length is the sum of the two legs, so the dart opening
-                    ' is left out. The back routines walk this length up from the back side waist
+                    ' The front side seam length is taken from the straight seam drawn from SideTop
+                    ' to the side waist. The back routines walk this length up from the back side waist
                     ' so that the two side seams sew to the same length.
-                    gdFSideseamLength = SideTopLength + SideBottomLength
+                    gdFSideseamLength = LINELENGTH(SideTop, FSideWaist)
 
                 Case 1
                     ' Shaping dart in the front side
@@ -467,15 +467,6 @@ Module modDressHalters
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - (1 / 4)
 
-            ' This stores the full shoulder length before the halter strap shortens it.
-            gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
-            ' Find the shoulder dart position
-            LegLength = LINELENGTH(NeckPt, ShoulderPt)
-            ' The shoulder dart sits at half the shoulder length plus the setting. For example, a
-            ' shoulder of 5 with a setting of 1/4 gives 2.75 from the neck point.
-            LegLength = LegLength / 2 + udtSetting.ShoulderDartPos
-            Locate(NeckPt, ShoulderPt, LegLength, ShoulderRight)
-
             ' now locate the armscye line from the bust point intersect to the original armscye point, also the armscyedepth
             LegLength = LINELENGTH(FUDartPoint, ArmscyeTop)
             ' Each point keeps its distance from FUDartPoint and is turned through SideDartAngle.
@@ -506,6 +497,21 @@ Module modDressHalters
             GetEmpireFinLength(FrontFinLength, BackFinLength)
             ' The side dart angle is passed so that the neckline follows the turned front.
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
+            ' The points are copied again after the neckline is drawn, so the shoulder steps below
+            ' use the current points.
+            NeckPt.X = gdpFNeckPt.X
+            NeckPt.Y = gdpFNeckPt.Y
+            ShoulderPt.X = gdpFShldPt.X
+            ShoulderPt.Y = gdpFShldPt.Y
+
+            ' This stores the full shoulder length before the halter strap shortens it.
+            gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
+            ' Find the shoulder dart position
+            LegLength = LINELENGTH(NeckPt, ShoulderPt)
+            ' The shoulder dart sits at half the shoulder length plus the setting. For example, a
+            ' shoulder of 5 with a setting of 1/4 gives 2.75 from the neck point.
+            LegLength = LegLength / 2 + udtSetting.ShoulderDartPos
+            Locate(NeckPt, ShoulderPt, LegLength, ShoulderRight)
 
             Locate(NeckPt, ShoulderPt, 1.5, NewShoulder)
             AddLineBP(NeckPt, NewShoulder)
@@ -520,7 +526,7 @@ Module modDressHalters
             ' meets the armhole arc. The armhole arc is the one from FArmDepth to NewShoulder.
             FindArcInt(FUDartPoint, ArmscyeTop, FArmDepth, dpP1, NewShoulder, ArmscyeTop, P0, lReturnVal)
             ' adjust the intersect back a little towards the dart point
-            Locate(ArmscyeTop, FUDartPoint, -1, ArmscyeTop)
+            Locate(ArmscyeTop, FUDartPoint, 1, ArmscyeTop)
             ' take the length from fudartpoint to the shoulder into account
             LegLength = LINELENGTH(FUDartPoint, ArmscyeTop)
             ' ArmscyeBottom is moved to the same distance from FUDartPoint as the new ArmscyeTop.
@@ -665,15 +671,15 @@ Module modDressHalters
                              BSideWaist)
 
 
-        ' Find the Depth of the Empire Dart
-        ' Armdepth is caculated by going from the sidewaist and finding the sideseam length as determined from the front.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
-
         ' adjust the side waist for the degree of blouse blousing or fullness
         ' sidewaist.y = sidewaist.y - blouse blousing setting
         ' this is to bring in line blousing for the front
 
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+
+        ' Find the Depth of the Empire Dart
+        ' Armdepth is caculated by going from the sidewaist and finding the sideseam length as determined from the front.
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         Dim BCenterNeck As New Point2d
         BCenterNeck.X = -gdBodyWidth
