@@ -206,10 +206,10 @@ Module modDressPrincess
         BArmDepth.Y = Depth
 
         Call modDartCalculations.CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
-        ' Places BArmDepth gdFSideseamLength from BSideWaist along the side seam, so the back and
-        ' front side seams have the same length. This runs before the Blousing lift below.
-        Call modCalculations.Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+        ' Places BArmDepth gdFSideseamLength from BSideWaist along the side seam, so the back and
+        ' front side seams have the same length. This runs after the Blousing lift above.
+        Call modCalculations.Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         '       Assign new Global BSideWaist coordinates to GLB point used to draw locate line between wasit and hip
         gdpBSideWaist.X = BSideWaist.X
@@ -1549,7 +1549,7 @@ Module modDressPrincess
         gActiveCAD.SetColor(-1, colUBack)
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
 
-        Call modDrawShoulderlines.DrawBackShoulderLine(BNeckPt, ShoulderPt)
+        Call modDrawShoulderlines.DrawBackShoulderLine(gdpBNeckPt, ShoulderPt)
         UarmMid.X = ShoulderPt.X - 0.125
         UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = (UarmMid.X - 0.25) + udtSetting.BChestWidth
@@ -1694,6 +1694,7 @@ Module modDressPrincess
             Call modDartCalculations.GetChest(FChest, BChest)
             Call modDartCalculations.GetWaist(FWaist, BWaist)
             Call modDartCalculations.GetHip(FHip, BHip)
+            HemAllowance = udtSetting.SeamAll
             FWDart = modSheathWaistDarts.GetFrontDartWidth(FWaist, FHip)
             Call modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             SideDartAngle = modCalculations.CalcAngle(FUDartPoint, SideTop, SideBottom)   ' Calculate the angle of the Side Dart
@@ -1888,6 +1889,8 @@ Module modDressPrincess
         If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BArmDepth.X
         End If
+        gdpBSideWaist.X = BSideWaist.X
+        gdpBSideWaist.Y = BSideWaist.Y
         '       Assign waist length global variable value
 
         '       Adjust Side Waist for Blousing measurement mod # 117
