@@ -179,6 +179,7 @@ Module modDressRaglan
         Call Locate(BSideWaist, gdpBArmDepth, BackFinLength, BSideWaist)
         ' Uses the front side seam length so the front and back seams sew together evenly.
         Call Locate(BSideWaist, gdpBArmDepth, gdFSideseamLength, gdpBArmDepth) 'locates top of back sideseam on top of ruler
+        Call GetEmpireFinLength(FrontFinLength, BackFinLength)
 
         ' Applied after the arm depth is placed, so only the waist end moves.
         If udtStyle.BWaistStyle = 1 Then BSideWaist.Y = BackFinLength
