@@ -76,6 +76,8 @@ Module modDressStrapped
             ' This comes after CalcSheathSideBustDart, so the dart points keep the unadjusted
             ' depth.
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
+            ' The dart stays at the side seam, so the neckline is not turned.
+            SideDartAngle = 0
             ' Depth is half of Cb, e.g. Cb 16 gives 8.
             Depth = udtMeas.Cb / 2
             modDartCalculations.CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
@@ -264,9 +266,9 @@ Module modDressStrapped
         BWDart = modSheathWaistDarts.GetBackDartWidth(BWaist, BHip)
         HemAllowance = udtSetting.SeamAll
         Depth = udtMeas.Cb / 2
-        modDartCalculations.CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         ' A negative X puts the back on the left, e.g. body width 10 and BChest 9 give -1.
         BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
+        modDartCalculations.CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         'Back
         BSideWaist.Y = -udtSetting.Blousing
         ' BSideWaist is both the start and the result of this call.
@@ -338,7 +340,6 @@ Module modDressStrapped
             WaistRightDart.X = gdpEmpireFRDart.X : WaistRightDart.Y = gdpEmpireFRDart.Y
             WaistLeftDart.X = gdpEmpireFLDart.X : WaistLeftDart.Y = gdpEmpireFLDart.Y
             modEmpireWaistlines.GetEmpireFinLength(FrontFinLength, BackFinLength)
-            If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
             modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y : ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
@@ -358,6 +359,7 @@ Module modDressStrapped
             modCalculations.LinePt(FUDartPoint, LArmMid, LegLength, SideDartAngle, LArmMid)
             LegLength = LINELENGTH(FUDartPoint, FArmDepth)
             modCalculations.LinePt(FUDartPoint, FArmDepth, LegLength, SideDartAngle, FArmDepth)
+            If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
             UarmMid.X = gdpFShldPt.X + 0.125 : UarmMid.Y = gdpFShldPt.Y - 0.75
             modFunctionCalls.AddLineBP(ArmscyeTop, gdpFArmscyeInt)
             gdFArmTop = LENGTHOFARC(gdpFShldPt, UarmMid, ArmscyeTop)
