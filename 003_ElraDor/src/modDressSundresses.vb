@@ -252,6 +252,8 @@ Module modDressSundresses
             BustCupAdjustment(BustAdj)
 
             GetHip(FHip, BHip)
+            GetWaist(FWaist, BWaist)
+            HemAllowance = udtSetting.SeamAll
             GetExtensions(FExtension, BExtension)
             CalcNeckline()
             CalcNeckShoulderPoints(BustAdj)
@@ -461,6 +463,8 @@ Module modDressSundresses
         GetDressWaistLength(FrontFinLength, BackFinLength)
         GetChest(FChest, BChest)
         GetHip(FHip, BHip)
+        GetWaist(FWaist, BWaist)
+        GetBackDartPoint(BUDartPoint, BLDartPoint)
 
         Depth = udtMeas.Cb / 2
 
@@ -565,10 +569,9 @@ Module modDressSundresses
 
         Select Case udtStyle.WaistFit
             Case 3          '-----------------------Straight
-                ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
+                Yokum.X = Yokum.X + udtSetting.YokeGathers
                 SecCurve.X = SecCurve.X + udtSetting.YokeGathers
                 BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                BArmDepth.Y = Depth '----------------------Back Arm Depth point
             Case Else
                 ' Same turn as the front but with the opposite sign, because the back piece faces
                 ' the other way along X.
