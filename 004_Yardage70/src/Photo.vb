@@ -4,9 +4,10 @@ Public Class Photo
     Public Function ResizePhoto(ByVal isourcePhoto As Bitmap, ByVal newSize As Size) As Bitmap
         Dim outputPhoto As New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         Dim photoGraph As Graphics = Graphics.FromImage(outputPhoto)
-        isourcePhoto.SetResolution(96, 96)
+        outputPhoto.SetResolution(96, 96)
         photoGraph.InterpolationMode = InterpolationMode.HighQualityBicubic
-        photoGraph.DrawImage(outputPhoto, 0, 0, newSize.Width, newSize.Height)
+        photoGraph.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        photoGraph.Dispose()
         Return outputPhoto
     End Function
 
