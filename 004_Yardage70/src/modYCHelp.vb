@@ -46,7 +46,7 @@ Module modYCHelp
         sBodyText &= "<!doctype html>" & vbCrLf
         sBodyText &= "<html>" & vbCrLf
         sBodyText &= "<head>" & vbCrLf
-        sBodyText &= "<title>PatternMaster Help</b><br /></title>" & vbCrLf
+        sBodyText &= "<title>PatternMaster Help</title>" & vbCrLf
         sBodyText &= "<meta http-equiv=""X-UA-Compatible"" content=""IE=edge,chrome=1"" >" & vbCrLf
         sBodyText &= "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbCrLf
         ' The stylesheet and border images use paths relative to the written HTML file, so
@@ -700,6 +700,7 @@ Module modYCHelp
             ' CInt rounds to the nearest whole pixel, with halves going to the even number. For
             ' example, a height of 901 divided by 2 is 450.5 and is written as 450.
             sBodyText &= "<div><img src=" & Chr(34) & sImageName & Chr(34) & "class=""center""alt="""" width=" & Chr(34) & CInt(bmpImage.Width / iResize) & Chr(34) & " height=" & Chr(34) & CInt(bmpImage.Height / iResize) & Chr(34) & " /></div>" & vbCrLf
+            bmpImage.Dispose()
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
         End If
@@ -736,6 +737,7 @@ Module modYCHelp
             sBodyText &= "<tr>" & vbCrLf
             sBodyText &= "<td colspan=""3"">" & vbCrLf
             sBodyText &= "<div><img src=" & Chr(34) & sImageName & Chr(34) & "class=""center""alt="""" width=" & Chr(34) & CInt(bmpImage.Width / iResize) & Chr(34) & " height=" & Chr(34) & CInt(bmpImage.Height / iResize) & Chr(34) & " /></div>" & vbCrLf
+            bmpImage.Dispose()
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
         End If
