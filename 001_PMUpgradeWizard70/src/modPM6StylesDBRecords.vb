@@ -20,8 +20,7 @@ Module modPM6StylesDBRecords
             ' during the saves in the loop.
             Dim Da As New SqlCeDataAdapter(SQL, SQLConnect)
             Da.Fill(Ds)
-            ' An empty StyleOptions table saves nothing, but the adjustments after the loop still
-            ' run on whatever udtStyle already holds.
+            ' An empty StyleOptions table saves nothing.
             If Ds.Rows.Count <> 0 Then
                 For Each Rs In Ds.Rows
                     Rs = Ds.Rows(I) 'This Rs line is extraneous since it's defined above in the For EAch Rs...
@@ -197,6 +196,9 @@ Module modPM6StylesDBRecords
                     ' LStyle 13 keeps type 6. The other loaders in this module use GarmentType as
                     ' read and do not repeat this change.
                     If udtGlobal.ProgramFlag = 4 And udtStyle.GarmentType = 6 And udtStyle.LStyle > 13 Then udtStyle.GarmentType = 8 '--Correct the GarmentType for some old PM F2 Charts.
+                    If udtStyle.YokeStyle < 0 Then udtStyle.YokeStyle = 1
+                    If udtStyle.YokeSeam < 0 Then udtStyle.YokeSeam = 1
+                    If udtStyle.SleeveStyle < 0 Then udtStyle.SleeveStyle = 0
 
                     'Already tested the record for the StyleName, so just check here to see if the Styles table was saved or not.
                     If CheckForStyleRecord() = False Then
@@ -252,14 +254,6 @@ Module modPM6StylesDBRecords
                     I += 1
                 Next
             End If
-
-            ' This runs once, after the loop and after every save above, so it only changes what
-            ' the last row left in udtStyle. Records already written are not affected, and it also
-            ' runs when the table had no rows. For example, a final YokeStyle of -1 becomes 1
-            ' here, and a final SleeveStyle of -2 becomes 0.
-            If udtStyle.YokeStyle < 0 Then udtStyle.YokeStyle = 1
-            If udtStyle.YokeSeam < 0 Then udtStyle.YokeSeam = 1
-            If udtStyle.SleeveStyle < 0 Then udtStyle.SleeveStyle = 0
 
         Catch ex As Exception
             ' Any failure ends the whole loop here, so rows after the failing one are not
