@@ -89,6 +89,8 @@ Module modSaveJALTELIX5FitDefaults
         Finally
             ' Runs even when Open fails; closing an unopened connection is allowed.
             cnChartsTo.Close()
+            sqlCeCommand.Dispose()
+            cnChartsTo.Dispose()
         End Try
 
         ' Called whether or not the insert succeeded. With no matching row, the update changes
@@ -189,6 +191,8 @@ Module modSaveJALTELIX5FitDefaults
             GeneralError(sErrStr, exErr)
         Finally
             cnChartsTo.Close()
+            sqlCeCommand.Dispose()
+            cnChartsTo.Dispose()
         End Try
 
     End Sub
