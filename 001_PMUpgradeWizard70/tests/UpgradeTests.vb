@@ -345,6 +345,34 @@ Public Class UpgradeTests
              End Sub)
     End Sub
 
+    ' A v5 folder under the 32-bit program files folder is taken as v5, though "(x86)" holds a
+    ' 6; and a later Browse cancelled after a click on another folder leaves Upgrade on the folder
+    ' shown.
+    <Xunit.Fact>
+    Public Sub UpgradeFromProgramFilesX86AfterACancelledBrowse()
+        OnUi(Sub()
+                 Dim sRoot As String = NewSystem("JALTELIX7", 5)
+                 Dim sOld As String = IO.Path.Combine(sRoot, "Program Files (x86)", "DorriNor5")
+                 MakeOldFolder(sOld, "JALTELIXCharts.sdf", 4)
+                 Dim f As PMUpgradeWizard70.frmUpgrade = Wizard()
+                 oOnModal = Sub(b)
+                                Dim fb As PMUpgradeWizard70.frmBrowse = CType(b, PMUpgradeWizard70.frmBrowse)
+                                PMUpgradeWizard70.modGlobals.gsPMPath = sOld
+                                fb.btnOK.PerformClick()
+                                If Not fb.IsDisposed Then fb.btnCancel.PerformClick()
+                            End Sub
+                 f.btnBrowse.PerformClick()
+                 Xunit.Assert.Equal(sOld, f.txtFolder.Text)
+
+                 oOnModal = Sub(b)
+                                PMUpgradeWizard70.modGlobals.gsPMPath = sRoot
+                                CType(b, PMUpgradeWizard70.frmBrowse).btnCancel.PerformClick()
+                            End Sub
+                 f.btnBrowse.PerformClick()
+                 Upgrade()
+             End Sub)
+    End Sub
+
     <Xunit.Fact>
     Public Sub HelpWritesAndShowsItsPage()
         OnUi(Sub()
