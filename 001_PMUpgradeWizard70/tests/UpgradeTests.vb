@@ -428,6 +428,26 @@ Public Class UpgradeTests
              End Sub)
     End Sub
 
+    ' Every style row with a negative yoke style and seam is saved with 1 for each, not only the
+    ' last row.
+    <Xunit.Theory>
+    <Xunit.InlineData("PMB7", 1, "PMBoutique5", "PMBCharts.sdf")>
+    <Xunit.InlineData("JALTELIX7", 5, "DorriNor6", "JALTELIX6Charts.sdf")>
+    Public Sub UpgradeSetsANegativeYokeOnEachStyle(ByVal sProgram As String, ByVal iFlag As Integer, ByVal sFolder As String, ByVal sFile As String)
+        OnUi(Sub()
+                 Dim sOld As String = IO.Path.Combine(NewSystem(sProgram, iFlag), sFolder)
+                 MakeOldFolder(sOld, sFile, 2)
+                 Using cn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & IO.Path.Combine(sOld, "Databases", sFile))
+                     cn.Open()
+                     Run(cn, "UPDATE StyleOptions SET YokeStyle = -1, YokeSeam = -1 WHERE StyleName = @p0", "Knit Top")
+                 End Using
+                 Browse(sOld)
+                 Upgrade()
+                 Dim sCharts As String = IO.Path.Combine(PMUpgradeWizard70.modGlobals.gsSystemPath, "Databases", sProgram & "Charts.sdf")
+                 Xunit.Assert.Equal(1, Count(sCharts, "StyleOptions", "StyleName = @p0 AND YokeStyle = 1 AND YokeSeam = 1", "Knit Top"))
+             End Sub)
+    End Sub
+
     <Xunit.Fact>
     Public Sub ProgramStartsAndStays()
         Dim sSys As String = IO.Path.Combine(Fresh("start"), "Program")
