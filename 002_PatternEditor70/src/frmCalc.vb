@@ -127,9 +127,9 @@ Public Class frmCalc
     End Sub
 
     Private Sub btnPercent_Click(sender As Object, e As EventArgs) Handles btnPercent.Click
-        ' A zero display is left as it is. Otherwise the value is divided by 100, so 25 becomes
-        ' 0.25.
-        If Convert.ToDouble(lblDisplay.Text) <> 0 Then
+        ' A zero or empty display is left as it is. Otherwise the value is divided by 100, so 25
+        ' becomes 0.25.
+        If DisplayValue() <> 0 Then
             lblDisplay.Text = (Convert.ToDouble(lblDisplay.Text) / 100).ToString
             clearDisplay = True
         End If
