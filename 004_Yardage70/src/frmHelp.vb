@@ -161,9 +161,10 @@ Public Class frmHelp
 
         If bIsLoading Then Exit Sub
 
-        Dim VersionInfo As FileVersionInfo
-        ' GetVersionInfo throws FileNotFoundException when wmplayer.exe is not at this path.
-        VersionInfo = FileVersionInfo.GetVersionInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe"))
+        Dim VersionInfo As FileVersionInfo = Nothing
+        ' With no wmplayer.exe at this path, the file opens as it does with an older player.
+        Dim sPlayer As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "Windows Media Player", "wmplayer.exe")
+        If File.Exists(sPlayer) Then VersionInfo = FileVersionInfo.GetVersionInfo(sPlayer)
 
         Dim bNewVersion As Boolean = False
 
@@ -172,7 +173,7 @@ Public Class frmHelp
         Dim iVideoIndex As Integer = CInt(tvVideos.SelectedNode.Tag)
         ' Only a player with a major version above 10 plays inside WPM1. Older players always open
         ' the file in the program associated with it.
-        If VersionInfo.FileMajorPart > 10 Then
+        If VersionInfo IsNot Nothing AndAlso VersionInfo.FileMajorPart > 10 Then
             bNewVersion = True
         End If
 
@@ -219,9 +220,9 @@ Public Class frmHelp
         ElseIf e.Page Is tabAll.TabPages(2) Then
             iTabSelected = 2
             tbPrint.Enabled = True
-            ' Showing this tab always reopens the default article, while sArticleSelected keeps
-            ' the last tree choice.
+            ' Showing this tab always reopens the default article, and clears the last tree choice.
             sArticleName = sArticlePath & "getfit.htm"
+            sArticleSelected = ""
             If File.Exists(sArticleName) Then
                 webArticles.Navigate(sArticleName)
             End If
