@@ -24,7 +24,7 @@ Module modErrorCodes
         ErrorString += "Error " & Err.Number & ": " & routineName & vbCrLf
         ErrorString += "Error: " & theError.Message & vbCrLf
         If theError.InnerException IsNot Nothing Then
-            ErrorString += "Error - Inner: " & theError.InnerException.Message
+            ErrorString += "Error - Inner: " & theError.InnerException.Message & vbCrLf
         End If
         ErrorString += "Source: " & theError.Source & vbCrLf
 

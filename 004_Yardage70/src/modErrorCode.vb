@@ -26,7 +26,7 @@ Module modErrorCode
         sErrorString += "Error: " + theError.Message + vbCrLf
 
         If theError.InnerException IsNot Nothing Then
-            sErrorString += "Error - Inner: " + theError.InnerException.Message
+            sErrorString += "Error - Inner: " + theError.InnerException.Message + vbCrLf
         End If
 
         sErrorString += "Source: " + theError.Source + vbCrLf
