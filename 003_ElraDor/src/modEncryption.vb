@@ -24,7 +24,7 @@ Module modEncryption
         '--- Since we are returning a String, we must Convert our
         '    encrypted byte array into strings.  We will use Base64 encoding
 
-        bytValue = System.Text.Encoding.ASCII.GetBytes(vstrTextToBeEncrypted.ToCharArray())
+        bytValue = System.Text.Encoding.UTF8.GetBytes(vstrTextToBeEncrypted.ToCharArray())
 
         lngStrLen = Len(vstrEncryptionKey)
 
@@ -145,7 +145,7 @@ Module modEncryption
 
         '---  Now return our decrypted value to our calling program...
 
-        Return StripNullCharacters(System.Text.Encoding.ASCII.GetString(bytTemp))
+        Return StripNullCharacters(System.Text.Encoding.UTF8.GetString(bytTemp))
 
     End Function
 
@@ -158,7 +158,7 @@ Module modEncryption
 
         Do While intPosition > 0
 
-            intPosition = InStr(intPosition, vstrStringWithNulls, vbNullChar)
+            intPosition = InStr(intPosition, StripNullCharacters, vbNullChar)
 
             If intPosition > 0 Then
 

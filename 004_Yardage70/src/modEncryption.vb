@@ -24,7 +24,7 @@ Module modEncryption
         vstrTextToBeEncrypted = StripNullCharacters(vstrTextToBeEncrypted)
 
         'Convert the plain text string into a byte array
-        bytValue = Encoding.ASCII.GetBytes(vstrTextToBeEncrypted.ToCharArray)
+        bytValue = Encoding.UTF8.GetBytes(vstrTextToBeEncrypted.ToCharArray)
 
         'Make sure the encryption key is the required length.  If it is longer
         'than 32 characters, truncate it.  If it is shorter then pad the
@@ -103,7 +103,7 @@ Module modEncryption
         End Try
 
         'Convert the decrypted byte array to string and return
-        strReturnString = Encoding.ASCII.GetString(bytTemp)
+        strReturnString = Encoding.UTF8.GetString(bytTemp)
         Return StripNullCharacters(strReturnString)
     End Function
 
@@ -114,7 +114,7 @@ Module modEncryption
         intPosition = 1
         strReturnValue = vstrStringWithNulls
         Do While intPosition > 0
-            intPosition = InStr(intPosition, vstrStringWithNulls, vbNullChar)
+            intPosition = InStr(intPosition, strReturnValue, vbNullChar)
             If intPosition > 0 Then
                 strReturnValue = Left$(strReturnValue, intPosition - 1) _
                     & Right$(strReturnValue, Len(strReturnValue) - intPosition)
