@@ -28,6 +28,25 @@ Public Class SymbolAndSpecTests
              End Sub)
     End Sub
 
+    ' Two horizontal 1 inch buttonholes side by side, 0.5 apart: the second as long as the first.
+    <Xunit.Fact>
+    Public Sub PlaceSymbol_HorizontalButtonholesSideBySide()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnPlaceSymbol.PerformClick()
+                 Docker.cboYP.SelectedItem = "Horizontal Buttonhole"
+                 Docker.txtYPLength.Text = "1" : Docker.txtYPCopies.Text = "2" : Docker.txtYPOffset.Text = "0.5"
+                 ClickOn(Docker.optYPDirection1)
+                 Docker.cmdYPApply.PerformClick()
+                 Dim lBefore As List(Of Long) = Entities()
+                 Pt(2500, 2500)
+                 Dim x0, y0, x1, y1 As Double
+                 Main.CAD1.GetEntityExtents(NewSince(lBefore).Last(), x0, y0, x1, y1)
+                 Xunit.Assert.Equal({2500.5, 2501.5}, {Math.Round(x0, 6), Math.Round(x1, 6)})
+                 Main.btnEscape.PerformClick()
+             End Sub)
+    End Sub
+
     ' The place-symbol panel's buttons on the symbol selected: flip across and down, grow by the
     ' percentage typed, turn by 45 degrees and tilt by a degree each way.
     <Xunit.Fact>
