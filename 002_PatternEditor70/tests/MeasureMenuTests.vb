@@ -53,6 +53,20 @@ Public Class MeasureMenuTests
              End Sub)
     End Sub
 
+    ' An operator pressed right after Clear takes the empty display as 0.
+    <Xunit.Fact>
+    Public Sub Calculator_OperatorRightAfterClear()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnCalculator.PerformClick()
+                 Dim f As PatternEditor70.frmCalc = Forms.frmCalc
+                 f.btn7.PerformClick() : f.btnClear.PerformClick()
+                 f.btnPlus.PerformClick() : f.btn5.PerformClick() : f.btnEquals.PerformClick()
+                 Xunit.Assert.Equal("5", f.lblDisplay.Text)
+                 f.Close()
+             End Sub)
+    End Sub
+
     ' The calculator's circle buttons: a quarter arc of 15.71 has a radius of 10, and a radius of 10
     ' a circumference of 62.75 to the nearest quarter.
     <Xunit.Fact>
