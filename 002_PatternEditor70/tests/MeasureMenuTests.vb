@@ -125,4 +125,28 @@ Public Class MeasureMenuTests
                  Xunit.Assert.Contains("5", sShown)
              End Sub)
     End Sub
+
+    ' In centimetres, shown to one place, a circle of 1 inch radius has a radius of 2.5.
+    <Xunit.Fact>
+    Public Sub ObjectInfo_CircleRadiusInCentimetres()
+        OnUi(Sub()
+                 Ready()
+                 Main.CAD1.AddCircle(1300, 1300, 1301, 1300)
+                 Main.CAD1.SetSelected(Entities().Last(), True)
+                 Main.btnUnits.PerformClick()
+                 Dim sShown As String = Nothing
+                 Dim t As New Timer With {.Interval = 100}
+                 AddHandler t.Tick, Sub()
+                                        Dim f As PatternEditor70.frmPEObjects = Application.OpenForms.OfType(Of PatternEditor70.frmPEObjects)().FirstOrDefault()
+                                        If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                        t.Dispose()
+                                        sShown = f.txtObjectInfo.Text
+                                        f.btnDone.PerformClick()
+                                    End Sub
+                 t.Start()
+                 Main.btnObjectInfo.PerformClick()
+                 Main.btnUnits.PerformClick()
+                 Xunit.Assert.Contains("Radius: " & vbTab & "2.5" & vbLf, sShown.Replace(vbCr, ""))
+             End Sub)
+    End Sub
 End Class
