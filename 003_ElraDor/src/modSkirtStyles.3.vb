@@ -765,7 +765,7 @@ Partial Module modSkirtStyles
 			If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
 
 			dpP0.X = CbWaistPt.X + 4
-			dpP0.Y = CfWaistPt.Y - 4
+			dpP0.Y = CbWaistPt.Y - 4
 			gsPieceName = "Skirt Back"
 			DrawText(dpP0, 112)
 
