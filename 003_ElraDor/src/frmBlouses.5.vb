@@ -427,8 +427,8 @@ Partial Public Class frmBlouses
 
         udtSetting.UPocketHeight = dHt
         udtSetting.UPocketWidth = dWd
-        cmbPocketHeight(iTag).Text = dHt.ToString
-        cmbPocketWidth(iTag).Text = dWd.ToString
+        cmbPocketHeight(iTag).Text = (dHt * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iTag).Text = (dWd * udtGlobal.dUnits).ToString
 
         SetComboPocketSize()
         ' Both pocket and flap size combos are refreshed after either kind changes.
@@ -475,8 +475,8 @@ Partial Public Class frmBlouses
 
         udtSetting.UFLapHeight = dHt
         udtSetting.UFlapWidth = dWd
-        cmbPocketHeight(iTag).Text = dHt.ToString
-        cmbPocketWidth(iTag).Text = dWd.ToString
+        cmbPocketHeight(iTag).Text = (dHt * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iTag).Text = (dWd * udtGlobal.dUnits).ToString
 
         SetComboPocketSize()
         SetComboFlapSize()

@@ -334,8 +334,8 @@ Partial Public Class frmDresses
         udtSetting.UPocketHeight = h
         udtSetting.UPocketWidth = w
         ' Only the size combos at this pocket's index show the new defaults.
-        cmbPocketHeight(Index).Text = h.ToString()
-        cmbPocketWidth(Index).Text = w.ToString()
+        cmbPocketHeight(Index).Text = (h * udtGlobal.dUnits).ToString()
+        cmbPocketWidth(Index).Text = (w * udtGlobal.dUnits).ToString()
 
         SetComboPocketSize()
         SetComboFlapSize()
@@ -379,8 +379,8 @@ Partial Public Class frmDresses
         ' The flap defaults replace the single shared flap size, whichever flap was changed.
         udtSetting.UFLapHeight = h
         udtSetting.UFlapWidth = w
-        cmbPocketHeight(Index).Text = h.ToString()
-        cmbPocketWidth(Index).Text = w.ToString()
+        cmbPocketHeight(Index).Text = (h * udtGlobal.dUnits).ToString()
+        cmbPocketWidth(Index).Text = (w * udtGlobal.dUnits).ToString()
 
         SetComboPocketSize()
         SetComboFlapSize()

@@ -314,10 +314,10 @@ Partial Public Class frmJumpsuits
 		GetDefaultPocketSizes(sPocket, dHeight, dWidth)
 		udtSetting.UPocketHeight = dHeight
 		udtSetting.UPocketWidth = dWidth
-		' The combo for the pocket that changed shows the default size as it is, without the
-		' dUnits factor used when reading it back.
-		cmbPocketHeight(I).Text = dHeight.ToString
-		cmbPocketWidth(I).Text = dWidth.ToString
+		' The combo for the pocket that changed shows the default size times dUnits, the factor
+		' used when reading it back.
+		cmbPocketHeight(I).Text = (dHeight * udtGlobal.dUnits).ToString
+		cmbPocketWidth(I).Text = (dWidth * udtGlobal.dUnits).ToString
 		SetComboPocketSize()
 		SetComboFlapSize()
 
@@ -365,8 +365,8 @@ Partial Public Class frmJumpsuits
 		GetDefaultFlapSizes(sPocket, dHeight, dWidth)
 		udtSetting.UFLapHeight = dHeight
 		udtSetting.UFlapWidth = dWidth
-		cmbPocketHeight(I).Text = dHeight.ToString
-		cmbPocketWidth(I).Text = dWidth.ToString
+		cmbPocketHeight(I).Text = (dHeight * udtGlobal.dUnits).ToString
+		cmbPocketWidth(I).Text = (dWidth * udtGlobal.dUnits).ToString
 		SetComboPocketSize()
 		SetComboFlapSize()
 
