@@ -153,7 +153,7 @@ Partial Public Class frmBlouses
     Private Sub cmbSleeveCap_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbSleeveCap.SelectedIndexChanged
         If bIsLoading = False Then
             giComponentFlag = 3
-            udtSetting.SleeveCapHeight = CDbl(cmbSleeveCapHeight.Text) / udtGlobal.dUnits
+            udtSetting.SleeveCapHeight = CDbl(cmbSleeveCap.Text) / udtGlobal.dUnits
             EnableSettingsByStyle("")
             lblCapEase.Text = Math.Round(gdCapDiff, 1).ToString
         End If

@@ -215,9 +215,7 @@ Partial Public Class frmJumpsuits
         ' returns.
         giComponentFlag = 3
 
-        ' The value is read from modControlArrays.cmbSleeveCapHeight, not from cmbSleeveCap,
-        ' whose change raised this event.
-        udtSetting.SleeveCapHeight = modControlArrays.cmbSleeveCapHeight.Text / udtGlobal.dUnits
+        udtSetting.SleeveCapHeight = cmbSleeveCap.Text / udtGlobal.dUnits
         EnableSettingsByStyle("")
         ' Read after the refresh so it shows the updated difference, rounded to one decimal:
         ' 1.26 shows as "1.3".
