@@ -185,6 +185,30 @@ Public Class HomeChartsTests
         Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Charts", "Jane_Doe_Client.pdf")))
     End Sub
 
+    ' A client made inactive keeps that state, and an active one keeps its, when each is opened and
+    ' saved again.
+    <Fact>
+    Public Sub ClientsKeepTheirActiveStateWhenOpenedAndSaved()
+        Dim sDir As String = tsNewFolder()
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnClients.PerformClick()
+                        Dim f As frmClients = ElraDor.My.MyProject.Forms.frmClients
+                        f.txtFirstName.Text = "Jane" : f.txtLastName.Text = "Doe"
+                        f.btnSave.PerformClick()
+                        ClickAnsweringYes(f.btnNew)
+                        f.txtFirstName.Text = "Ann" : f.txtLastName.Text = "Lee"
+                        f.btnSave.PerformClick()
+                        f.chkChartActive.Checked = False
+                        SelectItem(f.lstClients, "Doe Jane")
+                        f.btnOpen.PerformClick()
+                        f.btnSave.PerformClick()
+                        SelectItem(f.lstClients, "Lee Ann")
+                        f.btnOpen.PerformClick()
+                        f.btnSave.PerformClick()
+                    End Sub)
+        Assert.Equal({"Ann|False", "Jane|True"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, ChartActive FROM Clients ORDER BY FirstName"))
+    End Sub
+
     <Fact>
     Public Sub HomeScreenOpensScreensGarmentsSiblingsAndSavesInterface()
         Dim sDir As String = tsNewFolder()
