@@ -380,6 +380,26 @@ Public Class HomeChartsTests
         Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Defaults"))
     End Sub
 
+    ' From the Classic Skirts screen the defaults open on Skirts (code 8) and save for it.
+    <Fact>
+    Public Sub DefaultsOpenAndSaveForTheSkirts()
+        Dim sDir As String = tsNewFolder()
+        Dim sGarment As String = ""
+        tsRun(sDir, Sub()
+                        Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
+                        If w.btnInterface.Text <> "Classic" Then w.btnInterface.PerformClick()
+                        w.btnSkirts.PerformClick()
+                        ElraDor.My.MyProject.Forms.frmSkirts.tbDefaults.PerformClick()
+                        Dim f As frmDefaults = ElraDor.My.MyProject.Forms.frmDefaults
+                        sGarment = f.cmbGarmentType.Text
+                        f.cmbSeams.Text = "0.375"
+                        ClickAnsweringYes(f.btnSave)
+                    End Sub)
+        Assert.Equal("Skirts", sGarment)
+        Assert.Equal({"8|0.375"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT GarmentType, Seams FROM Defaults"))
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     <Fact>
     Public Sub AdminModeStaysBehindItsCode()
         Dim sDir As String = tsNewFolder()
