@@ -156,6 +156,8 @@ Partial Public Class frmSkirts
 
         Dim iIndex As Integer
 
+        If bIsLoading Then Exit Sub
+
         iIndex = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag
         udtSetting.UFLapHeight = cmbPocketHeight(iIndex).Text / udtGlobal.dUnits
         SetStyleOptions("FlapSize")
