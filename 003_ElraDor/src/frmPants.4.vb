@@ -477,6 +477,7 @@ Partial Public Class frmPants
     Private Sub cmbPktHeight(sender As Object, e As EventArgs) Handles cmbPktHeight3.SelectedIndexChanged, cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
         ' The Tag picks which entry of cmbPocketHeight is read. Every pocket writes the same
         ' UPocketHeight.
+        If bIsLoading = True Then Exit Sub
         Dim iIndex As Integer = CType(sender, ComboBoxEdit).Tag
 
         udtSetting.UPocketHeight = cmbPocketHeight(iIndex).Text / udtGlobal.dUnits
