@@ -392,6 +392,7 @@ Partial Public Class frmDresses
     ''' the other sizes.
     ''' </summary>
     Private Sub cmbPktHeight(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
 
         Dim Index As Integer = CInt(CType(eventSender, ComboBoxEdit).Tag)
 
@@ -401,6 +402,7 @@ Partial Public Class frmDresses
 
     End Sub
     Private Sub cmbFlapHeight(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmbPktHeight8.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight5.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
         Dim Index As Integer = CInt(CType(eventSender, ComboBoxEdit).Tag)
 
         ' Flap heights live at indexes 5 to 8 of the same cmbPocketHeight used for pockets.
