@@ -1261,8 +1261,8 @@ AllDone:
         Dim lExpandBuff As Long = 1
         Dim bExpandBuff As Boolean = 0
         Try
-            bRes = gActiveCAD.First(lEHandle)
             bRes = gActiveCAD.DeSelectAll
+            bRes = gActiveCAD.First(lEHandle)
 
             Do While bRes
 
