@@ -257,7 +257,7 @@ Module modArmholeFacings
         AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
         LinePt(UarmMid, ShoulderPt, 0.25, -gdRAngle, P2)
         Locate(UarmMid, P2, udtSetting.FacingWidth, P2)
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
         AddLineBP(P3, P0)
@@ -493,7 +493,7 @@ Module modArmholeFacings
         AddLineBP(FArmDepth, FSideWaist)
         LinePt(LArmMid, FArmDepth, 0.25, gdRAngle, P2)
         Locate(LArmMid, P2, udtSetting.FacingWidth, P2)
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
         P3.Y = TARMTIP.Y
