@@ -1391,8 +1391,8 @@ Friend Module modPECommands
         Try
 
             'get the first entity and check it's properties
-            bReturnVal = gActiveCAD.First(lEHandle)
             bReturnVal = gActiveCAD.DeSelectAll()
+            bReturnVal = gActiveCAD.First(lEHandle)
 
             ' find symbols whose extents are empty
             While bReturnVal
@@ -1404,8 +1404,7 @@ Friend Module modPECommands
                         bIsValidSymLayer = gActiveCAD.GetEntityExtents(lEHandle, udtPoint.X, udtPoint.Y, udtEndPoint.X, udtEndPoint.Y)
                         ' if the extents of the symbol are zero
                         ' then erase it
-                        If Math.Abs(udtPoint.X) = Math.Abs(udtEndPoint.X) And _
-                           Math.Abs(udtPoint.Y) = Math.Abs(udtEndPoint.Y) Then
+                        If udtPoint.X = udtEndPoint.X And udtPoint.Y = udtEndPoint.Y Then
                             'select;
                             bReturnVal = gActiveCAD.SetSelected(lEHandle, True)
                             i = i + 1
