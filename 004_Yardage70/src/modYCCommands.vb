@@ -611,8 +611,8 @@ Module modYCCommands
 
         'Loop through the entities and check the extents
         Try
-            bResult = gActiveCAD.First(lEHandle)
             bResult = gActiveCAD.DeSelectAll()
+            bResult = gActiveCAD.First(lEHandle)
 
             ' Entities are only selected during the walk; all of them are erased in one call
             ' afterwards.
@@ -683,8 +683,8 @@ Module modYCCommands
         Dim bExtents As Boolean = False
 
         Try
-            bValid = gActiveCAD.First(lEHandle)
             bValid = gActiveCAD.DeSelectAll()
+            bValid = gActiveCAD.First(lEHandle)
             While bValid = True
                 lType = gActiveCAD.GetKind(lEHandle)
                 If lType = 14 Then
@@ -692,7 +692,7 @@ Module modYCCommands
                     bExtents = gActiveCAD.GetEntityExtents(lEHandle, p1.X, p1.Y, p2.X, p2.Y)
 					
                     'If the extents are the same the symbol is empty.
-                    If (System.Math.Abs(p1.X) = System.Math.Abs(p2.X)) And (System.Math.Abs(p1.Y) = System.Math.Abs(p2.Y)) Then
+                    If (p1.X = p2.X) And (p1.Y = p2.Y) Then
                         bValid = gActiveCAD.SetSelected(lEHandle, True)
                         lCntr2 = lCntr2 + 1
                     End If
