@@ -116,6 +116,34 @@ Public Class HomeChartsTests
         Assert.Contains("Jane", sReport)
     End Sub
 
+    ' Notes added to a chart, then Clear pressed on the notes screen and its question answered No:
+    ' the chart keeps its notes.
+    <Fact>
+    Public Sub MeasurementNotesStayWhenClearIsAnsweredNo()
+        Dim sDir As String = tsNewFolder()
+        Dim sNotes As String = ""
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
+                        Dim f As frmMeasure = ElraDor.My.MyProject.Forms.frmMeasure
+                        SelectItem(f.lstCharts, "Measurements Sample")
+                        f.btnOpen.PerformClick()
+                        tsWhenShown(Of frmNotes)(Sub(n)
+                                                     n.txtNotes.Text = "Petite length"
+                                                     n.btnAdd.PerformClick()
+                                                 End Sub)
+                        f.btnNotes.PerformClick()
+                        tsAnswer = 1
+                        tsWhenShown(Of frmNotes)(Sub(n)
+                                                     n.btnClear.PerformClick()
+                                                     n.btnDone.PerformClick()
+                                                 End Sub)
+                        f.btnNotes.PerformClick()
+                        sNotes = f.rtfNotes.Text
+                    End Sub)
+        Assert.Contains("Petite length", sNotes)
+        Assert.Equal({"Petite length"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Notes FROM Charts WHERE LastName = 'Measurements'"))
+    End Sub
+
     ' Centimetres chosen in Settings, then a new chart saved (New, the boxes filled in, Save): it is
     ' listed among the centimetre charts and opens again in centimetres.
     <Fact>
