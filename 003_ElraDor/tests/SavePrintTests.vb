@@ -117,6 +117,25 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' A skirt saved, then, back on the skirt, saved again under its name with the question to
+    ' replace it answered No: the saved pattern set is left as it was.
+    <Fact>
+    Public Sub spSaveAnsweredNoLeavesTheSavedStyle()
+        Dim sDir As String = tsNewFolder()
+        Dim sSet As String = IO.Path.Combine(sDir, "Patterns", "Skirts", "Keep_Skirt.las")
+        Dim dSaved As New DateTime(2020, 1, 1)
+        tsRun(sDir, Sub()
+                        spSaveSkirt("Keep Skirt")
+                        IO.File.SetLastWriteTime(sSet, dSaved)
+                        ElraDor.My.MyProject.Forms.frmSaveNext.btnSE.PerformClick()
+                        Application.DoEvents()
+                        tsAnswer = 1
+                        spSaveSkirt("Keep Skirt")
+                    End Sub, bClassic:=True, iGarment:=8, iAnswer:=2)
+        Assert.Contains(tsShown, Function(m) m.StartsWith("A style with this name already exists."))
+        Assert.Equal(dSaved, IO.File.GetLastWriteTime(sSet))
+    End Sub
+
     ' frmSaveNext's Pattern Editor and Yardage buttons hand the saved style on through the Settings
     ' row (the sibling programs are not in the test's folder, so none starts).
     <Fact>
