@@ -20,9 +20,9 @@ Module modChangeSettings
                 ' 3.2 + 4.1 + 1 = 8.3 gives 8. If the base is above 12, the For loop adds no
                 ' widths.
                 iBandBase = CInt(gdBNeckLength + gdFNeckLength + 1)
-                ' A width below the band base or above 12 becomes 10. There is no lower bound on
-                ' the height, only the floor of 10 below.
-                If modStructures.udtSetting.CollarBandWidth < iBandBase Or modStructures.udtSetting.CollarBandWidth > 12 Then modStructures.udtSetting.CollarBandWidth = 10
+                ' A width below the band base or above 12 becomes 10, or the band base when that is
+                ' larger. There is no lower bound on the height, only the floor of 10 below.
+                If modStructures.udtSetting.CollarBandWidth < iBandBase Or modStructures.udtSetting.CollarBandWidth > 12 Then modStructures.udtSetting.CollarBandWidth = System.Math.Max(10, iBandBase)
                 If modStructures.udtSetting.CollarBandHeight < 10 Then modStructures.udtSetting.CollarBandHeight = 14
                 Select Case modStructures.udtGlobal.iUnits
                     Case 0
