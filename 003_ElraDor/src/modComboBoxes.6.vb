@@ -34,9 +34,8 @@ Partial Module modComboBoxes
 					cmbTrainLength.Text = udtSetting.TrainLength.ToString
 
 				Case UnitsType.Imperial
-					' With Step 3 the end value appears only when it is a multiple of 3 above the
-					' start. Bounds 13 and 25 give 13, 16, 19, 22, 25.
-					For i As Double = CInt(5 * udtGlobal.dUnits) To CInt(10 * udtGlobal.dUnits) Step 3
+					' Whole-centimetre stops 3 apart over the same span as the inch list, converted.
+					For i As Double = CInt(udtSetting.HipDepth * udtGlobal.dUnits) To CInt(gdSideseam * 2 * udtGlobal.dUnits) Step 3
 						cmbTrainLength.Properties.Items.Add(i)
 					Next
 					' CInt rounds half to even, so 12.5 shows as 12 and 13.5 shows as 14.

@@ -77,12 +77,11 @@ Partial Module modComboBoxes
 
                     cmbTrainLength.Text = udtSetting.TrainLength.ToString
 
-                ' This range is fixed at 5 to 10 stored units in steps of 3, whatever HipDepth is.
-                ' A dUnits of 2.54 would give 13, 16, 19, 22, 25.
+                ' Whole-centimetre stops 3 apart over the same span as the case 0 list, converted.
                 Case 1
 
                     'Set up cmbTrainLength
-                    For v = CInt(5 * udtGlobal.dUnits) To CInt(10 * udtGlobal.dUnits) Step 3
+                    For v = CInt(udtSetting.HipDepth * udtGlobal.dUnits) To CInt(gdSideseam * 2 * udtGlobal.dUnits) Step 3
                         cmbTrainLength.Properties.Items.Add(v)
                     Next v
 
