@@ -296,8 +296,7 @@ Module modComboBoxes
                         modControlArrays.cmbHemWidth.Properties.Items.Add(Row)
                         Row = Row + 0.25
                     Loop Until Row > 7.5
-                    ' Here CInt leaves only a whole-number width.
-                    modControlArrays.cmbHemWidth.Text = Math.Round(CInt(udtSetting.HemWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
+                    modControlArrays.cmbHemWidth.Text = Math.Round(udtSetting.HemWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
 
             modControlArrays.cmbFacings.Properties.Items.Clear()
@@ -318,7 +317,7 @@ Module modComboBoxes
                         modControlArrays.cmbFacings.Properties.Items.Add(Row)
                         Row = Row + 0.25
                     Loop Until Row > 7.5
-                    modControlArrays.cmbFacings.Text = Math.Round(CInt(udtSetting.FacingWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
+                    modControlArrays.cmbFacings.Text = Math.Round(udtSetting.FacingWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
 
             modControlArrays.cmbStretch.Properties.Items.Clear()
