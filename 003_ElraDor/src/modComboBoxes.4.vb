@@ -649,8 +649,8 @@ Partial Module modComboBoxes
         Case giMETRIC
           cmbRuffleWidth.Properties.Items.Clear()
           dLoop = 7.5#
-          ' The metric cap is taken from giInseam less 3 before converting, rounded to two places.
-          While dLoop <= Math.Round((giInseam - 3) * udtGlobal.dUnits, 2)
+          ' The metric cap is taken from giInseam less 4, as above, before converting, rounded.
+          While dLoop <= Math.Round((giInseam - 4) * udtGlobal.dUnits, 2)
             cmbRuffleWidth.Properties.Items.Add(Math.Round(dLoop, 1))
             dLoop += 1.25
           End While
