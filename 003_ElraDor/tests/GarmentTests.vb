@@ -971,6 +971,22 @@ Public Class GarmentTests
         Assert.Equal("", sOrigin)
     End Sub
 
+    ' The dress's raised waistline, chosen for the Midriff Waist bodice, is kept when the bodice
+    ' is then made Empire Waist, whose list holds it too.
+    <Fact>
+    Public Sub GarmentDressRaisedWaistKeepsItsValue()
+        Dim sRaise As String = Nothing, dRaise As Double
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength2)
+                               sRaise = GarmentCombo(f, "cmbRaiseWaistline")
+                               tsClick(f.optBodLength3)
+                               dRaise = ElraDor.modStructures.udtSetting.RaiseWaist
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(CDbl(sRaise), dRaise)
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
