@@ -1104,6 +1104,26 @@ Public Class GarmentTests
         Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
     End Sub
 
+    ' The tops' Sailor Inset collar on a Straight Vee neck: the inset piece's cut edges run square
+    ' to its fold, the right edge upright as the left one is.
+    <Fact>
+    Public Sub GarmentTopsSailorInsetIsSquare()
+        Dim lst As New List(Of String)
+        GarmentTops(Sub(f)
+                        GarmentStyle(f, "Straight Vee", "lstFNeckStyles")
+                        CType(f, ElraDor.frmBlouses).tabAll.SelectedTabPageIndex = 3
+                        Application.DoEvents()
+                        GarmentStyle(f, "Sailor Inset", "lstCollarStyles")
+                        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 117 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLCollar))
+                            Dim x0, y0, x1, y1 As Double
+                            cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                            If Math.Abs(x0 - x1) > 0.001 AndAlso Math.Abs(y0 - y1) > 0.001 Then lst.Add(x0 & "," & y0 & " " & x1 & "," & y1)
+                        Next
+                    End Sub)
+        Assert.Empty(lst)
+    End Sub
+
     ' The tops' Button Placket draws its placket: the fold one overlap (half the button
     ' and a quarter lap for a button under 3/4) past centre front, the cut edge three overlaps
     ' past, and the front closed at its centre-front hem corner.
