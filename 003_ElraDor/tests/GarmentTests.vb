@@ -987,6 +987,21 @@ Public Class GarmentTests
         Assert.Equal(CDbl(sRaise), dRaise)
     End Sub
 
+    ' The Empire Waist dress's summary names the back waist style picked, not the front's.
+    <Fact>
+    Public Sub GarmentDressSummaryNamesItsBackWaistStyle()
+        Dim sSummary As String = ""
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength3)
+                               Assert.True(f.optBWaistStyle2.Enabled, "Pointed Up is not offered.")
+                               tsClick(f.optBWaistStyle2)
+                               sSummary = GarmentPage("Summary.htm")
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Contains("Front Waist Style: Straight Back Waist Style: Pointed Up ", sSummary)
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
