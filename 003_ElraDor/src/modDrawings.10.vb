@@ -466,7 +466,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedL"
@@ -515,7 +515,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedL"

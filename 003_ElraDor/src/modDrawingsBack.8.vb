@@ -503,7 +503,7 @@ Partial Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                     Case Else
                                         SymbolName = "SetInMedL"
                                 End Select
@@ -546,7 +546,7 @@ Partial Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                     Case Else
                                         SymbolName = "SetInMedL"
                                 End Select
