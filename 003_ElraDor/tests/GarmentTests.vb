@@ -1002,6 +1002,30 @@ Public Class GarmentTests
         Assert.Contains("Front Waist Style: Straight Back Waist Style: Pointed Up ", sSummary)
     End Sub
 
+    ' The dress's Cowl neckline with a blousing: the cowl front's two halves, drawn either side of
+    ' centre front, each take the blousing once, so their lowest points are level.
+    <Fact>
+    Public Sub GarmentDressCowlFrontHalvesEndLevel()
+        Dim lstLeft As New List(Of Double), lstRight As New List(Of Double), sBlousing As String = Nothing
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               GarmentStyle(f, "Cowl", "lstFNeckStyles")
+                               sBlousing = GarmentCombo(f, "cmbBlousing")
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                                   For i As Integer = 0 To 1
+                                       Dim x, y As Double
+                                       cad.GetPoint(h, i, x, y)
+                                       If x < -0.001 Then lstLeft.Add(y)
+                                       If x > 0.001 Then lstRight.Add(y)
+                                   Next
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.NotEqual("0", sBlousing)
+        Assert.Equal(lstLeft.Min(), lstRight.Min(), 3)
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
