@@ -2650,9 +2650,9 @@ Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - (udtSetting.BTorsoDartPosition / 2)
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             ' For centre back at -20, the side at -10 and BTorsoDartPosition 3, LegLength is 10 -
-            ' 1.5 = 8.5 and the side gore line lands at -14.25.
+            ' 3 = 7 and the side gore line lands halfway, at -13.5.
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
             WaistRightDart.Y = CbWaistPt.Y
         End If
@@ -2933,9 +2933,9 @@ Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - (udtSetting.BTorsoDartPosition / 2)
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
 
         BCenterHem.X = WaistLeftDart.X

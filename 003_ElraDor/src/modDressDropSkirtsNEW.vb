@@ -3101,7 +3101,7 @@ Module modDressDropSkirtsNEW
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
             LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - LegLength / 2
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
 
         End If
         BCenterHem.X = WaistLeftDart.X
