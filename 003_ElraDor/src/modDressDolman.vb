@@ -426,8 +426,8 @@ Module modDressDolman
             ' This moves BArmDepth along the side seam so the back side seam measures exactly
             ' gdFSideseamLength, the length stored by a princess front routine. The princess front
             ' must therefore be drafted first, or the back side seam will not match it.
-            Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
             BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+            Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
             DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
             gActiveCAD.SetLayer(, 104)
@@ -998,8 +998,8 @@ Module modDressDolman
             ' This resets BArmDepth so the back side seam equals gdFSideseamLength from the
             ' princess front, keeping the two side seams the same length. The front routine has to
             ' run before this one.
-            Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
             BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+            Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
             DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
 
@@ -1758,8 +1758,8 @@ Module modDressDolman
 
             ' This sets the back side seam to the front's stored length gdFSideseamLength. It
             ' relies on a front routine having set that global earlier.
-            Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
             BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+            Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
             NeckPt.X = gdpBNeckPt.X
             NeckPt.Y = gdpBNeckPt.Y
             ShoulderPt.X = gdpBShldPt.X
