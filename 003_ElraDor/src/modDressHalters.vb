@@ -454,6 +454,8 @@ Module modDressHalters
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
             ' Now locate the new shoulder.
+            CalcNeckline()
+            CalcNeckShoulderPoints(BustAdj)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
