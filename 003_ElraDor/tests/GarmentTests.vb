@@ -1026,6 +1026,28 @@ Public Class GarmentTests
         Assert.Equal(lstLeft.Min(), lstRight.Min(), 3)
     End Sub
 
+    ' The Raglan dress at Waist Length with a blousing of 2: the back's side seam ends level with
+    ' the front's side waist and is as long as the front's, so the two sew together.
+    <Fact>
+    Public Sub GarmentDressRaglanBlousedSideSeamsMatch()
+        Dim dFrontY, dBackY, dFrontSeam, dBackSeam As Double
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Raglan")
+                               tsClick(f.optBodLength1)
+                               f.cmbBlousing.SelectedIndex = f.cmbBlousing.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf("2")
+                               Application.DoEvents()
+                               Dim B As ElraDor.modStructures.Point2d = ElraDor.modGlobals.gdpBSideWaist, A As ElraDor.modStructures.Point2d = ElraDor.modGlobals.gdpBArmDepth
+                               dFrontY = ElraDor.modGlobals.gdpFSideWaist.Y : dBackY = B.Y
+                               dFrontSeam = ElraDor.modGlobals.gdFSideseamLength
+                               dBackSeam = Math.Sqrt((A.X - B.X) ^ 2 + (A.Y - B.Y) ^ 2)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(-2, dFrontY, 3)
+        Assert.Equal(dFrontY, dBackY, 3)
+        Assert.Equal(dFrontSeam, dBackSeam, 3)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
