@@ -1048,6 +1048,33 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The Drop Waist dress's flared 10 gore skirt with a flare depth of 3: the centre side and side
+    ' gores, front and back, are closed at the waist, each gore edge running down from the piece's
+    ' own waist.
+    <Fact>
+    Public Sub GarmentDressDropFlaredTenGoresAreClosed()
+        Dim lstOpen As New List(Of String)
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength4)
+                               f.lstSkirtStyles.SelectedIndex = f.lstSkirtStyles.Items.IndexOf("Gored")
+                               tsClick(f.lstSkirtStyles)
+                               tsClick(f.optGores2)
+                               tsClick(f.optHemSweep2)
+                               f.cmbFlareDepth.SelectedIndex = f.cmbFlareDepth.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf("3")
+                               f.tabAll.SelectedTabPageIndex = 5
+                               Application.DoEvents()
+                               Dim colPiece() As Color = {ElraDor.modLayerConstants.colLSFront, ElraDor.modLayerConstants.colLSSFront, ElraDor.modLayerConstants.colLSBack, ElraDor.modLayerConstants.colLSSBack}
+                               Dim bLeft As Boolean
+                               For i As Integer = 0 To 3
+                                   lstOpen.AddRange(GarmentOpenEnds({109, 110, 113, 114}(i), colPiece(i), bLeft, True))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstOpen)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
