@@ -437,8 +437,8 @@ Partial Public Class frmPants
             udtSetting.UPocketHeight = dHt : udtSetting.UPocketWidth = dWd
             ' cmbPocketHeight and cmbPocketWidth are indexed by the sender's Tag: 1 to 4 for
             ' pockets and 5 to 8 for flaps.
-            cmbPocketHeight(iPkt).Text = dHt.ToString
-            cmbPocketWidth(iPkt).Text = dWd.ToString
+            cmbPocketHeight(iPkt).Text = (dHt * udtGlobal.dUnits).ToString
+            cmbPocketWidth(iPkt).Text = (dWd * udtGlobal.dUnits).ToString
             SetComboPocketSize()
             SetComboFlapSize()
             SetStyleOptions("AppliedPockets")
@@ -467,8 +467,8 @@ Partial Public Class frmPants
             EnablePocketSettings()
             GetDefaultFlapSizes(sPktStyle, dHt, dWd)
             udtSetting.UFLapHeight = dHt : udtSetting.UFlapWidth = dWd
-            cmbPocketHeight(iFlp).Text = dHt.ToString
-            cmbPocketWidth(iFlp).Text = dWd.ToString
+            cmbPocketHeight(iFlp).Text = (dHt * udtGlobal.dUnits).ToString
+            cmbPocketWidth(iFlp).Text = (dWd * udtGlobal.dUnits).ToString
             SetComboPocketSize()
             SetComboFlapSize()
             SetStyleOptions("AppliedPockets")

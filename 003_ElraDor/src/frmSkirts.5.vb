@@ -56,10 +56,10 @@ Partial Public Class frmSkirts
         udtSetting.UPocketWidth = dTWidth
 
         'SET THE TEXT VALUE IN THE PROPER COMBO
-        cmbPocketHeight(iIndex).Text = dTHeight.ToString
+        cmbPocketHeight(iIndex).Text = (dTHeight * udtGlobal.dUnits).ToString
         ' The arrays are indexed by the same Tag, so each pocket's size combos sit at slots 1 to
         ' 4.
-        cmbPocketWidth(iIndex).Text = dTWidth.ToString
+        cmbPocketWidth(iIndex).Text = (dTWidth * udtGlobal.dUnits).ToString
 
         'SET THE COMBO TEXT, STYLE NAME
         Call SetComboPocketSize()
@@ -121,8 +121,8 @@ Partial Public Class frmSkirts
         udtSetting.UFlapWidth = dTWidth
 
         'SET THE TEXT VALUE IN THE PROPER COMBO
-        cmbPocketHeight(iIndex).Text = dTHeight.ToString
-        cmbPocketWidth(iIndex).Text = dTWidth.ToString
+        cmbPocketHeight(iIndex).Text = (dTHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iIndex).Text = (dTWidth * udtGlobal.dUnits).ToString
 
         'SET THE COMBO TEXT, STYLE NAME
         Call SetComboPocketSize()
