@@ -297,6 +297,7 @@ Partial Module modHelp
             InsertLine("<img src=""" & sImageName & """" & "class=""center""" & "alt=""""" &
           " width=" & """" & CInt(MyImage.Width / dFactor) & """" &
           " height=" & """" & CInt(MyImage.Height / dFactor) & """" & " />", sBodyText)
+            MyImage.Dispose()
             ' Every image is followed by a divider inside the same cell.
             sBodyText &= gsGreenDivider & vbCrLf
             sBodyText &= "</td>" & vbCrLf
@@ -325,6 +326,7 @@ Partial Module modHelp
             InsertLine("<img src=""" & sImageName & """" & "class=""center""" & "alt=""""" &
           " width=" & """" & CInt(MyImage.Width / dFactor) & """" &
           " height=" & """" & CInt(MyImage.Height / dFactor) & """" & " />", sBodyText)
+            MyImage.Dispose()
             sBodyText &= gsGreenDivider & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
