@@ -86,10 +86,8 @@ Module modDefaultComboBoxes
                         cmbHemWidth.Properties.Items.Add(Q)
                         Q += 1 / 4
                     Loop Until Q > 7.5
-                    ' CInt makes the converted width whole before Math.Round runs, so RoundUnits
-                    ' has no effect here. The text is whole even though the items step by 1/4: a
-                    ' product of 5.08 shows as 5.
-                    cmbHemWidth.Text = Math.Round(CInt(udtDefault.HemWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString.ToString
+                    ' The scaled width is rounded to RoundUnits decimals, so its fraction is kept.
+                    cmbHemWidth.Text = Math.Round(udtDefault.HemWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString.ToString
             End Select
             cmbFacings.Properties.Items.Clear()
             ' As with the hem, a zero facing width is replaced in udtDefault itself, not just on
@@ -111,7 +109,7 @@ Module modDefaultComboBoxes
                         cmbFacings.Properties.Items.Add(Q)
                         Q += 1 / 4
                     Loop Until Q > 15
-                    cmbFacings.Text = Math.Round(CInt(udtDefault.FacingWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString.ToString
+                    cmbFacings.Text = Math.Round(udtDefault.FacingWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString.ToString
             End Select
         Catch ex As Exception
             ' The current method name is passed to GeneralError so the report shows which loader
