@@ -345,6 +345,34 @@ Public Class UpgradeTests
              End Sub)
     End Sub
 
+    ' A v5 folder under the 32-bit program files folder is taken as v5, though "(x86)" holds a
+    ' 6; and a later Browse cancelled after a click on another folder leaves Upgrade on the folder
+    ' shown.
+    <Xunit.Fact>
+    Public Sub UpgradeFromProgramFilesX86AfterACancelledBrowse()
+        OnUi(Sub()
+                 Dim sRoot As String = NewSystem("JALTELIX7", 5)
+                 Dim sOld As String = IO.Path.Combine(sRoot, "Program Files (x86)", "DorriNor5")
+                 MakeOldFolder(sOld, "JALTELIXCharts.sdf", 4)
+                 Dim f As PMUpgradeWizard70.frmUpgrade = Wizard()
+                 oOnModal = Sub(b)
+                                Dim fb As PMUpgradeWizard70.frmBrowse = CType(b, PMUpgradeWizard70.frmBrowse)
+                                PMUpgradeWizard70.modGlobals.gsPMPath = sOld
+                                fb.btnOK.PerformClick()
+                                If Not fb.IsDisposed Then fb.btnCancel.PerformClick()
+                            End Sub
+                 f.btnBrowse.PerformClick()
+                 Xunit.Assert.Equal(sOld, f.txtFolder.Text)
+
+                 oOnModal = Sub(b)
+                                PMUpgradeWizard70.modGlobals.gsPMPath = sRoot
+                                CType(b, PMUpgradeWizard70.frmBrowse).btnCancel.PerformClick()
+                            End Sub
+                 f.btnBrowse.PerformClick()
+                 Upgrade()
+             End Sub)
+    End Sub
+
     <Xunit.Fact>
     Public Sub HelpWritesAndShowsItsPage()
         OnUi(Sub()
@@ -397,6 +425,26 @@ Public Class UpgradeTests
                  Browse(sOld)
                  Upgrade()
                  CheckCommon(PMUpgradeWizard70.modGlobals.gsSystemPath, sProgram, iNewType, sTypeFolder)
+             End Sub)
+    End Sub
+
+    ' Every style row with a negative yoke style and seam is saved with 1 for each, not only the
+    ' last row.
+    <Xunit.Theory>
+    <Xunit.InlineData("PMB7", 1, "PMBoutique5", "PMBCharts.sdf")>
+    <Xunit.InlineData("JALTELIX7", 5, "DorriNor6", "JALTELIX6Charts.sdf")>
+    Public Sub UpgradeSetsANegativeYokeOnEachStyle(ByVal sProgram As String, ByVal iFlag As Integer, ByVal sFolder As String, ByVal sFile As String)
+        OnUi(Sub()
+                 Dim sOld As String = IO.Path.Combine(NewSystem(sProgram, iFlag), sFolder)
+                 MakeOldFolder(sOld, sFile, 2)
+                 Using cn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & IO.Path.Combine(sOld, "Databases", sFile))
+                     cn.Open()
+                     Run(cn, "UPDATE StyleOptions SET YokeStyle = -1, YokeSeam = -1 WHERE StyleName = @p0", "Knit Top")
+                 End Using
+                 Browse(sOld)
+                 Upgrade()
+                 Dim sCharts As String = IO.Path.Combine(PMUpgradeWizard70.modGlobals.gsSystemPath, "Databases", sProgram & "Charts.sdf")
+                 Xunit.Assert.Equal(1, Count(sCharts, "StyleOptions", "StyleName = @p0 AND YokeStyle = 1 AND YokeSeam = 1", "Knit Top"))
              End Sub)
     End Sub
 

@@ -53,6 +53,20 @@ Public Class MeasureMenuTests
              End Sub)
     End Sub
 
+    ' An operator pressed right after Clear takes the empty display as 0.
+    <Xunit.Fact>
+    Public Sub Calculator_OperatorRightAfterClear()
+        OnUi(Sub()
+                 Ready()
+                 Main.btnCalculator.PerformClick()
+                 Dim f As PatternEditor70.frmCalc = Forms.frmCalc
+                 f.btn7.PerformClick() : f.btnClear.PerformClick()
+                 f.btnPlus.PerformClick() : f.btn5.PerformClick() : f.btnEquals.PerformClick()
+                 Xunit.Assert.Equal("5", f.lblDisplay.Text)
+                 f.Close()
+             End Sub)
+    End Sub
+
     ' The calculator's circle buttons: a quarter arc of 15.71 has a radius of 10, and a radius of 10
     ' a circumference of 62.75 to the nearest quarter.
     <Xunit.Fact>
@@ -109,6 +123,30 @@ Public Class MeasureMenuTests
                  Main.btnObjectInfo.PerformClick()
                  Xunit.Assert.Contains("Line", sShown)
                  Xunit.Assert.Contains("5", sShown)
+             End Sub)
+    End Sub
+
+    ' In centimetres, shown to one place, a circle of 1 inch radius has a radius of 2.5.
+    <Xunit.Fact>
+    Public Sub ObjectInfo_CircleRadiusInCentimetres()
+        OnUi(Sub()
+                 Ready()
+                 Main.CAD1.AddCircle(1300, 1300, 1301, 1300)
+                 Main.CAD1.SetSelected(Entities().Last(), True)
+                 Main.btnUnits.PerformClick()
+                 Dim sShown As String = Nothing
+                 Dim t As New Timer With {.Interval = 100}
+                 AddHandler t.Tick, Sub()
+                                        Dim f As PatternEditor70.frmPEObjects = Application.OpenForms.OfType(Of PatternEditor70.frmPEObjects)().FirstOrDefault()
+                                        If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                        t.Dispose()
+                                        sShown = f.txtObjectInfo.Text
+                                        f.btnDone.PerformClick()
+                                    End Sub
+                 t.Start()
+                 Main.btnObjectInfo.PerformClick()
+                 Main.btnUnits.PerformClick()
+                 Xunit.Assert.Contains("Radius: " & vbTab & "2.5" & vbLf, sShown.Replace(vbCr, ""))
              End Sub)
     End Sub
 End Class

@@ -427,8 +427,8 @@ Partial Public Class frmBlouses
 
         udtSetting.UPocketHeight = dHt
         udtSetting.UPocketWidth = dWd
-        cmbPocketHeight(iTag).Text = dHt.ToString
-        cmbPocketWidth(iTag).Text = dWd.ToString
+        cmbPocketHeight(iTag).Text = (dHt * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iTag).Text = (dWd * udtGlobal.dUnits).ToString
 
         SetComboPocketSize()
         ' Both pocket and flap size combos are refreshed after either kind changes.
@@ -475,8 +475,8 @@ Partial Public Class frmBlouses
 
         udtSetting.UFLapHeight = dHt
         udtSetting.UFlapWidth = dWd
-        cmbPocketHeight(iTag).Text = dHt.ToString
-        cmbPocketWidth(iTag).Text = dWd.ToString
+        cmbPocketHeight(iTag).Text = (dHt * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iTag).Text = (dWd * udtGlobal.dUnits).ToString
 
         SetComboPocketSize()
         SetComboFlapSize()
@@ -487,6 +487,8 @@ Partial Public Class frmBlouses
 
     Private Sub cmbPktHeight(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPktHeight3.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight1.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
 
+        If bIsLoading Then Exit Sub
+
         Dim i As Integer = CType(sender, ComboBoxEdit).Tag
         udtSetting.UPocketHeight = CType(cmbPocketHeight(i).Text, Double) / udtGlobal.dUnits
         SetStyleOptions("PktSize")
@@ -494,6 +496,8 @@ Partial Public Class frmBlouses
     End Sub
 
     Private Sub cmbFlapHeight(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight8.SelectedIndexChanged
+
+        If bIsLoading Then Exit Sub
 
         Dim i As Integer = CType(sender, ComboBoxEdit).Tag
         udtSetting.UFLapHeight = CType(cmbPocketHeight(i).Text, Double) / udtGlobal.dUnits

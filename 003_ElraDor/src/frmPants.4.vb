@@ -437,8 +437,8 @@ Partial Public Class frmPants
             udtSetting.UPocketHeight = dHt : udtSetting.UPocketWidth = dWd
             ' cmbPocketHeight and cmbPocketWidth are indexed by the sender's Tag: 1 to 4 for
             ' pockets and 5 to 8 for flaps.
-            cmbPocketHeight(iPkt).Text = dHt.ToString
-            cmbPocketWidth(iPkt).Text = dWd.ToString
+            cmbPocketHeight(iPkt).Text = (dHt * udtGlobal.dUnits).ToString
+            cmbPocketWidth(iPkt).Text = (dWd * udtGlobal.dUnits).ToString
             SetComboPocketSize()
             SetComboFlapSize()
             SetStyleOptions("AppliedPockets")
@@ -467,8 +467,8 @@ Partial Public Class frmPants
             EnablePocketSettings()
             GetDefaultFlapSizes(sPktStyle, dHt, dWd)
             udtSetting.UFLapHeight = dHt : udtSetting.UFlapWidth = dWd
-            cmbPocketHeight(iFlp).Text = dHt.ToString
-            cmbPocketWidth(iFlp).Text = dWd.ToString
+            cmbPocketHeight(iFlp).Text = (dHt * udtGlobal.dUnits).ToString
+            cmbPocketWidth(iFlp).Text = (dWd * udtGlobal.dUnits).ToString
             SetComboPocketSize()
             SetComboFlapSize()
             SetStyleOptions("AppliedPockets")
@@ -477,6 +477,7 @@ Partial Public Class frmPants
     Private Sub cmbPktHeight(sender As Object, e As EventArgs) Handles cmbPktHeight3.SelectedIndexChanged, cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
         ' The Tag picks which entry of cmbPocketHeight is read. Every pocket writes the same
         ' UPocketHeight.
+        If bIsLoading = True Then Exit Sub
         Dim iIndex As Integer = CType(sender, ComboBoxEdit).Tag
 
         udtSetting.UPocketHeight = cmbPocketHeight(iIndex).Text / udtGlobal.dUnits

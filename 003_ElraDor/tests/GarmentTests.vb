@@ -971,6 +971,110 @@ Public Class GarmentTests
         Assert.Equal("", sOrigin)
     End Sub
 
+    ' The dress's raised waistline, chosen for the Midriff Waist bodice, is kept when the bodice
+    ' is then made Empire Waist, whose list holds it too.
+    <Fact>
+    Public Sub GarmentDressRaisedWaistKeepsItsValue()
+        Dim sRaise As String = Nothing, dRaise As Double
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength2)
+                               sRaise = GarmentCombo(f, "cmbRaiseWaistline")
+                               tsClick(f.optBodLength3)
+                               dRaise = ElraDor.modStructures.udtSetting.RaiseWaist
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(CDbl(sRaise), dRaise)
+    End Sub
+
+    ' The Empire Waist dress's summary names the back waist style picked, not the front's.
+    <Fact>
+    Public Sub GarmentDressSummaryNamesItsBackWaistStyle()
+        Dim sSummary As String = ""
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength3)
+                               Assert.True(f.optBWaistStyle2.Enabled, "Pointed Up is not offered.")
+                               tsClick(f.optBWaistStyle2)
+                               sSummary = GarmentPage("Summary.htm")
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Contains("Front Waist Style: Straight Back Waist Style: Pointed Up ", sSummary)
+    End Sub
+
+    ' The dress's Cowl neckline with a blousing: the cowl front's two halves, drawn either side of
+    ' centre front, each take the blousing once, so their lowest points are level.
+    <Fact>
+    Public Sub GarmentDressCowlFrontHalvesEndLevel()
+        Dim lstLeft As New List(Of Double), lstRight As New List(Of Double), sBlousing As String = Nothing
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               GarmentStyle(f, "Cowl", "lstFNeckStyles")
+                               sBlousing = GarmentCombo(f, "cmbBlousing")
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                                   For i As Integer = 0 To 1
+                                       Dim x, y As Double
+                                       cad.GetPoint(h, i, x, y)
+                                       If x < -0.001 Then lstLeft.Add(y)
+                                       If x > 0.001 Then lstRight.Add(y)
+                                   Next
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.NotEqual("0", sBlousing)
+        Assert.Equal(lstLeft.Min(), lstRight.Min(), 3)
+    End Sub
+
+    ' The Raglan dress at Waist Length with a blousing of 2: the back's side seam ends level with
+    ' the front's side waist and is as long as the front's, so the two sew together.
+    <Fact>
+    Public Sub GarmentDressRaglanBlousedSideSeamsMatch()
+        Dim dFrontY, dBackY, dFrontSeam, dBackSeam As Double
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Raglan")
+                               tsClick(f.optBodLength1)
+                               f.cmbBlousing.SelectedIndex = f.cmbBlousing.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf("2")
+                               Application.DoEvents()
+                               Dim B As ElraDor.modStructures.Point2d = ElraDor.modGlobals.gdpBSideWaist, A As ElraDor.modStructures.Point2d = ElraDor.modGlobals.gdpBArmDepth
+                               dFrontY = ElraDor.modGlobals.gdpFSideWaist.Y : dBackY = B.Y
+                               dFrontSeam = ElraDor.modGlobals.gdFSideseamLength
+                               dBackSeam = Math.Sqrt((A.X - B.X) ^ 2 + (A.Y - B.Y) ^ 2)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(-2, dFrontY, 3)
+        Assert.Equal(dFrontY, dBackY, 3)
+        Assert.Equal(dFrontSeam, dBackSeam, 3)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    ' The Drop Waist dress's flared 10 gore skirt with a flare depth of 3: the centre side and side
+    ' gores, front and back, are closed at the waist, each gore edge running down from the piece's
+    ' own waist.
+    <Fact>
+    Public Sub GarmentDressDropFlaredTenGoresAreClosed()
+        Dim lstOpen As New List(Of String)
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength4)
+                               f.lstSkirtStyles.SelectedIndex = f.lstSkirtStyles.Items.IndexOf("Gored")
+                               tsClick(f.lstSkirtStyles)
+                               tsClick(f.optGores2)
+                               tsClick(f.optHemSweep2)
+                               f.cmbFlareDepth.SelectedIndex = f.cmbFlareDepth.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf("3")
+                               f.tabAll.SelectedTabPageIndex = 5
+                               Application.DoEvents()
+                               Dim colPiece() As Color = {ElraDor.modLayerConstants.colLSFront, ElraDor.modLayerConstants.colLSSFront, ElraDor.modLayerConstants.colLSBack, ElraDor.modLayerConstants.colLSSBack}
+                               Dim bLeft As Boolean
+                               For i As Integer = 0 To 3
+                                   lstOpen.AddRange(GarmentOpenEnds({109, 110, 113, 114}(i), colPiece(i), bLeft, True))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstOpen)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
@@ -1086,6 +1190,26 @@ Public Class GarmentTests
                         Next
                     End Sub)
         Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
+    End Sub
+
+    ' The tops' Sailor Inset collar on a Straight Vee neck: the inset piece's cut edges run square
+    ' to its fold, the right edge upright as the left one is.
+    <Fact>
+    Public Sub GarmentTopsSailorInsetIsSquare()
+        Dim lst As New List(Of String)
+        GarmentTops(Sub(f)
+                        GarmentStyle(f, "Straight Vee", "lstFNeckStyles")
+                        CType(f, ElraDor.frmBlouses).tabAll.SelectedTabPageIndex = 3
+                        Application.DoEvents()
+                        GarmentStyle(f, "Sailor Inset", "lstCollarStyles")
+                        Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 117 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLCollar))
+                            Dim x0, y0, x1, y1 As Double
+                            cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                            If Math.Abs(x0 - x1) > 0.001 AndAlso Math.Abs(y0 - y1) > 0.001 Then lst.Add(x0 & "," & y0 & " " & x1 & "," & y1)
+                        Next
+                    End Sub)
+        Assert.Empty(lst)
     End Sub
 
     ' The tops' Button Placket draws its placket: the fold one overlap (half the button

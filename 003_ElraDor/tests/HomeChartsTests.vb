@@ -116,6 +116,34 @@ Public Class HomeChartsTests
         Assert.Contains("Jane", sReport)
     End Sub
 
+    ' Notes added to a chart, then Clear pressed on the notes screen and its question answered No:
+    ' the chart keeps its notes.
+    <Fact>
+    Public Sub MeasurementNotesStayWhenClearIsAnsweredNo()
+        Dim sDir As String = tsNewFolder()
+        Dim sNotes As String = ""
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
+                        Dim f As frmMeasure = ElraDor.My.MyProject.Forms.frmMeasure
+                        SelectItem(f.lstCharts, "Measurements Sample")
+                        f.btnOpen.PerformClick()
+                        tsWhenShown(Of frmNotes)(Sub(n)
+                                                     n.txtNotes.Text = "Petite length"
+                                                     n.btnAdd.PerformClick()
+                                                 End Sub)
+                        f.btnNotes.PerformClick()
+                        tsAnswer = 1
+                        tsWhenShown(Of frmNotes)(Sub(n)
+                                                     n.btnClear.PerformClick()
+                                                     n.btnDone.PerformClick()
+                                                 End Sub)
+                        f.btnNotes.PerformClick()
+                        sNotes = f.rtfNotes.Text
+                    End Sub)
+        Assert.Contains("Petite length", sNotes)
+        Assert.Equal({"Petite length"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT Notes FROM Charts WHERE LastName = 'Measurements'"))
+    End Sub
+
     ' Centimetres chosen in Settings, then a new chart saved (New, the boxes filled in, Save): it is
     ' listed among the centimetre charts and opens again in centimetres.
     <Fact>
@@ -183,6 +211,30 @@ Public Class HomeChartsTests
         Assert.Equal("Doe Jane|", sAfterDelete)
         Assert.Contains("Shelbyville", IO.File.ReadAllText(IO.Path.Combine(sDir, "Contents", "HTML", "Client.htm")))
         Assert.True(IO.File.Exists(IO.Path.Combine(sDir, "Charts", "Jane_Doe_Client.pdf")))
+    End Sub
+
+    ' A client made inactive keeps that state, and an active one keeps its, when each is opened and
+    ' saved again.
+    <Fact>
+    Public Sub ClientsKeepTheirActiveStateWhenOpenedAndSaved()
+        Dim sDir As String = tsNewFolder()
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmWelcome.btnClients.PerformClick()
+                        Dim f As frmClients = ElraDor.My.MyProject.Forms.frmClients
+                        f.txtFirstName.Text = "Jane" : f.txtLastName.Text = "Doe"
+                        f.btnSave.PerformClick()
+                        ClickAnsweringYes(f.btnNew)
+                        f.txtFirstName.Text = "Ann" : f.txtLastName.Text = "Lee"
+                        f.btnSave.PerformClick()
+                        f.chkChartActive.Checked = False
+                        SelectItem(f.lstClients, "Doe Jane")
+                        f.btnOpen.PerformClick()
+                        f.btnSave.PerformClick()
+                        SelectItem(f.lstClients, "Lee Ann")
+                        f.btnOpen.PerformClick()
+                        f.btnSave.PerformClick()
+                    End Sub)
+        Assert.Equal({"Ann|False", "Jane|True"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT FirstName, ChartActive FROM Clients ORDER BY FirstName"))
     End Sub
 
     <Fact>
@@ -354,6 +406,26 @@ Public Class HomeChartsTests
         Assert.Equal(sFactory, sAfterReset)
         Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM FitDefaults"))
         Assert.Empty(tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT * FROM Defaults"))
+    End Sub
+
+    ' From the Classic Skirts screen the defaults open on Skirts (code 8) and save for it.
+    <Fact>
+    Public Sub DefaultsOpenAndSaveForTheSkirts()
+        Dim sDir As String = tsNewFolder()
+        Dim sGarment As String = ""
+        tsRun(sDir, Sub()
+                        Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
+                        If w.btnInterface.Text <> "Classic" Then w.btnInterface.PerformClick()
+                        w.btnSkirts.PerformClick()
+                        ElraDor.My.MyProject.Forms.frmSkirts.tbDefaults.PerformClick()
+                        Dim f As frmDefaults = ElraDor.My.MyProject.Forms.frmDefaults
+                        sGarment = f.cmbGarmentType.Text
+                        f.cmbSeams.Text = "0.375"
+                        ClickAnsweringYes(f.btnSave)
+                    End Sub)
+        Assert.Equal("Skirts", sGarment)
+        Assert.Equal({"8|0.375"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT GarmentType, Seams FROM Defaults"))
+        Assert.Equal("", tsErrors(sDir))
     End Sub
 
     <Fact>
