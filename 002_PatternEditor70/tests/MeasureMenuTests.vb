@@ -110,17 +110,7 @@ Public Class MeasureMenuTests
         OnUi(Sub()
                  Ready()
                  PickedLine(1200, 1200, 1203, 1204)
-                 Dim sShown As String = Nothing
-                 Dim t As New Timer With {.Interval = 100}
-                 AddHandler t.Tick, Sub()
-                                        Dim f As PatternEditor70.frmPEObjects = Application.OpenForms.OfType(Of PatternEditor70.frmPEObjects)().FirstOrDefault()
-                                        If f Is Nothing OrElse Not f.Visible Then Exit Sub
-                                        t.Dispose()
-                                        sShown = f.txtObjectInfo.Text
-                                        f.btnDone.PerformClick()
-                                    End Sub
-                 t.Start()
-                 Main.btnObjectInfo.PerformClick()
+                 Dim sShown As String = ObjectInfoShown()
                  Xunit.Assert.Contains("Line", sShown)
                  Xunit.Assert.Contains("5", sShown)
              End Sub)
@@ -134,19 +124,25 @@ Public Class MeasureMenuTests
                  Main.CAD1.AddCircle(1300, 1300, 1301, 1300)
                  Main.CAD1.SetSelected(Entities().Last(), True)
                  Main.btnUnits.PerformClick()
-                 Dim sShown As String = Nothing
-                 Dim t As New Timer With {.Interval = 100}
-                 AddHandler t.Tick, Sub()
-                                        Dim f As PatternEditor70.frmPEObjects = Application.OpenForms.OfType(Of PatternEditor70.frmPEObjects)().FirstOrDefault()
-                                        If f Is Nothing OrElse Not f.Visible Then Exit Sub
-                                        t.Dispose()
-                                        sShown = f.txtObjectInfo.Text
-                                        f.btnDone.PerformClick()
-                                    End Sub
-                 t.Start()
-                 Main.btnObjectInfo.PerformClick()
+                 Dim sShown As String = ObjectInfoShown()
                  Main.btnUnits.PerformClick()
                  Xunit.Assert.Contains("Radius: " & vbTab & "2.5" & vbLf, sShown.Replace(vbCr, ""))
              End Sub)
     End Sub
+
+    ' Opens Object Information on the selection and returns the text it shows, then closes it.
+    Private Shared Function ObjectInfoShown() As String
+        Dim sShown As String = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f As PatternEditor70.frmPEObjects = Application.OpenForms.OfType(Of PatternEditor70.frmPEObjects)().FirstOrDefault()
+                               If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                               t.Dispose()
+                               sShown = f.txtObjectInfo.Text
+                               f.btnDone.PerformClick()
+                           End Sub
+        t.Start()
+        Main.btnObjectInfo.PerformClick()
+        Return sShown
+    End Function
 End Class
