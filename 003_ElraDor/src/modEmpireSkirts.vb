@@ -465,7 +465,7 @@ a:      If udtStyleText.TrainStyle = "Cut On" Then
                                 dpP0.X = CbWaistPt.X
                                 dpP0.Y = CbHem.Y
                                 dpP1.X = CbWaistPt.X
-                                dpP1.Y = -udtSetting.SeamAll
+                                dpP1.Y = CbHem.Y - udtSetting.SeamAll
 
                                 DrawHemlineSeam(dpP0, dpP1)
                             Else
@@ -1541,7 +1541,7 @@ a:
 
             ' The side point is found LYokeDepth along the side curve, using the absolute value,
             ' and its Y is then set back to the yoke bottom. The third branch passes LYokeDepth as
-            ' given and keeps the Y it finds.
+            ' given.
             LocatePtArc(FSideWaist, dpP1, FSideHip, Math.Abs(udtSetting.LYokeDepth), FSideHem)
             FSideHem.Y = CfHem.Y
 
@@ -1581,6 +1581,7 @@ a:
             dpP1.X = FSideHip.X
             dpP1.Y = FSideHip.Y + 1 / 4
             LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.LYokeDepth, FSideHem)
+            FSideHem.Y = CfHem.Y
 
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
 
@@ -1649,6 +1650,7 @@ a:
 
         'Added 10-23-06
         CbHem.Y = BSideHip.Y
+        BSideHem.Y = CbHem.Y
 
         EmpireBackSeams(CbWaistPt, CbHem, 115, colLCBack)
 
@@ -1757,6 +1759,12 @@ a:
         Dim FSideScarfHem, CfScarfHem As Point2d
 
         GetHip(FHip, BHip)
+
+        FSideHip.X = -FHip
+        FSideHip.Y = -udtSetting.HipDepth
+
+        FSideWaist.X = FSideHip.X + 3 / 4
+        FSideWaist.Y = 0
 
         CalcFrontSkirtHemline(CfScarfHem, FSideHip, FSideScarfHem)
         EmpireFrontSeams(CfWaistPt, CfScarfHem, 108, colLFront)
