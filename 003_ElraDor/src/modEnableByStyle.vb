@@ -572,10 +572,10 @@ Module modEnableByStyle
             Select Case udtStyleText.UStyle
                 Case "Criss Cross", "Ballerina", "Twist"
                     Call AllFormSettings.EnableDressWaistLengths(True)
-                    ' For garment type 5 these styles also lose buttons 0 and 1. For every garment
-                    ' type they lose buttons 2 and 3.
+                    ' For garment type 5 these styles also lose button 0, and button 1 stays
+                    ' usable. For every garment type they lose buttons 2 and 3.
                     If giGarmentType = 5 Then ULengthBtns(0).Enabled = False
-                    If giGarmentType = 5 Then ULengthBtns(1).Enabled = False
+                    If giGarmentType = 5 Then ULengthBtns(1).Enabled = True
                     ULengthBtns(3).Enabled = False
                     ULengthBtns(2).Enabled = False
                     ' ULength values 0, 2 and 3 are moved to 1 ("Waist Length") for every garment
