@@ -16,7 +16,7 @@ Module modErrorCodes
             ' Errors from this routine only get a specific message and are not logged.
             ' Messages other than divide by zero show nothing.
             Case "get_HardMarginX"
-                SpecificErrorMessages(theError.Message)
+                SpecificErrorMessages(If(TypeOf theError Is DivideByZeroException, "Attempted to divide by zero", theError.Message))
                 Exit Sub
             Case Else
         End Select
