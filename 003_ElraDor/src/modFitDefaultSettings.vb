@@ -100,8 +100,8 @@ Module modFitDefaultSettings
 		' HipDepth and KneeDepth must already be set above, because the finished length is copied
 		' from one of them.
 		Select Case giGarmentType
-			Case GarmentTypes.eDress, GarmentTypes.eSlip : udtDefault.ShellFinLength = CInt(udtDefault.HipDepth)
-			Case Else : udtDefault.ShellFinLength = CInt(udtDefault.KneeDepth)
+			Case GarmentTypes.eDress, GarmentTypes.eSlip : udtDefault.ShellFinLength = CInt(udtDefault.KneeDepth)
+			Case Else : udtDefault.ShellFinLength = CInt(udtDefault.HipDepth)
 		End Select
 
 		LoadShellDefaultsRecord() 'Sets first time defaults otherwise pulls the records from the database
