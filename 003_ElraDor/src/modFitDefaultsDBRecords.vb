@@ -412,7 +412,7 @@ Module modFitDefaultsDBRecords
             "ShldBust = " & udtDefault.ShldBust.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "BustApex = " & udtDefault.BustApex.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "SSMove = " & udtDefault.SSMove.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
-            "PantHemMove = " & udtSetting.PantHemMove.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
+            "PantHemMove = " & udtDefault.PantHemMove.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "CfDrop = " & udtDefault.CfDrop.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "CbDrop = " & udtDefault.CbDrop.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "SsDrop = " & udtDefault.SsDrop.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
@@ -673,6 +673,8 @@ Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
+        Finally
+            CN.Close()
         End Try
 
     End Sub
@@ -695,6 +697,8 @@ Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
+        Finally
+            CN.Close()
         End Try
 
     End Sub
