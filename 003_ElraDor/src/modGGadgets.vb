@@ -84,7 +84,7 @@ Friend Module modGGadgets
         AppendListItem("With rights sides together and raw edges even, stitch 1 completed Garment Bag Side/Top piece to the completed Garment Bag Front, beginning at bottom of Garment Bag. Repeat with remaining Garment Bag Side/Top piece. The Garment Bag Top pieces will just meet at the top of the Garment Bag Upper point.", sBodyText)
         ' This item names another step by its number. Adding or removing items above it shifts the
         ' numbering that reference relies on.
-        AppendListItem("Stitch the Garment Bag Side/Top to the Garment Bag Back as in Step 6.", sBodyText)
+        AppendListItem("Stitch the Garment Bag Side/Top to the Garment Bag Back as in Step 5.", sBodyText)
         AppendListItem("Open zipper. With right sides together and Garment Bag Side sections extending on each side, stitch bottom of Garment Bag closed. Turn Garment Bag right sides out thru zipper.", sBodyText)
         AppendListItem("If desired, make a loop of ribbon and stitch in place at top of Garment Bag.", sBodyText)
         AppendListItem("If desired, tie short piece of ribbon to zipper pull.", sBodyText)
