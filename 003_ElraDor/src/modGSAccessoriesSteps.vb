@@ -90,7 +90,7 @@ Friend Module modGSAccessoriesSteps
             Case "Gadget Case" : SewGadgetCase(sBodyText)
             Case "Bottle Carrier" : SewBottleCarrier(sBodyText)
             Case "Locker Caddy" : SewLockerCaddy(sBodyText)
-            Case "Armband Case"
+            Case "Armband Case" : SewArmbandCase(sBodyText)
             Case "Bib" : SewBib(sBodyText)
             Case "Diaper/Diaper Cover" : SewDiapers(sBodyText)
             Case "Disposal Cover" : SewDisposalCover(sBodyText)
