@@ -4,7 +4,7 @@ Partial Module modGSArrays
 	Friend Sub FillDressSkirtStepsArray()
 		' The four flags are read right after this call, so it must stay ahead of the step checks.
 		modGSSettings.SetLowerDarts(bMakeLowerDarts, bMakeLowerPrincess, bBMakeLowerDarts, bBMakeLowerPrincess)
-		If bMakeLowerDarts Then
+		If bMakeLowerDarts OrElse bBMakeLowerDarts Then
 			' The counter is raised before each write, so it always points at the last filled
 			' entry and later steps follow on from it.
 			giArrayCounter = giArrayCounter + 1
@@ -12,7 +12,7 @@ Partial Module modGSArrays
 		End If
 
 		' With a gored style this step can be added twice; entries are not checked for duplicates.
-		If bMakeLowerPrincess Then
+		If bMakeLowerPrincess OrElse bBMakeLowerPrincess Then
 			giArrayCounter = giArrayCounter + 1
 			gsStepList(giArrayCounter) = "Sew Gored Skirt Seams"
 		End If
