@@ -19,7 +19,7 @@ Partial Module modGSArrays
            ' four flags.
            Call SetLowerDarts(bMakeLowerDarts, bMakeLowerPrincess, bBMakeLowerDarts, bBMakeLowerPrincess)
 
-           If bMakeLowerDarts = True Or bBMakeLowerDarts = True And udtStyleText.LStyle <> "Trouser Pleats" Then
+           If (bMakeLowerDarts = True Or bBMakeLowerDarts = True) And udtStyleText.LStyle <> "Trouser Pleats" Then
 
                giArrayCounter += 1
                gsStepList(giArrayCounter) = "Sew Waist Darts"
