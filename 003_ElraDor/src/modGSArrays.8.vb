@@ -175,7 +175,7 @@ Partial Module modGSArrays
                 giArrayCounter += 1 : gsStepList(giArrayCounter) = "Sew Leotard Bodice Waistline"
                 ' Ballerina and One Shoulder bodices get no center seam, gusset or placket on this
                 ' path.
-                If udtStyleText.BodiceStyle <> "Ballerina" And udtStyleText.BodiceStyle <> "One Shoulder" Then
+                If udtStyleText.BodiceStyle <> "Ballerina" And udtStyleText.BodiceStyle <> "One Shoulder" And (udtStyle.ULength = 3 Or udtStyle.ULength = 1) Then
                     If (udtStyle.UClosure = 2) Or (udtStyle.BClosure = 1) Then
                         giArrayCounter += 1 : gsStepList(giArrayCounter) = "Sew Leotard Center Seams"
                     End If
