@@ -680,7 +680,7 @@ Module modGSBlouses
     Friend Sub SewVictorianDress(ByVal bLining As Boolean, ByRef sBodyText As String)
 
         'title.
-        sStepTitle = "Sew " & udtStyleText.UStyle & "Dress"
+        sStepTitle = "Sew " & udtStyleText.UStyle & " Dress"
 
         'Step 1.
         giStepCounter += 1
