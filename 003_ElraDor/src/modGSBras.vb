@@ -345,6 +345,7 @@ Module modGSBras
 
         giStepCounter += 1
         sStepTitle = "Attach " & udtStyleText.BraClosure
+        sImageName = ""
         InsertImageDivider()
         InsertStepTitle(sStepTitle, sBodyText)
 
