@@ -1185,7 +1185,7 @@ Module modGSClosures
                 SetListCounter(True, sColSpan, sBodyText)
                 ' The &nbsp; entity keeps the number and its unit on one line when the body text
                 ' is shown as HTML. The zipper-fly routines join them with a plain space instead.
-                AppendListItem("On the LEFT front, clip in " & dValue & "&nbsp;" & udtGlobal.sUnitsAbr & " at the marked zipper location.  The RIGHT front will overlap the RIGHT front by " + SetUnitTextPositions("1/4", "0.6") + ".", sBodyText)
+                AppendListItem("On the LEFT front, clip in " & dValue & "&nbsp;" & udtGlobal.sUnitsAbr & " at the marked zipper location.  The RIGHT front will overlap the LEFT front by " + SetUnitTextPositions("1/4", "0.6") + ".", sBodyText)
                 AppendListItem("Press the LEFT front under " & dValue & "&nbsp;" & udtGlobal.sUnitsAbr & " above the circle marking.", sBodyText)
                 AppendListItem("Lay the WRONG side of the LEFT front edge over the RIGHT side of the LEFT fly with the folded edge at center front placed along the fly seam line.", sBodyText)
                 AppendListItem("Trim the fly flush with the raw edge at the waistline, if necessary.", sBodyText)
