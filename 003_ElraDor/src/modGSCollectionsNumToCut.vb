@@ -156,11 +156,11 @@ Module modGSCollectionsNumToCut
         End Select
 
         ' Adds back pieces for the listed styles. This runs even when the first select has already
-        ' listed pieces for the same style, so a back from both places is possible. Curved Yokes,
+        ' listed other pieces for the same style. Curved Yokes,
         ' Princess with Inset Panel and the others not named here get their back only from the
         ' first select.
         Select Case udtStyleText.UStyle
-            Case "Flapper", "Camisole", "Chevron", "Deep Vee", "Diamond Insets", "Pie Wedge Top", "Princess Pleats", "Pleated Crossover", "Teardrop Insets", "X Yoke", "Yoked with Shirring", "Yoked with Placket"
+            Case "Flapper", "Camisole", "Chevron", "Deep Vee", "Pie Wedge Top", "Princess Pleats", "Pleated Crossover", "X Yoke", "Yoked with Shirring", "Yoked with Placket"
                 ' BNeckline 7 or 14 forces a two-piece back first. After that, the back closure
                 ' decides. Here 1 and 3 mean Cut 2, and every other value, 0 and 6 included, cuts
                 ' on the fold.
