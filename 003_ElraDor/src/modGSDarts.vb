@@ -25,6 +25,7 @@ Module modGSDarts
         ' sGarment is shared by the whole module. SewInsetPanelStyle overwrites it, so it is set
         ' here, before the title below reads it.
         sGarment = GetGSLowerDartsGarmentType()
+        If sGarment = "Pants" Or sGarment = "Skirt" Then sGarment = ""
 
         ' The panel test runs before any dart logic, so when it matches, dart, pleat and lining
         ' settings are never read. A ProgramFlag of 1 gives the plain panel step, and any other
