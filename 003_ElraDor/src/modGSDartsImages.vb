@@ -175,7 +175,7 @@ Module modGSDartsImages
             Case "19th Mid Gown 2"
                 sImageName1 = udtImagePath.GuideSheets & "DARTS\REINFORCE\Reinforce19thMidGown2.png"
                 sImageName2 = udtImagePath.GuideSheets & "DARTS\DRESS\FRONT\19thMidGown2.png"
-                PlaceImagesTwoWithCaption(sImageName1, sImageName2, "Back", "Back")
+                PlaceImagesTwoWithCaption(sImageName1, sImageName2, "Front", "Front")
 
             Case "19th Late Gown"
                 sImageName1 = udtImagePath.GuideSheets & "DARTS\REINFORCE\Reinforce19thLateGown.png"
