@@ -319,12 +319,6 @@ Module modGSDollSeams
         End If
 
         If sBClosure = "SNG" Then
-            InsertStepLabel("Center Front Seam", sBodyText)
-            SetListCounter(True, sColSpan, sBodyText)
-            AppendListItem("With RIGHT sides together, stitch along the center front seamline from the crotch point to the neckline.", sBodyText)
-            AppendListItem("Apply desired seam finish.", sBodyText)
-            AppendListItem("Press the center front seam.", sBodyText)
-            CreateNumberedList(sBodyText)
             InsertStepLabel("Center Back Seam", sBodyText)
             SetListCounter(True, sColSpan, sBodyText)
             AppendListItem("With RIGHT sides together, stitch the center back seam along the seamline from the crotch point to the button placket.", sBodyText)
@@ -358,7 +352,7 @@ Module modGSDollSeams
                 PlaceImagesThreeWithCaption(sImageName1, sImageName2, sImageName3, "Front", "Back Placket", "Back Zipper")
             Case 2 'Front center closure
                 sImageName1 = sFImagePath & "ZIP" & sFStyle & sFNeck & "CF.png"
-                sImageName2 = sFImagePath & "CP" & sBStyle & "CF.png"
+                sImageName2 = sFImagePath & "CP" & sFStyle & "CF.png"
                 sImageName3 = sBImagePath & "NC" & sBStyle & sBNeck & "CB.png"
                 PlaceImagesThreeWithCaption(sImageName1, sImageName2, sImageName3, "Front Zipper", "Front Placket", "Back")
             ' Closures other than 1 and 2 get two images instead of three, named from the
@@ -387,6 +381,7 @@ Module modGSDollSeams
 
         'Remove these white spaces from the style name
         sStyle = GetGSSkirtCentersName()
+        sClosure = GetGSLowerClosureAbbr()
 
         Select Case udtStyle.LClosure
             Case 2 'front closure
@@ -428,9 +423,8 @@ Module modGSDollSeams
             PlaceImagesTwoWithCaption(sImageName1, sImageName2, "Placket", "Zipper")
         Else
             If udtStyleText.LStyle = "Yoked" Then
-                ' This sub never assigns sClosure, so the file name takes whatever value
-                ' SewWTDSkirtCenterBackSeam or SewWTDSkirtSideseams last stored in the module
-                ' field, and the order in which those subs run decides the prefix.
+                ' The closure prefix comes from GetGSLowerClosureAbbr, set at the top of
+                ' this sub.
                 sImageName = udtImagePath.GuideSheets & "SEAMS\LOWER\SKIRTS\CENTERS\" & sClosure & "Yoked" & udtStyleText.LYoke & "CFSeam.png"
             Else
                 sImageName = udtImagePath.GuideSheets & "SEAMS\LOWER\SKIRTS\CENTERS\" & sClosure & sStyle & "CFSeam.png"
@@ -451,8 +445,7 @@ Module modGSDollSeams
 
         'Remove these white spaces from the style name
         sStyle = GetGSSkirtCentersName()
-        ' This is stored in the module field, and SewWTDSkirtCenterFrontSeam reads it for its
-        ' plain-seam image name when it runs later.
+        ' This is stored in the module field and used for the plain-seam image name below.
         sClosure = GetGSLowerClosureAbbr()
 
         'Insert a border image line between steps
@@ -653,8 +646,7 @@ Module modGSDollSeams
 
         Select Case udtStyle.LClosure
             Case 6 'Side closure
-                ' sClosure stays in the module field after this call and is read later by
-                ' SewWTDSkirtCenterFrontSeam for its plain-seam image name.
+                ' sClosure stays in the module field after this call.
                 sClosure = "ZIP"
                 InsertBlankRow(sBodyText)
                 InsertStepLabel("Side Placket", sBodyText)
@@ -783,7 +775,6 @@ Module modGSDollSeams
                 AppendListItem("Press the center back seam open.", sBodyText)
             Case Else
                 AppendListItem("With RIGHT sides together, stitch the center back seam from the crotch point to the waistline.", sBodyText)
-                AppendListItem("Stitch along the seamline from the crotch point to the waistline.", sBodyText)
                 AppendListItem("Stitch reinforcement stitches along the crotch curve and trim and clip the crotch curve.", sBodyText)
                 AppendListItem("Apply desired seam finish.", sBodyText)
                 AppendListItem("Press the center back seam.", sBodyText)
@@ -1105,7 +1096,7 @@ Module modGSDollSeams
             ' For these styles the image name is the style with spaces removed, e.g. "Halter"
             ' gives "CLOSURES\CPHalter.png". "Bib Top" maps to "Straight" and every other
             ' style to "Classic".
-            Case "Bandeau", "Dolman", "Halter", "Raglan", "Strapless", "Strapped", "Sundress", "TieTop"
+            Case "Bandeau", "Dolman", "Halter", "Raglan", "Strapless", "Strapped", "Sundress", "Tie Top"
                 sBStyle = Replace(udtStyleText.UStyle, " ", "")
             Case "Bib Top"
                 sBStyle = "Straight"
