@@ -200,7 +200,7 @@ Module modGSDollsNumToCut
 
             Case Else
                 Select Case udtStyle.UClosure
-                    Case 0
+                    Case 0, 1, 100
                         Call AppendBulletItemArrow("blue", "Front: Cut 1 on fold", sBodyText)
                     Case 2, 3, 4
                         Call AppendBulletItemArrow("blue", "Front: Cut 2", sBodyText)
@@ -326,6 +326,7 @@ Module modGSDollsNumToCut
                 Select Case udtStyle.UClosure
                     Case 2, 3, 4
                         Call AppendBulletItemArrow("blue", "Back: Cut 1 on fold", sBodyText)
+                    Case 0
                     Case Else
                         Call AppendBulletItemArrow("blue", "Back: Cut 2", sBodyText)
                 End Select
@@ -470,10 +471,10 @@ Module modGSDollsNumToCut
 
         Select Case udtStyleText.LStyle
             Case "Classic", "Pleated", "Gathered", "Scarf Hem"
-                ' Closures 0 and 100 keep the skirt front on the fold, while 2, 3, 4, 10 and 11
+                ' Closures 0, 1 and 100 keep the skirt front on the fold, while 2, 3, 4, 10 and 11
                 ' cut it in 2. The back is split only for 1 and 100.
                 Select Case udtStyle.UClosure
-                    Case 0, 100
+                    Case 0, 1, 100
                         Call AppendBulletItemArrow(CUT_GOLD, "Skirt Front: Cut 1 on fold", sBodyText)
                     Case 2, 3, 4, 10, 11
                         Call AppendBulletItemArrow(CUT_GOLD, "Skirt Front: Cut 2", sBodyText)
@@ -511,7 +512,7 @@ Module modGSDollsNumToCut
                                 Call AppendBulletItemArrow(CUT_GOLD, "Yoke Skirt Style " & udtStyleText.LYoke & " Front: Cut 2", sBodyText)
                         End Select
                         Select Case udtStyle.UClosure
-                            Case 1
+                            Case 1, 100
                                 Call AppendBulletItemArrow(CUT_GOLD, "Yoke Skirt Style " & udtStyleText.LYoke & " Back: Cut 2", sBodyText)
                             Case Else
                                 Call AppendBulletItemArrow(CUT_GOLD, "Yoke Skirt Style " & udtStyleText.LYoke & " Back: Cut 1 on fold", sBodyText)
@@ -1731,7 +1732,7 @@ Module modGSDollsNumToCut
                     ' would also become 10.
                     Case 2
                         '   Center front closure
-                        iFZipLen = CInt(udtMeas.Cf - udtSetting.FNeckDepth + udtSetting.HipDepth)
+                        iFZipLen = CInt(CInt(udtMeas.Cf - udtSetting.FNeckDepth + udtSetting.HipDepth) * udtGlobal.dUnits)
                         iNotionChoice = 1
                     Case 3, 4
                         iNotionChoice = 2
@@ -1742,7 +1743,7 @@ Module modGSDollsNumToCut
                 ' made above for 2, 3 or 4.
                 Select Case udtStyle.UClosure
                     Case 1
-                        iBZipLen = CInt(CInt(udtMeas.Cb - udtSetting.BNeckDepth) + udtSetting.HipDepth)
+                        iBZipLen = CInt(CInt(CInt(udtMeas.Cb - udtSetting.BNeckDepth) + udtSetting.HipDepth) * udtGlobal.dUnits)
                         iNotionChoice = 1
                     Case 100
                         iNotionChoice = 2
@@ -1835,12 +1836,15 @@ Module modGSDollsNumToCut
             Select Case iNotionChoice
                 Case 1
                     ' Lengths of 0 are not printed. iZipLen is set only for pants and skirts, and
-                    ' iFZipLen only for upper garments, so at most one of these two lines appears.
+                    ' iFZipLen or iBZipLen only for upper garments, so at most one of these lines appears.
                     If iZipLen <> 0 Then
                         Call AppendBulletItemArrow(CUT_GOLD, "Zipper Length:  " & CStr(iZipLen) & " " & udtGlobal.sUnits.ToLower, sBodyText)
                     End If
                     If iFZipLen <> 0 Then
                         Call AppendBulletItemArrow(CUT_GOLD, "Front Zipper Length:  " & CStr(iFZipLen) & " " & udtGlobal.sUnits.ToLower, sBodyText)
+                    End If
+                    If iBZipLen <> 0 Then
+                        Call AppendBulletItemArrow(CUT_GOLD, "Back Zipper Length:  " & CStr(iBZipLen) & " " & udtGlobal.sUnits.ToLower, sBodyText)
                     End If
                 Case 2
                     ' Overalls print a button size plus fasteners for the straps. Sailor pants
