@@ -281,9 +281,9 @@ Module modGSFitGarmentSteps
 						' whose casing needs no opening.
 						If udtStyle.LWaist = 2 Then
 							Call SetListCounter(True, sColSpan, sBodyText)
-							AppendListItem("Mark the location for the zipper on the front back seam. The zipper length must extend just past the fullest part of the lower body typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
-							AppendListItem("With RIGHT sides together, stitch the center front seam from the crotch point to the zipper marking and then baste the seam line from the zipper marking to the waistline.", sBodyText)
-							AppendListItem("Press the front back seam open.", sBodyText)
+							AppendListItem("Mark the location for the zipper on the center back seam. The zipper length must extend just past the fullest part of the lower body typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
+							AppendListItem("With RIGHT sides together, stitch the center back seam from the crotch point to the zipper marking and then baste the seam line from the zipper marking to the waistline.", sBodyText)
+							AppendListItem("Press the center back seam open.", sBodyText)
 							CreateNumberedList(sBodyText)
 							sImageName = udtImagePath.GuideSheets & "FITGARMENTS\PantsCBZipper.png"
 							Call PlaceImageWithCaptionAbove(sImageName, "")
