@@ -15,8 +15,8 @@ Module modGSFitGarments
     ''' </summary>
     Private sColSpan As String = "3"
     ''' <summary>
-    ''' Kept at module level, so a style that FitGarmentPics does not list leaves the path from the
-    ''' previous call in place. On the first call it is still empty.
+    ''' Kept at module level. A style that FitGarmentPics does not list places no picture, so the
+    ''' path from the previous call is never shown for it.
     ''' </summary>
     Private sImageName As String = ""
 
@@ -24,7 +24,7 @@ Module modGSFitGarments
     ''' <summary>
     ''' Writes the intro first, then the sewing steps in the order they are called. A style that is
     ''' not listed below, such as "Bodice Sloper" or "Strapless Bodice", which the intro does
-    ''' handle, gets the intro and picture but no sewing steps.
+    ''' handle, gets the intro but no picture or sewing steps.
     ''' </summary>
     Friend Sub PMBFitGarmentGuide(ByRef sBodyText As String)
 
@@ -473,8 +473,8 @@ Module modGSFitGarments
 
 
     ''' <summary>
-    ''' Picks the picture for the style and places it. "Fitting Bra" has no case here, so it reuses
-    ''' sImageName from the previous call, which is empty on the first call.
+    ''' Picks the picture for the style and places it. "Fitting Bra" has no case here, so no
+    ''' picture is placed for it.
     ''' </summary>
     Private Sub FitGarmentPics()
 
@@ -512,9 +512,11 @@ Module modGSFitGarments
                     Case Else
                         sImageName = udtImagePath.GuideSheets + "FITGARMENTS\FittingSkirt.png"
                 End Select
+            Case Else
+                Exit Sub
         End Select
 
-        ' Called for every style, including unmatched ones, and always with an empty caption.
+        ' Called for every matched style, and always with an empty caption.
         PlaceImageWithCaptionAbove(sImageName, "")
 
     End Sub
