@@ -114,8 +114,7 @@ Partial Module modGSGarmentSteps
                 Case "Tucked Flap"
                     SewPocketFlap("Tucked", sBodyText)
 
-                Case "Angled Flap", "Diamond Flap", "Pointed Flap", "Round Flap", "Scalloped Flap", "Tab Flap", "Triangle Flap", "Tulip Flap"
-                Case "Chevron Flap", "Rectangle Flap"
+                Case "Angled Flap", "Diamond Flap", "Pointed Flap", "Round Flap", "Scalloped Flap", "Tab Flap", "Triangle Flap", "Tulip Flap", "Chevron Flap", "Rectangle Flap"
                     SewPocketFlap(sBodyText)
                 Case "Control Lower"
                     SewControlPocket(sBodyText)
