@@ -19,7 +19,8 @@ Module modGSHistoricCorsets
     ''' <summary>
     ''' Path of the closure illustration that is placed last in each sew step. It is module-level
     ''' and is assigned only when the closure is one of "Back Hooks", "Front Hooks", "Back Lacing"
-    ''' or "Front Lacing". For any other value it keeps whatever path an earlier call left in it.
+    ''' or "Front Lacing". SewCorset1 clears it first; in the other steps, for any other value it
+    ''' keeps whatever path an earlier call left in it.
     ''' </summary>
     Private sImageName1 As String = ""
 
@@ -112,6 +113,7 @@ Module modGSHistoricCorsets
         AppendListItem("The straps can be sewn to center front, tied on, or attached to a short piece of elastic stitched to the front to allow movement.", sBodyText)
         ' The closure item is added in the same list as the finishing steps. The matching closure
         ' image is placed after the second step image.
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -126,8 +128,10 @@ Module modGSHistoricCorsets
         ' finishing image path is "CORSETS\2.png".
         sImageName = udtImagePath.GuideSheets & "CORSETS\" & sCorsetStyle & "2.png"
         PlaceImageWithCaptionAbove(sImageName, "")
-        InsertImageDivider()
-        PlaceImageWithCaptionAbove(sImageName1, "")
+        If sImageName1 <> "" Then
+            InsertImageDivider()
+            PlaceImageWithCaptionAbove(sImageName1, "")
+        End If
 
     End Sub
     Friend Sub Sew16thLateCorset(ByRef sBodyText As String)
