@@ -162,8 +162,8 @@ Module modGSHistoricImages
         ' The sweep here comes from the style text, not from GetGSHistoricHemlineSweep as with the
         ' center seams.
         sHemlineSweep = modStructures.udtStyleText.HemlineSweep
-        If modStructures.udtStyle.SleeveSeam = eSleeveSeam.Cut_On Then sSleeveSeam = "SewnOn"
-        If modStructures.udtStyle.SleeveSeam = eSleeveSeam.Cut_On Then sSleeveSeam = "PinnedOn"
+        ' Sewn-on and pinned-on sleeves share SleeveSeam 100; their text gives "SewnOn" or "PinnedOn".
+        If modStructures.udtStyle.SleeveSeam = 100 Then sSleeveSeam = Replace(modStructures.udtStyleText.SleeveSeam, " ", "")
 
         ' With gussets, the plain and gusset versions are shown side by side, and no
         ' style-specific pictures follow.
