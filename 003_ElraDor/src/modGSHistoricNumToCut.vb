@@ -653,9 +653,6 @@ Module modGSHistoricNumToCut
                         AppendBulletItem("Back Neck Facing: Cut 2; cut 2 interfacing", sBodyText)
                     End If
                 End If
-                If udtStyle.NeckFinish <> 100 Then
-                    If udtStyle.UClosure = 100 Or udtStyle.BClosure = 100 Then AppendBulletItem("Lace Closure Facing: Cut 2; Cut 2 interfacing", sBodyText)
-                End If
                 AppendBulletItem("Belt: Cut rectangle desired length and twice the desired width plus twice the desired seam allowance or cut from leather, ribbon, braid, or other trim.", sBodyText)
             Case "Kalasiris"
                 'This one has 3 pieces that are cut on the fold.  Front and back are a width of fabric
@@ -1239,7 +1236,7 @@ Module modGSHistoricNumToCut
                     Case Else
                         AppendBulletItem("Front: Cut 2", sBodyText)
                 End Select
-                Select Case udtStyle.UClosure
+                Select Case udtStyle.BClosure
                     Case 0, 3, 100
                         AppendBulletItem("Back: Cut 1 on fold", sBodyText)
                     Case Else
