@@ -238,7 +238,7 @@ Module modGSHistoricSeams
 
                         Select Case udtStyle.HemlineSweep 'SLEEVE STYLING
                             Case 100
-                                Call AppendListItem("Stitch along the seamline from the markings to the sleeve hem.", sBodyText)
+                                Call AppendListItem("Stitch along the seamline from the markings to the armhole.", sBodyText)
                                 Call AppendListItem("Backstitch at the marking.", sBodyText)
                                 Call AppendListItem("Apply desired seam finish and press seams.", sBodyText)
                                 Call AppendListItem("DO NOT trim the seam allowance below the marking where the gore will be inserted.", sBodyText)
