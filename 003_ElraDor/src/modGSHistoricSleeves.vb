@@ -440,7 +440,7 @@ Module modGSHistoricSleeves
                     Case Constants.Sleeve.Ruffled
                         sImageName2 = udtImagePath.GuideSheets & "SLEEVES\RuffleSleeves.png"
                     Case Constants.Sleeve.Circular
-                        sImageName = udtImagePath.GuideSheets & "SLEEVES\SleeveCapCircle.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SLEEVES\SleeveCapCircle.png"
                     Case Else
                         ' Garment names are checked before the seam shape and the cuff, so a named
                         ' gown keeps its own picture whatever seam or cuff is set.
