@@ -341,7 +341,7 @@ Module modGSHistoricStyles
     ''' </summary>
     Friend Sub HistoricSewMantua(ByRef sBodyText As String)
         giStepCounter += 1
-        sStepTitle = "Sew "
+        sStepTitle = "Sew Mantua"
         InsertImageDivider()
         InsertStepTitle(sStepTitle, sBodyText)
 
