@@ -140,7 +140,7 @@ Module modGSInfants
 
     Friend Sub SewDiapers(ByRef sBodyText As String)
 
-        sStepTitle = "Sew "
+        sStepTitle = "Sew " & udtStyleText.UStyle
         giStepCounter += 1
         InsertImageDivider()
         InsertStepTitle(sStepTitle, sBodyText)
@@ -173,6 +173,7 @@ Module modGSInfants
 
         sImageName = udtImagePath.GuideSheets & "Accessories\diaper1.jpg"
         PlaceImageWithCaptionAbove(sImageName, "")
+        InsertImageDivider()
         sImageName = udtImagePath.GuideSheets & "Accessories\diaper2.jpg"
         PlaceImageWithCaptionAbove(sImageName, "")
 
@@ -180,7 +181,7 @@ Module modGSInfants
 
     Friend Sub SewDisposalCover(ByRef sBodyText As String)
 
-        sStepTitle = "Sew "
+        sStepTitle = "Sew " & udtStyleText.UStyle
         giStepCounter += 1
         InsertImageDivider()
         InsertStepTitle(sStepTitle, sBodyText)
