@@ -128,12 +128,14 @@ Module modGSJumpsuits
                 End If
 
                 If sBClosure = "SNG" Then
-                    InsertStepLabel("Center Front Seam", sBodyText)
-                    SetListCounter(True, sColSpan, sBodyText)
-                    AppendListItem("With RIGHT sides together, stitch along the center front seamline from the crotch point to the neckline.", sBodyText)
-                    AppendListItem("Apply desired seam finish.", sBodyText)
-                    AppendListItem("Press the center front seam.", sBodyText)
-                    CreateNumberedList(sBodyText)
+                    If sFClosure <> "ZIP" And sFClosure <> "SNG" And sFClosure <> "NC" Then
+                        InsertStepLabel("Center Front Seam", sBodyText)
+                        SetListCounter(True, sColSpan, sBodyText)
+                        AppendListItem("With RIGHT sides together, stitch along the center front seamline from the crotch point to the neckline.", sBodyText)
+                        AppendListItem("Apply desired seam finish.", sBodyText)
+                        AppendListItem("Press the center front seam.", sBodyText)
+                        CreateNumberedList(sBodyText)
+                    End If
 
                     InsertStepLabel("Center Back Seam", sBodyText)
                     SetListCounter(True, sColSpan, sBodyText)
