@@ -404,7 +404,7 @@ Module modGSLeotards
             Case "Classic", "Tank"
                 AppendListItem("With RIGHT sides together, stitch the shoulder seams and sideseams.", sBodyText)
                 AppendListItem("Apply desired seam finish and press the seams.", sBodyText)
-            Case "One Shoulder"
+            Case "OneShoulder"
                 AppendListItem("With RIGHT sides together, stitch the shoulder seam and sideseams.", sBodyText)
                 AppendListItem("Apply desired seam finish and press the seams.", sBodyText)
             Case "Ballerina"
