@@ -590,6 +590,12 @@ Module modGSNavigation
                 If udtStyle.HemlineTreatment = 11 Then
                     giArrayCounter += 1
                     gsStepList(giArrayCounter) = "Sew Footies"
+                    If udtStyle.UClosure = 2 Or udtStyle.BClosure = 1 Then
+                        If udtSetting.ZipperType = 3 Then
+                            giArrayCounter += 1
+                            gsStepList(giArrayCounter) = "Sew Insert Zipper"
+                        End If
+                    End If
                 Else
 
                     If udtStyle.HemlineTreatment > 0 Then
@@ -603,7 +609,7 @@ Module modGSNavigation
                         ' This is the counterpart of the zipper-type-3 skip in GetGSClosures. With
                         ' a hemline treatment, that zipper step comes after the hem steps.
                         If udtStyle.UClosure = 2 Or udtStyle.BClosure = 1 Then
-                            If udtSetting.ZipperType = 3 Then
+                            If udtSetting.ZipperType = 3 And udtStyle.HemlineTreatment <> 6 Then
                                 giArrayCounter += 1
                                 gsStepList(giArrayCounter) = "Sew Insert Zipper"
                             End If
@@ -1013,7 +1019,9 @@ Module modGSNavigation
 
                 End If
 
-                If udtStyle.BeltLoops Then
+                ' For garment types other than 6 and 13, waist codes 2, 11 and 13 add belt loops
+                ' after the waistband below.
+                If udtStyle.BeltLoops And Not (giGarmentType <> 6 And giGarmentType <> 13 And (udtStyle.LWaist = 2 Or udtStyle.LWaist = 11 Or udtStyle.LWaist = 13)) Then
                     giArrayCounter += 1
                     gsStepList(giArrayCounter) = "Sew Belt Loops"
                 End If
