@@ -838,7 +838,7 @@ SkipThis:
 
             ' The no-closure case still places a single front finish image.
             sImageName = udtImagePath.GuideSheets & "NECKLINES\FRONT\" & sFClosure & "\" & sFClosure & sFStyle & "Finish.png"
-            Call PlaceImageWithCaptionAbove(sImageName, "Back")
+            Call PlaceImageWithCaptionAbove(sImageName, "Front")
         End If
     End Sub
 
