@@ -249,7 +249,7 @@ Module modGSPMB07
         '///////////////////////////////////////////////////////////////////////
         InsertStepLabel("Front", sBodyText)
         SetListCounter(True, sColSpan, sBodyText)
-        AppendListItem("With RIGHT SIDES together, stitch section 3 to section.", sBodyText)
+        AppendListItem("With RIGHT SIDES together, stitch section 3 to section 2.", sBodyText)
         AppendListItem("With RIGHT SIDES together, stitch section 2/3 to section 1.", sBodyText)
         AppendListItem("With RIGHT SIDES together, stitch the center front seam if not cut on the fold.", sBodyText)
         AppendListItem("Clip corners and curves.", sBodyText)
