@@ -262,12 +262,15 @@ Partial Module modGSPMBNumToCut
                                 Case 15
                                 Case 16
                             End Select
-                            ' This test runs whatever the UClosure is, so neckline 29 gets a
-                            ' two-piece front facing even for closures such as 7 or 14, which add
-                            ' no front facing above.
+                            ' This test gives neckline 29 a two-piece front facing only for
+                            ' closures such as 7 or 14, which add no front facing above.
                             Select Case udtStyle.FNeckline
                                 Case 29
-                                    Call AppendBulletItemArrow("red", "Front " & [sTop] & " Facing: Cut 2; Cut 2 interfacing", sBodyText)
+                                    Select Case udtStyle.UClosure
+                                        Case 0, 1, 2, 3, 4, 6, 11, 12, 13, 17, 100
+                                        Case Else
+                                            Call AppendBulletItemArrow("red", "Front " & [sTop] & " Facing: Cut 2; Cut 2 interfacing", sBodyText)
+                                    End Select
                             End Select
                             ' Unlike the collar branch, closures 6 and 100 also split the back
                             ' facing here. Any other closure leaves the choice to the back
