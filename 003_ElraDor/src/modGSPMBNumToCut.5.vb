@@ -417,11 +417,11 @@ Partial Module modGSPMBNumToCut
                     Case 7, 14, 19, 20, 21, 23, 24, 25, 26, 27, 30, 31, 32, 33, 35, 37, 41, 42 '-- straight 2
                         AppendBulletItemArrow("blue", "Back: Cut 2", sBodyText)
                     Case Else
-                        ' The back is split only for BClosure 1, 3 or 5. Values 0, 2 and 4, and
-                        ' any other value, give a back cut on fold. This rule differs from the
+                        ' The back is split only for BClosure 1 to 5. Value 0, and any other
+                        ' value, give a back cut on fold. This rule differs from the
                         ' blouse back.
                         Select Case udtStyle.BClosure
-                            Case 1, 3, 5
+                            Case 1, 2, 3, 4, 5
                                 AppendBulletItemArrow("blue", "Back: Cut 2", sBodyText)
                             Case Else
                                 AppendBulletItemArrow("blue", "Back: Cut 1 on fold", sBodyText)
