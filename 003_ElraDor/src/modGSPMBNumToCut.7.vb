@@ -109,7 +109,7 @@ Partial Module modGSPMBNumToCut
                 If udtStyle.Lining = 2 Then
                     AppendBulletItemArrow("blue", "Lining Front: Cut 2", sBodyText)
                     AppendBulletItemArrow("blue", "Lining Side Panel: Cut 2", sBodyText)
-                    AppendBulletItemArrow("blue", "Lining Back: Cut 2", sBodyText)
+                    If udtStyle.BClosure >= 1 AndAlso udtStyle.BClosure <= 5 Then AppendBulletItemArrow("blue", "Lining Back: Cut 2", sBodyText)
                 End If
 
             Case "Peplum"
