@@ -274,7 +274,7 @@ Partial Module modGSPMBNumToCut
                             Case "Sarong", "Paper Bag"
                                 iFrontClosure = 0
                             Case Else
-                                iZipHT = CInt((udtSetting.HipDepth - udtSetting.CfDrop) * udtGlobal.dUnits)
+                                iZipHT = CInt((udtSetting.HipDepth - udtSetting.CbDrop) * udtGlobal.dUnits)
                                 iFrontClosure = 1
 
                         End Select
