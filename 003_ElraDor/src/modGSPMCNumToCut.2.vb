@@ -350,9 +350,9 @@ LeaveBlouse:
                 End Select
 
                 If udtStyle.BYoke Then
-                    ' The Sundress back yoke, if any, was already listed with the front yoke. The
-                    ' jump keeps the BYoke block below from adding a second back yoke line.
-                    If udtStyleText.UStyle = "Sundress" Then GoTo LeaveDress
+                    ' When FYoke is set, the Sundress back yoke was already listed with the front
+                    ' yoke. The jump keeps the BYoke block below from adding a second back yoke line.
+                    If udtStyleText.UStyle = "Sundress" AndAlso udtStyle.FYoke Then GoTo LeaveDress
                     Select Case udtStyle.BClosure
                         Case 0
                             AppendBulletItemArrow("blue", "Yoke Back - Cut 1 on fold", sBodyText)
