@@ -19,7 +19,7 @@ Partial Module modGSPMCNumToCut
 
         Select Case udtStyleText.LStyle
 
-            Case "Classic", "Pleated", "Gathered", "Scarf Hem"
+            Case "Classic", "Pleated", "Gathered", "Scarf Hem", "Inset Hem"
                 ' UClosure 0 or 6 gives a front cut on the fold. Every other value, including ones
                 ' not listed in the note, gives Cut 2.
                 Select Case udtStyle.UClosure
@@ -254,8 +254,8 @@ Partial Module modGSPMCNumToCut
                 End Select
         End Select
 
-        ' This is a separate Select because "Inset Hem" matches no case in the main style Select
-        ' above. It therefore adds only the inset panel lines.
+        ' This is a separate Select so that "Inset Hem" adds the inset panel lines after the
+        ' front and back lines from the main style Select above.
         Select Case udtStyleText.LStyle
             Case "Inset Hem"
                 ' InsetPleats 1 gives Cut 2 and InsetPleats 2 gives Cut 1. Any other value adds no
