@@ -311,8 +311,8 @@ Partial Module modGSPMCNumToCut
         ' A plain Leotard matches the empty first case, so it never reaches the pants check.
         Select Case udtStyleText.UStyle
             Case "Leotard"
-            Case "Skirted Letorad"
-                AppendBulletItemArrow("blue", "Skirt: Cut 2", sBodyText)
+            Case "Skirted Leotard"
+                'Skirt already listed with the leotard body pieces
             Case Else
                 ' ULength is used as a Boolean here: any nonzero length adds the pants list, and 0
                 ' skips it.
