@@ -82,7 +82,7 @@ Module modGSPMKNumToCut
 
     ''' <summary>
     ''' Works out which notions apply to the current garment and writes them. It writes nothing, not
-    ''' even a heading, when no zipper or button closure is found.
+    ''' even a heading, when no zipper, button closure or elastic is found.
     ''' </summary>
     Friend Sub GetJALTELIXNotions(ByRef sBodyText As String)
 
@@ -120,9 +120,9 @@ Module modGSPMKNumToCut
                         i = 0
                 End Select
 
-                ' This runs after the front closure check and overwrites i, so a back closure of 1
-                ' turns a button front (i = 2) into the zipper case and the Button Size line is
-                ' not printed. A front zipper with a back zipper keeps both lengths, because each
+                ' This runs after the front closure check and sets i only when no front mode was
+                ' set, so a button front (i = 2) keeps the Button Size line and lists the back
+                ' zipper with it. A front zipper with a back zipper keeps both lengths, because each
                 ' is held in its own variable.
                 Select Case udtStyle.BClosure
                     Case 1
@@ -133,7 +133,7 @@ Module modGSPMKNumToCut
                         Else
                             iPantZipLength2 = (udtMeas.Cb - udtSetting.BNeckDepth + udtSetting.HipDepth) * udtGlobal.dUnits
                         End If
-                        i = 1
+                        If i = 0 Then i = 1
                 End Select
 
 
@@ -204,9 +204,9 @@ Module modGSPMKNumToCut
         End Select
 
 
-        ' i is a mode, not a count: 0 writes nothing, 1 lists zipper lengths and 2 lists the
+        ' i is a mode, not a count: 0 lists no closure, 1 lists zipper lengths and 2 lists the
         ' button size. Garment types 4, 7 and 9, and any other value, leave it at 0.
-        If i > 0 Then
+        If i > 0 OrElse bAddMsg Then
             InsertImageDivider()
             InsertGSHeading("Notions", sBodyText)
             SetBulletListCounter(sColSpan, sBodyText)     'From MB_Resources = Cutting_Estimate
@@ -247,11 +247,15 @@ Module modGSPMKNumToCut
                     ' Math.Round rounds halves to even by default, so 0.125 rounded to 2 places
                     ' gives 0.12.
                     AppendBulletItemArrow("green", "Button Size:  " & Math.Round(udtSetting.ButtonWidth * udtGlobal.dUnits, udtGlobal.RoundUnits) & " " & udtGlobal.sUnits.ToLower, sBodyText)
+                    If iPantZipLength2 <> 0 AndAlso udtSetting.ZipperType = 3 Then
+                        AppendBulletItemArrow("gold", "Zipper Length: measure seam for zipper length", sBodyText)
+                    ElseIf iPantZipLength2 <> 0 Then
+                        AppendBulletItemArrow("gold", "Back Zipper Length:  " & iPantZipLength2 & " " & udtGlobal.sUnits.ToLower, sBodyText)
+                    End If
             End Select
 
-            ' The elastic line sits inside the i > 0 block, so it is printed only when a zipper or
-            ' button closure was found. A garment with an elastic waist but no listed closure gets
-            ' no Notions section at all.
+            ' The elastic line is printed whether or not a zipper or button closure was found, so
+            ' a garment with an elastic waist and no listed closure still gets a Notions section.
             If bAddMsg Then
 
                 Select Case udtGlobal.iUnits
