@@ -74,7 +74,7 @@ Module modGSPMTNumToCut
 
     ''' <summary>
     ''' Works out the zipper lengths, the zipper count and whether the waist takes elastic, then
-    ''' writes a Notions list only when ZipperCount is above 0. Lengths are whole numbers in the
+    ''' writes a Notions list only when ZipperCount is above 0 or the waist takes elastic. Lengths are whole numbers in the
     ''' chosen units. Accessories (type 9) set nothing here and list their notions with their
     ''' pieces.
     ''' </summary>
@@ -182,7 +182,7 @@ Module modGSPMTNumToCut
         End Select
 
         'Add Zipper(s) to Notions list
-        If ZipperCount > 0 Then
+        If ZipperCount > 0 OrElse Elastic Then
             Call InsertImageDivider()
             Call InsertGSHeading("Notions", sBodyText)
             Call SetBulletListCounter(sColSpan, sBodyText)
@@ -435,7 +435,7 @@ Module modGSPMTNumToCut
                 End If
 
                 'Back
-                If Not udtStyle.BDarts = 11 Then
+                If Not udtStyle.BDarts = 11 AndAlso Not udtStyle.BYoke Then
                     Select Case udtStyle.BClosure
                         Case = 0
                             Call AppendBulletItemArrow("green", "Back: Cut 1 on fold", sBodyText)
@@ -679,10 +679,6 @@ Module modGSPMTNumToCut
                             Call AppendBulletItemArrow("green", "Yoke Back: Cut 2", sBodyText)
                     End Select
                 End If
-                Select Case udtStyle.BDarts
-                    Case = 50
-                        Call AppendBulletItemArrow("green", "Side Back: Cut 2", sBodyText)
-                End Select
         End Select
 
         ' Hood and slit facing are appended to the body list whichever branch ran above.
