@@ -105,7 +105,7 @@ Module modGSPantSeams
         CreateNumberedList(sBodyText)
 
         If udtSetting.ZipperType = 2 Then
-            If Not sCenterStyle = "Classic" Or Not sCenterStyle = "Yoked" Then sCenterStyle = "Classic"
+            If Not sCenterStyle = "Classic" And Not sCenterStyle = "Yoked" Then sCenterStyle = "Classic"
         End If
 
         ' For closures 9 and 14 and for the "Fly Front" text, only the back picture is placed,
