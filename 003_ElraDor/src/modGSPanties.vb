@@ -387,7 +387,7 @@ Module modGSPanties
         Select Case udtStyleText.UStyle
             Case Is = "Bikini", "Bloomers"
                 AppendListItem("Cut elastic for waistline as shown in the elastic diagram.", sBodyText)
-                AppendListItem("Overlap the ends of each piece of elastic for the leg openings " & SetUnitTextPositions("3/8", "1") & " and stitch together with a zig zag stitch.", sBodyText)
+                AppendListItem("Overlap the ends of the elastic for the waistline " & SetUnitTextPositions("3/8", "1") & " and stitch together with a zig zag stitch.", sBodyText)
                 AppendListItem("Pin the elastic to the WRONG side of the waistline.", sBodyText)
                 AppendListItem("Stitch through the elastic and fabric to secure to the waistline without stretching to fit.", sBodyText)
                 AppendListItem("Fold the elastic to the WRONG side of the waistline and sew over the inner edge of the elastic stretching the elastic and fabric slightly while sewing.", sBodyText)
