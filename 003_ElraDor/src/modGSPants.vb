@@ -94,8 +94,8 @@ Module modGSPants
         InsertStepTitle(sStepTitle, sBodyText)
 
         SetListCounter(True, sColSpan, sBodyText)
-        ' Closure codes with no Case here add no seam items, only the two closing items after the
-        ' Select. The picture Select below has a Case Else for them.
+        ' Closure codes with no other Case here add no seam items, only the clip item in Case Else
+        ' and the hem item after the Select. The picture Select below has a Case Else for them.
         Select Case udtStyle.LClosure
             Case 9, 14
                 AppendListItem("With RIGHT sides together, stitch the center back seam.", sBodyText)
@@ -140,13 +140,14 @@ Module modGSPants
                     AppendListItem("Baste the LEFT sideseam from the zipper marking to the waistline   .", sBodyText)
                     AppendListItem("Press the seam open and finish the raw edges on each side separately.", sBodyText)
                 End If
+            Case Else
+                AppendListItem("Clip curves and finish the seam allowances as desired.", sBodyText)
         End Select
-        ' These two items are appended for every closure, after whatever the Select added.
-        AppendListItem("Clip curves and finish the seam allowances as desired.", sBodyText)
+        ' This item is appended for every closure, after whatever the Select added.
         AppendListItem("Clean finish the pant hem.", sBodyText)
         CreateNumberedList(sBodyText)
 
-        ' With zipper type 2 and no waist seam, closures 2 and 1 show two pictures and leave out
+        ' With zipper type 2 or a seamed waist, closures 2 and 1 show two pictures and leave out
         ' the zip center picture. Any other combination shows all three, including the zip
         ' picture.
         Select Case udtStyle.LClosure
@@ -158,9 +159,9 @@ Module modGSPants
                 sImageName1 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\CENTERS\ZIPBriefsCF.png"
                 sImageName2 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\CENTERS\NCBriefsCB.png"
                 sImageName3 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\SIDE\NCBriefs.png"
-                ' This test differs from the text test above. With a seamed waist, the
-                ' three-picture branch runs even though the zipper items above were skipped.
-                If udtSetting.ZipperType = 2 And Not gbGSWaistSeam Then
+                ' This test mirrors the text test above, so the zip picture is shown only when
+                ' the zipper items above were added.
+                If udtSetting.ZipperType = 2 Or gbGSWaistSeam Then
                     PlaceImagesTwoWithCaption(sImageName2, sImageName3, "", "")
                 Else
                     PlaceImagesThreeWithCaption(sImageName1, sImageName2, sImageName3, "", "", "")
@@ -169,7 +170,7 @@ Module modGSPants
                 sImageName1 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\CENTERS\NCBriefsCF.png"
                 sImageName2 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\CENTERS\ZIPBriefsCB.png"
                 sImageName3 = udtImagePath.GuideSheets & "SEAMS\LOWER\PANTS\SIDE\NCBriefs.png"
-                If udtSetting.ZipperType = 2 And Not gbGSWaistSeam Then
+                If udtSetting.ZipperType = 2 Or gbGSWaistSeam Then
                     PlaceImagesTwoWithCaption(sImageName1, sImageName3, "", "")
                 Else
                     PlaceImagesThreeWithCaption(sImageName1, sImageName2, sImageName3, "", "", "")
