@@ -1217,24 +1217,28 @@ Module modGSSeams
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams pulling up the basting stitches to gather the peplum sideseams to match the template guide.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
+                CreateNumberedList(sBodyText)
             Case "Gathered"
                 AppendListItem("Baste two rows of ease stitches between the center front and center back seam lines along the peplum waistline seam.  The first row should be just inside the seam line and the second row should be about " & SetUnitTextPositions("1/8", "0.3") & " from the stitching line.", sBodyText)
                 AppendListItem("With RIGHT sides together, pin the front and back peplums to the front and back bodice waistlines.", sBodyText)
                 AppendListItem("Pull up the basting stitches to gather the fabric.  Distribute the fullness evenly and pin.", sBodyText)
                 AppendListItem("Stitch along the seamlines.", sBodyText)
                 AppendListItem("Trim the seam allowances, apply desired seam finish, and press seams.", sBodyText)
+                CreateNumberedList(sBodyText)
             Case "Graduated"
                 AppendListItem("Fold and press to complete the center back pleat as desired.  The pleat can be folded as a box pleat, inverted box pleat, or as knife pleats.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the bodice front along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
+                CreateNumberedList(sBodyText)
             Case "Petal", "Split"
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the bodice front along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
                 AppendListItem("Clean finish peplum hem.", sBodyText)
+                CreateNumberedList(sBodyText)
 
             Case "Pleated"
                 SetListCounter(True, sColSpan, sBodyText)
@@ -1269,6 +1273,7 @@ Module modGSSeams
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
+                CreateNumberedList(sBodyText)
         End Select
 
     End Sub
