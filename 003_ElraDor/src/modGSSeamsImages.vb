@@ -47,6 +47,7 @@ Friend Module modGSSeamsImages
         'set
         sFNeck = ""
         sBNeck = ""
+        sBodiceLength = ""
 
         ' Read before the UStyle switch, which replaces it with "Raglan" for Peasant. That switch
         ' can also replace sGarment with "Sheath".
@@ -781,7 +782,7 @@ Friend Module modGSSeamsImages
                     Case "Shirred", "Flounce", "Handkerchief"
                         'combine
                         sImageName1 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\MakeBelt" & udtStyleText.MidriffStyle & ".png"
-                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & udtStyleText.PeplumStyle & "Peplum.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & sPeplumStyle & "Peplum.png"
                         PlaceImagesTwoWithCaption(sImageName1, sImageName2, "Make Belt", "Make Peplum")
                         'divider line
                         InsertImageDivider()
@@ -916,7 +917,7 @@ Friend Module modGSSeamsImages
                     Case "Shirred", "Flounce", "Handkerchief"
                         'combine
                         sImageName1 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\MakeBelt" & udtStyleText.MidriffStyle & ".png"
-                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & udtStyleText.PeplumStyle & "Peplum.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & sPeplumStyle & "Peplum.png"
                         PlaceImagesTwoWithCaption(sImageName1, sImageName2, "Make Belt", "Make Peplum")
                         'divider line
                         InsertImageDivider()
@@ -1040,7 +1041,7 @@ Friend Module modGSSeamsImages
                     Case "Shirred", "Flounce", "Handkerchief"
                         'combine
                         sImageName1 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\MakeBelt" & udtStyleText.MidriffStyle & ".png"
-                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & udtStyleText.PeplumStyle & "Peplum.png"
+                        sImageName2 = udtImagePath.GuideSheets & "SEAMS\PEPLUMS\Make" & sPeplumStyle & "Peplum.png"
                         PlaceImagesTwoWithCaption(sImageName1, sImageName2, "Make Belt", "Make Peplum")
                         'divider line
                         InsertImageDivider()
