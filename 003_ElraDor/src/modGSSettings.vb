@@ -27,14 +27,14 @@ Module modGSSettings
         'Set back darts
         Select Case udtStyle.BDarts
             Case 10
-                bMakeDarts = True
+                bBMakeDarts = True
             Case 5, 6, 7, 8
-                bMakeDarts = True
+                bBMakeDarts = True
             Case 11, 50
-                bMakePrincess = True
-                If udtStyle.NumBTorsoDarts > 0 Then bMakeDarts = True
+                bBMakePrincess = True
+                If udtStyle.NumBTorsoDarts > 0 Then bBMakeDarts = True
             Case Else
-                If udtStyle.NumBTorsoDarts > 0 Then bMakeDarts = True
+                If udtStyle.NumBTorsoDarts > 0 Then bBMakeDarts = True
         End Select
 
         ' Runs after the dart codes, so these styles win over whatever the codes set.
