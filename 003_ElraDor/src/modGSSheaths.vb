@@ -389,7 +389,8 @@ Module modGSSheaths
         Select Case udtStyle.UClosure
             ' Front and back closures are tested separately, and both append to the one list
             ' opened above. When both sides match, their two sets of lining steps appear one after
-            ' the other in that list. A closure value not listed in a Select adds nothing for that
+            ' the other in that list, except that the plain set is written only once. A closure
+            ' value not listed in a Select adds nothing for that
             ' side. If neither side matches, the list is closed with no items.
             Case eClosureType.Hook_and_Bar,
                  eClosureType.Hook_and_Eye,
@@ -421,11 +422,13 @@ Module modGSSheaths
                 AppendListItem("Press both seam allowances toward the lining and understitch close to the seam line though the lining and both seam allowances.", sBodyText)
                 AppendListItem("Turn the linings/lining to the inside of the garment and tack in place.", sBodyText)
             Case eClosureType.None
-                AppendListItem("With RIGHT sides together, pin the lining to the strapless dress around the upper seam as shown.", sBodyText)
-                AppendListItem("Stitch the linings to the garment as shown.", sBodyText)
-                AppendListItem("Trim and grade the seam allowances keeping the garment seam wider than the lining seam.", sBodyText)
-                AppendListItem("Press both seam allowances toward the lining and understitch close to the seam line though the lining and both seam allowances.", sBodyText)
-                AppendListItem("Turn the linings/lining to the inside of the garment and tack in place.", sBodyText)
+                If udtStyle.UClosure <> eClosureType.Self_Fabric_Ties AndAlso udtStyle.UClosure <> eClosureType.None Then
+                    AppendListItem("With RIGHT sides together, pin the lining to the strapless dress around the upper seam as shown.", sBodyText)
+                    AppendListItem("Stitch the linings to the garment as shown.", sBodyText)
+                    AppendListItem("Trim and grade the seam allowances keeping the garment seam wider than the lining seam.", sBodyText)
+                    AppendListItem("Press both seam allowances toward the lining and understitch close to the seam line though the lining and both seam allowances.", sBodyText)
+                    AppendListItem("Turn the linings/lining to the inside of the garment and tack in place.", sBodyText)
+                End If
         End Select
 
         '   Build numbered list
