@@ -280,11 +280,11 @@ Module modGSSkirtSeams
                                     & "typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
                     AppendListItem("Clean finish the raw side edges of the pleats.", sBodyText)
                     AppendListItem("With RIGHT sides together, pin the front to the back along the sideseams matching marking symbols and hiplines.", sBodyText)
-                    ' The LEFT seam is stitched from the top down to the pleat, and then the
-                    ' section above is basted from the zipper marking. The basting lands on part
-                    ' of the seam the stitching already covers, so the step order matters for the
-                    ' sewer.
-                    AppendListItem("Stitch the LEFT sideseam from the top of the seamline down to the rectangle marking and pivot stitching along the top and side of the pleat, as shown.", sBodyText)
+                    ' The LEFT seam is stitched from the zipper marking down to the pleat, and then
+                    ' the section above is basted from the zipper marking. The basting covers only
+                    ' the part of the seam the stitching leaves open, so the step order matters for
+                    ' the sewer.
+                    AppendListItem("Stitch the LEFT sideseam from the zipper marking down to the rectangle marking and pivot stitching along the top and side of the pleat, as shown.", sBodyText)
                     AppendListItem("Baste the LEFT seam line from the zipper marking to the top of the seamline.", sBodyText)
                     AppendListItem("Clip the seam allowance to the stitching line at the zipper marking.", sBodyText)
                     AppendListItem("Apply desired seam finish before inserting zipper.  Seam finish must allow the seam to be pressed open.", sBodyText)
