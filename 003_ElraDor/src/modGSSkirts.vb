@@ -183,8 +183,8 @@ Module modGSSkirts
                         AppendListItem("Apply desired seam finish.", sBodyText)
                         AppendListItem("Press the seams.", sBodyText)
                     End If
-                    CreateNumberedList(sBodyText)
                 End If
+                CreateNumberedList(sBodyText)
             Case Else
                 SetListCounter(True, sColSpan, sBodyText)
                 Select Case udtStyle.LClosure
@@ -900,7 +900,7 @@ Module modGSSkirts
         Select Case udtStyleText.TrimType
             Case "Flounces"
                 Select Case udtStyleText.SkirtFlounce
-                    Case "Flounce", "Circle", "Flounces"
+                    Case "Flounce", "Circle", "Flounces", "Circular"
                         sImageName = udtImagePath.GuideSheets & "SKIRTS\FlounceCircular.png"
                     Case "Handkerchief"
                         AppendListItem("With RIGHT sides together, stitch two flounce sections together along the short seams.", sBodyText)
