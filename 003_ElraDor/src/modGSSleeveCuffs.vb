@@ -628,6 +628,7 @@ Module modGSSleeveCuffs
                 If udtStyle.SleeveCuff = 0 Then InsertNote("No cuff was chosen for this sleeve hem shape.", sBodyText)
         End Select
         SetListCounter(True, sColSpan, sBodyText)
+        sImageName = ""
         ' Most shapes split on whether a cuff is chosen. With a cuff, shape 3 lists only the ease
         ' stitches and shape 4 only the pleat basting. Shapes 1 (other than style 48) and 2 add no
         ' items at all. Without a cuff, the full hem finish is listed.
