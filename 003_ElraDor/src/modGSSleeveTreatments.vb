@@ -58,7 +58,7 @@ Module modGSSleeveTreatments
                 AppendListItem("Trim the seam and turn right side out and press.", sBodyText)
                 AppendListItem("Lay two wing sections one on top of the other matching the raw edges.", sBodyText)
                 AppendListItem("With RIGHT SIDES together, pin the wing sections to the lower back dart seam of the sleeve front matching the circle markings. Baste in place.", sBodyText)
-                AppendListItem("With RIGHT SIDES together, pin the sleeve back to the sleeve front along the dart seam and over the ruffle.", sBodyText)
+                AppendListItem("With RIGHT SIDES together, pin the sleeve back to the sleeve front along the dart seam and over the wing sections.", sBodyText)
                 AppendListItem("Stitch along the seam line as shown.", sBodyText)
                 AppendListItem("Apply desired seam finish and press seam.", sBodyText)
         End Select
