@@ -202,9 +202,6 @@ Module modGSSleeves
                     AppendListItem("Apply any desired seam finishes and press the seam allowances down.", sBodyText)
                     AppendListItem("Baste two rows of ease stitches along the top of the sleeve.  The first row should be just inside the seam line and the second row should be about " & SetUnitTextPositions("1/8", "0.3") & " from the stitching line.", sBodyText)
                     AppendListItem("Fold and stitch the elbow dart and press down.", sBodyText)
-                    AppendListItem("With RIGHT sides together fold the sleeve in half matching and pinning the underarm seam lines.", sBodyText)
-                    AppendListItem("Stitch the underarm seam along the seam line.", sBodyText)
-                    AppendListItem("Apply desired seam finish and press the underarm seam flat.", sBodyText)
                     SewSleeveUnderarmSeam(sBodyText)
                     SewGatheredSleeveCap(sBodyText)
                 Case 19 'lower Lantern
@@ -377,7 +374,9 @@ Module modGSSleeves
             ' without a cuff, Vented, and styles 12, 13 and 28 give their hem inside their own
             ' list above. The other styles in this list get no hem step from this routine.
             Select Case udtStyle.SleeveStyle
-                Case 1, 4, 5, 7, 12, 13, 16, 25, 26, 27, 28, 31, 37, 43, 45, 46, 48, 100
+                Case 26 'Kimono: hem is in its own list without a cuff; cuff steps follow here
+                    If udtStyle.SleeveCuff > 0 Then SewSleeveCuffs(sBodyText)
+                Case 1, 4, 5, 7, 12, 13, 16, 25, 27, 28, 31, 37, 43, 45, 46, 48, 100
                     'do nothing
                 Case Else
                     Select Case udtStyle.SleeveHemShape
