@@ -114,7 +114,7 @@ Module modGSToddlers
             AppendListItem("Apply desired seam finishes prior to inserting the zipper.  Seam finishes must allow the seam to be pressed open.", sBodyText)
             AppendListItem("Press the center back seam open.", sBodyText)
         Else
-            AppendListItem("Mark the location for the zipper on the center front seam. The zipper length must extend just past the fullest part of the lower body typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
+            AppendListItem("Mark the location for the zipper on the center back seam. The zipper length must extend just past the fullest part of the lower body typically the hip depth.  Shorten the zipper, if necessary.", sBodyText)
             AppendListItem("With RIGHT sides together, stitch the center back seam from the hemline to the zipper marking and then baste the seam line from the zipper marking to the neckline.", sBodyText)
             AppendListItem("Apply desired seam finishes prior to inserting the zipper.  Seam finishes must allow the seam to be pressed open.", sBodyText)
             AppendListItem("Press the center back seam open.", sBodyText)
@@ -264,6 +264,7 @@ Module modGSToddlers
                         AppendListItem("Stitch reinforcement stitches along the crotch curve and trim and clip the crotch curve.", sBodyText)
                         AppendListItem("Apply desired seam finish.", sBodyText)
                         AppendListItem("Press the center back seam.", sBodyText)
+                        CreateNumberedList(sBodyText)
 
                     Case Else
                         SetListCounter(True, sColSpan, sBodyText)
@@ -276,6 +277,7 @@ Module modGSToddlers
                         AppendListItem("Stitch reinforcement stitches along the crotch curve and trim and clip the crotch curve.", sBodyText)
                         AppendListItem("Apply desired seam finish.", sBodyText)
                         AppendListItem("Press the center front seam.", sBodyText)
+                        CreateNumberedList(sBodyText)
                 End Select
 
             Case Else
@@ -619,7 +621,6 @@ Module modGSToddlers
         'Print the instructions
         giStepCounter += 1
         InsertImageDivider()
-        InsertStepTitle(sStepTitle, sBodyText)
 
         If udtStyleText.LStyle = "Panel" Then
             sStepTitle = "Sew Panel Seams"
