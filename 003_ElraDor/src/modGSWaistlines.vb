@@ -26,8 +26,8 @@ Module modGSWaistlines
 	''' </summary>
 	Friend Sub SewButtonFrontWaistband(ByRef sBodyText As String)
 		Dim sStyle As String = ""
-		' sStyle is either "Gathered" or stays empty. It is used only as an image file-name
-		' suffix, not to choose the text.
+		' sStyle is either "Gathered" or stays empty. It chooses the gathering steps and is the
+		' image file-name suffix.
 		Select Case udtStyleText.LStyle
 			Case "Gathered", "Gathered Circle", "Pegged", "Petticoat"
 				sStyle = "Gathered"
@@ -86,7 +86,7 @@ Module modGSWaistlines
 			Exit Sub
 		End If
 
-		If udtStyleText.LStyle = "Gathered" Then
+		If sStyle = "Gathered" Then
 			AppendListItem("Pull up the machine basting threads to gather the waistline seam to match the waistband, pinning as you go.", sBodyText)
 			AppendListItem("Stitch the waistband along the seam line from folded edge to folded edge evenly distributing the fullness.", sBodyText)
 		Else
