@@ -56,13 +56,6 @@ Module modGarmentLengths
     End Sub
 
     Friend Sub SetComboGarmentLength()
-        ' This runs before the combo is read below, so it tests the FinLength left by the previous
-        ' call or preset. Nothing in this sub turns the box pleat back on.
-        If udtSetting.FinLength < udtSetting.HipDepth + 2 Then
-            udtStyle.SsBoxPleat = False
-            chkSfBoxPleat.Enabled = False
-            chkSfBoxPleat.Checked = False
-        End If
         ' Each branch converts cmbLength.Text with CInt and this sub has no handler, so empty or
         ' non-numeric text raises InvalidCastException to the caller. The divided value is rounded
         ' to a whole number, half to even. With dUnits = 2 a typed "81" gives 40.5, which becomes
@@ -135,6 +128,12 @@ Module modGarmentLengths
                 Call SetPantLegStyleByInseam()
 
         End Select
+        ' This runs after the combo is read above, so it tests the FinLength just set.
+        If udtSetting.FinLength < udtSetting.HipDepth + 2 Then
+            udtStyle.SsBoxPleat = False
+            chkSfBoxPleat.Enabled = False
+            chkSfBoxPleat.Checked = False
+        End If
     End Sub
 
     Friend Sub SetPantLengthOptions()
