@@ -2711,7 +2711,6 @@ Partial Module modHelp
             Case "Flip Vertical (FV)"
                 sImagePath = gsSystemPath & "\Help\Images\PEHelp\"
                 sImageName = sImagePath & "flipv.png"
-                SetBulletListCounter(sColSpan, sBodyText)
                 InsertHelpRow("Flip Vertical (FV) changes the orientation of objects from left to right or right to" &
                               " left around a vertical axis.", sBodyText)
                 SetBulletListCounter(sColSpan, sBodyText)
