@@ -1773,8 +1773,8 @@ Module modHelpTrees
     End If
 
     Nodx = RootNode.Nodes.Add("Stretch Type")
-    Nodx.ImageIndex = 5
-    Nodx.SelectedImageIndex = 5
+    Nodx.ImageIndex = 3
+    Nodx.SelectedImageIndex = 3
 
     RootNode.ExpandAll()
     RootNode.EnsureVisible()
