@@ -731,6 +731,7 @@ nextline:
         AddLineBP(dpP0, RIPT)
 
         dpP0.X = 0.0 : dpP0.Y = udtSetting.GodetHeight - 0.75
+        P1.X = udtSetting.GodetWidth / 2 : P1.Y = 0.0
         dpP1.X = P1.X : dpP1.Y = P1.Y + udtSetting.GodetHeight
         dpP2.X = udtSetting.GodetWidth : dpP2.Y = udtSetting.GodetHeight - 0.75
         AddArcBP(dpP0, dpP1, dpP2)
