@@ -622,7 +622,7 @@ Partial Module modKnitPantStyles
                         dpP0.X = FSideHip.X + FGrain + (FHem / 2) + udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain - (FHem / 2) + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - (FHem / 2) - udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
