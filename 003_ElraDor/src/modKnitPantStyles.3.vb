@@ -80,7 +80,7 @@ Move_Back_Pattern:
             Case 1, 3, 5, 7
                 DrawPantsGoredBackCasing(CbWaistPt, BSideWaist, LDart1, RDart1, BSideHip)
             Case 2, 4, 6
-                AddLineBP(CbWaistPt, RDart1)
+                AddLineBP(CbWaistPt, LDart1)
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
 
