@@ -472,7 +472,7 @@ Partial Module modKnitPantStyles
                     Case 1, 4
                         dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - FHem / 2 - udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         Call StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
@@ -495,6 +495,9 @@ Partial Module modKnitPantStyles
                         Case 2
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 7)
+                        Case Else
+                            dpP0.X = 0
+                            dpP0.Y = -(CfWaistPt.Y)
                     End Select
                     Call SeparatePieces(108, dpP0)
                     gdSloperYOffset = CfWaistPt.Y
