@@ -383,7 +383,7 @@ Partial Module modKnitPantStyles
             LegLength = LINELENGTH(INPivotPt, FMidHip)
             LinePt(INPivotPt, FMidHip, LegLength, -dAngle, FMidHip)
             Call AddLineBP(P0, FMidHip)
-            LegLength = LINELENGTH(P0, FMidHip)
+            gdFCrotchLength = LINELENGTH(P0, FMidHip)
             dpP0.X = FCrotchExt
             dpP0.Y = FCrotchPt.Y
             LegLength = LINELENGTH(INPivotPt, dpP0)
@@ -391,7 +391,7 @@ Partial Module modKnitPantStyles
             P1.X = P0.X - 0.25
             P1.Y = P0.Y + 0.1
             Call AddArcBP(FMidHip, P1, P0)
-            gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + LegLength
+            gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + gdFCrotchLength
             dpP1.X = FSideHip.X + FGrain + FHem / 2.0 + udtSetting.KneeCir
             dpP1.Y = dX + 0.25
             dpP2.X = FSideHip.X + FGrain + FHem / 2.0 + udtSetting.KneeCir
@@ -430,7 +430,7 @@ Partial Module modKnitPantStyles
                     Case 1, 4
                         dpP0.X = FSideHip.X + FGrain + FHem / 2.0 + udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0 + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0 - udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
