@@ -69,11 +69,11 @@ Partial Module modKnitPantStyles
         P1.X = MidCrotch.X + 0.25#
         P1.Y = MidCrotch.Y
         AddArcBP(MidCrotch, P1, BMidHip)
-        LegLength = LENGTHOFARC(MidCrotch, P1, BMidHip) + LegLength
-        LegLength = LINELENGTH(INPivotPt, BCrotchPt)
+        LegLength = LENGTHOFARC(MidCrotch, P1, BMidHip) + LINELENGTH(P0, BMidHip)
+        Dim dPivotLength As Double = LINELENGTH(INPivotPt, BCrotchPt)
         ' BCrotchPt is rotated in place, so the stovepipe cuff further down starts from the
         ' rotated crotch point.
-        LinePt(INPivotPt, BCrotchPt, LegLength, dAngle, BCrotchPt)
+        LinePt(INPivotPt, BCrotchPt, dPivotLength, dAngle, BCrotchPt)
         AddLineBP(BCrotchPt, MidCrotch)
         gdBCrotchLength = LegLength + LINELENGTH(BCrotchPt, MidCrotch)
 
@@ -204,7 +204,7 @@ Partial Module modKnitPantStyles
                     Case enumLegStyle.Straightleg, enumLegStyle.PegtopPants
                         dpP0.X = FSideHip.X + FGrain + FHem / 2.0# + udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0# + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0# - udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
