@@ -388,6 +388,7 @@ Partial Module modKnitPantStyles
             dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
             ' FSideWaist is both the start point and the result here. After this call, every later
             ' use of it, including the hemline calls, means the yoke point on the side curve.
+            Dim dSideWaistY As Double = FSideWaist.Y
             LocatePtArc(FSideWaist, dpP1, FSideHip, dYokeWidth, FSideWaist)
             dpP0.X = CfWaistPt.X : dpP0.Y = CfWaistPt.Y - dYokeWidth
             AddLineBP(dpP0, FSideWaist)
@@ -432,9 +433,9 @@ Partial Module modKnitPantStyles
                         ' plus KneeCir. With side hip X 10, FGrain 4, FHem 8 and KneeCir 0.5, they
                         ' fall at X 18.5 and 10.5.
                         dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
-                        dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
+                        dpP0.Y = dSideWaistY - udtSetting.KneeDepth + udtSetting.SsDrop
                         dpP1.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
-                        dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
+                        dpP1.Y = dSideWaistY - udtSetting.KneeDepth + udtSetting.SsDrop
                         modPantLengths.StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
             Else
