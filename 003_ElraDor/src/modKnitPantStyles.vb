@@ -248,7 +248,7 @@ Partial Module modKnitPantStyles
                     Case 1, 4
                         dpP0.X = FSideHip.X + FGrain + FHem / 2.0# + udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0# + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0# - udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         Call StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
@@ -512,12 +512,15 @@ Partial Module modKnitPantStyles
             Select Case giGarmentType
                 Case 5
                     Select Case udtStyle.ULength
-                        Case 1
+                        Case 1, 3
                             dpP0.X = 0.0#
                             dpP0.Y = -(CfWaistPt.Y + 3.0#)
                         Case 2
                             dpP0.X = 0.0#
                             dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                        Case Else
+                            dpP0.X = 0.0#
+                            dpP0.Y = -CfWaistPt.Y
                     End Select
                     Call SeparatePieces(108, dpP0)
                     gdSloperYOffset = CfWaistPt.Y
