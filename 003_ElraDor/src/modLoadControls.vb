@@ -110,6 +110,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' GetCurrentMethod inside the Catch block still names this Sub, so GeneralError
             ' reports the right procedure without a hard-coded string.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
