@@ -286,10 +286,10 @@ Partial Module modLoadListBoxes
                     bEnabled = False
                     udtStyle.SleeveStyle = 0
                     udtStyleText.SleeveStyle = "No Sleeve"
-                Case 23
+                Case 20, 23
 
-                    ' Code 27 is dropped for neckline 23. This matches the Cut On choices being
-                    ' withheld for that neckline above.
+                    ' Code 27 is dropped for necklines 20 and 23. This matches the Cut On choices
+                    ' being withheld for those necklines above.
                     If udtStyle.SleeveStyle = 27 Then
                         udtStyle.SleeveStyle = 0
                         udtStyleText.SleeveStyle = "No Sleeve"
