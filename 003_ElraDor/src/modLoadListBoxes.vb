@@ -66,7 +66,7 @@ Partial Module modLoadListBoxes
 
 		Try
 
-			strSQL = "SELECT * FROM Styles WHERE " & udtStyle.sGarmentType & " = @StyleName"
+			strSQL = "SELECT * FROM Styles WHERE " & sGarmentType & " = @StyleName"
 			Dim da As New SqlCeDataAdapter(strSQL, oConn)
 			da.SelectCommand.Parameters.AddWithValue("@StyleName", If(sStyleName, ""))
 			da.Fill(dt)
@@ -75,9 +75,9 @@ Partial Module modLoadListBoxes
 			' keeps the value the caller passed in.
 			If dt.Rows.Count <> 0 Then
 				dr = dt.Rows(0)
-				If Not DBNull.Value.Equals(dr(udtStyle.sGarmentType & "Tags")) Then
+				If Not DBNull.Value.Equals(dr(sGarmentType & "Tags")) Then
 					' The tag column name is the garment type column name with "Tags" appended.
-					iTag = CType(dr(udtStyle.sGarmentType & "Tags"), Integer)
+					iTag = CType(dr(sGarmentType & "Tags"), Integer)
 				End If
 			End If
 
