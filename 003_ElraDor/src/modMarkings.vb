@@ -1739,6 +1739,10 @@ Module modMarkings
                 bRetVal = gActiveCAD.EntityLength(es, dEllipseLength)
                 dArcLength = 0
                 dpEntityLength = 0
+            Else
+                dpEntityLength = 0
+                dArcLength = 0
+                dEllipseLength = 0
             End If
 
             dTotalLength = dTotalLength + dpEntityLength + dArcLength + dEllipseLength
@@ -1785,7 +1789,9 @@ Module modMarkings
 
             If ek = 14 Then
                 sName = gsDrawFrontCAD.GetSymbolName(es)
+                Exit For
             End If
+            bRetVal = gsDrawFrontCAD.NextSelected(es)
         Next
 
         ' The caption changes only when the kind last read is a symbol, kind 14. With no selection
@@ -1815,7 +1821,9 @@ Module modMarkings
 
             If ek = 14 Then
                 sName = gsDrawBackCAD.GetSymbolName(es)
+                Exit For
             End If
+            bRetVal = gsDrawBackCAD.NextSelected(es)
         Next
 
         ' Same rule as the front: the caption changes only for kind 14.
@@ -2588,7 +2596,7 @@ Module modMarkings
         End If
 
         'HEMLINE
-        If udtStyle.HemlineTreatment = 0 And udtStyle.HemShape = 1 Or udtStyle.HemShape = 4 And udtSetting.TummyAdj = 0 And udtSetting.CbExtension = 0 Then
+        If udtStyle.HemlineTreatment = 0 And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 4) And udtSetting.TummyAdj = 0 And udtSetting.CbExtension = 0 Then
             Call DrawHemline(FinSw, BSideHem)
         Else
             Call AddLineBP(FinSw, BSideHem)
@@ -2597,7 +2605,7 @@ Module modMarkings
         'SEAM ALLOWANCE
         Select Case udtStyle.HemlineTreatment
             Case 0
-                If udtSetting.SeamAll > 0 And udtStyle.HemShape = 1 Or udtStyle.HemShape = 4 Then
+                If udtSetting.SeamAll > 0 And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 4) Then
                     BSideStart.X = FinSw.X + udtSetting.SeamAll
                     BSideStart.Y = FinSw.Y
                     VentSidePanelPt.X = BSideStart.X
