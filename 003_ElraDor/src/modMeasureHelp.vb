@@ -396,6 +396,7 @@ Module modMeasureHelp
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""" & "alt=""""" &
                     " width=""" & CStr(CInt(bmp.Width / iDimWidth)) & """" &
                     " height=""" & CStr(CInt(bmp.Height / iDimWidth)) & """ /></div>" & vbCrLf
+            bmp.Dispose()
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If
