@@ -438,6 +438,8 @@ Module modMeasuresDB
         Catch ex As Exception
             Dim sMyName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sMyName, ex)
+        Finally
+            cnMeasData.Close()
         End Try
 
         'Delete all Design Defaults Records
