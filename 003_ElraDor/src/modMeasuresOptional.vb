@@ -94,7 +94,7 @@ Module modMeasuresOptional
             frmMeasure.txtDartPtVert.Text = (udtOptionalChart.DartPtVert * udtGlobal.dUnits).ToString
             frmMeasure.txtDartHorz.Text = (udtOptionalChart.DartPtHorz * udtGlobal.dUnits).ToString
             frmMeasure.txtHighHipCir.Text = (udtOptionalChart.HighHipCir * udtGlobal.dUnits).ToString
-            frmMeasure.txtKneeDepth.Text = (udtOptionalChart.KneeDepth * udtGlobal.dUnits).ToString
+            frmMeasure.txtKneeDepth.Text = CInt(udtOptionalChart.KneeDepth * udtGlobal.dUnits).ToString
             frmMeasure.txtSideseamFloor.Text = CInt(udtOptionalChart.SideseamFloor * udtGlobal.dUnits).ToString
             ' Labels are copied as stored. An empty MeasText gives an empty label; the defaults
             ' are not used here.
