@@ -236,6 +236,8 @@ Module modMeasuresOptionalDB
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            Sqlconn.Close()
         End Try
     End Sub
 
