@@ -38,9 +38,9 @@ Module modNavBars
          frmCatalog.barAccessory.Visible = False
 
          sSQL = "SELECT * FROM StyleOptions ORDER BY StyleName"
-         Dim datAdapt As New SqlCeDataAdapter(sSQL, sqlCESConnect)
-
-         datAdapt.Fill(datTemplates)
+         Using datAdapt As New SqlCeDataAdapter(sSQL, sqlCESConnect)
+            datAdapt.Fill(datTemplates)
+         End Using
 
          For Each datRow In datTemplates.Rows
             ' iCount advances on every row, including skipped ones, so this reads the same row the
@@ -114,6 +114,7 @@ Module modNavBars
          GeneralError(MethodBase.GetCurrentMethod().Name, ex)
       Finally
          datTemplates.Dispose()
+         sqlCESConnect.Dispose()
       End Try
 
    End Sub
@@ -137,9 +138,9 @@ Module modNavBars
          navbarGarments.Items.Clear()
 
          sSQL = "SELECT * FROM StyleOptions ORDER BY StyleName"
-         Dim datAdapt As New SqlCeDataAdapter(sSQL, sqlCESConnect)
-
-         datAdapt.Fill(datTemplates)
+         Using datAdapt As New SqlCeDataAdapter(sSQL, sqlCESConnect)
+            datAdapt.Fill(datTemplates)
+         End Using
 
          For Each datRow In datTemplates.Rows
             datRow = datTemplates.Rows(iCount)
@@ -185,6 +186,7 @@ Module modNavBars
          GeneralError(MethodBase.GetCurrentMethod().Name, ex)
       Finally
          datTemplates.Dispose()
+         sqlCESConnect.Dispose()
       End Try
 
    End Sub
