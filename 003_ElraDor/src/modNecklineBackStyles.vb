@@ -1029,7 +1029,7 @@ Module modNecklineBackStyles
         LocatePtArc(CbNeckPt, dpP1, BNeckPt, 1, arcmidpt)
         LocatePtArc(CbNeckPt, dpP1, BNeckPt, 1.25, P1)
 
-        gdBNeckLength = LENGTHOFARC(P0, P1, BNeckPt)
+        gdBNeckLength = LENGTHOFARC(arcmidpt, P1, BNeckPt)
 
         CbWaistPt.X = CbNeckPt.X
         CbWaistPt.Y = BackFinLength
@@ -1425,6 +1425,8 @@ Module modNecklineBackStyles
                 'normal ribbed band
                 BackFinLength = 0
         End Select
+
+        GetCbNeckPoint(CbNeckPt)
 
         ' The vee's lower corner sits 0.5 inside gdBodyWidth less NeckWidth, at ButtonWidth + 1
         ' above the fin length.
