@@ -263,7 +263,7 @@ Module modNecklineCalculations
         gdpFShldPt.Y = gdpFShldPt.Y + BustAdj * 2
 
         If udtStyle.FDarts = 0 Then gdpBNeckPt.Y = gdpBNeckPt.Y + BustAdj * 2
-        If udtStyle.FDarts = 0 Then gdpBShldPt.Y = dpBShld.Y + BustAdj * 2
+        If udtStyle.FDarts = 0 Then gdpBShldPt.Y = gdpBShldPt.Y + BustAdj * 2
 
         ' Kimono copies the front heights to the back. Dolman also sets the front shoulder to the
         ' front neck height, so all four points are level.
