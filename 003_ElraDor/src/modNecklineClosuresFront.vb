@@ -852,8 +852,8 @@ Module modNecklineClosuresFront
             PlacketExtension = 0.5
         End If
         Call DrawCF(CfHem, CfNeckPt)
-        gdFinCFLength = LINELENGTH(CfHem, dpP1)
-        gdStartButton = dpP1.Y
+        gdFinCFLength = LINELENGTH(CfHem, CfNeckPt)
+        gdStartButton = CfNeckPt.Y
 
         dpP0.X = -0.125
         dpP0.Y = CfNeckPt.Y / 2
@@ -1497,7 +1497,7 @@ Module modNecklineClosuresFront
                 Call DrawFrontZipperClosure(FExtension, CfNeckPt, dpInFNeckPt, dpCfHem, HemAllowance, 0, iLayerNum,
                                                            LayerColor)
             Case 12 'surplice
-                Call DrawSurpliceClosure(FExtension, dpInFNeckPt, dpCfHem, HemAllowance, iLayerNum, LayerColor)
+                Call DrawSurpliceClosure(FExtension, gdpFNeckPt, dpCfHem, HemAllowance, iLayerNum, LayerColor)
             Case 5
                 Call DrawButtonPlacketClosure(FExtension, CfNeckPt, dpInFNeckPt, dpCfHem, HemAllowance, iLayerNum,
                                                             LayerColor)
