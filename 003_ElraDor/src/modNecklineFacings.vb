@@ -170,7 +170,7 @@ Module modNecklineFacings
 				' passed on next, and the shoulder line sets FShoulderPt for DrawLowerOutsideEdge.
 				DrawCenterFrontFacing(BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension)
 				DrawFacingFrontShoulderLine(CfNeckPt)
-				DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+				DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 				If udtSetting.SeamAll > 0 Then 'draws seamline for the front facing only
 					AddSeams(glLAY_FACING_FRONT, colFacingFront, True)
 				End If
