@@ -805,6 +805,7 @@ Module modNecklineFacingsSheaths
             GetHip(FHip, BHip)
             GetWaist(FWaist, BWaist)
 
+            BustCupAdjustment(BustAdj)
             CalcNeckline()
             modNecklineCalculations.CalcNeckShoulderPoints(BustAdj)
 
@@ -1237,6 +1238,7 @@ Module modNecklineFacingsSheaths
             GetHip(FHip, BHip)
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
             Depth = udtMeas.Cb / 2
@@ -1248,8 +1250,8 @@ Module modNecklineFacingsSheaths
 
             End Select
 
-            ' SideDartAngle and HemAllowance are not set in this procedure. They hold the module
-            ' values left by an earlier call.
+            ' HemAllowance is not set in this procedure when there is no closure. It then holds
+            ' the module value left by an earlier call.
             StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 129, colFacingFront)
 
             gActiveCAD.SetLayer(-1, 129)
@@ -1604,9 +1606,9 @@ Module modNecklineFacingsSheaths
             gActiveCAD.SetLayer(-1, 129)
             gActiveCAD.SetColor(-1, colFacingFront)
             giFBodySide = 0
+            BustCupAdjustment(BustAdj)
             CalcNeckline()
-            ' BustAdj is not computed in this procedure, so the neck and shoulder points use the
-            ' module value from an earlier call.
+            ' The neck and shoulder points use the bust adjustment computed just above.
             modNecklineCalculations.CalcNeckShoulderPoints(BustAdj)
 
             NeckPt.X = gdpFNeckPt.X
