@@ -455,7 +455,7 @@ Module modNecklineFrontStyles
 
         Call LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1, Leaf)
         Call LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1.25, P1)
-        gdFNeckLength = LENGTHOFARC(P0, P1, FNeckPt)
+        gdFNeckLength = LENGTHOFARC(Leaf, P1, FNeckPt)
 
         CfWaistPt.X = CfNeckPt.X
         ' LocateMid writes back into CfWaistPt, so the waist point ends halfway between the CF
@@ -739,16 +739,19 @@ Module modNecklineFrontStyles
         Call LinePt(P1, Scallop1, ScallopRad, -gdRAngle, P1)
         Call LinePt(P2, Scallop2, ScallopRad, -gdRAngle, P2)
 
-        Call AddArcBP(CfNeckPt, P0, Scallop1)
-        Call AddArcBP(Scallop1, P1, Scallop2)
-        Call AddArcBP(FNeckPt, P2, Scallop2)
-
         Select Case giFBodySide
             Case 1  'Left side of Armscye is being drawn at front
                 FNeckPt.X = -FNeckPt.X
                 Scallop2.X = -Scallop2.X
                 Scallop1.X = -Scallop1.X
+                P0.X = -P0.X
+                P1.X = -P1.X
+                P2.X = -P2.X
         End Select
+
+        Call AddArcBP(CfNeckPt, P0, Scallop1)
+        Call AddArcBP(Scallop1, P1, Scallop2)
+        Call AddArcBP(FNeckPt, P2, Scallop2)
 
     End Sub
 
@@ -940,6 +943,9 @@ Module modNecklineFrontStyles
                 dpP1.Y = FNeckPt.Y - 0.25
                 P1.X = -P1.X
                 P2.X = -P2.X
+            Case Else
+                dpP1.X = FNeckPt.X
+                dpP1.Y = FNeckPt.Y - 0.25
         End Select
 
         Call AddArcBP(P1, dpP1, FNeckPt)
