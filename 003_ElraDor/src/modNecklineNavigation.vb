@@ -498,7 +498,7 @@ Module modNecklineNavigation
             Select Case udtStyleText.UStyle
 
                 Case "Strapped", "Ballet", "Sundress", "Halter", "Dolman", "Raglan", "Kimono", "Ballerina", "Yoga Top",
-                     "Bandeau", "Shoulder Cut", "Shoulder Drape", "Warm Up", "Shrug"
+                     "Bandeau", "Shoulder Cut Out", "Shoulder Drape", "Warm Up", "Shrug"
 
                     ResetNeckPoint(False)
 
@@ -636,7 +636,6 @@ Module modNecklineNavigation
                 Case 4, 7, 11, 12, 14, 15, 17, 19, 20, 22, 23, 31, 33, 34, 35, 42, 60
 
                     bEnabled = False
-                    ResetBackNecklineOption()
 
             End Select
 
