@@ -249,11 +249,11 @@ Friend Module modNecklineShapesBack
 		' The arc ends 0.6875 in from the neck point and 1.8125 above CB before the straight run
 		' to the neck point, e.g. neck X -6 and CB Y 20 gives (-6.6875, 21.8125) with zero
 		' settings.
-		dpP2.X = gdpBNeckPt.X - 0.6875 + udtSetting.BNeckWidth
+		dpP2.X = BNeckPt.X - 0.6875 + udtSetting.BNeckWidth
 		dpP2.Y = CBNeckPt.Y + 1.8125 + udtSetting.BNeckHeight
 		AddArcBP(CBNeckPt, dpP1, dpP2)
 		LegLength = LENGTHOFARC(CBNeckPt, dpP1, dpP2)
-		dpP0.X = gdpBNeckPt.X - 0.6875 + udtSetting.BNeckWidth
+		dpP0.X = BNeckPt.X - 0.6875 + udtSetting.BNeckWidth
 		dpP0.Y = CBNeckPt.Y + 1.8125 + udtSetting.BNeckHeight
 		AddLineBP(dpP0, BNeckPt)
 		gdBNeckLength = LegLength + LINELENGTH(dpP0, BNeckPt)
