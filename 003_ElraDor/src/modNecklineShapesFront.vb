@@ -673,8 +673,6 @@ Module modNecklineShapesFront
             Case Else
                 Select Case udtStyle.FDarts
                     Case 7
-                        LegLength = LineLength(FUDartPoint, CfNeckPt)
-                        LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                         LegLength = LineLength(FUDartPoint, FNeckPt)
                         LinePt(FUDartPoint, FNeckPt, LegLength, SideDartAngle, FNeckPt)
                         LegLength = LineLength(FUDartPoint, CfNeckPt)
@@ -720,6 +718,7 @@ Module modNecklineShapesFront
 
                     If udtStyle.FDarts = giDartType_None Or giGarmentType = PatternArmhole Then
                         AddArcBP(dpP0, dpP1, FNeckPt)
+                        gdFNeckLength = LengthOfArc(dpP0, dpP1, FNeckPt)
                     Else
 
                         DrawArcMarkings(dpP0, dpP1, FNeckPt)
@@ -1832,6 +1831,10 @@ sametriangle:
         ' BustAdj - 1/2, not at the CF neck.
         LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1 + (1 / 4), gdpFMidNeck)
         DrawTriangleNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
+        dpP0.X = 0
+        dpP0.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
+        dpP1.X = -1 / 4
+        dpP1.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
         gdFNeckLength = LengthOfArc(dpP0, dpP1, gdpFNeckPt)
 
         Exit Sub
@@ -1843,6 +1846,10 @@ samekeyhole:
         dpP1.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
         LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1 + (1 / 4), gdpFMidNeck)
         DrawKeyholeNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
+        dpP0.X = 0
+        dpP0.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
+        dpP1.X = -1 / 4
+        dpP1.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
         gdFNeckLength = LengthOfArc(dpP0, dpP1, gdpFNeckPt)
 
         Exit Sub
@@ -1854,13 +1861,16 @@ samediamond:
         dpP1.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
         LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1 + (1 / 4), gdpFMidNeck)
         DrawDiamondNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
+        dpP0.X = 0
+        dpP0.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
+        dpP1.X = -1 / 4
+        dpP1.Y = udtMeas.Cf + (BustAdj * 2) - (1 / 2)
         gdFNeckLength = LengthOfArc(dpP0, dpP1, gdpFNeckPt)
 
         Exit Sub
 sameasscoop:
         'Draws neckline for scoop pattern
         DrawScoopNeckline(BustAdj, FUDartPoint, gdpFMidNeck, 0)
-        gdFNeckLength = LegLength + LineLength(dpP2, gdpFMidNeck)
         Exit Sub
 sameassweetheart:
         DrawSweetHeartNeckline(BustAdj, FUDartPoint, gdpFMidNeck, 0)
@@ -2089,36 +2099,36 @@ shsameasjeweledvee:
                 BNeckY = gdpFNeckPt.Y - CfNeckPt.Y
                 FNeckX = Math.Abs(gdpFNeckPt.X)
                 'first step up
-                dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP1.X = dpBack.X - udtSetting.FNeckWidth
                 dpP1.Y = gdpFNeckPt.Y - (BNeckY * 0.3)
                 AddLineBP(dpBack, dpP1)
                 'second step up
-                dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP0.X = dpBack.X - udtSetting.FNeckWidth
                 dpP0.Y = gdpFNeckPt.Y - (BNeckY * 0.3)
-                dpP1.X = gdpFNeckPt.X + (FNeckX * 0.3)
+                dpP1.X = dpBack.X - (FNeckX * 0.3)
                 dpP1.Y = gdpFNeckPt.Y - (BNeckY * 0.3)
                 AddLineBP(dpP0, dpP1)
-                dpP0.X = gdpFNeckPt.X + (FNeckX * 0.3)
+                dpP0.X = dpBack.X - (FNeckX * 0.3)
                 dpP0.Y = gdpFNeckPt.Y - (BNeckY * 0.3)
-                dpP1.X = gdpFNeckPt.X + (FNeckX * 0.3)
+                dpP1.X = dpBack.X - (FNeckX * 0.3)
                 dpP1.Y = gdpFNeckPt.Y - (BNeckY * 0.67)
                 AddLineBP(dpP0, dpP1)
                 'third step up
-                dpP0.X = gdpFNeckPt.X + (FNeckX * 0.3)
+                dpP0.X = dpBack.X - (FNeckX * 0.3)
                 dpP0.Y = gdpFNeckPt.Y - (BNeckY * 0.67)
-                dpP1.X = gdpFNeckPt.X + (FNeckX * 0.67)
+                dpP1.X = dpBack.X - (FNeckX * 0.67)
                 dpP1.Y = gdpFNeckPt.Y - (BNeckY * 0.67)
                 AddLineBP(dpP0, dpP1)
                 'fourth step up
-                dpP0.X = gdpFNeckPt.X + (FNeckX * 0.67)
+                dpP0.X = dpBack.X - (FNeckX * 0.67)
                 dpP0.Y = gdpFNeckPt.Y - (BNeckY * 0.67)
-                dpP1.X = gdpFNeckPt.X + (FNeckX * 0.67)
+                dpP1.X = dpBack.X - (FNeckX * 0.67)
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 AddLineBP(dpP0, dpP1)
 
                 dpP0.X = 0
                 dpP0.Y = CfNeckPt.Y
-                dpP1.X = gdpFNeckPt.X + (FNeckX * 0.67)
+                dpP1.X = dpBack.X - (FNeckX * 0.67)
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 AddLineBP(dpP0, dpP1)
                 Exit Sub
@@ -2197,10 +2207,10 @@ sameasu:
         dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
         dpP1.X = 2.25 - udtSetting.FNeckWidth
         dpP1.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-        AddArcBP(dpP0, dpP1, gdpFNeckPt)
+        AddArcBP(dpP0, dpP1, dpBack)
         dpP0.X = 2 - udtSetting.FNeckWidth
         dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-        dpP1.X = -1 / 4
+        dpP1.X = 1 / 4
         dpP1.Y = CfNeckPt.Y
         AddArcBP(dpP0, dpP1, CfNeckPt)
         Exit Sub
@@ -2218,8 +2228,8 @@ sameasbuiltup:
         dAngle = INCHtoRAD(gdpBShldPt, dpTemp2, 1)
 
         'rotates the center back shoulder point by the shoulder angle
-        LegLength = LineLength(dpP1, dpTemp2)
-        LinePt(dpP1, dpTemp2, LegLength, dAngle, dpTemp2)
+        LegLength = LineLength(dpFShoulder, dpTemp2)
+        LinePt(dpFShoulder, dpTemp2, LegLength, -dAngle, dpTemp2)
 
         'Locates the the center of the arc
         Locate(dpBack, dpTemp2, 1 / 4, dpP1)
