@@ -132,8 +132,8 @@ Module modNecklines
         DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength, 100, colUFront)
         DrawRightFrontNeckline(BustAdj, SideDartAngle, FrontFinLength)
         DrawBackNeckline(BackFinLength, 104, colUBack)
-        ' GetExtensions is not called here, so BExtension holds whatever an earlier call left, or
-        ' 0 if none.
+        ' BExtension is read fresh here for the current style.
+        Call GetExtensions(FExtension, BExtension)
         DrawCenterBack(BackFinLength, udtSetting.SeamAll, BExtension, 104, colUBack)
     End Sub
 End Module
