@@ -43,8 +43,10 @@ Partial Module modPantLengths
             LocateMid(Ss, Inseam, P0)
             P0.Y = P0.Y + udtSetting.CbExtension
             AddArcBP(Ss, P0, Inseam)
-            ' The seated branch returns before gdBHemline and gdRuffleLength are set, so both keep
-            ' the values they had before.
+            ' The seated branch sets gdBHemline and gdRuffleLength, then returns before the
+            ' straight hemline is drawn.
+            gdBHemline = LINELENGTH(Ss, Inseam)
+            gdRuffleLength = gdFHemline + gdBHemline
             Exit Sub
         End If
 
@@ -100,11 +102,12 @@ NextPart:
                 End Select
                 gdBHemline = LINELENGTH(Ss, Inseam)
             Case 3
-                ' This leg style leaves gdBHemline unchanged, so the ruffle length below uses the
-                ' value it already held.
+                ' This leg style draws the back hemline as an arc; its length is taken between
+                ' the end points, as for the other leg styles.
                 dpP1.X = Inseam.X + 1
                 dpP1.Y = Inseam.Y - 0.25
                 AddArcBP(Ss, dpP1, Inseam)
+                gdBHemline = LINELENGTH(Ss, Inseam)
             Case 4
                 Select Case udtStyle.PantsHemline
                     Case 10
