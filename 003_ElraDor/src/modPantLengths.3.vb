@@ -45,8 +45,9 @@ Partial Module modPantLengths
                         Case 6 'overalls
                             Select Case LStyle
                                 Case "Wrap Pants"
-                                    AddLineBP(BSideHip, Ss)
+                                    dpP0 = BSideHip : AddLineBP(BSideHip, Ss)
                                 Case "No Sideseam"
+                                    dpP0.X = BSideHip.X : dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
                                 Case Else
                                     ' The side seam starts (1 + HipShape) below the hip point.
                                     ' With HipShape = 0.5 it starts 1.5 lower.
@@ -128,8 +129,9 @@ Partial Module modPantLengths
                         Case 6 'overalls
                             Select Case LStyle
                                 Case "Wrap Pants"
-                                    AddLineBP(BSideHip, Ss)
+                                    dpP0 = BSideHip : AddLineBP(BSideHip, Ss)
                                 Case "No Sideseam"
+                                    dpP0.X = BSideHip.X : dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
                                 Case Else
                                     dpP0.X = BSideHip.X : dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
                                     If LStyle = "Side Placket" Then
