@@ -238,14 +238,14 @@ Partial Module modPantLengths
         Dim WBH As Double = udtSetting.WaistbandWidth
         '========================================================================================Draw WaistBand
         Locate(FSideWaist, LeftBot, WBH, P0) 'Create Left Waistband Hem
-        dpP1.X = dpP0.X - WBH : dpP1.Y = FSideWaist.Y
+        dpP1.X = FSideWaist.X - WBH : dpP1.Y = FSideWaist.Y
         DartAngle = CalcAngle(FSideWaist, P0, dpP1)
         LinePt(FSideWaist, P0, WBH, DartAngle * 2, P1)
         AddLineBP(FSideWaist, P1)
         ' P1 must survive until here. The facing edge P1-P2 is joined next, and FindInt reads the
         ' same line for the first dart.
         Locate(CfWaistPt, RightBot, WBH, P0)            'Create Right Waistband Hem
-        dpP1.X = dpP0.X - WBH : dpP1.Y = CfWaistPt.Y
+        dpP1.X = CfWaistPt.X - WBH : dpP1.Y = CfWaistPt.Y
         DartAngle = CalcAngle(CfWaistPt, P0, dpP1)
         LinePt(CfWaistPt, P0, WBH, DartAngle * 2, P2)
         AddLineBP(CfWaistPt, P2)
@@ -296,12 +296,12 @@ Partial Module modPantLengths
         '========================================================================================Draw WaistBand
         Dim WBH As Double = udtSetting.WaistbandWidth
         Locate(LeftTop, LeftBot, WBH, P0)            'Create Left Waistband Hem
-        dpP1.X = dpP0.X - WBH : dpP1.Y = LeftTop.Y
+        dpP1.X = LeftTop.X - WBH : dpP1.Y = LeftTop.Y
         DartAngle = CalcAngle(LeftTop, P0, dpP1)
         LinePt(LeftTop, P0, WBH, DartAngle * 2, P1)
         AddLineBP(LeftTop, P1)
         Locate(RightTop, RightBot, WBH, P0)            'Create Right Waistband Hem
-        dpP1.X = dpP0.X - WBH : dpP1.Y = RightTop.Y
+        dpP1.X = RightTop.X - WBH : dpP1.Y = RightTop.Y
         DartAngle = CalcAngle(RightTop, P0, dpP1)
         LinePt(RightTop, P0, WBH, DartAngle * 2, P2)
         AddLineBP(RightTop, P2)
@@ -322,7 +322,7 @@ Partial Module modPantLengths
             DrawDartLeg(RDart2, dpP0)
             dpP0.X = P0.X : dpP0.Y = CbWaistPt.Y + WBH
             DrawDartLeg(LDart2, dpP0)
-            dpP0.X = P0.X : dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.X = P0.X : dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X : dpP1.Y = CbWaistPt.Y + WBH
             DrawDartLeg(dpP0, dpP1)
         End If
@@ -337,7 +337,7 @@ Partial Module modPantLengths
             DrawDartLeg(RDart3, dpP0)
             dpP0.X = P0.X : dpP0.Y = CbWaistPt.Y + WBH
             DrawDartLeg(LDart3, dpP0)
-            dpP0.X = P0.X : dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.X = P0.X : dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X : dpP1.Y = CbWaistPt.Y + WBH
             DrawDartLeg(dpP0, dpP1)
         End If
@@ -371,7 +371,7 @@ Partial Module modPantLengths
             Locate(MidPt, dpP0, (udtSetting.PantsFinLength - (udtSetting.KneeDepth - Crotch)), P0)
             Inseam.X = P0.X + (FHem / 2) : Inseam.Y = P0.Y
             Ss.X = Inseam.X - FHem : Ss.Y = Inseam.Y
-            dpP0.X = -(FHip - FGrain - (FHem / 2) - udtSetting.KneeCir)
+            dpP0.X = -(FHip - FGrain + (FHem / 2) + udtSetting.KneeCir)
             dpP0.Y = -udtSetting.KneeDepth
             ' Only this branch updates gdPantSsLength. Shorter pants leave its previous value in
             ' place.
