@@ -220,11 +220,11 @@ Module modPantLengths
             Case 3 'CIGARETTE
                 dAngle = INCHtoRAD(KneeBeg, Ss, udtSetting.PantFlare / 2) 'FLARE AMT.
                 LegLength = LINELENGTH(KneeBeg, Ss) 'LENGTH OF LINE TO BE PTD.
-                LinePt(KneeBeg, Ss, LegLength, dAngle, Ss)
+                LinePt(KneeBeg, Ss, LegLength, -dAngle, Ss)
 
                 dAngle = INCHtoRAD(KneeEnd, Inseam, udtSetting.PantFlare / 2) 'FLARE AMT.
                 LegLength = LINELENGTH(KneeEnd, Inseam) 'LENGTH OF LINE TO BE PTD.
-                LinePt(KneeEnd, Inseam, LegLength, -dAngle, Inseam)
+                LinePt(KneeEnd, Inseam, LegLength, dAngle, Inseam)
 
                 If KneeEnd.Y > ShortsInseam.Y Then
                     AddLineBP(ShortsSS, ss)
