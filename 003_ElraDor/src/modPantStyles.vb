@@ -122,7 +122,7 @@ Module modPantStyles
             DrawText(dpP0, 112)
 
             dpP0.X = 8 : dpP0.Y = 0
-            SeparatePieces(109, dpP0)
+            SeparatePieces(108, dpP0)
             dpP0.X = -8 : dpP0.Y = 0
             SeparatePieces(112, dpP0)
 
@@ -1081,6 +1081,7 @@ Module modPantStyles
         'back crotch extension
         dpP1.X = -(gdBodyWidth + BCrotchExt) : dpP1.Y = CbWaistPt.Y - (gdCrotchDepth + 2)
         AddLineBP(P1, dpP1)
+        gdBCrotchLength = gdBCrotchLength + LINELENGTH(P1, dpP1)
         dpP0.X = -(gdBodyWidth + 0.5) : dpP0.Y = 0
         dpP1.X = -(gdBodyWidth + BCrotchExt) : dpP1.Y = CbWaistPt.Y - (gdCrotchDepth + 2)
         Locate(dpP1, dpP0, 1.5, P0)
