@@ -865,7 +865,7 @@ Friend Module modPantsNavigation
                 udtStyleText.LWaistline = "Casing"
                 WaistBtns(udtStyle.LWaist).Checked = True
                 udtStyle.WaistFit = 3
-                udtStyleText.WaistDart = "Unfitted"
+                udtStyleText.WaistFit = "Unfitted"
                 WaistFitBtns(3).Checked = True
         End Select
 
@@ -1009,12 +1009,14 @@ Friend Module modPantsNavigation
                         End Select
                 End Select
 
-                ' Final pass over the waistline: waistlines 1, 3 and 6 always end with closure 0
-                ' here, even while a style is loading. Every other waistline cannot keep closure 0
+                ' Final pass over the waistline: waistlines 3 and 6 always end with closure 0
+                ' here, even while a style is loading; Casing (1) keeps the closure set above.
+                ' Every other waistline cannot keep closure 0
                 ' and moves to 1. The choices made by the blocks above survive only when this pass
                 ' leaves them alone.
                 Select Case udtStyle.LWaist
-                    Case 1, 3, 6
+                    Case 1
+                    Case 3, 6
                         udtStyle.LClosure = 0
                     Case Else
                         LClosureBtns(0).Enabled = False
@@ -1210,7 +1212,7 @@ Friend Module modPantsNavigation
                     Case "Boyfriend", "No Ss Boyfriend"
                         PantHemBtns(1).Enabled = False
                         Select Case udtStyle.PantsHemline
-                            Case 5
+                            Case 1
                                 udtStyle.PantsHemline = 0
                                 udtStyleText.PantsHemline = "None"
                                 PantHemBtns(udtStyle.PantsHemline).Checked = True
