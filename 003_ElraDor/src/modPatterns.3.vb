@@ -197,7 +197,7 @@ Partial Module modPatterns
                         End Select
                         ' This is the same rule as the dress branch: a ruched side front gets no
                         ' back piece.
-                        If udtStyle.PanelStyle = 2 And udtStyle.InsetPanel = 2 Then
+                        If udtStyle.FNeckline <> 20 And udtStyle.FNeckline <> 33 And udtStyle.PanelStyle = 2 And udtStyle.InsetPanel = 2 Then
                         Else
                             Select Case udtStyle.BDarts
                                 Case 1 : Call PeplumShoulderPrincessBack()
