@@ -257,9 +257,9 @@ Partial Module modPatterns
                                 End If
                         End Select
 
-                        ' PanelStyle 2 skips this back. The inset case has already drawn its own
-                        ' back, and the ruched side case draws none.
-                        If udtStyle.PanelStyle <> 2 Then
+                        ' PanelStyle 2 skips this back unless the front is the draped cowl. The inset
+                        ' case has already drawn its own back, and the ruched side case draws none.
+                        If udtStyle.PanelStyle <> 2 Or udtStyle.FNeckline = 20 Or udtStyle.FNeckline = 33 Then
                             Select Case udtStyle.BDarts
                                 Case 1 'shoulder princess
                                     PeplumShoulderPrincessBack()
