@@ -240,14 +240,15 @@ Partial Module modPatterns
                 ptScale.Y = (udtAccess.Length - 6) / 6
                 ptScale.Y = Math.Round(ptScale.Y, 4) + 1
                 ScaleSelectedPieces(101, pt2, ptScale)
-                ' The narrower seam must be set before AddSeams reads it; afterwards it is set to
-                ' 0.375, not to whatever it held before.
+                ' The narrower seam must be set before AddSeams reads it; afterwards it is set back
+                ' to whatever it held before.
+                Dim dPrevSeam As Double = udtSetting.SeamAll
                 udtSetting.SeamAll = 0.125
                 AddSeams(100, colUFront, True)
                 AddSeams(102, colUSFront, True)
                 AddSeams(101, colUCFront, True)
                 AddSeams(104, colUBack, True)
-                udtSetting.SeamAll = 0.375
+                udtSetting.SeamAll = dPrevSeam
             Case "Thumbed Mitts"
                 ThumbedMitts()
             Case "Chapel Mitts"
