@@ -327,13 +327,13 @@ Module modPeplumPrincessStyles
         WaistRightDart.X = BUDartPoint.X + BWDart / 2
         WaistRightDart.Y = 0
 
-        ' dDartWidth is only recomputed inside this branch. Otherwise BSideWaist.X below uses
-        ' whatever value the module field already holds.
+        ' dDartWidth is measured after this branch from the back dart legs, so BSideWaist.X below
+        ' uses the back dart.
         If udtStyle.BeltedBack Or udtStyle.ULength = 2 Or udtStyle.ULength = 3 Then
             modCalculations.Locate(WaistRightDart, BUDartPoint, BackFinLength, WaistRightDart)
             modCalculations.Locate(WaistLeftDart, BUDartPoint, BackFinLength, WaistLeftDart)
-            dDartWidth = modCalculations.LINELENGTH(WaistRightDart, WaistLeftDart)
         End If
+        dDartWidth = modCalculations.LINELENGTH(WaistRightDart, WaistLeftDart)
         BSideWaist.X = -(gdBodyWidth - BWaist - dDartWidth)
         ' BSideWaist.Y is only written when BWaistStyle is 1, so otherwise it keeps the module
         ' field's current value. It starts at zero.
@@ -726,13 +726,13 @@ Module modPeplumPrincessStyles
         WaistRightDart.X = BUDartPoint.X + BWDart / 2
         WaistRightDart.Y = 0
 
-        ' As in the armhole back, dDartWidth is only refreshed when this branch runs. Otherwise
-        ' the value from an earlier call stays in effect.
+        ' As in the armhole back, dDartWidth is measured after this branch from the back dart
+        ' legs.
         If udtStyle.BeltedBack Or udtStyle.ULength = 2 Or udtStyle.ULength = 3 Then
             modCalculations.Locate(WaistRightDart, BUDartPoint, BackFinLength, WaistRightDart)
             modCalculations.Locate(WaistLeftDart, BUDartPoint, BackFinLength, WaistLeftDart)
-            dDartWidth = modCalculations.LINELENGTH(WaistRightDart, WaistLeftDart)
         End If
+        dDartWidth = modCalculations.LINELENGTH(WaistRightDart, WaistLeftDart)
         BSideWaist.X = -(gdBodyWidth - BWaist - dDartWidth)
         If udtStyle.BWaistStyle = 1 Then
             BSideWaist.Y = BackFinLength
@@ -1107,6 +1107,8 @@ Module modPeplumPrincessStyles
 
         modFunctionCalls.AddLineBP(BUDartPoint, gdpRightBackDt)
 
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         modDrawShoulderlines.DrawBackShoulderLine(BNeckPt, ShoulderPt)
 
         Select Case udtStyle.BeltedBack
@@ -1422,7 +1424,7 @@ Module modPeplumPrincessStyles
 
             ' Layer 102 is moved by the offset, and layer 103 goes 3 further along. Layer 100 is
             ' not moved.
-            modMarkings.GetSeparatePiecesBackOffset(dpP0)
+            modMarkings.GetSeparatePiecesFrontOffset(dpP0)
             modMarkings.SeparatePieces(102, dpP0)
             dpP0.X = dpP0.X - 3
             modMarkings.SeparatePieces(103, dpP0)
