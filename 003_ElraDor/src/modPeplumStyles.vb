@@ -594,6 +594,7 @@ Module modPeplumStyles
             modDartCalculations.GetChest(FChest, BChest)
             modDartCalculations.GetWaist(FWaist, BWaist)
             modDartCalculations.GetHip(FHip, BHip)
+            HemAllowance = udtSetting.SeamAll
             Depth = udtMeas.Cb / 2
             'calculate bust and waist dart points
             modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
@@ -613,14 +614,14 @@ Module modPeplumStyles
             ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
 
+            UarmMid.X = ShoulderPt.X + 1 / 8
+            UarmMid.Y = ShoulderPt.Y - 3 / 4
+
             'for darts and other uses
             ArmscyeTop.X = UarmMid.X + 1 / 4 - udtSetting.FChestWidth
             ArmscyeTop.Y = (ShoulderPt.Y - (ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel
             ArmscyeBottom.X = ArmscyeTop.X
             ArmscyeBottom.Y = ArmscyeTop.Y
-
-            UarmMid.X = ShoulderPt.X + 1 / 8
-            UarmMid.Y = ShoulderPt.Y - 3 / 4
 
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 1 / 4
@@ -675,6 +676,8 @@ Module modPeplumStyles
                     MirrorNeckPt.X = -NeckPt.X
                     MirrorNeckPt.Y = NeckPt.Y
                 Case Else ' Any other neckpts can be plotted
+                    MirrorNeckPt.X = -NeckPt.X
+                    MirrorNeckPt.Y = NeckPt.Y - 3
             End Select
 
             MirrorShoulderPt.X = -ShoulderPt.X
@@ -821,9 +824,9 @@ Module modPeplumStyles
 
         Dim dSWLength As Double = LINELENGTH(WaistRightDart, WaistLeftDart)
 
-        ' Here the space between the dart legs is taken off the back waist: a gdBodyWidth of 20, a
-        ' BWaist of 7 and legs 1 apart give x = -14.
-        BSideWaist.X = -(gdBodyWidth - (BWaist - dSWLength))
+        ' Here the space between the dart legs is added to the back waist, as in the front: a
+        ' gdBodyWidth of 20, a BWaist of 7 and legs 1 apart give x = -12.
+        BSideWaist.X = -(gdBodyWidth - (BWaist + dSWLength))
         BSideWaist.Y = 0
         'Locate Side yoke pt to side Waist pt
         modCalculations.Locate(BSideWaist, BArmDepth, BackFinLength, BSideWaist)
@@ -1078,7 +1081,7 @@ Module modPeplumStyles
     ''' -gdBodyWidth. It does not call GetExtensions, so BExtension is whatever the last call left.
     ''' </summary>
     Friend Sub StraightPeplumBack(BSideWaist As Point2d, BHip As Double)
-        Dim BsStraight As Integer
+        Dim BsStraight As Double
         'creates two points just below waist at 1/2 waist dist from cf
         'if no front waist dart, use cf waist
 
@@ -1087,9 +1090,7 @@ Module modPeplumStyles
 
         Select Case udtStyleText.PeplumStyle
             Case "Shirred"
-                ' BsStraight is an Integer, so the hem level is a whole number. With halves
-                ' rounding to even, a FinLength of 6.5 gives -6 here and -13 when doubled for
-                ' Shirred.
+                ' Shirred doubles the length, so a FinLength of 6.5 gives a hem at -13.
                 BsStraight = -(udtSetting.FinLength * 2)
             Case Else
                 BsStraight = -(udtSetting.FinLength)
@@ -1261,9 +1262,9 @@ Module modPeplumStyles
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
 
-        Dim ScBnlth As Integer
+        Dim ScBnlth As Double
 
-        ' ScBnlth is an Integer, so a fractional FinLength is rounded to a whole hem level.
+        ' ScBnlth keeps a fractional FinLength as the hem level.
         ScBnlth = -(udtSetting.FinLength)
 
         'calculate hemline based on straightness of a flounce
@@ -1615,7 +1616,7 @@ Module modPeplumStyles
         dpP0.X = RadialOffset - (ShapeLth + udtSetting.FinLength + udtSetting.RaiseWaist)
         dpP0.Y = RadialOffset
         dpP1.X = RadialOffset
-        dpP1.Y = RadialOffset - (ShapeLth + udtSetting.FinLength - udtSetting.RaiseWaist)
+        dpP1.Y = RadialOffset - (ShapeLth + udtSetting.FinLength + udtSetting.RaiseWaist)
         dpP2.X = RadialOffset + ShapeLth + udtSetting.FinLength + udtSetting.RaiseWaist
         dpP2.Y = RadialOffset
         AddArcBP(dpP0, dpP1, dpP2)
@@ -2245,11 +2246,8 @@ Module modPeplumStyles
         'give superlength to be used
         Select Case giGarmentType
             Case 3, 5
-                ' For garment types 3 and 5 the height is set only for ULength 2; otherwise
-                ' dBbsHgt keeps its default of 0.
-                If udtStyle.ULength = 2 Then
-                    dBbsHgt = udtSetting.RaiseWaist
-                End If
+                ' For garment types 3 and 5 the height is RaiseWaist, as in the front.
+                dBbsHgt = udtSetting.RaiseWaist
             Case Else
                 dBbsHgt = udtSetting.BeltWidth
         End Select
@@ -2900,7 +2898,8 @@ Module modPeplumStyles
                 dpP1.X = dBsWaist
                 dpP1.Y = dRaise
                 FindInt(dpP0, dRBDartZone, dpP1, CbWaistPt, dRBDartZone)
-                FindInt(dpP0, dRBDartZone, dpP1, CbWaistPt, dLBDartZone)
+                dpP0.X = dLBDartZone.X
+                FindInt(dpP0, dLBDartZone, dpP1, CbWaistPt, dLBDartZone)
             Case 3
                 CbWaistPt.Y = CbWaistPt.Y - udtSetting.CbWaistDepth
                 dRBDartZone.Y = dRBDartZone.Y - udtSetting.CbWaistDepth / 2
@@ -2911,7 +2910,8 @@ Module modPeplumStyles
                 dpP1.X = dBsWaist
                 dpP1.Y = dRaise
                 FindInt(dpP0, dRBDartZone, dpP1, CbWaistPt, dRBDartZone)
-                FindInt(dpP0, dRBDartZone, dpP1, CbWaistPt, dLBDartZone)
+                dpP0.X = dLBDartZone.X
+                FindInt(dpP0, dLBDartZone, dpP1, CbWaistPt, dLBDartZone)
         End Select
         'draw cb
         dpP0.X = -gdBodyWidth
