@@ -141,14 +141,20 @@ Friend Module modPhotosUpdate
 
                 If Not IsDBNull(DR.Item("FrontView")) Then
                     udtStyle.FrontView = CStr(DR.Item("FrontView"))
+                Else
+                    udtStyle.FrontView = ""
                 End If
 
                 If Not IsDBNull(DR.Item("BackView")) Then
                     udtStyle.BackView = CStr(DR.Item("BackView"))
+                Else
+                    udtStyle.BackView = ""
                 End If
 
                 If Not IsDBNull(DR.Item("SideView")) Then
                     udtStyle.SideView = CStr(DR.Item("SideView"))
+                Else
+                    udtStyle.SideView = ""
                 End If
 
                 ' Photos for a style are looked up under Summaries, in a folder named from the
@@ -421,6 +427,8 @@ Friend Module modPhotosUpdate
 
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(sProcName, ex)
+        Finally
+            CN.Dispose()
         End Try
 
     End Sub
