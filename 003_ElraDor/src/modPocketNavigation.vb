@@ -169,7 +169,7 @@ Module modPocketNavigation
                                 cmbPktBag.Properties.Items.Add(Math.Round(dPcts, 2))
                                 dPcts += 0.5
                             Loop
-                            If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+                            If gbLoadStyle = False AndAlso udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
                             cmbPktBag.Text = Math.Round((udtSetting.BagDepth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
 
                     End Select
@@ -485,7 +485,7 @@ Module modPocketNavigation
 
                             If gbLoadStyle = False Then
                                 If udtSetting.PktOpen < 3 Then udtSetting.PktOpen = 4
-                                If udtSetting.PktDepth > 3 Then udtSetting.PktDepth = 3
+                                If udtSetting.PktDepth < 4 Then udtSetting.PktDepth = 5
                                 If udtSetting.BagDepth > 4 Then udtSetting.BagDepth = 2
                             End If
 
@@ -738,6 +738,7 @@ Module modPocketNavigation
                 LPockets(7).Enabled = True
                 LPockets(9).Enabled = True
             Case "Sweat Pants"
+                LPockets(10).Enabled = False
                 LPockets(5).Enabled = False
                 LPockets(6).Enabled = False
                 LPockets(7).Enabled = False
@@ -838,7 +839,7 @@ Module modPocketNavigation
                 LPockets(7).Enabled = False
                 LPockets(9).Enabled = False
                 Select Case udtStyle.LPocket
-                    Case 4, 5, 6, 7, 9
+                    Case 5, 6, 7, 9
                         udtStyle.LPocket = 0
                         udtStyleText.LPocket = "No Pocket"
                         LPockets(udtStyle.LPocket).Checked = True
