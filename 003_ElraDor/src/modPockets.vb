@@ -137,11 +137,15 @@ Module modPockets
                 GoTo Skip
         End Select
 
-        ' The side seam curves through a point 0.25 above the hip, matching the curve measured in
-        ' CalcPocketWaistline.
+        ' Unless the side is vertical, the side seam curves through a point 0.25 above the hip,
+        ' matching the curve measured in CalcPocketWaistline.
         dpP1.X = FSideHip.X
         dpP1.Y = FSideHip.Y + 0.25
-        Call AddArcBP(FSideWaist, dpP1, FSideHip)
+        If FSideWaist.X = FSideHip.X Then
+            Call AddLineBP(FSideWaist, FSideHip)
+        Else
+            Call AddArcBP(FSideWaist, dpP1, FSideHip)
+        End If
 Skip:
         Call FilledRectangleMarking(FSideHip)
         dpP0.X = FSideHip.X
@@ -231,10 +235,15 @@ Skip:
 
         dpP1.X = FSideHip.X
         dpP1.Y = FSideHip.Y + 0.25
-        Call AddArcBP(FSideWaist, dpP1, FSideHip)
-        dpP1.X = FSideHip.X
-        dpP1.Y = FSideHip.Y + 0.25
-        Call LocatePtArc(FSideWaist, dpP1, FSideHip, 1.5, P0)
+        If FSideWaist.X = FSideHip.X Then
+            Call AddLineBP(FSideWaist, FSideHip)
+            Call Locate(FSideWaist, FSideHip, 1.5, P0)
+        Else
+            Call AddArcBP(FSideWaist, dpP1, FSideHip)
+            dpP1.X = FSideHip.X
+            dpP1.Y = FSideHip.Y + 0.25
+            Call LocatePtArc(FSideWaist, dpP1, FSideHip, 1.5, P0)
+        End If
         Call CircleMarking(P0)
 Skip:
         dpP0.X = FSideHip.X
@@ -443,6 +452,16 @@ Skip:
                 Call Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
                 GoTo Skip
         End Select
+
+        If FSideWaist.X = FSideHip.X Then
+            LegLength = LINELENGTH(FSideWaist, FSideHip)
+            If LegLength > udtSetting.PktDepth Then
+                Call Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
+            Else
+                Call Locate(FSideWaist, FSideHip, LegLength - 0.25, PktAtSide)
+            End If
+            GoTo Skip
+        End If
 
         dpP1.X = FSideHip.X
         dpP1.Y = FSideHip.Y + 0.25
@@ -787,10 +806,15 @@ Skip:
 
         dpP1.X = FSideHip.X
         dpP1.Y = FSideHip.Y + 0.25
-        Call AddArcBP(FSideWaist, dpP1, FSideHip)
-        dpP1.X = FSideHip.X
-        dpP1.Y = FSideHip.Y + 0.25
-        Call LocatePtArc(FSideWaist, dpP1, FSideHip, 1.5, P0)
+        If FSideWaist.X = FSideHip.X Then
+            Call AddLineBP(FSideWaist, FSideHip)
+            Call Locate(FSideWaist, FSideHip, 1.5, P0)
+        Else
+            Call AddArcBP(FSideWaist, dpP1, FSideHip)
+            dpP1.X = FSideHip.X
+            dpP1.Y = FSideHip.Y + 0.25
+            Call LocatePtArc(FSideWaist, dpP1, FSideHip, 1.5, P0)
+        End If
         Call CircleMarking(P0)
 Skip:
         dpP0.X = FSideHip.X
