@@ -118,7 +118,7 @@ Module modPrintHTML
 
       Try
 
-         Dim doc = New RichEditDocumentServer()
+         Using doc = New RichEditDocumentServer()
          doc.LoadDocument(filePath)
 
          ' Get page count
@@ -157,6 +157,8 @@ Module modPrintHTML
             ' nothing.
             stream.Seek(0, SeekOrigin.Begin)
             rtfEdit.LoadDocument(stream, DocumentFormat.Rtf)
+
+         End Using
 
          End Using
 

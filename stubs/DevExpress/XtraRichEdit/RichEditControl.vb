@@ -88,7 +88,12 @@ Namespace DevExpress.XtraRichEdit
 
     ''' <summary>A rich-text document without a window: load, change, save and export.</summary>
     Public Class RichEditDocumentServer
+        Implements IDisposable
         Private ReadOnly mHost As New DocHost()
+
+        ''' <summary>Holds nothing that needs releasing.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
         Public ReadOnly Property Document As Document
             Get
