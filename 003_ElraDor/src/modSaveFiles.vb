@@ -31,6 +31,8 @@ Module modSaveFiles
          If bReturnVal Then
             ' The flag is only set on success and is never cleared here.
             gbTorsoFile = True
+         Else
+            Throw New IOException("Unable to save " & sFile)
          End If
 
          ' Erased items and unused symbols are purged before the views are saved, so the
@@ -43,9 +45,11 @@ Module modSaveFiles
          'print out the two separate views for thumbnails
          sRtnFile = udtGlobal.LastSavePath & "\Images\" & udtStyle.StyleName & "_FrontView" & sExt
          bReturnVal = CAD2.SaveLAS(sRtnFile)
+         If Not bReturnVal Then Throw New IOException("Unable to save " & sRtnFile)
 
          sRtnFile = udtGlobal.LastSavePath & "\Images\" & udtStyle.StyleName & "_BackView" & sExt
          bReturnVal = CAD3.SaveLAS(sRtnFile)
+         If Not bReturnVal Then Throw New IOException("Unable to save " & sRtnFile)
 
          ' The views are cleared only after both are saved.
          CAD2.ClearDrawing()
