@@ -159,6 +159,8 @@ Module modSetComponentOptions
             cmbRuffleGathers.Enabled = False
         End If
 
+        gbSetHemTreatment = False
+
         'set garment length
         Select Case giGarmentType
             Case 3, 8
@@ -170,8 +172,6 @@ Module modSetComponentOptions
             Case Else
                 udtSetting.FinLength = CInt((CInt(cmbLength.Text) / udtGlobal.dUnits) - udtMeas.Cb)
         End Select
-
-        gbSetHemTreatment = False
 
     End Sub
 
