@@ -34,7 +34,7 @@ Module modSetDartsVisible
                     SetGalleryItemVisible(GalleryGrp, 12, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 13, bVisible)
                     Select Case udtStyle.FDarts
-                        Case 6, 7, 9, 12, 13
+                        Case 6, 7, 8, 12, 13
                             udtStyle.FDarts = 0
                             udtStyleText.FDarts = "No Darts"
                     End Select
@@ -51,7 +51,7 @@ Module modSetDartsVisible
                     SetGalleryItemVisible(GalleryGrp, 9, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 13, bVisible)
                     Select Case udtStyle.FDarts
-                        Case 4, 5, 9, 12
+                        Case 4, 5, 9, 13
                             udtStyle.FDarts = 0
                             udtStyleText.FDarts = "No Darts"
                     End Select
@@ -284,7 +284,7 @@ Module modSetDartsVisible
                     SetGalleryItemVisible(GalleryGrp, 9, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 13, bVisible)
                     Select Case udtStyle.FDarts
-                        Case 4, 5, 9, 12
+                        Case 4, 5, 9, 13
                             udtStyle.FDarts = 0
                             udtStyleText.FDarts = "No Darts"
                     End Select
