@@ -5,12 +5,13 @@ Module modSetInitialDesignerOptions
 	''' overrides must run last, or these defaults would overwrite them.
 	''' </summary>
 	Friend Sub SetInitialTopsOptions()
-		' Neck depths and shoulder length are reset from udtDefault on every call because
+		' Neck depths, neck width and shoulder length are reset from udtDefault on every call because
 		' SetUpperStyles and SetGarmentArmType change them for some styles. Without the reset, one
 		' style's values would carry into the next.
 		udtSetting.FNeckDepth = udtDefault.FNeckDepth
 		udtSetting.BNeckDepth = udtDefault.BNeckDepth
 		udtSetting.ShoulderLength = udtDefault.ShoulderLength
+		udtSetting.NeckWidth = udtDefault.NeckWidth
 		' Only dresses default to waist length. For shirts, SetUpperStyles can still switch a few
 		' styles to waist length afterwards.
 		If giGarmentType = enumGarment.eDress Then
@@ -210,6 +211,7 @@ Module modSetInitialDesignerOptions
 			Case "Twist"
 				udtStyle.FDarts = enumNumFTorsoDarts.eOneCenterFrontVeeDart
 				udtStyle.FNeckline = enumNeckline.eStraightVee
+				udtStyleText.FNeckline = "Straight Vee"
 				udtStyle.BNeckline = enumNeckline.eJewel
 				udtStyleText.BNeckline = "Jewel"
 				udtStyle.UClosure = enumUClosure.eUClosureNone
