@@ -64,7 +64,11 @@ Partial Module modSetNavigationItems
                 If udtCount.FDarts Then gsCurrentNav = "Front Darts" Else If udtCount.BDarts Then gsCurrentNav = "Back Darts" Else _
                 If udtCount.NumFTorsoDarts Then gsCurrentNav = "Number Front Torso Darts" Else If udtCount.NumBTorsoDarts Then gsCurrentNav = "Number Back Torso Darts" Else _
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
-                If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then gsCurrentNav = "Raglan Sleeve Style" Else _
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
                 gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Inset Panel Style"
                 ' From the inset panel page, the front and back dart pages are not offered. The
@@ -72,7 +76,11 @@ Partial Module modSetNavigationItems
                 If udtCount.ULength Then gsCurrentNav = "Bodice Length" Else _
                 If udtCount.NumFTorsoDarts Then gsCurrentNav = "Number Front Torso Darts" Else If udtCount.NumBTorsoDarts Then gsCurrentNav = "Number Back Torso Darts" Else _
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
-                If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then gsCurrentNav = "Raglan Sleeve Style" Else _
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
                 gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Yokes"
                 ' A front or back yoke choice opens Yoke Seam before anything else. With neither
@@ -83,7 +91,10 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
-                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style"
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Yoke Seam"
                 ' Yoke Seam resumes at the darts, so Panel Style and Bodice Length are passed over
                 ' on this path.
@@ -92,16 +103,23 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
-                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style"
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Kimono/Dolman Underarm Style"
-                ' The underarm page resumes at the darts. Sleeve Length is reached later through
-                ' the Dolman and Kimono test in the dart, neckline, closure and waist fit chains.
+                ' The underarm page resumes at the darts. Sleeve Length is reached through the
+                ' Dolman and Kimono test, here or in the dart, neckline, closure and waist fit chains.
                 If udtCount.FDarts Then gsCurrentNav = "Front Darts" Else If udtCount.BDarts Then gsCurrentNav = "Back Darts" Else _
                 If udtCount.NumFTorsoDarts Then gsCurrentNav = "Number Front Torso Darts" Else If udtCount.NumBTorsoDarts Then gsCurrentNav = "Number Back Torso Darts" Else _
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
-                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style"
+                If udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then gsCurrentNav = "Sleeve Length" Else _
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             ' From Bodice Length onward, the chains also test FWaistStyle and BWaistStyle. The
             ' chains from Style, Panel Style and Yokes do not test them.
             Case "Bodice Length"
@@ -114,7 +132,10 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
-                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style"
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             ' "Belt Style" shares this Case and resumes at the darts the same way as Midriff
             ' Style. No Case above selects it.
             Case "Midriff Style", "Belt Style"
@@ -124,7 +145,10 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
-                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style"
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Front Darts"
                 If udtCount.BDarts Then gsCurrentNav = "Back Darts" Else _
                 If udtCount.NumFTorsoDarts Then gsCurrentNav = "Number Front Torso Darts" Else If udtCount.NumBTorsoDarts Then gsCurrentNav = "Number Back Torso Darts" Else _
@@ -132,6 +156,7 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then gsCurrentNav = "Raglan Sleeve Style" Else _
                 If udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then gsCurrentNav = "Sleeve Length" Else _
                 If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
                 If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
@@ -143,6 +168,7 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then gsCurrentNav = "Raglan Sleeve Style" Else _
                 If udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then gsCurrentNav = "Sleeve Length" Else _
                 If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
                 If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
@@ -154,6 +180,7 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
+                If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then gsCurrentNav = "Raglan Sleeve Style" Else _
                 If udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then gsCurrentNav = "Sleeve Length" Else _
                 If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
                 If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
@@ -176,7 +203,10 @@ Partial Module modSetNavigationItems
                 If udtCount.FNeck Then gsCurrentNav = "Front Neckline" Else If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
                 If udtCount.WaistFit Then gsCurrentNav = "Waist Fit" Else _
-                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style"
+                If udtCount.SleeveStyle Then gsCurrentNav = "Sleeve Style" Else If udtCount.CollarStyle Then gsCurrentNav = "Collar Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Front Neckline"
                 If udtCount.BNeck Then gsCurrentNav = "Back Neckline" Else _
                 If udtCount.UClosure Then gsCurrentNav = "Front Closure" Else If udtCount.BClosure Then gsCurrentNav = "Back Closure" Else _
@@ -279,9 +309,12 @@ Partial Module modSetNavigationItems
                 If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
                 gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             Case "Collar Roll Type"
-                ' After Collar Roll Type, only Shawl Collar Style or Lapel Style can follow.
+                ' After Collar Roll Type, Shawl Collar Style or Lapel Style follows when its count is set.
                 If udtCount.CollarShawlType Then gsCurrentNav = "Shawl Collar Style" Else _
-                If udtCount.CollarLapelStyle Then gsCurrentNav = "Lapel Style"
+                If udtCount.CollarLapelStyle Then gsCurrentNav = "Lapel Style" Else If udtCount.LStyle Then gsCurrentNav = "Dress Skirt Style" Else _
+                If udtCount.HemlineSweep Then gsCurrentNav = "Hemline Sweep" Else If udtCount.HemShape Then gsCurrentNav = "Hem Shape" Else If udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then gsCurrentNav = "Hemline Treatment" Else _
+                If udtCount.TrainStyle Then gsCurrentNav = "Train Style" Else If udtCount.Pleats Then gsCurrentNav = "Pleats" Else If udtCount.SkirtLenOption Then gsCurrentNav = "Skirt Length" Else _
+                gsCurrentNav = "Integrated Pocket" : navNext.Enabled = False : navDraft.Enabled = True
             ' Both collar detail pages share this Case, so from Shawl Collar Style the path goes
             ' on to the skirt without visiting Lapel Style.
             Case "Shawl Collar Style", "Lapel Style"
