@@ -91,8 +91,8 @@ Partial Module modSetNavigationItems
                             End If
                     End Select
 
-                ' After Panel Style the chain stops at Waist Fit and goes straight to Integrated
-                ' Pocket. It has no Front Closure, sleeve, collar or pant step.
+                ' After Panel Style the chain runs through the closure, Waist Fit, sleeve, collar
+                ' and pant steps before Integrated Pocket.
                 Case "Panel Style"
                     ' Only a PanelStyle value of 2 inserts the Inset Panel Style step. Any other
                     ' value continues with the darts.
@@ -117,11 +117,38 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.BNeck Then
                         gsCurrentNav = "Back Neckline"
 
+                    ElseIf udtCount.UClosure Then
+                        gsCurrentNav = "Front Closure"
+
                     ElseIf udtCount.BClosure Then
                         gsCurrentNav = "Back Closure"
 
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then
+                        gsCurrentNav = "Sleeve Length"
+
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
+
+                    ElseIf udtCount.LStyle Then
+                        gsCurrentNav = "Pant Style"
+
+                    ElseIf udtCount.PantLegStyle And udtStyleText.LStyle <> "Palazzo" Then
+                        gsCurrentNav = "Pant Leg Style"
+
+                    ElseIf udtCount.PantsHemline Then
+                        gsCurrentNav = "Hemline Treatment"
+
+                    ElseIf udtCount.PantLenOption Then
+                        gsCurrentNav = "Pant Length"
 
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -130,8 +157,7 @@ Partial Module modSetNavigationItems
                     End If
 
                 ' After the inset step the chain starts at Back Darts, so Front Darts is not
-                ' offered on this route. Like Panel Style, it ends at Waist Fit and then
-                ' Integrated Pocket.
+                ' offered on this route. Like Panel Style, it runs on to the pant steps.
                 Case "Inset Panel Style"
                     If udtCount.BDarts Then
                         gsCurrentNav = "Back Darts"
@@ -148,11 +174,26 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.BNeck Then
                         gsCurrentNav = "Back Neckline"
 
+                    ElseIf udtCount.UClosure Then
+                        gsCurrentNav = "Front Closure"
+
                     ElseIf udtCount.BClosure Then
                         gsCurrentNav = "Back Closure"
 
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
+
+                    ElseIf udtCount.LStyle Then
+                        gsCurrentNav = "Pant Style"
 
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -256,7 +297,7 @@ Partial Module modSetNavigationItems
 
                     End If
 
-                ' Unlike the darts, neckline, closure and Waist Fit cases, this chain has no
+                ' Like the darts, neckline, closure and Waist Fit cases, this chain has a
                 ' Dolman/Kimono test for Sleeve Length.
                 Case "Kimono/Dolman Underarm Style"
                     If udtCount.ULength Then
@@ -288,6 +329,9 @@ Partial Module modSetNavigationItems
 
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then
+                        gsCurrentNav = "Sleeve Length"
 
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
