@@ -218,8 +218,8 @@ Module modSetNavigationItems
                     navNext.Enabled = False
                     navDraft.Enabled = True
                 ' Any step not listed above, including the style-specific steps such as Number of
-                ' Gores, restarts the common chain. This chain has no Train Style or Pleats
-                ' checks, so from here the next step after Integrated Pocket is Skirt Length.
+                ' Gores, restarts the common chain. This chain includes the Train Style and
+                ' Pleats checks before ending at Skirt Length.
                 Case Else
                     If udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
@@ -235,6 +235,10 @@ Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.LPocket Then
                         gsCurrentNav = "Integrated Pocket"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
                     Else
                         gsCurrentNav = "Skirt Length"
                         navNext.Enabled = False
@@ -276,7 +280,7 @@ Module modSetNavigationItems
                     ElseIf udtCount.PantsHemline Then
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtStyle.PantsHemline = 3 Then
-                    ElseIf udtStyle.SkortPanel = True And udtStyle.LWaist <> 1 Then
+                    ElseIf udtCount.SkortPanel = True And udtStyle.LWaist <> 1 Then
                         ' Skort Panel is offered only when the waist choice is not 1.
                         gsCurrentNav = "Skort Panel"
                     ElseIf udtCount.PantLenOption Then
@@ -296,7 +300,7 @@ Module modSetNavigationItems
                     ElseIf udtCount.PantsHemline Then
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtStyle.PantsHemline = 3 Then
-                    ElseIf udtStyle.SkortPanel = True And udtStyle.LWaist <> 1 Then
+                    ElseIf udtCount.SkortPanel = True And udtStyle.LWaist <> 1 Then
                         gsCurrentNav = "Skort Panel"
                     ElseIf udtCount.PantLenOption Then
                         gsCurrentNav = "Pant Length"
