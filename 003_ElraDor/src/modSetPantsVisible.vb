@@ -39,6 +39,8 @@ Module modSetPantsVisible
                     Select Case udtStyle.LWaist
                         Case 1
                             udtCount.LClosure = False
+                            udtStyle.LClosure = 0
+                            udtStyleText.LClosure = "No Closure"
                         Case Else
                             LoadPantsOptionCounts()
                     End Select
@@ -155,6 +157,11 @@ Module modSetPantsVisible
                             udtStyle.PantLenOption = 5
                             udtStyleText.PantLenOption = "Pant"
 
+                            'Update Text Box
+                            GetPantLength()
+                            cmbLength.Text = CType(udtSetting.PantsFinLength * udtGlobal.dUnits, Integer).ToString
+                            cmbHemCir.Text = CType(udtSetting.PantHemCir * udtGlobal.dUnits, Integer).ToString
+
                     End Select
 
                     ' Leg styles 3 and 5 also limit the length to 4 or 5, with the same reset and
@@ -200,6 +207,10 @@ Module modSetPantsVisible
                                 Case 1, 3
                                     'disable Casing
                                     SetGalleryItemVisible(GalleryGrp, 2, bVisible)
+                                    If udtStyle.PantLegStyle = 2 Then
+                                        udtStyle.PantLegStyle = 4
+                                        udtStyleText.PantLegStyle = "Straight"
+                                    End If
                             End Select
 
                             'Deactivate all garment options unless slim or straight
@@ -318,6 +329,10 @@ Module modSetPantsVisible
                     Case "Side Panel"
                         'Disable full elastics
                         SetGalleryItemVisible(GalleryGrp, 7, bVisible)
+                        If udtStyle.LWaist = 7 Then
+                            udtStyle.LWaist = 2
+                            udtStyleText.LWaistline = "Waistband"
+                        End If
 
                     Case "Tap Shorts"
 
@@ -471,7 +486,7 @@ Module modSetPantsVisible
             SetGalleryItemVisible(GalleryGrp, 10, bVisible)
 
             Select Case udtStyle.PantsHemline
-                Case 1, 5
+                Case 1, 5, 10
                     udtStyle.PantsHemline = 0
                     udtStyleText.PantsHemline = "None"
             End Select
@@ -480,6 +495,10 @@ Module modSetPantsVisible
         ' Hemline 10 is offered only with leg style 4.
         If Not udtStyle.PantLegStyle = 4 Then
             SetGalleryItemVisible(GalleryGrp, 10, bVisible)
+            If udtStyle.PantsHemline = 10 Then
+                udtStyle.PantsHemline = 0
+                udtStyleText.PantsHemline = "None"
+            End If
         End If
 
         iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.PantsHemline)
