@@ -244,7 +244,7 @@ Module modSetSkirtsVisible
 
                     Select Case udtStyleText.LStyle
                         ' Styles not listed leave the train and its gallery untouched. For the
-                        ' listed styles, SetTrainsCutOn always clears the train.
+                        ' listed styles, SetTrainsCutOn clears a Cut On train when it hides it.
                         Case "Classic", "Gathered", "Gored", "Circle", _
                            "Handkerchief", "Yoked", "Scarf Hem", "Chevron", _
                            "Flounced", "Asymmetrical", "Tiered", "Inset Hem"
@@ -566,7 +566,7 @@ Module modSetSkirtsVisible
                     SetGalleryItemVisible(GalleryGrp, 0, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 15, bVisible) 'LeftSide Zipper
                     Select Case udtStyle.LClosure
-                        Case 0
+                        Case 0, 15
                             udtStyle.LClosure = 1
                             udtStyleText.LClosure = "Back Zipper"
                     End Select
@@ -803,6 +803,8 @@ Module modSetSkirtsVisible
         'that are part back and front do not use the train. The skirt design panels still link
         'to the waist and hemlines
 
+        Dim bTrainHidden As Boolean = False
+
         Try
 
             GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
@@ -815,6 +817,7 @@ Module modSetSkirtsVisible
 
                     ' these styles cannot have a train
                     SetGalleryItemVisible(GalleryGrp, 1, False)
+                    bTrainHidden = True
             End Select
 
             ' This tests BClosure, unlike the LClosure used everywhere else in this module.
@@ -823,29 +826,34 @@ Module modSetSkirtsVisible
                     ' ZipperPanel and ButtonHolePanel do not use Train
                     ' if Cut on then there is no waist closure piece
                     SetGalleryItemVisible(GalleryGrp, 1, False)
+                    bTrainHidden = True
                     ' Do we need to change the meaning of cut on for train panel skirts
             End Select
 
             If udtStyle.LWaist = 5 Then ' Zipper opening
                 SetGalleryItemVisible(GalleryGrp, 1, False)
+                bTrainHidden = True
             End If
 
             ' A hem shape other than 1 hides the train, as does a sweep of 2 below. These checks
             ' only hide item 1 and never restore it.
             If udtStyle.HemShape <> 1 Then
                 SetGalleryItemVisible(GalleryGrp, 1, False)
+                bTrainHidden = True
             End If
 
             If udtStyle.HemlineSweep = 2 Then
                 ' flared hemline does not do with a train
                 SetGalleryItemVisible(GalleryGrp, 1, False)
+                bTrainHidden = True
             End If
 
-            ' This runs whatever the checks above decided, so every call clears the train to 0
-            ' even when item 1 stayed visible. For example, a Classic skirt with hem shape 1,
-            ' sweep 1 and waist 2 still ends with No Train.
-            udtStyle.TrainStyle = 0
-            udtStyleText.TrainStyle = "No Train"
+            ' A Cut On train is cleared to 0 only when one of the checks above hid item 1; a
+            ' Detachable train stays, as on the garment forms.
+            If bTrainHidden And udtStyle.TrainStyle = 1 Then
+                udtStyle.TrainStyle = 0
+                udtStyleText.TrainStyle = "No Train"
+            End If
 
             iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.TrainStyle)
             GalleryGrp.Items.Item(iIndex).Checked = True
