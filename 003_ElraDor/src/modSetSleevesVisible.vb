@@ -486,7 +486,7 @@ Module modSetSleevesVisible
                         SetGalleryItemVisible(GalleryGrp, 4, bVisible)   'Tapper
                         SetGalleryItemVisible(GalleryGrp, 5, bVisible)   'Athletic
                         Select Case udtStyle.SleeveSeam
-                            Case 4, 5, 6
+                            Case 4, 5
                                 udtStyle.SleeveSeam = 1
                                 udtStyleText.SleeveSeam = "Tapered"
                         End Select
