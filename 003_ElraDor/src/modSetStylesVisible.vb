@@ -210,6 +210,7 @@ Module modSetStylesVisible
                 Case "Pant Style"
                     ' Only slacks length hides these items. Any LStyle above 7 is reset to 1,
                     ' "Classic".
+                    GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     Select Case udtStyle.ULength
                         Case 0 'slacks
                             SetGalleryItemVisible(GalleryGrp, 8, bVisible) 'Granny
@@ -535,6 +536,11 @@ Module modSetStylesVisible
                             SetGalleryItemVisible(GalleryGrp, 19, bVisible) 'slacks
                             SetGalleryItemVisible(GalleryGrp, 20, bVisible) 'leggings
                             SetGalleryItemVisible(GalleryGrp, 21, bVisible) 'culottes
+                            Select Case udtStyle.LStyle
+                                Case 2, 3, 4, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21
+                                    udtStyle.LStyle = 1
+                                    udtStyleText.LStyle = "Classic"
+                            End Select
 
                     End Select
 
