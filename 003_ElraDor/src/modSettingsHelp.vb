@@ -953,6 +953,7 @@ Module modSettingsHelp
             ' src is the same path string that passed File.Exists, so the browser loads the
             ' picture straight from that location rather than relative to the saved page.
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""" & "alt=""" & """ width=""" & bmImage.Width / iFactor & """ height=""" & bmImage.Height / iFactor & """ /></div>" & vbCrLf
+            bmImage.Dispose()
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
