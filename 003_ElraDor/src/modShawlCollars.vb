@@ -468,7 +468,7 @@ Module modShawlCollars
     Call AddArcBP(CbStylePt, P0, dpP1)
 
     dpP1.X = FExtension + 0.05
-    dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + 0.25
+    dpP1.Y = CfNeckPt.Y + 0.25
     dpP2.X = P10.X
     dpP2.Y = P10.Y + BustAdj * 2
     ' P1 is the midpoint of what would be the single front arc. The two scallops meet there.
@@ -877,8 +877,8 @@ Module modShawlCollars
   End Sub
 
   ''' <summary>
-  ''' This sub never sets BustAdj, so it uses the module field's current value. It does not
-  ''' recompute gdBNeckLength either; it reads the value last stored by another sub.
+  ''' This sub sets BustAdj the same way as the other facing subs. It does not recompute
+  ''' gdBNeckLength; it reads the value last stored by another sub.
   ''' </summary>
   Friend Sub NotchedShawlFacing()
 
@@ -898,6 +898,12 @@ Module modShawlCollars
       Case ROLLVKNIT
         dRollAmount = 3
     End Select
+
+    If udtStyle.FDarts = NO_DARTS Then
+      BustAdj = 0
+    Else
+      Call BustCupAdjustment(BustAdj)
+    End If
 
     CfNeckPt.X = 0
     CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2
@@ -1602,6 +1608,8 @@ Module modShawlCollars
         Call DrawWeskitHemShape(FrontFinLength)
 
       Case ROUNDEDHEM
+        CfHem.X = 0
+        CfHem.Y = FrontFinLength
         dpP0.X = FExtension
         dpP0.Y = CfHem.Y + 3
         dpP1.X = FExtension
@@ -1929,9 +1937,6 @@ Module modShawlCollars
               dpP1.Y = CfNeckPt.Y - FrontFinLength - HemAllowance
               Call DrawHemline(dpP0, dpP1) '     Jacket front hemline seam
             End If
-            dpP1.X = -udtSetting.FacingWidth
-            dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth
-            Call AddLineBP(dpP1, P0)
           Case Else
             Call AddLineBP(CbStylePt, CfNeckPt)
         End Select
