@@ -118,9 +118,8 @@ Module modSetStylesVisible
                 Case "CollarStyle"
                     SetCollarStylesVisible()
 
-                ' Relies on GalleryGrp already holding the panel style group; it is not assigned
-                ' on this page.
                 Case "Panel Style"
+                    GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     Select Case udtStyleText.UStyle
                         Case "Dolman", "Kimono"
                             SetGalleryItemVisible(GalleryGrp, 2, bVisible) 'oversized
@@ -195,7 +194,7 @@ Module modSetStylesVisible
                     End Select
 
                 Case "Bodice Length"
-                    ' Like Panel Style, this uses the group left in GalleryGrp by an earlier call.
+                    GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     If giGarmentType = 5 Then SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                     If giGarmentType = 3 Then SetGalleryItemVisible(GalleryGrp, 0, bVisible)
                     Select Case udtStyleText.UStyle
