@@ -458,6 +458,9 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
 
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+
                     ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then
                         gsCurrentNav = "Sleeve Length"
 
@@ -507,6 +510,9 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
 
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+
                     ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then
                         gsCurrentNav = "Sleeve Length"
 
@@ -539,6 +545,9 @@ Partial Module modSetNavigationItems
 
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
 
                     ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Then
                         gsCurrentNav = "Sleeve Length"

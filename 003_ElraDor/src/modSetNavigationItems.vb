@@ -342,9 +342,8 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
                     End If
-                ' The Raglan sleeve page is not in this chain, so a Raglan top at this page goes
-                ' on to the SleeveStyle test. Back Darts and Number Front Torso Darts work the
-                ' same way. The Raglan test returns from Number Back Torso Darts onward.
+                ' As from Number Back Torso Darts, a Raglan top goes on to Raglan Sleeve Style
+                ' before the SleeveStyle test; Back Darts and Number Front Torso Darts do the same.
                 Case "Front Darts"
                     If udtCount.BDarts Then
                         gsCurrentNav = "Back Darts"
@@ -362,6 +361,8 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
                     ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
@@ -392,6 +393,8 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
                     ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
@@ -420,6 +423,8 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
                     ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
