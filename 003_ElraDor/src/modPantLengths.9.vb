@@ -60,11 +60,11 @@ Module modPantLengths
                 ' LegLength are module-level and get reused for the inseam.
                 dAngle = INCHtoRAD(Ss, KneeBeg, udtSetting.PantFlare / 2) 'FLARE AMT.
                 LegLength = LINELENGTH(Ss, KneeBeg) 'LENGTH OF LINE TO BE PTD.
-                LinePt(KneeBeg, Ss, LegLength, -dAngle, Ss)
+                LinePt(KneeBeg, Ss, LegLength, dAngle, Ss)
 
                 dAngle = INCHtoRAD(Inseam, KneeEnd, udtSetting.PantFlare / 2) 'FLARE AMT.
                 LegLength = LINELENGTH(Inseam, KneeEnd) 'LENGTH OF LINE TO BE PTD.
-                LinePt(KneeEnd, Inseam, LegLength, dAngle, Inseam)
+                LinePt(KneeEnd, Inseam, LegLength, -dAngle, Inseam)
 
                 If KneeEnd.Y > ShortsInseam.Y Then
                     AddLineBP(ShortsInseam, Inseam)
@@ -122,8 +122,7 @@ Module modPantLengths
                 AddLineBP(ShortsInseam, Inseam)
 
             Case 5 'BELL BOTTOM
-                ' Same turn sign as the cigarette case; only the point order passed to INCHtoRAD
-                ' differs.
+                ' The cigarette case turns both points the other way, inward.
                 dAngle = INCHtoRAD(KneeBeg, Ss, udtSetting.PantFlare / 2) 'FLARE AMT.
                 LegLength = LINELENGTH(KneeBeg, Ss) 'LENGTH OF LINE TO BE PTD.
                 LinePt(KneeBeg, Ss, LegLength, -dAngle, Ss)
