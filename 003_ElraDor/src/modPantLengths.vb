@@ -445,9 +445,9 @@ Partial Module modPantLengths
             Case "Side Panel", "Panel"
 
             Case Else
-                ' For a seated figure this draws one arc dipped 1 below the hem midpoint and
-                ' returns early. No hem allowance is drawn and gdFHemline is not updated. Panel
-                ' styles and garment type 5 skip this step.
+                ' For a seated figure this draws one arc dipped 1 below the hem midpoint, sets
+                ' gdFHemline and returns early. No hem allowance is drawn. Panel styles and
+                ' garment type 5 skip this step.
                 If udtMeas.SeatedFigure And giGarmentType <> 5 Then
                     udtSetting.CfExtension = 1
                     udtSetting.CbExtension = 1
@@ -455,6 +455,7 @@ Partial Module modPantLengths
                     LocateMid(Ss, Inseam, P0)
                     P0.Y = P0.Y - udtSetting.CfExtension
                     AddArcBP(Ss, P0, Inseam)
+                    gdFHemline = LINELENGTH(Ss, Inseam)
                     Exit Sub
                 End If
         End Select
@@ -522,14 +523,14 @@ Partial Module modPantLengths
 
                 gdFHemline = LINELENGTH(Ss, Inseam)
 
-            ' For style 3 the hem curves through a point 1 in from and 0.25 below the inseam, and
-            ' gdFHemline is not set here.
+            ' For style 3 the hem curves through a point 1 in from and 0.25 below the inseam.
             Case 3
 
                 'draw arc
                 dpP1.X = Inseam.X - 1
                 dpP1.Y = Inseam.Y - 0.25
                 AddArcBP(Ss, dpP1, Inseam)
+                gdFHemline = LINELENGTH(Ss, Inseam)
 
             Case 4 'flared
 
