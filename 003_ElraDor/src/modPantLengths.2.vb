@@ -247,6 +247,7 @@ NextPart:
                         Case 6
                             ' For this garment type, No Sideseam draws no side seam at all.
                             If udtStyleText.LStyle = "No Sideseam" Then
+                                dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                             Else
                                 dpP0.X = FSideHip.X
                                 ' The side seam starts 1 + HipShape below the hip point.
@@ -355,6 +356,7 @@ NextPart:
                     Select Case giGarmentType
                         Case 6
                             If udtStyleText.LStyle = "No Sideseam" Then
+                                dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                             Else
                                 dpP0.X = FSideHip.X
                                 dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
