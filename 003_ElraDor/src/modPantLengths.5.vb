@@ -18,7 +18,7 @@ Partial Module modPantLengths
             End If
 
             Call Locate(LeftBot, LeftTop, OverLap, P0)
-			dpP1.X = dpP0.X - OverLap
+			dpP1.X = LeftBot.X - OverLap
 			dpP1.Y = LeftBot.Y
 			DartAngle = CalcAngle(LeftBot, P0, dpP1)
 			Call LinePt(LeftBot, P0, OverLap, DartAngle * 2, P1)
@@ -33,7 +33,7 @@ Partial Module modPantLengths
 			Call AddLineBP(dpP0, dpP1)
 			
 			Call Locate(RightBot, RightTop, OverLap, P0)
-			dpP1.X = dpP0.X - OverLap
+			dpP1.X = RightBot.X - OverLap
 			dpP1.Y = RightBot.Y
 			DartAngle = CalcAngle(RightBot, P0, dpP1)
 			Call LinePt(RightBot, P0, OverLap, DartAngle * 2, P2)
@@ -127,14 +127,14 @@ Partial Module modPantLengths
 		DartOpp = 2.5
 		
 		Call Locate(FSideWaist, LeftBot, DartOpp, P0)
-		dpP1.X = dpP0.X - DartOpp
+		dpP1.X = FSideWaist.X - DartOpp
 		dpP1.Y = FSideWaist.Y
 		DartAngle = CalcAngle(FSideWaist, P0, dpP1)
 		Call LinePt(FSideWaist, P0, DartOpp, DartAngle * 2, P1)
 		Call AddLineBP(FSideWaist, P1)
 		
 		Call Locate(CfWaistPt, RightBot, DartOpp, P0)
-		dpP1.X = dpP0.X - DartOpp
+		dpP1.X = CfWaistPt.X - DartOpp
 		dpP1.Y = CfWaistPt.Y
 		DartAngle = CalcAngle(CfWaistPt, P0, dpP1)
 		Call LinePt(CfWaistPt, P0, DartOpp, DartAngle * 2, P2)
@@ -166,13 +166,13 @@ Partial Module modPantLengths
 		DartOpp = 2.5
 		
 		Call Locate(LeftTop, LeftBot, DartOpp, P0)
-		dpP1.X = dpP0.X - DartOpp
+		dpP1.X = LeftTop.X - DartOpp
 		dpP1.Y = LeftTop.Y
 		DartAngle = CalcAngle(LeftTop, P0, dpP1)
 		Call LinePt(LeftTop, P0, DartOpp, DartAngle * 2, P1)
 		Call AddLineBP(LeftTop, P1)
 		Call Locate(RightTop, RightBot, DartOpp, P0)
-		dpP1.X = dpP0.X - DartOpp
+		dpP1.X = RightTop.X - DartOpp
 		dpP1.Y = RightTop.Y
 		DartAngle = CalcAngle(RightTop, P0, dpP1)
 		Call LinePt(RightTop, P0, DartOpp, DartAngle * 2, P2)
