@@ -320,6 +320,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -538,6 +539,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -743,6 +745,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -851,6 +854,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -955,6 +959,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -1006,6 +1011,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
