@@ -610,14 +610,14 @@ Center_Front_and_Back:
             End If
 
 
-            ' For ULength values other than 1, 2 and 3, dpP0.Y keeps the value set for the Side
-            ' Front label above.
             If giGarmentType = 5 Then
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
 
                 dpP0.X = 0

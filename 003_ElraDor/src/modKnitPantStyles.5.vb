@@ -633,6 +633,9 @@ Partial Module modKnitPantStyles
                     Case 2
                         dpP0.X = gdBackXOffset
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = gdBackXOffset
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
             Case Else
                 dpP0.X = FSideHip.X

@@ -80,8 +80,6 @@ Partial Module modKnitPantStyles
         dpP0.X = -udtSetting.PantPanelWidth
         dpP0.Y = Ss.Y
         Call SeparatePieces(113, dpP0)
-        ' For a jumpsuit whose ULength is not 1, 2 or 3, the second move keeps Y = Ss.Y from the
-        ' first move.
         Select Case giGarmentType
             Case 5  'Jumpsuit
                 Select Case udtStyle.ULength
@@ -89,6 +87,8 @@ Partial Module modKnitPantStyles
                         dpP0.Y = -(CfWaistPt.Y + 3.0)
                     Case 2
                         dpP0.Y = -(CfWaistPt.Y + 7.0)
+                    Case Else
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
                 dpP0.X = 2
                 Call SeparatePieces(113, dpP0)
