@@ -94,10 +94,11 @@ Partial Module modKnitPantStyles
                RolledCuff(dpP0, Ss, dpP1, Inseam)
 
             Case 1, 4
-               ' Cuff ends sit half the hem width either side of the grainline, at knee level.
-               dpP0.X = BSideHip.X - BGrain + BHem / 2 - udtSetting.KneeCir
+               ' Cuff ends sit half the hem width plus KneeCir either side of the grainline, at
+               ' knee level.
+               dpP0.X = BSideHip.X - BGrain + BHem / 2 + udtSetting.KneeCir
                dpP0.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-               dpP1.X = BSideHip.X - BGrain - BHem / 2 + udtSetting.KneeCir
+               dpP1.X = BSideHip.X - BGrain - BHem / 2 - udtSetting.KneeCir
                dpP1.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)

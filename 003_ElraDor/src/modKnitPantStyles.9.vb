@@ -429,12 +429,12 @@ Partial Module modKnitPantStyles
                         dpP1.X = FCrotchExt - 0.75 : dpP1.Y = FCrotchPt.Y - FCrotchExt
                         modPantLengths.RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4
-                        ' The cuff ends are set at knee height, FHem apart and centred on grain
-                        ' plus KneeCir. With side hip X 10, FGrain 4, FHem 8 and KneeCir 0.5, they
-                        ' fall at X 18.5 and 10.5.
+                        ' The cuff ends are set at knee height, FHem plus twice KneeCir apart and
+                        ' centred on grain. With side hip X 10, FGrain 4, FHem 8 and KneeCir 0.5,
+                        ' they fall at X 18.5 and 9.5.
                         dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
                         dpP0.Y = dSideWaistY - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - FHem / 2 - udtSetting.KneeCir
                         dpP1.Y = dSideWaistY - udtSetting.KneeDepth + udtSetting.SsDrop
                         modPantLengths.StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
