@@ -249,6 +249,35 @@ Public Class FullScreenReportHelpTests
         Assert.Equal(w(0), w(2), 6)
     End Sub
 
+    ' A drag across the whole drafted skirt in full screen selects it; the status bar shows the
+    ' lengths of its lines, arcs and ellipses, each counted once (labels and symbols add none).
+    <Fact>
+    Public Sub frFullScreenDragSelectionMeasuresEachLengthOnce()
+        Dim sShown As String = "", dSum As Double
+        tsRun(tsNewFolder(), Sub()
+                                 Dim F = ElraDor.My.MyProject.Forms
+                                 F.frmSkirts.tbFullScreen.PerformClick() : Application.DoEvents()
+                                 Dim cad As CADEngine.NET.CADControl = F.frmFullScreen.CADAll
+                                 F.frmFullScreen.tbZA.PerformClick() : Application.DoEvents()
+                                 For Each a As Object() In {New Object() {"OnMouseDown", 1, 1}, New Object() {"OnMouseMove", cad.Width - 1, cad.Height - 1}, New Object() {"OnMouseUp", cad.Width - 1, cad.Height - 1}}
+                                     GetType(Control).GetMethod(CStr(a(0)), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cad, New Object() {New MouseEventArgs(MouseButtons.Left, 1, CInt(a(1)), CInt(a(2)), 0)})
+                                 Next
+                                 Application.DoEvents()
+                                 Dim h As Long
+                                 Dim ok As Boolean = cad.FirstSelected(h)
+                                 While ok
+                                     Dim d As Double
+                                     If {1, 3, 8}.Contains(CInt(cad.GetKind(h))) AndAlso cad.EntityLength(h, d) Then dSum += d
+                                     ok = cad.NextSelected(h)
+                                 End While
+                                 ' What full screen's selection handler runs (frmFullScreen.CADAll_OnSelectObject).
+                                 ElraDor.modMarkings.GetSelectedLengths()
+                                 sShown = F.frmMain.sbShowMeas.Caption
+                             End Sub, bClassic:=True, iGarment:=8)
+        Assert.True(dSum > 10, "The drag measured " & dSum)
+        Assert.StartsWith(Math.Round(dSum, 3).ToString() & " ", sShown)
+    End Sub
+
     Private Shared Function frAllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(frAllControls(x)))
     End Function
