@@ -620,7 +620,7 @@ a:
                                 dpP0.X = CbWaistPt.X
                                 dpP0.Y = CbHem.Y
                                 dpP1.X = CbWaistPt.X
-                                dpP1.Y = -udtSetting.SeamAll
+                                dpP1.Y = CbHem.Y - udtSetting.SeamAll
 
                                 DrawHemlineSeam(dpP0, dpP1)
                             Else
@@ -1810,6 +1810,12 @@ a:
 
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
+
+        BSideHip.X = -(gdBodyWidth - BHip)
+        BSideHip.Y = -udtSetting.HipDepth
+
+        BSideWaist.X = BSideHip.X - 3 / 4
+        BSideWaist.Y = 0
 
         CalcBackSkirtHemline(CbScarfHem, BSideHip, BSideScarfHem)
         ' The back side hem is placed gdFHemline to the right of the centre back hem. This sub
