@@ -750,11 +750,11 @@ Module modGSCollectionsArrays
     Friend Sub FillPMB08DressSkirtsArrays()
         SetLowerDarts(bMakeLowerDarts, bMakeLowerPrincess, bBMakeLowerDarts, bBMakeLowerPrincess)
 
-        If bMakeLowerDarts Then
+        If bMakeLowerDarts OrElse bBMakeLowerDarts Then
             giArrayCounter += 1 : gsStepList(giArrayCounter) = "Sew Waist Darts"
         End If
 
-        If bMakeLowerPrincess Then
+        If bMakeLowerPrincess OrElse bBMakeLowerPrincess Then
             giArrayCounter += 1 : gsStepList(giArrayCounter) = "Sew Gored Skirt Seams"
         End If
 
