@@ -132,15 +132,15 @@ Module modEncryption
             cs = New CryptoStream(ms, rm.CreateDecryptor(bytDecryptionKey, bytIV), CryptoStreamMode.Read)
 
             cs.Read(bytTemp, 0, bytTemp.Length)
-            cs.FlushFinalBlock()
 
             '--- Close our connections...
 
             ms.Close()
             cs.Close()
 
-        Catch
-
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+            GeneralError(sProcName, ex)
         End Try
 
         '---  Now return our decrypted value to our calling program...
