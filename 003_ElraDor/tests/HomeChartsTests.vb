@@ -543,6 +543,25 @@ Public Class HomeChartsTests
         Assert.Equal({"4"}, tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT ChestEase FROM FitDefaults"))
     End Sub
 
+    ' The Dresses' fit defaults save a knee-level shell length, as the factory sets it for a dress:
+    ' the saved FinLength is the saved KneeDepth, whole.
+    <Fact>
+    Public Sub DefaultsSaveADressesShellLengthAtTheKnee()
+        Dim sDir As String = tsNewFolder()
+        tsRun(sDir, Sub()
+                        Dim w As frmWelcome = ElraDor.My.MyProject.Forms.frmWelcome
+                        If w.btnInterface.Text <> "Classic" Then w.btnInterface.PerformClick()
+                        w.btnDresses.PerformClick()
+                        ElraDor.My.MyProject.Forms.frmDresses.tbDefaults.PerformClick()
+                        ClickAnsweringYes(ElraDor.My.MyProject.Forms.frmDefaults.btnSave)
+                    End Sub)
+        Dim lst As List(Of String) = tsRows(sDir, "JALTELIX7Charts.sdf", "SELECT GarmentType, FinLength, KneeDepth FROM FitDefaults")
+        Assert.Equal(1, lst.Count)
+        Dim s() As String = lst(0).Split("|"c)
+        Assert.Equal("3", s(0))
+        Assert.Equal(CInt(CDbl(s(2))), CInt(s(1)))
+    End Sub
+
     ' The interface chosen in frmSettings is saved, and the home screen's garments open in it.
     <Fact>
     Public Sub SettingsInterfaceIsSavedAndUsed()
