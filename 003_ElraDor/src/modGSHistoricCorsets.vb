@@ -19,8 +19,7 @@ Module modGSHistoricCorsets
     ''' <summary>
     ''' Path of the closure illustration that is placed last in each sew step. It is module-level
     ''' and is assigned only when the closure is one of "Back Hooks", "Front Hooks", "Back Lacing"
-    ''' or "Front Lacing". SewCorset1 clears it first; in the other steps, for any other value it
-    ''' keeps whatever path an earlier call left in it.
+    ''' or "Front Lacing". Each step clears it first, so for any other value it stays empty.
     ''' </summary>
     Private sImageName1 As String = ""
 
@@ -179,6 +178,7 @@ Module modGSHistoricCorsets
         AppendListItem("Clip the corners and curves.", sBodyText)
         AppendListItem("Quilt the lining to the corset between the boning, if desired.", sBodyText)
         AppendListItem("Finish all raw edges with binding.", sBodyText)
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -243,6 +243,7 @@ Module modGSHistoricCorsets
         AppendListItem("Stitch the lining to the corset around the entire seam line as shown.  Stitch around the armholes.", sBodyText)
         AppendListItem("Quilt the lining to the corset between the boning, if desired.", sBodyText)
         AppendListItem("Finish all raw edges with bias binding.", sBodyText)
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -346,6 +347,7 @@ Module modGSHistoricCorsets
         AppendListItem("With WRONG sides together, pin the lining to the garment matching the raw edges on all sides and baste around the entire corset to secure.", sBodyText)
         AppendListItem("Bind all raw edges with bias tape.", sBodyText)
 
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -460,6 +462,7 @@ Module modGSHistoricCorsets
         AppendListItem("With WRONG sides together, pin the lining to the garment matching the raw edges on all sides and baste around the entire bustier to secure.", sBodyText)
         AppendListItem("Bind all raw edges with bias tape.", sBodyText)
 
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -506,6 +509,7 @@ Module modGSHistoricCorsets
             AppendListItem("Make the desired number of tabs.  Stitch two thicknesses together and turn right side out or bind or serge around the raw edges of each tab.", sBodyText)
             AppendListItem("Hand stitch, zig zag stitch or cover seam the tabs to the bottom of the stay where desired.", sBodyText)
         End If
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -570,6 +574,7 @@ Module modGSHistoricCorsets
         AppendListItem("Stitch the lining to the corset around the entire seam line as shown.", sBodyText)
         AppendListItem("Quilt the lining to the corset between the boning, if desired.", sBodyText)
         AppendListItem("Finish all raw edges with bias binding.", sBodyText)
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
