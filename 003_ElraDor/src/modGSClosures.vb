@@ -347,11 +347,10 @@ Module modGSClosures
     Friend Sub CleanFinishCenterPlacket(ByRef sBodyText As String)
         Dim sStyle As String = "", sImagePath As String = ""
 
-        ' Only the listed styles get images named after themselves. "Bib Top" uses the Straight
-        ' images and any other style uses Classic. None of the listed names contains a space, so
-        ' the Replace leaves them as they are.
+        ' Only the listed styles get images named after themselves, spaces removed ("Tie Top" gives
+        ' "TieTop"). "Bib Top" uses the Straight images and any other style uses Classic.
         Select Case udtStyleText.UStyle
-            Case "Bandeau", "Halter", "Raglan", "Strapless", "Strapped", "Sundress", "TieTop", "Dolman"
+            Case "Bandeau", "Halter", "Raglan", "Strapless", "Strapped", "Sundress", "Tie Top", "Dolman"
                 sStyle = Replace(udtStyleText.UStyle, " ", "")
 
             Case "Bib Top"
