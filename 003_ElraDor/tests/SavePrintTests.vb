@@ -300,6 +300,28 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' Toolbar Guide Sheet on a skirt with belt loops and its waistband: the belt loops are sewn
+    ' once, after the waistband.
+    <Fact>
+    Public Sub spGuideSheetSewsBeltLoopsOnce()
+        Dim sDir As String = tsNewFolder()
+        Dim iWaist As Integer
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        tsClick(F.frmSkirts.optWaist2)
+                        ElraDor.modStructures.udtStyle.BeltLoops = True
+                        iWaist = ElraDor.modStructures.udtStyle.LWaist
+                        F.frmSkirts.tbGuideSheet.PerformClick()
+                        Application.DoEvents()
+                        F.frmGuideSheet.Close()
+                    End Sub, bClassic:=True, iGarment:=8, iAnswer:=2)
+        Dim s As String = spText(IO.Path.Combine(sDir, "Contents", "HTML", "GuideSheet.htm"))
+        Assert.Equal(2, iWaist)
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(s, "Sew Belt Loops").Count)
+        Assert.True(s.IndexOf("Sew Waistband") < s.IndexOf("Sew Belt Loops"))
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     ' Toolbar Full Screen: the pattern set opened in the full-screen CAD view; Save writes it to
     ' FullScreen.las with the same entities; Done returns to the garment form.
     <Fact>
