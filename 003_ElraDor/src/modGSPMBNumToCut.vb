@@ -292,9 +292,9 @@ Partial Module modGSPMBNumToCut
 
         End Select
 
-        ' The front-notions heading and list appear only when a front closure was chosen.
-        ' SetBulletListCounter and CreateBulletList must stay paired.
-        If iFrontClosure > 0 Then
+        ' The front-notions heading and list appear only when a front closure or waist elastic
+        ' was chosen. SetBulletListCounter and CreateBulletList must stay paired.
+        If iFrontClosure > 0 OrElse bWaist Then
 
             InsertImageDivider()
             InsertGSHeading("Notions", sBodyText)
@@ -363,8 +363,7 @@ Partial Module modGSPMBNumToCut
                     AppendBulletItemArrow("gold", "Elastic for peasant neckline", sBodyText)
             End Select
 
-            ' The elastic line sits inside the front-notions block. If iFrontClosure is 0, no
-            ' elastic is listed even when bWaist is True.
+            ' The elastic line is listed whether or not a front closure was chosen.
             If bWaist = True Then
 
                 ' An iUnits value other than 0 or 1 writes no elastic line.
