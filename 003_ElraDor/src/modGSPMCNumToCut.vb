@@ -120,9 +120,10 @@ Partial Friend Module modGSPMCNumToCut
                 End Select
                 iArrayRow = 1
             Case MODE_BLOUSE, MODE_DRESS, MODE_PMCJACKET, MODE_PMCJUMPSUIT
-                ' Later selects overwrite iArrayRow. BClosure 1 or 3 replaces the UClosure result,
-                ' and Peasant replaces both. With UClosure 2 and BClosure 3, row 2 is used and the
-                ' front zipper length is never listed.
+                ' Later selects overwrite iArrayRow. BClosure 3 replaces the UClosure result, and
+                ' BClosure 1 sets row 1 only when the front set none, so a button front keeps row 2
+                ' and lists the back zipper with it. Peasant replaces both. With UClosure 2 and
+                ' BClosure 3, row 2 is used and the front zipper length is never listed.
                 Select Case udtStyle.UClosure
                     Case 2
                         iFrontZipLen = (udtMeas.Cf - udtSetting.FNeckDepth + udtSetting.HipDepth) * udtGlobal.dUnits
@@ -135,7 +136,7 @@ Partial Friend Module modGSPMCNumToCut
                 Select Case udtStyle.BClosure
                     Case 1
                         iBackZipLen = ((CInt(udtMeas.Cb - udtSetting.BNeckDepth) + udtSetting.HipDepth) * udtGlobal.dUnits)
-                        iArrayRow = 1
+                        If iArrayRow = 0 Then iArrayRow = 1
                     Case 3
                         iArrayRow = 2
                 End Select
@@ -209,9 +210,8 @@ Partial Friend Module modGSPMCNumToCut
                 End Select
         End Select
 
-        ' The Notions heading and list appear only when iArrayRow > 0. When it is 0, waistband
-        ' elastic is not listed even if bWaistban is True.
-        If iArrayRow > 0 Then
+        ' The Notions heading and list appear only when iArrayRow > 0 or bWaistban is True.
+        If iArrayRow > 0 OrElse bWaistban Then
             'Add a page break/image to kindle
             InsertImageDivider()
             InsertGSHeading("Notions", sBodyText)
@@ -270,6 +270,11 @@ Partial Friend Module modGSPMCNumToCut
                                 AppendBulletItemArrow("gold", "Button Size:  " & Math.Round(udtSetting.ButtonWidth * udtGlobal.dUnits, udtGlobal.RoundUnits) & " " & udtGlobal.sUnits.ToLower(), sBodyText)
                             End If
                     End Select
+                    If iBackZipLen <> 0 AndAlso udtSetting.ZipperType = 3 Then
+                        AppendBulletItemArrow("gold", "Zipper Length: measure seam for zipper length", sBodyText)
+                    ElseIf iBackZipLen <> 0 Then
+                        AppendBulletItemArrow("gold", "Back Zipper Length:  " & iBackZipLen & " " & udtGlobal.sUnits.ToLower(), sBodyText)
+                    End If
                 Case 3
                     AppendBulletItemArrow("gold", "Swimwear elastic " & SetUnitTextPositions("3/8", "1") & " wide.  See elastic cutting guide below for determining elastic lengths.", sBodyText)
                 Case 4
