@@ -322,6 +322,23 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' Toolbar Guide Sheet on pants with a casing (elastic) waist and no closure: the notions list
+    ' the elastic.
+    <Fact>
+    Public Sub spGuideSheetListsTheElasticOfPullOnPants()
+        Dim sDir As String = tsNewFolder()
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        tsClick(F.frmPants.optClosure0)
+                        tsClick(F.frmPants.optWaist1)
+                        F.frmPants.tbGuideSheet.PerformClick()
+                        Application.DoEvents()
+                        F.frmGuideSheet.Close()
+                    End Sub, bClassic:=True, iGarment:=6, iAnswer:=2)
+        Assert.Contains("Notions Elastic:", spText(IO.Path.Combine(sDir, "Contents", "HTML", "GuideSheet.htm")))
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     ' Toolbar Full Screen: the pattern set opened in the full-screen CAD view; Save writes it to
     ' FullScreen.las with the same entities; Done returns to the garment form.
     <Fact>
