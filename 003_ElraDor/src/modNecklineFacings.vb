@@ -290,7 +290,7 @@ Module modNecklineFacings
 		End Select
 		DrawCenterFrontFacing(BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension)
 		DrawFacingFrontShoulderLine(CfNeckPt)
-		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 		If udtSetting.SeamAll > 0 Then 'draws seamline for the front facing only
 			AddSeams(glLAY_FACING_FRONT, colFacingFront, True)
 		End If
@@ -361,7 +361,7 @@ Module modNecklineFacings
 		End Select
 		DrawCenterFrontFacing(BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension)
 		DrawFacingFrontShoulderLine(CfNeckPt)
-		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 		' The tie front facing gets no seam allowance here.
 		If udtStyleText.UStyle <> "Tie Front" Then
 			If udtSetting.SeamAll > 0 Then 'draws seamline for the front facing only
