@@ -1212,6 +1212,30 @@ Public Class GarmentTests
         Assert.Empty(lst)
     End Sub
 
+    ' Tops Classic with the Vee Front neckline, drafted on the collar tab, draws its front facing
+    ' down to the front's hem; a back hem extension chosen then leaves the front facing as it was.
+    <Fact>
+    Public Sub GarmentTopsFrontFacingKeepsToTheFrontHem()
+        Dim lst As New List(Of Double)
+        GarmentTops(Sub(f)
+                        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses), cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                        GarmentStyle(f, "Vee Front", "lstFNeckStyles")
+                        For Each bExtension As Boolean In {False, True}
+                            If bExtension Then GarmentCombo(f, "cmbCbExtension") : frm.tabAll.SelectedTabPageIndex = 0 : Application.DoEvents()
+                            frm.tabAll.SelectedTabPageIndex = 3
+                            Application.DoEvents()
+                            ' The facing's lowest point.
+                            lst.Add(GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 129).Min(Function(h)
+                                                                                                     Dim x0, y0, x1, y1 As Double
+                                                                                                     cad.GetEntityExtents(h, x0, y0, x1, y1)
+                                                                                                     Return y0
+                                                                                                 End Function))
+                        Next
+                        Assert.True(ElraDor.modStructures.udtSetting.CbExtension > 0)
+                    End Sub)
+        Assert.Equal(lst(0), lst(1), 3)
+    End Sub
+
     ' The tops' Button Placket draws its placket: the fold one overlap (half the button
     ' and a quarter lap for a button under 3/4) past centre front, the cut edge three overlaps
     ' past, and the front closed at its centre-front hem corner.
