@@ -1236,6 +1236,23 @@ Public Class GarmentTests
         Assert.Equal(lst(0), lst(1), 3)
     End Sub
 
+    ' Tops Classic has no darts: a larger chest ease raises its back shoulder point as far as
+    ' the front's, where the back's armhole and shoulder seam end.
+    <Fact>
+    Public Sub GarmentTopsNoDartBackShoulderRisesWithTheFront()
+        Dim lst As New List(Of Double)
+        GarmentTops(Sub(f)
+                        Dim cmb As ComboBox = GarmentControl(Of ComboBox)(f, "cmbChestEase")
+                        For Each i As Integer In {0, cmb.Items.Count - 1}
+                            cmb.SelectedIndex = i
+                            Application.DoEvents()
+                            lst.Add(ElraDor.modGlobals.gdpFShldPt.Y - ElraDor.modGlobals.gdpBShldPt.Y)
+                        Next
+                        Assert.Equal(0, ElraDor.modStructures.udtStyle.FDarts)
+                    End Sub)
+        Assert.Equal(lst(0), lst(1), 3)
+    End Sub
+
     ' The tops' Button Placket draws its placket: the fold one overlap (half the button
     ' and a quarter lap for a button under 3/4) past centre front, the cut edge three overlaps
     ' past, and the front closed at its centre-front hem corner.
