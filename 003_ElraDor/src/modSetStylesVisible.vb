@@ -250,10 +250,12 @@ Module modSetStylesVisible
                         SetGalleryItemVisible(GalleryGrp, 1, False)
                     End If
 
-                    ' Runs on every visit to this page whatever was hidden, so any earlier train
-                    ' choice is replaced by 0, "No Train", and that item is checked.
-                    udtStyle.TrainStyle = 0
-                    udtStyleText.TrainStyle = "No Train"
+                    ' A Cut On train that this page hides reverts to 0, "No Train"; any other
+                    ' train choice stays, and its item is checked.
+                    If udtStyle.TrainStyle = 1 And Not GalleryGrp.Items.Item(GetGalleryItemIndex(GalleryGrp, 1)).Visible Then
+                        udtStyle.TrainStyle = 0
+                        udtStyleText.TrainStyle = "No Train"
+                    End If
                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.TrainStyle)
                     GalleryGrp.Items.Item(iIndex).Checked = True
 
