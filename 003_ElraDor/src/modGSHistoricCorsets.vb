@@ -19,7 +19,7 @@ Module modGSHistoricCorsets
     ''' <summary>
     ''' Path of the closure illustration that is placed last in each sew step. It is module-level
     ''' and is assigned only when the closure is one of "Back Hooks", "Front Hooks", "Back Lacing"
-    ''' or "Front Lacing". For any other value it keeps whatever path an earlier call left in it.
+    ''' or "Front Lacing". Each step clears it first, so for any other value it stays empty.
     ''' </summary>
     Private sImageName1 As String = ""
 
@@ -112,6 +112,7 @@ Module modGSHistoricCorsets
         AppendListItem("The straps can be sewn to center front, tied on, or attached to a short piece of elastic stitched to the front to allow movement.", sBodyText)
         ' The closure item is added in the same list as the finishing steps. The matching closure
         ' image is placed after the second step image.
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -126,8 +127,10 @@ Module modGSHistoricCorsets
         ' finishing image path is "CORSETS\2.png".
         sImageName = udtImagePath.GuideSheets & "CORSETS\" & sCorsetStyle & "2.png"
         PlaceImageWithCaptionAbove(sImageName, "")
-        InsertImageDivider()
-        PlaceImageWithCaptionAbove(sImageName1, "")
+        If sImageName1 <> "" Then
+            InsertImageDivider()
+            PlaceImageWithCaptionAbove(sImageName1, "")
+        End If
 
     End Sub
     Friend Sub Sew16thLateCorset(ByRef sBodyText As String)
@@ -175,6 +178,7 @@ Module modGSHistoricCorsets
         AppendListItem("Clip the corners and curves.", sBodyText)
         AppendListItem("Quilt the lining to the corset between the boning, if desired.", sBodyText)
         AppendListItem("Finish all raw edges with binding.", sBodyText)
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -239,6 +243,7 @@ Module modGSHistoricCorsets
         AppendListItem("Stitch the lining to the corset around the entire seam line as shown.  Stitch around the armholes.", sBodyText)
         AppendListItem("Quilt the lining to the corset between the boning, if desired.", sBodyText)
         AppendListItem("Finish all raw edges with bias binding.", sBodyText)
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -342,6 +347,7 @@ Module modGSHistoricCorsets
         AppendListItem("With WRONG sides together, pin the lining to the garment matching the raw edges on all sides and baste around the entire corset to secure.", sBodyText)
         AppendListItem("Bind all raw edges with bias tape.", sBodyText)
 
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -456,6 +462,7 @@ Module modGSHistoricCorsets
         AppendListItem("With WRONG sides together, pin the lining to the garment matching the raw edges on all sides and baste around the entire bustier to secure.", sBodyText)
         AppendListItem("Bind all raw edges with bias tape.", sBodyText)
 
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -502,6 +509,7 @@ Module modGSHistoricCorsets
             AppendListItem("Make the desired number of tabs.  Stitch two thicknesses together and turn right side out or bind or serge around the raw edges of each tab.", sBodyText)
             AppendListItem("Hand stitch, zig zag stitch or cover seam the tabs to the bottom of the stay where desired.", sBodyText)
         End If
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)
@@ -566,6 +574,7 @@ Module modGSHistoricCorsets
         AppendListItem("Stitch the lining to the corset around the entire seam line as shown.", sBodyText)
         AppendListItem("Quilt the lining to the corset between the boning, if desired.", sBodyText)
         AppendListItem("Finish all raw edges with bias binding.", sBodyText)
+        sImageName1 = ""
         Select Case sCorsetClosure
             Case "Back Hooks", "Front Hooks"
                 AppendListItem("Attach hooks and eyes along the center seam.", sBodyText)

@@ -80,7 +80,7 @@ Move_Back_Pattern:
             Case 1, 3, 5, 7
                 DrawPantsGoredBackCasing(CbWaistPt, BSideWaist, LDart1, RDart1, BSideHip)
             Case 2, 4, 6
-                AddLineBP(CbWaistPt, RDart1)
+                AddLineBP(CbWaistPt, LDart1)
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
 
@@ -610,14 +610,14 @@ Center_Front_and_Back:
             End If
 
 
-            ' For ULength values other than 1, 2 and 3, dpP0.Y keeps the value set for the Side
-            ' Front label above.
             If giGarmentType = 5 Then
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
 
                 dpP0.X = 0

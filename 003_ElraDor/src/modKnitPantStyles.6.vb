@@ -80,8 +80,6 @@ Partial Module modKnitPantStyles
         dpP0.X = -udtSetting.PantPanelWidth
         dpP0.Y = Ss.Y
         Call SeparatePieces(113, dpP0)
-        ' For a jumpsuit whose ULength is not 1, 2 or 3, the second move keeps Y = Ss.Y from the
-        ' first move.
         Select Case giGarmentType
             Case 5  'Jumpsuit
                 Select Case udtStyle.ULength
@@ -89,6 +87,8 @@ Partial Module modKnitPantStyles
                         dpP0.Y = -(CfWaistPt.Y + 3.0)
                     Case 2
                         dpP0.Y = -(CfWaistPt.Y + 7.0)
+                    Case Else
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
                 dpP0.X = 2
                 Call SeparatePieces(113, dpP0)
@@ -383,7 +383,7 @@ Partial Module modKnitPantStyles
             LegLength = LINELENGTH(INPivotPt, FMidHip)
             LinePt(INPivotPt, FMidHip, LegLength, -dAngle, FMidHip)
             Call AddLineBP(P0, FMidHip)
-            LegLength = LINELENGTH(P0, FMidHip)
+            gdFCrotchLength = LINELENGTH(P0, FMidHip)
             dpP0.X = FCrotchExt
             dpP0.Y = FCrotchPt.Y
             LegLength = LINELENGTH(INPivotPt, dpP0)
@@ -391,7 +391,7 @@ Partial Module modKnitPantStyles
             P1.X = P0.X - 0.25
             P1.Y = P0.Y + 0.1
             Call AddArcBP(FMidHip, P1, P0)
-            gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + LegLength
+            gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + gdFCrotchLength
             dpP1.X = FSideHip.X + FGrain + FHem / 2.0 + udtSetting.KneeCir
             dpP1.Y = dX + 0.25
             dpP2.X = FSideHip.X + FGrain + FHem / 2.0 + udtSetting.KneeCir
@@ -430,7 +430,7 @@ Partial Module modKnitPantStyles
                     Case 1, 4
                         dpP0.X = FSideHip.X + FGrain + FHem / 2.0 + udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0 + udtSetting.KneeCir
+                        dpP1.X = FSideHip.X + FGrain - FHem / 2.0 - udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select

@@ -110,6 +110,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' GetCurrentMethod inside the Catch block still names this Sub, so GeneralError
             ' reports the right procedure without a hard-coded string.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -319,6 +320,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -537,6 +539,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -742,6 +745,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -850,6 +854,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -954,6 +959,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -1005,6 +1011,7 @@ Module modLoadControls
             UpdateStyle()
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try

@@ -118,9 +118,8 @@ Module modSetStylesVisible
                 Case "CollarStyle"
                     SetCollarStylesVisible()
 
-                ' Relies on GalleryGrp already holding the panel style group; it is not assigned
-                ' on this page.
                 Case "Panel Style"
+                    GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     Select Case udtStyleText.UStyle
                         Case "Dolman", "Kimono"
                             SetGalleryItemVisible(GalleryGrp, 2, bVisible) 'oversized
@@ -195,7 +194,7 @@ Module modSetStylesVisible
                     End Select
 
                 Case "Bodice Length"
-                    ' Like Panel Style, this uses the group left in GalleryGrp by an earlier call.
+                    GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     If giGarmentType = 5 Then SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                     If giGarmentType = 3 Then SetGalleryItemVisible(GalleryGrp, 0, bVisible)
                     Select Case udtStyleText.UStyle
@@ -210,6 +209,7 @@ Module modSetStylesVisible
                 Case "Pant Style"
                     ' Only slacks length hides these items. Any LStyle above 7 is reset to 1,
                     ' "Classic".
+                    GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     Select Case udtStyle.ULength
                         Case 0 'slacks
                             SetGalleryItemVisible(GalleryGrp, 8, bVisible) 'Granny
@@ -250,10 +250,12 @@ Module modSetStylesVisible
                         SetGalleryItemVisible(GalleryGrp, 1, False)
                     End If
 
-                    ' Runs on every visit to this page whatever was hidden, so any earlier train
-                    ' choice is replaced by 0, "No Train", and that item is checked.
-                    udtStyle.TrainStyle = 0
-                    udtStyleText.TrainStyle = "No Train"
+                    ' A Cut On train that this page hides reverts to 0, "No Train"; any other
+                    ' train choice stays, and its item is checked.
+                    If udtStyle.TrainStyle = 1 And Not GalleryGrp.Items.Item(GetGalleryItemIndex(GalleryGrp, 1)).Visible Then
+                        udtStyle.TrainStyle = 0
+                        udtStyleText.TrainStyle = "No Train"
+                    End If
                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.TrainStyle)
                     GalleryGrp.Items.Item(iIndex).Checked = True
 
@@ -535,6 +537,11 @@ Module modSetStylesVisible
                             SetGalleryItemVisible(GalleryGrp, 19, bVisible) 'slacks
                             SetGalleryItemVisible(GalleryGrp, 20, bVisible) 'leggings
                             SetGalleryItemVisible(GalleryGrp, 21, bVisible) 'culottes
+                            Select Case udtStyle.LStyle
+                                Case 2, 3, 4, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21
+                                    udtStyle.LStyle = 1
+                                    udtStyleText.LStyle = "Classic"
+                            End Select
 
                     End Select
 
