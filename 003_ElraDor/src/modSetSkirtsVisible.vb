@@ -803,8 +803,6 @@ Module modSetSkirtsVisible
         'that are part back and front do not use the train. The skirt design panels still link
         'to the waist and hemlines
 
-        Dim bTrainHidden As Boolean = False
-
         Try
 
             GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
@@ -817,7 +815,6 @@ Module modSetSkirtsVisible
 
                     ' these styles cannot have a train
                     SetGalleryItemVisible(GalleryGrp, 1, False)
-                    bTrainHidden = True
             End Select
 
             ' This tests BClosure, unlike the LClosure used everywhere else in this module.
@@ -826,31 +823,27 @@ Module modSetSkirtsVisible
                     ' ZipperPanel and ButtonHolePanel do not use Train
                     ' if Cut on then there is no waist closure piece
                     SetGalleryItemVisible(GalleryGrp, 1, False)
-                    bTrainHidden = True
                     ' Do we need to change the meaning of cut on for train panel skirts
             End Select
 
             If udtStyle.LWaist = 5 Then ' Zipper opening
                 SetGalleryItemVisible(GalleryGrp, 1, False)
-                bTrainHidden = True
             End If
 
             ' A hem shape other than 1 hides the train, as does a sweep of 2 below. These checks
             ' only hide item 1 and never restore it.
             If udtStyle.HemShape <> 1 Then
                 SetGalleryItemVisible(GalleryGrp, 1, False)
-                bTrainHidden = True
             End If
 
             If udtStyle.HemlineSweep = 2 Then
                 ' flared hemline does not do with a train
                 SetGalleryItemVisible(GalleryGrp, 1, False)
-                bTrainHidden = True
             End If
 
-            ' A Cut On train is cleared to 0 only when one of the checks above hid item 1; a
-            ' Detachable train stays, as on the garment forms.
-            If bTrainHidden And udtStyle.TrainStyle = 1 Then
+            ' A Cut On train is cleared to 0 only when the checks above hid item 1 (each page's
+            ' group starts with every item shown); a Detachable train stays, as on the garment forms.
+            If udtStyle.TrainStyle = 1 And Not GalleryGrp.Items.Item(GetGalleryItemIndex(GalleryGrp, 1)).Visible Then
                 udtStyle.TrainStyle = 0
                 udtStyleText.TrainStyle = "No Train"
             End If
