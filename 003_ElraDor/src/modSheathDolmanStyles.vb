@@ -1683,7 +1683,7 @@ Module modSheathDolmanStyles
             'drawing - draw 'hem line
             If udtStyle.SleeveCuff = 0 Then
                 Call DrawHemline(TopWristPt, BottomWristPt)
-                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, MidSidePt)
+                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, FArmDepth)
             Else
                 Call AddLineBP(TopWristPt, BottomWristPt)
             End If
@@ -1972,7 +1972,7 @@ Module modSheathDolmanStyles
         ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + CDbl(0.375) 'defines the length of the elbow dart, two buttons and 3/8 inch
         Call Locate(NeckPt, ShoulderPt, modDefaultStructures.udtDefault.SleeveShortLen + 6 + gdFShLth, ShortTopPt)
         Call Locate(ShortTopPt, NeckPt, modStructures.udtSetting.SleeveHemCir / 2, ShortBottomPt)
-        Call LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, -modGlobals.gdRAngle, ShortBottomPt)
+        Call LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, modGlobals.gdRAngle, ShortBottomPt)
 
         Select Case modStructures.udtStyle.KimonoStyle
             Case 1
