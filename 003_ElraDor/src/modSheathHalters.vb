@@ -217,6 +217,7 @@ Module modSheathHalters
                         FSideWaist.X = FArmDepth.X
                     End If
                     AddLineBP(FArmDepth, FSideWaist)
+                    gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
             End Select
 
             If udtStyle.NumFTorsoDarts > 0 Then
@@ -639,7 +640,10 @@ Module modSheathHalters
         gActiveCAD.SetColor(-1, colUBack)
         Dim BLDartPoint As Point2d
         Dim BackDart As Point2d
+        Dim ExtHeight As Double
         GetSkirtFinLength(FrontFinLength, BackFinLength, 0.0, 0.0, HemAllowance)
+        ExtHeight = 0
+        GetExtensions(ExtHeight, BExtension)
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
