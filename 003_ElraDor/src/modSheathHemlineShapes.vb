@@ -547,7 +547,6 @@ Module modSheathHemlineShapes
         '****add sidefront bodice geometry
         gActiveCAD.SetLayer(-1, 102)
 		gActiveCAD.SetColor(-1, colUSFront)
-        AddLineBP(FArmDepth, FSideWaist)
         If FrontFinLength >= -udtSetting.LFDartLength Then
             P0.X = 0.0#
             P0.Y = FrontFinLength
@@ -1497,9 +1496,9 @@ Module modSheathHemlineShapes
         dpP1.Y = BackFinLength - udtSetting.CbExtension
         AddLineBP(dpP0, dpP1)
         dpP0.X = -(gdBodyWidth - BHip / 3)
-        dpP0.Y = BackFinLength - udtSetting.CfExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -(gdBodyWidth - BHip / 3 - 0.25)
-        dpP1.Y = BackFinLength - udtSetting.CfExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         dpP2.X = -(gdBodyWidth - BHip * 0.67)
         dpP2.Y = BackFinLength + 1.5
         AddArcBP(dpP0, dpP1, dpP2)
@@ -1744,9 +1743,9 @@ Module modSheathHemlineShapes
         dpP1.Y = BackFinLength - udtSetting.CbExtension
         AddLineBP(dpP0, dpP1)
         dpP0.X = -(gdBodyWidth - BHip / 3)
-        dpP0.Y = BackFinLength - udtSetting.CfExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -(gdBodyWidth - BHip / 3 - 0.25)
-        dpP1.Y = BackFinLength - udtSetting.CfExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         dpP2.X = -(gdBodyWidth - BHip * 0.67)
         dpP2.Y = BackFinLength + 1.5
         AddArcBP(dpP0, dpP1, dpP2)
@@ -1801,9 +1800,9 @@ Module modSheathHemlineShapes
         dpP1.Y = BackFinLength - udtSetting.CbExtension
         AddLineBP(dpP0, dpP1)
         dpP0.X = -(gdBodyWidth + BHip / 3)
-        dpP0.Y = BackFinLength - udtSetting.CfExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -(gdBodyWidth + BHip / 3 + 0.25)
-        dpP1.Y = BackFinLength - udtSetting.CfExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         dpP2.X = -(gdBodyWidth + BHip * 0.67)
         dpP2.Y = BackFinLength + 1.5
         AddArcBP(dpP0, dpP1, dpP2)
