@@ -466,7 +466,7 @@ Module modSheathHemlineShapesNEW
 		'Princess Seam
 		dpP1.X = -(FHip + 0.5)
 		dpP1.Y = FrontFinLength
-		LegLength = LINELENGTH(dpP0, dpP1)
+		LegLength = LINELENGTH(FSideWaist, dpP1)
 		Locate(dpP1, FSideWaist, LegLength / 3, P0)
 		AddLineBP(FSideWaist, P0)
 		LegLength = LINELENGTH(dpP1, P0)
@@ -1874,7 +1874,7 @@ Module modSheathHemlineShapesNEW
 		End Select
 
 		If udtStyle.SsBoxPleat Then
-			DrawPrincessSkirtBackSideBoxPleat(BLDartPoint, BCenterHem)
+			DrawPrincessSkirtBackSideBoxPleat(BLDartPoint, tmpBCenterHem)
 		Else
 			AddLineBP(tmpBCenterHem, BLDartPoint)
 		End If
@@ -1994,9 +1994,9 @@ Module modSheathHemlineShapesNEW
 		AddLineBP(dpP0, dpP1)
 
 		dpP0.X = -(gdBodyWidth - (BHip / 3.0#))
-		dpP0.Y = BackFinLength - udtSetting.CfExtension
+		dpP0.Y = BackFinLength - udtSetting.CbExtension
 		dpP1.X = -(gdBodyWidth - ((BHip / 3.0#) + 0.25))
-		dpP1.Y = BackFinLength - udtSetting.CfExtension
+		dpP1.Y = BackFinLength - udtSetting.CbExtension
 		dpP2.X = -(gdBodyWidth - (BHip * 0.67))
 		dpP2.Y = BackFinLength + 1.5
 		AddArcBP(dpP0, dpP1, dpP2)
@@ -2056,9 +2056,9 @@ Module modSheathHemlineShapesNEW
 		AddLineBP(dpP0, dpP1)
 
 		dpP0.X = -(gdBodyWidth - (BHip / 3.0#))
-		dpP0.Y = BackFinLength - udtSetting.CfExtension
+		dpP0.Y = BackFinLength - udtSetting.CbExtension
 		dpP1.X = -(gdBodyWidth - ((BHip / 3.0#) + 0.25))
-		dpP1.Y = BackFinLength - udtSetting.CfExtension
+		dpP1.Y = BackFinLength - udtSetting.CbExtension
 		dpP2.X = -(gdBodyWidth - (BHip * 0.67))
 		dpP2.Y = BackFinLength + 1.5
 		AddArcBP(dpP0, dpP1, dpP2)
@@ -2119,9 +2119,9 @@ Module modSheathHemlineShapesNEW
 		AddLineBP(dpP0, dpP1)
 
 		dpP0.X = -(gdBodyWidth + (BHip / 3.0#))
-		dpP0.Y = BackFinLength - udtSetting.CfExtension
+		dpP0.Y = BackFinLength - udtSetting.CbExtension
 		dpP1.X = -(gdBodyWidth + ((BHip / 3.0#) + 0.25))
-		dpP1.Y = BackFinLength - udtSetting.CfExtension
+		dpP1.Y = BackFinLength - udtSetting.CbExtension
 		dpP2.X = -(gdBodyWidth + (BHip * 0.67))
 		dpP2.Y = BackFinLength + 1.5
 		AddArcBP(dpP0, dpP1, dpP2)
