@@ -1017,7 +1017,7 @@ Module modSheathKimonoStyles
 		gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
 		'********************************************* CALL WAISTDART SECTION FOR THIS STYLE IF IT HAS DARTS **************************************************
-		If udtStyle.NumFTorsoDarts > 1 Then
+		If udtStyle.NumFTorsoDarts > 0 Then
 			SheathFrontWaistDarts()
 		End If
 
