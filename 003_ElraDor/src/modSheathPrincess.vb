@@ -1049,6 +1049,8 @@ Module modSheathPrincess
             ArmscyeTop.Y = gdpFShldPt.Y - ((gdpFShldPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel + (BustAdj * 2)
             LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
             OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, 100, colUFront)
+            NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
+            ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
             gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
             LegLength = (gdFShLth / 2) + udtSetting.ShoulderDartPos
             Locate(NeckPt, ShoulderPt, LegLength, ShoulderRight)
@@ -1786,7 +1788,7 @@ Module modSheathPrincess
         ' lower part.
         Select Case udtStyle.ArmholeType
             Case 3
-                DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+                DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
             Case Else
                 DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
                 DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
@@ -1957,6 +1959,7 @@ Module modSheathPrincess
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
+        BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
         UarmMid.X = ShoulderPt.X - (1 / 8)
         UarmMid.Y = ShoulderPt.Y - 0.75
@@ -2079,6 +2082,7 @@ Module modSheathPrincess
                 dpP0.X = FArmPoint.X : dpP0.Y = FrontFinLength
                 dpP1.X = BArmPoint.X : dpP1.Y = FrontFinLength
                 AddLineBP(dpP0, dpP1)
+                LegLength = 0
             Case Else
                 dpP0.X = FArmPoint.X : dpP0.Y = FrontFinLength
                 dpP1.X = BArmPoint.X : dpP1.Y = FrontFinLength
