@@ -1412,10 +1412,10 @@ Module modSheathSkirts
                     CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
                     If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
-                            Call AddLineBP(BSideWaist, BSideHip)
+                            Call AddLineBP(BSideWaist, BSideHem)
                         Else
-                            If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                                Call AddLineBP(FSideWaist, BSideHip)
+                            If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                                Call AddLineBP(BSideWaist, BSideHem)
                             Else
                                 dpP1.X = BSideHem.X
                                 dpP1.Y = BSideHem.Y + 0.25
@@ -1428,10 +1428,10 @@ Module modSheathSkirts
                 ElseIf BSideHem.Y = -udtSetting.HipDepth Then
                     If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
-                            Call AddLineBP(BSideWaist, BSideHip)
+                            Call AddLineBP(BSideWaist, BSideHem)
                         Else
-                            If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                                Call AddLineBP(FSideWaist, BSideHip)
+                            If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                                Call AddLineBP(BSideWaist, BSideHem)
                             Else
                                 dpP1.X = BSideHem.X
                                 dpP1.Y = BSideHem.Y + 0.25
@@ -1445,10 +1445,10 @@ Module modSheathSkirts
                     CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
                     If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
-                            Call AddLineBP(BSideWaist, BSideHip)
+                            Call AddLineBP(BSideWaist, BSideHem)
                         Else
-                            If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                                Call AddLineBP(FSideWaist, BSideHip)
+                            If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                                Call AddLineBP(BSideWaist, BSideHem)
                             Else
                                 dpP1.X = BSideHem.X
                                 dpP1.Y = BSideHem.Y + 0.25
@@ -1685,10 +1685,9 @@ Module modSheathSkirts
             dpP1.X = SideFrontHem.X - 3
             dpP1.Y = FrontFinLength
             Call DrawHemlineCurve(FSideHem, dpP1, SideFrontHem)
-            ' In this module gdHemLength is assigned only at the end of
-            ' SheathPrincessFlaredSkirtBack. The total here therefore includes whatever that
-            ' routine last stored, or 0 if it has not run.
-            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdBHemlineExt
+            ' The total starts with the side-front gore arc and the front extension. The straight
+            ' centre hem is added below when it is drawn.
+            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
             Select Case giGarmentType
                 Case 1, 2, 4, 7
                     gActiveCAD.SetLayer(-1, 100)
@@ -1832,13 +1831,14 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(SideHemHip, dpP1)
                 Call LinePt(SideHemHip, dpP1, LegLength, dAngle, BSideHem)
                 Call AddLineBP(SideHemHip, BSideHem)
-                Call AddLineBP(WaistRightDart, BLDartPoint)
                 If udtSetting.FlareDepth >= udtSetting.LBDartLength Then
                     SideHemDart.X = BLDartPoint.X
                     SideHemDart.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    Call AddLineBP(WaistRightDart, BLDartPoint)
+                    If giGarmentType <> 3 Then
+                        Call AddLineBP(WaistRightDart, BLDartPoint)
+                    End If
                     Call AddLineBP(SideHemDart, SideBackHem)
                     Call FilledCircleMarking(BLDartPoint)
                 Else
@@ -1846,7 +1846,9 @@ Module modSheathSkirts
                     SideHemDart.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    Call AddLineBP(WaistRightDart, BLDartPoint)
+                    If giGarmentType <> 3 Then
+                        Call AddLineBP(WaistRightDart, BLDartPoint)
+                    End If
                     Call AddLineBP(SideHemDart, SideBackHem)
                     Call FilledCircleMarking(BLDartPoint)
                 End If
@@ -1901,9 +1903,9 @@ Module modSheathSkirts
             dpP1.X = SideBackHem.X + 3
             dpP1.Y = BackFinLength
             Call DrawHemlineCurve(BSideHem, dpP1, SideBackHem)
-            ' The back total is the side-back gore arc plus gdHemLength and gdBHemlineExt.
-            ' gdHemLength is replaced at the end of this routine.
-            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+            ' The back total starts with the side-back gore arc and gdBHemlineExt. The centre back
+            ' hem length gdHemLength is added once it is measured at the end of this routine.
+            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
             Select Case giGarmentType
                 Case 1, 2, 4, 7
                     gActiveCAD.SetLayer(-1, 104)
@@ -1928,7 +1930,7 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 Call AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
                 Call AddLineBP(WaistLeftDart, BLDartPoint)
                 Call FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X
@@ -1960,9 +1962,9 @@ Module modSheathSkirts
                 Call DrawHemline(CbHem, BCenterHem)
                 ' This is the only place in this module that assigns gdHemLength. The guide point
                 ' sits 0.25 in from centre back and 0.05 below the hem, so the measured arc is
-                ' nearly the straight centre-back hem. The front flared princess total reads this
-                ' value.
+                ' nearly the straight centre-back hem.
                 gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                gdBHemline = gdBHemline + gdHemLength
                 If udtSetting.SeamAll > 0 Then
                     Call DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, SideHemHip, BCenterHem, SideBackHem, BSideHem, BackFinLength)
                 End If
@@ -2166,7 +2168,7 @@ Module modSheathSkirts
             If FSideWaist.X > SideHip.X Then
                 Call AddLineBP(FSideWaist, SideHem)
             Else
-                If System.Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then
+                If System.Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then
                     Call AddLineBP(FSideWaist, SideHem)
                 Else
                     Call AddArcBP(FSideWaist, dpP1, SideHem)
@@ -2185,7 +2187,7 @@ Module modSheathSkirts
             If FSideWaist.X > SideHip.X Then
                 Call AddLineBP(FSideWaist, SideHem)
             Else
-                If System.Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then
+                If System.Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then
                     Call AddLineBP(FSideWaist, SideHem)
                 Else
                     Call AddArcBP(FSideWaist, dpP1, SideHem)
@@ -2202,7 +2204,7 @@ Module modSheathSkirts
             If FSideWaist.X > dpP1.X Then
                 Call AddLineBP(FSideWaist, SideHip)
             Else
-                If Math.Abs(dpP1.X - FSideWaist.X) > 0.1 Then
+                If Math.Abs(dpP1.X - FSideWaist.X) < 0.1 Then
                     Call AddLineBP(FSideWaist, SideHip)
                 Else
                     Call AddArcBP(FSideWaist, dpP1, SideHip)
@@ -2551,8 +2553,8 @@ Module modSheathSkirts
             If BSideWaist.X > BSideHem.X Then
                 Call AddLineBP(BSideWaist, BSideHip)
             Else
-                If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    Call AddLineBP(FSideWaist, BSideHip)
+                If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    Call AddLineBP(BSideWaist, BSideHip)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -2567,8 +2569,8 @@ Module modSheathSkirts
                 If BSideWaist.X > BSideHem.X Then
                     Call AddLineBP(BSideWaist, BSideHip)
                 Else
-                    If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                        Call AddLineBP(FSideWaist, BSideHip)
+                    If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                        Call AddLineBP(BSideWaist, BSideHip)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -2577,7 +2579,7 @@ Module modSheathSkirts
                 End If
             Else
                 If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
-                    BSideHem.Y = FrontFinLength
+                    BSideHem.Y = -udtSetting.FinLength
                 End If
                 If BSideWaist.Y <> BSideHem.Y Then Call AddLineBP(BSideWaist, BSideHem)
             End If
@@ -2590,8 +2592,8 @@ Module modSheathSkirts
                 If BSideWaist.X > BSideHem.X Then
                     Call AddLineBP(BSideWaist, BSideHip)
                 Else
-                    If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                        Call AddLineBP(FSideWaist, BSideHip)
+                    If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                        Call AddLineBP(BSideWaist, BSideHip)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -2600,7 +2602,7 @@ Module modSheathSkirts
                 End If
             Else
                 If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
-                    BSideHem.Y = FrontFinLength
+                    BSideHem.Y = -udtSetting.FinLength
                 End If
                 If BSideWaist.Y <> BSideHem.Y Then Call AddLineBP(BSideWaist, BSideHem)
             End If
@@ -3209,16 +3211,16 @@ Module modSheathSkirts
             SideHemDart.Y = SideBLDartPoint.Y
             SideHemHip.X = SideBLDartPoint.X
             SideHemHip.Y = SideBLDartPoint.Y
-            Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
+            Call AddLineBP(SideWaistLeftDart, SideBLDartPoint)
             LegLength = LINELENGTH(SideHemDart, dpSideHem)
-            Call LinePt(SideHemDart, dpSideHem, LegLength, -dAngle, dpSideHem)
+            Call LinePt(SideHemDart, dpSideHem, LegLength, dAngle, dpSideHem)
             Call AddLineBP(SideHemDart, dpSideHem)
             SideHemDart.X = BLDartPoint.X
             SideHemDart.Y = BLDartPoint.Y
-            Call AddLineBP(BLDartPoint, WaistLeftDart)
+            Call AddLineBP(BLDartPoint, WaistRightDart)
             Call AddLineBP(BLDartPoint, SideHemDart)
             LegLength = LINELENGTH(SideHemDart, SideBackHem)
-            Call LinePt(SideHemDart, SideBackHem, LegLength, dAngle, SideBackHem)
+            Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
             SideBackHem.Y = dpSideHem.Y
             Call AddLineBP(SideHemDart, SideBackHem)
             Call FilledRectangleMarking(BLDartPoint)
@@ -3252,7 +3254,7 @@ Module modSheathSkirts
             Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
             BCenterHem.Y = BackFinLength
             Call AddLineBP(BLDartPoint, BCenterHem)
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(WaistLeftDart, BLDartPoint)
             Call FilledCircleMarking(BLDartPoint)
             BCenterHem.X = BLDartPoint.X
