@@ -418,6 +418,9 @@ Module modSheathStyles
 		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
+		dpCenter.X = modGlobals.gdpBNeckPt.X
+		dpCenter.Y = modGlobals.gdpBNeckPt.Y
+
 		ShoulderPt.X = modGlobals.gdpBShldPt.X
 		ShoulderPt.Y = modGlobals.gdpBShldPt.Y
 
@@ -1494,7 +1497,7 @@ Module modSheathStyles
 		ArmscyeTop.X = UarmMid.X - 0.25 + modStructures.udtSetting.BChestWidth
 		ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + modStructures.udtSetting.BChestLevel
 
-		modArmholeCalculations.DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+		modArmholeCalculations.DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
 
 		' Draw side seam line to waist
 		If modStructures.udtStyle.WaistFit = modGarmentSpecs.ciStraight Then
@@ -1703,6 +1706,8 @@ Module modSheathStyles
 
 			' Apply the bust cup adjustment
 			FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
+
+			SideDartAngle = modCalculations.CalcAngle(FUDartPoint, SideTop, SideBottom)
 
 			' The mirrored dart point is the common corner where the top, middle and lower
 			' sections meet.
@@ -2123,6 +2128,10 @@ Module modSheathStyles
 			BSideWaist.X = BArmDepth.X
 		End If
 
+		' Back neckpoint
+		dpCenter.X = modGlobals.gdpBNeckPt.X
+		dpCenter.Y = modGlobals.gdpBNeckPt.Y
+
 		' Back shoulder point
 		ShoulderPt.X = modGlobals.gdpBShldPt.X
 		ShoulderPt.Y = modGlobals.gdpBShldPt.Y
@@ -2179,7 +2188,7 @@ Module modSheathStyles
 
 		modFunctionCalls.AddLineBP(dpCenter, ShoulderPt)
 
-		modArmholeCalculations.DrawBackArmhole(NeckPt, ShoulderPt, LBArmDepth, LUArmMid, LArmscyeTop)
+		modArmholeCalculations.DrawBackArmhole(dpCenter, ShoulderPt, LBArmDepth, LUArmMid, LArmscyeTop)
 
 		modFunctionCalls.AddLineBP(LBArmDepth, LBSideWaist)
 
@@ -2430,7 +2439,7 @@ Module modSheathStyles
 
 					modDrawBodiceDarts.DrawFrontUpperDarts(
 						modGlobals.gdpFNeckPt, RFUDartPoint, SideTop, SideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom,
-						SideDartCenter, SideDartPt, FArmDepth)
+						SideDartCenter, SideDartPt, RFArmDepth)
 
 					modFunctionCalls.AddLineBP(RFArmDepth, SideTop)
 
@@ -3096,7 +3105,7 @@ Module modSheathStyles
 		dpP0.Y = LBArmDepth.Y
 
 		modFunctionCalls.AddArcBP(dpBNeckPt, dpP0, LBArmDepth)
-		gdFNeckLength = modCalculations.LENGTHOFARC(dpBNeckPt, dpP0, LBArmDepth)
+		gdBNeckLength = modCalculations.LENGTHOFARC(dpBNeckPt, dpP0, LBArmDepth)
 
 		' Draw the side seam line
 		modFunctionCalls.AddLineBP(LBArmDepth, LBSideWaist)
@@ -3183,8 +3192,8 @@ Module modSheathStyles
 		dpCenter.Y = modGlobals.gdpBNeckPt.Y
 
 		' Back shoulder point
-		ShoulderPt.X = ShoulderPt.X
-		ShoulderPt.Y = ShoulderPt.Y
+		ShoulderPt.X = modGlobals.gdpBShldPt.X
+		ShoulderPt.Y = modGlobals.gdpBShldPt.Y
 
 		modDrawShoulderlines.DrawBackShoulderLine(dpCenter, ShoulderPt)
 
