@@ -436,6 +436,7 @@ Module modSheathSundress
 
         Call GetChest(FChest, BChest)
         Call GetHip(FHip, BHip)
+        Call GetWaist(FWaist, BWaist)
         Call GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
 
         Depth = udtMeas.Cb / 2
@@ -458,6 +459,8 @@ Module modSheathSundress
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 1 / 4
+        'Draw back side seam
+        Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         Call LocateMidArc(ArmscyeTop, LArmMid, BArmDepth, MidArcPt)
         LegLength = LENGTHOFARC(ArmscyeTop, LArmMid, BArmDepth)
 
@@ -468,8 +471,6 @@ Module modSheathSundress
                 YokeDepth = MidArcPt.Y - udtSetting.BYokeDepth
         End Select
 
-        'Draw back side seam
-        Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         Origin.X = -gdBodyWidth
         Origin.Y = YokeDepth
         Spl.X = -gdBodyWidth
@@ -527,7 +528,7 @@ Module modSheathSundress
         Select Case udtStyle.WaistFit
             Case 3
                 ' The back points move toward +X, away from centre back.
-                ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
+                MidArcPt.X = MidArcPt.X + udtSetting.YokeGathers
                 ArcPt.X = ArcPt.X + udtSetting.YokeGathers
                 BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
                 ' The Y from CalcBackArmDepth is discarded for this fit, and arm depth returns to
