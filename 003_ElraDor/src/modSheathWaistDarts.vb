@@ -2220,7 +2220,7 @@ Module modSheathWaistDarts
             End Select
             FUDartPoint.X = FUDartPoint.X + 2.25
             FUDartPoint.Y = FUDartPoint.Y - udtSetting.UFDartLength - 1
-            FLDartPoint.X = FUDartPoint.X + 2.25
+            FLDartPoint.X = FUDartPoint.X
             FLDartPoint.Y = -udtSetting.LFDartLength
 
             LegLength = LINELENGTH(FUDartPoint, FUDartPoint)
@@ -2639,8 +2639,8 @@ Module modSheathWaistDarts
         BUDartPoint.Y = BUDartPoint.Y - udtSetting.UBDartLength
         BLDartPoint.Y = BackFinLength
 
-        WaistRightDart.X = BUDartPoint.X - FWDart / 2
-        WaistLeftDart.X = BUDartPoint.X + FWDart / 2
+        WaistRightDart.X = BUDartPoint.X - BWDart / 2
+        WaistLeftDart.X = BUDartPoint.X + BWDart / 2
 
         WaistLeftDart.Y = BackFinLength
         WaistRightDart.Y = BackFinLength
