@@ -826,7 +826,7 @@ Module modSheathYoked
         dpP.X = dpP.X + udtSetting.YokeGathers
         Select Case udtStyle.YokeStyle
             Case 2, 3
-                ExtendedSeamlinePt.Y = dpP.Y - udtSetting.FYokeDepth
+                ExtendedSeamlinePt.Y = dpP.Y - udtSetting.BYokeDepth
             Case Else
                 'yoke style 1
         End Select
@@ -960,7 +960,7 @@ Module modSheathYoked
     Friend Sub SheathNecklineYokeBack()
         Call GetSkirtFinLength(FrontFinLength, BackFinLength, 0, 0, HemAllowance)
         Call GetChest(FChest, BChest)
-
+        Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
         Call GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
         Depth = udtMeas.Cb / 2
@@ -1306,14 +1306,15 @@ Module modSheathYoked
             Select Case udtStyle.WaistFit
                 Case 1 ' Maternity or Loose
                     ' Loose fit places the side waist 0.75 inside the hip width, so FHip 10 gives
-                    ' X -9.25. Fits other than 1 and 3 keep FSideWaist from CalcSheathSideBustDart
-                    ' and draw no side seam here.
+                    ' X -9.25. Fits other than 1 and 3 keep FSideWaist from CalcSheathSideBustDart.
                     FSideWaist.X = -(FHip - 0.75)
                     FSideWaist.Y = 0
                     Call AddLineBP(FSideWaist, FArmDepth)
                 Case 3 ' Semi-fitted
                     FSideWaist.X = FArmDepth.X
                     FSideWaist.Y = FArmDepth.Y
+                Case Else
+                    Call AddLineBP(FSideWaist, FArmDepth)
             End Select
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y
@@ -1400,9 +1401,8 @@ Module modSheathYoked
         WaistRightDart.Y = 0
         Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         Call GetExtensions(FExtension, BExtension)
-        ' This receives gdpBNeckPt and gdpBShldPt directly, not the ShoulderPt relocated to
-        ' gdFShLth.
-        Call ArmscyeYokeBack(gdpBNeckPt, gdpBShldPt, UArmMid, ArmscyeTop, BArmDepth, YokeDepth)
+        ' This receives BNeckPt and the ShoulderPt relocated to gdFShLth.
+        Call ArmscyeYokeBack(BNeckPt, ShoulderPt, UArmMid, ArmscyeTop, BArmDepth, YokeDepth)
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, colUBack)
         Dim CbYokePt As Point2d
