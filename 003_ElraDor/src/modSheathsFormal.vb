@@ -749,7 +749,7 @@ Module modSheathsFormal
         UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
         If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BArmDepth.X
             BSideWaist.Y = BArmDepth.Y
