@@ -775,7 +775,7 @@ Module modShowAllPatterns
                 End If
             End If
             ' The style file saved for printing is deleted after PrintFile returns.
-            Kill(sFileName)
+            If sFileName <> "" Then Kill(sFileName)
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
