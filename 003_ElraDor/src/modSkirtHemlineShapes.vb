@@ -119,7 +119,7 @@ Module modSkirtHemlineShapes
                                 Select Case udtStyle.HemShape
                                     Case Is = 9
                                         CfHem.x = 0
-                                        CfHem.y = FrontFinLength - udtSetting.FrontHemDepth
+                                        CfHem.y = -udtSetting.FrontHemDepth
                                         FSideHem.x = FSideHip.x
                                         FSideHem.y = 0
                                     Case Else
