@@ -6,8 +6,8 @@ Module modSkirtLengths
     ''' </summary>
     Dim HemAllowance As Double
     ''' <summary>
-    ''' This is set only when the lower style is "Side Placket" and is never reset to zero here. A
-    ''' placket width computed once stays in effect for every later hem this module draws.
+    ''' This is set only when the lower style is "Side Placket". The straight front resets it to
+    ''' zero for other styles; the other routines keep the last value.
     ''' </summary>
     Dim dPlacketWidth As Double = 0
     Dim dAngle As Double
@@ -22,11 +22,10 @@ Module modSkirtLengths
     ''' the side to centre front at X = 0.
     ''' </summary>
     Friend Sub DrawStraightFrontHemline(ByVal FSideHem As Point2d) 'Draws Simple Straight Fronts
-        ' Garment types 2, 4 and 7 take the full hem width. Types 3 and 8 take the seam allowance
-        ' for components 1 to 3 and the hem width for component 5. Type 1 is not listed here, so
-        ' it keeps whatever HemAllowance an earlier call set.
+        ' Garment types 1, 2, 4 and 7 take the full hem width. Types 3 and 8 take the seam
+        ' allowance for components 1 to 3 and the hem width for component 5.
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case 1, 2, 4, 7
                 HemAllowance = udtSetting.HemWidth
             Case 3, 8
                 Select Case giComponentFlag
@@ -45,6 +44,7 @@ Module modSkirtLengths
                 ' other style, only with the placket width applied.
                 GoTo DONTHANG
             Case Else
+                dPlacketWidth = 0
 DONTHANG:
                 ' Body side 0 puts the seam allowance at side X minus SeamAll. Body side 1 mirrors
                 ' it to side X plus SeamAll.
@@ -78,7 +78,7 @@ DONTHANG:
     ''' = 0.
     ''' </summary>
     Friend Sub DrawStraightBackHemline(ByVal CbHem As Point2d, ByVal BSideHem As Point2d) 'Draws Simple Straight Backs
-        ' Unlike the front, garment type 1 is listed here and takes the full hem width.
+        ' Garment type 1 is listed here, as in the front, and takes the full hem width.
         Select Case giGarmentType
             Case 1, 2, 4, 7
                 HemAllowance = udtSetting.HemWidth
@@ -383,15 +383,14 @@ DONTHANG:
                     DrawHemlineSeam(dpP0, dpP1)
                 End If
         End Select
-        ' Of the garment types 1, 2, 4 and 7, only type 2 switches to layer 103. Types 1, 4 and 7
-        ' draw the side piece on layer 102, which is still active.
+        ' Garment types 1, 2, 4 and 7 switch to layer 103 for the side piece.
         Select Case giGarmentType
-            Case 2
+            Case 1, 2, 4, 7
                 gActiveCAD.SetLayer(-1, 103) : gActiveCAD.SetColor(-1, colUSSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 103) : gActiveCAD.SetColor(-1, colUSFront)
+                        gActiveCAD.SetLayer(-1, 103) : gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
                         gActiveCAD.SetLayer(-1, 110) : gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
@@ -412,13 +411,13 @@ DONTHANG:
         End If
     End Sub
     ''' <summary>
-    ''' Draws a back split into centre, panel and side pieces. Only garment types 2 and 4 set the
-    ''' allowance and layer here. Types 1 and 7 keep the HemAllowance from an earlier call.
+    ''' Draws a back split into centre, panel and side pieces. Garment types 1, 2, 4 and 7 set the
+    ''' full hem width and layer 104 here.
     ''' </summary>
     Friend Sub DrawStraightPrincessPanelBackHemline(ByRef CbHem As Point2d, ByRef BCenterHem As Point2d, _
                                                     ByRef BPanelHem As Point2d, ByRef BSideHem As Point2d)
         Select Case giGarmentType
-            Case 2, 4
+            Case 1, 2, 4, 7
                 gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
                 HemAllowance = udtSetting.HemWidth
             Case 3, 8
@@ -440,7 +439,7 @@ DONTHANG:
             DrawHemlineSeam(dpP0, dpP1)
         End If
         Select Case giGarmentType
-            Case 2, 4
+            Case 1, 2, 4, 7
                 gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
@@ -483,10 +482,9 @@ DONTHANG:
                 dpP1.X = BPanelHem.X + udtSetting.SeamAll : dpP1.Y = BPanelHem.Y - HemAllowance
                 DrawHemlineSeam(dpP0, dpP1)
         End Select
-        ' Unlike the earlier layer switch in this routine, types 2, 4 and 7 all move to layer 106
-        ' for the side piece.
+        ' Garment types 1, 2, 4 and 7 move to layer 106 for the side piece.
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case 1, 2, 4, 7
                 gActiveCAD.SetLayer(-1, 106) : gActiveCAD.SetColor(-1, colUSSBack)
             Case 3, 8
                 Select Case giComponentFlag
@@ -985,7 +983,7 @@ DONTHANG:
         Dim dWaistBandWidth As Double
         dWaistBandWidth = udtSetting.WaistbandWidth
         Locate(FSideWaist, LeftBot, dWaistBandWidth, P0)
-        dpP1.X = dpP0.X - dWaistBandWidth : dpP1.Y = FSideWaist.Y
+        dpP1.X = P0.X - dWaistBandWidth : dpP1.Y = FSideWaist.Y
         dAngle = CalcAngle(FSideWaist, P0, dpP1)
         LinePt(FSideWaist, P0, dWaistBandWidth, dAngle * 2, P1)
         ' This sets the facing end to the same height as the centre front, so the facing line is
@@ -1057,7 +1055,7 @@ DONTHANG:
         Dim dWaistBandWidth As Double
         dWaistBandWidth = udtSetting.WaistbandWidth
         Locate(BSideWaist, LeftBot, dWaistBandWidth, P0)
-        dpP1.X = dpP0.X - dWaistBandWidth : dpP1.Y = BSideWaist.Y
+        dpP1.X = P0.X - dWaistBandWidth : dpP1.Y = BSideWaist.Y
         dAngle = CalcAngle(BSideWaist, P0, dpP1)
         LinePt(BSideWaist, P0, dWaistBandWidth, dAngle * 2, P1)
         P1.Y = CbWaistPt.Y + dWaistBandWidth
