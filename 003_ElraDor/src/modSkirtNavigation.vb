@@ -434,13 +434,13 @@ Module modSkirtNavigation
                     udtStyleText.LWaistline = "Casing"
                 End If
             ' Gathered does not call EnableWaistlines, so the other waistline buttons keep
-            ' whatever state they had before. A waistline of 5, 6 or 15 falls back to 1.
+            ' whatever state they had before. A waistline of 5, 6, 7 or 15 falls back to 1.
             Case "Gathered"
                 WaistBtns(6).Enabled = False
                 WaistBtns(5).Enabled = False
                 WaistBtns(7).Enabled = False
                 Select udtStyle.LWaist
-                    Case 5, 6, 15
+                    Case 5, 6, 7, 15
                         udtStyle.LWaist = 1
                         udtStyleText.LWaistline = "Casing"
                 End Select
@@ -463,7 +463,7 @@ Module modSkirtNavigation
                 WaistBtns(7).Enabled = False
                 WaistBtns(5).Enabled = False
 
-                If udtStyle.LWaist <> 7 And udtStyle.LWaist <> 5 Then
+                If udtStyle.LWaist = 7 Or udtStyle.LWaist = 5 Then
                     udtStyle.LWaist = 2
                     udtStyleText.LWaistline = "Waistband"
                 End If
