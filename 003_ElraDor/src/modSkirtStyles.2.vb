@@ -376,7 +376,7 @@ Partial Module modSkirtStyles
 
 		dpP0.X = DartPt1.X + 0.5
 		dpP0.Y = CbWaistPt.Y - 4.0#
-		gsPieceName = "Skirt Side Back"
+		gsPieceName = "Center Back"
 		DrawText(dpP0, 113)
 
 		' Get the Side Side Back  Front
