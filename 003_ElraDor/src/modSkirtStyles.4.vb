@@ -47,8 +47,10 @@ Partial Module modSkirtStyles
 
         '   Extend the side seam below the hips
         dpP0.X = BSideHip.X
-        ' dPanelHeight is module state that SideseamInsetPanel assigns. This sub reads it before
-        ' it calls that sub.
+        ' dPanelHeight is module state. It is set here by the same rule SideseamInsetPanel uses,
+        ' before that sub is called.
+        dPanelHeight = udtSetting.KickPleatHeight
+        If dPanelHeight > FSideHip.Y Then dPanelHeight = FSideHip.Y
         dpP0.Y = dPanelHeight
         AddLineBP(BSideHip, dpP0)
 
