@@ -165,7 +165,7 @@ Partial Module modSkirtStyles
             ' FWaist 8 and FHip 10 give FSideWaist.X -4, FSideHip.X -5 and P1.X 1.
             FSideHip.X = FSideWaist.X - ((FHip - FWaist) / 2)
             Dim P1 As New Point2d : P1.X = (FHip - FWaist) / 2
-            P1.Y = FSideHip.Y
+            P1.Y = DartPt1.Y
             FSideHip.Y = DartPt1.Y
 
             ' Each hem corner flares 2 beyond its hip point: the left edge by subtracting, the
@@ -545,6 +545,7 @@ Partial Module modSkirtStyles
 
         Select Case udtStyle.WaistFit
             Case 3      'knitted waistband
+                Locate(P0, LSideHip, RYokeLength, LSideHip)
                 AddLineBP(LSideWaist, LSideHip)
 
             Case Else
