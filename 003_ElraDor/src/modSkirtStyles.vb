@@ -428,6 +428,7 @@ Partial Module modSkirtStyles
         gActiveCAD.SetColor(-1, colLSBack)
         If giGarmentType = 3 Then
             If udtStyle.ULength <> 3 Then
+                AddLineBP(BSideWaist, RDart1)
             End If
         Else
             Select Case udtStyle.LWaist
@@ -470,7 +471,7 @@ Partial Module modSkirtStyles
         If udtStyle.LClosure = 15 Then
             BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
         End If
-        If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
+        If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
         Select Case udtStyleText.TrainStyle
             Case "Cut On"
                 CutOnTrainPrincessBack(CbHem, BCenterHem, BSideHem)
