@@ -289,8 +289,10 @@ Partial Module modSkirtStylesNEW
             FFacing1.X = (FHip - FWaist) / 2
             FFacing1.Y = FSideHip.Y
             FSideHip.Y = DartPt1.Y
-            ' Both panel edges widen by 2 more from hip to hem.
+            ' Both panel edges widen by 2 more from hip to hem. The hem corners sit 3 above the
+            ' hem point, which lies dCfLength below the waist.
             FSideHem.X = FSideHip.X - 2
+            FSideHem.Y = CfWaistPt.Y - dCfLength + 3
             FFacing2.X = FFacing1.X + 2
             FFacing2.Y = FSideHem.Y
 
