@@ -218,7 +218,7 @@ Partial Module modSkirtStylesNEW
                         AddLineBP(dpP0, dpP1)
                         'Center Front of pleat
                         dpP1.x = udtSetting.PleatWidth
-                        dpP1.y = -udtSetting.CfExtension
+                        dpP1.y = CfHem.y
                         If udtStyle.HemlineTreatment > 0 Then
                             AddLineBP(CfHem, dpP1)
                         Else
