@@ -850,7 +850,7 @@ Partial Module modSkirtStylesNEW
 
         If udtStyle.LClosure = 15 Then BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
 
-        If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
+        If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
 
 
         Select Case udtStyleText.TrainStyle
