@@ -424,7 +424,7 @@ Partial Module modSkirtStylesNEW
         dpP0.X = DartPt1.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
 
-        gsPieceName = "Skirt Side Back"
+        gsPieceName = "Center Back"
         DrawText(dpP0, 113)
 
         ' ~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~' 10 Gored back left outside panel
