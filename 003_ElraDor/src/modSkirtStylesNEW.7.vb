@@ -422,6 +422,8 @@ Partial Module modSkirtStylesNEW
             ' The style line starts at the waist and bends at DartPt1, LFDartLength lower. From
             ' there it runs straight down to the hem.
             DartPt1.Y = RDart1.Y - udtSetting.LFDartLength
+            FMidHip.X = FSideHip.X
+            FMidHip.Y = FSideHip.Y + 0.25
 
             Select Case udtStyle.LWaist
 
@@ -441,8 +443,7 @@ Partial Module modSkirtStylesNEW
                             FSideWaist.Y = FSideWaist.Y - udtSetting.LYokeDepth
 
                         Case Else
-                            ' FMidHip is not set in this procedure. It holds the value left by an
-                            ' earlier draft.
+                            ' FMidHip is set from the side hip near the top of this procedure.
                             Call LocatePtArc(FSideWaist, FMidHip, FSideHip, udtSetting.LYokeDepth, FSideWaist)
                     End Select
 
@@ -463,7 +464,7 @@ Partial Module modSkirtStylesNEW
             Call AddLineBP(DartPt1, dpP1)
 
             dpP0.X = DartPt1.X
-            dpP0.Y = CfWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = DartPt1.Y
             Call FilledRectangleMarking(dpP0)
 
             dpP1.X = DartPt1.X
@@ -525,7 +526,7 @@ Partial Module modSkirtStylesNEW
             Call DrawHemline(FSideHem, dpP1)
 
             If udtMeas.SeatedFigure Then Call DrawSkirtCrotchTuck(DartPt1, FSideHip)
-            If udtMeas.SeatedFigure Then Call DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
+            If udtMeas.SeatedFigure Then Call DrawFrontHipDart(FSideWaist, FSideHip, 109, colLSFront)
 
             If udtSetting.SeamAll > 0 Then
 
@@ -568,6 +569,8 @@ Partial Module modSkirtStylesNEW
         ' The dart point is LBDartLength below the waist point located BDartPosition along the
         ' back waist.
         DartPt1.Y = LDart1.Y - udtSetting.LBDartLength
+        BMidHip.X = BSideHip.X
+        BMidHip.Y = BSideHip.Y + 0.25
 
         dpP1.X = CbWaistPt.X
         ' Here KickPleatHeight is used as is, without the cap at hip level that the side-seam
@@ -597,8 +600,7 @@ Partial Module modSkirtStylesNEW
                         BSideWaist.Y = BSideWaist.Y - udtSetting.LYokeDepth
 
                     Case Else
-                        ' BMidHip is not set in this procedure. It holds the value left by an
-                        ' earlier draft.
+                        ' BMidHip is set from the side hip near the top of this procedure.
                         Call LocatePtArc(BSideWaist, BMidHip, BSideHip, udtSetting.LYokeDepth, BSideWaist)
                 End Select
 
@@ -666,7 +668,7 @@ Partial Module modSkirtStylesNEW
         dpP1.X = DartPt1.X
         dpP1.Y = 0
         Call DrawHemline(BSideHem, dpP1)
-        If udtMeas.SeatedFigure Then Call DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
+        If udtMeas.SeatedFigure Then Call DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
         If udtSetting.SeamAll > 0 Then
 
             Call AddSeams(112, colLBack, True)
