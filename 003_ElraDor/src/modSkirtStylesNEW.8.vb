@@ -188,7 +188,7 @@ Partial Module modSkirtStylesNEW
     Friend Sub NEWCircleSkirt()
         'Circular Style Skirt 
 
-        Dim SkirtLen As Integer
+        Dim SkirtLen As Double
         Dim Radius As Double
         Dim Circumference As Double
         Dim iClosureType As Integer
