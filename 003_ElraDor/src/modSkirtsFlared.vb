@@ -305,7 +305,7 @@ knit:
         If udtSetting.FlareDepth = 0 Then
             dpP3.X = BSideWaist.X
             dpP3.Y = BSideWaist.Y
-            Call LinePt(BSideHip, BSideHem, LegLength, dAngle, BSideHem)
+            Call LinePt(BSideHip, BSideHem, udtSetting.HipDepth, dAngle, BSideHem)
             Call Locate(BSideWaist, BSideHem, udtSetting.FinLength - udtSetting.SsDrop, BSideHem)
             Select Case udtStyle.LClosure
                 Case FlyZipper
@@ -364,14 +364,14 @@ knit:
             Call Locate(BSideHip, BSideHem, udtSetting.FlareDepth - udtSetting.HipDepth, dpP3)
             Call AddLineBP(BSideHip, dpP3)
             dpP1.X = dpP3.X
-            dpP1.Y = SideBackHem.Y
+            dpP1.Y = BSideHem.Y
             dAngle = INCHtoRAD(dpP3, dpP1, udtSetting.HemFlare)
             LegLength = LINELENGTH(dpP3, dpP1)
             Call LinePt(dpP3, dpP1, LegLength, dAngle, BSideHem)
             dpP1.X = BSideHip.X
             dpP1.Y = BSideHip.Y + 0.25
             LegLength = LENGTHOFARC(BSideWaist, dpP1, BSideHip) + LINELENGTH(BSideHip, dpP3)
-            Call Locate(dpP3, BSideHem, udtSetting.FinLength - LegLength, BSideHem)
+            Call Locate(dpP3, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
             Call AddLineBP(dpP3, BSideHem)
             Call FilledRectangleMarking(BSideHip)
         End If
@@ -533,7 +533,7 @@ knit:
         Call LinePt(BSideWaist, BSideHip, LegLength, DartAngle, BSideHip)
         LegLength = LINELENGTH(BMidHip, BSideWaist)
         Call LinePt(BSideWaist, BMidHip, LegLength, DartAngle, BMidHip)
-        LegLength = LINELENGTH(DartPt1, BSideHem)
+        LegLength = LINELENGTH(BSideWaist, BSideHem)
         Call LinePt(BSideWaist, BSideHem, LegLength, DartAngle, BSideHem)
         Call AddLineBP(CbWaistPt, BSideWaist)
         gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
@@ -556,7 +556,7 @@ knit:
         Call DrawHemlineCurve(CbHem, dpP1, BSideHem)
         gdBHemline = LENGTHOFARC(CbHem, dpP1, BSideHem) + gdBHemlineExt
         If udtSetting.SeamAll > 0 Then
-            Call DrawSheathFlaredBackHemline(BSideHip, BSideHem, BSideHem.Y)
+            Call DrawSheathFlaredBackHemline(BSideHip, BSideHem, CbHem.Y)
             Call AddSeams(112, colLBack, True)
         End If
         ' FSideHip.Y comes from the GetKnitSkirtDimensions call at the top of this routine.
@@ -648,7 +648,7 @@ knit:
         Call LinePt(BSideWaist, BSideHip, LegLength, DartAngle, BSideHip)
         LegLength = LINELENGTH(BMidHip, BSideWaist)
         Call LinePt(BSideWaist, BMidHip, LegLength, DartAngle, BMidHip)
-        LegLength = LINELENGTH(DartPt1, BSideHem)
+        LegLength = LINELENGTH(BSideWaist, BSideHem)
         Call LinePt(BSideWaist, BSideHem, LegLength, DartAngle, BSideHem)
         Call AddLineBP(CbWaistPt, BSideWaist)
         Call AddLineBP(BSideWaist, BSideHip)
@@ -1136,7 +1136,7 @@ knit:
         dpP1.X = SideBackHem.X + 3
         dpP1.Y = SideBackHem.Y - 0.25
         Call DrawHemline(BSideHem, SideBackHem)
-        gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+        gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
         ' For example, gdBodyWidth 10 with LDart1.X at -7 gives 3, and adding 4 from the dart to
         ' the side gives 7.
         gdBWaistLength = gdBodyWidth - Math.Abs(LDart1.X) + LINELENGTH(RDart1, BSideWaist)
@@ -1162,7 +1162,7 @@ knit:
                 Call AddLineBP(CbWaistPt, CbHem)
             End If
 
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(LDart1, DartPt1)
             Call FilledCircleMarking(DartPt1)
             BCenterHem.X = DartPt1.X
@@ -1198,6 +1198,7 @@ knit:
         ' so that sum uses the value from the last time this routine ran.
         Call DrawHemline(CbHem, BCenterHem)
         gdHemLength = LINELENGTH(CbHem, BCenterHem)
+        gdBHemline = gdBHemline + gdHemLength
         dpP0.X = LDart1.X + 2
         dpP0.Y = LDart1.Y - 2
         dpP1.X = LDart1.X + 2
@@ -1780,7 +1781,7 @@ knit:
         Call DrawGrainline(dpP0, dpP1)
         dpP0.X = RDart2.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
-        gsPieceName = "Center Back"
+        gsPieceName = "Skirt Side Back"
         Call DrawText(dpP0, 114)
         gActiveCAD.SetLayer(-1, 113)
         gActiveCAD.SetColor(-1, colLSBack)
@@ -1810,7 +1811,7 @@ knit:
             LegLength = LINELENGTH(FlarePt1, SideBackHem)
             Call LinePt(FlarePt1, SideBackHem, LegLength, -dAngle, SideBackHem)
             Call AddLineBP(FlarePt1, SideBackHem)
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(RDart1, DartPt1)
             Call FilledRectangleMarking(DartPt1)
             Call AddLineBP(LDart2, DartPt2)
@@ -1855,7 +1856,7 @@ knit:
 
         dpP0.X = LDart2.X - 0.5
         dpP0.Y = CbWaistPt.Y - 4
-        gsPieceName = "Skirt Side Back"
+        gsPieceName = "Center Back"
         Call DrawText(dpP0, 113)
 
         gActiveCAD.SetLayer(-1, 112)
@@ -1878,7 +1879,7 @@ knit:
             Call LinePt(DartPt1, BCenterHem, LegLength, dAngle, BCenterHem)
             Call AddLineBP(DartPt1, BCenterHem)
 
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(LDart1, DartPt1)
             Call FilledCircleMarking(DartPt1)
             BCenterHem.X = DartPt1.X
