@@ -72,6 +72,7 @@ Module modSkirtsKnits
             SkirtFrontSeams(CfWaistPt, CfHem)
             AddLineBP(CfWaistPt, FSideWaist)
             If udtStyle.SsBoxPleat Then
+                AddLineBP(FSideWaist, FSideHip)
                 DrawSkirtFrontSideBoxPleat(FSideHip, FSideHem)
             Else
                 AddLineBP(FSideWaist, FSideHem)
@@ -615,7 +616,7 @@ Module modSkirtsKnits
 
             dpP0.X = Sup4.X + 1
             dpP0.Y = Sup4.Y + 1
-            gsPieceName = "Section 6"
+            gsPieceName = "Section 5"
             DrawText(dpP0, 112)
 
             dpP0.X = 0
