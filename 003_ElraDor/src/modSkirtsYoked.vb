@@ -342,7 +342,7 @@ Module modSkirtsYoked
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
 
-        GetExtensions(BackOffset, CfExt)
+        GetExtensions(CfExt, BackOffset)
 
         ' Garment types other than 3 and 8 draw no center-back edge here.
         Select Case giGarmentType
