@@ -1414,7 +1414,7 @@ Module modSleeveCuffs
 
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
-        gsPieceName = "Stand Out Cuff"
+        gsPieceName = "Petal Cuff"
         DrawText(dpP0, 124)
 
         If udtSetting.SeamAll > 0 Then
