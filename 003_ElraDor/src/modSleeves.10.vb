@@ -173,6 +173,7 @@ Partial Module modSleeves
                             AddLineBP(FUarmPt, FElbowPt)
                             AddLineBP(BUArmPt, BElbowPt)
                             Locate(BWristPt, FWristPt, 2, C)
+                            Locate(FWristPt, BWristPt, 2, D)
                             B.X = BElbowPt.X + 2
                             B.Y = BElbowPt.Y
                             dpP1.X = B.X
@@ -190,6 +191,8 @@ Partial Module modSleeves
 
                             LegLength = LINELENGTH(B, FWristPt)
                             LinePt(B, C, LegLength, -Angle, C)
+                            LegLength = LINELENGTH(B, BWristPt)
+                            LinePt(B, D, LegLength, Angle, D)
 
                             Locate(D, B, 2, P1)
                             Locate(C, B, 2, P2)
