@@ -143,7 +143,7 @@ Partial Module modSleeves
                             End If
 
                             'Draw Bottom Of Sleeve
-                            DrawShirtSleeveHem()
+                            If udtStyleText.SleeveHemShape <> "Curved" And udtStyleText.SleeveHemShape <> "Pleated" Then DrawShirtSleeveHem()
 
                         End If
 
@@ -497,6 +497,7 @@ Partial Module modSleeves
                         Case 8
 
                             Locate(BWristPt, FWristPt, 2, PT1)
+                            Locate(FWristPt, BWristPt, 2, PT3)
                             Pt0.X = BElbowPt.X + 2
                             Pt0.Y = BElbowPt.Y
 
@@ -523,6 +524,8 @@ Partial Module modSleeves
 
                             LegLength = LINELENGTH(Pt0, FWristPt)
                             LinePt(Pt0, PT1, LegLength, -dAngle, PT1)
+                            LegLength = LINELENGTH(Pt0, BWristPt)
+                            LinePt(Pt0, PT3, LegLength, dAngle, PT3)
 
                             'Draw Button Holes
                             Locate(PT3, Pt0, 2, P1)
