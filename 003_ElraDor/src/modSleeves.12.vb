@@ -153,6 +153,8 @@ Partial Module modSleeves
                     dpP2.Y = FWristPt.Y
                     AddArcBP(BWristPt, dpP1, dpP2)
                     dWristHt = LENGTHOFARC(BWristPt, dpP1, dpP2)
+                    dpP0.X = BWristPt.X
+                    dpP0.Y = BWristPt.Y
                     LocatePtArc(dpP0, dpP1, dpP2, 2, Pt1)
                     LocatePtArc(dpP0, dpP1, dpP2, 3, Pt3)
                     LocatePtArc(dpP0, dpP1, dpP2, 1.5, Pt2)
