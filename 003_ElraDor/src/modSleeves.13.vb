@@ -185,7 +185,7 @@ Partial Module modSleeves
 
     End Sub
 	Friend Sub HalfCircleSleeve()
-		Dim lSleeveLength As Integer
+		Dim lSleeveLength As Double
 		Dim dRadius As Double
 		gbShirtSleeve = False
 		Try
@@ -195,9 +195,8 @@ Partial Module modSleeves
 			' so the inner half circle, πr long, equals the whole armhole. Example: 18.85 gives a
 			' radius of 6.
 			dRadius = (gdFArmLength + gdBArmLength) / 6.28318530717958 * 2
-			' CInt rounds to a whole number, with halves going to the even value: 12.5 becomes 12
-			' and 13.5 becomes 14.
-			lSleeveLength = CInt(udtSetting.SleeveLength)
+			' The sleeve length setting is used as it is, fractional part included.
+			lSleeveLength = CDbl(udtSetting.SleeveLength)
 			dpP0.X = -dRadius
 			dpP0.Y = lSleeveLength
 			dpP1.X = 0
