@@ -282,6 +282,11 @@ Partial Module modSleeves
 			BBicep = Math.Sqrt((BCapline ^ 2) - (Cap ^ 2))
 			FBicep = Math.Sqrt((FCapline ^ 2) - (Cap ^ 2))
 			Bicep = BBicep + FBicep
+			If Bicep > udtMeas.Bicep Then
+				Elbow = udtMeas.Bicep - 0.125
+			Else
+				Elbow = Bicep - 0.25
+			End If
 			FElbow = udtSetting.SleeveElbowCir / 2.0
 			BElbow = udtSetting.SleeveElbowCir / 2.0
 			SlvLength = Cap + udtSetting.SleeveLength
@@ -376,6 +381,7 @@ Partial Module modSleeves
 			Locate(dpP0, Cap1, 1.0, dpEasePt)
 			EaseCircleMarking(dpEasePt)
 			Locate(Cap1, dpP0, gdBArmBot - BCap1, P0)
+			FilledCircleMarking(P0)
 
 			LegLength = LINELENGTH(cP1, BElbowPt)
 			LinePt(cP1, BElbowPt, LegLength, dAngle, BElbowPt)
