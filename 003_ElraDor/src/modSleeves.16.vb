@@ -38,6 +38,11 @@ Partial Module modSleeves
             BBicep = Math.Sqrt(((BCapline ^ 2) - (Cap ^ 2)))
             FBicep = Math.Sqrt(((FCapline ^ 2) - (Cap ^ 2)))
             Bicep = BBicep + FBicep
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - (1 / 8)
+            Else
+                Elbow = Bicep - (1 / 4)
+            End If
 
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = udtSetting.SleeveElbowCir / 2
@@ -225,18 +230,6 @@ Partial Module modSleeves
             LocatePtArc(dpP0, dpP1, pStartArc, 3, P0)
             RectangleMarking(P0)
 
-            dpP0.X = -CapDiff
-            dpP0.Y = pStartArc.Y + 2
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 2
-            DrawGrainline(dpP0, dpP1)
-
-            dpP0.X = -CapDiff
-            dpP0.Y = SlvLength
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 1 / 4
-            DrawNotch(dpP0, dpP1)
-
 
             '*************************************************************************************
             'Front Cap
@@ -285,6 +278,24 @@ Partial Module modSleeves
                     CapDiff = Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
                     gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
             End Select
+
+            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetColor(-1, colUSleeve)
+
+            dpP0.X = -CapDiff
+            dpP0.Y = pStartArc.Y + 2
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 2
+            DrawGrainline(dpP0, dpP1)
+
+            dpP0.X = -CapDiff
+            dpP0.Y = SlvLength
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 1 / 4
+            DrawNotch(dpP0, dpP1)
+
+            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetColor(-1, colUCFront)
 
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
