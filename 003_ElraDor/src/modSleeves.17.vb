@@ -180,11 +180,6 @@ Partial Module modSleeves
             dpP1.Y = BWristPt.Y + 1
             DrawGrainline(dpP0, dpP1)
 
-            If udtStyle.ArmholeType = ArmholeTypeEnum.enmBoatneck Then
-                CapDiff = 0
-                gdCapDiff = 0
-            End If
-
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle + " Mid Sleeve"
@@ -240,6 +235,10 @@ Partial Module modSleeves
                     CapDiff = System.Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
                     gdCapDiff = System.Math.Round(gdCapDiff + gdBCapDiff, 2)
             End Select
+            If udtStyle.ArmholeType = ArmholeTypeEnum.enmBoatneck Then
+                CapDiff = 0
+                gdCapDiff = 0
+            End If
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             ' Seams are added while all three pieces still overlap. The back and front are moved 6
@@ -440,7 +439,8 @@ Partial Module modSleeves
             BUArmPt.Y = UArmLength
             BElbowPt.X = -BElbow
             BElbowPt.Y = ShldElbow
-            ' Wrist is not assigned in this sub. It holds whatever RuchedSleeve last stored, or 0.
+            ' Wrist is half the hem circumference, as in RuchedSleeve.
+            Wrist = udtSetting.SleeveHemCir / 2
             BWristPt.X = -Wrist
             BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
             FUarmPt.X = FBicep
