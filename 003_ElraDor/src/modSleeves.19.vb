@@ -629,9 +629,9 @@ Partial Module modSleeves
         gdFCapDiff = ((gdFCapLength - gdFArmLength) * udtGlobal.dUnits)
         gdBCapDiff = ((gdBCapLength - gdBArmLength) * udtGlobal.dUnits)
         gdCapDiff = Math.Round((gdFCapDiff + gdBCapDiff), 2)
-        ' gdCapDiff already holds front plus back, so this works out to half the front difference.
-        ' For example, front 0.5 and back 0.3 give a total of 0.8 and a CapDiff of 0.25.
-        CapDiff = Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
+        ' CapDiff is half of front minus back. For example, front 0.5 and back 0.3 give a total of
+        ' 0.8 and a CapDiff of 0.1.
+        CapDiff = Math.Round(((gdFCapDiff - gdBCapDiff) / 2), 3)
 
         ' Only the total is zeroed for armhole type 3. The front and back differences and CapDiff
         ' keep their values.
