@@ -262,7 +262,7 @@ Partial Module modSleeves
                 dpP0.Y = (BUArmPt.Y - (udtSetting.SleeveLength + 0.25))
                 modFunctionCalls.LocatePtArc(BWristPt, dpP1, dpP0, (gdFinWrist / 3) - 0.5, ptChkpnt)
                 ' The second cuff checkpoint is 1 further along the same hem arc.
-                modFunctionCalls.LocatePtArc(ptChkpnt, dpP1, dpP0, 1, ptChkpnt2)
+                modFunctionCalls.LocatePtArc(BWristPt, dpP1, dpP0, (gdFinWrist / 3) + 0.5, ptChkpnt2)
 
                 'Draw Checkpoint
                 modMarkings.CircleMarking(ptChkpnt)
@@ -284,7 +284,7 @@ Partial Module modSleeves
                 Case 1 '"Centimeters"
                     gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
                     gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
+                    CapDiff = Math.Round((((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2), 3)
                     gdCapDiff = Math.Round((gdCapDiff + gdBCapDiff), 2)
             End Select
             ' Later pieces use the cap-top height as their vertical offset.
@@ -633,7 +633,7 @@ Partial Module modSleeves
                 Case 1 '"Centimeters"
                     gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
                     gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
+                    CapDiff = Math.Round((((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2), 3)
                     gdCapDiff = Math.Round((gdCapDiff + gdBCapDiff), 2)
             End Select
             ' With the back length 0, the back difference would equal minus the back armhole.
