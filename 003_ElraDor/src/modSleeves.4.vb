@@ -109,7 +109,7 @@ Partial Module modSleeves
             BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
             LegLength = LINELENGTH(SPt, Cap2)
             LinePt(SPt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(SPt, Cap1)
+            LegLength = LINELENGTH(SPt, Cap3)
             LinePt(SPt, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
             BCap2 = LINELENGTH(Cap1, Cap3)
@@ -139,7 +139,7 @@ Partial Module modSleeves
             LinePt(EPt, Cap4, LegLength, -DartAngle, Cap4)
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
-            LegLength = LINELENGTH(SPt, FUarmPt)
+            LegLength = LINELENGTH(EPt, FUarmPt)
             LinePt(EPt, FUarmPt, LegLength, -DartAngle, FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
@@ -372,7 +372,7 @@ Partial Module modSleeves
             BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
             LegLength = LINELENGTH(SPt, Cap2)
             LinePt(SPt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(SPt, Cap1)
+            LegLength = LINELENGTH(SPt, Cap3)
             LinePt(SPt, Cap3, LegLength, DartAngle, Cap3)
             AddArcBP(Cap1, Cap2, Cap3)
             ' On this sleeve the back notch is measured along the cap arc instead of a straight
