@@ -249,7 +249,7 @@ Partial Module modSleeves
             Select Case udtStyleText.SleeveSeam
                 Case "Straight"
                     FWristPt.X = FUarmPt.X
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.Y = FUarmPt.Y - udtSetting.SleeveLength
                     Call modFunctionCalls.AddLineBP(FUarmPt, FWristPt)
                     dpP0.X = PP1.X
                     dpP0.Y = FWristPt.Y
