@@ -721,6 +721,7 @@ Module modSleevesNavigation
                     If udtStyle.SleeveSeam = 4 Or udtStyle.SleeveSeam = 5 Or udtStyle.SleeveSeam = 6 Then
                         SleeveSeamBtns(1).Checked = True
                         udtStyle.SleeveSeam = 1
+                        udtStyleText.SleeveSeam = "Tapered"
                     End If
                     cmdCapUp.Enabled = bEnabled
                     cmdCapDown.Enabled = bEnabled
@@ -793,8 +794,8 @@ Module modSleevesNavigation
             SleeveHemShapeBtns(5).Enabled = bEnabled
             SleeveHemShapeBtns(6).Enabled = bEnabled
             SleeveHemShapeBtns(7).Enabled = bEnabled
-            SleeveHemShapeBtns(3).Enabled = bEnabled
-            SleeveHemShapeBtns(8).Enabled = bEnabled
+            SleeveHemShapeBtns(3).Enabled = bEnabled And udtStyle.SleeveSeam <> 3
+            SleeveHemShapeBtns(8).Enabled = bEnabled And udtStyle.SleeveSeam <> 2 And udtStyle.SleeveSeam <> 3
 
             ' The reset uses the final bEnabled, so a group turned off by the seam or by Side
             ' Placket also returns the shape to Straight.
@@ -1095,7 +1096,7 @@ Module modSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             chkDetachableSleeve.Enabled = False
@@ -1116,7 +1117,7 @@ Module modSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1140,7 +1141,7 @@ Module modSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1198,7 +1199,7 @@ Module modSleevesNavigation
                     udtStyleText.SleeveLenOption = "Wrist"
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                    Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    cmbSleeveLength.Text = Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                 ' Shapes 5 and 6 clear the cuff and placket directly, even while a style is
                 ' loading.
                 Case 5, 6
@@ -1208,7 +1209,7 @@ Module modSleevesNavigation
                     udtStyle.SleeveCuff = 0
                     udtStyleText.SleeveCuff = "No Cuff"
                     udtStyle.SleevePlacket = 0
-                    udtStyleText.SleevePlacket = "None"
+                    udtStyleText.SleevePlacket = "No Placket"
                     SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
                 Case 3
                     cmbSleeveHemCir.Enabled = False
