@@ -13,6 +13,7 @@ Module modSloperStyles
     Dim dPantSsLength, dSloperFSideseamLength As Double
     Dim ArmscyeTop, FMidCrotch, BMidCrotch, FMidHip, BMidHip, FMidSideHip, BMidSideHip, FSideHip, BSideHip, CfWaistPt, BSideWaist As modStructures.Point2d
     Dim FWaistLenBefore, BWaistLenBefore As Double  'Sloper calcs to input new Hip and Waist line
+    Dim dLowWaistBase, dLowWaistAdjusted As Double  'LowWaist before and after the last drop adjustment
     Dim FUDartPoint As modStructures.Point2d
     Dim SideDartAngle, SideLength As Double
     Dim BArmDepth, NewBShldArm, UarmMid, LArmMid As modStructures.Point2d
@@ -180,9 +181,10 @@ Module modSloperStyles
             ' means a back wider than a quarter never narrows the front.
             ChestDiff = (udtMeas.ChestCir + udtShell.ChestEase) / 4 - BChest
             If ChestDiff < 0 Then ChestDiff = 0
+        Else
+            ChestDiff = 0
         End If
-        ' When gbFBSplit is False, ChestDiff keeps whatever value the module holds from an earlier
-        ' call.
+        ' When gbFBSplit is False, ChestDiff is 0 and the front uses the plain chest quarter.
         FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
         ' SideArmPoint is added to the front chest and removed from the back chest, which moves
         ' the sideseam without changing total width.
@@ -331,8 +333,10 @@ Module modSloperStyles
                 BChest = (udtMeas.UnderBust + 4 + udtShell.ChestEase) / 4
                 ChestDiff = (udtMeas.ChestCir + udtShell.ChestEase) / 4 - BChest
                 If ChestDiff < 0 Then ChestDiff = 0
+            Else
+                ChestDiff = 0
             End If
-            FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff * udtDefault.StretchReduction
+            FChest = ((udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff) * udtDefault.StretchReduction
             FWaist = (udtMeas.WaistCir + udtShell.WaistEase) / 4 * udtDefault.StretchReduction
             FHip = (udtMeas.HipCir + udtShell.HipEase) / 4 * udtDefault.StretchReduction
 
@@ -934,6 +938,7 @@ Module modSloperStyles
     Friend Sub GetSkirtSloperDimensions(ByRef CfWaistPt As modStructures.Point2d, ByRef CbWaistPt As modStructures.Point2d, ByRef FSideWaist As modStructures.Point2d, ByRef BSideWaist As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef FCwd As Double, ByRef BCwd As Double, ByRef FWaist As Double, ByRef BWaist As Double, ByRef FDart As Double, ByRef BDart As Double)
         ' Defaults are written back into udtShell, so later routines see them.
         If udtShell.FinLength = 0 Then udtShell.FinLength = udtShell.KneeDepth
+        If dLowWaistAdjusted <> 0 And udtShell.LowWaist = dLowWaistAdjusted Then udtShell.LowWaist = dLowWaistBase
         If udtShell.LowWaist = 0 Then udtShell.LowWaist = udtMeas.WaistCir
 
         Sideseam = udtShell.FinLength
@@ -1036,10 +1041,12 @@ Module modSloperStyles
             ' do nothing, there is no difference between expected and actual measurments.
         Else
             ' The change in the two quarter-waist lines is doubled to a full circumference and
-            ' written into udtShell.LowWaist. Each later call starts from the adjusted value, and
-            ' both skirt halves call this routine. Example: front 10 to 10.1 and back 10 to 10.05
-            ' adds 0.3.
+            ' written into udtShell.LowWaist. Each later call starts again from the value before
+            ' the last adjustment, so both skirt halves use the same waist. Example: front 10 to
+            ' 10.1 and back 10 to 10.05 adds 0.3.
+            dLowWaistBase = udtShell.LowWaist
             udtShell.LowWaist = udtShell.LowWaist + (FWaistLen + BWaistLen - (FWaistLenBefore + BWaistLenBefore)) * 2
+            dLowWaistAdjusted = udtShell.LowWaist
         End If
 
     End Sub
@@ -1291,9 +1298,9 @@ Module modSloperStyles
             ChestDiff = (udtMeas.ChestCir + udtShell.ChestEase) / 4 - BChest
             If ChestDiff < 0 Then ChestDiff = 0
             FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
+            'ADDED 2006
+            FChest = FChest + udtShell.SideArmPoint
         End If
-        'ADDED 2006
-        FChest = FChest + udtShell.SideArmPoint
         FHip = FHip + udtShell.SideHipPoint
         '-----------------------------------------------------------------------
         Dim Wangle As Double
