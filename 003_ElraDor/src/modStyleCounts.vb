@@ -696,9 +696,8 @@ Module modStyleCounts
                         udtStyle.PantsHemline = 0
                         udtStyleText.PantsHemline = "None"
                     ' When a row is found, the reload sets PantLegStyle and PantLenOption back to
-                    ' True. Because it runs after the lower-style checks above, it lifts those
-                    ' restrictions for LStyle 3, 4, 6 or 7 until the next call.
-                    Case Else : LoadJumpsuitOptionCounts()
+                    ' True, so the lower-style checks above are applied again afterwards.
+                    Case Else : LoadJumpsuitOptionCounts() : SetJumpsuitCounts("")
                 End Select
             Case "Hemline"
                 Select Case udtStyle.PantsHemline
@@ -707,9 +706,9 @@ Module modStyleCounts
                         udtCount.PantLenOption = False
                         udtStyle.PantLenOption = 5
                         udtStyleText.PantLenOption = "Pant"
-                    ' As with the leg-style reload, this resets PantLegStyle and PantLenOption to
-                    ' True after the lower-style checks have run.
-                    Case Else : LoadJumpsuitOptionCounts()
+                    ' As with the leg-style reload, the lower-style checks are applied again after
+                    ' the reload.
+                    Case Else : LoadJumpsuitOptionCounts() : SetJumpsuitCounts("")
                 End Select
         End Select
 
