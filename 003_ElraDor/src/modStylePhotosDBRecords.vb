@@ -213,6 +213,9 @@ Module modStylePhotosDBRecords
         Catch ex As Exception
             Dim StrProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralErrorNoDialog(StrProcName, ex)
+        Finally
+            cmd.Dispose()
+            conn.Dispose()
         End Try
 
     End Sub
