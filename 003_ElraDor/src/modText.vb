@@ -161,7 +161,7 @@ Friend Sub DrawFoldlineText(ByVal dpP0 As Point2d)
     sText = "Foldline"
     AddTextBP(dpP0, sText)
     gActiveCAD.SetTextAngle(-1, 0.0)
-    gActiveCAD.SetTextHeight(-1, 0.125)
+    gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
   End If
 
 End Sub
@@ -179,7 +179,7 @@ Friend Sub DrawFoldlineTextWithNumbers(ByVal dpP0 As Point2d, ByVal PieceText As
     gActiveCAD.SetTextHeight(-1, 0.125)
     AddTextBP(dpP0, PieceText)
     gActiveCAD.SetTextAngle(-1, 0)
-    gActiveCAD.SetTextHeight(-1, 0.125)
+    gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
   End If
 
 End Sub
