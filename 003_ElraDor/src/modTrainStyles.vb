@@ -456,7 +456,7 @@ Module modTrainStyles
         ' therefore stays on the same circle as the full hem.
         Call LocatePtArc(BackTrainHem, Flare, Intersection, 0.25, P3)
         '-----Hem-----
-        Call AddLineBP(Intersection, APC1)
+        Call AddArcBP(Intersection, P2, APC1)
         Call AddLineBP(APC1, BCenterHem)
         '-----FLARE-----
         FlareTop.X = -gdBodyWidth
