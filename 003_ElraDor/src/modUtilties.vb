@@ -272,13 +272,9 @@ Module modUtilties
         frmDialog.lblInfo.Text = sInfo
         ' ShowDialog throws on a form that is already visible, so the dialog is hidden first.
         If frmDialog.Visible Then frmDialog.Visible = False
-        ' The dialog is modal only while the main form is showing; the result is whatever
-        ' intMsgReturn holds after the show call.
-        If Not frmMain.Visible Then
-            frmDialog.Show()
-        Else
-            frmDialog.ShowDialog()
-        End If
+        ' The dialog is always modal; the result is whatever intMsgReturn holds after the
+        ' show call.
+        frmDialog.ShowDialog()
         Return intMsgReturn
     End Function
 
@@ -639,15 +635,15 @@ Module modUtilties
     End Function
 
     Friend Function MeAndMyCaller() As String
-        Dim st As New StackTrace()
+        Dim st As New StackTrace(True)
         ' Frame 0 is this method and frame 1 the method that called it; line numbers read 0 when
         ' no debug symbols are present.
         Dim sf As StackFrame = st.GetFrame(0)
         Dim sCurrent As String = sf.GetMethod.Name
         Dim sCaller As String = st.GetFrame(1).GetMethod.Name
-        Dim sLine As String = " Line: " & st.GetFrame(0).GetFileLineNumber.ToString
+        Dim sLine As String = " Line: " & st.GetFrame(1).GetFileLineNumber.ToString
 
-        Return "Method: " & sCaller & Environment.NewLine & " Line: " & sLine
+        Return "Method: " & sCaller & Environment.NewLine & sLine
     End Function
 
 End Module
