@@ -593,9 +593,10 @@ Module modWaistbands
         gActiveCAD.SetLayer(-1, 135)
         gActiveCAD.SetColor(-1, colWaistband)
 
-        ' LWaist 12 zeroes only the back extension. FExtension keeps whatever value it had before,
-        ' because WaistbandExtensions is not called.
+        ' LWaist 12 zeroes only the back extension. FExtension still comes from
+        ' WaistbandExtensions.
         If udtStyle.LWaist = 12 Then
+            WaistbandExtensions(FExtension, BExtension)
             BExtension = 0
         Else
             WaistbandExtensions(FExtension, BExtension)
@@ -1061,12 +1062,12 @@ Module modWaistbands
             FExtension = BExtension
             dpP0.X = 0 : dpP0.Y = udtSetting.BeltWidth * 2
             dpP1.X = 0 : dpP1.Y = 0
-            DrawCF(dpP0, dpP1)
+            DrawCB(dpP0, dpP1)
             dpP0.X = -(0.125) : dpP0.Y = udtSetting.KickPleatHeight
             DrawCBText(dpP0)
             dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2) : dpP0.Y = 0
             dpP1.X = -((gdFWaistLength + gdBWaistLength) * 2) : dpP1.Y = udtSetting.BeltWidth * 2
-            DrawCF(dpP0, dpP1)
+            DrawCB(dpP0, dpP1)
             dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2) : dpP0.Y = udtSetting.KickPleatHeight
             DrawCBText(dpP0)
         End If
