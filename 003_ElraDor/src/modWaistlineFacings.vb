@@ -435,7 +435,7 @@ Module modWaistlineFacings
         SeatPt.X = 0
         SeatPt.Y = CfWaistPt.Y + 2.5
         Call Locate(FSideWaist, LeftBot, SeatInc, P0)
-        dpP1.X = dpP0.X - SeatInc
+        dpP1.X = FSideWaist.X - SeatInc
         dpP1.Y = FSideWaist.Y
         dAngle = CalcAngle(FSideWaist, P0, dpP1)
         Call LinePt(FSideWaist, P0, SeatInc, (dAngle * 2), P1)
@@ -586,8 +586,8 @@ Module modWaistlineFacings
         BustPoint.Y = udtSetting.HipDepth
         BustPoint1.X = BustPoint.X
         BustPoint1.Y = BustPoint.Y + 0.25
-        ' The back uses a fixed arc length of 2 here, where the front uses FacingWidth.
-        Call LocatePtArc(BSideWaist, BustPoint1, BustPoint, 2, BustPoint)
+        ' The back uses FacingWidth for the arc length here, as the front does.
+        Call LocatePtArc(BSideWaist, BustPoint1, BustPoint, udtSetting.FacingWidth, BustPoint)
         BustPoint1.X = BustPoint.X
         BustPoint1.Y = BustPoint.Y + 0.25
         LeftSeat.X = CbWaistPt.X
