@@ -47,9 +47,9 @@ Module modWildStylesDBRecords
                 'Check the style name AND GarmentType against what is being entered
                 If strStyleName = udtStyle.StyleName.ToUpper Then
                     If iGarmType = giGarmentType Then
-                        gbStyleNameExists = False
-                    Else
                         gbStyleNameExists = True
+                    Else
+                        gbStyleNameExists = False
                     End If
                 End If
             Next
@@ -92,8 +92,7 @@ Module modWildStylesDBRecords
                 "GarmentType, " &
                 "DateEntered, " &
                 "WildStyle, " &
-                "Active, " &
-                "BodyType) " &
+                "Active) " &
                 "VALUES" &
                 " ('" & SqlText(udtStyle.StyleName) &
                 "', " & giGarmentType &
@@ -132,7 +131,7 @@ Module modWildStylesDBRecords
     ''' </summary>
     Friend Sub UpdateWildStylesRecord()
 
-        Dim cnnDBConnection As New SqlCeConnection(gsChartsData)
+        Dim cnnDBConnection As New SqlCeConnection(gsStylesData)
         Dim cmdToExecute As New SqlCeCommand
         Dim strSql As String = Nothing
 
@@ -308,8 +307,7 @@ Module modWildStylesDBRecords
             cnnDBConnection.Open()
             strSql = "INSERT INTO StyleSettings(" &
                 "StyleName, " &
-                "GarmentType, " &
-                "BodyType) " &
+                "GarmentType) " &
                 "VALUES" &
                 " ('" & SqlText(udtStyle.StyleName) &
                 "', " & giGarmentType & ")"
@@ -337,7 +335,7 @@ Module modWildStylesDBRecords
 
         'This module will update the table StyleSettings with the DB grid information
 
-        Dim cnnDBConnection As New SqlCeConnection(gsChartsData)
+        Dim cnnDBConnection As New SqlCeConnection(gsStylesData)
         Dim cmdToExecute As New SqlCeCommand
         Dim strSql As String = Nothing
 
@@ -516,8 +514,7 @@ Module modWildStylesDBRecords
                 "StyleName, " &
                 "GarmentType, " &
                 "UStyle, " &
-                "LStyle, " &
-                "BodyType) " &
+                "LStyle) " &
                 "VALUES" &
                 " ('" & SqlText(udtStyle.StyleName) &
                  "', " & giGarmentType &
@@ -543,7 +540,7 @@ Module modWildStylesDBRecords
     ''' </summary>
     Private Sub UpdateWildStylesText()
 
-        Dim cnnDBConnection As New SqlCeConnection(gsChartsData)
+        Dim cnnDBConnection As New SqlCeConnection(gsStylesData)
         Dim cmdToExecute As New SqlCeCommand
         Dim strSql As String = Nothing
 
