@@ -248,9 +248,9 @@ Public Class frmLayoutDetails
                 sExt = GetFileExtension(sFile)
                 ' Guards against an OK result with no file name.
                 If sFile <> "" Then
-                    ' The swatch file is named from the style name, so every layout of one style
-                    ' gets the same file name for a given extension.
-                    sNewName = udtStyle.StyleName & "_Swatch" & sExt
+                    ' The swatch file is named from the style name and the layout name, so each
+                    ' layout of one style gets its own file name.
+                    sNewName = udtStyle.StyleName & "_" & udtLayout.LayoutName & "_Swatch" & sExt
                     udtLayout.Swatch = sNewName
                     OpenPhoto(sPath, sNewName, sFile)
                 End If
@@ -304,6 +304,9 @@ Public Class frmLayoutDetails
             iResponse = CustomBox(sMsg, 2)
             If iResponse = 2 Then
                 DeleteLayoutRecord()
+                ' The list is reloaded with the filter the combo currently shows.
+                giGarmentType = cmbGarmentType.SelectedIndex
+                ConvertGarmentType(giGarmentType)
                 LoadLayoutDetailsStylesListBox()
                 ' Resets the filter code to "All" after the list is reloaded.
                 giGarmentType = 0

@@ -140,7 +140,8 @@ Public Class StripeAndDetailTests
     End Sub
 
     ' A swatch picture chosen in the file dialog is shown, and its copy is written in Layouts\Images
-    ' named for the style; the saved record keeps its name. Clear takes the picture and its file away.
+    ' named for the style and the layout; the saved record keeps its name. Clear takes the picture
+    ' and its file away.
     <Xunit.Fact>
     Public Sub Swatch_AttachesAndClearsThePicture()
         OnUi(Sub()
@@ -149,7 +150,7 @@ Public Class StripeAndDetailTests
                  Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
                  Dim sPick As String = IO.Path.Combine(IO.Path.GetTempPath(), "p004swatch.png")
                  Using b As New Bitmap(300, 150) : b.Save(sPick, Imaging.ImageFormat.Png) : End Using
-                 Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Swatch.png")
+                 Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Shirt Layout_Swatch.png")
                  Dim szShown As Size, sName As String = "", bCleared As Boolean, bWritten As Boolean
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
@@ -175,7 +176,7 @@ Public Class StripeAndDetailTests
                  qAnswers.Enqueue(2) : qAnswers.Enqueue(0) : qAnswers.Enqueue(2)
                  Main.btnView.PerformClick()
                  Xunit.Assert.Equal(New Size(300, 150), szShown)
-                 Xunit.Assert.Equal("CLASSIC SHIRT_Swatch.png", sName)
+                 Xunit.Assert.Equal("CLASSIC SHIRT_Shirt Layout_Swatch.png", sName)
                  Xunit.Assert.True(bWritten, "The swatch is not written.")
                  Xunit.Assert.True(bCleared)
                  Xunit.Assert.False(IO.File.Exists(sSwatch))
