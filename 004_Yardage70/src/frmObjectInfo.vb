@@ -87,6 +87,7 @@ Public Class frmObjectInfo
                 iCount = iCount + 1
 
                 lKind = gActiveCAD.GetKind(lEHandle)
+                txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
 
                 ' Kind codes handled here are 1 line, 8 arc, 3 circle, 2 point, 7 text and 14
                 ' symbol. Any other kind writes nothing, but iCount was already incremented, so
@@ -196,8 +197,8 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectedText = Math.Abs(Math.Round(dELength, udtGlobal.RoundUnits)) & vbCrLf & vbLf
                         Else
                             txtObjectInfo.SelectionFont = (New Font("Verdana", 9, FontStyle.Bold))
-                            ' SelectionColor stays in effect for every later insert, because the
-                            ' blocks that follow only set SelectionFont again.
+                            ' SelectionColor stays in effect for the rest of this block and is set
+                            ' back to ForeColor at the start of the next pass.
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
                         End If
@@ -598,6 +599,7 @@ Public Class frmObjectInfo
                 iCount = iCount + 1
 
                 lKind = gActiveCAD.GetKind(lEHandle)
+                txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
 
                 Select Case lKind
                     Case 1
@@ -717,6 +719,9 @@ Public Class frmObjectInfo
                         bReturnVal = gActiveCAD.EntityLength(lEHandle, dELength)
 
                         bReturnVal = gActiveCAD.GetArcData(lEHandle, udtPtCenter.X, udtPtCenter.Y, dArcRadius, dArcStartAngle, dArcSpanAngle)
+                        udtPtCenter.X = udtPtCenter.X * udtGlobal.dUnits
+                        udtPtCenter.Y = udtPtCenter.Y * udtGlobal.dUnits
+                        dArcRadius = dArcRadius * udtGlobal.dUnits
                         bReturnVal = gActiveCAD.EntityLength(lEHandle, dELength)
                         dELength = dELength * udtGlobal.dUnits
 
@@ -836,6 +841,9 @@ Public Class frmObjectInfo
                         GetPointBP(lEHandle, 0, dpP0)
                         GetPointBP(lEHandle, 1, dpP1)
 
+                        dCircleRadius = LINELENGTH(dpP0, dpP1)
+                        dCircleRadius = dCircleRadius * udtGlobal.dUnits
+
                         dpP0.x = dpP0.x * udtGlobal.dUnits
                         dpP0.y = dpP0.y * udtGlobal.dUnits
 
@@ -844,9 +852,6 @@ Public Class frmObjectInfo
 
                         bReturnVal = gActiveCAD.EntityLength(lEHandle, dELength)
                         dELength = dELength * udtGlobal.dUnits
-
-                        dCircleRadius = LINELENGTH(dpP0, dpP1)
-                        dCircleRadius = dCircleRadius * udtGlobal.dUnits
 
                         txtObjectInfo.SelectionFont = (New Font("Verdana", 9, FontStyle.Bold))
                         txtObjectInfo.SelectedText = "# "
