@@ -2,7 +2,7 @@ Imports System.IO
 Public Class frmOpen
     ''' <summary>
     ''' Set once a recent file is picked. btnOpen_Click then takes the path from the recent list
-    ''' instead of the folder view.
+    ''' instead of the folder view. A click on a file in the folder view clears it again.
     ''' </summary>
     Dim bRecentFile As Boolean = Nothing
     Dim bFindFile As Boolean = Nothing
@@ -172,6 +172,7 @@ Public Class frmOpen
         ' empty.
         CAD1.ClearDrawing()
         If lvwFiles.SelectedItems.Count = 1 Then
+            bRecentFile = False
             sFullName = sDirectory & "\" & lvwFiles.SelectedItems(0).Text
             sFileExt = GetFileExtension(sFullName).ToLower
             Select Case sFileExt
@@ -391,7 +392,7 @@ Public Class frmOpen
                             Select Case sFileExt
                                 Case ".bmp", ".jpg", ".jpeg"
                                     bReply = gActiveCAD.AddBitmapEntity(sPathName)
-                                Case ".las", ".sym", ".pat", ".lyt"
+                                Case ".las", ".sym", ".pat", ".lyt", ".grd"
                                     bReply = gActiveCAD.LoadLAS(sPathName)
                                 Case Else
                                     bReply = gActiveCAD.LoadDXF(sPathName)
@@ -432,7 +433,7 @@ Public Class frmOpen
                         Select Case sFileExt
                             Case ".bmp", ".jpg", ".jpeg"
                                 bReply = gActiveCAD.AddBitmapEntity(sPathName)
-                            Case ".las", ".sym", ".pat", ".lyt"
+                            Case ".las", ".sym", ".pat", ".lyt", ".grd"
                                 bReply = gActiveCAD.LoadLAS(sPathName)
                             Case Else
                                 bReply = gActiveCAD.LoadDXF(sPathName)
