@@ -41,8 +41,8 @@ Public Class frmSaveLayout
                 If IsFileExtensionValid(fi.Name) = True Then
                     sItem = sItemName
 
-                    ' The name is cut at the first dot, so "Main.v2.lyt" is listed as "Main".
-                    iPos = InStr(1, sItem, ".")
+                    ' The name is cut at the last dot, so "Main.v2.lyt" is listed as "Main.v2".
+                    iPos = InStrRev(sItem, ".")
                     iClip = CInt(iPos - 1)
 
                     sItem = Mid(sItem, 1, CInt(iClip))
@@ -67,14 +67,10 @@ Public Class frmSaveLayout
                 sMsg = "Please enter a layout name or select an existing layout from the list."
                 iResponse = CustomBox(sMsg, 1)
                 Exit Sub
-            Else
-                ' LayoutName is set before the overwrite prompt, so it keeps the new name even
-                ' when the user declines.
-                udtLayout.LayoutName = Me.txtLayoutName.Text
             End If
 
             '*** check for same-name layout
-            sSaveFile = sPath & udtLayout.LayoutName & "." & sExt
+            sSaveFile = sPath & Me.txtLayoutName.Text & "." & sExt
 
             If File.Exists(sSaveFile) = True Then
                 sMsg = "A layout with this name already exists.  Replace existing layout?"
@@ -82,6 +78,9 @@ Public Class frmSaveLayout
                 ' A response of 1 keeps the existing file and leaves the dialog open.
                 If iResponse = 1 Then Exit Sub
             End If
+
+            ' LayoutName is set only after the overwrite prompt is accepted.
+            udtLayout.LayoutName = Me.txtLayoutName.Text
 
             ' The dialog is disposed here, before the file is written, so the save and the
             ' style-record prompt run with this form already gone.
