@@ -116,9 +116,9 @@ Public Class frmStripes
             If txtNumHStripes.Text <> "" Then
                 udtStripe.NumHorzStripes = CInt(txtNumHStripes.Text)
             End If
-            ' Only counts above 10 are rejected. A rejected count is reset to 0 in both the box
+            ' Counts outside 1 to 10 are rejected. A rejected count is reset to 0 in both the box
             ' and udtStripe.
-            If udtStripe.NumHorzStripes > 10 Then
+            If udtStripe.NumHorzStripes > 10 OrElse udtStripe.NumHorzStripes < 1 Then
                 sMsg = "Please enter a number between 1 and 10."
                 iResponse = CustomBox(sMsg, 1)
                 txtNumHStripes.Text = "0"
@@ -140,9 +140,9 @@ Public Class frmStripes
             If txtNumVStripes.Text <> "" Then
                 udtStripe.NumVertStripes = CInt(txtNumVStripes.Text)
             End If
-            ' Same rule as the horizontal count: above 10 resets to 0, otherwise the stripe boxes
+            ' Same rule as the horizontal count: outside 1 to 10 resets to 0, otherwise the stripe boxes
             ' are re-enabled.
-            If udtStripe.NumVertStripes > 10 Then
+            If udtStripe.NumVertStripes > 10 OrElse udtStripe.NumVertStripes < 1 Then
                 sMsg = "Please enter a number between 1 and 10."
                 iResponse = CustomBox(sMsg, 1)
                 txtNumVStripes.Text = "0"
