@@ -78,7 +78,9 @@ Public Class frmStyleName
         sMsg = "Layout details for " & udtLayout.LayoutName & " have been saved to " & udtStyle.StyleName & "."
         iResponse = CustomBox(sMsg, 1)
 
+        bIsLoading = True
         LoadStylesListBox()
+        bIsLoading = False
 
         Me.Dispose()
     End Sub
