@@ -761,6 +761,10 @@ Module modYCLayoutsRecordsDB
 
             Call GeneralError(sProcName, ex)
 
+        Finally
+
+            conData.Close()
+
         End Try
 
     End Sub
