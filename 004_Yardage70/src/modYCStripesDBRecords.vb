@@ -22,6 +22,7 @@ Module modYCStripesDBRecords
 
         Dim dummy As Integer = 0 'Counter
         CheckStripesInput = True
+        Try
         With frmStripes
             'Check stripe/plaid name
             If .txtStripeName.Text = "" Then
@@ -42,7 +43,7 @@ Module modYCStripesDBRecords
                     ' Repeat sizes are divided by udtGlobal.dUnits before storing. The
                     ' individual stripe widths and lengths below are stored as typed, and the
                     ' drawing routines divide those by dUnits when they place them. CDbl
-                    ' throws on text that is not a number, and nothing here catches it.
+                    ' throws on text that is not a number, and the Catch at the end reports it.
                     udtStripe.StripeRepeatLength = CDbl(.txtRepeatLength.Text) / udtGlobal.dUnits
                     'Check repeat width
                     If .txtRepeatWidth.Text = "" Or .txtRepeatWidth.Text = "0" Then
@@ -129,6 +130,11 @@ Module modYCStripesDBRecords
                 End If
             End If
         End With
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            sMsg = "Please enter numbers only in the repeat, count and stripe boxes."
+            iResponse = modYCUtilities.CustomBox(sMsg, 1)
+            CheckStripesInput = False
+        End Try
     End Function 'Done testing
 
     ''' <summary>
@@ -227,7 +233,7 @@ Module modYCStripesDBRecords
         Dim iRowCntr As Integer = 0     'Tracks the current row in the data table
         Try
             'Clear any items in the stripes list
-            frmStripes.lstStripes.Items.Clear()
+            frmSelectStripe.lstStripes.Items.Clear()
             'Create SQL select statement
             sSQLStmnt = "SELECT * FROM Stripes"
             'Create dataset
@@ -458,12 +464,13 @@ Module modYCStripesDBRecords
         Catch ex As Exception
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sMethodName, ex)
+            Exit Sub
         Finally
             'Clean up memory
             cnChartsData.Close()
         End Try
-        ' Runs after the Try even when the insert failed. The update then changes only rows
-        ' that already carry this name.
+        ' Runs only after the insert succeeded. The update then changes the rows that carry
+        ' this name.
         UpdateStripeRecord()
     End Sub 'Done - Testing
 
@@ -583,6 +590,8 @@ Module modYCStripesDBRecords
         Catch ex As Exception
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sMethodName, ex)
+        Finally
+            cnChartsData.Dispose()
         End Try
     End Sub 'Done - Testing
 
@@ -605,17 +614,17 @@ Module modYCStripesDBRecords
         gActiveCAD.SetLineWidth(-1, 2)
 
         'Draw all the vertical stripes.
-        For dummy = 0 To udtStripe.NumVertStripes
-            ' The loop runs to NumVertStripes inclusive, one past the count. Comparing a
-            ' Double to Nothing compares it to 0, so slots holding 0 are skipped. That covers
-            ' the extra slot after ClearStripes, and it also means a stripe at offset 0 is
+        For dummy = 0 To udtStripe.NumVertStripes - 1
+            ' The loop covers the first NumVertStripes slots. Comparing a
+            ' Double to Nothing compares it to 0, so slots holding 0 are skipped. That also
+            ' means a stripe at offset 0 is
             ' never drawn.
             If Not udtStripe.StripeWidth(dummy) = Nothing Then
-                If udtStripe.StripeWidth(dummy) <= udtStripe.StripeRepeatWidth Then
+                If udtStripe.StripeWidth(dummy) / udtGlobal.dUnits <= udtStripe.StripeRepeatWidth Then
                     pts.X = udtStripe.StripeWidth(dummy) / udtGlobal.dUnits
                     pts.Y = 0
                     pte.X = udtStripe.StripeWidth(dummy) / udtGlobal.dUnits
-                    pte.Y = -udtStripe.StripeRepeatLength / udtGlobal.dUnits
+                    pte.Y = -udtStripe.StripeRepeatLength
                     gActiveCAD.SetColor(-1, (udtStripe.WidthColor(dummy)))
                     AddLineBP(pts, pte)
                 Else
@@ -629,13 +638,13 @@ Module modYCStripesDBRecords
         Next
 
         'Draw all the horizontal stripes
-        For dummy = 0 To udtStripe.NumHorzStripes
-            ' Same rule as the vertical loop: inclusive upper bound, and zero slots skipped.
+        For dummy = 0 To udtStripe.NumHorzStripes - 1
+            ' Same rule as the vertical loop: only the counted slots, and zero slots skipped.
             If Not udtStripe.StripeLength(dummy) = Nothing Then
                 If udtStripe.StripeLength(dummy) <= udtStripe.StripeRepeatLength Then
                     pts.X = 0
                     pts.Y = -(udtStripe.StripeLength(dummy) / udtGlobal.dUnits)
-                    pte.X = udtStripe.StripeRepeatWidth / udtGlobal.dUnits
+                    pte.X = udtStripe.StripeRepeatWidth
                     pte.Y = -(udtStripe.StripeLength(dummy) / udtGlobal.dUnits)
                     gActiveCAD.SetColor(-1, (udtStripe.LengthColor(dummy)))
                     AddLineBP(pts, pte)
@@ -702,7 +711,7 @@ Module modYCStripesDBRecords
             For iLenCntr = 0 To repeatcount - 1
                 'Draw all the vertical stripes according to the location of the repeating Stripe Pattern (identified by the stripeCntr
                 For iStripeCntr = 0 To udtStripe.NumVertStripes
-                    ' Same inclusive bound and zero-slot skip as in ShowStripePlaid.
+                    ' Inclusive bound, one past the count, and the same zero-slot skip as in ShowStripePlaid.
                     If Not udtStripe.StripeWidth(iStripeCntr) = Nothing Then
 
                         ' The stripe offset is divided by dUnits, but dx steps by the stored
@@ -825,6 +834,7 @@ Module modYCStripesDBRecords
             udtStripe.StripePlaidName = Trim(frmS.txtStripeName.Text)
             'Add the stripe record.
             AddStripeRecord()
+            If CheckforStripeRecord() = False Then Exit Sub
         Else 'The record already exists.  Ask if the user wants to save the changes
             sMsg = "Stripe/Plaid record already exists.  Save changes to record?"
             iResponse = CustomBox(sMsg, 2)
@@ -860,25 +870,25 @@ Module modYCStripesDBRecords
         'Load the stripe record
         LoadStripesRecord()
         'Fill the repeat width and length and number of horizontal and vertical stripes fields with data
-        frmStripes.txtRepeatWidth.Text = udtStripe.StripeRepeatWidth.ToString
-        frmStripes.txtRepeatLength.Text = udtStripe.StripeRepeatLength.ToString
+        frmStripes.txtRepeatWidth.Text = (udtStripe.StripeRepeatWidth * udtGlobal.dUnits).ToString
+        frmStripes.txtRepeatLength.Text = (udtStripe.StripeRepeatLength * udtGlobal.dUnits).ToString
         frmStripes.txtNumVStripes.Text = udtStripe.NumVertStripes.ToString
         frmStripes.txtNumHStripes.Text = udtStripe.NumHorzStripes.ToString
 
         Dim iWidthCntr As Integer
         Dim iHorzCntr As Integer
         'Loop through the width stripes - starting at 0, until the number of stripes
-        For iWidthCntr = 0 To udtStripe.NumVertStripes
+        For iWidthCntr = 0 To udtStripe.NumVertStripes - 1
             'Populate the Stripe Form field with the value and setting color and also turn on textbox
             If Not udtStripe.StripeWidth(iWidthCntr) = Nothing Then
-                ' Same inclusive bound and zero-slot skip as in ShowStripePlaid.
+                ' Same bound and zero-slot skip as in ShowStripePlaid.
                 txtStripeWidth(iWidthCntr).Text = udtStripe.StripeWidth(iWidthCntr).ToString
                 cboWidthColor(iWidthCntr).Color = udtStripe.WidthColor(iWidthCntr)
                 txtStripeWidth(iWidthCntr).Enabled = True
             End If
         Next
         'Loop through the horzontal length stripes
-        For iHorzCntr = 0 To udtStripe.NumHorzStripes
+        For iHorzCntr = 0 To udtStripe.NumHorzStripes - 1
             'Populate the Stripe form field with the value and set color and also turn on textbox
             If Not udtStripe.StripeLength(iHorzCntr) = Nothing Then
                 txtStripeLength(iHorzCntr).Text = udtStripe.StripeLength(iHorzCntr).ToString
