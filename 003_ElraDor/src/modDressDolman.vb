@@ -2026,7 +2026,7 @@ Module modDressDolman
 
             If udtStyle.SleeveCuff = 0 Then
                 DrawHemline(TopWristPt, BottomWristPt)
-                DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, MidSidePt)
+                DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, FArmDepth)
             Else
                 AddLineBP(TopWristPt, BottomWristPt)
             End If
