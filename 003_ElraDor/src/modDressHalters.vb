@@ -689,8 +689,8 @@ Module modDressHalters
         BCenterNeck.Y = BUDartPoint.Y
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
-        ' BExtension is not set in this routine. It holds the value from the last GetExtensions
-        ' call, or zero if there was none.
+        Dim BackNeckDartWidth As Double = 0
+        GetExtensions(BackNeckDartWidth, BExtension)
         DrawAlternateCenterBack(BCenterNeck, BackFinLength, HemAllowance, BExtension, 104, colUBack)
         ' draw side seam line from the empire waist to 2 centimeter below the bust point.
         AddLineBP(BUDartPoint, BCenterNeck)
