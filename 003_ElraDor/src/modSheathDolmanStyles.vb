@@ -1734,9 +1734,7 @@ Module modSheathDolmanStyles
 
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
-            ' Waist darts here need more than one front torso dart, unlike the other front
-            ' routines, which need one.
-            If modStructures.udtStyle.NumFTorsoDarts > 1 Then Call SheathFrontWaistDarts()
+            If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 
             dpP0.X = ShoulderRight.X + 3
