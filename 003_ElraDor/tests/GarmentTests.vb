@@ -1344,4 +1344,27 @@ Public Class GarmentTests
         Assert.Equal(dButton / 2 + 0.25, dRight, 3)
     End Sub
 
+    ' The Halter jumpsuit, its plain front (no side dart) drafted after the Classic one: the side
+    ' seam length that the back is drafted from is the Halter front's own, not the Classic's.
+    <Fact>
+    Public Sub GarmentJumpsuitHalterBackTakesItsFrontSideSeam()
+        Dim lstSeam As New List(Of Double), iDarts As Integer, dSeam As Double
+        GarmentSymbols("Classic", "FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               GarmentOpen(Of ElraDor.frmJumpsuits)("btnJumpsuits", "Halter")
+                               iDarts = ElraDor.modStructures.udtStyle.FDarts
+                               dSeam = ElraDor.modGlobals.gdFSideseamLength
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                                   Dim x0, y0, x1, y1 As Double
+                                   cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                   If Math.Abs(Math.Min(y0, y1)) < 0.001 AndAlso Math.Max(y0, y1) > 1 Then lstSeam.Add(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(0, iDarts)
+        Assert.Single(lstSeam)
+        Assert.Equal(lstSeam(0), dSeam, 3)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
 End Class
