@@ -6,8 +6,8 @@ Module modSkirtLengths
     ''' </summary>
     Dim HemAllowance As Double
     ''' <summary>
-    ''' This is set only when the lower style is "Side Placket". The straight front resets it to
-    ''' zero for other styles; the other routines keep the last value.
+    ''' This is set only when the lower style is "Side Placket". Each routine that reads it resets
+    ''' it to zero for other styles.
     ''' </summary>
     Dim dPlacketWidth As Double = 0
     Dim dAngle As Double
@@ -97,6 +97,7 @@ DONTHANG:
                 dPlacketWidth = udtSetting.ButtonWidth + 0.375 + udtSetting.SeamAll
                 GoTo DONTHANG
             Case Else
+                dPlacketWidth = 0
 DONTHANG:
                 ' The signs are the reverse of the front: body side 0 adds SeamAll and body side 1
                 ' subtracts it.
@@ -145,6 +146,7 @@ DONTHANG:
                 dPlacketWidth = udtSetting.ButtonWidth * 2 + 0.375 + udtSetting.SeamAll
                 GoTo DONTHANG
             Case Else
+                dPlacketWidth = 0
 DONTHANG:
         End Select
         ' The centre front piece gets hem lines only when the hem shape is not 6 and the wrap
@@ -186,8 +188,7 @@ DONTHANG:
             ' Both ends use FSideHem.Y, so this hem line sits level at the side hem height even if
             ' FCenterHem.Y differs.
             dpP0.X = FCenterHem.X + udtSetting.SeamAll : dpP0.Y = FSideHem.Y - HemAllowance
-            ' The placket width is subtracted at the side end, so a placket computed by an earlier
-            ' call still shortens this line.
+            ' The placket width is subtracted at the side end.
             dpP1.X = FSideHem.X - dPlacketWidth - udtSetting.SeamAll : dpP1.Y = FSideHem.Y - HemAllowance
             DrawHemlineSeam(dpP0, dpP1)
             If Not udtStyle.SsBoxPleat And udtStyleText.LStyle <> "Side Placket" And udtStyleText.UStyle <> "Side Placket" Then
@@ -324,6 +325,7 @@ DONTHANG:
                 dPlacketWidth = udtSetting.ButtonWidth * 2 + 0.375 + udtSetting.SeamAll
                 GoTo DONTHANG
             Case Else
+                dPlacketWidth = 0
 DONTHANG:
         End Select
         ' These seams check only for a box pleat. A side placket does not suppress them here.
