@@ -169,11 +169,11 @@ Partial Module modSkirtStyles
             FSideHip.Y = DartPt1.Y
 
             ' Each hem corner flares 2 beyond its hip point: the left edge by subtracting, the
-            ' right by adding.
+            ' right by adding. The hem corners sit 3 above the hem point, which lies LEG below the
+            ' waist.
             FSideHem.X = FSideHip.X - 2
+            FSideHem.Y = CfWaistPt.Y - LEG + 3
             Dim P2 As New Point2d : P2.X = P1.X + 2
-            ' GetKnitSkirtDimensions does not return FSideHem, and this routine does not set it,
-            ' so the hem level is whatever Y the shared field already holds.
             P2.Y = FSideHem.Y
 
             ' LWaist values outside the listed cases draw no waist line, but the waist lengths
