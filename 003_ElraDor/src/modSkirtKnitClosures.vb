@@ -250,7 +250,7 @@ Module modSkirtKnitClosures
                         dpP1.Y = CfWaistPt.Y + dWaistHeight
                         AddLineBP(dpP0, dpP1)
                         dpP1.X = udtSetting.PleatWidth
-                        dpP1.Y = -udtSetting.CfExtension
+                        dpP1.Y = CfHem.Y
                         If udtStyle.HemlineTreatment > 0 Then
                             AddLineBP(CfHem, dpP1)
                         Else
