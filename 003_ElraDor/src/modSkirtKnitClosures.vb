@@ -1112,9 +1112,6 @@ Module modSkirtKnitClosures
                                 Else
                                     If udtStyleText.LStyle = "Gored" Then
                                         If udtStyle.NumGores = 1 Or udtStyle.NumGores = 2 Then
-                                            dpP1.X = CbWaistPt.X
-                                            dpP1.Y = CbWaistPt.Y + udtSetting.SeamAll
-                                            DrawCB(CbWaistPt, dpP1)
                                             If udtStyle.HemlineTreatment > 0 Then
                                                 dpP1.X = CbWaistPt.X
                                                 dpP1.Y = CbHem.Y - HemAllowance
