@@ -324,6 +324,8 @@ Partial Module modSkirtStyles
             LDart1.Y = RDart1.Y
             DartPt1.X = RDart1.X
             DartPt1.Y = RDart1.Y - udtSetting.LFDartLength
+            FMidHip.X = FSideHip.X
+            FMidHip.Y = FSideHip.Y + 0.25
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
@@ -362,7 +364,7 @@ Partial Module modSkirtStyles
             AddLineBP(DartPt1, dpP1)
 
             dpP0.X = DartPt1.X
-            dpP0.Y = CfWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = DartPt1.Y
             FilledRectangleMarking(dpP0)
 
             dpP1.X = DartPt1.X
@@ -430,7 +432,7 @@ Partial Module modSkirtStyles
 
             If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(DartPt1, FSideHip)
 
-            If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
+            If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 109, colLSFront)
 
             If udtSetting.SeamAll > 0 Then
                 AddSeams(108, colLFront, True)
@@ -472,6 +474,8 @@ Partial Module modSkirtStyles
         RDart1.Y = LDart1.Y
         DartPt1.X = RDart1.X
         DartPt1.Y = LDart1.Y - udtSetting.LBDartLength
+        BMidHip.X = BSideHip.X
+        BMidHip.Y = BSideHip.Y + 0.25
 
         dpP1.X = CbWaistPt.X
         ' The back piece ends at the kick pleat height. The centre back line stops there, and the
@@ -579,7 +583,7 @@ Partial Module modSkirtStyles
         dpP1.Y = 0
         DrawHemline(BSideHem, dpP1)
 
-        If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
+        If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
 
         If udtSetting.SeamAll > 0 Then
             AddSeams(112, colLBack, True)
