@@ -409,8 +409,8 @@ Partial Module modSkirtStyles
 
 		Try
 
-			gActiveCAD.SetLayer(-1, 108)
-			gActiveCAD.SetColor(-1, colLFront)
+			gActiveCAD.SetLayer(-1, 112)
+			gActiveCAD.SetColor(-1, colLBack)
 
 			GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 			CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
