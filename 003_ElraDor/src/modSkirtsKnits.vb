@@ -127,6 +127,7 @@ Module modSkirtsKnits
         AddLineBP(CbWaistPt, BSideWaist)
 
         If udtStyle.SsBoxPleat Then
+            AddLineBP(BSideWaist, BSideHip)
             DrawSkirtBackSideBoxPleat(BSideHip, BSideHem)
         Else
             AddLineBP(BSideWaist, BSideHem)
