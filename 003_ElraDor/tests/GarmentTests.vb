@@ -1148,6 +1148,26 @@ Public Class GarmentTests
         Assert.Single(lstHem.Distinct())
     End Sub
 
+    ' The Stretch Yoke skirt with the side box pleat: front and back are closed, their sides drawn
+    ' from the lowered waist down to the pleat.
+    <Fact>
+    Public Sub GarmentSkirtStretchYokeBoxPleatIsWhole()
+        Dim lstOpen As New List(Of String)
+        GarmentSymbols("StraightKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Classic")
+                               ' The shipped styles hold no Stretch Yoke row: the style is set as its row sets it.
+                               ElraDor.modStructures.udtStyleText.LStyle = "Stretch Yoke"
+                               tsClick(f.chkSFPleat)
+                               Assert.True(ElraDor.modStructures.udtStyle.SsBoxPleat)
+                               Assert.Equal("Stretch Yoke", ElraDor.modStructures.udtStyleText.LStyle)
+                               Dim bLeft As Boolean
+                               lstOpen.AddRange(GarmentOpenEnds(108, ElraDor.modLayerConstants.colLFront, bLeft))
+                               lstOpen.AddRange(GarmentOpenEnds(112, ElraDor.modLayerConstants.colLBack, bLeft))
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstOpen)
+    End Sub
+
     ' The pants' waist fits: Fitted takes the fitted waist, Semi-Fitted one halfway to the hip and
     ' Unfitted the hip, so the front's waist (the casing's top edge) widens from one to the next.
     <Fact>
