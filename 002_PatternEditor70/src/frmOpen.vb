@@ -16,8 +16,7 @@ Public Class frmOpen
 
     ''' <summary>
     ''' Set by the recent-list handler so that OpenFile reads the path from lstRecentFiles instead
-    ''' of the folder list. Nothing in this form clears it, so once a recent entry is picked it
-    ''' stays in force until the form closes.
+    ''' of the folder list. A click on a file in the folder list clears it again.
     ''' </summary>
     Dim bRecentFile As Boolean = False
     Dim bFindFile As Boolean = False
@@ -239,6 +238,7 @@ Public Class frmOpen
             CAD1.ClearDrawing()
 
             If lvwFiles.SelectedItems.Count = 1 Then
+                bRecentFile = False
                 sFileSelected = strDirectory & "\" & lvwFiles.SelectedItems(0).Text
                 sExtension = GetFileExtension(sFileSelected)
                 sExtension = sExtension.ToLower
@@ -504,7 +504,7 @@ Public Class frmOpen
         '------------------------------------------------------------------------
 
         Try
-            ' A recent-list pick takes priority over any selection in the file list.
+            ' A recent-list pick is opened unless a file was clicked in the file list after it.
             If bRecentFile = True Then
                 sFileSelected = Trim(lstRecentFiles.Text)
 
