@@ -641,7 +641,7 @@ Module modYCStripesDBRecords
         For dummy = 0 To udtStripe.NumHorzStripes - 1
             ' Same rule as the vertical loop: only the counted slots, and zero slots skipped.
             If Not udtStripe.StripeLength(dummy) = Nothing Then
-                If udtStripe.StripeLength(dummy) <= udtStripe.StripeRepeatLength Then
+                If udtStripe.StripeLength(dummy) / udtGlobal.dUnits <= udtStripe.StripeRepeatLength Then
                     pts.X = 0
                     pts.Y = -(udtStripe.StripeLength(dummy) / udtGlobal.dUnits)
                     pte.X = udtStripe.StripeRepeatWidth
@@ -710,8 +710,8 @@ Module modYCStripesDBRecords
             'Repeat the pattern across the fraction of the width
             For iLenCntr = 0 To repeatcount - 1
                 'Draw all the vertical stripes according to the location of the repeating Stripe Pattern (identified by the stripeCntr
-                For iStripeCntr = 0 To udtStripe.NumVertStripes
-                    ' Inclusive bound, one past the count, and the same zero-slot skip as in ShowStripePlaid.
+                For iStripeCntr = 0 To udtStripe.NumVertStripes - 1
+                    ' Only the counted slots, and the same zero-slot skip as in ShowStripePlaid.
                     If Not udtStripe.StripeWidth(iStripeCntr) = Nothing Then
 
                         ' The stripe offset is divided by dUnits, but dx steps by the stored
@@ -733,7 +733,7 @@ Module modYCStripesDBRecords
             'Repeat the pattern down the fraction of the length 
             For iLenCntr = 0 To repeatlength - 1
                 'Draw all the horzontal stripes according to the location of the repeating Stripe Pattern (identified by the stripeCntr
-                For iStripeCntr = 0 To udtStripe.NumHorzStripes
+                For iStripeCntr = 0 To udtStripe.NumHorzStripes - 1
                     If Not udtStripe.StripeLength(iStripeCntr) = Nothing Then
 
                         pts.X = 0
