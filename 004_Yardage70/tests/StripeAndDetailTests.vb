@@ -58,6 +58,34 @@ Public Class StripeAndDetailTests
              End Sub)
     End Sub
 
+    ' In centimetres a stored stripe shows its repeat in centimetres, and saving it again keeps the
+    ' stored repeat.
+    <Xunit.Fact>
+    Public Sub Stripes_KeepsTheRepeatOfAStoredStripeInCentimetres()
+        OnUi(Sub()
+                 Example()
+                 Scalar("INSERT INTO Stripes(StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Check', 4, 4, 1, 1, 1, -65536, 1, -16776961)")
+                 Dim sWidth As String = ""
+                 Main.btnUnits.PerformClick()
+                 Try
+                     WhenShown(Of Yardage70.frmStripes)(Sub(f)
+                                                             f.lstStripes.SelectedItem = "Check"
+                                                             f.btnOpen.PerformClick()
+                                                             sWidth = f.txtRepeatWidth.Text
+                                                             f.btnSave.PerformClick()
+                                                             f.btnDone.PerformClick()
+                                                         End Sub)
+                     qAnswers.Enqueue(2) : qAnswers.Enqueue(2) : qAnswers.Enqueue(0)
+                     Main.btnStripes.PerformClick()
+                 Finally
+                     Main.btnUnits.PerformClick()
+                 End Try
+                 Xunit.Assert.Equal("10.16", sWidth)
+                 Xunit.Assert.Equal(4.0, CDbl(Scalar("SELECT RepeatWidth FROM Stripes WHERE StripeName = 'Check'")), 6)
+                 Xunit.Assert.Equal(4.0, CDbl(Scalar("SELECT RepeatLength FROM Stripes WHERE StripeName = 'Check'")), 6)
+             End Sub)
+    End Sub
+
     <Xunit.Fact>
     Public Sub ShowStripes_DrawsTheChosenStripeOverTheFabric()
         OnUi(Sub()
