@@ -93,6 +93,28 @@ Public Class FileTests
              End Sub)
     End Sub
 
+    ' A layout whose name holds a dot is listed by its whole name, and Save As over it writes that file.
+    <Xunit.Fact>
+    Public Sub SaveAs_OverALayoutWithADotInItsName()
+        OnUi(Sub()
+                 Example(True)
+                 Dim sLyt As String = Path("\Layouts\Coat.v2.lyt")
+                 IO.File.WriteAllText(sLyt, "")
+                 If IO.File.Exists(Path("\Layouts\Coat.lyt")) Then IO.File.Delete(Path("\Layouts\Coat.lyt"))
+                 Dim sListed As String = ""
+                 WhenShown(Of Yardage70.frmSaveLayout)(Sub(f)
+                                                            f.lstStyles.SelectedIndex = f.lstStyles.Items.Cast(Of Object)().ToList().FindIndex(Function(o) o.ToString().StartsWith("Coat"))
+                                                            sListed = f.txtLayoutName.Text
+                                                            f.btnSave.PerformClick()
+                                                        End Sub)
+                 qAnswers.Enqueue(2) : qAnswers.Enqueue(1)
+                 Main.btnSaveAs.PerformClick()
+                 Xunit.Assert.Equal("Coat.v2", sListed)
+                 Xunit.Assert.Equal(5, IO.File.ReadAllLines(sLyt).Count(Function(s) s.StartsWith("ENT" & vbTab & "14" & vbTab)))
+                 Xunit.Assert.False(IO.File.Exists(Path("\Layouts\Coat.lyt")))
+             End Sub)
+    End Sub
+
     ' Once saved as a layout, Save writes the same .lyt again without asking for a name.
     <Xunit.Fact>
     Public Sub Save_AfterSaveAsWritesTheLayoutInPlace()
