@@ -1129,6 +1129,25 @@ Public Class GarmentTests
         Assert.Equal("108,112", sCasing)
     End Sub
 
+    ' The Skirts form's overlay with a fit default that drops the centre front waist: the skirt
+    ' drafted again draws the same overlay, its waist not widened by the earlier draft.
+    <Fact>
+    Public Sub GarmentSkirtSloperRedrawKeepsItsWaist()
+        Dim lst As New List(Of Double)
+        GarmentSymbols("StraightKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Classic")
+                               ElraDor.modDefaultStructures.udtShell.CfDrop = 1
+                               If Not ElraDor.modStructures.udtGlobal.ShowSloper Then f.tbSloper.PerformClick() : Application.DoEvents()
+                               For i As Integer = 1 To 2
+                                   GarmentStyle(f, "Classic")
+                                   lst.Add(GarmentShoot().Points)
+                               Next
+                               Assert.True(ElraDor.modStructures.udtGlobal.ShowSloper)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(lst(0), lst(1), 6)
+    End Sub
+
     ' A No Waistline jumpsuit's bodice ends at the waist where its legs begin: it draws no sheath
     ' skirt, so the only hem lines are the legs' hems, all at one height.
     <Fact>
