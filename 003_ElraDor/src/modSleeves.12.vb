@@ -302,6 +302,11 @@ Partial Module modSleeves
 
             '---------------------------------------------------------
             'CALCULATE ELBOW
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
             FElbow = udtSetting.SleeveElbowCir / 2
             ' Each side takes half the elbow circumference, so the elbow line spans the whole
             ' circumference across x = 0.
@@ -525,7 +530,7 @@ Partial Module modSleeves
                 Case eUnitType.Metric
                     gdCapDiff = (((gdFCapLength - gdFArmLength) * (udtGlobal.dUnits)))
                     gdBCapDiff = (((gdBCapLength - gdBArmLength) * (udtGlobal.dUnits)))
-                    CapDiff = (System.Math.Round((gdCapDiff - gdBCapDiff) / 2, 3))
+                    CapDiff = (System.Math.Round(((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2, 3))
                     gdCapDiff = System.Math.Round((gdCapDiff + gdBCapDiff), 2)
             End Select
             gdSleeveSloperYOffset = SlvLength
