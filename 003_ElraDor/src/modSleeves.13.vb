@@ -389,7 +389,7 @@ Partial Module modSleeves
                 Case 1 'CM
                     gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
                     gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = System.Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
+                    CapDiff = System.Math.Round(((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2, 3)
                     gdCapDiff = System.Math.Round(gdCapDiff + gdBCapDiff, 2)
             End Select
             ' A cuff puts the whole cap in one arc with no back length, so both differences are
