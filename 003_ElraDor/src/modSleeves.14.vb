@@ -153,13 +153,6 @@ Partial Module modSleeves
                     ' Draw Front, Mid and Under Arm
                     gActiveCAD.SetLayer(-1, 120) ' USleeve
                     gActiveCAD.SetColor(-1, colUSleeve)
-                    ' CapDiff has not been recomputed yet in this call. This notch uses the value
-                    ' the module field already holds.
-                    dpP0.X = -(CapDiff)
-                    dpP0.Y = SlvLength
-                    dpP1.X = -(CapDiff)
-                    dpP1.Y = SlvLength - 0.25
-                    DrawNotch(dpP0, dpP1)
                     ' Back Cap
                     dpP0.X = 0
                     dpP0.Y = SlvLength
@@ -198,11 +191,6 @@ Partial Module modSleeves
                     dpP1.X = 0
                     dpP1.Y = BWristPt.Y + 1
                     DrawGrainline(dpP0, dpP1)
-                    ' Back Cap Ease
-                    If udtStyle.ArmholeType = 3 Then
-                        CapDiff = 0
-                        gdCapDiff = 0
-                    End If
 
                     ' Write Text on Under Sleeve
                     dpP0.X = -1
@@ -276,8 +264,23 @@ Partial Module modSleeves
                 Case 1
                     gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
                     gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
+                    CapDiff = Math.Round(((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2, 3)
                     gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
+            End Select
+            Select Case udtStyle.ArmholeType
+                Case 1, 2
+                    gActiveCAD.SetLayer(-1, 120) ' USleeve
+                    gActiveCAD.SetColor(-1, colUSleeve)
+                    dpP0.X = -(CapDiff)
+                    dpP0.Y = SlvLength
+                    dpP1.X = -(CapDiff)
+                    dpP1.Y = SlvLength - 0.25
+                    DrawNotch(dpP0, dpP1)
+                    gActiveCAD.SetLayer(-1, 101) ' UCFRONT
+                    gActiveCAD.SetColor(-1, colUCFront)
+                Case 3 ' Back Cap Ease
+                    CapDiff = 0
+                    gdCapDiff = 0
             End Select
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
