@@ -143,13 +143,6 @@ Partial Module modSleeves
             'Armhole Markings
             gActiveCAD.SetLayer(-1, 120)
             gActiveCAD.SetColor(-1, colUSleeve)
-            ' CapDiff is recomputed only near the end of this sub, so this notch uses the value
-            ' stored by the previous call (0 on the first call).
-            dpP0.X = -CapDiff
-            dpP0.Y = SlvLength
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 0.25
-            DrawNotch(dpP0, dpP1)
 
             dpP0.X = 0
             dpP0.Y = SlvLength
@@ -232,13 +225,26 @@ Partial Module modSleeves
                     ' first.
                     gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
                     gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = System.Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
+                    CapDiff = System.Math.Round((((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2), 3)
                     gdCapDiff = System.Math.Round(gdCapDiff + gdBCapDiff, 2)
             End Select
             If udtStyle.ArmholeType = ArmholeTypeEnum.enmBoatneck Then
                 CapDiff = 0
                 gdCapDiff = 0
             End If
+
+            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetColor(-1, colUSleeve)
+
+            dpP0.X = -CapDiff
+            dpP0.Y = SlvLength
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 0.25
+            DrawNotch(dpP0, dpP1)
+
+            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetColor(-1, colUCFront)
+
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             ' Seams are added while all three pieces still overlap. The back and front are moved 6
