@@ -631,7 +631,7 @@ Partial Module modSleeves
         gdCapDiff = Math.Round((gdFCapDiff + gdBCapDiff), 2)
         ' CapDiff is half of front minus back. For example, front 0.5 and back 0.3 give a total of
         ' 0.8 and a CapDiff of 0.1.
-        CapDiff = Math.Round(((gdFCapDiff - gdBCapDiff) / 2), 3)
+        CapDiff = Math.Round((((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2), 3)
 
         ' Only the total is zeroed for armhole type 3. The front and back differences and CapDiff
         ' keep their values.
