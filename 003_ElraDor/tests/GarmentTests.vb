@@ -766,6 +766,46 @@ Public Class GarmentTests
         Assert.Equal(2, iArmhole)
     End Sub
 
+    ' A set-in sleeve drafted with centimetres chosen in Settings puts its cap notch (a quarter
+    ' long marking) where the same sleeve in inches has it: the drawing is in inches either way.
+    <Fact>
+    Public Sub GarmentTopsSleeveCapNotchSameInCentimetres()
+        Dim lst As New List(Of List(Of Double)), lstUnits As New List(Of Integer)
+        GarmentSymbols("Classic")
+        For Each bCm As Boolean In {False, True}
+            tsRun(sGarmentDir, Sub()
+                                   Dim F = ElraDor.My.MyProject.Forms
+                                   If bCm Then
+                                       F.frmWelcome.btnSettings.PerformClick()
+                                       tsClick(F.frmSettings.optUnits1)
+                                       F.frmSettings.btnSave.PerformClick()
+                                       F.frmSettings.btnDone.PerformClick()
+                                   End If
+                                   GarmentChart(36, 28, 38)
+                                   F.frmWelcome.btnBlouses.PerformClick()
+                                   Application.DoEvents()
+                                   Dim f1 As Form = Application.OpenForms("frmBlouses")
+                                   GarmentStyle(f1, "Classic")
+                                   GarmentSleeve(f1, "Set In")
+                                   lstUnits.Add(ElraDor.modStructures.udtGlobal.iUnits)
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                                   Dim lstX As New List(Of Double)
+                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modAAConvert.colMarking))
+                                       Dim x0, y0, x1, y1 As Double
+                                       cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                       If Math.Abs(x0 - x1) < 0.001 AndAlso Math.Abs(Math.Abs(y0 - y1) - 0.25) < 0.001 Then lstX.Add(x0)
+                                   Next
+                                   lst.Add(lstX)
+                               End Sub, tsStart.Evaluation, True)
+        Next
+        Assert.Equal({0, 1}, lstUnits)
+        Assert.Equal(lst(0).Count, lst(1).Count)
+        ' Inches round each side's ease first, centimetres only the result: 0.005 apart at most.
+        For i As Integer = 0 To lst(0).Count - 1
+            Assert.True(Math.Abs(lst(0)(i) - lst(1)(i)) < 0.005, "Marking at x " & lst(0)(i) & " in inches is at x " & lst(1)(i) & " in centimetres.")
+        Next
+    End Sub
+
     ' The entities of cad, in order.
     Private Shared Function GarmentHandles(cad As CADEngine.NET.CADControl) As List(Of Long)
         Dim lst As New List(Of Long), h As Long, ok As Boolean = cad.First(h)
