@@ -2551,10 +2551,10 @@ Module modSheathSkirts
                 BSideHem.Y = -udtSetting.FinLength
             End If
             If BSideWaist.X > BSideHem.X Then
-                Call AddLineBP(BSideWaist, BSideHip)
+                Call AddLineBP(BSideWaist, BSideHem)
             Else
                 If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    Call AddLineBP(BSideWaist, BSideHip)
+                    Call AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -2567,10 +2567,10 @@ Module modSheathSkirts
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
-                    Call AddLineBP(BSideWaist, BSideHip)
+                    Call AddLineBP(BSideWaist, BSideHem)
                 Else
                     If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                        Call AddLineBP(BSideWaist, BSideHip)
+                        Call AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -2590,10 +2590,10 @@ Module modSheathSkirts
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
-                    Call AddLineBP(BSideWaist, BSideHip)
+                    Call AddLineBP(BSideWaist, BSideHem)
                 Else
                     If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                        Call AddLineBP(BSideWaist, BSideHip)
+                        Call AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
