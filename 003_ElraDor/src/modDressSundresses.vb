@@ -491,6 +491,13 @@ Module modDressSundresses
 
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 1 / 4
+        CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
+        BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+
+        ' As in the plain back, the side seam is cut to gdFSideseamLength from the front so front
+        ' and back sew together. The front must already have stored that length.
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
+
         LocateMidArc(ArmscyeTop, LArmMid, BArmDepth, Yokum)
 
         LegLength = LENGTHOFARC(ArmscyeTop, LArmMid, BArmDepth)
@@ -505,13 +512,6 @@ Module modDressSundresses
             Case Else
                 YokeDepth = Yokum.Y - udtSetting.BYokeDepth
         End Select
-
-        CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
-        BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
-
-        ' As in the plain back, the side seam is cut to gdFSideseamLength from the front so front
-        ' and back sew together. The front must already have stored that length.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
 
