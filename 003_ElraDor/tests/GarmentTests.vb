@@ -1066,6 +1066,26 @@ Public Class GarmentTests
         Assert.Equal(lstLeft.Min(), lstRight.Min(), 3)
     End Sub
 
+    ' The yoked Sundress at Drop Waist (its sheath back): the back side waist is placed from the
+    ' chart's back waist (gdBackWaist), not from a waist never read.
+    <Fact>
+    Public Sub GarmentDressYokedSundressBackTakesItsWaist()
+        Dim dBackWaist, dFront, dBack As Double
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Sundress")
+                               f.chkFYoke.Checked = True
+                               Application.DoEvents()
+                               tsClick(f.optBodLength4)
+                               Application.DoEvents()
+                               dBackWaist = ElraDor.modGlobals.gdBackWaist
+                               ElraDor.modDartCalculations.GetWaist(dFront, dBack)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.True(dBack > 1, "The chart's back waist is " & dBack)
+        Assert.Equal(dBack, dBackWaist, 3)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
     ' The Raglan dress at Waist Length with a blousing of 2: the back's side seam ends level with
     ' the front's side waist and is as long as the front's, so the two sew together.
     <Fact>
