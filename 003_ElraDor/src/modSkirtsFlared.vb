@@ -866,11 +866,11 @@ knit:
             dpP1.X = SideFrontHem.X - 3
             dpP1.Y = SideFrontHem.Y - 0.25
             Call DrawHemline(FSideHem, SideFrontHem)
-            ' gdHemLength is assigned only in FlaredGoredSkirtBack, so this total takes the center
-            ' back hem length from that routine's most recent run. The measuring arc runs through
+            ' The total starts with the side-front gore and the front extension; the center hem is
+            ' added below when it is drawn. The measuring arc runs through
             ' dpP1, which sits 3 toward center and 0.25 below SideFrontHem, even though the line
             ' itself is drawn straight.
-            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdFHemlineExt
+            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
             gActiveCAD.SetLayer(-1, 108)
             gActiveCAD.SetColor(-1, colLFront)
             'right side
@@ -930,7 +930,7 @@ knit:
                 Case Else
                     Call AddLineBP(CfDartHem, FCenterHem)
             End Select
-            gdFHemline = LINELENGTH(CfDartHem, FCenterHem) + gdFHemlineExt
+            gdFHemline = gdFHemline + LINELENGTH(CfDartHem, FCenterHem)
             If udtSetting.SeamAll > 0 Then
                 Call DrawFlaredGoredFrontHemline(CfDartHem, DartPt1, DartPt1, FSideHip, FCenterHem, SideFrontHem, FSideHem, 0)
             End If
@@ -1194,8 +1194,6 @@ knit:
                 Call AddLineBP(dpP1, CbHem)
             End If
         End If
-        ' gdHemLength is assigned only here. FlaredGoredSkirtFront adds it into its hemline total,
-        ' so that sum uses the value from the last time this routine ran.
         Call DrawHemline(CbHem, BCenterHem)
         gdHemLength = LINELENGTH(CbHem, BCenterHem)
         gdBHemline = gdBHemline + gdHemLength
