@@ -1867,7 +1867,9 @@ Module modSheathSkirts
                     SideHemDart.Y = BSideHip.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    Call AddLineBP(WaistRightDart, BLDartPoint)
+                    If giGarmentType <> 3 Then
+                        Call AddLineBP(WaistRightDart, BLDartPoint)
+                    End If
                     Call AddLineBP(BLDartPoint, SideHemDart)
                     Call AddLineBP(SideHemDart, SideBackHem)
                     Call FilledCircleMarking(BLDartPoint)
@@ -1875,7 +1877,9 @@ Module modSheathSkirts
                     SideHemDart.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    Call AddLineBP(WaistRightDart, BLDartPoint)
+                    If giGarmentType <> 3 Then
+                        Call AddLineBP(WaistRightDart, BLDartPoint)
+                    End If
                     Call AddLineBP(SideHemDart, SideBackHem)
                     Call FilledCircleMarking(BLDartPoint)
                 End If
@@ -1931,7 +1935,9 @@ Module modSheathSkirts
                 Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 Call AddLineBP(BLDartPoint, BCenterHem)
             ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
-                Call AddLineBP(WaistLeftDart, BLDartPoint)
+                If giGarmentType <> 3 Then
+                    Call AddLineBP(WaistLeftDart, BLDartPoint)
+                End If
                 Call FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X
                 BCenterHem.Y = BackFinLength
@@ -1939,7 +1945,9 @@ Module modSheathSkirts
                 Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 Call AddLineBP(BLDartPoint, BCenterHem)
             Else
-                Call AddLineBP(WaistLeftDart, BLDartPoint)
+                If giGarmentType <> 3 Then
+                    Call AddLineBP(WaistLeftDart, BLDartPoint)
+                End If
                 Call FilledCircleMarking(BLDartPoint)
                 'hemLine
                 SideHemDart.X = BLDartPoint.X
