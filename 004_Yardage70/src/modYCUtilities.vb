@@ -271,13 +271,8 @@ Module modYCUtilities
         frmDialog.lblInfo.Text = sInfo
         ' ShowDialog throws when the form is already visible, so the form is hidden first.
         If frmDialog.Visible = True Then frmDialog.Visible = False
-        ' While the main form is hidden the dialog opens modeless. This then returns before the
-        ' user clicks, and intMsgReturn still holds its earlier value.
-        If frmYardageMain.Visible = False Then
-            frmDialog.Show()
-        Else
-            frmDialog.ShowDialog()
-        End If
+        ' The dialog is always modal, so intMsgReturn holds the user's answer when it closes.
+        frmDialog.ShowDialog()
 
         Return intMsgReturn
     End Function
