@@ -368,15 +368,10 @@ Module modPEUtilities
         ' ShowDialog throws InvalidOperationException on a form that is already visible, so the
         ' dialog is hidden first.
         If frmDialog.Visible Then frmDialog.Visible = False
-        ' With frmMain hidden, the dialog opens modeless and Show returns at once. The value
-        ' returned is then whatever intMsgReturn held before the user clicks.
-        If frmMain.Visible Then
-            '   SHOW THE DIALOG AS MODAL.
-            frmDialog.ShowDialog()
-        Else
-            '   NO FORMS LOADED AT PROGRAM INITIALIZATION TIME
-            frmDialog.Show()
-        End If
+        ' The dialog is modal whether or not frmMain is showing, so the value returned is the
+        ' user's answer.
+        '   SHOW THE DIALOG AS MODAL.
+        frmDialog.ShowDialog()
         '   RETURN THE VALUE THE USER PICKED.
         Return intMsgReturn
     End Function
