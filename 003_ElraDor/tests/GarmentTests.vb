@@ -1135,6 +1135,44 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The Drop Waist dress's gored skirt with a cut-on train: the side back's train hem runs from
+    ' the foot of the side's train drop (a vertical line half the train long) to the centre panel
+    ' as an arc on the hem's circle, not as a straight chord.
+    <Fact>
+    Public Sub GarmentDressDropGoredTrainHemIsCurved()
+        Dim lstChord As New List(Of String), iFeet As Integer
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength4)
+                               f.lstSkirtStyles.SelectedIndex = f.lstSkirtStyles.Items.IndexOf("Gored")
+                               tsClick(f.lstSkirtStyles)
+                               tsClick(f.optTrain1)
+                               f.tabAll.SelectedTabPageIndex = 5
+                               Application.DoEvents()
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               Dim dDrop As Double = ElraDor.modStructures.udtSetting.TrainLength / 2
+                               Dim lstLines As List(Of Long) = GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 113 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLSBack)).ToList()
+                               For Each h As Long In lstLines
+                                   Dim x0, y0, x1, y1 As Double
+                                   cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                   If Math.Abs(x0 - x1) > 0.0001 OrElse Math.Abs(Math.Abs(y0 - y1) - dDrop) > 0.0001 Then Continue For
+                                   iFeet += 1
+                                   Dim dFootX As Double = x0, dFootY As Double = Math.Min(y0, y1)
+                                   For Each k As Long In lstLines
+                                       Dim a0, b0, a1, b1 As Double
+                                       cad.GetPoint(k, 0, a0, b0) : cad.GetPoint(k, 1, a1, b1)
+                                       If Math.Abs(a0 - a1) < 0.0001 Then Continue For
+                                       For Each p In {New PointF(a0, b0), New PointF(a1, b1)}
+                                           If Math.Abs(p.X - dFootX) < 0.001 AndAlso Math.Abs(p.Y - dFootY) < 0.001 Then lstChord.Add(a0 & "," & b0 & " - " & a1 & "," & b1)
+                                       Next
+                                   Next
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.True(iFeet > 0, "No train drop on the side back.")
+        Assert.Empty(lstChord)
+    End Sub
+
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
     ' all its lines and arcs.
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
