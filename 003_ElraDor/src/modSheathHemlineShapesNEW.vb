@@ -661,7 +661,7 @@ Module modSheathHemlineShapesNEW
 		'Princess Seam
 		dpP1.X = -(FHip + 0.5)
 		dpP1.Y = FrontFinLength
-		LegLength = LINELENGTH(dpP0, dpP1)
+		LegLength = LINELENGTH(FSideWaist, dpP1)
 		Locate(dpP1, FSideWaist, LegLength / 3, P0)
 		AddLineBP(FSideWaist, P0)
 		LegLength = LINELENGTH(dpP1, P0)
