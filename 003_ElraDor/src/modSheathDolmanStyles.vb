@@ -1683,7 +1683,7 @@ Module modSheathDolmanStyles
             'drawing - draw 'hem line
             If udtStyle.SleeveCuff = 0 Then
                 Call DrawHemline(TopWristPt, BottomWristPt)
-                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, MidSidePt)
+                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, FArmDepth)
             Else
                 Call AddLineBP(TopWristPt, BottomWristPt)
             End If
@@ -1734,9 +1734,7 @@ Module modSheathDolmanStyles
 
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
-            ' Waist darts here need more than one front torso dart, unlike the other front
-            ' routines, which need one.
-            If modStructures.udtStyle.NumFTorsoDarts > 1 Then Call SheathFrontWaistDarts()
+            If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 
             dpP0.X = ShoulderRight.X + 3
@@ -1972,7 +1970,7 @@ Module modSheathDolmanStyles
         ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + CDbl(0.375) 'defines the length of the elbow dart, two buttons and 3/8 inch
         Call Locate(NeckPt, ShoulderPt, modDefaultStructures.udtDefault.SleeveShortLen + 6 + gdFShLth, ShortTopPt)
         Call Locate(ShortTopPt, NeckPt, modStructures.udtSetting.SleeveHemCir / 2, ShortBottomPt)
-        Call LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, -modGlobals.gdRAngle, ShortBottomPt)
+        Call LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, modGlobals.gdRAngle, ShortBottomPt)
 
         Select Case modStructures.udtStyle.KimonoStyle
             Case 1

@@ -250,7 +250,7 @@ Module modSkirtKnitClosures
                         dpP1.Y = CfWaistPt.Y + dWaistHeight
                         AddLineBP(dpP0, dpP1)
                         dpP1.X = udtSetting.PleatWidth
-                        dpP1.Y = -udtSetting.CfExtension
+                        dpP1.Y = CfHem.Y
                         If udtStyle.HemlineTreatment > 0 Then
                             AddLineBP(CfHem, dpP1)
                         Else
@@ -1112,9 +1112,6 @@ Module modSkirtKnitClosures
                                 Else
                                     If udtStyleText.LStyle = "Gored" Then
                                         If udtStyle.NumGores = 1 Or udtStyle.NumGores = 2 Then
-                                            dpP1.X = CbWaistPt.X
-                                            dpP1.Y = CbWaistPt.Y + udtSetting.SeamAll
-                                            DrawCB(CbWaistPt, dpP1)
                                             If udtStyle.HemlineTreatment > 0 Then
                                                 dpP1.X = CbWaistPt.X
                                                 dpP1.Y = CbHem.Y - HemAllowance

@@ -165,15 +165,15 @@ Partial Module modSkirtStyles
             ' FWaist 8 and FHip 10 give FSideWaist.X -4, FSideHip.X -5 and P1.X 1.
             FSideHip.X = FSideWaist.X - ((FHip - FWaist) / 2)
             Dim P1 As New Point2d : P1.X = (FHip - FWaist) / 2
-            P1.Y = FSideHip.Y
+            P1.Y = DartPt1.Y
             FSideHip.Y = DartPt1.Y
 
             ' Each hem corner flares 2 beyond its hip point: the left edge by subtracting, the
-            ' right by adding.
+            ' right by adding. The hem corners sit 3 above the hem point, which lies LEG below the
+            ' waist.
             FSideHem.X = FSideHip.X - 2
+            FSideHem.Y = CfWaistPt.Y - LEG + 3
             Dim P2 As New Point2d : P2.X = P1.X + 2
-            ' GetKnitSkirtDimensions does not return FSideHem, and this routine does not set it,
-            ' so the hem level is whatever Y the shared field already holds.
             P2.Y = FSideHem.Y
 
             ' LWaist values outside the listed cases draw no waist line, but the waist lengths
@@ -545,6 +545,7 @@ Partial Module modSkirtStyles
 
         Select Case udtStyle.WaistFit
             Case 3      'knitted waistband
+                Locate(P0, LSideHip, RYokeLength, LSideHip)
                 AddLineBP(LSideWaist, LSideHip)
 
             Case Else

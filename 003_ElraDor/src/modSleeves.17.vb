@@ -143,13 +143,6 @@ Partial Module modSleeves
             'Armhole Markings
             gActiveCAD.SetLayer(-1, 120)
             gActiveCAD.SetColor(-1, colUSleeve)
-            ' CapDiff is recomputed only near the end of this sub, so this notch uses the value
-            ' stored by the previous call (0 on the first call).
-            dpP0.X = -CapDiff
-            dpP0.Y = SlvLength
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 0.25
-            DrawNotch(dpP0, dpP1)
 
             dpP0.X = 0
             dpP0.Y = SlvLength
@@ -179,11 +172,6 @@ Partial Module modSleeves
             dpP1.X = 0
             dpP1.Y = BWristPt.Y + 1
             DrawGrainline(dpP0, dpP1)
-
-            If udtStyle.ArmholeType = ArmholeTypeEnum.enmBoatneck Then
-                CapDiff = 0
-                gdCapDiff = 0
-            End If
 
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
@@ -237,9 +225,26 @@ Partial Module modSleeves
                     ' first.
                     gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
                     gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = System.Math.Round(((gdCapDiff - gdBCapDiff) / 2), 3)
+                    CapDiff = System.Math.Round((((gdFCapLength - gdFArmLength) - (gdBCapLength - gdBArmLength)) / 2), 3)
                     gdCapDiff = System.Math.Round(gdCapDiff + gdBCapDiff, 2)
             End Select
+            If udtStyle.ArmholeType = ArmholeTypeEnum.enmBoatneck Then
+                CapDiff = 0
+                gdCapDiff = 0
+            End If
+
+            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetColor(-1, colUSleeve)
+
+            dpP0.X = -CapDiff
+            dpP0.Y = SlvLength
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 0.25
+            DrawNotch(dpP0, dpP1)
+
+            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetColor(-1, colUCFront)
+
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             ' Seams are added while all three pieces still overlap. The back and front are moved 6
@@ -440,7 +445,8 @@ Partial Module modSleeves
             BUArmPt.Y = UArmLength
             BElbowPt.X = -BElbow
             BElbowPt.Y = ShldElbow
-            ' Wrist is not assigned in this sub. It holds whatever RuchedSleeve last stored, or 0.
+            ' Wrist is half the hem circumference, as in RuchedSleeve.
+            Wrist = udtSetting.SleeveHemCir / 2
             BWristPt.X = -Wrist
             BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
             FUarmPt.X = FBicep

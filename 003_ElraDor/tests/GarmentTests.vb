@@ -766,6 +766,46 @@ Public Class GarmentTests
         Assert.Equal(2, iArmhole)
     End Sub
 
+    ' A set-in sleeve drafted with centimetres chosen in Settings puts its cap notch (a quarter
+    ' long marking) where the same sleeve in inches has it: the drawing is in inches either way.
+    <Fact>
+    Public Sub GarmentTopsSleeveCapNotchSameInCentimetres()
+        Dim lst As New List(Of List(Of Double)), lstUnits As New List(Of Integer)
+        GarmentSymbols("Classic")
+        For Each bCm As Boolean In {False, True}
+            tsRun(sGarmentDir, Sub()
+                                   Dim F = ElraDor.My.MyProject.Forms
+                                   If bCm Then
+                                       F.frmWelcome.btnSettings.PerformClick()
+                                       tsClick(F.frmSettings.optUnits1)
+                                       F.frmSettings.btnSave.PerformClick()
+                                       F.frmSettings.btnDone.PerformClick()
+                                   End If
+                                   GarmentChart(36, 28, 38)
+                                   F.frmWelcome.btnBlouses.PerformClick()
+                                   Application.DoEvents()
+                                   Dim f1 As Form = Application.OpenForms("frmBlouses")
+                                   GarmentStyle(f1, "Classic")
+                                   GarmentSleeve(f1, "Set In")
+                                   lstUnits.Add(ElraDor.modStructures.udtGlobal.iUnits)
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                                   Dim lstX As New List(Of Double)
+                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modAAConvert.colMarking))
+                                       Dim x0, y0, x1, y1 As Double
+                                       cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                       If Math.Abs(x0 - x1) < 0.001 AndAlso Math.Abs(Math.Abs(y0 - y1) - 0.25) < 0.001 Then lstX.Add(x0)
+                                   Next
+                                   lst.Add(lstX)
+                               End Sub, tsStart.Evaluation, True)
+        Next
+        Assert.Equal({0, 1}, lstUnits)
+        Assert.Equal(lst(0).Count, lst(1).Count)
+        ' Inches round each side's ease first, centimetres only the result: 0.005 apart at most.
+        For i As Integer = 0 To lst(0).Count - 1
+            Assert.True(Math.Abs(lst(0)(i) - lst(1)(i)) < 0.005, "Marking at x " & lst(0)(i) & " in inches is at x " & lst(1)(i) & " in centimetres.")
+        Next
+    End Sub
+
     ' The entities of cad, in order.
     Private Shared Function GarmentHandles(cad As CADEngine.NET.CADControl) As List(Of Long)
         Dim lst As New List(Of Long), h As Long, ok As Boolean = cad.First(h)
@@ -1026,6 +1066,26 @@ Public Class GarmentTests
         Assert.Equal(lstLeft.Min(), lstRight.Min(), 3)
     End Sub
 
+    ' The yoked Sundress at Drop Waist (its sheath back): the back side waist is placed from the
+    ' chart's back waist (gdBackWaist), not from a waist never read.
+    <Fact>
+    Public Sub GarmentDressYokedSundressBackTakesItsWaist()
+        Dim dBackWaist, dFront, dBack As Double
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Sundress")
+                               f.chkFYoke.Checked = True
+                               Application.DoEvents()
+                               tsClick(f.optBodLength4)
+                               Application.DoEvents()
+                               dBackWaist = ElraDor.modGlobals.gdBackWaist
+                               ElraDor.modDartCalculations.GetWaist(dFront, dBack)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.True(dBack > 1, "The chart's back waist is " & dBack)
+        Assert.Equal(dBack, dBackWaist, 3)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
     ' The Raglan dress at Waist Length with a blousing of 2: the back's side seam ends level with
     ' the front's side waist and is as long as the front's, so the two sew together.
     <Fact>
@@ -1073,6 +1133,44 @@ Public Class GarmentTests
                            End Sub, tsStart.Evaluation, True)
         Assert.Empty(lstOpen)
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
+    End Sub
+
+    ' The Drop Waist dress's gored skirt with a cut-on train: the side back's train hem runs from
+    ' the foot of the side's train drop (a vertical line half the train long) to the centre panel
+    ' as an arc on the hem's circle, not as a straight chord.
+    <Fact>
+    Public Sub GarmentDressDropGoredTrainHemIsCurved()
+        Dim lstChord As New List(Of String), iFeet As Integer
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
+                               tsClick(f.optBodLength4)
+                               f.lstSkirtStyles.SelectedIndex = f.lstSkirtStyles.Items.IndexOf("Gored")
+                               tsClick(f.lstSkirtStyles)
+                               tsClick(f.optTrain1)
+                               f.tabAll.SelectedTabPageIndex = 5
+                               Application.DoEvents()
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               Dim dDrop As Double = ElraDor.modStructures.udtSetting.TrainLength / 2
+                               Dim lstLines As List(Of Long) = GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 113 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLSBack)).ToList()
+                               For Each h As Long In lstLines
+                                   Dim x0, y0, x1, y1 As Double
+                                   cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                   If Math.Abs(x0 - x1) > 0.0001 OrElse Math.Abs(Math.Abs(y0 - y1) - dDrop) > 0.0001 Then Continue For
+                                   iFeet += 1
+                                   Dim dFootX As Double = x0, dFootY As Double = Math.Min(y0, y1)
+                                   For Each k As Long In lstLines
+                                       Dim a0, b0, a1, b1 As Double
+                                       cad.GetPoint(k, 0, a0, b0) : cad.GetPoint(k, 1, a1, b1)
+                                       If Math.Abs(a0 - a1) < 0.0001 Then Continue For
+                                       For Each p In {New PointF(a0, b0), New PointF(a1, b1)}
+                                           If Math.Abs(p.X - dFootX) < 0.001 AndAlso Math.Abs(p.Y - dFootY) < 0.001 Then lstChord.Add(a0 & "," & b0 & " - " & a1 & "," & b1)
+                                       Next
+                                   Next
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.True(iFeet > 0, "No train drop on the side back.")
+        Assert.Empty(lstChord)
     End Sub
 
     ' The front's rightmost point on layer 100, of its lines in the front's colour (bPiece) or of
@@ -1129,6 +1227,25 @@ Public Class GarmentTests
         Assert.Equal("108,112", sCasing)
     End Sub
 
+    ' The Skirts form's overlay with a fit default that drops the centre front waist: the skirt
+    ' drafted again draws the same overlay, its waist not widened by the earlier draft.
+    <Fact>
+    Public Sub GarmentSkirtSloperRedrawKeepsItsWaist()
+        Dim lst As New List(Of Double)
+        GarmentSymbols("StraightKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Classic")
+                               ElraDor.modDefaultStructures.udtShell.CfDrop = 1
+                               If Not ElraDor.modStructures.udtGlobal.ShowSloper Then f.tbSloper.PerformClick() : Application.DoEvents()
+                               For i As Integer = 1 To 2
+                                   GarmentStyle(f, "Classic")
+                                   lst.Add(GarmentShoot().Points)
+                               Next
+                               Assert.True(ElraDor.modStructures.udtGlobal.ShowSloper)
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(lst(0), lst(1), 6)
+    End Sub
+
     ' A No Waistline jumpsuit's bodice ends at the waist where its legs begin: it draws no sheath
     ' skirt, so the only hem lines are the legs' hems, all at one height.
     <Fact>
@@ -1146,6 +1263,26 @@ Public Class GarmentTests
                                Next
                            End Sub, tsStart.Evaluation, True)
         Assert.Single(lstHem.Distinct())
+    End Sub
+
+    ' The Stretch Yoke skirt with the side box pleat: front and back are closed, their sides drawn
+    ' from the lowered waist down to the pleat.
+    <Fact>
+    Public Sub GarmentSkirtStretchYokeBoxPleatIsWhole()
+        Dim lstOpen As New List(Of String)
+        GarmentSymbols("StraightKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Classic")
+                               ' The shipped styles hold no Stretch Yoke row: the style is set as its row sets it.
+                               ElraDor.modStructures.udtStyleText.LStyle = "Stretch Yoke"
+                               tsClick(f.chkSFPleat)
+                               Assert.True(ElraDor.modStructures.udtStyle.SsBoxPleat)
+                               Assert.Equal("Stretch Yoke", ElraDor.modStructures.udtStyleText.LStyle)
+                               Dim bLeft As Boolean
+                               lstOpen.AddRange(GarmentOpenEnds(108, ElraDor.modLayerConstants.colLFront, bLeft))
+                               lstOpen.AddRange(GarmentOpenEnds(112, ElraDor.modLayerConstants.colLBack, bLeft))
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Empty(lstOpen)
     End Sub
 
     ' The pants' waist fits: Fitted takes the fitted waist, Semi-Fitted one halfway to the hip and
@@ -1342,6 +1479,29 @@ Public Class GarmentTests
                     End Sub)
         Assert.Equal({"Diagonal Keyhole 11 Diagonal", "Scoop 3 Single Breasted"}, lst)
         Assert.Equal(dButton / 2 + 0.25, dRight, 3)
+    End Sub
+
+    ' The Halter jumpsuit, its plain front (no side dart) drafted after the Classic one: the side
+    ' seam length that the back is drafted from is the Halter front's own, not the Classic's.
+    <Fact>
+    Public Sub GarmentJumpsuitHalterBackTakesItsFrontSideSeam()
+        Dim lstSeam As New List(Of Double), iDarts As Integer, dSeam As Double
+        GarmentSymbols("Classic", "FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               GarmentOpen(Of ElraDor.frmJumpsuits)("btnJumpsuits", "Halter")
+                               iDarts = ElraDor.modStructures.udtStyle.FDarts
+                               dSeam = ElraDor.modGlobals.gdFSideseamLength
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                                   Dim x0, y0, x1, y1 As Double
+                                   cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                   If Math.Abs(Math.Min(y0, y1)) < 0.001 AndAlso Math.Max(y0, y1) > 1 Then lstSeam.Add(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2))
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(0, iDarts)
+        Assert.Single(lstSeam)
+        Assert.Equal(lstSeam(0), dSeam, 3)
+        Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
 End Class

@@ -58,6 +58,34 @@ Public Class StripeAndDetailTests
              End Sub)
     End Sub
 
+    ' In centimetres a stored stripe shows its repeat in centimetres, and saving it again keeps the
+    ' stored repeat.
+    <Xunit.Fact>
+    Public Sub Stripes_KeepsTheRepeatOfAStoredStripeInCentimetres()
+        OnUi(Sub()
+                 Example()
+                 Scalar("INSERT INTO Stripes(StripeName, RepeatWidth, RepeatLength, NumHorzStripes, NumVertStripes, Width0, WidthColor0, Length0, LengthColor0) VALUES ('Check', 4, 4, 1, 1, 1, -65536, 1, -16776961)")
+                 Dim sWidth As String = ""
+                 Main.btnUnits.PerformClick()
+                 Try
+                     WhenShown(Of Yardage70.frmStripes)(Sub(f)
+                                                             f.lstStripes.SelectedItem = "Check"
+                                                             f.btnOpen.PerformClick()
+                                                             sWidth = f.txtRepeatWidth.Text
+                                                             f.btnSave.PerformClick()
+                                                             f.btnDone.PerformClick()
+                                                         End Sub)
+                     qAnswers.Enqueue(2) : qAnswers.Enqueue(2) : qAnswers.Enqueue(0)
+                     Main.btnStripes.PerformClick()
+                 Finally
+                     Main.btnUnits.PerformClick()
+                 End Try
+                 Xunit.Assert.Equal("10.16", sWidth)
+                 Xunit.Assert.Equal(4.0, CDbl(Scalar("SELECT RepeatWidth FROM Stripes WHERE StripeName = 'Check'")), 6)
+                 Xunit.Assert.Equal(4.0, CDbl(Scalar("SELECT RepeatLength FROM Stripes WHERE StripeName = 'Check'")), 6)
+             End Sub)
+    End Sub
+
     <Xunit.Fact>
     Public Sub ShowStripes_DrawsTheChosenStripeOverTheFabric()
         OnUi(Sub()
@@ -140,7 +168,8 @@ Public Class StripeAndDetailTests
     End Sub
 
     ' A swatch picture chosen in the file dialog is shown, and its copy is written in Layouts\Images
-    ' named for the style; the saved record keeps its name. Clear takes the picture and its file away.
+    ' named for the style and the layout; the saved record keeps its name. Clear takes the picture
+    ' and its file away.
     <Xunit.Fact>
     Public Sub Swatch_AttachesAndClearsThePicture()
         OnUi(Sub()
@@ -149,7 +178,7 @@ Public Class StripeAndDetailTests
                  Scalar("INSERT INTO Layouts(LayoutName, GarmentType, StyleName, Length, Width, TopSelvage, BottomSelvage, iSpreadType, sSpreadType, Fabric, Swatch) VALUES ('Shirt Layout', 2, 'Classic Shirt', 48, 45, 0, 0, 0, 'Flat', '', '')")
                  Dim sPick As String = IO.Path.Combine(IO.Path.GetTempPath(), "p004swatch.png")
                  Using b As New Bitmap(300, 150) : b.Save(sPick, Imaging.ImageFormat.Png) : End Using
-                 Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Swatch.png")
+                 Dim sSwatch As String = Path("\Layouts\Images\CLASSIC SHIRT_Shirt Layout_Swatch.png")
                  Dim szShown As Size, sName As String = "", bCleared As Boolean, bWritten As Boolean
                  WhenShown(Of Yardage70.frmLayoutDetails)(Sub(f)
                                                                f.tvStyles.SelectedNode = f.tvStyles.Nodes(0).Nodes(0)
@@ -175,7 +204,7 @@ Public Class StripeAndDetailTests
                  qAnswers.Enqueue(2) : qAnswers.Enqueue(0) : qAnswers.Enqueue(2)
                  Main.btnView.PerformClick()
                  Xunit.Assert.Equal(New Size(300, 150), szShown)
-                 Xunit.Assert.Equal("CLASSIC SHIRT_Swatch.png", sName)
+                 Xunit.Assert.Equal("CLASSIC SHIRT_Shirt Layout_Swatch.png", sName)
                  Xunit.Assert.True(bWritten, "The swatch is not written.")
                  Xunit.Assert.True(bCleared)
                  Xunit.Assert.False(IO.File.Exists(sSwatch))
