@@ -593,14 +593,9 @@ Module modWaistbands
         gActiveCAD.SetLayer(-1, 135)
         gActiveCAD.SetColor(-1, colWaistband)
 
-        ' LWaist 12 zeroes only the back extension. FExtension still comes from
-        ' WaistbandExtensions.
-        If udtStyle.LWaist = 12 Then
-            WaistbandExtensions(FExtension, BExtension)
-            BExtension = 0
-        Else
-            WaistbandExtensions(FExtension, BExtension)
-        End If
+        ' LWaist 12 zeroes only the back extension.
+        WaistbandExtensions(FExtension, BExtension)
+        If udtStyle.LWaist = 12 Then BExtension = 0
 
         ' With LWaist 10 or 12 the band covers the front waist only, for example 8, and the back
         ' is drawn by ElasticBackWaistband. Otherwise it is the full (F + B) * 2, for example 34.

@@ -615,10 +615,9 @@ Module modYCStripesDBRecords
 
         'Draw all the vertical stripes.
         For dummy = 0 To udtStripe.NumVertStripes - 1
-            ' The loop covers the first NumVertStripes slots. Comparing a
-            ' Double to Nothing compares it to 0, so slots holding 0 are skipped. That also
-            ' means a stripe at offset 0 is
-            ' never drawn.
+            ' The loop covers the first NumVertStripes slots. Comparing a Double to Nothing
+            ' compares it to 0, so slots holding 0 are skipped. That also means a stripe at
+            ' offset 0 is never drawn.
             If Not udtStripe.StripeWidth(dummy) = Nothing Then
                 If udtStripe.StripeWidth(dummy) / udtGlobal.dUnits <= udtStripe.StripeRepeatWidth Then
                     pts.X = udtStripe.StripeWidth(dummy) / udtGlobal.dUnits
