@@ -139,7 +139,13 @@ Public Class FileMenuTests
                  PatternEditor70.modPEGlobals.gbDrawingHasChanged = False
                  iAnswer = 2
                  AnswerOpen(sFile, False)
-                 Main.btnOpen.PerformClick()
+                 Try
+                     Main.btnOpen.PerformClick()
+                 Finally
+                     ' Mono's Save As dialog makes the thumbnails of the pictures it lists on a thread that
+                     ' holds the dialog up when it is answered at once (SaveAs_AnImage lists Contents).
+                     IO.File.Delete(sFile)
+                 End Try
                  Dim h As Long = Entities().Single()
                  Dim x0, y0, x1, y1 As Double
                  Main.CAD1.GetEntityExtents(h, x0, y0, x1, y1)

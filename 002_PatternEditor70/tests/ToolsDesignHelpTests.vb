@@ -253,8 +253,9 @@ Public Class ToolsDesignHelpTests
                  AddHandler t.Tick, Sub()
                                         Dim s As PatternEditor70.frmTechSupport = Application.OpenForms.OfType(Of PatternEditor70.frmTechSupport)().FirstOrDefault()
                                         If s Is Nothing OrElse Not s.Visible Then Exit Sub
-                                        ' Its load shows the no-connection message first; the harness answers that one.
-                                        If Application.OpenForms.OfType(Of PatternEditor70.frmDialog)().Any(Function(d) d.Visible) Then Exit Sub
+                                        ' Its load shows the no-connection message first; the harness answers that one, and the
+                                        ' message stays modal until its loop ends.
+                                        If Application.OpenForms.OfType(Of PatternEditor70.frmDialog)().Any(Function(d) d.Visible OrElse d.Modal) Then Exit Sub
                                         t.Dispose()
                                         s.txtName.Text = "Ann Lee" : s.txtEmail.Text = "ann@example.com" : s.txtTelephone.Text = "555 0100"
                                         s.txtComments.Text = "The notch tool"
