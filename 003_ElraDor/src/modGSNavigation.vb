@@ -590,12 +590,6 @@ Module modGSNavigation
                 If udtStyle.HemlineTreatment = 11 Then
                     giArrayCounter += 1
                     gsStepList(giArrayCounter) = "Sew Footies"
-                    If udtStyle.UClosure = 2 Or udtStyle.BClosure = 1 Then
-                        If udtSetting.ZipperType = 3 Then
-                            giArrayCounter += 1
-                            gsStepList(giArrayCounter) = "Sew Insert Zipper"
-                        End If
-                    End If
                 Else
 
                     If udtStyle.HemlineTreatment > 0 Then
@@ -605,14 +599,6 @@ Module modGSNavigation
                         If udtStyle.HemlineTreatment = 6 Then
                             giArrayCounter += 1
                             gsStepList(giArrayCounter) = "Sew Clean Finish Hem"
-                        End If
-                        ' This is the counterpart of the zipper-type-3 skip in GetGSClosures. With
-                        ' a hemline treatment, that zipper step comes after the hem steps.
-                        If udtStyle.UClosure = 2 Or udtStyle.BClosure = 1 Then
-                            If udtSetting.ZipperType = 3 And udtStyle.HemlineTreatment <> 6 Then
-                                giArrayCounter += 1
-                                gsStepList(giArrayCounter) = "Sew Insert Zipper"
-                            End If
                         End If
                     Else
 
@@ -685,6 +671,16 @@ Module modGSNavigation
                             Case 8
 
                         End Select
+                    End If
+                End If
+                ' This is the counterpart of the zipper-type-3 skip in GetGSClosures (hemline
+                ' treatments other than 0 and 6): that zipper step comes after the hem steps.
+                If udtStyle.HemlineTreatment > 0 And udtStyle.HemlineTreatment <> 6 Then
+                    If udtStyle.UClosure = 2 Or udtStyle.BClosure = 1 Then
+                        If udtSetting.ZipperType = 3 Then
+                            giArrayCounter += 1
+                            gsStepList(giArrayCounter) = "Sew Insert Zipper"
+                        End If
                     End If
                 End If
 

@@ -253,24 +253,10 @@ Partial Module modGSPMBNumToCut
                                             ' facing and collar line is red.
                                             Call AppendBulletItemArrow("blue", "Front " & [sTop] & " Facing: Cut 1 on fold; Cut 1 interfacing on fold", sBodyText)
                                     End Select
-                                Case 5
-                                Case 7
-                                Case 8
-                                Case 9
-                                Case 10
-                                Case 14
-                                Case 15
-                                Case 16
-                            End Select
-                            ' This test gives neckline 29 a two-piece front facing only for
-                            ' closures such as 7 or 14, which add no front facing above.
-                            Select Case udtStyle.FNeckline
-                                Case 29
-                                    Select Case udtStyle.UClosure
-                                        Case 0, 1, 2, 3, 4, 6, 11, 12, 13, 17, 100
-                                        Case Else
-                                            Call AppendBulletItemArrow("red", "Front " & [sTop] & " Facing: Cut 2; Cut 2 interfacing", sBodyText)
-                                    End Select
+                                ' Closures such as 7 or 14 add no front facing above, so neckline 29
+                                ' gets its two-piece front facing here.
+                                Case Else
+                                    If udtStyle.FNeckline = 29 Then Call AppendBulletItemArrow("red", "Front " & [sTop] & " Facing: Cut 2; Cut 2 interfacing", sBodyText)
                             End Select
                             ' Unlike the collar branch, closures 6 and 100 also split the back
                             ' facing here. Any other closure leaves the choice to the back

@@ -1217,28 +1217,24 @@ Module modGSSeams
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams pulling up the basting stitches to gather the peplum sideseams to match the template guide.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
-                CreateNumberedList(sBodyText)
             Case "Gathered"
                 AppendListItem("Baste two rows of ease stitches between the center front and center back seam lines along the peplum waistline seam.  The first row should be just inside the seam line and the second row should be about " & SetUnitTextPositions("1/8", "0.3") & " from the stitching line.", sBodyText)
                 AppendListItem("With RIGHT sides together, pin the front and back peplums to the front and back bodice waistlines.", sBodyText)
                 AppendListItem("Pull up the basting stitches to gather the fabric.  Distribute the fullness evenly and pin.", sBodyText)
                 AppendListItem("Stitch along the seamlines.", sBodyText)
                 AppendListItem("Trim the seam allowances, apply desired seam finish, and press seams.", sBodyText)
-                CreateNumberedList(sBodyText)
             Case "Graduated"
                 AppendListItem("Fold and press to complete the center back pleat as desired.  The pleat can be folded as a box pleat, inverted box pleat, or as knife pleats.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the bodice front along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
-                CreateNumberedList(sBodyText)
             Case "Petal", "Split"
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the bodice front along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
                 AppendListItem("Clean finish peplum hem.", sBodyText)
-                CreateNumberedList(sBodyText)
 
             Case "Pleated"
                 SetListCounter(True, sColSpan, sBodyText)
@@ -1256,7 +1252,6 @@ Module modGSSeams
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
-                CreateNumberedList(sBodyText)
 
             Case "Circle", "Flounce", "Handkerchief"
                 SetListCounter(True, sColSpan, sBodyText)
@@ -1266,15 +1261,14 @@ Module modGSSeams
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
-                CreateNumberedList(sBodyText)
 
             Case Else
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the bodice front along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum back to the bodice back along the waistline seam.", sBodyText)
                 AppendListItem("With RIGHT sides together, stitch the peplum front to the peplum back along the shoulder and sideseams.", sBodyText)
                 AppendListItem("Apply any desired seam finishes and press the seams.", sBodyText)
-                CreateNumberedList(sBodyText)
         End Select
+        CreateNumberedList(sBodyText)
 
     End Sub
     ''' <summary>

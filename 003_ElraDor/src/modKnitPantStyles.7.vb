@@ -61,7 +61,6 @@ Partial Module modKnitPantStyles
 
         'pivot out cb seam
         AddLineBP(P0, BMidHip)
-        LegLength = LINELENGTH(P0, BMidHip)
 
         'pivot out crotch curve
         LegLength = LINELENGTH(INPivotPt, MidCrotch)

@@ -715,14 +715,13 @@ Module modNecklineShapesFront
                 Else
                     dpP1.X = dpP0.X - (1 / 4) + udtSetting.FNeckWidth
                     dpP1.Y = dpP0.Y + (1 / 4) + udtSetting.FNeckHeight
+                    gdFNeckLength = LengthOfArc(dpP0, dpP1, FNeckPt)
 
                     If udtStyle.FDarts = giDartType_None Or giGarmentType = PatternArmhole Then
                         AddArcBP(dpP0, dpP1, FNeckPt)
-                        gdFNeckLength = LengthOfArc(dpP0, dpP1, FNeckPt)
                     Else
 
                         DrawArcMarkings(dpP0, dpP1, FNeckPt)
-                        gdFNeckLength = LengthOfArc(dpP0, dpP1, FNeckPt)
                         If udtSetting.SeamAll > 0 And udtStyle.FDarts <> giDartType_None And giGarmentType <> PatternArmhole Then
                             dpP1.X = dpP0.X - (1 / 4) + udtSetting.FNeckWidth
                             dpP1.Y = dpP0.Y + (1 / 4) + udtSetting.FNeckHeight

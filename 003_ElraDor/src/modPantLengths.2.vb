@@ -243,20 +243,18 @@ NextPart:
         If udtSetting.PantsFinLength > (udtSetting.KneeDepth - gdCrotchDepth) Then
             Select Case udtStyle.PantLegStyle
                 Case 2
+                    ' The side seam starts 1 + HipShape below the hip point; the godet mark below
+                    ' takes this point even where no side seam is drawn.
+                    dpP0.X = FSideHip.X
+                    dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     Select Case giGarmentType
                         Case 6
                             ' For this garment type, No Sideseam draws no side seam at all.
                             If udtStyleText.LStyle = "No Sideseam" Then
-                                dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                             Else
-                                dpP0.X = FSideHip.X
-                                ' The side seam starts 1 + HipShape below the hip point.
-                                dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                                 AddLineBP(dpP0, Ss)
                             End If
                         Case Else
-                            dpP0.X = FSideHip.X
-                            dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                             AddLineBP(dpP0, Ss)
                     End Select
                     If udtStyle.PantsHemline = 3 Then
@@ -353,13 +351,12 @@ NextPart:
                     LinePt(FInseamHemStart, Inseam, LegLength, dAngle, Inseam)
                     AddLineBP(Inseam, FInseamHemStart)
                 Case 4
+                    dpP0.X = FSideHip.X
+                    dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     Select Case giGarmentType
                         Case 6
                             If udtStyleText.LStyle = "No Sideseam" Then
-                                dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                             Else
-                                dpP0.X = FSideHip.X
-                                dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                                 If udtStyleText.LStyle = "Side Placket" Then
                                     DrawMarkings(dpP0, Ss)
                                 Else
@@ -367,8 +364,6 @@ NextPart:
                                 End If
                             End If
                         Case Else
-                            dpP0.X = FSideHip.X
-                            dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                             If udtStyleText.LStyle = "Side Placket" Then
                                 DrawMarkings(dpP0, Ss)
                             Else

@@ -771,16 +771,6 @@ Module modSleevesNavigation
                 ' Seams 4, 5 and 6 allow no hem shape at all, whatever the caller asked.
                 Case 4, 5, 6
                     bEnabled = False
-                    SleeveHemShapeBtns(3).Enabled = bEnabled
-                    SleeveHemShapeBtns(8).Enabled = bEnabled
-                Case 3
-                    SleeveHemShapeBtns(3).Enabled = False
-                    SleeveHemShapeBtns(8).Enabled = False
-                Case 2
-                    SleeveHemShapeBtns(8).Enabled = False
-                Case 1
-                    SleeveHemShapeBtns(3).Enabled = bEnabled
-                    SleeveHemShapeBtns(8).Enabled = bEnabled
             End Select
 
             'sleeve hem shape closure

@@ -782,10 +782,7 @@ Public Class GarmentTests
                                        F.frmSettings.btnDone.PerformClick()
                                    End If
                                    GarmentChart(36, 28, 38)
-                                   F.frmWelcome.btnBlouses.PerformClick()
-                                   Application.DoEvents()
-                                   Dim f1 As Form = Application.OpenForms("frmBlouses")
-                                   GarmentStyle(f1, "Classic")
+                                   Dim f1 As Form = GarmentOpen(Of ElraDor.frmBlouses)("btnBlouses", "Classic")
                                    GarmentSleeve(f1, "Set In")
                                    lstUnits.Add(ElraDor.modStructures.udtGlobal.iUnits)
                                    Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD

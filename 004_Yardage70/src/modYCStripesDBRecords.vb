@@ -435,9 +435,9 @@ Module modYCStripesDBRecords
 
     ''' <summary>
     ''' Saves in two steps. An INSERT writes only the name, then UpdateStripeRecord writes every
-    ''' other column for that name.
+    ''' other column for that name. Returns False, after the error message, when the insert fails.
     ''' </summary>
-    Friend Sub AddStripeRecord() 'Code to add values to a record on Stripe Information Table
+    Friend Function AddStripeRecord() As Boolean 'Code to add values to a record on Stripe Information Table
 
         Dim cnChartsData As New SqlCeConnection(gsChartsData)       'Database connection object
         Dim cmdSetPlaidNameCmd As New SqlCeCommand
@@ -464,7 +464,7 @@ Module modYCStripesDBRecords
         Catch ex As Exception
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sMethodName, ex)
-            Exit Sub
+            Return False
         Finally
             'Clean up memory
             cnChartsData.Close()
@@ -472,7 +472,8 @@ Module modYCStripesDBRecords
         ' Runs only after the insert succeeded. The update then changes the rows that carry
         ' this name.
         UpdateStripeRecord()
-    End Sub 'Done - Testing
+        Return True
+    End Function 'Done - Testing
 
     ''' <summary>
     ''' Writes every pattern column for the row named udtStripe.StripePlaidName, always all ten
@@ -832,8 +833,7 @@ Module modYCStripesDBRecords
             ' update path, use the name already in udtStripe.
             udtStripe.StripePlaidName = Trim(frmS.txtStripeName.Text)
             'Add the stripe record.
-            AddStripeRecord()
-            If CheckforStripeRecord() = False Then Exit Sub
+            If Not AddStripeRecord() Then Exit Sub
         Else 'The record already exists.  Ask if the user wants to save the changes
             sMsg = "Stripe/Plaid record already exists.  Save changes to record?"
             iResponse = CustomBox(sMsg, 2)
