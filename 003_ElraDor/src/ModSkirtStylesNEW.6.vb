@@ -4,7 +4,7 @@ Partial Module modSkirtStylesNEW
 
         ' Module-level points are shared by every sub here, so each sub rebuilds them from
         ' GetKnitSkirtDimensions before use. Nothing carries over safely between pieces.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -88,12 +88,12 @@ Partial Module modSkirtStylesNEW
         dpP0.X = -(gdBodyWidth - 0.5)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         ' Each back panel is drawn on its own layer (112 back, 113 side back, 114 side-side back).
         ' AddSeams and SeparatePieces work per layer, so the layer must be set before each panel's
         ' lines.
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         ' Only these cases draw this waist segment here.
@@ -118,9 +118,9 @@ Partial Module modSkirtStylesNEW
         dpP0.X = DartPt1.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         If giGarmentType = 3 Then
@@ -167,7 +167,7 @@ Partial Module modSkirtStylesNEW
         dpP0.X = DartPt2.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
 
         Call SkirtBackRuchedHemShapes(CbHem, BCenterHem, BPanelHem, _
         LDart1, RDart1, RDart2, LDart2, DartPt1, DartPt2, _
@@ -177,22 +177,22 @@ Partial Module modSkirtStylesNEW
 
         ' Seams are added before pieces are separated, so each allowance moves with its piece.
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(112, colLBack, True)
-            Call AddSeams(113, colLSBack, True)
-            Call AddSeams(114, colLSSBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
+            Call AddSeams(lyLSBack, colLSBack, True)
+            Call AddSeams(lyLSSBack, colLSSBack, True)
         End If
 
         ' The offsets from the front side hip (-19, -13, -9) spread the three back panels apart so
         ' they do not overlap.
         dpP0.X = FSideHip.X - 13
         dpP0.Y = 0
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         dpP0.X = FSideHip.X - 19
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
         dpP0.X = FSideHip.X - 9
         dpP0.Y = 0
-        Call SeparatePieces(114, dpP0)
+        Call SeparatePieces(lyLSSBack, dpP0)
 
     End Sub
 
@@ -204,7 +204,7 @@ Partial Module modSkirtStylesNEW
 
         Try
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
@@ -280,12 +280,12 @@ Partial Module modSkirtStylesNEW
             End Select
 
             If udtMeas.SeatedFigure = True Then Call DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
-            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
 
             Call PeggedSkirtBack()
 
@@ -304,7 +304,7 @@ Partial Module modSkirtStylesNEW
         Dim SideLine As Double
 
         Try
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
             Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -382,18 +382,18 @@ Partial Module modSkirtStylesNEW
                     Call SkirtBackHemShapes(CbHem, BSideHem)
             End Select
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
 
             If udtStyle.BKickPleat = True Then Call DrawBackKickPleat(0)
 
             dpP0.X = -(gdBodyWidth - 2)
             dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Skirt Back"
-            Call DrawText(dpP0, 112)
+            Call DrawText(dpP0, lyLBack)
 
             dpP0.X = FSideHip.X
             dpP0.Y = 0
-            Call SeparatePieces(112, dpP0)
+            Call SeparatePieces(lyLBack, dpP0)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -411,7 +411,7 @@ Partial Module modSkirtStylesNEW
 
             If udtSetting.ButtonWidth < 0.75 Then ButtonSpacing = 0.25
             If udtSetting.ButtonWidth >= 0.75 Then ButtonSpacing = 0.5
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             ' The gathered width is SkirtGathers times one quarter of waist plus ease. For
             ' example, waist 28, ease 2 and gathers 1.5 give 1.5 × 30 / 4 = 11.25.
@@ -477,11 +477,11 @@ Partial Module modSkirtStylesNEW
                     Call SkirtFrontHemShapes(CfHem, FSideHem)
             End Select
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -495,7 +495,7 @@ Partial Module modSkirtStylesNEW
         Dim GatherSpacing As Double
 
         Try
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
             GatherSpacing = udtSetting.SkirtGathers * (udtMeas.WaistCir + udtSetting.WaistEase) / 4
             ' The back is laid out to the left of the front, starting at -gdBodyWidth, with the
@@ -562,15 +562,15 @@ Partial Module modSkirtStylesNEW
                     Call SkirtBackHemShapes(CbHem, BSideHem)
             End Select
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
             dpP0.X = CbWaistPt.X + 4
             dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Skirt Back"
-            Call DrawText(dpP0, 112)
+            Call DrawText(dpP0, lyLBack)
             ' The back is moved out by 1.5 times its own width so it clears the front piece.
             dpP0.X = -(GatherSpacing * 1.5)
             dpP0.Y = 0
-            Call SeparatePieces(112, dpP0)
+            Call SeparatePieces(lyLBack, dpP0)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name

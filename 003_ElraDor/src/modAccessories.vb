@@ -21,7 +21,7 @@ Friend Module modAccessories
     ' This local hides the module field. Length 30 gives dLength 32, so the side lines stop at 28.
     Dim dLength As Double : dLength = udtAccess.Length + 2
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     ' Front Exterior
     dpP0.X = udtAccess.Width / 2 : dpP0.Y = 0
@@ -57,14 +57,14 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = 4 : dpP0.Y = udtAccess.Length - 2
     gsPieceName = "Front"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
     ' ******BACK*****
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 104)
+    gActiveCAD.SetLayer(-1, lyUBack)
     gActiveCAD.SetColor(-1, colUBack)
     ' Back Exterior
     dpP0.X = -(udtAccess.Width / 2) : dpP0.Y = -udtSetting.SeamAll
@@ -115,15 +115,15 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = -((udtAccess.Width / 2) - 2) : dpP0.Y = dLength - 4
     gsPieceName = "Back"
-    DrawAccessoryText(dpP0, 104)
+    DrawAccessoryText(dpP0, lyUBack)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
     ' Spacing point for the back layer depends on Width: Width 20 gives -5.
     dpP0.X = -(udtAccess.Width / 4) : dpP0.Y = 0
-    SeparatePieces(104, dpP0)
+    SeparatePieces(lyUBack, dpP0)
     ' ******* CARRIER FRONT *******
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 101)
+    gActiveCAD.SetLayer(-1, lyUCFront)
     gActiveCAD.SetColor(-1, colUCFront)
     ' The strap is a fixed 4 x 15 rectangle, whatever the measurements are.
     dpP0.X = 0 : dpP0.Y = 0
@@ -141,14 +141,14 @@ Friend Module modAccessories
     dpP0.X = 2 : dpP0.Y = 6
     ' Add Text
     gsPieceName = "Strap"
-    DrawAccessoryText(dpP0, 101)
+    DrawAccessoryText(dpP0, lyUCFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, False)
     dpP0.X = udtAccess.Width : dpP0.Y = 0
-    SeparatePieces(101, dpP0)
+    SeparatePieces(lyUCFront, dpP0)
     ' *********SUPPORT FRONT Null Pattern *************
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 102)
+    gActiveCAD.SetLayer(-1, lyUSFront)
     gActiveCAD.SetColor(-1, colUSFront)
     dpP0.X = 0 : dpP0.Y = 0
     ' The belt is 3.75 wide and 1.5 times Width long: Width 20 gives 30.
@@ -166,11 +166,11 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = 1.25 : dpP0.Y = 10
     gsPieceName = "Belt"
-    DrawAccessoryText(dpP0, 102)
+    DrawAccessoryText(dpP0, lyUSFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, False)
     dpP0.X = udtAccess.Width + 6 : dpP0.Y = 0
-    SeparatePieces(102, dpP0)
+    SeparatePieces(lyUSFront, dpP0)
   End Sub
   ''' <summary>
   ''' Draws one neck pillow piece. Its neck curve is a half circle whose full circle would have
@@ -178,7 +178,7 @@ Friend Module modAccessories
   ''' </summary>
   Friend Sub NeckPillow()
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     Dim dMaxArcLength As Double = udtAccess.Circum
     ' This is the radius of a circle of circumference Circum. Circum 24 gives about 3.82, so the
@@ -216,18 +216,18 @@ Friend Module modAccessories
     dpP0.X = 0 : dpP0.Y = -(dAngle + 2)
     ' Add Text
     gsPieceName = "Neck Pillow"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
   End Sub
   ''' <summary>
   ''' Draws the sun hat brim (a half ring), a rectangular band and a round crown.
   ''' </summary>
   Friend Sub SunHat()
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     ' Radius of a circle of circumference Circum. Circum 22 gives about 3.50.
     Dim dAngle As Double = udtAccess.Circum / (2 * Math.PI)
@@ -269,9 +269,9 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = udtAccess.Depth + 4 : dpP0.Y = udtAccess.Depth - dAngle / 2
     gsPieceName = "Sun Hat Brim"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 101)
+    gActiveCAD.SetLayer(-1, lyUCFront)
     gActiveCAD.SetColor(-1, colUCFront)
     ' The band is Circum long and Height high. Its centre front at Circum/2 is tagged not to be
     ' copied.
@@ -300,11 +300,11 @@ Friend Module modAccessories
     dpP0.X = udtAccess.Circum / 2 : dpP0.Y = udtAccess.Height / 2
     ' Set where to place the Text and add the text
     gsPieceName = "Sun Hat Band"
-    DrawAccessoryText(dpP0, 101)
+    DrawAccessoryText(dpP0, lyUCFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 101)
+    DrawCopyrightText(dpP0, lyUCFront)
     ' Now Draw Crown Pattern
-    gActiveCAD.SetLayer(-1, 102)
+    gActiveCAD.SetLayer(-1, lyUSFront)
     gActiveCAD.SetColor(-1, colUSFront)
     ' Layout and Fold Line
     dpP0.X = 0 : dpP0.Y = 0
@@ -324,16 +324,16 @@ Friend Module modAccessories
     End If
     dpP0.X = -(dAngle / 2) : dpP0.Y = 2
     gsPieceName = "Sun Hat Crown"
-    DrawAccessoryText(dpP0, 102)
+    DrawAccessoryText(dpP0, lyUSFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-    If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, True)
     ' The band moves by twice its height and the brim by half the circumference. Circum 22 gives
     ' 11.
     dpP0.X = 0 : dpP0.Y = udtAccess.Height * 2
-    SeparatePieces(101, dpP0)
+    SeparatePieces(lyUCFront, dpP0)
     dpP0.X = udtAccess.Circum / 2 : dpP0.Y = 0
-    SeparatePieces(100, dpP0)
+    SeparatePieces(lyUFront, dpP0)
   End Sub
   ''' <summary>
   ''' Draws a thumbed mitt: half the circumference wide, shaped from a third of Length up to three
@@ -341,7 +341,7 @@ Friend Module modAccessories
   ''' </summary>
   Friend Sub ThumbedMitts()
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     P0.X = 0 : P0.Y = 0
     ' P1.X is half the circumference. P3 and P4 mark the left edge at Length/3 and Length * 0.75.
@@ -392,11 +392,11 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = 1 : dpP0.Y = 3
     gsPieceName = "Thumbed Mitts"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, False)
   End Sub
   ''' <summary>
   ''' Draws a chapel mitt. The right edge is a centre line at full Length, tagged as the mirror
@@ -404,7 +404,7 @@ Friend Module modAccessories
   ''' </summary>
   Friend Sub ChapelMitts()
     ' Take care of needed Engine settings
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     P0.X = 0 : P0.Y = 0
     P1.X = udtAccess.Circum / 2 : P1.Y = 0
@@ -444,11 +444,11 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = 1 : dpP0.Y = 3
     gsPieceName = "Chapel Mitts"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, False)
   End Sub
   ''' <summary>
   ''' Draws half a pointed veil on the fold along its top edge. No AddSeams call is made, whatever
@@ -457,7 +457,7 @@ Friend Module modAccessories
   Friend Sub PointedVeil()
     Dim dWidth As Double = 0
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     dLength = udtAccess.Length
     dWidth = udtAccess.Width
@@ -483,9 +483,9 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = -(dWidth / 2) : dpP0.Y = dLength / 2
     gsPieceName = "Veil"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
   End Sub
   ''' <summary>
   ''' Draws half an oval veil with the fold on the x axis. Like PointedVeil, it gets no seam
@@ -494,7 +494,7 @@ Friend Module modAccessories
   Friend Sub OvalVeil()
     Dim dWidth As Double = 0
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     gsPieceName = "Veil"
     dLength = udtAccess.Length
@@ -518,9 +518,9 @@ Friend Module modAccessories
     AddArcBP(dpP0, dpP1, dpP2)
     ' Add Text
     dpP0.X = dLength / 2 : dpP0.Y = -(dWidth / 2)
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
   End Sub
   ''' <summary>
   ''' Draws a crown circle, a brim ring and a crown side rectangle, all sized from Circum.
@@ -528,7 +528,7 @@ Friend Module modAccessories
   Friend Sub LargeBrimHat()
     Dim dAngle As Double = 0
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     dAngle = udtAccess.Circum / (2 * Math.PI)
     ' Front Exterior
@@ -547,9 +547,9 @@ Friend Module modAccessories
     End If
     dpP0.X = -1 : dpP0.Y = 0
     gsPieceName = "Crown"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 102)
+    gActiveCAD.SetLayer(-1, lyUSFront)
     gActiveCAD.SetColor(-1, colUSFront)
     ' Same radius as the crown, so the brim's inner circle matches the crown edge.
     dAngle = udtAccess.Circum / (2 * Math.PI)
@@ -573,12 +573,12 @@ Friend Module modAccessories
     End If
     dpP0.X = -1 : dpP0.Y = 0
     gsPieceName = "Brim"
-    DrawAccessoryText(dpP0, 102)
+    DrawAccessoryText(dpP0, lyUSFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
 
     ' Sqaure
-    gActiveCAD.SetLayer(-1, 101)
+    gActiveCAD.SetLayer(-1, lyUCFront)
     gActiveCAD.SetColor(-1, colUCFront)
     P0.X = 0 : P0.Y = 0
     P1.X = udtAccess.Circum : P1.Y = 0
@@ -597,14 +597,14 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = udtAccess.Circum / 2 : dpP0.Y = udtAccess.Height / 2
     gsPieceName = "Crown Side"
-    DrawAccessoryText(dpP0, 101)
+    DrawAccessoryText(dpP0, lyUCFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, False)
     ' The crown side moves 15 down and the brim 4 * Depth across. Depth 3 gives 12.
     dpP0.X = 0 : dpP0.Y = -15
-    SeparatePieces(101, dpP0)
+    SeparatePieces(lyUCFront, dpP0)
     dpP0.X = udtAccess.Depth * 4 : dpP0.Y = 0
-    SeparatePieces(102, dpP0)
+    SeparatePieces(lyUSFront, dpP0)
   End Sub
   ''' <summary>
   ''' Same brim and crown as SunHat. The band's long edges dip 1 toward the middle at Circum/2.
@@ -612,7 +612,7 @@ Friend Module modAccessories
   Friend Sub ShapedHat()
     Dim dAngle As Double = 0
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     dAngle = udtAccess.Circum / (2 * Math.PI)
     ' Front Exterior
@@ -646,12 +646,12 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = udtAccess.Depth + 4 : dpP0.Y = udtAccess.Depth - dAngle / 2
     gsPieceName = "Hat Brim"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
 
     ' Make the Layer current
-    gActiveCAD.SetLayer(-1, 101)
+    gActiveCAD.SetLayer(-1, lyUCFront)
     gActiveCAD.SetColor(-1, colUCFront)
     ' Draw Fabric Carrier
     dpP0.X = udtAccess.Circum / 2 : dpP0.Y = udtAccess.Height - 1
@@ -694,9 +694,9 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = udtAccess.Circum / 2 : dpP0.Y = udtAccess.Height / 2
     gsPieceName = "Band"
-    DrawAccessoryText(dpP0, 101)
+    DrawAccessoryText(dpP0, lyUCFront)
     ' Now Draw Crown Pattern
-    gActiveCAD.SetLayer(-1, 102)
+    gActiveCAD.SetLayer(-1, lyUSFront)
     gActiveCAD.SetColor(-1, colUSFront)
     ' Layout and Fold Line
     dpP0.X = 0 : dpP0.Y = 0
@@ -715,21 +715,21 @@ Friend Module modAccessories
     End If
     dpP0.X = -(dAngle / 2) : dpP0.Y = 2
     gsPieceName = "Crown"
-    DrawAccessoryText(dpP0, 102)
+    DrawAccessoryText(dpP0, lyUSFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-    If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, True)
     dpP0.X = 0 : dpP0.Y = udtAccess.Height * 2
-    SeparatePieces(101, dpP0)
+    SeparatePieces(lyUCFront, dpP0)
     dpP0.X = udtAccess.Circum / 2 : dpP0.Y = 0
-    SeparatePieces(100, dpP0)
+    SeparatePieces(lyUFront, dpP0)
   End Sub
   ''' <summary>
   ''' Draws one open hood piece from Depth and Height.
   ''' </summary>
   Friend Sub OpenHood()
     ' Take care of needed Engine settings
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     ' Draw HOOD Front
     P0.X = 0 : P0.Y = 0
@@ -764,11 +764,11 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = P3.X / 2 : dpP0.Y = udtAccess.Height / 2
     gsPieceName = "Open Hood"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
   End Sub
   ''' <summary>
   ''' Draws the rain hat: a raised panel on a baseline Length long, closed by an arc Depth below it,
@@ -776,7 +776,7 @@ Friend Module modAccessories
   ''' </summary>
   Friend Sub RainHat()
     ' Take care of needed Engine settings
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     P0.X = 0 : P0.Y = 0
     P1.X = udtAccess.Length : P1.Y = 0
@@ -803,11 +803,11 @@ Friend Module modAccessories
     ' Add Text
     dpP0.X = P1.X / 2 : dpP0.Y = P2.Y / 2
     gsPieceName = "Rain Hat"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     ' Now the strap (band)
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
     ' Both facing values are set before the GeneralFacing call. The band template is half of
     ' Length wide and 1 long.
     gdFacingWidth = udtAccess.Length / 2
@@ -815,14 +815,14 @@ Friend Module modAccessories
     gsPieceName = "Band Template"
     GeneralFacing(True, False)
     dpP0.X = 0 : dpP0.Y = 5
-    SeparatePieces(129, dpP0)
+    SeparatePieces(lyFacingFront, dpP0)
   End Sub
   ''' <summary>
   ''' Draws the winter hat on the fold, a hat band on the fold, and tie ends.
   ''' </summary>
   Friend Sub WinterHat()
     ' Take care of needed Engine settings
-    gActiveCAD.SetLayer(-1, 100)
+    gActiveCAD.SetLayer(-1, lyUFront)
     gActiveCAD.SetColor(-1, colUFront)
     ' Circum 22 gives a half width of 10 and a length of 22. This local dLength hides the module
     ' field.
@@ -848,9 +848,9 @@ Friend Module modAccessories
     AddLineBP(dpP0, dpP1)
     dpP0.X = 2 : dpP0.Y = 2
     gsPieceName = "Hat"
-    DrawAccessoryText(dpP0, 100)
+    DrawAccessoryText(dpP0, lyUFront)
     dpP0.Y = dpP0.Y - 0.625
-    DrawCopyrightText(dpP0, 100)
+    DrawCopyrightText(dpP0, lyUFront)
     gsPieceName = "Place on Fold"
     dpP0.Y = dpP0.Y - 0.375
     AddTextBP(dpP0, gsPieceName)
@@ -858,7 +858,7 @@ Friend Module modAccessories
     dpP0.X = (dWidth - 1) : dpP0.Y = (dLength / 2)
     AddTextBP(dpP0, gsPieceName)
     ' Turn on back layer SIDE FRONT
-    gActiveCAD.SetLayer(-1, 104)
+    gActiveCAD.SetLayer(-1, lyUBack)
     gActiveCAD.SetColor(-1, colUBack)
     ' Draw Baton CB
     ' The Facing Part
@@ -903,12 +903,12 @@ Friend Module modAccessories
     gsPieceName = "Tie Ends"
     GeneralFacing(True, True)
     ' Add Seams
-    If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-    If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
     ' Let's set the pieces along x axis
     dpP0.X = dWidth + 3 : dpP0.Y = 5
-    SeparatePieces(104, dpP0)
+    SeparatePieces(lyUBack, dpP0)
     dpP0.X = dWidth + 10 : dpP0.Y = 0
-    SeparatePieces(129, dpP0)
+    SeparatePieces(lyFacingFront, dpP0)
   End Sub
 End Module

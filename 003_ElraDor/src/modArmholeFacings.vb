@@ -26,7 +26,7 @@ Module modArmholeFacings
     ''' </summary>
     Friend Sub BoundArmholeFacing()
 
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
         gActiveCAD.SetColor(-1, colSleeve)
         dpP0.X = 0
         dpP0.Y = 0
@@ -58,11 +58,11 @@ Module modArmholeFacings
         dpP0.X = 0.25
         dpP0.Y = 1
         gsPieceName = "Armhole Binding"
-        DrawText(dpP0, 119)
+        DrawText(dpP0, lySleeve)
         ' Seam allowances are added only when SeamAll is above zero. The same rule applies to
         ' every piece here.
         If udtSetting.SeamAll > 0 Then
-            AddSeams(119, colSleeve, False)
+            AddSeams(lySleeve, colSleeve, False)
         End If
     End Sub
     ''' <summary>
@@ -71,7 +71,7 @@ Module modArmholeFacings
     ''' </summary>
     Friend Sub SheathArmholeFacingFront()
 
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
         gActiveCAD.SetColor(-1, colSleeve)
         BustCupAdjustment(BustAdj)
         GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -135,12 +135,12 @@ Module modArmholeFacings
         FilledRectangleMarking(ArmscyeTop)
         AddLineBP(FArmDepth, FSideWaist)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(119, colSleeve, True)
+            AddSeams(lySleeve, colSleeve, True)
         End If
         dpP0.X = ArmscyeTop.X + (0.5)
         dpP0.Y = ShoulderPt.Y - (1)
         gsPieceName = "Armhole Facing Front"
-        DrawText(dpP0, 119)
+        DrawText(dpP0, lySleeve)
         ' Every call to the front facing also draws the back facing.
         SheathArmholeBackFacing()
     End Sub
@@ -150,7 +150,7 @@ Module modArmholeFacings
     ''' </summary>
     Friend Sub SheathArmholeBackFacing()
 
-        gActiveCAD.SetLayer(-1, 120)
+        gActiveCAD.SetLayer(-1, lyUSleeve)
         gActiveCAD.SetColor(-1, colUSleeve)
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
@@ -204,15 +204,15 @@ Module modArmholeFacings
         dpP1.Y = ArmscyeTop.Y - 2
         DrawGrainline(dpP0, dpP1)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(120, colUSleeve, True)
+            AddSeams(lyUSleeve, colUSleeve, True)
         End If
         dpP0.X = UarmMid.X - (udtSetting.FacingWidth - 0.5)
         dpP0.Y = P2.Y
         gsPieceName = "Armhole Facing Back"
-        DrawText(dpP0, 120)
+        DrawText(dpP0, lyUSleeve)
         dpP0.X = -4
         dpP0.Y = 0
-        SeparatePieces(120, dpP0)
+        SeparatePieces(lyUSleeve, dpP0)
     End Sub
     ''' <summary>
     ''' This is the front facing for a sheath without a dart. Arm depth comes from chest and hip
@@ -220,7 +220,7 @@ Module modArmholeFacings
     ''' </summary>
     Friend Sub SheathNoDartArmholeFacingFront()
 
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
         gActiveCAD.SetColor(-1, colSleeve)
         BustCupAdjustment(BustAdj)
         GetChest(FChest, BChest)
@@ -276,12 +276,12 @@ Module modArmholeFacings
         dpP2.Y = FSideWaist.Y
         AddArcBP(FSideWaist, dpP2, P3)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(119, colSleeve, True)
+            AddSeams(lySleeve, colSleeve, True)
         End If
         dpP0.X = ShoulderPt.X + (0.5)
         dpP0.Y = ShoulderPt.Y - (1)
         gsPieceName = "Armhole Facing Front"
-        DrawText(dpP0, 119)
+        DrawText(dpP0, lySleeve)
         SheathArmholeBackFacing()
     End Sub
     ''' <summary>

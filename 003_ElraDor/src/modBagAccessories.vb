@@ -25,7 +25,7 @@ Module modBagAccessories
     Friend Sub GarmentBag()
 
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         'Add Front Long Rectangle - Long Side on Refrence Line
         dpP0.X = udtAccess.Width / 2
@@ -57,17 +57,17 @@ Module modBagAccessories
         AddLineBP(dpP0, dpP1)
         'Add Seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(100, colUFront)
+            AddSeams(lyUFront, colUFront)
         End If
         dpP0.X = (udtAccess.Width / 4)
         dpP0.Y = (udtAccess.Height / 2)
         gsPieceName = "Garment Bag Lower Front and Back"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
         '______________________________________________________________________________________________________
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         'Add Short Front Rectangle - Long Side on Refrence Line
         dpP0.X = (udtAccess.Width / 2)
@@ -96,15 +96,15 @@ Module modBagAccessories
         AddLineBP(dpP0, dpP1)
         'Add Seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         dpP0.X = (udtAccess.Width / 4)
         dpP0.Y = (udtAccess.Height - 3)
         gsPieceName = "Garment Bag Upper Front and Back"
-        DrawAccessoryText(dpP0, 104)
+        DrawAccessoryText(dpP0, lyUBack)
         '______________________________________________________________________________________________________
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 101)
+        gActiveCAD.SetLayer(-1, lyUCFront)
         gActiveCAD.SetColor(-1, colUCFront)
         'Add Curved Top
         dpP0.X = udtAccess.Depth
@@ -131,15 +131,15 @@ Module modBagAccessories
         AddLineBP(dpP0, dpP1)
         'Add Seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(101, colUCFront)
+            AddSeams(lyUCFront, colUCFront)
         End If
         dpP0.X = 1
         dpP0.Y = (LegLength - 4)
         gsPieceName = "Garment Bag Top"
-        DrawAccessoryText(dpP0, 101)
+        DrawAccessoryText(dpP0, lyUCFront)
         '______________________________________________________________________________________________________
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         'Add Two Side Long Rectangle - Long Side on Refrence Line
         dpP0.X = udtAccess.Depth
@@ -164,25 +164,25 @@ Module modBagAccessories
         AddLineBP(dpP0, dpP1)
         'Add Seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(102, colUSFront)
+            AddSeams(lyUSFront, colUSFront)
         End If
         dpP0.X = 1
         ' The label is placed from LegLength, the same as on the top piece, and not from this
         ' piece's own height of H-2.
         dpP0.Y = (LegLength - 4)
         gsPieceName = "Garment Bag Side"
-        DrawAccessoryText(dpP0, 102)
+        DrawAccessoryText(dpP0, lyUSFront)
         ' Offsets are applied after every piece and its seams are drawn. Upper moves up 3, top
         ' moves to 0.75*Width, side moves to 1.1*Width.
         dpP0.X = 0
         dpP0.Y = 3
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         dpP0.X = udtAccess.Width * 0.75
         dpP0.Y = 0
-        SeparatePieces(101, dpP0)
+        SeparatePieces(lyUCFront, dpP0)
         dpP0.X = udtAccess.Width * 1.1
         dpP0.Y = 0
-        SeparatePieces(102, dpP0)
+        SeparatePieces(lyUSFront, dpP0)
     End Sub
     ''' <summary>
     ''' The body is one long rectangle whose length equals the circumference. A round bottom piece
@@ -193,7 +193,7 @@ Module modBagAccessories
         Dim Length As Double
 
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
 
         ' Offset is the diameter of a circle with this circumference. Circum 31.4159 gives Offset
@@ -248,12 +248,12 @@ Module modBagAccessories
         dpP0.X = 3
         dpP0.Y = 2
         gsPieceName = "Bottle Carrier"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
         '______________________________________________________________________________________________________
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         'Add Half Circle
         dpP0.X = (-Offset)
@@ -281,11 +281,11 @@ Module modBagAccessories
         dpP0.X = (-(Offset + 1))
         dpP0.Y = 0
         gsPieceName = "Bottle Carrier Bottom"
-        DrawAccessoryText(dpP0, 104)
+        DrawAccessoryText(dpP0, lyUBack)
         '______________________________________________________________________________________________________
         'Add Strap
         'Set Active Layer and Color
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
 
         'Add Non Seam Line for Seam Line
@@ -315,18 +315,18 @@ Module modBagAccessories
         dpP0.X = (udtAccess.Height / 2)
         dpP0.Y = -1.5
         gsPieceName = "Strap"
-        DrawAccessoryText(dpP0, 143)
+        DrawAccessoryText(dpP0, lyStraps)
         If udtSetting.SeamAll > 0 Then
             ' Seams for the body layer are added only here, after the whole strap is drawn.
-            AddSeams(100, colUFront)
+            AddSeams(lyUFront, colUFront)
         End If
         If udtSetting.SeamAll > 0 Then
-            AddSeams(143, colStraps)
+            AddSeams(lyStraps, colStraps)
         End If
         dpP0.X = 0
         dpP0.Y = (-3)
         ' The strap layer is moved down 3.
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
     End Sub
 
 End Module

@@ -19,7 +19,7 @@ Partial Module modCollars
 
         Dim BFNeckLen As Double
         BFNeckLen = 0
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         gActiveCAD.SetColor(-1, colLCollar)
 
         Select Case udtStyle.FNeckline
@@ -96,7 +96,7 @@ Partial Module modCollars
         FilledCircleMarking(dpP0)
 
         ' No seam allowance is drawn when SeamAll is zero or negative.
-        If udtSetting.SeamAll > 0 Then AddSeams(117, colLCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCollar, colLCollar, True)
 
         dpP0.X = 1
         dpP0.Y = StandWidth - 0.25
@@ -106,14 +106,14 @@ Partial Module modCollars
         ' earlier value when DrawText runs.
         If udtStyle.BClosure = 0 Then giBodySideXData = 209
 
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
 
         dpP0.X = 0
         dpP0.Y = -4
 
         ' Of the pieces here, only this one is passed to SeparatePieces, with an offset of 4
         ' below.
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
 
     End Sub
     ''' <summary>
@@ -146,7 +146,7 @@ Partial Module modCollars
 
         Dim BackNeckPt As New modStructures.Point2d
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
 
@@ -256,7 +256,7 @@ Partial Module modCollars
             DrawDiamondMarking(BackNeckPt)
         End If
 
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
 
         dpP0.X = gdBNeckLength
         dpP0.Y = udtSetting.CollarWidth / 2
@@ -264,7 +264,7 @@ Partial Module modCollars
         gsPieceName = udtStyleText.CollarStyle & " Collar"
 
         If udtStyle.BClosure = 0 Then giBodySideXData = 209
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
     Friend Sub TurtleNeckCollar()
         ' Purpose: This draws the turtleneck collar to fit around the back and front neckline.
@@ -272,7 +272,7 @@ Partial Module modCollars
         ' Calls: DrawDiamondMarking, DrawGrainline, AddLinesBP, Locate, LinePt, Status, AddComment, DrawT
         ' Calls: AddSeams, DrawMarkings
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         dpP0.X = 0
@@ -363,8 +363,8 @@ Partial Module modCollars
 
         gsPieceName = udtStyleText.CollarStyle & " Collar"
 
-        DrawText(dpP0, 116)
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, False)
+        DrawText(dpP0, lyUCollar)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, False)
 
     End Sub
     Friend Sub MockTurtleNeckCollar()
@@ -379,7 +379,7 @@ Partial Module modCollars
         'CollarWidth in settings, value
         ' FNeckline in stylerecord
         ' FClosure in stylerecord
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         dpP0.X = 0
@@ -482,10 +482,10 @@ Partial Module modCollars
 
         gsPieceName = udtStyleText.CollarStyle & " Collar"
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -504,7 +504,7 @@ Partial Module modCollars
         Dim BFNeckLen As Double
         BFNeckLen = 0
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
         ' Only half the band is drawn, from x 0 to back + front neck, with no front extension.
         BFNeckLen = gdBNeckLength + gdFNeckLength
@@ -620,10 +620,10 @@ Partial Module modCollars
 
         gsPieceName = udtStyleText.CollarStyle & " Collar"
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -642,7 +642,7 @@ Partial Module modCollars
         Dim BFNeckLen As Double
         BFNeckLen = 0
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Call GetExtensions(FExtension, BExtension)
@@ -795,10 +795,10 @@ Partial Module modCollars
         ' Here giBodySideXData depends on UClosure, whereas NehruCollar and WingCollar test
         ' BClosure.
         If udtStyle.UClosure = 0 Then giBodySideXData = 209
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
     End Sub
 
@@ -826,7 +826,7 @@ Partial Module modCollars
 
         dDartLen = 0
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         ' construct dart base at ShldNeck
@@ -942,10 +942,10 @@ Partial Module modCollars
 
         gsPieceName = "Fitted Hood"
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
     End Sub

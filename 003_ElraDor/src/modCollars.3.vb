@@ -18,7 +18,7 @@ Partial Module modCollars
 		dCBandHeight = 1.0
 
 
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 		GetExtensions(FExtension, BExtension)
 
@@ -147,7 +147,7 @@ Partial Module modCollars
 		''***************************************************************
 		''create layer      CENTER HOOD
 		''***************************************************************
-		gActiveCAD.SetLayer(-1, 117)
+		gActiveCAD.SetLayer(-1, lyLCollar)
 		gActiveCAD.SetColor(-1, colLCollar)
 
 		' The center panel is symmetric about X = 0. It is 2 * CbsPt wide at both ends and bulges
@@ -212,12 +212,12 @@ Partial Module modCollars
 		dpP0.X = gdBNeckLength
 		dpP0.Y = 5
 		gsPieceName = "Sport Hood"
-		DrawText(dpP0, 116)
+		DrawText(dpP0, lyUCollar)
 
 		dpP0.X = -1
 		dpP0.Y = 5
 		gsPieceName = "Sport Hood Center"
-		DrawText(dpP0, 117)
+		DrawText(dpP0, lyLCollar)
 
 		Dim lngCrnLen As Double
 		Dim lngCrnHght As Double
@@ -225,7 +225,7 @@ Partial Module modCollars
 		lngCrnHght = 3
 
 
-		gActiveCAD.SetLayer(-1, 177)
+		gActiveCAD.SetLayer(-1, lyLtCollar)
 		gActiveCAD.SetColor(-1, colLtCollar)
 
 		' The brim arc length is 1.5 times a quarter of the neck circumference. Example: NeckCir
@@ -263,39 +263,39 @@ Partial Module modCollars
 
 		' Only the left half of the brim is drawn. MirrorPiece reflects layer 177 across X = 0,
 		' the line through (0, 0) and (0, -lngCrnHght).
-		MirrorPiece(177, dpP0, dpP1)
+		MirrorPiece(lyLtCollar, dpP0, dpP1)
 
 		DrawMarkings(dpP0, dpP1)
 		dpP0.X = 0
 		dpP0.Y = (-1)
 
 		gsPieceName = "Visor Brim"
-		DrawText(dpP0, 177)
+		DrawText(dpP0, lyLtCollar)
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(116, colUCollar, True)
+			AddSeams(lyUCollar, colUCollar, True)
 		End If
 
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(117, colLCollar, True)
+			AddSeams(lyLCollar, colLCollar, True)
 		End If
 
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(177, colLtCollar, True)
+			AddSeams(lyLtCollar, colLtCollar, True)
 		End If
 
 		'separate pieces
 		dpP0.X = 20
 		dpP0.Y = 0
 		' Layers 117 and 177 are moved by fixed offsets; layer 116 stays where it was drawn.
-		SeparatePieces(117, dpP0)
+		SeparatePieces(lyLCollar, dpP0)
 
 
 		dpP0.X = 35
 		dpP0.Y = 10
-		SeparatePieces(177, dpP0)
+		SeparatePieces(lyLtCollar, dpP0)
 
 	End Sub
 
@@ -306,7 +306,7 @@ Partial Module modCollars
 		Dim NeckPt As Point2d
 		Dim ExtPt As Point2d
 		'create dark layer
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
 		''***************************************************************
@@ -390,10 +390,10 @@ Partial Module modCollars
 		dpP0.X = 4
 		dpP0.Y = TopPt.Y / 2
 		gsPieceName = "Fitted Hood"
-		DrawText(dpP0, 116)
+		DrawText(dpP0, lyUCollar)
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(116, colUCollar, True)
+			AddSeams(lyUCollar, colUCollar, True)
 		End If
 
 		''***************************************************************
@@ -408,7 +408,7 @@ Partial Module modCollars
 		Dim NeckPt As Point2d
 		Dim ExtPt As Point2d
 		'create dark layer
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
 		''***************************************************************
@@ -494,10 +494,10 @@ Partial Module modCollars
 		dpP0.X = 4
 		dpP0.Y = TopPt.Y / 2
 		gsPieceName = "Loose Hood"
-		DrawText(dpP0, 116)
+		DrawText(dpP0, lyUCollar)
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(116, colUCollar, True)
+			AddSeams(lyUCollar, colUCollar, True)
 		End If
 
 		''***************************************************************
@@ -508,7 +508,7 @@ Partial Module modCollars
 	Friend Sub TabCollar()
 
 		'create dark layer
-		gActiveCAD.SetLayer(-1, 117)
+		gActiveCAD.SetLayer(-1, lyLCollar)
 		gActiveCAD.SetColor(-1, colLCollar)
 
 		' The placket is 2 * FExtension wide and 6 tall, ending at udtMeas.Cf. The marking at X =
@@ -564,10 +564,10 @@ Partial Module modCollars
 		dpP0.Y = udtMeas.Cf - 3
 
 		gsPieceName = "Tab Placket"
-		DrawText(dpP0, 117)
+		DrawText(dpP0, lyLCollar)
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(117, colLCollar, False)
+			AddSeams(lyLCollar, colLCollar, False)
 		End If
 
 	End Sub
@@ -579,7 +579,7 @@ Partial Module modCollars
 		''***************************************************************
 
 		'create dark layer
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
 		DrawCollarCB(udtSetting.CollarWidth)
@@ -665,7 +665,7 @@ Partial Module modCollars
 			dpP1.Y = -udtSetting.SeamAll
 			DrawMarkings(dpP0, dpP1)
 
-			AddSeams(116, colUCollar, False)
+			AddSeams(lyUCollar, colUCollar, False)
 		End If
 
 		dpP0.X = gdBNeckLength + 1
@@ -674,7 +674,7 @@ Partial Module modCollars
 		If udtStyle.BClosure = 0 Then
 			giBodySideXData = 209
 		End If
-		DrawText(dpP0, 116)
+		DrawText(dpP0, lyUCollar)
 
 		''***************************************************************
 		''end collar/cage collar
@@ -692,7 +692,7 @@ Partial Module modCollars
 		Dim X As Integer
 
 		'Create collar layer
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
 		'X is hardcoded in this subroutine
@@ -777,7 +777,7 @@ Partial Module modCollars
 
 		gsPieceName = udtStyleText.CollarStyle & " Collar"
 
-		DrawText(CirclePt, 116)
+		DrawText(CirclePt, lyUCollar)
 
 		''***************************************************************
 		''end Flounce collar
@@ -790,7 +790,7 @@ Partial Module modCollars
 		''Italian or kimono/asian collar
 		''***************************************************************
 
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
 		If udtStyleText.UStyle = "Wrap Dress" Then
@@ -847,7 +847,7 @@ Partial Module modCollars
 		''***************************************************************
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(116, colUCollar, True)
+			AddSeams(lyUCollar, colUCollar, True)
 		End If
 
 		dpP0.X = 1
@@ -856,7 +856,7 @@ Partial Module modCollars
 		If udtStyle.BClosure = 0 Then
 			giBodySideXData = 209
 		End If
-		DrawText(dpP0, 116)
+		DrawText(dpP0, lyUCollar)
 
 	End Sub
 
@@ -865,7 +865,7 @@ Partial Module modCollars
 		Dim dWidth As Double
 		Dim dLength As Double
 
-		gActiveCAD.SetLayer(-1, 116)
+		gActiveCAD.SetLayer(-1, lyUCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
 		Select Case udtStyleText.UStyle
@@ -942,10 +942,10 @@ Partial Module modCollars
 		dpP0.X = gdBNeckLength + 3
 		dpP0.Y = udtSetting.CollarWidth
 		gsPieceName = "Ruffle Collar"
-		DrawText(dpP0, 116)
+		DrawText(dpP0, lyUCollar)
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(116, colUCollar, False)
+			AddSeams(lyUCollar, colUCollar, False)
 		End If
 
 		Select Case udtStyleText.UStyle
@@ -954,7 +954,7 @@ Partial Module modCollars
 				dpP0.Y = 0
 
 				' Only these gown styles turn layer 116 by 90 degrees about the origin.
-				RotatePieces(116, dpP0, 90)
+				RotatePieces(lyUCollar, dpP0, 90)
 		End Select
 
 	End Sub

@@ -7,7 +7,7 @@ Partial Module modCollars
 		
 		' Layer and colour are set before any drawing. AddSeams is later called with the same
 		' layer 116.
-		modGlobals.gActiveCAD.SetLayer(- 1, 116)
+		modGlobals.gActiveCAD.SetLayer(- 1, lyUCollar)
 		modGlobals.gActiveCAD.SetColor(- 1, modLayerConstants.colUCollar)
 		
 		'Draw the first half (graphic only)
@@ -62,14 +62,14 @@ Partial Module modCollars
 		modFunctionCalls.AddLineBP(dpP0, dpP1)
 		
 		'Add Seams
-		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(116, modLayerConstants.colUCollar, False)
+		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUCollar, modLayerConstants.colUCollar, False)
 		
 		dpP0.x = 0.5
 		dpP0.y = - (modGlobals.gdFNeckLength / 2) - 1
 		' DrawText takes no name argument, so the piece name goes through this global and must be
 		' set before the call.
 		modGlobals.gsPieceName = modStructures.udtStyleText.CollarStyle & " Collar"
-		modText.DrawText(dpP0, 116)
+		modText.DrawText(dpP0, lyUCollar)
 		
 	End Sub
 	
@@ -77,7 +77,7 @@ Partial Module modCollars
 		Dim CupAngle As Double
 		Dim NeckOverlapAngle As Double
 		
-		modGlobals.gActiveCAD.SetLayer(- 1, 116)
+		modGlobals.gActiveCAD.SetLayer(- 1, lyUCollar)
 		modGlobals.gActiveCAD.SetColor(- 1, modLayerConstants.colUCollar)
 		
 		modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -205,16 +205,16 @@ Partial Module modCollars
 		dpP0.x = P0.x + 1.5
 		dpP0.y = modStructures.udtSetting.CollarWidth
 		modGlobals.gsPieceName = modStructures.udtStyleText.CollarStyle & " Collar"
-        modText.DrawText(dpP0, 116)
+        modText.DrawText(dpP0, lyUCollar)
 		
 		'Add Seams
-		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(116, modLayerConstants.colUCollar, True)
+		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUCollar, modLayerConstants.colUCollar, True)
 	End Sub
 	
 	Friend Sub SailorCollar()
 		Dim NeckOverlapAngle As Double
 		
-		modGlobals.gActiveCAD.SetLayer(- 1, 116)
+		modGlobals.gActiveCAD.SetLayer(- 1, lyUCollar)
 		modGlobals.gActiveCAD.SetColor(- 1, modLayerConstants.colUCollar)
 		
 		modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -307,14 +307,14 @@ Partial Module modCollars
 					modMarkings.DrawMarkings(CbStylePt, P5)
 			End Select
 			
-			modMarkings.AddSeams(116, modLayerConstants.colUCollar, True)
+			modMarkings.AddSeams(lyUCollar, modLayerConstants.colUCollar, True)
 		End If
 		
 		' The piece on layer 116 is aligned so that the CbStylePt to P0 edge matches a horizontal
 		' segment starting at CbStylePt.
 		dpP0.x = CbStylePt.x + 10
 		dpP0.y = CbStylePt.y
-		modMarkings.AlignPieces(116, CbStylePt, P0, CbStylePt, dpP0)
+		modMarkings.AlignPieces(lyUCollar, CbStylePt, P0, CbStylePt, dpP0)
 		
 		dpP0.x = CbStylePt.x + 3
 		dpP0.y = CbStylePt.y + 3
@@ -322,7 +322,7 @@ Partial Module modCollars
 		' This global is set only when BClosure is 0 and is never reset in this module, so it
 		' keeps its value after the call.
 		If modStructures.udtStyle.BClosure = 0 Then modGlobals.giBodySideXData = 209
-		modText.DrawText(dpP0, 116)
+		modText.DrawText(dpP0, lyUCollar)
 		
 		' The fold note sits 0.125 beside centre back and 2 above CbStylePt.
 		dpP0.x = CbStylePt.x + 0.125
@@ -363,7 +363,7 @@ Partial Module modCollars
 		YOffset = Ff - modStructures.udtMeas.Cf - (Fb - Cb)
 		BackNeck = modGlobals.gdBodyWidth - System.Math.Abs(modGlobals.gdpBNeckPt.x)
 		
-		modGlobals.gActiveCAD.SetLayer(- 1, 116)
+		modGlobals.gActiveCAD.SetLayer(- 1, lyUCollar)
 		modGlobals.gActiveCAD.SetColor(- 1, modLayerConstants.colUCollar)
 
 		'First draw front seam line
@@ -449,18 +449,18 @@ Partial Module modCollars
 					modMarkings.DrawMarkings(CbStylePt, P5)
 			End Select
 			
-			modMarkings.AddSeams(116, modLayerConstants.colUCollar, True)
+			modMarkings.AddSeams(lyUCollar, modLayerConstants.colUCollar, True)
 		End If
 		
 		dpP0.x = CbStylePt.x + 10
 		dpP0.y = CbStylePt.y
-		modMarkings.AlignPieces(116, CbStylePt, P6, CbStylePt, dpP0)
+		modMarkings.AlignPieces(lyUCollar, CbStylePt, P6, CbStylePt, dpP0)
 		
 		dpP0.x = CbStylePt.x + 3
 		dpP0.y = CbStylePt.y + 3
 		modGlobals.gsPieceName = modStructures.udtStyleText.CollarStyle & " Collar"
 		If modStructures.udtStyle.BClosure = 0 Then modGlobals.giBodySideXData = 209
-		modText.DrawText(dpP0, 116)
+		modText.DrawText(dpP0, lyUCollar)
 		
 		dpP0.x = CbStylePt.x + 0.125
 		dpP0.y = CbStylePt.y + 2
@@ -470,7 +470,7 @@ Partial Module modCollars
 		'Draw 0.25" insert into neck
 		'This is done in a separate pattern piece that is an insert (layer 117) into the previous front piece (layer 116)
 		'-------------------------------------
-        modGlobals.gActiveCAD.SetLayer(- 1, 117)
+        modGlobals.gActiveCAD.SetLayer(- 1, lyLCollar)
         modGlobals.gActiveCAD.SetColor(- 1, modLayerConstants.colLCollar)
 
         ' The inset spans P0.x - SeamAll to P0.x + |2 * P0.x| + SeamAll, which is symmetric about
@@ -504,21 +504,21 @@ Partial Module modCollars
 		
 		' The inset is drawn on its own layer 117 with its own colour, so its seams are added for
 		' that layer only.
-		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(117, modLayerConstants.colLCollar, False)
+		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyLCollar, modLayerConstants.colLCollar, False)
 		
 		dpP0.x = P0.x + 0.5
 		dpP0.y = P0.y - 0.5
 		modGlobals.gsPieceName = "Sailor Collar Inset"
-		modText.DrawText(dpP0, 117)
+		modText.DrawText(dpP0, lyLCollar)
 		
 		dpP0.x = 8
 		dpP0.y = 30
-		modMarkings.SeparatePieces(117, dpP0)
+		modMarkings.SeparatePieces(lyLCollar, dpP0)
 		
 		'-------------------------------------
 		'Draw the tie ring as a separate pattern piece (layer 118)
 		'-------------------------------------
-		modGlobals.gActiveCAD.SetLayer(- 1, 118)
+		modGlobals.gActiveCAD.SetLayer(- 1, lyCollarPlacket)
 		modGlobals.gActiveCAD.SetColor(- 1, modLayerConstants.colCollarPlacket)
 		
 		' The four edges are drawn head to tail, forming a closed 4.5 by 4.5 square.
@@ -553,12 +553,12 @@ Partial Module modCollars
 		dpP0.x = 1
 		dpP0.y = 2
 		modGlobals.gsPieceName = "Sailor Tie Ring"
-		modText.DrawText(dpP0, 118)
+		modText.DrawText(dpP0, lyCollarPlacket)
 		
-		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(118, modLayerConstants.colCollarPlacket, True)
+		If modStructures.udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyCollarPlacket, modLayerConstants.colCollarPlacket, True)
 
         dpP0.x = 14
         dpP0.y = 30
-        modMarkings.SeparatePieces(118, dpP0)
+        modMarkings.SeparatePieces(lyCollarPlacket, dpP0)
 	End Sub
 End Module

@@ -16,7 +16,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         '   Draw collar rectangle
@@ -163,11 +163,11 @@ Partial Module modCollars
             giBodySideXData = 209
         End If
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         ' A SeamAll of zero or less draws no seam allowance.
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
     End Sub
@@ -183,7 +183,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         '   Draw collar rectangle
@@ -328,10 +328,10 @@ Partial Module modCollars
             giBodySideXData = 209
         End If
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
     End Sub
@@ -345,7 +345,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         dLength = gdBNeckLength + gdFNeckLength
@@ -484,10 +484,10 @@ Partial Module modCollars
         dpP0.X = (1 / 16) * 2
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -502,7 +502,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'Bust adjustment
@@ -544,10 +544,10 @@ Partial Module modCollars
         dpP0.X = 2
         dpP0.Y = dLength
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -562,7 +562,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'GetBustAdjustment
@@ -619,10 +619,10 @@ Partial Module modCollars
         dpP0.X = (3 / 2) - 6 / 2
         dpP0.Y = dLength - (1 / 2)
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -635,7 +635,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Select Case udtStyle.FNeckline
@@ -702,10 +702,10 @@ Partial Module modCollars
             giBodySideXData = 209
         End If
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
     End Sub
@@ -732,7 +732,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'Set FExtension
@@ -827,7 +827,7 @@ Partial Module modCollars
 
         ' Seams are added before the label here, while the other collars add them after DrawText.
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
         dpP0.X = 1
@@ -839,7 +839,7 @@ Partial Module modCollars
             giBodySideXData = 209
         End If
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
     End Sub
 
@@ -853,7 +853,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         ' This is the full neckline on both sides less 1. A back of 4 and a front of 6 give 8 + 12
@@ -939,10 +939,10 @@ Partial Module modCollars
         dpP0.X = gdBNeckLength + 3
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -957,7 +957,7 @@ Partial Module modCollars
 
         'Set layer and color defaults
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'GetBustAdjustment
@@ -1012,7 +1012,7 @@ Partial Module modCollars
         dpP0.X = -1
         dpP0.Y = udtMeas.Cf - 1
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         'Draw text label foldline
         dpP0.X = 0
@@ -1023,7 +1023,7 @@ Partial Module modCollars
         DrawTextToAngle(dpP0, 0)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub

@@ -17,7 +17,7 @@ Partial Module modCollars
         Dim dLength As Double
 
         'define characteristics of collar piece
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
         dLength = gdBNeckLength + gdFNeckLength
 
@@ -60,16 +60,16 @@ Partial Module modCollars
         ' it already had.
         If udtStyle.BClosure = 0 Then giBodySideXData = 209
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
     End Sub
 
     Sub ScrunchCollar()
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         CfNeckPt.X = gdBNeckLength + gdFNeckLength
@@ -110,20 +110,20 @@ Partial Module modCollars
         FilledCircleMarking(ShldNeckPt)
         
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
         
         dpP0.X = 1
         dpP0.Y = udtSetting.CollarWidth - 0.5
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 
     Sub VeeRibbingCollar()
         'draws a ribbing style collar
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Select Case udtStyleText.UStyle
@@ -187,10 +187,10 @@ Partial Module modCollars
         gsPieceName = udtStyleText.CollarStyle & " Collar"
         If udtStyle.BClosure = 0 Then giBodySideXData = 209
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -200,7 +200,7 @@ Partial Module modCollars
         Dim dLength As Double
         Dim dHeight As Double
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         ' The full piece covers both halves of neck plus arm top. Example: F 4, B 3, arm tops 2 +
@@ -266,19 +266,19 @@ Partial Module modCollars
         DrawDiamondMarking(dpP0)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
         dpP0.X = gdBNeckLength + 1
         dpP0.Y = udtSetting.CollarWidth - 0.5
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 
     Sub CowlCollar()
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
         ' Example: B 3, F 4 gives a 14 long cowl. Both long edges bow 1 beyond the strip at
         ' mid-length, where the diamonds sit.
@@ -327,7 +327,7 @@ Partial Module modCollars
         dpP0.Y = udtSetting.CollarWidth + 1
         gsPieceName = udtStyleText.CollarStyle & " Collar"
 
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
         'symbol That designates bias of the collar
         dpP0.X = gdBNeckLength
         dpP0.Y = 0.5
@@ -335,7 +335,7 @@ Partial Module modCollars
         dpP1.Y = udtSetting.CollarWidth * 2 - 0.5
         DrawBiasGrainline(dpP0, dpP1, -gd45Angle)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
     End Sub
@@ -344,7 +344,7 @@ Partial Module modCollars
         Dim dLength As Double
         Dim dHeight As Double
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
 
         gActiveCAD.SetColor(-1, colFacingFront)
 
@@ -385,13 +385,13 @@ Partial Module modCollars
         dpP1.Y = -0.25
         DrawBiasGrainline(dpP0, dpP1, -gd45Angle)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(129, colFacingFront, True)
+            AddSeams(lyFacingFront, colFacingFront, True)
         End If
 
         dpP0.X = gdBNeckLength + 1
         dpP0.Y = udtSetting.CollarWidth - 0.5
         gsPieceName = "Neck Binding"
-        DrawText(dpP0, 129)
+        DrawText(dpP0, lyFacingFront)
 
         If udtStyleText.UStyle = "Cloak" Then
             ' Cloak circles sit at a quarter and three quarters of the length. Example: length 16
@@ -416,7 +416,7 @@ Partial Module modCollars
         ' SeparatePieces moves it.
         dpP0.X = 0
         dpP0.Y = 0
-        RotatePieces(129, dpP0, 90)
+        RotatePieces(lyFacingFront, dpP0, 90)
 
         'SECTION  SEPERATE PIECE
         If udtStyle.CollarStyle > 0 Then
@@ -435,7 +435,7 @@ Partial Module modCollars
                     dpP0.Y = 0
             End Select
         End If
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
     End Sub
 
     Sub BindingFacingWithTies()
@@ -443,7 +443,7 @@ Partial Module modCollars
         Dim dLength As Double
         Dim dHeight As Double
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
 
         gActiveCAD.SetColor(-1, colFacingFront)
 
@@ -483,22 +483,22 @@ Partial Module modCollars
         dpP1.Y = -0.25
         DrawBiasGrainline(dpP0, dpP1, -gd45Angle)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(129, colFacingFront, True)
+            AddSeams(lyFacingFront, colFacingFront, True)
         End If
 
         dpP0.X = gdBNeckLength + 1
         dpP0.Y = udtSetting.CollarWidth - 0.5
         gsPieceName = "Neck Binding"
-        DrawText(dpP0, 129)
+        DrawText(dpP0, lyFacingFront)
 
         dpP0.X = 0
         dpP0.Y = 0
-        RotatePieces(129, dpP0, 90)
+        RotatePieces(lyFacingFront, dpP0, 90)
         ' Only Mantle 2 is moved; other styles stay at the origin after rotation.
         If udtStyleText.UStyle = "Mantle 2" Then
             dpP0.X = 25
             dpP0.Y = -(gdFNeckLength * 5)
-            SeparatePieces(129, dpP0)
+            SeparatePieces(lyFacingFront, dpP0)
         End If
 
     End Sub
@@ -508,7 +508,7 @@ Partial Module modCollars
         Dim dLength As Double
         Dim dHeight As Double
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         ' Abs makes the sign of the front neck point irrelevant. Example: X = -3.5 gives 10. Band
@@ -546,12 +546,12 @@ Partial Module modCollars
         DrawTextToAngle(dpP0, DEG2RAD(90))
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(139, colFacingBack, False)
+            AddSeams(lyFacingBack, colFacingBack, False)
         End If
 
         dpP0.X = 3
         dpP0.Y = 0
-        SeparatePieces(139, dpP0)
+        SeparatePieces(lyFacingBack, dpP0)
 
     End Sub
 
@@ -560,7 +560,7 @@ Partial Module modCollars
         Dim dLength As Double
         Dim dHeight As Double
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
 
         ' Example: front neck depth 3 gives (5.75) * 2 + 3 = 14.5.
@@ -595,12 +595,12 @@ Partial Module modCollars
         DrawTextToAngle(dpP0, DEG2RAD(90))
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(129, colFacingFront, False)
+            AddSeams(lyFacingFront, colFacingFront, False)
         End If
 
         dpP0.X = 8
         dpP0.Y = 0
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
 
     End Sub
 
@@ -618,7 +618,7 @@ Partial Module modCollars
         Dim P4CfPoint As Point2d
         Dim P4ShldPt As Point2d
 
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         gActiveCAD.SetColor(-1, colLCollar)
 
         ' Fixed extensions for this piece. They overwrite the module fields that BindingFacing
@@ -811,17 +811,17 @@ Partial Module modCollars
         DrawCFText(dpP0)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(117, colLCollar, True)
+            AddSeams(lyLCollar, colLCollar, True)
         End If
 
         dpP0.X = 1
         dpP0.Y = StandWidth - 0.25
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
 
         dpP0.X = 0
         dpP0.Y = -4
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
 
     End Sub
 

@@ -6,7 +6,7 @@ Partial Module modCollars
 #Region "#1 No Closure Band Collar"
     Friend Sub BandCollarForNoClosure()
         'This is the layer on which collar will be drawn.
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         'This is the color that collar will be drawn in.
         gActiveCAD.SetColor(-1, colLCollar)
         StandWidth = udtSetting.CollarBandWidth
@@ -39,13 +39,13 @@ Partial Module modCollars
         FilledRectangleMarking(ShldNeckPt)
         ' Seams are added only after the whole outline is drawn. The layer and colour must match
         ' the SetLayer and SetColor calls above.
-        If udtSetting.SeamAll > 0 Then AddSeams(117, colLCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCollar, colLCollar, True)
         dpP0.X = 1 : dpP0.Y = StandWidth - 0.25
         gsPieceName = "Band Collar"
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
         ' Separation is the last step, after the label is placed on layer 117.
         dpP0.X = 0 : dpP0.Y = -4
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
     End Sub
 #End Region
     '#5 CB ClosurePanel for Collar 
@@ -148,7 +148,7 @@ Partial Module modCollars
     Friend Sub VeeNotchedCollar()
         Dim CB, CF, AF As Double
         'This is the layer on which collar will be drawn.
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         'This is the color that collar will be drawn in.
         gActiveCAD.SetColor(-1, colUCollar)
         GetExtensions(FExtension, BExtension)
@@ -200,18 +200,18 @@ Partial Module modCollars
         dpP0.X = 0 : dpP0.Y = 0
         DrawMarkings(dpP0, P2)
         DrawDiamondMarking(CfNeckPt)
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
         dpP0.X = gdBNeckLength - 1
         dpP0.Y = udtSetting.CollarWidth / 2
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 #End Region
 #Region "#3 Vee Star Collar"
     Friend Sub VeeStarCollar()
         Dim CB, CF, AF, dStandWidth As Double
         'This is the layer on which collar will be drawn.
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         'This is the color that collar will be drawn in.
         gActiveCAD.SetColor(-1, colUCollar)
         GetExtensions(FExtension, BExtension)
@@ -255,18 +255,18 @@ Partial Module modCollars
         DrawMarkings(dpP0, dpP1)
         FilledCircleMarking(ShldNeckPt)
         DrawDiamondMarking(CfNeckPt)
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
         dpP0.X = gdBNeckLength
         dpP0.Y = udtSetting.CollarWidth / 2
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 #End Region
 #Region "#4 Vee Wing Collar"
     Friend Sub VeeWingCollar()
         Dim CB, CF, AF As Double
         'This is the layer on which collar will be drawn.
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         'This is the color that collar will be drawn in.
         gActiveCAD.SetColor(-1, colUCollar)
         GetExtensions(FExtension, BExtension)
@@ -293,17 +293,17 @@ Partial Module modCollars
         dpP0.X = gdBNeckLength : dpP0.Y = 0
         FilledCircleMarking(dpP0)
         DrawDiamondMarking(CfNeckPt)
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
         dpP0.X = gdBNeckLength : dpP0.Y = udtSetting.CollarWidth / 2
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 #End Region
 #Region "#5 Vee Clover Collar"
     Friend Sub VeeCloverCollar()
         Dim CB, CF, AF As Double
         'This is the layer on which collar will be drawn.
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         'This is the color that collar will be drawn in.
         gActiveCAD.SetColor(-1, colUCollar)
         GetExtensions(FExtension, BExtension)
@@ -339,18 +339,18 @@ Partial Module modCollars
         dpP0.X = 0 : dpP0.Y = CB / 2
         DrawMarkings(dpP0, P2)
         DrawDiamondMarking(CfNeckPt)
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
         dpP0.X = gdBNeckLength - 1
         dpP0.Y = udtSetting.CollarWidth / 2
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 #End Region
 #Region "#6 Cut On Band Collar"
     Friend Sub CutOnBandCollar()
         Dim CB, CF, AF As Double
         'This is the layer on which collar will be drawn.
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         'This is the color that collar will be drawn in.
         gActiveCAD.SetColor(-1, colUCollar)
         CF = udtSetting.CollarWidth
@@ -391,10 +391,10 @@ Partial Module modCollars
         dpP0.X = gdBNeckLength : dpP0.Y = 0
         FilledCircleMarking(dpP0)
         DrawDiamondMarking(CfNeckPt)
-        If udtSetting.SeamAll > 0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
         dpP0.X = gdBNeckLength : dpP0.Y = udtSetting.CollarWidth / 2
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
 #End Region
 End Module

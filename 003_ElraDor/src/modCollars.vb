@@ -30,7 +30,7 @@ Partial Module modCollars
     Friend Sub BindingCollar()
         Dim dLength, Width As Double
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         GetExtensions(FExtension, BExtension)
@@ -96,7 +96,7 @@ Partial Module modCollars
         ' the centre back.
         DrawBiasGrainline(dpP0, dpP1, -gd45Angle)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyUCollar, colUCollar, True)
 
         dpP0.X = gdBNeckLength + 1.0
         dpP0.Y = udtSetting.CollarWidth - 0.5
@@ -105,7 +105,7 @@ Partial Module modCollars
         ' The binding always sets this. The other collars set it only when BClosure is 0, so
         ' otherwise the previous value stays.
         giBodySideXData = 209
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
     End Sub
 
@@ -114,7 +114,7 @@ Partial Module modCollars
         Dim dLength As Double = 0.0
         Dim CfFoldPt As Point2d
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Select Case udtStyle.UClosure
@@ -256,7 +256,7 @@ Partial Module modCollars
         dpP0.Y = 0.0
 
         FilledRectangleMarking(dpP0)
-        If udtSetting.SeamAll > 0.0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyUCollar, colUCollar, True)
 
         dpP0.X = gdBNeckLength + 1.0
         dpP0.Y = udtSetting.CollarWidth - 0.5
@@ -266,7 +266,7 @@ Partial Module modCollars
             giBodySideXData = 209
 
         End If
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
     End Sub
 
@@ -275,7 +275,7 @@ Partial Module modCollars
         Dim dLength As Double = 0.0
         Dim CfFoldPt As Point2d
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Select Case udtStyle.UClosure
@@ -385,7 +385,7 @@ Partial Module modCollars
 
         FilledRectangleMarking(ShldNeckPt)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyUCollar, colUCollar, True)
 
         dpP0.X = 1.0
         dpP0.Y = udtSetting.CollarWidth - 0.5
@@ -395,13 +395,13 @@ Partial Module modCollars
             giBodySideXData = 209
 
         End If
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
     End Sub
 
     Friend Sub DressShirtCollar()
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         CfNeckPt.X = gdBNeckLength + gdFNeckLength
@@ -449,7 +449,7 @@ Partial Module modCollars
 
         FilledCircleMarking(ShldNeckPt)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(116, colUCollar, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyUCollar, colUCollar, True)
 
         dpP0.X = 1.0
         dpP0.Y = udtSetting.CollarWidth - 0.5
@@ -459,7 +459,7 @@ Partial Module modCollars
             giBodySideXData = 209
 
         End If
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
     End Sub
 
@@ -468,7 +468,7 @@ Partial Module modCollars
 
         If udtSetting.ButtonWidth < 0.75 Then Extension = 0.25
         If udtSetting.ButtonWidth >= 0.75 Then Extension = 0.5
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         gActiveCAD.SetColor(-1, colLCollar)
 
 
@@ -578,7 +578,7 @@ Partial Module modCollars
         ' and its label uses the collar style name.
         If udtStyle.CollarStyle <> 5 Then FilledCircleMarking(ShldStylePt)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(117, colLCollar, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLCollar, colLCollar, True)
 
         dpP0.X = 1.0
         dpP0.Y = StandWidth - 1.0 / 4.0
@@ -592,7 +592,7 @@ Partial Module modCollars
             giBodySideXData = 209
 
         End If
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
 
 
         dpP0.X = 0.0
@@ -600,14 +600,14 @@ Partial Module modCollars
 
         ' The stand layer is placed 4 below the origin so it does not overlap the collar drawn at
         ' the origin.
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
 
     End Sub
 
     Friend Sub MandarinCollar()
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         gActiveCAD.SetColor(-1, colLCollar)
 
         Select Case udtStyle.FNeckline
@@ -692,7 +692,7 @@ Partial Module modCollars
         dpP0.Y = 0.0
 
         FilledRectangleMarking(dpP0)
-        If udtSetting.SeamAll > 0.0 Then AddSeams(117, colLCollar, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLCollar, colLCollar, True)
 
         dpP0.X = 1.0
         dpP0.Y = StandWidth - 1.0 / 4.0
@@ -702,13 +702,13 @@ Partial Module modCollars
             giBodySideXData = 209
 
         End If
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
 
 
         dpP0.X = 0.0
         dpP0.Y = -4.0
 
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
 
     End Sub
 End Module

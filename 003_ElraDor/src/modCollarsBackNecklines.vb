@@ -36,7 +36,7 @@ Module modCollarsBackNecklines
 
     'Collars for Open Back Necklines
     Friend Sub BindingCollarOpenBack()
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'v3.4.2
@@ -127,7 +127,7 @@ Module modCollarsBackNecklines
 
         'seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
         gsPieceName = udtStyleText.CollarStyle & " Collar"
@@ -144,7 +144,7 @@ Module modCollarsBackNecklines
     Friend Sub BandCollarOpenBack()
         'define and draw collar pattern from neck
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'v3.4.2
@@ -215,7 +215,7 @@ Module modCollarsBackNecklines
 
         'seams, if any *****************************  SEAMS   *********************************
         If udtSetting.SeamAll > 0.0# Then
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
         'add text
@@ -223,7 +223,7 @@ Module modCollarsBackNecklines
         dpP0.X = dBJewelNeckLength
         ' Label sits 1 below the top edge; a collar width under 1 places it below the bottom edge.
         dpP0.Y = udtSetting.CollarWidth - 1
-        modText.DrawText(dpP0, 116)
+        modText.DrawText(dpP0, lyUCollar)
 
     End Sub
     Friend Sub MandarinCollarOpenBack()
@@ -231,7 +231,7 @@ Module modCollarsBackNecklines
         'Calculate collar pattern
         Dim dCollarLength As Double = 0.0#
 
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         gActiveCAD.SetColor(-1, colLCollar)
 
         'Calculate collar pattern
@@ -325,7 +325,7 @@ Module modCollarsBackNecklines
 
         'seams
         If udtSetting.SeamAll > 0.0# Then
-            AddSeams(117, colLCollar, True)
+            AddSeams(lyLCollar, colLCollar, True)
         End If
 
         dpP0.X = 1
@@ -336,12 +336,12 @@ Module modCollarsBackNecklines
             ' When BClosure is not 0, giBodySideXData keeps whatever value it already holds.
             giBodySideXData = 209
         End If
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
 
         dpP0.X = 0
         ' Moves the pieces on layer 117 4 units down so they do not overlap the body.
         dpP0.Y = -4
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
     End Sub
     Friend Sub NehruCollarOpenBack()
         'DRAW BUTTON DIAMONDS ON CROSS OVER ARC.
@@ -349,7 +349,7 @@ Module modCollarsBackNecklines
         'Calculate collar pattern
         Dim dCollarLength As Double = 0.0#
 
-        gActiveCAD.SetLayer(-1, 117)
+        gActiveCAD.SetLayer(-1, lyLCollar)
         gActiveCAD.SetColor(-1, colLCollar)
 
         'Calculate collar pattern
@@ -423,7 +423,7 @@ Module modCollarsBackNecklines
 
         'seams
         If udtSetting.SeamAll > 0.0# Then
-            AddSeams(117, colLCollar, True)
+            AddSeams(lyLCollar, colLCollar, True)
         End If
 
         dpP0.X = 1
@@ -433,16 +433,16 @@ Module modCollarsBackNecklines
         If udtStyle.BClosure = 0 Then
             giBodySideXData = 209
         End If
-        DrawText(dpP0, 117)
+        DrawText(dpP0, lyLCollar)
 
         dpP0.X = 0
         dpP0.Y = -4
-        SeparatePieces(117, dpP0)
+        SeparatePieces(lyLCollar, dpP0)
     End Sub
     Friend Sub TieCollarOpenBack()
         'Define and draw collar pattern from neck
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'Calculate collar pattern
@@ -520,14 +520,14 @@ Module modCollarsBackNecklines
             dpP1.Y = -udtSetting.SeamAll
             DrawMarkings(dpP0, dpP1)
 
-            AddSeams(116, colUCollar, False)
+            AddSeams(lyUCollar, colUCollar, False)
         End If
 
         'add text
         dpP0.X = dBJewelNeckLength + 1
         dpP0.Y = dCollarHeight - 0.5
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
     End Sub
     Friend Sub CutOnBandCollarOpenBack()
         'DrawCollar  draw collar pattern open back closure 
@@ -535,7 +535,7 @@ Module modCollarsBackNecklines
         Dim DBand As Double
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 116)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         'Calculate collar pattern
@@ -617,7 +617,7 @@ Module modCollarsBackNecklines
 
         'seams
         If udtSetting.SeamAll > 0.0# Then
-            AddSeams(116, colUCollar, True)
+            AddSeams(lyUCollar, colUCollar, True)
         End If
 
         'add text
@@ -625,7 +625,7 @@ Module modCollarsBackNecklines
         ' Label sits at half the collar width, a quarter of the stand height.
         dpP0.Y = udtSetting.CollarWidth / 2
         gsPieceName = udtStyleText.CollarStyle & " Collar"
-        DrawText(dpP0, 116)
+        DrawText(dpP0, lyUCollar)
 
     End Sub
 

@@ -248,7 +248,7 @@ Module modDrawShoulderlines
         'In case of Neck Dart draw RIGHT shoulder line.
         Select Case udtStyle.FDarts
             Case 8 'Lapped
-                gActiveCAD.SetLayer(-1, 100)
+                gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
                 Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
                     ' Case placket matches when ShoulderPlacket is True, the same as an If test.
@@ -288,7 +288,7 @@ Module modDrawShoulderlines
                     Locate(NeckPt, ShoulderRight, 0.5, P1)
                     FilledEaseCircleMarking(P1) 'Add fullness circle
                 End If
-                gActiveCAD.SetLayer(-1, 102)
+                gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
                 Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
                     Case placket
@@ -323,7 +323,7 @@ Module modDrawShoulderlines
                 End If
                 ' Back to layer 100 and colUFront, so drawing after this sub lands on the front
                 ' layer.
-                gActiveCAD.SetLayer(-1, 100)
+                gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
             Case 4 'U dart
                 AddLineBP(NeckPt, ShoulderRight)
@@ -414,7 +414,7 @@ Module modDrawShoulderlines
             Case 1
                 ' Rounded to a whole number, while gdFShLth was rounded to three decimals above.
                 LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt))
-                gActiveCAD.SetLayer(-1, 104)
+                gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
                 Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
                     Case placket
@@ -438,7 +438,7 @@ Module modDrawShoulderlines
                     FilledEaseCircleMarking(P1) 'Add fullness circle 
                 End If
 
-                gActiveCAD.SetLayer(-1, 105)
+                gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
                 Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
                     Case placket
@@ -460,7 +460,7 @@ Module modDrawShoulderlines
                     Locate(ShoulderPt, ShoulderRight, 0.5, P0)
                     FilledEaseCircleMarking(P0) 'Add fullness circle
                 End If
-                gActiveCAD.SetLayer(-1, 104)
+                gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
             Case Else
                 Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -549,7 +549,7 @@ Module modDrawShoulderlines
         'Vertical opening closed with Buttons
         Dim PlacketW As Double = udtSetting.ButtonWidth * 2 + 0.375 '3 / 4 pr 2.5 inches
 
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         'draw shoulder line to sleeve line 
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -583,7 +583,7 @@ Module modDrawShoulderlines
                 AddLineBP(NeckPt, ShortTopPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 126)
+        gActiveCAD.SetLayer(-1, lySleeveShort)
         gActiveCAD.SetColor(-1, colSleeveShort)
         'Draw floating shortsleeve shoulder line
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -616,7 +616,7 @@ Module modDrawShoulderlines
                 AddLineBP(ShortTopPt, TopWristPt) 'right side
         End Select
 
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
 
     End Sub
@@ -626,7 +626,7 @@ Module modDrawShoulderlines
         Dim placket As Boolean = True
         Dim PlacketW As Double = udtSetting.ButtonWidth + 0.25 '1 1/4
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         'Draw shoulder line to sleeve line 
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -647,7 +647,7 @@ Module modDrawShoulderlines
                 AddLineBP(NeckPt, ShortTopPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 127)
+        gActiveCAD.SetLayer(-1, lySleeveShortBack)
         gActiveCAD.SetColor(-1, colSleeveShortBack)
         'Draw floating shortsleeve shoulder line back
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -669,7 +669,7 @@ Module modDrawShoulderlines
                 AddLineBP(TopWristPt, ShortTopPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
     End Sub
     ''' <summary>
@@ -683,7 +683,7 @@ Module modDrawShoulderlines
         'Vertical opening closed with Buttons
         Dim PlacketW As Double = udtSetting.ButtonWidth * 2 + 0.375 '3 / 4 pr 2.5 inches
 
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         'draw shoulder line to sleeve line 
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -714,7 +714,7 @@ Module modDrawShoulderlines
                 AddLineBP(NeckPt, ShoulderPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         'Draw floating shortsleeve shoulder line
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -747,7 +747,7 @@ Module modDrawShoulderlines
                 AddLineBP(ShoulderPt, ShortTopPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 126)
+        gActiveCAD.SetLayer(-1, lySleeveShort)
         gActiveCAD.SetColor(-1, colSleeveShort)
         'Draw floating shortsleeve shoulder line
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -780,7 +780,7 @@ Module modDrawShoulderlines
                 AddLineBP(ShortTopPt, TopWristPt) 'right side
         End Select
 
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
     End Sub
 
@@ -793,7 +793,7 @@ Module modDrawShoulderlines
         Dim placket As Boolean = True
         Dim PlacketW As Double = udtSetting.ButtonWidth + 0.25 '1 1/4
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         'Draw shoulder line to sleeve line 
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -812,7 +812,7 @@ Module modDrawShoulderlines
                 AddLineBP(NeckPt, ShoulderPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         'Draw floating shortsleeve shoulder line back
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -834,7 +834,7 @@ Module modDrawShoulderlines
                 AddLineBP(ShortTopPt, ShoulderPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 127)
+        gActiveCAD.SetLayer(-1, lySleeveShortBack)
         gActiveCAD.SetColor(-1, colSleeveShortBack)
         'Draw floating shortsleeve shoulder line back
         Select Case udtStyle.ShoulderPlacket 'with a shoulder placket
@@ -856,7 +856,7 @@ Module modDrawShoulderlines
                 AddLineBP(TopWristPt, ShortTopPt)
         End Select
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
     End Sub
 

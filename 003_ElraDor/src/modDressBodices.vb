@@ -113,7 +113,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             'Calculations
@@ -215,10 +215,10 @@ Module modDressBodices
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = ("Front")
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             'Seams
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
             'Peplum/belt
             If udtStyle.ULength = 2 Then Call BeltFront()
@@ -236,7 +236,7 @@ Module modDressBodices
     ''' </summary>
     Friend Sub DressBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         'Calculations
@@ -275,11 +275,11 @@ Module modDressBodices
         If udtStyle.BWaistStyle = 1 Then BSideWaist.Y = BackFinLength
 
         'Neckline
-        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        Call DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
         ' Layer and color are set again after the neckline call, so the lines below go on layer
         ' 104 with colUBack whatever that call left active.
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         'Shoulder Line
@@ -314,10 +314,10 @@ Module modDressBodices
         dpP0.X = (-(gdBodyWidth - 3))
         dpP0.Y = (Depth) + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         'Seam Allowances
-        If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         'Peplum/belt
         If udtStyle.ULength = 2 Then
@@ -327,7 +327,7 @@ Module modDressBodices
         ' The offset from GetSeparatePiecesBackOffset is used to space layer 104. The same X is
         ' kept in gdSloperXOffset and gdBackXOffset.
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdSloperXOffset = dpP0.X
         gdBackXOffset = dpP0.X
     End Sub
@@ -336,7 +336,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -468,10 +468,10 @@ Module modDressBodices
             dpP0.X = -(3)
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             'Seams
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
             'Peplum/belt
             If udtStyle.ULength = 2 Then Call BeltFront()
@@ -489,7 +489,7 @@ Module modDressBodices
 
     Friend Sub DressOneShoulderBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         giBBodySide = 0
@@ -583,13 +583,13 @@ Module modDressBodices
         dpP0.X = (-(gdBodyWidth - 3))
         dpP0.Y = (Depth) + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         'Seam Allowances
-        If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 
         If udtStyle.ULength = 2 Then Call BeltBack()
 
@@ -606,7 +606,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -670,10 +670,10 @@ Module modDressBodices
             dpP0.X = FArmDepth.X + 6
             dpP0.Y = ArmscyeTop.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             'Mirror the Other Side
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 1
             Call DrawBustPt(BustAdj)
@@ -762,7 +762,7 @@ Module modDressBodices
             Call DrawGrainline(dpP0, dpP1)
 
             'Seam allowance
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
 
             'Switch the dart points back
@@ -784,7 +784,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -814,7 +814,7 @@ Module modDressBodices
             Call CalcNeckShoulderPoints(BustAdj)
 
             'CHANGE THE LAYER
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -913,14 +913,14 @@ Module modDressBodices
             Call AddLineBP(dpP0, FSideWaist)
 
             'Seams
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
 
             'Front Marking
             dpP0.X = (-3)
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
 
         Catch ex As Exception
@@ -937,7 +937,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -966,7 +966,7 @@ Module modDressBodices
             Call CalcNeckline()
             Call CalcNeckShoulderPoints(BustAdj)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -999,7 +999,7 @@ Module modDressBodices
             dpP0.X = (-3)
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             ' Waist darts are drawn only for a positive NumFTorsoDarts. Zero leaves the waist
             ' plain.
@@ -1010,7 +1010,7 @@ Module modDressBodices
             'Mirror the Other Side
             giFBodySide = 1
             'CHANGE THE LAYER
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             ArmscyeTop.X = -(ArmscyeTop.X)
@@ -1040,7 +1040,7 @@ Module modDressBodices
             Call AddLineBP(dpP0, FSideWaist)
 
             'Seams
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -1051,7 +1051,7 @@ Module modDressBodices
 
     Friend Sub DressTankBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         'Calculations
@@ -1075,9 +1075,9 @@ Module modDressBodices
         gdpBSideWaist.X = BSideWaist.X
         gdpBSideWaist.Y = BSideWaist.Y
         'Neckline
-        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        Call DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         'Shoulder Line
@@ -1142,10 +1142,10 @@ Module modDressBodices
         dpP0.X = (-(gdBodyWidth - 3))
         dpP0.Y = (Depth) + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         'Seam Allowances
-        If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         'Peplum/belt
         If udtStyle.ULength = 2 Then
@@ -1154,7 +1154,7 @@ Module modDressBodices
 
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdSloperXOffset = dpP0.X
         gdBackXOffset = dpP0.X
 
@@ -1164,7 +1164,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -1297,7 +1297,7 @@ Module modDressBodices
             Call EmpireFrontWaistline()
 
             'draw the strap
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             Call AddArcBP(RShoulderPt, RUArmMid, RArmscyeTop)
@@ -1313,10 +1313,10 @@ Module modDressBodices
 
             'Seams
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
             ' The strap is on its own layer, so it gets its own seam pass. The body layer 100 is
             ' handled by the line above.
-            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             If udtStyle.ULength = 2 Then
                 Call BeltFront()
@@ -1326,20 +1326,20 @@ Module modDressBodices
             dpP0.X = (FArmDepth.X) + 4
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             'Strap Marking
 
             dpP0.X = (RNeckPt.X) + 0.25
             dpP0.Y = (RNeckPt.Y) - 1
             gsPieceName = "Front Strap"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
 
             dpP0.X = 0
             dpP0.Y = 3
             ' Only the strap layer 102 is passed here, with a Y offset of 3. The body on layer 100
             ' is not passed.
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -1377,7 +1377,7 @@ Module modDressBodices
 
         ShoulderCut = udtMeas.Cb
         'CHANGE THE LAYER
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         BNeckPt.X = gdpBNeckPt.X
@@ -1458,7 +1458,7 @@ Module modDressBodices
 
         Call EmpireBackWaistline()
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         'Second Strap
@@ -1478,18 +1478,18 @@ Module modDressBodices
         dpP0.X = (-(gdBodyWidth - 3))
         dpP0.Y = (Depth) + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         'back strap marking
         dpP0.X = (LShoulderPt.X + 0.25)
         dpP0.Y = LShoulderPt.Y - 1
         gsPieceName = "Back Strap"
-        Call DrawText(dpP0, 105)
+        Call DrawText(dpP0, lyUSBack)
 
 
         'Seam Allowance
-        If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
 
         'Peplum/belt
         If udtStyle.ULength = 2 Then
@@ -1500,12 +1500,12 @@ Module modDressBodices
         Call GetSeparatePiecesBackOffset(dpP0)
 
         'The first back pattern
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
         'the second back pattern (strap)
         dpP0.Y = 3
-        Call SeparatePieces(105, dpP0)
+        Call SeparatePieces(lyUSBack, dpP0)
 
     End Sub
 
@@ -1513,7 +1513,7 @@ Module modDressBodices
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -1545,7 +1545,7 @@ Module modDressBodices
             Dim bandeauFdp As Point2d
             bandeauFdp.X = 0
             bandeauFdp.Y = FArmDepth.Y + 1
-            Call DrawAlternateCenterFront(bandeauFdp, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(bandeauFdp, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             Call DrawBustPt(BustAdj)
 
@@ -1589,9 +1589,9 @@ Module modDressBodices
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
             dpP0.X = FArmDepth.X + 4
 
@@ -1643,7 +1643,7 @@ Module modDressBodices
         bandeauBdp.Y = BArmDepth.Y + 1
         Call DrawAlternateCenterBack(bandeauBdp, BackFinLength, HemAllowance, False, 104, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         'Back Armhole
@@ -1665,7 +1665,7 @@ Module modDressBodices
         Call EmpireBackWaistline()
 
         'Seam Allowances
-        If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         If udtStyle.ULength = 2 Then
             Call BeltBack()
@@ -1675,11 +1675,11 @@ Module modDressBodices
         dpP0.X = (-(gdBodyWidth - 3))
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         'Piece Spacing
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub

@@ -76,7 +76,7 @@ Module modDressDolman
             WaistDartCenter.Y = WaistDartCenter.Y - udtSetting.Blousing
 
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -102,7 +102,7 @@ Module modDressDolman
             Locate(NeckPt, TopWristPt, gdFShLth, ShoulderPt)
             FilledRectangleMarking(ShoulderPt)
 
-            DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, 100, colUFront)
+            DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, lyUFront, colUFront)
 
             If udtStyle.SleeveDetachable Then
                 ConvertibleDolmanSleeveFront(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderPt, MidSidePt, FArmDepth)
@@ -133,8 +133,8 @@ Module modDressDolman
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            DrawStyleText(dpP0, lyUFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
             If udtStyle.ULength = 2 Then BeltFront()
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
@@ -142,7 +142,7 @@ Module modDressDolman
             If udtStyle.SleeveDetachable Then
                 dpP0.X = -5
                 dpP0.Y = 0
-                SeparatePieces(126, dpP0)
+                SeparatePieces(lySleeveShort, dpP0)
             End If
 
         Catch ex As Exception
@@ -170,8 +170,8 @@ Module modDressDolman
 
             ' HemAllowance is never assigned in the back routines. It carries the value the last
             ' front routine copied from udtSetting.SeamAll.
-            DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-            gActiveCAD.SetLayer(, 104)
+            DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+            gActiveCAD.SetLayer(, lyUBack)
             gActiveCAD.SetColor(, colUBack)
             NeckPt.X = gdpBNeckPt.X
             NeckPt.Y = gdpBNeckPt.Y
@@ -194,11 +194,11 @@ Module modDressDolman
             ' Backs use +gdRAngle where fronts use -gdRAngle, so the wrist edge falls on the
             ' underarm side of a mirrored piece.
             LinePt(TopWristPt, BottomWristPt, udtSetting.SleeveHemCir / 2, gdRAngle, BottomWristPt)
-            DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, 104, colUBack)
+            DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, lyUBack, colUBack)
 
             If udtStyle.SleeveDetachable Then
                 ConvertibleDolmanSleeveBack(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderLeft, MidSidePt, BArmDepth)
-                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, 127, colSleeveShortBack)
+                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, lySleeveShortBack, colSleeveShortBack)
             Else
                 DrawBackShoulderLinePlacket(NeckPt, TopWristPt, ShoulderRight, ShoulderLeft)
                 If udtStyle.SleeveCuff = 0 Then
@@ -207,7 +207,7 @@ Module modDressDolman
                 Else
                     AddLineBP(TopWristPt, BottomWristPt)
                 End If
-                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, 104, colUBack)
+                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, lyUBack, colUBack)
 
             End If
 
@@ -221,8 +221,8 @@ Module modDressDolman
             dpP0.X = -(gdBodyWidth - 3)
             dpP0.Y = Depth + 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
-            If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+            DrawText(dpP0, lyUBack)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
             If udtStyle.ULength = 2 Then BeltBack()
 
             If udtStyle.SleeveDetachable Then
@@ -231,14 +231,14 @@ Module modDressDolman
                 ' the last shift, which is always the back's.
                 dpP0.X = -((udtSetting.SleeveLength + 10) * 2)
                 dpP0.Y = 0
-                SeparatePieces(127, dpP0)
+                SeparatePieces(lySleeveShortBack, dpP0)
                 dpP0.X = -(((udtSetting.SleeveLength + 10) * 2) + 5)
                 dpP0.Y = 0
-                SeparatePieces(104, dpP0)
+                SeparatePieces(lyUBack, dpP0)
             Else
                 dpP0.X = -(((udtSetting.SleeveLength + 6) * 2))
                 dpP0.Y = 0
-                SeparatePieces(104, dpP0)
+                SeparatePieces(lyUBack, dpP0)
             End If
             gdBackXOffset = dpP0.X
         Catch ex As Exception
@@ -289,7 +289,7 @@ Module modDressDolman
 
             GetEmpireFinLength(FrontFinLength, BackFinLength)
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -317,7 +317,7 @@ Module modDressDolman
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
             ' The side front edge uses the same 2 notch distance. P2 at 1.75 along the waist leg
             ' sets how far the curve bulges between P0 and LVar.
@@ -335,17 +335,17 @@ Module modDressDolman
 
             ' The underarm seam is drawn on the side front layer 102 because the princess seam
             ' splits the side from the centre front.
-            DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, 102, colUSFront)
+            DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, lyUSFront, colUSFront)
             ' Layer 102 and its colour are selected again so the following lines land on the side
             ' front, whatever the call above left active.
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
 
             If udtStyle.SleeveDetachable Then
                 ConvertibleDolmanSleeveFront(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderRight, MidSidePt, FArmDepth)
             Else
                 DrawFrontShoulderLinePlacket(NeckPt, TopWristPt, ShoulderRight, ShoulderLeft)
-                gActiveCAD.SetLayer(, 102)
+                gActiveCAD.SetLayer(, lyUSFront)
                 gActiveCAD.SetColor(, colUSFront)
                 If udtStyle.SleeveCuff = 0 Then
                     DrawHemline(TopWristPt, BottomWristPt)
@@ -356,7 +356,7 @@ Module modDressDolman
 
             End If
 
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
 
             ' The grainline runs 3 inside the arm depth, from the underarm down to 2 past the
@@ -379,25 +379,25 @@ Module modDressDolman
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y + 2
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
             If udtStyle.ULength = 2 Then BeltFront()
 
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
 
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
             If udtStyle.SleeveDetachable Then
                 dpP0.X = -10
                 dpP0.Y = 0
-                SeparatePieces(126, dpP0)
+                SeparatePieces(lySleeveShort, dpP0)
             End If
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
@@ -429,8 +429,8 @@ Module modDressDolman
             BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
             Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
-            DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-            gActiveCAD.SetLayer(, 104)
+            DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+            gActiveCAD.SetLayer(, lyUBack)
             gActiveCAD.SetColor(, colUBack)
             NeckPt.X = gdpBNeckPt.X
             NeckPt.Y = gdpBNeckPt.Y
@@ -452,7 +452,7 @@ Module modDressDolman
             dpP0.X = BUDartPoint.X
             dpP0.Y = BUDartPoint.Y + 0.25
             AddArcBP(BUDartPoint, dpP0, ShoulderLeft)
-            gActiveCAD.SetLayer(, 105)
+            gActiveCAD.SetLayer(, lyUSBack)
             gActiveCAD.SetColor(, colUSBack)
             FilledRectangleMarking(ShoulderPt)
             Locate(TopWristPt, ShoulderPt, udtSetting.SleeveHemCir / 2, BottomWristPt)
@@ -469,18 +469,18 @@ Module modDressDolman
             dpP1.X = gdpBArmDepth.X - 4
             dpP1.Y = BackFinLength + 2
             DrawGrainline(dpP0, dpP1)
-            DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, 105, colUSBack)
-            gActiveCAD.SetLayer(, 105)
+            DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, lyUSBack, colUSBack)
+            gActiveCAD.SetLayer(, lyUSBack)
             gActiveCAD.SetColor(, colUSBack)
 
             If udtStyle.SleeveDetachable Then
                 ConvertibleDolmanSleeveBack(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderLeft, MidSidePt, BArmDepth)
-                gActiveCAD.SetLayer(, 105)
+                gActiveCAD.SetLayer(, lyUSBack)
                 gActiveCAD.SetColor(, colUSBack)
-                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, 127, colSleeveShortBack)
+                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, lySleeveShortBack, colSleeveShortBack)
             Else
                 DrawBackShoulderLinePlacket(NeckPt, TopWristPt, ShoulderRight, ShoulderLeft)
-                gActiveCAD.SetLayer(, 105)
+                gActiveCAD.SetLayer(, lyUSBack)
                 gActiveCAD.SetColor(, colUSBack)
                 If udtStyle.SleeveCuff = 0 Then
                     DrawHemline(TopWristPt, BottomWristPt)
@@ -489,11 +489,11 @@ Module modDressDolman
                     AddLineBP(TopWristPt, BottomWristPt)
                 End If
 
-                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, 105, colUSBack)
+                If udtStyle.SleeveCuff > 0 Then DolmanSleevePlacket(TopWristPt, BottomWristPt, lyUSBack, colUSBack)
 
             End If
 
-            gActiveCAD.SetLayer(, 105)
+            gActiveCAD.SetLayer(, lyUSBack)
             gActiveCAD.SetColor(, colUSBack)
 
             gdBArmLength = LINELENGTH(ShoulderPt, BArmDepth)
@@ -504,20 +504,20 @@ Module modDressDolman
             dpP0.X = -(gdBodyWidth - 1)
             dpP0.Y = Depth + 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
+            DrawText(dpP0, lyUBack)
             dpP0.X = BUDartPoint.X + 1
             dpP0.Y = Depth + 2
             gsPieceName = "Side Back"
-            DrawText(dpP0, 105)
+            DrawText(dpP0, lyUSBack)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSBack, colUSBack, True)
             If udtStyle.ULength = 2 Then BeltBack()
 
             If udtStyle.SleeveDetachable Then
                 dpP0.X = -(10 + ((udtSetting.SleeveLength + 6) * 2))
                 dpP0.Y = 0
-                SeparatePieces(127, dpP0)
+                SeparatePieces(lySleeveShortBack, dpP0)
             Else
                 dpP0.X = -(5 + (((udtSetting.SleeveLength + 6) * 2)))
             End If
@@ -528,13 +528,13 @@ Module modDressDolman
             ' the back at -73.
             dpP0.X = dpP0.X - 7
             dpP0.Y = 0
-            SeparatePieces(105, dpP0)
+            SeparatePieces(lyUSBack, dpP0)
             ' gdSideBackXOffset and gdBackXOffset record the final shifts, so they must be taken
             ' right after each SeparatePieces call that uses them.
             gdSideBackXOffset = dpP0.X
             dpP0.X = dpP0.X - 9
             dpP0.Y = 0
-            SeparatePieces(104, dpP0)
+            SeparatePieces(lyUBack, dpP0)
             gdBackXOffset = dpP0.X
         Catch ex As Exception
             Dim ProcName As String
@@ -566,7 +566,7 @@ Module modDressDolman
             WaistDartCenter.Y = WaistDartCenter.Y - udtSetting.Blousing
 
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -652,8 +652,8 @@ Module modDressDolman
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            DrawStyleText(dpP0, lyUFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
             If udtStyle.ULength = 2 Then BeltFront()
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
 
@@ -680,9 +680,9 @@ Module modDressDolman
 
             CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
 
-            DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+            DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-            gActiveCAD.SetLayer(, 104)
+            gActiveCAD.SetLayer(, lyUBack)
             gActiveCAD.SetColor(, colUBack)
             NeckPt.X = gdpBNeckPt.X
             NeckPt.Y = gdpBNeckPt.Y
@@ -812,15 +812,15 @@ Module modDressDolman
             dpP0.X = -(gdBodyWidth - 3)
             dpP0.Y = Depth + 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
-            If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+            DrawText(dpP0, lyUBack)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
             If udtStyle.ULength = 2 Then BeltBack()
 
             ' The back is moved by twice (SleeveLength + 6) so its sleeve clears the front's.
             ' SleeveLength 20 gives -52. The offset is kept in gdBackXOffset.
             dpP0.X = (-((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 0
-            SeparatePieces(104, dpP0)
+            SeparatePieces(lyUBack, dpP0)
             gdBackXOffset = dpP0.X
         Catch ex As Exception
             Dim ProcName As String
@@ -855,7 +855,7 @@ Module modDressDolman
 
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
 
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -887,7 +887,7 @@ Module modDressDolman
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
             Locate(FUDartPoint, ShoulderLeft, 2, P0)
             Locate(FUDartPoint, WaistLeftDart, 2, LVar)
@@ -959,18 +959,18 @@ Module modDressDolman
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y + 2
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
             If udtStyle.ULength = 2 Then BeltFront()
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
         Catch ex As Exception
@@ -1001,9 +1001,9 @@ Module modDressDolman
             BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
             Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
-            DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+            DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-            gActiveCAD.SetLayer(, 104)
+            gActiveCAD.SetLayer(, lyUBack)
             gActiveCAD.SetColor(, colUBack)
             NeckPt.X = gdpBNeckPt.X
             NeckPt.Y = gdpBNeckPt.Y
@@ -1029,7 +1029,7 @@ Module modDressDolman
             dpP0.Y = BUDartPoint.Y + 0.25
             AddArcBP(BUDartPoint, dpP0, ShoulderLeft)
 
-            gActiveCAD.SetLayer(, 105)
+            gActiveCAD.SetLayer(, lyUSBack)
             gActiveCAD.SetColor(, colUSBack)
 
             AddLineBP(ShoulderRight, TopWristPt)
@@ -1143,25 +1143,25 @@ Module modDressDolman
             dpP0.X = -(gdBodyWidth - 1)
             dpP0.Y = Depth + 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
+            DrawText(dpP0, lyUBack)
             dpP0.X = BUDartPoint.X + 1
             dpP0.Y = Depth + 2
             gsPieceName = "Side Back"
-            DrawText(dpP0, 105)
+            DrawText(dpP0, lyUSBack)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSBack, colUSBack, True)
             If udtStyle.ULength = 2 Then BeltBack()
 
             ' The back goes 3 further out than the side back. With SleeveLength 20, the back moves
             ' to -55 and the side back to -52.
             dpP0.X = -((3) + ((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 0
-            SeparatePieces(104, dpP0)
+            SeparatePieces(lyUBack, dpP0)
             gdBackXOffset = dpP0.X
             dpP0.X = (-((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 0
-            SeparatePieces(105, dpP0)
+            SeparatePieces(lyUSBack, dpP0)
             gdSideBackXOffset = dpP0.X
 
         Catch ex As Exception
@@ -1216,7 +1216,7 @@ Module modDressDolman
                     LVar2.Y = LVar1.Y + 1.5
             End Select
 
-            gActiveCAD.SetLayer(, 131)
+            gActiveCAD.SetLayer(, lyYFront)
             gActiveCAD.SetColor(, colYFront)
             DrawYokeFrontNeckline(LVar2.Y, BustAdj)
 
@@ -1251,10 +1251,10 @@ Module modDressDolman
                     AddArcBP(dpP0, dpP1, LVar2)
             End Select
 
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
 
-            DrawAlternateCenterFront(LVar2, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            DrawAlternateCenterFront(LVar2, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             DrawBustPt(BustAdj)
             dpP0.X = ShoulderPt.X
@@ -1315,19 +1315,19 @@ Module modDressDolman
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = LVar2.Y - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = LVar2.Y + 4
             gsPieceName = "Yoke Front"
-            DrawText(dpP0, 131)
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront, True)
+            DrawText(dpP0, lyYFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyYFront, colYFront, True)
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
 
             dpP0.X = 0
             dpP0.Y = 4
-            SeparatePieces(131, dpP0)
+            SeparatePieces(lyYFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String
             ProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -1383,7 +1383,7 @@ Module modDressDolman
                 Case 4
                     LVar2.Y = LVar1.Y + 1.5
             End Select
-            gActiveCAD.SetLayer(, 132)
+            gActiveCAD.SetLayer(, lyYBack)
             gActiveCAD.SetColor(, colYBack)
             DrawYokeBackNeckline(LVar2.Y)
 
@@ -1414,7 +1414,7 @@ Module modDressDolman
                     AddArcBP(dpP0, dpP1, LVar2)
             End Select
 
-            gActiveCAD.SetLayer(, 104)
+            gActiveCAD.SetLayer(, lyUBack)
             gActiveCAD.SetColor(, colUBack)
             DrawAlternateCenterBack(LVar2, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 
@@ -1514,19 +1514,19 @@ Module modDressDolman
             dpP0.X = -(gdBodyWidth - 3)
             dpP0.Y = LVar2.Y - 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
+            DrawText(dpP0, lyUBack)
             dpP0.X = -(gdBodyWidth - 3)
             dpP0.Y = LVar2.Y + 4
             gsPieceName = "Yoke Back"
-            DrawText(dpP0, 132)
-            If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack, True)
+            DrawText(dpP0, lyYBack)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyYBack, colYBack, True)
             dpP0.X = (-((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 0
-            SeparatePieces(104, dpP0)
+            SeparatePieces(lyUBack, dpP0)
             dpP0.X = (-((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 4
-            SeparatePieces(132, dpP0)
+            SeparatePieces(lyYBack, dpP0)
             gdBackXOffset = dpP0.X
         Catch ex As Exception
             Dim ProcName As String
@@ -1585,7 +1585,7 @@ Module modDressDolman
             ' The yoke line meets centre front at X = 0, 1.5 from the underarm yoke point.
             LVar3.X = 0
             LVar3.Y = LVar1.Y + 1.5
-            gActiveCAD.SetLayer(, 131)
+            gActiveCAD.SetLayer(, lyYFront)
             gActiveCAD.SetColor(, colYFront)
             DrawYokeFrontNeckline(LVar3.Y, BustAdj)
 
@@ -1611,9 +1611,9 @@ Module modDressDolman
 
             AddArcBP(dpP0, dpP1, LVar1)
             AddLineBP(dpP0, LVar3)
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
-            DrawAlternateCenterFront(LVar3, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            DrawAlternateCenterFront(LVar3, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             DrawBustPt(BustAdj)
 
@@ -1636,7 +1636,7 @@ Module modDressDolman
             Locate(FUDartPoint, WaistRightDart, 2, P1)
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
             Locate(FUDartPoint, ShoulderLeft, 2, P0)
             Locate(FUDartPoint, WaistLeftDart, 2, P1)
@@ -1712,27 +1712,27 @@ Module modDressDolman
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = LVar3.Y - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = ShoulderLeft.X - 3
             dpP0.Y = LVar3.Y - 2
             gsPieceName = "Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = LVar3.Y + 4
             gsPieceName = "Yoke Front"
-            DrawText(dpP0, 131)
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront, True)
+            DrawText(dpP0, lyYFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyYFront, colYFront, True)
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
 
             dpP0.X = -4
             dpP0.Y = 0
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
             dpP0.X = 0
             dpP0.Y = 4
-            SeparatePieces(131, dpP0)
+            SeparatePieces(lyYFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String
             ProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -1787,7 +1787,7 @@ Module modDressDolman
             ShoulderLeft.Y = LVar2.Y
             ShoulderRight.X = BUDartPoint.X
             ShoulderRight.Y = LVar2.Y
-            gActiveCAD.SetLayer(, 132)
+            gActiveCAD.SetLayer(, lyYBack)
             gActiveCAD.SetColor(, colYBack)
             DrawYokeBackNeckline(LVar2.Y)
 
@@ -1811,7 +1811,7 @@ Module modDressDolman
 
             AddLineBP(dpP0, LVar2)
 
-            gActiveCAD.SetLayer(, 104)
+            gActiveCAD.SetLayer(, lyUBack)
             gActiveCAD.SetColor(, colUBack)
             DrawAlternateCenterBack(LVar2, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 
@@ -1823,7 +1823,7 @@ Module modDressDolman
             dpP0.Y = BUDartPoint.Y + 0.25
             AddArcBP(BUDartPoint, dpP0, ShoulderLeft)
 
-            gActiveCAD.SetLayer(, 105)
+            gActiveCAD.SetLayer(, lyUSBack)
             gActiveCAD.SetColor(, colUSBack)
             dpP0.X = ShoulderPt.X
             dpP0.Y = LVar1.Y + 1.5
@@ -1922,30 +1922,30 @@ Module modDressDolman
             dpP0.X = -(gdBodyWidth - 1)
             dpP0.Y = LVar2.Y - 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
+            DrawText(dpP0, lyUBack)
             dpP0.X = BUDartPoint.X + 1
             dpP0.Y = LVar2.Y - 2
             gsPieceName = "Side Back"
-            DrawText(dpP0, 105)
+            DrawText(dpP0, lyUSBack)
             dpP0.X = -(gdBodyWidth - 3)
             dpP0.Y = LVar2.Y + 4
             gsPieceName = "Yoke Back"
-            DrawText(dpP0, 132)
-            If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack, True)
+            DrawText(dpP0, lyYBack)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSBack, colUSBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyYBack, colYBack, True)
             dpP0.X = (-((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 0
-            SeparatePieces(104, dpP0)
+            SeparatePieces(lyUBack, dpP0)
             ' The side back moves by 2 x SleeveLength, which is 12 less than the back and yoke.
             ' The yoke also drops 4 in Y, and gdBackXOffset records the yoke's X, which equals the
             ' back's.
             dpP0.X = (-(udtSetting.SleeveLength * 2))
             dpP0.Y = 0
-            SeparatePieces(105, dpP0)
+            SeparatePieces(lyUSBack, dpP0)
             dpP0.X = (-((udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 4
-            SeparatePieces(132, dpP0)
+            SeparatePieces(lyYBack, dpP0)
             gdBackXOffset = dpP0.X
         Catch ex As Exception
             Dim ProcName As String
@@ -1988,7 +1988,7 @@ Module modDressDolman
             CalcNeckline()
             CalcNeckShoulderPoints(BustAdj)
 
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -2008,7 +2008,7 @@ Module modDressDolman
             ShoulderLeft.Y = ShoulderRight.Y
             AddLineBP(NeckPt, ShoulderRight)
             AddLineBP(ShoulderRight, FUDartPoint)
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
             Locate(FUDartPoint, ShoulderLeft, 2, P0)
             Locate(FUDartPoint, WaistLeftDart, 2, LVar)
@@ -2082,13 +2082,13 @@ Module modDressDolman
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y + 2
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
             ' The cross panel gets a second grainline on centre front (X = 0), from the finished
             ' length up to the bust point's Y.
@@ -2133,11 +2133,11 @@ Module modDressDolman
             AddLineBP(dpP0, dpP1)
 
             If udtStyle.ULength = 2 Then BeltFront()
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
         Catch ex As Exception
@@ -2178,7 +2178,7 @@ Module modDressDolman
             GetExtensions(fBtmExt, BExtension)
             CalcNeckline()
             CalcNeckShoulderPoints(BustAdj)
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -2208,7 +2208,7 @@ Module modDressDolman
 
             AddLineBP(NeckPt, ShoulderRight)
             AddLineBP(ShoulderRight, FUDartPoint)
-            gActiveCAD.SetLayer(, 102)
+            gActiveCAD.SetLayer(, lyUSFront)
             gActiveCAD.SetColor(, colUSFront)
             Locate(FUDartPoint, ShoulderLeft, 2, P0)
             Locate(FUDartPoint, WaistLeftDart, 2, LVar)
@@ -2280,13 +2280,13 @@ Module modDressDolman
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y + 2
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
-            gActiveCAD.SetLayer(, 100)
+            gActiveCAD.SetLayer(, lyUFront)
             gActiveCAD.SetColor(, colUFront)
             dpP0.X = 0
             dpP0.Y = FrontFinLength
@@ -2323,12 +2323,12 @@ Module modDressDolman
             dpP1.Y = FSideWaist.Y
             AddLineBP(dpP0, dpP1)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
             If udtStyle.ULength = 2 Then BeltFront()
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
             If udtStyle.KimonoStyle = 2 Then DrawGusset()
         Catch ex As Exception

@@ -183,7 +183,7 @@ Module modDressDropSkirtsNEW
                 CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
         End Select
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         Select Case udtStyleText.LStyle
@@ -565,7 +565,7 @@ Module modDressDropSkirtsNEW
 
         ' Re-applied after the helper calls, so the caller carries on with layer 108 and the front
         ' color.
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
     End Sub
@@ -579,7 +579,7 @@ Module modDressDropSkirtsNEW
         If giGarmentType = 3 Then
             Call DressDropSkirtBackSeams(CbWaistPt, CbHem)
         Else
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
 
             Call GetExtensions(FExtension, BExtension)
@@ -865,7 +865,7 @@ Module modDressDropSkirtsNEW
                         End If
                     End If
             End Select
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
 
         End If
@@ -877,7 +877,7 @@ Module modDressDropSkirtsNEW
     ''' cut-on train change what is drawn at CB.
     ''' </summary>
     Friend Sub NEWDressDropSkirtBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d)
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Call GetExtensions(FExtension, BExtension)
@@ -1141,7 +1141,7 @@ Module modDressDropSkirtsNEW
                     Call DrawHemlineSeam(dpP0, dpP1)
                 End If
         End Select
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
     End Sub
@@ -1161,7 +1161,7 @@ Module modDressDropSkirtsNEW
 
         Call DropSkirtFrontSeams(CfWaistPt, CfHem)
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         Call AddLineBP(CfWaistPt, FSideWaist)
@@ -1183,10 +1183,10 @@ Module modDressDropSkirtsNEW
         ' gsPieceName is set immediately before each DrawText call, and every label in this module
         ' follows that order.
         gsPieceName = "Skirt Front"
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(108, colLFront, True)
+            Call AddSeams(lyLFront, colLFront, True)
         End If
 
         Call DropSkirtStraightBack()
@@ -1194,7 +1194,7 @@ Module modDressDropSkirtsNEW
 
     Friend Sub NEWDropSkirtStraightBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Call GetHip(FHip, BHip)
@@ -1233,7 +1233,7 @@ Module modDressDropSkirtsNEW
         End Select
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(112, colLBack)
+            Call AddSeams(lyLBack, colLBack)
         End If
 
         Select Case udtStyleText.LStyle
@@ -1244,17 +1244,17 @@ Module modDressDropSkirtsNEW
                 End Select
                 dpP0.X = -(gdBodyWidth - 2)
                 dpP0.Y = CbWaistPt.Y - 4
-                Call DrawText(dpP0, 112)
+                Call DrawText(dpP0, lyLBack)
                 ' GetSeparatePiecesBackOffset overwrites dpP0, so the label has to be drawn first.
                 Call GetSeparatePiecesBackOffset(dpP0)
-                Call SeparatePieces(112, dpP0)
+                Call SeparatePieces(lyLBack, dpP0)
             Case Else
                 gsPieceName = "Skirt Back"
                 dpP0.X = -(gdBodyWidth - 2)
                 dpP0.Y = CbWaistPt.Y - 4
-                Call DrawText(dpP0, 112)
+                Call DrawText(dpP0, lyLBack)
                 Call GetSeparatePiecesBackOffset(dpP0)
-                Call SeparatePieces(112, dpP0)
+                Call SeparatePieces(lyLBack, dpP0)
         End Select
 
     End Sub
@@ -1265,7 +1265,7 @@ Module modDressDropSkirtsNEW
     ''' </summary>
     Friend Sub NEWDropSkirtFlared()
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         ' ===== Calculations
@@ -1335,9 +1335,9 @@ Module modDressDropSkirtsNEW
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Skirt Front"
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(108, colLFront, True)
+            Call AddSeams(lyLFront, colLFront, True)
         End If
 
         Call DropSkirtFlaredBack()
@@ -1346,7 +1346,7 @@ Module modDressDropSkirtsNEW
 
     Friend Sub NEWDropSkirtFlaredBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         Call GetHip(FHip, BHip)
         Call GetDropBackWaistHip(BSideWaist, BSideHip)
@@ -1399,12 +1399,12 @@ Module modDressDropSkirtsNEW
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Back"
 
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
         End If
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1415,7 +1415,7 @@ Module modDressDropSkirtsNEW
     ''' </summary>
     Friend Sub NEWDropSkirtGathered()
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         Call GetHip(FHip, BHip)
@@ -1442,10 +1442,10 @@ Module modDressDropSkirtsNEW
         dpP0.Y = FSideHem.Y + 2
         gsPieceName = "Skirt Front"
 
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(108, colLFront, False)
+            Call AddSeams(lyLFront, colLFront, False)
         End If
 
         Call DropSkirtGatheredBack()
@@ -1454,7 +1454,7 @@ Module modDressDropSkirtsNEW
 
     Friend Sub NEWDropSkirtGatheredBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Call GetHip(FHip, BHip)
@@ -1489,16 +1489,16 @@ Module modDressDropSkirtsNEW
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = BSideHem.Y + 2
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(112, colLBack, False)
+            Call AddSeams(lyLBack, colLBack, False)
         End If
         ' The back is laid out one and a half gathered widths to the left: 22.5 with the numbers
         ' above.
         dpP0.X = -(udtSetting.SkirtGathers * BHip * 1.5)
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1537,7 +1537,7 @@ Module modDressDropSkirtsNEW
         FCenterHem.X = WaistRightDart.X
         FCenterHem.Y = CfHem.Y
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         dpP0.X = 0.0
@@ -1548,7 +1548,7 @@ Module modDressDropSkirtsNEW
 
         ' Lines from here on belong to the side front on layer 109. Only that piece is moved apart
         ' at the end; the center front stays in place.
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         Call AddLineBP(WaistLeftDart, FSideWaist)
@@ -1574,24 +1574,24 @@ Module modDressDropSkirtsNEW
         dpP0.Y = FSideHem.Y + 2
 
         gsPieceName = "Skirt Front"
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(108, colLFront, False)
+            Call AddSeams(lyLFront, colLFront, False)
         End If
 
         dpP0.X = FSideHip.X + 1
         dpP0.Y = FSideHem.Y + 2
         gsPieceName = "Skirt Side Front"
 
-        Call DrawText(dpP0, 109)
+        Call DrawText(dpP0, lyLSFront)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(109, colLSFront, False)
+            Call AddSeams(lyLSFront, colLSFront, False)
         End If
 
         Call GetSeparatePiecesFrontOffset(dpP0)
-        Call SeparatePieces(109, dpP0)
+        Call SeparatePieces(lyLSFront, dpP0)
 
         Call DropSkirtGoredBack()
 
@@ -1599,7 +1599,7 @@ Module modDressDropSkirtsNEW
 
     Friend Sub NEWDropSkirtGoredBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Call GetHip(FHip, BHip)
@@ -1631,7 +1631,7 @@ Module modDressDropSkirtsNEW
         Call AddLineBP(dpP0, WaistLeftDart)
         Call FilledCircleMarking(WaistLeftDart)
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         Call AddLineBP(WaistRightDart, BSideWaist)
         Call FilledRectangleMarking(BSideWaist)
@@ -1652,26 +1652,26 @@ Module modDressDropSkirtsNEW
                 Call SkirtBackPrincessHemShapes(CbHem, BCenterHem, WaistLeftDart, WaistRightDart, WaistLeftDart, BSideHip, BSideHem)
         End Select
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(112, colLBack, False)
-            Call AddSeams(113, colLSBack, False)
+            Call AddSeams(lyLBack, colLBack, False)
+            Call AddSeams(lyLSBack, colLSBack, False)
         End If
 
         dpP0.X = WaistRightDart.X + 2
         dpP0.Y = BSideHem.Y + 2
         gsPieceName = "Skirt Side Back"
 
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BSideHem.Y + 2
         gsPieceName = "Skirt Back"
 
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         ' Piece 113 goes to the back offset, and piece 112 goes 3 further left at Y = 0.
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -1684,7 +1684,7 @@ Module modDressDropSkirtsNEW
 
             ' ===== Calculations
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             Call GetHip(FHip, BHip)
@@ -1738,7 +1738,7 @@ Module modDressDropSkirtsNEW
             ' below with +=, so this assignment has to come first.
             gdFHemline = LINELENGTH(CfHem, FCenterHem)
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             Call AddLineBP(WaistLeftDart, FSideWaist)
@@ -1789,24 +1789,24 @@ Module modDressDropSkirtsNEW
                 ' With seam allowances, the hem allowances for both front pieces are drawn first,
                 ' then each piece's seams.
                 Call DrawFlaredGoredFrontHemline(CfHem, WaistRightDart, WaistLeftDart, FSideHip, FCenterHem, SideFrontHem, FSideHem, CfHem.Y)
-                Call AddSeams(108, colLFront, True)
-                Call AddSeams(109, colLSFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
+                Call AddSeams(lyLSFront, colLSFront, True)
             End If
 
             dpP0.X = -3
             dpP0.Y = FSideHem.Y + 2
             gsPieceName = "Skirt Front"
-            Call DrawText(dpP0, 108)
+            Call DrawText(dpP0, lyLFront)
 
             dpP0.X = FSideHip.X + 1
             dpP0.Y = FSideHem.Y + 2
             gsPieceName = "Skirt Side Front"
 
-            Call DrawText(dpP0, 109)
+            Call DrawText(dpP0, lyLSFront)
 
             Call GetSeparatePiecesFrontOffset(dpP0)
             dpP0.Y = 0
-            Call SeparatePieces(109, dpP0)
+            Call SeparatePieces(lyLSFront, dpP0)
             Call DropSkirtFlaredGoredBack()
 
         Catch ex As Exception
@@ -1821,7 +1821,7 @@ Module modDressDropSkirtsNEW
 
     Friend Sub NEWDropSkirtFlaredGoredBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Call GetHip(FHip, BHip)
@@ -1872,7 +1872,7 @@ Module modDressDropSkirtsNEW
         ' gdHemLength holds the center back hem length until it is added into gdBHemline with the
         ' side back part.
         gdHemLength = LINELENGTH(CbHem, BCenterHem)
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         SideBackHem.X = WaistRightDart.X
         SideBackHem.Y = CbHem.Y
@@ -1918,25 +1918,25 @@ Module modDressDropSkirtsNEW
 
         If udtSetting.SeamAll > 0.0 Then
             Call DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, BSideHip, BCenterHem, SideBackHem, BSideHem, CbHem.Y)
-            Call AddSeams(112, colLBack, True)
-            Call AddSeams(113, colLSBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
+            Call AddSeams(lyLSBack, colLSBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
         dpP0.Y = BSideHem.Y + 2
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BSideHem.Y + 2
         gsPieceName = "Skirt Back"
 
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         ' Piece 112 is placed 5 to the left of where piece 113 went.
         dpP0.X = dpP0.X - 5
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1947,7 +1947,7 @@ Module modDressDropSkirtsNEW
     ''' </summary>
     Friend Sub NEWDropSkirtTieredFront()
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         Call GetHip(FHip, BHip)
@@ -2102,13 +2102,13 @@ Module modDressDropSkirtsNEW
         AddLineBP(FSideWaist, FMidSideHem)
         AddLineBP(CfMidHem, FMidSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(108, colLFront, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLFront, colLFront, False)
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Tier One"
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
 
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         ' Each later tier is one more multiple of SkirtGathers times FHip wide. SkirtGathers 1.5
@@ -2123,19 +2123,19 @@ Module modDressDropSkirtsNEW
         AddLineBP(FMidSideHem, FSideHem)
         AddLineBP(CfHem, FSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(109, colLSFront, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLSFront, colLSFront, False)
         dpP0.X = -4
         dpP0.Y = CfHem.Y - 2
         gsPieceName = "Tier Two"
-        Call DrawText(dpP0, 109)
+        Call DrawText(dpP0, lyLSFront)
         ' Tiers are laid out in fixed steps of 15 down, -15, -30, -45 and -60 for Tiers Two to
         ' Five, whatever their depth.
         dpP0.X = 0
         dpP0.Y = -15
 
-        Call SeparatePieces(109, dpP0)
+        Call SeparatePieces(lyLSFront, dpP0)
 
-        gActiveCAD.SetLayer(-1, 110)
+        gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
 
         FSideHem.X = -(udtSetting.SkirtGathers * 3 * FHip)
@@ -2148,14 +2148,14 @@ Module modDressDropSkirtsNEW
         dpP0.X = -4
         dpP0.Y = CfHem.Y - 2
         gsPieceName = "Tier Three"
-        Call DrawText(dpP0, 110)
+        Call DrawText(dpP0, lyLSSFront)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(110, colLSSFront, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLSSFront, colLSSFront, False)
         dpP0.X = 0
         dpP0.Y = -30
-        Call SeparatePieces(110, dpP0)
+        Call SeparatePieces(lyLSSFront, dpP0)
         If udtStyle.NumTiers = 2 Or udtStyle.NumTiers = 3 Then
-            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
 
             FSideHem.X = -(udtSetting.SkirtGathers * 4 * FHip)
@@ -2165,17 +2165,17 @@ Module modDressDropSkirtsNEW
             AddLineBP(CfMidHem, FMidSideHem)
             AddLineBP(FMidSideHem, FSideHem)
             AddLineBP(CfHem, FSideHem)
-            If udtSetting.SeamAll > 0.0 Then Call AddSeams(101, colUCFront, False)
+            If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyUCFront, colUCFront, False)
             dpP0.X = -4
             dpP0.Y = CfHem.Y - 2
             gsPieceName = "Tier Four"
-            Call DrawText(dpP0, 101)
+            Call DrawText(dpP0, lyUCFront)
             dpP0.X = 0
             dpP0.Y = -45
-            Call SeparatePieces(101, dpP0)
+            Call SeparatePieces(lyUCFront, dpP0)
         End If
         If udtStyle.NumTiers = 3 Then
-            gActiveCAD.SetLayer(-1, 111)
+            gActiveCAD.SetLayer(-1, lyLCFront)
             gActiveCAD.SetColor(-1, colLCFront)
 
             FSideHem.X = -(udtSetting.SkirtGathers * 5 * FHip)
@@ -2186,14 +2186,14 @@ Module modDressDropSkirtsNEW
             AddLineBP(FMidSideHem, FSideHem)
             AddLineBP(CfHem, FSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then Call AddSeams(111, colLCFront, False)
+            If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLCFront, colLCFront, False)
             dpP0.X = -4
             dpP0.Y = CfHem.Y - 2
             gsPieceName = "Tier Five"
-            Call DrawText(dpP0, 111)
+            Call DrawText(dpP0, lyLCFront)
             dpP0.X = 0
             dpP0.Y = -60
-            Call SeparatePieces(111, dpP0)
+            Call SeparatePieces(lyLCFront, dpP0)
         End If
         Call DropSkirtTieredBack()
 
@@ -2204,7 +2204,7 @@ Module modDressDropSkirtsNEW
     ''' </summary>
     Friend Sub NEWDropSkirtTieredBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Call GetHip(FHip, BHip)
@@ -2342,19 +2342,19 @@ Module modDressDropSkirtsNEW
         AddLineBP(BSideWaist, BMidSideHem)
         AddLineBP(CBMidHem, BMidSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(112, colLBack, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLBack, colLBack, False)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Tier One"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         ' Back tiers move left by a multiple of their width. With SkirtGathers 1.5 and BHip 10,
         ' Tier One moves 45 and Tiers Two to Five move 60, 90, 120 and 150. Tier One stays at Y 0,
         ' and each later tier sits 15 lower than the one before.
         dpP0.X = -(udtSetting.SkirtGathers * 1.5 * BHip * 2)
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         ' Tier Two with gdBodyWidth 20, SkirtGathers 1.5 and BHip 10 ends at X = 10, which is 30
@@ -2367,16 +2367,16 @@ Module modDressDropSkirtsNEW
         AddLineBP(BMidSideHem, BSideHem)
         AddLineBP(CbHem, BSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(113, colLSBack, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLSBack, colLSBack, False)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbHem.Y - 2
         gsPieceName = "Tier Two"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
         dpP0.X = -(udtSetting.SkirtGathers * 2 * BHip * 2)
         dpP0.Y = -15
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
 
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * 3 * BHip))
@@ -2386,17 +2386,17 @@ Module modDressDropSkirtsNEW
         AddLineBP(BMidSideHem, BSideHem)
         AddLineBP(CbHem, BSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(114, colLSSBack, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLSSBack, colLSSBack, False)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbHem.Y - 2
         gsPieceName = "Tier Three"
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
         dpP0.X = -(udtSetting.SkirtGathers * 3 * BHip * 2)
         dpP0.Y = -30
-        Call SeparatePieces(114, dpP0)
+        Call SeparatePieces(lyLSSBack, dpP0)
 
         If udtStyle.NumTiers = 2 Or udtStyle.NumTiers = 3 Then
-            gActiveCAD.SetLayer(-1, 107)
+            gActiveCAD.SetLayer(-1, lyUCBack)
             gActiveCAD.SetColor(-1, colUCBack)
 
             BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * 4 * BHip))
@@ -2406,17 +2406,17 @@ Module modDressDropSkirtsNEW
             AddLineBP(BMidSideHem, BSideHem)
             AddLineBP(CbHem, BSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then Call AddSeams(107, colUCBack, False)
+            If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyUCBack, colUCBack, False)
             dpP0.X = -(gdBodyWidth - 2)
             dpP0.Y = CbHem.Y - 2
             gsPieceName = "Tier Four"
-            Call DrawText(dpP0, 107)
+            Call DrawText(dpP0, lyUCBack)
             dpP0.X = -(udtSetting.SkirtGathers * 4 * BHip * 2)
             dpP0.Y = -45
-            Call SeparatePieces(107, dpP0)
+            Call SeparatePieces(lyUCBack, dpP0)
         End If
         If udtStyle.NumTiers = 3 Then
-            gActiveCAD.SetLayer(-1, 115)
+            gActiveCAD.SetLayer(-1, lyLCBack)
             gActiveCAD.SetColor(-1, colLCBack)
 
             BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * 5 * BHip))
@@ -2427,14 +2427,14 @@ Module modDressDropSkirtsNEW
             AddLineBP(BMidSideHem, BSideHem)
             AddLineBP(CbHem, BSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then Call AddSeams(115, colLCBack, False)
+            If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLCBack, colLCBack, False)
             dpP0.X = -(gdBodyWidth - 2)
             dpP0.Y = CbHem.Y - 2
             gsPieceName = "Tier Five"
-            Call DrawText(dpP0, 115)
+            Call DrawText(dpP0, lyLCBack)
             dpP0.X = -(udtSetting.SkirtGathers * 5 * BHip * 2)
             dpP0.Y = -60
-            Call SeparatePieces(115, dpP0)
+            Call SeparatePieces(lyLCBack, dpP0)
         End If
 
     End Sub
@@ -2545,7 +2545,7 @@ Module modDressDropSkirtsNEW
         ' Made up of a back, right front, left front and hip drape.
 
         ' ===== Calculations
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         Call GetHip(FHip, BHip)
 
@@ -2628,20 +2628,20 @@ Module modDressDropSkirtsNEW
             PtF.Y = FSideHem.Y - udtSetting.HemWidth
 
             Call DrawHemlineSeam(PtE, PtF)
-            Call AddSeams(108, colLFront)
+            Call AddSeams(lyLFront, colLFront)
         End If
 
         PtE.X = -4
         PtE.Y = FSideHip.Y - 3
         gsPieceName = "Draped Front"
 
-        Call DrawText(PtE, 108)
+        Call DrawText(PtE, lyLFront)
 
         ' The draped front is laid out FHip to the right.
         PtE.X = FHip
         PtE.Y = 0
-        Call SeparatePieces(108, PtE)
-        gActiveCAD.SetLayer(-1, 115)
+        Call SeparatePieces(lyLFront, PtE)
+        gActiveCAD.SetLayer(-1, lyLCBack)
         gActiveCAD.SetColor(-1, colLCBack)
 
 
@@ -2694,20 +2694,20 @@ Module modDressDropSkirtsNEW
             PtF.Y = CbHem.Y - udtSetting.HemWidth
 
             Call DrawHemlineSeam(PtE, PtF)
-            Call AddSeams(115, colLCBack)
+            Call AddSeams(lyLCBack, colLCBack)
         End If
 
         PtE.X = -(gdBodyWidth - 2)
         PtE.Y = FSideHip.Y - 3
         gsPieceName = "Draped Right Back"
 
-        Call DrawText(PtE, 115)
+        Call DrawText(PtE, lyLCBack)
 
         ' The right back is laid out four times FHip to the left; the rest of the back comes from
         ' DropSkirtStraightBack.
         PtE.X = -(FHip * 4)
         PtE.Y = 0
-        Call SeparatePieces(115, PtE)
+        Call SeparatePieces(lyLCBack, PtE)
         Call DropSkirtStraightBack()
 
     End Sub
@@ -2753,7 +2753,7 @@ Module modDressDropSkirtsNEW
         FPanelHem.Y = CfHem.Y
 
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         dpP0.X = 0.0
         dpP0.Y = CfWaistPt.Y
@@ -2762,18 +2762,18 @@ Module modDressDropSkirtsNEW
         dpP0.X = WaistRightDart.X + 0.5
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Skirt Front"
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
 
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         Call AddLineBP(WaistRightDart, WaistLeftDart)
         dpP0.X = WaistLeftDart.X + 0.5
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Skirt Center Front"
-        Call DrawText(dpP0, 109)
+        Call DrawText(dpP0, lyLSFront)
 
-        gActiveCAD.SetLayer(-1, 110)
+        gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
 
         AddLineBP(WaistLeftDart, FSideWaist)
@@ -2786,19 +2786,19 @@ Module modDressDropSkirtsNEW
         dpP0.X = FSideWaist.X + 0.5
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Skirt Side Front"
-        Call DrawText(dpP0, 110)
+        Call DrawText(dpP0, lyLSSFront)
 
         Call SkirtFrontPrincessPanelHemShapes(CfHem, FCenterHem, FPanelHem, WaistRightDart, WaistRightDart, WaistLeftDart, WaistLeftDart, WaistRightDart, WaistLeftDart, FSideHip, FSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(108, colLFront, False)
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(109, colLSFront, False)
-        If udtSetting.SeamAll > 0.0 Then Call AddSeams(110, colLSSFront, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLFront, colLFront, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLSFront, colLSFront, False)
+        If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyLSSFront, colLSSFront, False)
         ' Only 109 and 110 are moved; 110 goes 3 further left than 109, at Y = 0.
         Call GetSeparatePiecesFrontOffset(dpP0)
-        Call SeparatePieces(109, dpP0)
+        Call SeparatePieces(lyLSFront, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(110, dpP0)
+        Call SeparatePieces(lyLSSFront, dpP0)
 
         Call DropSkirtTenGoredBack()
 
@@ -2834,7 +2834,7 @@ Module modDressDropSkirtsNEW
         BPanelHem.X = WaistRightDart.X
         BPanelHem.Y = CbHem.Y
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         dpP0.X = -gdBodyWidth
@@ -2843,18 +2843,18 @@ Module modDressDropSkirtsNEW
         dpP0.X = -(gdBodyWidth - 0.5)
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         Call AddLineBP(WaistRightDart, WaistLeftDart)
 
         dpP0.X = WaistLeftDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Center Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
         Call AddLineBP(WaistRightDart, BSideWaist)
 
@@ -2866,23 +2866,23 @@ Module modDressDropSkirtsNEW
         dpP0.X = WaistRightDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
 
         Call SkirtBackPrincessPanelHemShapes(CbHem, BCenterHem, BPanelHem, WaistLeftDart, WaistLeftDart, WaistRightDart, WaistRightDart, WaistLeftDart, WaistRightDart, BSideHip, BSideHem)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(112, colLBack, False)
-            Call AddSeams(113, colLSBack, False)
-            Call AddSeams(114, colLSSBack, False)
+            Call AddSeams(lyLBack, colLBack, False)
+            Call AddSeams(lyLSBack, colLSBack, False)
+            Call AddSeams(lyLSSBack, colLSSBack, False)
         End If
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(114, dpP0)
+        Call SeparatePieces(lyLSSBack, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -2896,7 +2896,7 @@ Module modDressDropSkirtsNEW
 
         Try
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             Call GetHip(FHip, BHip)
@@ -2953,7 +2953,7 @@ Module modDressDropSkirtsNEW
             gdFHemline = LENGTHOFARC(CfHem, dpP0, FCenterHem)
 
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             Call AddLineBP(WaistLeftDart, WaistRightDart)
@@ -2993,7 +2993,7 @@ Module modDressDropSkirtsNEW
             dpP0.Y = CfHem.Y
             Call DrawHemlineCurve(FPanelHem, dpP0, SideFrontHem)
             gdFHemline = gdFHemline + LENGTHOFARC(FPanelHem, dpP0, SideFrontHem)
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
             Call AddLineBP(WaistLeftDart, FSideWaist)
@@ -3038,33 +3038,33 @@ Module modDressDropSkirtsNEW
             gdFHemline = gdFHemline + LENGTHOFARC(FSideHem, dpP0, Pt1) + gdFHemlineExt
             If udtSetting.SeamAll > 0.0 Then
                 Call DrawFlaredPrincessPanelFrontHemline(CfHem, WaistRightDart, WaistRightDart, FSideWaist, WaistLeftDart, FCenterHem, SideFrontHem, FSideHem, FPanelHem, Pt1, 0.0)
-                Call AddSeams(108, colLFront, True)
-                Call AddSeams(109, colLSFront, True)
-                Call AddSeams(110, colLSSFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
+                Call AddSeams(lyLSFront, colLSFront, True)
+                Call AddSeams(lyLSSFront, colLSSFront, True)
             End If
 
             dpP0.X = -3
             dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Skirt Front"
-            Call DrawText(dpP0, 108)
+            Call DrawText(dpP0, lyLFront)
 
             dpP0.X = WaistLeftDart.X + 0.5
             dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Skirt Center Front"
 
-            Call DrawText(dpP0, 109)
+            Call DrawText(dpP0, lyLSFront)
 
             dpP0.X = FSideHip.X + 0.5
             dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Skirt Side Front"
 
-            Call DrawText(dpP0, 110)
+            Call DrawText(dpP0, lyLSSFront)
 
             Call GetSeparatePiecesFrontOffset(dpP0)
-            Call SeparatePieces(109, dpP0)
+            Call SeparatePieces(lyLSFront, dpP0)
             dpP0.X = dpP0.X - 5
             dpP0.Y = 0
-            Call SeparatePieces(110, dpP0)
+            Call SeparatePieces(lyLSSFront, dpP0)
 
             Call DropSkirtFlaredTenGoredBack()
 
@@ -3109,7 +3109,7 @@ Module modDressDropSkirtsNEW
         BPanelHem.X = WaistRightDart.X
         BPanelHem.Y = CbHem.Y
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         dAngle = INCHtoRAD(WaistLeftDart, BCenterHem, udtSetting.HemFlare / 2)
@@ -3133,7 +3133,7 @@ Module modDressDropSkirtsNEW
         dpP1.Y = CbHem.Y
         Call DrawHemlineCurve(CbHem, dpP1, BCenterHem)
         gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         Call AddLineBP(WaistRightDart, WaistLeftDart)
@@ -3175,7 +3175,7 @@ Module modDressDropSkirtsNEW
         Call DrawHemlineCurve(BPanelHem, dpP1, SideBackHem)
         gdBHemline = LENGTHOFARC(BPanelHem, dpP1, SideBackHem) + gdHemLength + gdBHemlineExt
 
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         Dim Pt0 As Point2d
@@ -3219,36 +3219,36 @@ Module modDressDropSkirtsNEW
         gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, Pt0)
         If udtSetting.SeamAll > 0.0 Then
             Call DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, Pt0, 0.0)
-            Call AddSeams(112, colLBack, True)
-            Call AddSeams(113, colLSBack, True)
-            Call AddSeams(114, colLSSBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
+            Call AddSeams(lyLSBack, colLSBack, True)
+            Call AddSeams(lyLSSBack, colLSSBack, True)
         End If
 
         dpP0.X = WaistLeftDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Center Back"
 
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
         dpP0.X = WaistRightDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Side Back"
 
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
 
         dpP0.X = -(gdBodyWidth - 0.5)
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Skirt Back"
 
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(114, dpP0)
+        Call SeparatePieces(lyLSSBack, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -3270,7 +3270,7 @@ Module modDressDropSkirtsNEW
 
         Call DropSkirtFrontSeams(CfWaistPt, CenterHem)
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         Call AddLineBP(CfWaistPt, FSideWaist)
@@ -3300,10 +3300,10 @@ Module modDressDropSkirtsNEW
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 4
         gsPieceName = "Skirt Front"
-        Call DrawText(dpP0, 108)
+        Call DrawText(dpP0, lyLFront)
 
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(108, colLFront, True)
+            Call AddSeams(lyLFront, colLFront, True)
         End If
 
     End Sub
@@ -3314,7 +3314,7 @@ Module modDressDropSkirtsNEW
     ''' </summary>
     Friend Sub NEWDropScarfHemBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         Call GetHip(FHip, BHip)
         Dim CenterHem As Point2d
@@ -3356,12 +3356,12 @@ Module modDressDropSkirtsNEW
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
 
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         If udtSetting.SeamAll > 0.0 Then
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
         End If
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 

@@ -40,7 +40,7 @@ Module modDressFormal
 
     Friend Sub DressOffShoulderFront()
         Try
-            gActiveCAD.SetLayer(-1.0, 100.0)
+            gActiveCAD.SetLayer(-1.0, lyUFront)
             gActiveCAD.SetColor(-1.0, colUFront)
             giFBodySide = 0
 
@@ -79,7 +79,7 @@ Module modDressFormal
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 0.25
 
-            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, 100, colUFront)
+            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, lyUFront, colUFront)
 
             DrawBustPt(BustAdj)
 
@@ -108,9 +108,9 @@ Module modDressFormal
             dpP0.X = FArmDepth.X + 3.0
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             ' ULength 2 adds the belt piece.
             If udtStyle.ULength = 2 Then BeltFront()
@@ -126,7 +126,7 @@ Module modDressFormal
     ''' </summary>
     Friend Sub DressOffShoulderBack()
 
-        gActiveCAD.SetLayer(-1.0, 104)
+        gActiveCAD.SetLayer(-1.0, lyUBack)
         gActiveCAD.SetColor(-1.0, colUBack)
 
         giBBodySide = 0
@@ -164,7 +164,7 @@ Module modDressFormal
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 0.25
 
-        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, 104, colUBack)
+        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, lyUBack, colUBack)
 
         DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
 
@@ -181,20 +181,20 @@ Module modDressFormal
         dpP0.X = -(gdBodyWidth - 4.0)
         dpP0.Y = Depth - 2.0
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If udtStyle.ULength = 2 Then BeltBack()
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub
     Friend Sub DressAsianFront()
         Try
-            gActiveCAD.SetLayer(-1.0, 100.0)
+            gActiveCAD.SetLayer(-1.0, lyUFront)
             gActiveCAD.SetColor(-1.0, colUFront)
             giFBodySide = 0
 
@@ -255,7 +255,7 @@ Module modDressFormal
             dpP0.X = -3.0
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             giFBodySide = 1
             DrawBustPt(BustAdj)
@@ -297,7 +297,7 @@ Module modDressFormal
             dpP0.Y = FSideWaist.Y
             AddLineBP(dpP0, FSideWaist)
 
-            gActiveCAD.SetLayer(-1.0, 131)
+            gActiveCAD.SetLayer(-1.0, lyYFront)
             gActiveCAD.SetColor(-1.0, colYFront)
 
             NeckPt.X = -(gdpFNeckPt.X)
@@ -340,18 +340,18 @@ Module modDressFormal
             dpP0.X = 3.0
             dpP0.Y = CfAtNeck + 2.0
             gsPieceName = "Upper Front"
-            DrawText(dpP0, 131)
+            DrawText(dpP0, lyYFront)
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(131, colYFront, True)
+                AddSeams(lyYFront, colYFront, True)
             End If
 
             ' Moves only the upper front, 4.0 in Y, so it does not overlap the lower front.
             dpP0.X = 0.0
             dpP0.Y = 4.0
-            SeparatePieces(131, dpP0)
+            SeparatePieces(lyYFront, dpP0)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -360,7 +360,7 @@ Module modDressFormal
     End Sub
     Friend Sub DressOffShoulderArmscyePrincessFront()
         Try
-            gActiveCAD.SetLayer(-1.0, 100.0)
+            gActiveCAD.SetLayer(-1.0, lyUFront)
             gActiveCAD.SetColor(-1.0, colUFront)
 
             GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -400,7 +400,7 @@ Module modDressFormal
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 0.25
 
-            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, 100, colUFront)
+            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, lyUFront, colUFront)
 
             ' The front panel edge runs straight through the bust point, while the side front
             ' below curves past it.
@@ -420,7 +420,7 @@ Module modDressFormal
             dpP0.Y = WaistRightDart.Y
             AddLineBP(WaistRightDart, dpP0)
 
-            gActiveCAD.SetLayer(-1.0, 102.0)
+            gActiveCAD.SetLayer(-1.0, lyUSFront)
             gActiveCAD.SetColor(-1.0, colUSFront)
 
             ' Applied after the center front panel is drawn, so only the side front picks up this
@@ -463,21 +463,21 @@ Module modDressFormal
             dpP0.X = FUDartPoint.X + 1.0
             dpP0.Y = FArmDepth.Y - 1.0
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4.0
             dpP0.Y = FArmDepth.Y - 1.0
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
             ' Only the side front is moved off; the center front stays in place.
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -486,7 +486,7 @@ Module modDressFormal
     End Sub
     Friend Sub DressOffShoulderArmscyePrincessBack()
 
-        gActiveCAD.SetLayer(-1.0, 104)
+        gActiveCAD.SetLayer(-1.0, lyUBack)
         gActiveCAD.SetColor(-1.0, colUBack)
 
         GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -524,7 +524,7 @@ Module modDressFormal
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 0.25
 
-        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, 104, colUBack)
+        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, lyUBack, colUBack)
 
         AddLineBP(BUDartPoint, WaistLeftDart)
         ' The back and side back use different arc middles (0.25 left and 0.1 down here, 0.25 up
@@ -555,7 +555,7 @@ Module modDressFormal
                 End If
         End Select
 
-        gActiveCAD.SetLayer(-1.0, 105.0)
+        gActiveCAD.SetLayer(-1.0, lyUSBack)
         gActiveCAD.SetColor(-1.0, colUSBack)
 
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
@@ -597,32 +597,32 @@ Module modDressFormal
         dpP0.X = -(gdBodyWidth - 1.0)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2.0
         dpP0.Y = BUDartPoint.Y + 1.0
         gsPieceName = "Side Back"
-        DrawText(dpP0, 105)
+        DrawText(dpP0, lyUSBack)
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
         ' The side back is placed first. The back then goes 3.0 further left at Y 0, so the two do
         ' not overlap.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3.0
         dpP0.Y = 0.0
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub
     Friend Sub DressBallerinaFront()
         Try
-            gActiveCAD.SetLayer(-1.0, 100.0)
+            gActiveCAD.SetLayer(-1.0, lyUFront)
             gActiveCAD.SetColor(-1.0, colUFront)
             giFBodySide = 0
 
@@ -712,13 +712,13 @@ Module modDressFormal
             AddLineBP(FSideWaist, RFSideWaist)
 
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             dpP0.X = -3.0
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             ' The back is drafted inside this Try because it reads gdFSideseamLength and gdFShLth
             ' as set just above. That way the back side seam and shoulder match this front.
@@ -731,7 +731,7 @@ Module modDressFormal
     End Sub
     Friend Sub DressBallerinaBack()
 
-        gActiveCAD.SetLayer(-1.0, 104)
+        gActiveCAD.SetLayer(-1.0, lyUBack)
         gActiveCAD.SetColor(-1.0, colUBack)
         giBBodySide = 0
 
@@ -802,12 +802,12 @@ Module modDressFormal
         dpP0.X = -(gdBodyWidth - 3.0)
         dpP0.Y = Depth + 2.0
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub
@@ -855,7 +855,7 @@ Module modDressFormal
 
             CalcNeckShoulderPoints(BustAdj)
 
-            gActiveCAD.SetLayer(-1.0, 100.0)
+            gActiveCAD.SetLayer(-1.0, lyUFront)
             gActiveCAD.SetColor(-1.0, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -912,7 +912,7 @@ Module modDressFormal
             AddLineBP(NeckPt, ShoulderRight)
             AddLineBP(ShoulderRight, FUDartPoint)
 
-            gActiveCAD.SetLayer(-1.0, 102.0)
+            gActiveCAD.SetLayer(-1.0, lyUSFront)
             gActiveCAD.SetColor(-1.0, colUSFront)
             AddLineBP(ShoulderLeft, ShoulderPt)
 
@@ -945,14 +945,14 @@ Module modDressFormal
             dpP0.X = ShoulderRight.X + 3.0
             dpP0.Y = FArmDepth.Y - 1.0
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4.0
             dpP0.Y = FArmDepth.Y - 1.0
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
-            gActiveCAD.SetLayer(-1.0, 100.0)
+            gActiveCAD.SetLayer(-1.0, lyUFront)
             gActiveCAD.SetColor(-1.0, colUFront)
             dpP0.X = 0.0
             dpP0.Y = FrontFinLength
@@ -991,14 +991,14 @@ Module modDressFormal
             AddLineBP(dpP0, dpP1)
 
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
             If udtStyle.ULength = 2 Then BeltFront()
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
             ' Left side is set back as current for later drafting. This is reached only when no
             ' exception is thrown.
             giFBodySide = 0

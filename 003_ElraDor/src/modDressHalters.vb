@@ -92,7 +92,7 @@ Module modDressHalters
         ' Any error stops the draft here, including the back, which is drafted inside this Try.
         Try
             ' the front for a single armscye front will be the same whether raised or not
-            gActiveCAD.SetLayer(-1, 100)           ' Start by Setting the La
+            gActiveCAD.SetLayer(-1, lyUFront)           ' Start by Setting the La
             gActiveCAD.SetColor(-1, colUFront)      ' and Color
             ' the front for a single armscye front will be the same whether raised or not
             ' this routine creates the draft for the front of a sheath at a raised waistline.
@@ -275,11 +275,11 @@ Module modDressHalters
             dpP0.Y = FArmDepth.Y - 2
             ' Draw the piecename text
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             If udtSetting.SeamAll > 0 Then
                 ' Seams are added only when an allowance is set, and only after all the outline
                 ' lines on layer 100 are drawn.
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             ' Check for the peplum, and jacket styles and create appropriate belt and create a peplum
             If udtStyle.ULength = 2 Then
@@ -341,7 +341,7 @@ Module modDressHalters
         ' Armdepth is caculated by going from the sidewaist and finding the sideseam length as determined from the front.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
-        gActiveCAD.SetLayer(-1, 104)           ' Start by Setting the La
+        gActiveCAD.SetLayer(-1, lyUBack)           ' Start by Setting the La
         gActiveCAD.SetColor(-1, colUBack)        ' and Color
 
         ' This uses BArmDepth after it was moved to match the front side seam length. The centre
@@ -359,7 +359,7 @@ Module modDressHalters
         DrawAlternateCenterBack(BCenterNeck, BackFinLength, HemAllowance, BExtension, 104, colUBack)
         ' Layer and colour are set again after DrawAlternateCenterBack so that the following lines
         ' land on layer 104.
-        gActiveCAD.SetLayer(-1, 104)           ' Start by Setting the La
+        gActiveCAD.SetLayer(-1, lyUBack)           ' Start by Setting the La
         gActiveCAD.SetColor(-1, colUBack)        ' and Color
 
         dpP1.X = -(gdBodyWidth - 1 / 4)
@@ -398,7 +398,7 @@ Module modDressHalters
         End If
         ' Allow for seams before changing
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         ' add markings here
         dpP0.X = -(gdBodyWidth - 1)
@@ -407,10 +407,10 @@ Module modDressHalters
 
         gsPieceName = "Back"
 
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         ' This keeps the X offset used to move the back piece.
         gdBackXOffset = dpP0.X
     End Sub
@@ -427,7 +427,7 @@ Module modDressHalters
 
         Try
             ' the front for a single armscye front will be the same whether raised or not
-            gActiveCAD.SetLayer(-1, 100)          ' Start by Setting the La
+            gActiveCAD.SetLayer(-1, lyUFront)          ' Start by Setting the La
             gActiveCAD.SetColor(-1, colUFront)       ' and Color
             ' the front for a single armscye front will be the same whether raised or not
             ' this routine creates the draft for the front of a dress at a raised waistline.
@@ -549,7 +549,7 @@ Module modDressHalters
 
             ' draw the second Armscye piece
 
-            gActiveCAD.SetLayer(-1, 102)           ' Start by Setting the La
+            gActiveCAD.SetLayer(-1, lyUSFront)           ' Start by Setting the La
             ' The side front is drawn on its own layer so that it can be seamed and moved apart
             ' from the front.
             gActiveCAD.SetColor(-1, colUSFront)        ' and Color
@@ -602,20 +602,20 @@ Module modDressHalters
 
             ' Draw the piecename text
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             ' The side front label sits 4 across from the arm depth.
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
 
             ' Draw the piecename text
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
             If udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
 
             ' Check for the peplum, and jacket styles and create appropriate belt and create a peplum
@@ -627,7 +627,7 @@ Module modDressHalters
             ' separate front pieces
             GetSeparatePiecesFrontOffset(dpP0)
             ' Only the side front layer is moved, and the front stays in place.
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
             Select Case udtStyle.BDarts
                 Case 1
@@ -651,7 +651,7 @@ Module modDressHalters
         '                  The armscye is passed to it and it should come in from the front
         '================================================================================================================
 
-        gActiveCAD.SetLayer(-1, 104)       ' Start by Setting the La
+        gActiveCAD.SetLayer(-1, lyUBack)       ' Start by Setting the La
         gActiveCAD.SetColor(-1, colUBack)     ' and Color
         ' this routine originated on the princess dress and contins the armscye corrections
         GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -696,7 +696,7 @@ Module modDressHalters
         AddLineBP(BUDartPoint, BCenterNeck)
 
         ' drax a line from the centerback to the waist line
-        gActiveCAD.SetLayer(-1, 105)       ' Start by Setting the La
+        gActiveCAD.SetLayer(-1, lyUSBack)       ' Start by Setting the La
         ' The side back is drawn on layer 105, apart from the main back.
         gActiveCAD.SetColor(-1, colUSBack)     ' and Color
 
@@ -735,22 +735,22 @@ Module modDressHalters
 
         ' Draw the piecename text
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
         ' The side back label sits 2 across from and 4 below the upper dart point.
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y - 4
 
         ' Draw the piecename text
         gsPieceName = "Side Back"
-        DrawText(dpP0, 105)
+        DrawText(dpP0, lyUSBack)
 
         ' Allow for seams before changing
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         ' here we can switch pieces making them doable on a canvas
@@ -758,14 +758,14 @@ Module modDressHalters
         ' The side back is moved first and its offset is kept. The main back then uses the same
         ' offset less 3 in X. For example, an offset of 40 puts the side back at 40 and the back
         ' at 37.
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         ' remember this offset
         gdSideBackXOffset = dpP0.X
         ' now offset the rest of them barring the side pieces
         ' Move both to the same starting point for staggered X offset
         dpP0.X = dpP0.X - 3
         ' now create the main piece
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
         ' Check for the peplum, and jacket styles and create appropriate belt and create a peplum
         If udtStyle.ULength = 2 Then

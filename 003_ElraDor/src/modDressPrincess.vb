@@ -242,7 +242,7 @@ Module modDressPrincess
         Call modMarkings.FilledCircleMarking(BUDartPoint)
 
         '       mark accurately the Waistline of the Back Panel
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         ' Layer 105 holds the Side Back piece. Its label, seams and separation below use the same
         ' literal, so all of them must change together.
         gActiveCAD.SetColor(-1, colUSBack)
@@ -275,17 +275,17 @@ Module modDressPrincess
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        Call modText.DrawText(dpP0, 105)
+        Call modText.DrawText(dpP0, lyUSBack)
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         ' Side Back moves first, and its offset is kept in gdSideBackXOffset. Back then moves 3
         ' units further left, and its offset is kept in gdBackXOffset. An offset X of -10 puts
         ' Side Back at -10 and Back at -13.
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        Call modMarkings.SeparatePieces(105, dpP0)
+        Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
@@ -478,7 +478,7 @@ Module modDressPrincess
         Call modFunctionCalls.AddArcBP(gdpBShoulderDtPt, dpP1, BUDartPoint)
         Call modMarkings.FilledCircleMarking(BUDartPoint)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         Call modFunctionCalls.AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
         Call modFunctionCalls.AddLineBP(ShoulderPt, gdpRightBackDt)
@@ -507,14 +507,14 @@ Module modDressPrincess
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        Call modText.DrawText(dpP0, 105)
+        Call modText.DrawText(dpP0, lyUSBack)
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        Call modMarkings.SeparatePieces(105, dpP0)
+        Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
@@ -658,7 +658,7 @@ Module modDressPrincess
         Call modFunctionCalls.AddLineBP(BUDartPoint, gdpLeftBackDt)
         Call modMarkings.FilledCircleMarking(BUDartPoint)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         Call modFunctionCalls.AddLineBP(BUDartPoint, gdpRightBackDt)
@@ -693,14 +693,14 @@ Module modDressPrincess
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        Call modText.DrawText(dpP0, 105)
+        Call modText.DrawText(dpP0, lyUSBack)
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        Call modMarkings.SeparatePieces(105, dpP0)
+        Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
@@ -1016,7 +1016,7 @@ Module modDressPrincess
         Call modFunctionCalls.AddLineBP(WaistLeftDart, dpP0)
         Dim SideBackLenLeft As Double = modCalculations.LINELENGTH(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         Call modFunctionCalls.AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -1044,7 +1044,7 @@ Module modDressPrincess
 
         ' In this routine layer 106 holds the Side Back and layer 105 the Back Center Panel. The
         ' labels, seams and separation use the same literals.
-        gActiveCAD.SetLayer(-1, 106)
+        gActiveCAD.SetLayer(-1, lyUSSBack)
         gActiveCAD.SetColor(-1, colUSSBack)
         Call modFunctionCalls.AddLineBP(ArmscyeTop, SideBUDartPoint)
         Call modFunctionCalls.AddLineBP(SideBUDartPoint, SideWaistRightDart)
@@ -1080,27 +1080,27 @@ Module modDressPrincess
         dpP0.X = BUDartPoint.X + 1
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Back Center Panel"
-        Call modText.DrawText(dpP0, 105)
+        Call modText.DrawText(dpP0, lyUSBack)
 
         '       Add piece identifiaction
         dpP0.X = BArmDepth.X - 3
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Side Back"
-        Call modText.DrawText(dpP0, 106)
+        Call modText.DrawText(dpP0, lyUSSBack)
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(105, colUSBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(106, colUSSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSSBack, colUSSBack, True)
         ' Each piece steps 3 units further left. An offset X of -10 puts Side Back at -10, the
         ' Back Center Panel at -13 and the Back at -16, and gdSideBackXOffset keeps -10 while
         ' gdBackXOffset keeps -16.
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        Call modMarkings.SeparatePieces(106, dpP0)
+        Call modMarkings.SeparatePieces(lyUSSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(105, dpP0)
+        Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         dpP0.X = dpP0.X - 3
         Call modMarkings.SeparatePieces(lnBackP, dpP0)
         gdBackXOffset = dpP0.X
@@ -1364,7 +1364,7 @@ Module modDressPrincess
         Call modFunctionCalls.AddArcBP(gdpBShoulderDtPt, dpP1, BUDartPoint)
         Call modMarkings.FilledCircleMarking(BUDartPoint)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         Call modFunctionCalls.AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -1403,15 +1403,15 @@ Module modDressPrincess
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        Call modText.DrawText(dpP0, 105)
+        Call modText.DrawText(dpP0, lyUSBack)
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         If udtStyle.ULength = 2 Then Call modPeplumStyles.BeltBack()
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        Call modMarkings.SeparatePieces(105, dpP0)
+        Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
@@ -1871,7 +1871,7 @@ Module modDressPrincess
         Call modFunctionCalls.AddLineBP(ShoulderRight, BUDartPoint)
         Call modMarkings.FilledCircleMarking(BUDartPoint)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         dpP0.X = ShoulderRight.X : dpP0.Y = ShoulderRight.Y + 1
         dpP1.X = BArmDepth.X : dpP1.Y = BArmDepth.Y + 1
@@ -1913,14 +1913,14 @@ Module modDressPrincess
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        Call modText.DrawText(dpP0, 105)
+        Call modText.DrawText(dpP0, lyUSBack)
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        Call modMarkings.SeparatePieces(105, dpP0)
+        Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
         Call modMarkings.SeparatePieces(lnBackP, dpP0)

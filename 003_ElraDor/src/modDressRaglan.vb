@@ -55,7 +55,7 @@ Module modDressRaglan
 
             Call RaglanNecklines(BustAdj, FrontFinLength, BackFinLength, HemAllowance)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             ' Middle point for the three-point armhole arc: 1/8 out and 3/4 down from the shoulder
@@ -120,7 +120,7 @@ Module modDressRaglan
 
             Call EmpireFrontWaistline()
 
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             If udtStyle.ULength = 2 Then Call BeltFront()
             ' Must follow the side seam and seam allowance steps. The back copies
@@ -131,7 +131,7 @@ Module modDressRaglan
             dpP0.Y = gdpFArmDepth.Y - 1
             gsPieceName = "Front"
 
-            Call DrawStyleText(dpP0, 100) 'Draws Style Name & measurements
+            Call DrawStyleText(dpP0, lyUFront) 'Draws Style Name & measurements
 
         Catch ex As Exception
             Dim strProcName As String = GetCurrentMethod.Name
@@ -144,7 +144,7 @@ Module modDressRaglan
     ''' method's handler.
     ''' </summary>
     Friend Sub DressRaglanBack()
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         Call GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -209,13 +209,13 @@ Module modDressRaglan
         dpP0.Y = gdpBArmDepth.Y - 1
         gsPieceName = "Back"
 
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
         If udtStyle.ULength = 2 Then Call BeltBack()
         ' dpP0 is reused here for the piece offset, so the label must already be drawn.
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X 'stores X offset for back alineation
 
     End Sub

@@ -61,7 +61,7 @@ Module modDressStrapped
     Friend Sub StrappedDressFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
 
@@ -83,7 +83,7 @@ Module modDressStrapped
             modDartCalculations.CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
             modEmpireWaistlines.GetEmpireFinLength(FrontFinLength, BackFinLength)
             FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
-            modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
+            modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y : ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
             ' UarmMid sits 0.125 across and 0.75 below the shoulder point. It is the middle point
@@ -149,13 +149,13 @@ Module modDressStrapped
             modEmpireWaistlines.EmpireFrontWaistline()
 
             ' A SeamAll of zero or less draws no seam allowance.
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUFront, colUFront, True)
 
             'Note piece name
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             'Add Belts and pockets
             If udtStyle.ULength = 2 Then : modPeplumStyles.BeltFront() : End If
@@ -170,7 +170,7 @@ Module modDressStrapped
     ''' </summary>
     Friend Sub StrappedDressFrontDarts()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
 
@@ -189,7 +189,7 @@ Module modDressStrapped
             modDartCalculations.CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
             modEmpireWaistlines.GetEmpireFinLength(FrontFinLength, BackFinLength)
             FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
-            modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
+            modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
             UarmMid.X = ShoulderPt.X + 0.125 : UarmMid.Y = ShoulderPt.Y - 0.75
@@ -233,13 +233,13 @@ Module modDressStrapped
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
             modEmpireWaistlines.EmpireFrontWaistline()
 
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUFront, colUFront, True)
 
             'Note piece name
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FUDartPoint.Y
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             'Add Belts and pockets
             If udtStyle.ULength = 2 Then : modPeplumStyles.BeltFront() : End If
@@ -254,7 +254,7 @@ Module modDressStrapped
     ''' </summary>
     Friend Sub StrappedDressBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
 
@@ -280,7 +280,7 @@ Module modDressStrapped
         ' BWaistStyle 1 sets the waist height from the fin length updated just above.
         If udtStyle.BWaistStyle = 1 Then BSideWaist.Y = BackFinLength
         gdpBSideWaist.X = BSideWaist.X : gdpBSideWaist.Y = BSideWaist.Y
-        modNecklines.StrappedBackNecklines(BackFinLength, HemAllowance, 104, colUBack)
+        modNecklines.StrappedBackNecklines(BackFinLength, HemAllowance, lyUBack, colUBack)
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -306,11 +306,11 @@ Module modDressStrapped
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
-        modText.DrawText(dpP0, 104)
-        If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(104, colUBack, True)
+        modText.DrawText(dpP0, lyUBack)
+        If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUBack, colUBack, True)
         ' The back layer is moved out by the returned offset, which is kept in gdBackXOffset.
         modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        modMarkings.SeparatePieces(104, dpP0)
+        modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
         If udtStyle.ULength = 2 Then : modPeplumStyles.BeltBack() : End If
     End Sub
@@ -321,7 +321,7 @@ Module modDressStrapped
     Friend Sub StrappedDressArmscyePrincessFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
             'Calculate the needed points
@@ -340,7 +340,7 @@ Module modDressStrapped
             WaistRightDart.X = gdpEmpireFRDart.X : WaistRightDart.Y = gdpEmpireFRDart.Y
             WaistLeftDart.X = gdpEmpireFLDart.X : WaistLeftDart.Y = gdpEmpireFLDart.Y
             modEmpireWaistlines.GetEmpireFinLength(FrontFinLength, BackFinLength)
-            modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
+            modNecklines.StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y : ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
             UarmMid.X = ShoulderPt.X + 0.125 : UarmMid.Y = ShoulderPt.Y - 0.75
@@ -375,7 +375,7 @@ Module modDressStrapped
             modMarkings.FilledRectangleMarking(P0)
             modMarkings.FilledRectangleMarking(P1)
             'Start the side front
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             modFunctionCalls.AddArcBP(ArmscyeBottom, LArmMid, FArmDepth)
             gdFArmBot = LENGTHOFARC(ArmscyeBottom, LArmMid, FArmDepth)
@@ -409,20 +409,20 @@ Module modDressStrapped
 
             dpP0.X = FUDartPoint.X + 0.5 : dpP0.Y = FUDartPoint.Y
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             'Note piece name
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            modText.DrawText(dpP0, 102)
+            modText.DrawText(dpP0, lyUSFront)
 
             ' Each layer gets its own seam allowance before the side front is moved apart.
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(100, colUFront, True)
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(102, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUSFront, colUSFront, True)
             ' Only the side front layer is moved. The front stays in place.
             modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            modMarkings.SeparatePieces(102, dpP0)
+            modMarkings.SeparatePieces(lyUSFront, dpP0)
             'Add Belts 
             If udtStyle.ULength = 2 Then : modPeplumStyles.BeltFront() : End If
         Catch ex As Exception
@@ -434,7 +434,7 @@ Module modDressStrapped
     ''' Armscye princess back. The back goes on layer 104 and the side back on 105.
     ''' </summary>
     Friend Sub StrappedDressArmscyePrincessBack()
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -450,7 +450,7 @@ Module modDressStrapped
         ' blousing lowers the waist.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
-        modNecklines.StrappedBackNecklines(BackFinLength, HemAllowance, 104, colUBack)
+        modNecklines.StrappedBackNecklines(BackFinLength, HemAllowance, lyUBack, colUBack)
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
         UarmMid.X = ShoulderPt.X - 0.125 : UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
@@ -467,7 +467,7 @@ Module modDressStrapped
         modFunctionCalls.AddArcBP(ArmscyeTop, dpP1, BUDartPoint)
         modMarkings.FilledCircleMarking(BUDartPoint)
         ' The same arc is drawn again on the side back layer so each piece has its own seam line.
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         modArmholeCalculations.DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
         dpP1.X = BUDartPoint.X + 0.1 : dpP1.Y = BUDartPoint.Y + 0.25
@@ -486,21 +486,21 @@ Module modDressStrapped
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        modText.DrawText(dpP0, 104)
+        modText.DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        modText.DrawText(dpP0, 105)
-        If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(104, colUBack, True)
-        If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(105, colUSBack, True)
+        modText.DrawText(dpP0, lyUSBack)
+        If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUBack, colUBack, True)
+        If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lyUSBack, colUSBack, True)
         modMarkings.GetSeparatePiecesBackOffset(dpP0)
         ' The side back is moved first and its offset kept. The back is then moved 3 further left
         ' at Y 0.
-        modMarkings.SeparatePieces(105, dpP0)
+        modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        modMarkings.SeparatePieces(104, dpP0)
+        modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
         If udtStyle.ULength = 2 Then : modPeplumStyles.BeltBack() : End If
     End Sub

@@ -67,7 +67,7 @@ Module modDressSundresses
             End Select
 
             GetExtensions(FExtension, BExtension)
-            DrawAlternateCenterFront(NeckDipPt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            DrawAlternateCenterFront(NeckDipPt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             DrawBustPt(BustAdj)
 
@@ -130,12 +130,12 @@ Module modDressSundresses
             dpP0.X = -4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             ' Seam allowance lines are added only for a positive allowance. Zero leaves bare cut
             ' lines.
             If udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             '-----------------Add a belt if Peplum
@@ -191,7 +191,7 @@ Module modDressSundresses
         cbDipPt.Y = BArmDepth.Y - 2
 
         '----------------------Calculate neckline-------------------------------
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
@@ -200,7 +200,7 @@ Module modDressSundresses
 
         ' Set again so the neckline arc lands on layer 104 and in colUBack whatever the previous
         ' call left active.
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         dpP1.X = -(gdBodyWidth - 0.25) : dpP1.Y = cbDipPt.Y
         AddArcBP(cbDipPt, dpP1, BArmDepth)
@@ -225,16 +225,16 @@ Module modDressSundresses
 
         '-----------------------If Seam Allowance Add to all
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         ' The back X offset is kept globally after separation for later use.
         gdBackXOffset = dpP0.X
 
@@ -297,7 +297,7 @@ Module modDressSundresses
             Dim isBP As Point2d : isBP.X = 0 : isBP.Y = FrontFinLength - udtSetting.CfExtension
             Dim YokeBustPt As Point2d : YokeBustPt.X = 0 : YokeBustPt.Y = YokeDepth
 
-            gActiveCAD.SetLayer(-1, 131)
+            gActiveCAD.SetLayer(-1, lyYFront)
             gActiveCAD.SetColor(-1, colYFront)
 
             P0.X = 0
@@ -357,7 +357,7 @@ Module modDressSundresses
 
             '---------------------Waistlines-------------------------------------------------
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             ' The bodice's armhole point lies 1/4 past the midpoint, 3.25 on a 6 arc, so yoke and
             ' bodice curves do not share a point.
@@ -387,7 +387,7 @@ Module modDressSundresses
                     dpP1.X = FExtension : dpP1.Y = YokeBustPt.Y : AddLineBP(dpP0, dpP1)
             End Select
 
-            DrawAlternateCenterFront(YokeBustPt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            DrawAlternateCenterFront(YokeBustPt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             '---------------------Add Front Yoke Bottom  -----------------------------------
             Select Case udtStyle.YokeStyle
@@ -426,23 +426,23 @@ Module modDressSundresses
             dpP0.X = -4
             dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = -4
             dpP0.Y = P0.Y - (1 / 4)
             gsPieceName = "Yoke Front"
-            DrawText(dpP0, 131)
+            DrawText(dpP0, lyYFront)
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(131, colYFront, True)
+                AddSeams(lyYFront, colYFront, True)
             End If
 
             '--------------------Separate Pieces--------
             dpP0.X = 0 : dpP0.Y = 4
-            SeparatePieces(131, dpP0)
+            SeparatePieces(lyYFront, dpP0)
 
 
             ' The back reuses gdFSideseamLength and module state from this front, so it must run
@@ -519,7 +519,7 @@ Module modDressSundresses
         Dim iscBP As Point2d : iscBP.X = -gdBodyWidth : iscBP.Y = BackFinLength - udtSetting.CbExtension
         Dim YokeBustPt As Point2d : YokeBustPt.X = -gdBodyWidth : YokeBustPt.Y = YokeDepth
 
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
 
         P0.X = -gdBodyWidth
@@ -562,7 +562,7 @@ Module modDressSundresses
         End Select
 
         '---------------------Waistlines-------------------------------------------------
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         LocatePtArc(ArmscyeTop, LArmMid, BArmDepth, LegLength / 2 + (1 / 4), SecCurve)
@@ -613,27 +613,27 @@ Module modDressSundresses
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = P0.Y - (1 / 4)
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(132, colYBack, True)
+            AddSeams(lyYBack, colYBack, True)
         End If
         '--------------------Separate Pieces--------
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         ' The back yoke keeps the back offset's X but moves 4 up from the bodice.
         dpP0.Y = 4
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub

@@ -83,7 +83,7 @@ Module modDressesWrap
         Dim FharmDiff As Double
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -241,12 +241,12 @@ Module modDressesWrap
 
             ' When giGarmentType is 5, no seam allowance is added to layer 100.
             If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
+                Call AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
         Catch ex As Exception
             ' Any exception stops the drawing at that point and is reported under this routine's
@@ -272,7 +272,7 @@ Module modDressesWrap
         Dim FDartWidth As Double = 0
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -395,12 +395,12 @@ Module modDressesWrap
             dpP0.Y = CfHem.Y
             Call AddLineBP(dpP0, CfHem)
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
+                Call AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 4
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
 
         Catch ex As Exception
@@ -418,7 +418,7 @@ Module modDressesWrap
         'changed 2/13/2006 for fit module
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -523,7 +523,7 @@ Module modDressesWrap
             Call AddLineBP(dpP0, CfHem)
 
             ' From here on, geometry goes to layer 102, the side front piece.
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             DrawLowerFrontArmhole(ArmscyeBottom, FArmDepth)
@@ -568,24 +568,24 @@ Module modDressesWrap
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
             ' Seam allowance is added to both layers before they are separated.
             If udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)        'was True        'to add a seamallowance to the bodice did not need to add seam to waist yet. Need to add code for the barb
-                AddSeams(102, colUSFront, True)        'to add a seamallowance to the bodice did not need to add seam to waist yet. Need to add code for the barb
+                AddSeams(lyUFront, colUFront, True)        'was True        'to add a seamallowance to the bodice did not need to add seam to waist yet. Need to add code for the barb
+                AddSeams(lyUSFront, colUSFront, True)        'to add a seamallowance to the bodice did not need to add seam to waist yet. Need to add code for the barb
             End If
 
 
             'turn on this function when you have a waist to top the side into
             Call GetSeparatePiecesFrontOffset(dpP0)
             ' dpP0 now holds the offset from GetSeparatePiecesFrontOffset, not the label position.
-            Call SeparatePieces(102, dpP0)         'to separate the SideBodice from the Principal Bodice Piece
+            Call SeparatePieces(lyUSFront, dpP0)         'to separate the SideBodice from the Principal Bodice Piece
 
         Catch ex As Exception
             Dim Source As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -605,7 +605,7 @@ Module modDressesWrap
         Dim dArmholeAngle As Double = 0
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
             ' In the sheath routines HemAllowance comes from GetSkirtFinLength, not from SeamAll.
@@ -788,13 +788,13 @@ Module modDressesWrap
 
 
             If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
+                AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
         Catch ex As Exception
             Dim Source As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -811,7 +811,7 @@ Module modDressesWrap
         Dim BeltDepth As Double = 0
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -930,13 +930,13 @@ Module modDressesWrap
             End If
 
             If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
+                AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
 
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 4
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
 
         Catch ex As Exception
@@ -953,7 +953,7 @@ Module modDressesWrap
         ' [SheathArmscyePrincessFront]
         'Changed for fit on 6/9/2008 CHECK FOR SKIRTFIT WAS CHANGED NOT ALL STYLES
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
 
@@ -1084,7 +1084,7 @@ Module modDressesWrap
                 Call DrawHemlineSeam(dpP0, dpP1)
             End If
 
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             DrawLowerFrontArmhole(ArmscyeBottom, FArmDepth)
@@ -1139,26 +1139,26 @@ Module modDressesWrap
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
 
             ' Both pieces skip the seam allowance when giGarmentType is 5.
             If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)         'was True
+                Call AddSeams(lyUFront, colUFront, True)         'was True
             End If
 
             If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(102, colUSFront, True)        'was True
+                Call AddSeams(lyUSFront, colUSFront, True)        'was True
             End If
 
             'turn on this function when you have a waist to top the side into
             Call GetSeparatePiecesFrontOffset(dpP0)
             ' dpP0 now holds the offset from GetSeparatePiecesFrontOffset, not the label position.
-            Call SeparatePieces(102, dpP0)         'to separate the SideBodice from the Principal Bodice Piece
+            Call SeparatePieces(lyUSFront, dpP0)         'to separate the SideBodice from the Principal Bodice Piece
 
         Catch ex As Exception
             Dim Source As String = System.Reflection.MethodBase.GetCurrentMethod().Name

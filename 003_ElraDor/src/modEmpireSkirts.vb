@@ -538,7 +538,7 @@ a:      If udtStyleText.TrainStyle = "Cut On" Then
     ''' </summary>
     Friend Sub DressEmpireBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d)
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetExtensions(FExtension, BExtension)
         GetEmpireFinLength(FrontFinLength, CbWaistPt.Y)
@@ -682,7 +682,7 @@ a:
                     End If
             End Select
 
-            gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+            gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         End If
     End Sub
     Friend Sub EmpireSheathSkirtFront()
@@ -698,8 +698,8 @@ a:
 
         ' The hemline is computed first because EmpireFrontSeams draws down to CfHem.
         CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
-        EmpireFrontSeams(CfWaistPt, CfHem, 108, colLFront)
-        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+        EmpireFrontSeams(CfWaistPt, CfHem, lyLFront, colLFront)
+        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
         ' Waist fit 3 puts the side waist and side hip straight below the bodice side waist,
         ' giving a vertical side seam.
@@ -728,9 +728,9 @@ a:
         dpP0.X = -(FHip / 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Front"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
         ' Drawing the front always goes on to draw the back.
         EmpireSheathSkirtBack()
@@ -747,9 +747,9 @@ a:
         BSideWaist.Y = 0
 
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
-        EmpireBackSeams(CbWaistPt, CbHem, 112, colLBack)
+        EmpireBackSeams(CbWaistPt, CbHem, lyLBack, colLBack)
 
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
 
         Select Case udtStyle.NumBTorsoDarts
             Case 0
@@ -774,15 +774,15 @@ a:
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         ' The back layer is separated at the front side hip X. That is a module field set by
         ' EmpireSheathSkirtFront, so this sub relies on running after it.
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
     End Sub
     Friend Sub EmpireSheathPrincessSkirtFront()
 
@@ -797,9 +797,9 @@ a:
         FSideWaist.Y = 0
 
         CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
-        EmpireFrontSeams(CfWaistPt, CfHem, 108, colLFront)
+        EmpireFrontSeams(CfWaistPt, CfHem, lyLFront, colLFront)
 
-        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
         AddLineBP(CfWaistPt, gdpEmpireFRDart)
 
@@ -828,7 +828,7 @@ a:
 
         ' From here the side seam, grainline and darts go to layer 109, the side front piece. The
         ' centre front piece stays on 108.
-        gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+        gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
 
         If udtStyle.WaistFit = 3 Then
             FSideWaist.X = gdpFSideWaist.X
@@ -849,22 +849,22 @@ a:
 
         DrawSheathPrincessFrontSkirt(FLDartPoint, gdpEmpireFRDart, gdpEmpireFLDart, FSideWaist, FHip)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
 
         dpP0.X = WaistRightDart.X - 1
         dpP0.Y = -5
         gsPieceName = "Skirt Front"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
         dpP0.X = FSideHip.X + 2
         dpP0.Y = -5
         gsPieceName = "Skirt Side Front"
-        DrawText(dpP0, 109)
+        DrawText(dpP0, lyLSFront)
 
         dpP0.X = -3
         dpP0.Y = 0
-        SeparatePieces(109, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
 
         EmpireSheathPrincessSkirtBack()
     End Sub
@@ -880,13 +880,13 @@ a:
         BSideWaist.Y = 0
 
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
-        EmpireBackSeams(CbWaistPt, CbHem, 112, colLBack)
+        EmpireBackSeams(CbWaistPt, CbHem, lyLBack, colLBack)
 
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         AddLineBP(CbWaistPt, gdpEmpireBLDart)
 
         ' From here the side back piece goes to layer 113. The centre back piece stays on 112.
-        gActiveCAD.SetLayer(-1, 113) : gActiveCAD.SetColor(-1, colLSBack)
+        gActiveCAD.SetLayer(-1, lyLSBack) : gActiveCAD.SetColor(-1, colLSBack)
 
         If udtStyle.WaistFit = 3 Then
             BSideWaist.X = gdpBSideWaist.X
@@ -907,26 +907,26 @@ a:
         'The grain lines for the skirt back side and center back are 2, not 1.5.
         DrawGrainline(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
 
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = -5
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = BSideHip.X - 4
         dpP0.Y = -5
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = -14
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         dpP0.X = -11
         dpP0.Y = 0
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
     End Sub
 
     Friend Sub EmpireSkirtGatheredFront()
@@ -959,9 +959,9 @@ a:
                 CfHem.Y = CfHem.Y - udtSetting.FrontHemDepth
         End Select
 
-        EmpireFrontSeams(CfWaistPt, CfHem, 108, colLFront)
+        EmpireFrontSeams(CfWaistPt, CfHem, lyLFront, colLFront)
 
-        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
         AddLineBP(CfWaistPt, FSideHip)
         AddLineBP(FSideHip, FSideHem)
@@ -975,9 +975,9 @@ a:
         dpP0.X = -8
         dpP0.Y = CfWaistPt.Y - 3
         gsPieceName = "Skirt Front"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, False)
 
         EmpireGatheredSkirtBack()
     End Sub
@@ -1003,8 +1003,8 @@ a:
                 CbHem.Y = CbHem.Y - udtSetting.FrontHemDepth
         End Select
 
-        EmpireBackSeams(CbWaistPt, CbHem, 112, colLBack)
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        EmpireBackSeams(CbWaistPt, CbHem, lyLBack, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
 
         AddLineBP(CbWaistPt, BSideHip)
         AddLineBP(BSideHip, BSideHem)
@@ -1031,13 +1031,13 @@ a:
                 End If
         End Select
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, False)
 
         ' The back layer is separated at X -(1.5 × fullness), which is -16.3125 for a fullness of
         ' 10.875.
         dpP0.X = -(sngFullness * 1.5)
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1051,7 +1051,7 @@ a:
         Dim P0, P5 As Point2d
 
         Try
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
             dFSideWaist = udtSetting.FinLength + 3
 
@@ -1141,12 +1141,12 @@ a:
             FilledCircleMarking(FSideHem)
             FilledCircleMarking(P5)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = FSideHip.X + 1
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Eight Panel"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             EightPanelFacing(FSideHip, FSideHem, P0, P5)
 
@@ -1163,7 +1163,7 @@ a:
     Friend Sub EmpireFlouncedSkirtFront()
         Dim dFlounceLength As Double
         Try
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
             GetEmpireFinLength(CfWaistPt.Y, BackFinLength)
             CfWaistPt.X = 0
@@ -1326,9 +1326,9 @@ a:
             dpP0.X = -(FHip / 2)
             dpP0.Y = -5
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
             ' The back is drawn before the flounce pieces because PetalHemline is passed BSideHip,
             ' which EmpireFlouncedSkirtBack sets.
             EmpireFlouncedSkirtBack()
@@ -1350,7 +1350,7 @@ a:
     End Sub
     Friend Sub EmpireFlouncedSkirtBack()
         Dim dFlounceLength As Double
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
 
         GetEmpireFinLength(FrontFinLength, CbWaistPt.Y)
         GetHip(FHip, BHip)
@@ -1493,13 +1493,13 @@ a:
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = BSideHip.X
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
     End Sub
 
     Friend Sub EmpireYokedSkirtFront()
@@ -1522,9 +1522,9 @@ a:
         CfHem.Y = FSideHip.Y
 
         FSideHem.Y = CfHem.Y
-        EmpireFrontSeams(CfWaistPt, CfHem, 111, colLCFront)
+        EmpireFrontSeams(CfWaistPt, CfHem, lyLCFront, colLCFront)
 
-        gActiveCAD.SetLayer(-1, 111) : gActiveCAD.SetColor(-1, colLCFront)
+        gActiveCAD.SetLayer(-1, lyLCFront) : gActiveCAD.SetColor(-1, colLCFront)
 
         AddLineBP(gdpFSideWaist, FSideWaist)
         AddLineBP(CfWaistPt, gdpEmpireFRDart)
@@ -1626,20 +1626,20 @@ a:
         dpP0.X = -(FHip / 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Front"
-        DrawStyleText(dpP0, 111)
+        DrawStyleText(dpP0, lyLCFront)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(111, colLCFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCFront, colLCFront, True)
 
         dpP0.X = 0
         dpP0.Y = udtSetting.RaiseWaist * 2
         ' The yoke pieces are separated upward by twice RaiseWaist.
-        SeparatePieces(111, dpP0)
+        SeparatePieces(lyLCFront, dpP0)
 
         EmpireYokedSkirtBack()
     End Sub
     Friend Sub EmpireYokedSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 115) : gActiveCAD.SetColor(-1, colLCBack)
+        gActiveCAD.SetLayer(-1, lyLCBack) : gActiveCAD.SetColor(-1, colLCBack)
         GetEmpireFinLength(FrontFinLength, CbWaistPt.Y)
         GetHip(FHip, BHip)
         BSideHip.X = -(gdBodyWidth - BHip)
@@ -1652,7 +1652,7 @@ a:
         CbHem.Y = BSideHip.Y
         BSideHem.Y = CbHem.Y
 
-        EmpireBackSeams(CbWaistPt, CbHem, 115, colLCBack)
+        EmpireBackSeams(CbWaistPt, CbHem, lyLCBack, colLCBack)
 
         AddLineBP(CbWaistPt, gdpEmpireBLDart)
         AddLineBP(gdpBSideWaist, BSideWaist)
@@ -1746,13 +1746,13 @@ a:
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 115)
+        DrawText(dpP0, lyLCBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(115, colLCBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCBack, colLCBack, True)
 
         dpP0.X = -4
         dpP0.Y = udtSetting.RaiseWaist * 2
-        SeparatePieces(115, dpP0)
+        SeparatePieces(lyLCBack, dpP0)
     End Sub
 
     Friend Sub EmpireScarfHemFront()
@@ -1767,8 +1767,8 @@ a:
         FSideWaist.Y = 0
 
         CalcFrontSkirtHemline(CfScarfHem, FSideHip, FSideScarfHem)
-        EmpireFrontSeams(CfWaistPt, CfScarfHem, 108, colLFront)
-        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+        EmpireFrontSeams(CfWaistPt, CfScarfHem, lyLFront, colLFront)
+        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
         If udtStyle.WaistFit = 3 Then
             FSideWaist.X = gdpFSideWaist.X
@@ -1799,9 +1799,9 @@ a:
         dpP0.X = -(FHip / 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Front"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
         EmpireScarfHemBack()
     End Sub
@@ -1823,9 +1823,9 @@ a:
         ' equal in length only when the back hem is level.
         BSideScarfHem.X = CbScarfHem.X + gdFHemline
 
-        EmpireBackSeams(CbWaistPt, CbScarfHem, 112, colLBack)
+        EmpireBackSeams(CbWaistPt, CbScarfHem, lyLBack, colLBack)
 
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
 
         Select Case udtStyle.NumBTorsoDarts
             Case 0
@@ -1850,13 +1850,13 @@ a:
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -5
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -(gdBodyWidth + 3)
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
     End Sub
 
 End Module

@@ -36,7 +36,7 @@ Module modEmpireWaistDarts
 
         gbFDartHemInt = False
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
 
@@ -196,7 +196,7 @@ Module modEmpireWaistDarts
 
         gbFDartHemInt = False
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
 
@@ -212,35 +212,35 @@ Module modEmpireWaistDarts
             ' Only the right pair is compared; the left side takes the same branch. Right-hand
             ' lines go on the front layer, left-hand lines on the side-front layer.
             If WaistRightDart.Y > RWDart.Y Then
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
                 AddLineBP(WaistRightDart, WaistRight)
                 AddLineBP(FLDartPoint, WaistRight)
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
                 AddLineBP(WaistLeftDart, WaistLeft)
                 AddLineBP(FLDartPoint, WaistLeft)
             ElseIf WaistRightDart.Y < RWDart.Y Then
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
 
                 AddLineBP(FLDartPoint, WaistRightDart)
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
 
                 AddLineBP(FLDartPoint, WaistLeftDart)
             Else
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
                 AddLineBP(RWDart, WaistRight)
                 AddLineBP(FLDartPoint, WaistRight)
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
                 AddLineBP(WaistLeft, LWDart)
                 AddLineBP(FLDartPoint, WaistLeft)
             End If
         ' Leave the front layer and colour active for whatever is drawn next.
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
 
@@ -267,40 +267,40 @@ Module modEmpireWaistDarts
             ' Only the left pair is compared. Right-hand lines go on the side-back layer,
             ' left-hand lines on the back layer.
             If WaistLeftDart.Y > LWDart.Y Then
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
                 AddLineBP(WaistRightDart, WaistRight)
                 AddLineBP(WaistRight, BLDartPoint)
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
                 AddLineBP(WaistLeftDart, WaistLeft)
                 AddLineBP(WaistLeft, BLDartPoint)
             ElseIf WaistLeftDart.Y < LWDart.Y Then
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
                 AddLineBP(BLDartPoint, WaistRightDart)
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
                 AddLineBP(BLDartPoint, WaistLeftDart)
             Else
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
                 AddLineBP(RWDart, WaistRight)
                 AddLineBP(WaistRight, BLDartPoint)
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
                 AddLineBP(WaistLeft, LWDart)
                 AddLineBP(WaistLeft, BLDartPoint)
             End If
         ' Leave the back layer and colour active for whatever is drawn next.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
 
     End Sub
     Public Sub JumpsuitEmpirePantFrontWaistDarts()
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         WaistLeftDart.X = gdpEmpireFLDart.X
         ' Jumpsuit points are measured from the waist offset by gdSideseam, not from Y = 0.

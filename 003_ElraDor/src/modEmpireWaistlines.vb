@@ -92,7 +92,7 @@ Module modEmpireWaistlines
         Dim FLWPt As Point2d
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 100) '100 = Waistline, Upper Front, Unfinished, Design Layer
+        gActiveCAD.SetLayer(-1, lyUFront) '100 = Waistline, Upper Front, Unfinished, Design Layer
         gActiveCAD.SetColor(-1, colUFront)
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
@@ -194,7 +194,7 @@ Module modEmpireWaistlines
         Dim BLWPt As Point2d
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 104) '104 = Waistline, Upper Back, Unfinished, Design Layer
+        gActiveCAD.SetLayer(-1, lyUBack) '104 = Waistline, Upper Back, Unfinished, Design Layer
         gActiveCAD.SetColor(-1, colUBack)
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
@@ -318,7 +318,7 @@ Module modEmpireWaistlines
             Case 1  ' plain waistline
                 CfWaistPt.X = 0
                 CfWaistPt.Y = FrontFinLength
-                gActiveCAD.SetLayer(-1, 100) '100 = Waistline, Upper Front, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUFront) '100 = Waistline, Upper Front, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUFront)
 
                 AddLineBP(CfWaistPt, FRWPt)   'waist
@@ -327,7 +327,7 @@ Module modEmpireWaistlines
                     AddLineBP(RightDartPt, FRWPt)
                 End If
                 CircleMarking(FRWPt)
-                gActiveCAD.SetLayer(-1, 102) '102 = Waistline, Upper Side Front
+                gActiveCAD.SetLayer(-1, lyUSFront) '102 = Waistline, Upper Side Front
                 gActiveCAD.SetColor(-1, colUSFront)
                 ' Strapless and Strapped both skip the side front seam line.
                 Select Case udtStyleText.UStyle
@@ -340,10 +340,10 @@ Module modEmpireWaistlines
                 gdFWaistLength = LINELENGTH(FLWPt, FMidSideWaist) + LINELENGTH(CfWaistPt, FRWPt)
                 ' The layer is set back to the upper front layer, so drawing after this routine
                 ' does not land on the side front layer.
-                gActiveCAD.SetLayer(-1, 100) '100 = Waistline, Upper Front, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUFront) '100 = Waistline, Upper Front, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUFront)
             Case 2, 3
-                gActiveCAD.SetLayer(-1, 100) '100 = Waistline, Upper Front, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUFront) '100 = Waistline, Upper Front, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUFront)
                 CfWaistPt.X = 0
                 CfWaistPt.Y = FrontFinLength
@@ -351,12 +351,12 @@ Module modEmpireWaistlines
                 FindInt(FUDartPoint, FRWPt, FMidSideWaist, CfWaistPt, FRWPt)
                 LegLength = LINELENGTH(FUDartPoint, FRWPt)
                 Locate(FUDartPoint, FLWPt, LegLength, FLWPt)
-                gActiveCAD.SetLayer(-1, 102) '102 = Waistline, Upper Side Front
+                gActiveCAD.SetLayer(-1, lyUSFront) '102 = Waistline, Upper Side Front
                 gActiveCAD.SetColor(-1, colUSFront)
                 AddLineBP(FMidSideWaist, FLWPt)
                 AddLineBP(LeftDartPt, FLWPt)  'waist to side
                 CircleMarking(FLWPt)
-                gActiveCAD.SetLayer(-1, 100) '100 = Waistline, Upper Front, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUFront) '100 = Waistline, Upper Front, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUFront)
                 AddLineBP(RightDartPt, FRWPt)   'waist
                 CircleMarking(FRWPt)
@@ -416,20 +416,20 @@ Module modEmpireWaistlines
             Case 1  ' plain waistline
                 CbWaistPt.X = -gdBodyWidth
                 CbWaistPt.Y = BackFinLength
-                gActiveCAD.SetLayer(-1, 104) '104 = Waistline, Upper Back, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUBack) '104 = Waistline, Upper Back, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUBack)
                 AddLineBP(CbWaistPt, BLWPt)
                 If Not udtStyleText.UStyle = "Strapless" Then
                     AddLineBP(BUDartPoint, BLWPt)
                 End If
-                gActiveCAD.SetLayer(-1, 105) '105 = Waistline, Upper Side Back
+                gActiveCAD.SetLayer(-1, lyUSBack) '105 = Waistline, Upper Side Back
                 gActiveCAD.SetColor(-1, colUSBack)
                 If Not udtStyleText.UStyle = "Strapless" Then
                     AddLineBP(BUDartPoint, BRWPt)
                 End If
                 AddLineBP(BRWPt, BMidSideWaist)
                 gdBWaistLength = LINELENGTH(BRWPt, BMidSideWaist) + LINELENGTH(CbWaistPt, BLWPt)
-                gActiveCAD.SetLayer(-1, 104) '104 = Waistline, Upper Back, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUBack) '104 = Waistline, Upper Back, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUBack)
             Case 2, 3
                 CbWaistPt.X = -gdBodyWidth
@@ -438,7 +438,7 @@ Module modEmpireWaistlines
                 FindInt(BUDartPoint, BLWPt, BMidSideWaist, CbWaistPt, BLWPt)
                 LegLength = LINELENGTH(BUDartPoint, BLWPt)
                 Locate(BUDartPoint, BRWPt, LegLength, BRWPt)
-                gActiveCAD.SetLayer(-1, 105) '105 = Waistline, Upper Side Back
+                gActiveCAD.SetLayer(-1, lyUSBack) '105 = Waistline, Upper Side Back
                 gActiveCAD.SetColor(-1, colUSBack)
                 AddLineBP(BRWPt, BMidSideWaist)
                 If Not udtStyleText.UStyle = "Strapless" Then
@@ -450,7 +450,7 @@ Module modEmpireWaistlines
                     ' therefore joins the moved waist point to the earlier one.
                     AddLineBP(BRWPt, gdpEmpireBRDart)
                 End If
-                gActiveCAD.SetLayer(-1, 104) '104 = Waistline, Upper Back, Unfinished, Design Layer
+                gActiveCAD.SetLayer(-1, lyUBack) '104 = Waistline, Upper Back, Unfinished, Design Layer
                 gActiveCAD.SetColor(-1, colUBack)
                 If Not udtStyleText.UStyle = "Strapless" Then
                     AddLineBP(BLWPt, BUDartPoint)

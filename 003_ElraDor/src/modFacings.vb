@@ -12,7 +12,7 @@ Module modFacings
         'Facing should be cut on grain (parallel to CF/CB)
         Dim dLength As Double = 0.0#
         Dim dWidth As Double = 0.0#
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
         dLength = gdFacingLength
         dWidth = gdFacingWidth
@@ -46,18 +46,18 @@ Module modFacings
         'SEAMS AND TEXT
         dpP0.X = 0.5
         dpP0.Y = dLength / 2
-        DrawText(dpP0, 129)
+        DrawText(dpP0, lyFacingFront)
 
         ' Seams need both a seam allowance above 0 and bAddSeams set.
         If udtSetting.SeamAll > 0.0# And bAddSeams = True Then
-            AddSeams(129, colFacingFront, False)
+            AddSeams(lyFacingFront, colFacingFront, False)
         End If
 
         ' Only the waistband style moves the facing pieces away, by 3 across and 5 up.
         If udtStyleText.UStyle = "Waistband" Then
             dpP0.X = 3
             dpP0.Y = 5
-            SeparatePieces(129, dpP0)
+            SeparatePieces(lyFacingFront, dpP0)
         End If
     End Sub
     Friend Sub RectangleTemplate(dLength As Double, dWidth As Double, sText As String, iLayerNum As Integer, LayerColor As Color)

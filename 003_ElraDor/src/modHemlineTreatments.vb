@@ -34,7 +34,7 @@ Module modHemlineTreatments
         Dim dWidth As Double = 0.0
         Dim dLength As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         dRuffleWidth = udtSetting.RuffleWidth
@@ -63,7 +63,7 @@ Module modHemlineTreatments
 
         dpP0.X = -dLength / 2 : dpP0.Y = dWidth * 0.75
         gsPieceName = "Front/Back"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         '' Midline Marking
         dpP0.Y = dpP0.Y - 1
@@ -117,10 +117,10 @@ Module modHemlineTreatments
                 dpP0.X = 0.0 : dpP0.Y = -(udtSetting.FinLength + (udtSetting.RuffleWidth * 4))
         End Select
 
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, True)
+            AddSeams(lyRuffle, colRuffle, True)
         End If
 
     End Sub
@@ -139,7 +139,7 @@ Module modHemlineTreatments
         Dim dWidth As Double = 0.0
         Dim RuffleLength As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         ' A zero width falls back to 2. This changes only the local copy, not udtSetting.
@@ -235,7 +235,7 @@ Module modHemlineTreatments
 
         '' Label Midline Marking
         dpP0.X = i : dpP0.Y = i
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
 
         Select Case giGarmentType
@@ -287,7 +287,7 @@ nextline:
             Case Else
         End Select
 
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -312,7 +312,7 @@ nextline:
 
         Dim Notch As Integer = 0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         ' A zero width is replaced by 2 in udtSetting itself, so every later piece that reads
@@ -423,11 +423,11 @@ nextline:
 
         dpP0.X = 0.25 : dpP0.Y = dWidth
         gsPieceName = "Pointed Template"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         '' ; Separate this piece
         dpP0.X = 7.0 : dpP0.Y = 0.0
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -452,7 +452,7 @@ nextline:
 
         Dim Notch As Integer = 0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         If udtSetting.RuffleWidth = 0 Then
@@ -556,11 +556,11 @@ nextline:
 
         dpP0.X = 0.25 : dpP0.Y = dWidth
         gsPieceName = "Scalloped Template"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         '' ; Separate this piece
         dpP0.X = 7.0 : dpP0.Y = 0.0
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -583,7 +583,7 @@ nextline:
             udtSetting.GodetWidth = 10
         End If
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         dpP0.X = 0.0 : dpP0.Y = udtSetting.GodetHeight
@@ -602,14 +602,14 @@ nextline:
         AddArcBP(P1, dpP1, P2)
         dpP0.X = 0 : dpP0.Y = 2
         gsPieceName = "Godet"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, True)
+            AddSeams(lyRuffle, colRuffle, True)
         End If
 
         dpP0.X = 20 : dpP0.Y = 0
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
     End Sub
 
     '; **********************************************************************************
@@ -621,7 +621,7 @@ nextline:
     '; **********************************************************************************
     Friend Sub CircularGodet()
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         dpP0.X = 0 : dpP0.Y = udtSetting.GodetHeight
@@ -635,7 +635,7 @@ nextline:
         FilledCircleMarking(dpP0)
         dpP0.X = 0.5 : dpP0.Y = 2
         gsPieceName = "Godet"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         If udtSetting.SeamAll > 0 Then
             dpP0.X = 0 : dpP0.Y = udtSetting.GodetHeight
@@ -644,7 +644,7 @@ nextline:
         End If
 
         dpP0.X = 15 : dpP0.Y = 0
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -657,7 +657,7 @@ nextline:
     '; **********************************************************************************
     Friend Sub SemiCircleGodet()
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         ' This is a half circle: the base runs from (2H, 0) to the origin and the arc passes
@@ -676,7 +676,7 @@ nextline:
         FilledCircleMarking(dpP0)
         dpP0.X = udtSetting.GodetHeight : dpP0.Y = udtSetting.GodetHeight / 2
         gsPieceName = "Godet"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         If udtSetting.SeamAll > 0 Then
             ' The seam line lies SeamAll below the base and extends SeamAll past each end.
@@ -690,7 +690,7 @@ nextline:
         End If
 
         dpP0.X = 15 : dpP0.Y = 0
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -707,7 +707,7 @@ nextline:
         Dim dLineLength As Double
         Dim LIPT As Point2d
         Dim RIPT As Point2d
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         ' The legs start 0.75 below GodetHeight, which is where the top arc ends.
@@ -737,14 +737,14 @@ nextline:
         AddArcBP(dpP0, dpP1, dpP2)
         dpP0.X = 0 : dpP0.Y = 1
         gsPieceName = "Godet"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, True)
+            AddSeams(lyRuffle, colRuffle, True)
         End If
 
         dpP0.X = 15 : dpP0.Y = 0
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -759,7 +759,7 @@ nextline:
 
         Dim dWidth As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         If udtSetting.RuffleWidth = 0 Then
@@ -809,7 +809,7 @@ nextline:
         '' Label Midline Marking
         dpP0.X = (circleRadius + 0.5) : dpP0.Y = 0
         gsPieceName = "Graduated Ruffle"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         ' Separate this piece
         Select Case giGarmentType
@@ -832,7 +832,7 @@ nextline:
 
         End Select
 
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -850,7 +850,7 @@ nextline:
         Dim RuffleLength As Double = 0.0
         Dim dpMidPt As Point2d
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         Select Case giGarmentType
@@ -899,13 +899,13 @@ nextline:
 
         ' add seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, True)
+            AddSeams(lyRuffle, colRuffle, True)
         End If
         '' label Midline Marking
         dpP0.X = InnerRadius : dpP0.Y = -InnerRadius
 
         gsPieceName = "Front/Back"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
         Select Case giGarmentType
             Case 3, 8 ''; skirt, shorts
@@ -916,18 +916,18 @@ nextline:
                     bReturnVal = gActiveCAD.Last(glEHandle0)
                     SetNumCopiesXData(glEHandle0, (((udtStyle.NumTiers + 2) * 2) - 1))
                     dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = 0
-                    SeparatePieces(142, dpP0)
+                    SeparatePieces(lyRuffle, dpP0)
                 Else   '' standard flounce
                     gsPieceName = "Cut 2"
                     DrawTextToAngle(dpP0, 0.0)
                     dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength / 2)
-                    SeparatePieces(142, dpP0)
+                    SeparatePieces(lyRuffle, dpP0)
                 End If
             Case Else
                 gsPieceName = "Cut 2"
                 DrawTextToAngle(dpP0, 0.0)
                 dpP0.X = 10 : dpP0.Y = 20
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
 
         End Select
 
@@ -945,7 +945,7 @@ nextline:
         Dim RibbingLength As Double = 0.0
         Dim RibbingWidth As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         If udtSetting.RuffleWidth = 0 Then
@@ -979,10 +979,10 @@ nextline:
         dpP0.X = 1 : dpP0.Y = 1
 
         gsPieceName = "Front and Back Ribbing"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, False)
+            AddSeams(lyRuffle, colRuffle, False)
         End If
 
         '' ; Separate this piece
@@ -990,11 +990,11 @@ nextline:
             Case 3, 8 ' skirt, shorts 
 
                 dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength / 2)
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
 
             Case Else
                 dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength * 2)
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
 
         End Select
 
@@ -1011,7 +1011,7 @@ nextline:
         Dim RibbingLength As Double = 0.0
         Dim RibbingWidth As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         If udtSetting.RuffleWidth = 0 Then
@@ -1041,15 +1041,15 @@ nextline:
         dpP0.X = 1 : dpP0.Y = 1
 
         gsPieceName = "Ribbing"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, False)
+            AddSeams(lyRuffle, colRuffle, False)
         End If
 
         '' ; Separate this piece
         dpP0.X = 6 : dpP0.Y = -5
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -1066,7 +1066,7 @@ nextline:
         Dim dWidth As Double
         Dim LpointA As Double
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         If udtSetting.RuffleWidth = 0 Then
@@ -1114,9 +1114,9 @@ nextline:
 
         '' ; Separate this piece
         dpP0.X = 0.0 : dpP0.Y = -(udtSetting.FinLength + udtSetting.HemWidth + (dWidth * 2))
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, False)
+            AddSeams(lyRuffle, colRuffle, False)
         End If
 
     End Sub
@@ -1143,7 +1143,7 @@ nextline:
         Dim TrianglePtA As Point2d
         Dim TriWidth As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         ' Flounced skirts and shorts use the two hemlines once. Pants and tights use PantHemCir,
@@ -1254,13 +1254,13 @@ nextline:
         Next Fold
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, False)
+            AddSeams(lyRuffle, colRuffle, False)
         End If
 
         dpP0.X = 10 : dpP0.Y = TriWidth - 0.5
 
         gsPieceName = "Front/Back"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
         Select Case giGarmentType
             Case 3, 8 ''; skirt, shorts
@@ -1271,12 +1271,12 @@ nextline:
                     bReturnVal = gActiveCAD.Last(glEHandle0)
                     SetNumCopiesXData(glEHandle0, (((udtStyle.NumTiers + 2) * 2) - 1))
                     dpP0.X = -(gdBodyWidth + 15) : dpP0.Y = -5
-                    SeparatePieces(142, dpP0)
+                    SeparatePieces(lyRuffle, dpP0)
                 Else   '' standard flounce
                     gsPieceName = "Cut 2"
                     DrawTextToAngle(dpP0, 0.0)
                     dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength / 2)
-                    SeparatePieces(142, dpP0)
+                    SeparatePieces(lyRuffle, dpP0)
                 End If
 
             Case 5, 6 '' tights, pants
@@ -1284,12 +1284,12 @@ nextline:
                 gsPieceName = "Cut 2"
                 DrawTextToAngle(dpP0, 0.0)
                 dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -5
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
             Case Else
                 gsPieceName = "Cut 2"
                 DrawTextToAngle(dpP0, 0.0)
                 dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength * 2)
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
 
         End Select
 
@@ -1309,7 +1309,7 @@ nextline:
         Dim dWidth As Double = 0.0
         Dim LpointA As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         If dRuffleWidth = 0 Then
@@ -1345,14 +1345,14 @@ nextline:
 
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, True)
+            AddSeams(lyRuffle, colRuffle, True)
         End If
 
 
         '' label Midline Marking
         dpP0.X = RuffleLength / 2 : dpP0.Y = -(dWidth / 2)
         gsPieceName = "Front/Back"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
         Select Case giGarmentType
             Case 3, 8 ''; skirt, shorts
@@ -1363,19 +1363,19 @@ nextline:
                     bReturnVal = gActiveCAD.Last(glEHandle0)
                     SetNumCopiesXData(glEHandle0, (((udtStyle.NumTiers + 2) * 2) - 1))
                     dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = 0
-                    SeparatePieces(142, dpP0)
+                    SeparatePieces(lyRuffle, dpP0)
                 Else   '' standard flounce
                     gsPieceName = "Cut 2"
                     DrawTextToAngle(dpP0, 0.0)
                     dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength / 2)
-                    SeparatePieces(142, dpP0)
+                    SeparatePieces(lyRuffle, dpP0)
                 End If
 
             Case Else
                 gsPieceName = "Cut 2"
                 DrawTextToAngle(dpP0, 0.0)
                 dpP0.X = 10 : dpP0.Y = 20
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
 
         End Select
 
@@ -1407,7 +1407,7 @@ nextline:
             dAdjust = 0.5
         End If
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         ' The band is twice the ruffle width tall, with DrawMarkings along its middle.
@@ -1447,16 +1447,16 @@ nextline:
         '' label band
         P1.X = 2 : P1.Y = bandWidth - 1
         gsPieceName = "Band"
-        DrawText(P1, 124)
+        DrawText(P1, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
             '' remove seam allowance without center point
-            AddSeams(124, colCuff, False)
+            AddSeams(lyCuff, colCuff, False)
         End If
 
         P1.X = 6 : P1.Y = 0
 
-        SeparatePieces(124, P1)
+        SeparatePieces(lyCuff, P1)
 
     End Sub
 
@@ -1476,7 +1476,7 @@ nextline:
         ' recomputes both base corners from the origin at distance dLength.
         dLength = udtMeas.Cb / 2
 
-        gActiveCAD.SetLayer(-1, 118)
+        gActiveCAD.SetLayer(-1, lyCollarPlacket)
         gActiveCAD.SetColor(-1, colCollarPlacket)
 
         dpP0.X = 0 : dpP0.Y = 0
@@ -1492,15 +1492,15 @@ nextline:
         CircleMarking(dpP0)
         dpP0.X = -1 : dpP0.Y = dLength - 2
         gsPieceName = "Center Back Gusset"
-        DrawText(dpP0, 118)
+        DrawText(dpP0, lyCollarPlacket)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(118, colCollarPlacket, True)
+            AddSeams(lyCollarPlacket, colCollarPlacket, True)
         End If
 
         dpP0.X = 7 : dpP0.Y = 0
 
-        SeparatePieces(118, dpP0)
+        SeparatePieces(lyCollarPlacket, dpP0)
 
     End Sub
 
@@ -1513,7 +1513,7 @@ nextline:
     '; **********************************************************************************
     Friend Sub ShirringTemplate(ByVal dLength As Double)
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         ' This draws a strip one unit tall, from x = -dLength to 0.
@@ -1546,7 +1546,7 @@ nextline:
                 dpP0.X = 0.0 : dpP0.Y = -(dLength * 2.5)
         End Select
 
-        SeparatePieces(142, dpP0)
+        SeparatePieces(lyRuffle, dpP0)
 
     End Sub
 
@@ -1562,7 +1562,7 @@ nextline:
         Dim UExtension As Double = 0.0
         Dim SExtension As Double = 0.0
 
-        gActiveCAD.SetLayer(-1, 142)
+        gActiveCAD.SetLayer(-1, lyRuffle)
         gActiveCAD.SetColor(-1, colRuffle)
 
         GetExtensions(UExtension, SExtension)
@@ -1616,19 +1616,19 @@ nextline:
         DrawNotch(dpP0, dpP1)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(142, colRuffle, False)
+            AddSeams(lyRuffle, colRuffle, False)
         End If
 
         dpP0.X = -4 : dpP0.Y = udtSetting.RuffleWidth
 
         gsPieceName = "Band"
-        DrawText(dpP0, 142)
+        DrawText(dpP0, lyRuffle)
 
         '' Separate this piece
         Select Case giGarmentType
             Case 3, 8 ''; skirt shorts
                 dpP0.X = 0 : dpP0.Y = -8
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
             Case 2
                 Select Case udtStyleText.UStyle
                     Case "Mock Wrap"
@@ -1636,7 +1636,7 @@ nextline:
                     Case Else
                         dpP0.X = 0 : dpP0.Y = -(8 + udtSetting.FinLength)
                 End Select
-                SeparatePieces(142, dpP0)
+                SeparatePieces(lyRuffle, dpP0)
             ' Garment types not listed here are not passed to SeparatePieces.
             Case Else
 

@@ -6,7 +6,7 @@ Partial Module modKnitPantStyles
 
         ' Layer 112 collects every entity drawn below; AddSeams, DrawText and SeparatePieces must
         ' get the same number to act on this piece.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
 
@@ -83,17 +83,17 @@ Partial Module modKnitPantStyles
         End If
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - 2)  'Draw piece label name. 
         dpP0.Y = (P0.Y - 4)
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = FSideHip.X           'Place separation marker for back.
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         ' The facings reset layer and colour themselves, so this must stay the last call.
         YokePantWaistlineFacing(dYokeWidth)
@@ -103,7 +103,7 @@ Partial Module modKnitPantStyles
 
 
         'Draw front facing waistline.
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
 
         ' The points are fetched again because the back piece overwrote BSideWaist, and this
@@ -136,22 +136,22 @@ Partial Module modKnitPantStyles
         dpP0.Y = (CfWaistPt.Y - dFacingWidth)
         AddLineBP(dpP0, FSideHip)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(129, colFacingFront, True)
+            AddSeams(lyFacingFront, colFacingFront, True)
         End If
 
         'Draw piece label name. 
         dpP0.X = (FCwd + 0.5)
         dpP0.Y = (CfWaistPt.Y - 1)
         gsPieceName = "Yoke and Front Facing"
-        DrawText(dpP0, 129)
+        DrawText(dpP0, lyFacingFront)
 
         dpP0.X = 0                   'Draw separation marker for front facing.
         dpP0.Y = 8
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
 
 
         'Draw back facing waistline.
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         dpP0.X = CbWaistPt.X
@@ -179,22 +179,22 @@ Partial Module modKnitPantStyles
         dpP0.X = (CbWaistPt.X + 2)
         dpP0.Y = (CbWaistPt.Y - 1)
         gsPieceName = "Yoke and Back Facing"
-        DrawText(dpP0, 139)
+        DrawText(dpP0, lyFacingBack)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(139, colFacingBack, True)
+            AddSeams(lyFacingBack, colFacingBack, True)
         End If
 
 
         dpP0.X = FSideHip.X         'Draw separation marker for back facing.
         dpP0.Y = 8
-        SeparatePieces(139, dpP0)
+        SeparatePieces(lyFacingBack, dpP0)
 
     End Sub
     Friend Sub BoyfriendSlacksFront()
         Try
 
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             'Get initial pattern measurements.
@@ -285,13 +285,13 @@ Partial Module modKnitPantStyles
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
 
             dpP0.X = (FSideHip.X / 2)
             dpP0.Y = (CfWaistPt.Y - (udtSetting.LFDartLength + 1))
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             ' GetCurrentMethod in the handler reports this method's name to GeneralError.
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -301,7 +301,7 @@ Partial Module modKnitPantStyles
     Friend Sub BoyfriendSlacksBack()
 
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         'Get initial pattern measurements.
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -371,23 +371,23 @@ Partial Module modKnitPantStyles
         End If
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - 2)   'Draw piece label name. 
         dpP0.Y = (CbWaistPt.Y - 4)
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = FSideHip.X         'Place separation marker for back.
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
     Friend Sub NoSideseamBoyfriendSlacksFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             'Get initial pattern measurements.
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -431,7 +431,7 @@ Partial Module modKnitPantStyles
 
             DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
 
             ' The back is drawn from inside this Try, so an error raised in the back is reported
@@ -447,7 +447,7 @@ Partial Module modKnitPantStyles
     End Sub
     Friend Sub NoSideseamBoyfriendSlacksBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         'Get initial pattern measurements.
@@ -486,27 +486,27 @@ Partial Module modKnitPantStyles
         DrawGrainline(dpP0, dpP1)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
         End If
 
         ' The single label covers both halves once they are merged below.
         dpP0.X = -(gdBodyWidth - 6)  'Draw piece label name. 
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Front and Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         'Place separation marker for back.
         LegLength = Math.Abs(BSideHip.X) - Math.Abs(FSideHip.X)
         dpP0.X = LegLength
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         ' This pass keeps front entities on layer 108 and reapplies colLFront.
         bReturnVal = gActiveCAD.First(EHandle)
         Do Until bReturnVal = False
             lLayer = gActiveCAD.GetLayer(EHandle)
-            If lLayer = 108 Then
-                gActiveCAD.SetLayer(EHandle, 108)
+            If lLayer = lyLFront Then
+                gActiveCAD.SetLayer(EHandle, lyLFront)
                 gActiveCAD.SetColor(EHandle, colLFront)
             End If
 
@@ -518,8 +518,8 @@ Partial Module modKnitPantStyles
         bReturnVal = gActiveCAD.First(EHandle)
         Do Until bReturnVal = False
             lLayer = gActiveCAD.GetLayer(EHandle)
-            If lLayer = 112 Then
-                gActiveCAD.SetLayer(EHandle, 108)
+            If lLayer = lyLBack Then
+                gActiveCAD.SetLayer(EHandle, lyLFront)
                 gActiveCAD.SetColor(EHandle, colLFront)
             End If
 

@@ -246,7 +246,7 @@ Partial Module modKnitPantStyles
         ' front.
         Dim dSkortDart As Double = 0
         Dim SkortDartPt, CfHemPt As Point2d
-        gActiveCAD.SetLayer(-1, 111)
+        gActiveCAD.SetLayer(-1, lyLCFront)
         gActiveCAD.SetColor(-1, colLCFront)
 
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -483,19 +483,19 @@ Partial Module modKnitPantStyles
         End If
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(111, colLCFront, True)
+            AddSeams(lyLCFront, colLCFront, True)
         End If
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 4
         gsPieceName = "Skort Side Panel"
-        DrawText(dpP0, 111)
+        DrawText(dpP0, lyLCFront)
 
         ' This offset clears the piece by 8 past its widest side point; FSideHip.X of -10 gives
         ' 18.
         dpP0.X = Math.Abs(FSideHip.X) + 8
         dpP0.Y = 0
 
-        SeparatePieces(111, dpP0)
+        SeparatePieces(lyLCFront, dpP0)
 
         ' The facing needs dSkortDart, so it is drawn only after the shape switch has set it.
         If udtStyleText.SkirtWrapShape <> "Straight" And udtStyle.SkortPanel Then
@@ -566,7 +566,7 @@ Partial Module modKnitPantStyles
         ' A failure is reported under this method's name, and anything drawn before it stays on
         ' layer 108.
         Try
-            gActiveCAD.SetLayer(-1, 108)    'pantPattern-all
+            gActiveCAD.SetLayer(-1, lyLFront)    'pantPattern-all
             gActiveCAD.SetColor(-1, colLFront)
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -641,7 +641,7 @@ Partial Module modKnitPantStyles
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
 
             'Add Text
@@ -649,7 +649,7 @@ Partial Module modKnitPantStyles
             dpP0.Y = CfWaistPt.Y - 4
 
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)

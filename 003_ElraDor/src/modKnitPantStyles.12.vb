@@ -21,7 +21,7 @@ Partial Module modKnitPantStyles
    Friend Sub YokeJeansBack()
 
       ' IMPORTANT: layer info saved in modText
-      gActiveCAD.SetLayer(-1, 112)
+      gActiveCAD.SetLayer(-1, lyLBack)
       gActiveCAD.SetColor(-1, colLBack)
 
       GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist,
@@ -109,16 +109,16 @@ Partial Module modKnitPantStyles
 
       ' Other annotations for the back piece
       If udtSetting.SeamAll > 0.0# Then
-         AddSeams(112, colLBack, True)
+         AddSeams(lyLBack, colLBack, True)
       End If
       dpP0.X = CbWaistPt.X + 1
       dpP0.Y = CbWaistPt.Y - 7
       gsPieceName = "Back"
-      DrawText(dpP0, 112)
+      DrawText(dpP0, lyLBack)
       ' separate the pieces
       dpP0.X = FSideHip.X
       dpP0.Y = 0
-      SeparatePieces(112, dpP0)
+      SeparatePieces(lyLBack, dpP0)
       ' The yoke reuses BackYokePt, YokeSideWaist and gdYokeLength left by this routine, so it
       ' must run only after the back piece is drafted.
       JeansYoke()
@@ -138,7 +138,7 @@ Partial Module modKnitPantStyles
       CalcOneBackPantDartPoint(RDart1, LDart1, DartPt1)
 
       ' Yoke goes on its own layer; seams, label and spacing below must use the same 132.
-      gActiveCAD.SetLayer(-1, 132)
+      gActiveCAD.SetLayer(-1, lyYBack)
       gActiveCAD.SetColor(-1, colYBack)
 
       ' ROTATE back
@@ -169,16 +169,16 @@ Partial Module modKnitPantStyles
       ' Other markings for the back piece
 
       If udtSetting.SeamAll > 0.0# Then
-         AddSeams(132, colYBack, True)
+         AddSeams(lyYBack, colYBack, True)
       End If
       dpP0.X = CbWaistPt.X + 1
       dpP0.Y = CbWaistPt.Y - 1
       gsPieceName = "Jeans Yoke"
-      DrawText(dpP0, 132)
+      DrawText(dpP0, lyYBack)
       ' separate the pieces
       dpP0.X = FSideHip.X
       dpP0.Y = 3
-      SeparatePieces(132, dpP0)
+      SeparatePieces(lyYBack, dpP0)
 
    End Sub
 

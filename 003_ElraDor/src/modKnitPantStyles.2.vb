@@ -16,7 +16,7 @@ Partial Module modKnitPantStyles
     Friend Sub BikeShortsFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, BikeFCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -64,11 +64,11 @@ Partial Module modKnitPantStyles
             dpP0.X = BikeFCrotchPt.X - 4
             dpP0.Y = FMidHip.Y - 2
             gsPieceName = "Crotch Padding"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             'Add Seams
             If udtSetting.SeamAll > 0 Then
-                AddSeams(109, colLSFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
             End If
 
             'Separate pieces for Jumpsuits
@@ -96,7 +96,7 @@ Partial Module modKnitPantStyles
 
     Friend Sub BikeShortsBack()
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -136,12 +136,12 @@ Partial Module modKnitPantStyles
 
         'Add Seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(113, colLSBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
         End If
 
         'Align pieces
-        AlignPieces(113, BCrotchPt, BInseam, BikeFCrotchPt, BikeFInseam)
-        ChangeSelectedLayer(113, 109, colLSFront)
+        AlignPieces(lyLSBack, BCrotchPt, BInseam, BikeFCrotchPt, BikeFInseam)
+        ChangeSelectedLayer(lyLSBack, lyLSFront, colLSFront)
 
         'Separate pieces for Jumpsuits
         Select Case giGarmentType
@@ -154,13 +154,13 @@ Partial Module modKnitPantStyles
         End Select
         ' Only the merged layer 109 is moved. Jumpsuits shift it 25 further down so it clears the
         ' upper pieces.
-        SeparatePieces(109, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
     End Sub
 
     Friend Sub BikeShortsLiningFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, BikeFCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -200,13 +200,13 @@ Partial Module modKnitPantStyles
             Dim Scale As Point2d
             Scale.X = 1.45
             Scale.Y = 1.35
-            ScaleSelectedPieces(110, dpP0, Scale)
+            ScaleSelectedPieces(lyLSSFront, dpP0, Scale)
 
 
             dpP0.X = FCrotchPt.X - 4
             dpP0.Y = FMidHip.Y - 2
             gsPieceName = "Crotch Pad Lining"
-            DrawText(dpP0, 110)
+            DrawText(dpP0, lyLSSFront)
 
             BikeShortsLiningBack()
         Catch ex As Exception
@@ -220,7 +220,7 @@ Partial Module modKnitPantStyles
 
     Friend Sub BikeShortsLiningBack()
 
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -258,15 +258,15 @@ Partial Module modKnitPantStyles
         Scale.Y = 1.35
         ' The back lining is enlarged by the same factors as the front, so the halves still meet
         ' when aligned.
-        ScaleSelectedPieces(114, dpP0, Scale)
+        ScaleSelectedPieces(lyLSSBack, dpP0, Scale)
 
         'Align pieces
-        AlignPieces(114, BCrotchPt, BInseam, BikeFCrotchPt, BikeFInseam)
-        ChangeSelectedLayer(114, 110, colLSSFront)
+        AlignPieces(lyLSSBack, BCrotchPt, BInseam, BikeFCrotchPt, BikeFInseam)
+        ChangeSelectedLayer(lyLSSBack, lyLSSFront, colLSSFront)
 
         'Add Seams
         If udtSetting.SeamAll > 0 Then
-            AddSeams(110, colLSSFront, True)
+            AddSeams(lyLSSFront, colLSSFront, True)
         End If
 
 
@@ -281,7 +281,7 @@ Partial Module modKnitPantStyles
                 ' (10, 0).
                 dpP0.Y = 10
         End Select
-        SeparatePieces(110, dpP0)
+        SeparatePieces(lyLSSFront, dpP0)
     End Sub
 #End Region
 
@@ -340,7 +340,7 @@ Partial Module modKnitPantStyles
             FCenterHem.Y = Ss.Y
 
             'Draw waist casing
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             ' Odd waist styles draw a casing. Even styles draw a plain waist edge and only set
@@ -353,7 +353,7 @@ Partial Module modKnitPantStyles
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist) 'Calculate Front Waist lenght for yardage calculations
             End Select
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             'Draw front 
             AddLineBP(RDart1, DartPt1)
@@ -416,7 +416,7 @@ Partial Module modKnitPantStyles
             End If
 
             'Draw front side
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             Select Case udtStyle.LWaist
                 Case 2, 4, 6
@@ -511,59 +511,59 @@ Partial Module modKnitPantStyles
                         'Add Seams
 
                         If udtSetting.SeamAll > 0 Then
-                            AddSeams(108, colLFront, True)
+                            AddSeams(lyLFront, colLFront, True)
                         End If
                         If udtSetting.SeamAll > 0 Then
-                            AddSeams(109, colLSFront, True)
+                            AddSeams(lyLSFront, colLSFront, True)
                         End If
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 3)
-                        SeparatePieces(108, dpP0)
+                        SeparatePieces(lyLFront, dpP0)
                         dpP0.X = -4
-                        SeparatePieces(109, dpP0)
+                        SeparatePieces(lyLSFront, dpP0)
                     Case 2
                         'Add Seams
 
                         If udtSetting.SeamAll > 0 Then
-                            AddSeams(108, colLFront, True)
+                            AddSeams(lyLFront, colLFront, True)
                         End If
                         If udtSetting.SeamAll > 0 Then
-                            AddSeams(109, colLSFront, True)
+                            AddSeams(lyLSFront, colLSFront, True)
                         End If
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 7)
-                        SeparatePieces(108, dpP0)
+                        SeparatePieces(lyLFront, dpP0)
                         dpP0.X = -4
-                        SeparatePieces(109, dpP0)
+                        SeparatePieces(lyLSFront, dpP0)
                     Case Else
                         'Separate and rename Upper Front and side
                         dpP0.X = 0
                         dpP0.Y = -CfWaistPt.Y
-                        SeparatePieces(108, dpP0)
+                        SeparatePieces(lyLFront, dpP0)
 
                         GetSeparatePiecesFrontOffset(dpP0)
 
                         dpP0.Y = -CfWaistPt.Y
-                        SeparatePieces(109, dpP0)
+                        SeparatePieces(lyLSFront, dpP0)
 
                         ' With ULength 0 the pieces move to layers 100 and 102 before seams are
                         ' added, so the seams are applied to those layers.
                         If udtStyle.ULength = 0 Then
 
-                            ChangeJumpsuitLayers(108, 100)
+                            ChangeJumpsuitLayers(lyLFront, lyUFront)
                         End If
 
                         If udtStyle.ULength = 0 Then
 
-                            ChangeJumpsuitLayers(109, 102)
+                            ChangeJumpsuitLayers(lyLSFront, lyUSFront)
                         End If
 
                         'Add Seams
                         If udtSetting.SeamAll > 0 Then
-                            AddSeams(100, colUFront, True)
+                            AddSeams(lyUFront, colUFront, True)
                         End If
                         If udtSetting.SeamAll > 0 Then
-                            AddSeams(102, colUSFront, True)
+                            AddSeams(lyUSFront, colUSFront, True)
                         End If
                 End Select
                 ' This records the vertical shift so later pieces can use the same offset.
@@ -572,24 +572,24 @@ Partial Module modKnitPantStyles
                 dpP0.X = FSideHip.X + (FGrain + 0.5)
                 dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
                 gsPieceName = "Front"
-                DrawStyleText(dpP0, 108)
+                DrawStyleText(dpP0, lyLFront)
                 dpP0.X = FSideHip.X + 2
                 dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
                 gsPieceName = "Side Front"
-                DrawText(dpP0, 109)
+                DrawText(dpP0, lyLSFront)
                 'Add Seams
 
                 If udtSetting.SeamAll > 0 Then
-                    AddSeams(108, colLFront, True)
+                    AddSeams(lyLFront, colLFront, True)
                 End If
                 If udtSetting.SeamAll > 0 Then
-                    AddSeams(109, colLSFront, True)
+                    AddSeams(lyLSFront, colLSFront, True)
                 End If
                 ' Outside jumpsuits only the side front moves, 4 to the left, to part it from the
                 ' Front.
                 dpP0.X = -4
                 dpP0.Y = 0
-                SeparatePieces(109, dpP0)
+                SeparatePieces(lyLSFront, dpP0)
             End If
         Catch ex As Exception
             Dim ProcName As String

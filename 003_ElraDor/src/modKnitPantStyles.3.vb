@@ -73,7 +73,7 @@ Move_Back_Pattern:
         '            5 - Casing: Side Seam
         '            6 - No casing
         '            7 - Casing: Side Seam
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Select Case udtStyle.LWaist
@@ -86,7 +86,7 @@ Move_Back_Pattern:
 
         ' Set again so the dart and crotch lines go to layer 112, whichever waist branch ran
         ' above.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         ' The shared seam is drawn once here for layer 112, and again at the RDart1 leg for layer
@@ -138,7 +138,7 @@ Move_Back_Pattern:
         ' draw side section of back
 Move_Side_Back_Pattern:
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         Select Case udtStyle.LWaist
@@ -240,55 +240,55 @@ Move_Side_Back_Pattern:
                     ' layer. The +3 and +7 Y offsets match the front's jumpsuit offsets, which
                     ' keeps front and back aligned.
                     If udtSetting.SeamAll > 0 Then
-                        AddSeams(112, colLBack, True)
+                        AddSeams(lyLBack, colLBack, True)
                     End If
                     If udtSetting.SeamAll > 0 Then
-                        AddSeams(113, colLSBack, True)
+                        AddSeams(lyLSBack, colLSBack, True)
                     End If
                     dpP0.X = gdBackXOffset - 3
                     dpP0.Y = -(CfWaistPt.Y + 3)
                     gdSideBackXOffset = gdBackXOffset
 
-                    SeparatePieces(112, dpP0)
+                    SeparatePieces(lyLBack, dpP0)
 
                     dpP0.X = gdSideBackXOffset
-                    SeparatePieces(113, dpP0)
+                    SeparatePieces(lyLSBack, dpP0)
 
                 Case 2 'Shorts
                     If udtSetting.SeamAll > 0 Then
-                        AddSeams(112, colLBack, True)
+                        AddSeams(lyLBack, colLBack, True)
                     End If
                     If udtSetting.SeamAll > 0 Then
-                        AddSeams(113, colLSBack, True)
+                        AddSeams(lyLSBack, colLSBack, True)
                     End If
                     dpP0.X = gdBackXOffset - 3
                     dpP0.Y = -(CfWaistPt.Y + 7)
                     gdSideBackXOffset = gdBackXOffset
 
-                    SeparatePieces(112, dpP0)
+                    SeparatePieces(lyLBack, dpP0)
 
                     dpP0.X = gdSideBackXOffset
-                    SeparatePieces(113, dpP0)
+                    SeparatePieces(lyLSBack, dpP0)
                 Case Else
                     ' Here the pieces move first. Only for ULength 0 are they moved onto layers
                     ' 104 and 105, and the seams are added on those layers.
                     dpP0.X = gdBackXOffset
                     dpP0.Y = -CfWaistPt.Y
-                    SeparatePieces(112, dpP0)
+                    SeparatePieces(lyLBack, dpP0)
 
                     dpP0.X = gdSideBackXOffset
-                    SeparatePieces(113, dpP0)
+                    SeparatePieces(lyLSBack, dpP0)
                     If udtStyle.ULength = 0 Then
-                        ChangeJumpsuitLayers(112, 104)
+                        ChangeJumpsuitLayers(lyLBack, lyUBack)
                     End If
                     If udtStyle.ULength = 0 Then
-                        ChangeJumpsuitLayers(113, 105)
+                        ChangeJumpsuitLayers(lyLSBack, lyUSBack)
                     End If
                     If udtSetting.SeamAll > 0 Then
-                        AddSeams(104, colUBack, True)
+                        AddSeams(lyUBack, colUBack, True)
                     End If
                     If udtSetting.SeamAll > 0 Then
-                        AddSeams(105, colUSBack, True)
+                        AddSeams(lyUSBack, colUSBack, True)
                     End If
             End Select
 
@@ -298,32 +298,32 @@ Move_Side_Back_Pattern:
             dpP0.X = -(gdBodyWidth - 1)
             dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Back"
-            DrawText(dpP0, 112)
+            DrawText(dpP0, lyLBack)
 
 
             dpP0.X = -(gdBodyWidth - 4)
             dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Side Back"
-            DrawText(dpP0, 113)
+            DrawText(dpP0, lyLSBack)
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(112, colLBack, True)
+                AddSeams(lyLBack, colLBack, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(113, colLSBack, True)
+                AddSeams(lyLSBack, colLSBack, True)
             End If
 
             ' The back and side back are placed relative to FSideHip.X, 3 apart.
             dpP0.X = FSideHip.X - 5
             dpP0.Y = 0
 
-            SeparatePieces(112, dpP0)
+            SeparatePieces(lyLBack, dpP0)
 
             dpP0.X = FSideHip.X - 2
             dpP0.Y = 0
 
-            SeparatePieces(113, dpP0)
+            SeparatePieces(lyLSBack, dpP0)
 
         End If
 
@@ -378,7 +378,7 @@ Move_Side_Back_Pattern:
 Move_Front_Pattern:
 
             ' Draw waist line and front dart
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             Select Case udtStyle.LWaist
@@ -440,7 +440,7 @@ Move_Front_Pattern:
 
 
             ' Side center front
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
             ' For garment types 3 and 5, the waist between the seams is drawn unless ULength is 3.
@@ -487,7 +487,7 @@ Move_Front_Pattern:
             DrawGrainline(dpP0, dpP1)
 
             'draw and format the side front line(s)
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             Select Case giGarmentType
@@ -579,34 +579,34 @@ Center_Front_and_Back:
             dpP0.X = DartPt1.X + 0.5
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
 
             dpP0.X = DartPt2.X + 0.5
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
             gsPieceName = "Center Front"
-            DrawText(dpP0, 110)
+            DrawText(dpP0, lyLSSFront)
 
 
             dpP0.X = FSideHip.X + 2
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
             gsPieceName = "Side Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
 
             ' add seam allowance to the new layers
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
 
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(109, colLSFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
 
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(110, colLSSFront, True)
+                AddSeams(lyLSSFront, colLSSFront, True)
             End If
 
 
@@ -621,13 +621,13 @@ Center_Front_and_Back:
                 End Select
 
                 dpP0.X = 0
-                SeparatePieces(108, dpP0)
+                SeparatePieces(lyLFront, dpP0)
 
                 dpP0.X = -3
-                SeparatePieces(110, dpP0)
+                SeparatePieces(lyLSSFront, dpP0)
 
                 dpP0.X = -6
-                SeparatePieces(109, dpP0)
+                SeparatePieces(lyLSFront, dpP0)
                 ' Stores the front waist height as the sloper Y offset after separation.
                 gdSloperYOffset = CfWaistPt.Y
 
@@ -637,11 +637,11 @@ Center_Front_and_Back:
                 ' place.
                 dpP0.X = -3
                 dpP0.Y = 0
-                SeparatePieces(110, dpP0)
+                SeparatePieces(lyLSSFront, dpP0)
 
                 dpP0.X = -6
                 dpP0.Y = 0
-                SeparatePieces(109, dpP0)
+                SeparatePieces(lyLSFront, dpP0)
 
             End If
 

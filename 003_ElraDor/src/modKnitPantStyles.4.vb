@@ -61,7 +61,7 @@ Partial Module modKnitPantStyles
         BMidSideHip.Y = BSideHip.Y + 0.25 ' lower mid side hip by 1/4in
 
         ' lower back pant
-        gActiveCAD.SetLayer(, 112) ' Set the current layer to 112
+        gActiveCAD.SetLayer(, lyLBack) ' Set the current layer to 112
         gActiveCAD.SetColor(, colLBack)
         ' See if back pant is straight or curved
         Select Case udtStyle.LWaist
@@ -83,7 +83,7 @@ Partial Module modKnitPantStyles
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
 
-        gActiveCAD.SetLayer(, 112) ' Set the current layer to 112
+        gActiveCAD.SetLayer(, lyLBack) ' Set the current layer to 112
         gActiveCAD.SetColor(, colLBack)
         AddLineBP(LDart1, DartPt1) ' Add line from dart to bottom of dart
         dpP1.X = DartPt1.X
@@ -117,7 +117,7 @@ Partial Module modKnitPantStyles
 
         ' Draw the center back line
 
-        gActiveCAD.SetLayer(, 114) ' Set the current layer to 114
+        gActiveCAD.SetLayer(, lyLSSBack) ' Set the current layer to 114
         gActiveCAD.SetColor(, colLSSBack)
 
         ' A straight waist segment across the center panel is drawn for garment types 3 and 5
@@ -157,7 +157,7 @@ Partial Module modKnitPantStyles
         DrawGrainline(dpP0, dpP1) ' Draw the center back grainline
 
 
-        gActiveCAD.SetLayer(, 113) ' Set the current layer to 113
+        gActiveCAD.SetLayer(, lyLSBack) ' Set the current layer to 113
         gActiveCAD.SetColor(, colLSBack)
         ' This follows the same rule as the center panel's waist segment, applied to the side back
         ' panel.
@@ -221,25 +221,25 @@ Partial Module modKnitPantStyles
         End Select
         '
         ' Now add seams
-        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True) ' Back sewing allowance
-        If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True) ' Side Back sewing allowance
-        If udtSetting.SeamAll > 0 Then Call AddSeams(114, colLSSBack, True) ' Side Back sewing allowance
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True) ' Back sewing allowance
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLSBack, colLSBack, True) ' Side Back sewing allowance
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLSSBack, colLSSBack, True) ' Side Back sewing allowance
         '
         ' Place size information on seperate layer
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         '
         dpP0.X = DartPt1.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Center Back"
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
         '
         dpP0.X = DartPt2.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Side Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
         '
         Select Case giGarmentType
             Case 5
@@ -254,24 +254,24 @@ Partial Module modKnitPantStyles
                     Case Else
                         dpP0.X = gdBackXOffset
                 End Select
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
                 dpP0.X = gdBackXOffset - 2
-                SeparatePieces(113, dpP0)
+                SeparatePieces(lyLSBack, dpP0)
                 dpP0.X = gdBackXOffset - 5
-                SeparatePieces(114, dpP0)
+                SeparatePieces(lyLSSBack, dpP0)
             Case Else
                 ' Other garments are spaced from FSideHip.X at 3 in steps, all at Y 0. FSideHip
                 ' must already hold the value filled in by GetPantDimensions at the top of the
                 ' sub.
                 dpP0.X = FSideHip.X - 11
                 dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
                 dpP0.X = FSideHip.X - 8
                 dpP0.Y = 0
-                SeparatePieces(114, dpP0)
+                SeparatePieces(lyLSSBack, dpP0)
                 dpP0.X = FSideHip.X - 5
                 dpP0.Y = 0
-                SeparatePieces(113, dpP0)
+                SeparatePieces(lyLSBack, dpP0)
         End Select
     End Sub
 
@@ -281,7 +281,7 @@ Partial Module modKnitPantStyles
     ''' </summary>
     Friend Sub ContourPantFront()
         Try
-            gActiveCAD.SetLayer(, 108) ' Set the current layer to 108
+            gActiveCAD.SetLayer(, lyLFront) ' Set the current layer to 108
             gActiveCAD.SetColor(, colLFront) ' Set the current color
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, _
                               BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -378,14 +378,14 @@ Partial Module modKnitPantStyles
             If udtMeas.SeatedFigure Then DrawPantsCrotchTuck(FMidHip, FSideHip)
             If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
             '
-            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True) ' Front sewing allowance
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True) ' Front sewing allowance
             ' Place size information on seperate layer
             dpP0.X = FSideHip.X / 2
             ' The label sits one inch lower than the front dart length below the center front
             ' waist.
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
         Catch ex As System.Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(st, ex)
@@ -421,7 +421,7 @@ Partial Module modKnitPantStyles
             BCenterHem.X = LDart1.X
             BCenterHem.Y = Ss.Y
             ' lower back pant
-            gActiveCAD.SetLayer(, 112) ' Set the current layer to 112
+            gActiveCAD.SetLayer(, lyLBack) ' Set the current layer to 112
             gActiveCAD.SetColor(, colLBack)
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
@@ -489,7 +489,7 @@ Partial Module modKnitPantStyles
             DrawGrainline(dpP0, dpP1) ' Draw the center back grainline
 
             ' Draw the center back line
-            gActiveCAD.SetLayer(, 113) ' Set the current layer to 113
+            gActiveCAD.SetLayer(, lyLSBack) ' Set the current layer to 113
             gActiveCAD.SetColor(, colLSBack)
             Select Case udtStyle.LWaist
                 Case 2, 4, 6
@@ -574,26 +574,26 @@ Partial Module modKnitPantStyles
             If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
             '
             ' Now add seams
-            If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True) ' Back sewing allowance
-            If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True) ' Side Back sewing allowance
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True) ' Back sewing allowance
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLSBack, colLSBack, True) ' Side Back sewing allowance
             '
             ' Place size information on seperate layer
             dpP0.X = -(gdBodyWidth - 1)
             dpP0.Y = CbWaistPt.Y - 2
             gsPieceName = "Back"
-            Call DrawText(dpP0, 112)
+            Call DrawText(dpP0, lyLBack)
             '
             dpP0.X = -(gdBodyWidth - 5)
             dpP0.Y = CbWaistPt.Y - 2
             gsPieceName = "Side Back"
-            Call DrawText(dpP0, 113)
+            Call DrawText(dpP0, lyLSBack)
             '
             dpP0.X = FSideHip.X - 6
             dpP0.Y = 0
-            SeparatePieces(112, dpP0)  ' Back Body Block
+            SeparatePieces(lyLBack, dpP0)  ' Back Body Block
             dpP0.X = FSideHip.X
             dpP0.Y = 0
-            SeparatePieces(113, dpP0)  ' Back Body Block
+            SeparatePieces(lyLSBack, dpP0)  ' Back Body Block
         Catch ex As System.Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(st, ex)

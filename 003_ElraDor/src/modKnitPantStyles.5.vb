@@ -8,7 +8,7 @@ Partial Module modKnitPantStyles
 
         Try
 
-            Call gActiveCAD.SetLayer(-1, 108)
+            Call gActiveCAD.SetLayer(-1, lyLFront)
             Call gActiveCAD.SetColor(-1, colLFront)
 
             Call GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -115,34 +115,34 @@ Partial Module modKnitPantStyles
                     Select Case udtStyle.ULength
                         Case 1, 3
                             If udtSetting.SeamAll > 0 Then
-                                Call AddSeams(108, colLFront, True)
+                                Call AddSeams(lyLFront, colLFront, True)
                             End If
                             If udtSetting.SeamAll > 0 Then
-                                Call AddSeams(109, colLSFront, True)
+                                Call AddSeams(lyLSFront, colLSFront, True)
                             End If
                             ' The offsets accumulate: layer 109 gets the 108 offset minus 6 more.
                             ' For example, CfWaistPt.Y 40 gives -43 for 108 and -49 for 109.
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 3)
-                            Call SeparatePieces(108, dpP0)
+                            Call SeparatePieces(lyLFront, dpP0)
                             dpP0.X = 0
                             dpP0.Y = dpP0.Y - 6
-                            Call SeparatePieces(109, dpP0)
+                            Call SeparatePieces(lyLSFront, dpP0)
 
                         ' This case differs from ULength 1 and 3 only by the larger gap of 7.
                         Case 2
                             If udtSetting.SeamAll > 0 Then
-                                Call AddSeams(108, colLFront, True)
+                                Call AddSeams(lyLFront, colLFront, True)
                             End If
                             If udtSetting.SeamAll > 0 Then
-                                Call AddSeams(109, colLSFront, True)
+                                Call AddSeams(lyLSFront, colLSFront, True)
                             End If
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 7)
-                            Call SeparatePieces(108, dpP0)
+                            Call SeparatePieces(lyLFront, dpP0)
                             dpP0.X = 0
                             dpP0.Y = dpP0.Y - 6
-                            Call SeparatePieces(109, dpP0)
+                            Call SeparatePieces(lyLSFront, dpP0)
 
                         ' Layout comes first, then layer 108 becomes 100. Seams are added only
                         ' after the change so they land on layer 100 in the upper-front colour.
@@ -150,17 +150,17 @@ Partial Module modKnitPantStyles
                         Case Else
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y)
-                            Call SeparatePieces(108, dpP0)
+                            Call SeparatePieces(lyLFront, dpP0)
                             dpP0.X = 0
                             dpP0.Y = dpP0.Y - 6
-                            Call SeparatePieces(109, dpP0)
-                            Call ChangeJumpsuitLayers(108, 100)
+                            Call SeparatePieces(lyLSFront, dpP0)
+                            Call ChangeJumpsuitLayers(lyLFront, lyUFront)
                             gdSloperYOffset = CfWaistPt.Y
                             If udtSetting.SeamAll > 0 Then
-                                Call AddSeams(100, colUFront, True)
+                                Call AddSeams(lyUFront, colUFront, True)
                             End If
                             If udtSetting.SeamAll > 0 Then
-                                Call AddSeams(109, colLSFront, True)
+                                Call AddSeams(lyLSFront, colLSFront, True)
                             End If
                     End Select
 
@@ -168,24 +168,24 @@ Partial Module modKnitPantStyles
                     dpP0.X = FSideHip.X / 2
                     dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
                     gsPieceName = "Front"
-                    Call DrawStyleText(dpP0, 108)
+                    Call DrawStyleText(dpP0, lyLFront)
 
                     dpP0.X = FSideHip.X / 2
                     dpP0.Y = SsAtKnee.Y - 6
                     gsPieceName = "Lower Front"
-                    Call DrawText(dpP0, 109)
+                    Call DrawText(dpP0, lyLSFront)
 
                     If udtSetting.SeamAll > 0 Then
-                        Call AddSeams(108, colLFront, True)
+                        Call AddSeams(lyLFront, colLFront, True)
                     End If
                     If udtSetting.SeamAll > 0 Then
-                        Call AddSeams(109, colLSFront, True)
+                        Call AddSeams(lyLSFront, colLSFront, True)
                     End If
                     ' Outside jumpsuits only the lower front is offset, 6 down; layer 108 stays
                     ' where it was drawn.
                     dpP0.X = 0
                     dpP0.Y = -6
-                    Call SeparatePieces(109, dpP0)
+                    Call SeparatePieces(lyLSFront, dpP0)
             End Select
 
 
@@ -201,7 +201,7 @@ Partial Module modKnitPantStyles
     ''' </summary>
     Friend Sub ChevronSlacksBack()
 
-        Call gActiveCAD.SetLayer(-1, 112)
+        Call gActiveCAD.SetLayer(-1, lyLBack)
         Call gActiveCAD.SetColor(-1, colLBack)
 
         Call GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -296,39 +296,39 @@ Partial Module modKnitPantStyles
             Case 5
                 Select Case udtStyle.ULength
                     Case 1, 3
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLSBack, colLSBack, True)
                         ' The back uses gdBackXOffset where the front uses 0. X stays at that
                         ' offset for layer 113 too.
                         dpP0.X = gdBackXOffset
                         dpP0.Y = -(CfWaistPt.Y + 3)
-                        Call SeparatePieces(112, dpP0)
+                        Call SeparatePieces(lyLBack, dpP0)
                         dpP0.Y = dpP0.Y - 6
-                        Call SeparatePieces(113, dpP0)
+                        Call SeparatePieces(lyLSBack, dpP0)
 
                     Case 2
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLSBack, colLSBack, True)
                         dpP0.X = gdBackXOffset
                         dpP0.Y = -(CfWaistPt.Y + 7)
-                        Call SeparatePieces(112, dpP0)
+                        Call SeparatePieces(lyLBack, dpP0)
                         dpP0.Y = dpP0.Y - 6
-                        Call SeparatePieces(113, dpP0)
+                        Call SeparatePieces(lyLSBack, dpP0)
 
                     ' The pieces are moved first and layer 112 is then changed to 104, so the
                     ' seams are added on 104 in the upper-back colour.
                     Case Else
                         dpP0.X = gdBackXOffset
                         dpP0.Y = -(CfWaistPt.Y)
-                        Call SeparatePieces(112, dpP0)
+                        Call SeparatePieces(lyLBack, dpP0)
                         dpP0.Y = dpP0.Y - 6
-                        Call SeparatePieces(113, dpP0)
-                        Call ChangeJumpsuitLayers(112, 104)
+                        Call SeparatePieces(lyLSBack, dpP0)
+                        Call ChangeJumpsuitLayers(lyLBack, lyUBack)
                         If udtSetting.SeamAll > 0 Then
-                            Call AddSeams(104, colUBack, True)
+                            Call AddSeams(lyUBack, colUBack, True)
                         End If
                         If udtSetting.SeamAll > 0 Then
-                            Call AddSeams(113, colLSBack, True)
+                            Call AddSeams(lyLSBack, colLSBack, True)
                         End If
                 End Select
             Case Else
@@ -338,22 +338,22 @@ Partial Module modKnitPantStyles
                 dpP0.X = -(gdBodyWidth - 2)
                 dpP0.Y = CbWaistPt.Y - 4
                 gsPieceName = "Back"
-                Call DrawText(dpP0, 112)
+                Call DrawText(dpP0, lyLBack)
 
                 dpP0.X = -(gdBodyWidth - 2)
                 dpP0.Y = SsAtKnee.Y - 6
                 gsPieceName = "Lower Back"
-                Call DrawText(dpP0, 113)
+                Call DrawText(dpP0, lyLSBack)
 
-                If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
-                If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True)
+                If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
+                If udtSetting.SeamAll > 0 Then Call AddSeams(lyLSBack, colLSBack, True)
                 ' The back pieces are shifted right by the front side-hip X. Layer 113 also goes 6
                 ' lower.
                 dpP0.X = FSideHip.X
                 dpP0.Y = 0
-                Call SeparatePieces(112, dpP0)
+                Call SeparatePieces(lyLBack, dpP0)
                 dpP0.Y = dpP0.Y - 6
-                Call SeparatePieces(113, dpP0)
+                Call SeparatePieces(lyLSBack, dpP0)
         End Select
 
     End Sub
@@ -392,7 +392,7 @@ Partial Module modKnitPantStyles
             InseamAtKnee.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
             '   DRAW FRONT WAISTLINE
-            Call gActiveCAD.SetLayer(-1, 108)
+            Call gActiveCAD.SetLayer(-1, lyLFront)
             Call gActiveCAD.SetColor(-1, colLFront)
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
@@ -479,12 +479,12 @@ Partial Module modKnitPantStyles
             Else
                 Call DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
             End If
-            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = FSideHip.X / 2
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
 
             Select Case giGarmentType
                 Case 5
@@ -499,7 +499,7 @@ Partial Module modKnitPantStyles
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y)
                     End Select
-                    Call SeparatePieces(108, dpP0)
+                    Call SeparatePieces(lyLFront, dpP0)
                     gdSloperYOffset = CfWaistPt.Y
             End Select
 
@@ -540,7 +540,7 @@ Partial Module modKnitPantStyles
         SsAtKnee.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
         '   DRAW BACK WAISTLINE
-        Call gActiveCAD.SetLayer(-1, 112)
+        Call gActiveCAD.SetLayer(-1, lyLBack)
         Call gActiveCAD.SetColor(-1, colLBack)
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
@@ -617,12 +617,12 @@ Partial Module modKnitPantStyles
         Else
             Call DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
         End If
-        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         Select Case giGarmentType
             Case 5
@@ -641,7 +641,7 @@ Partial Module modKnitPantStyles
                 dpP0.X = FSideHip.X
                 dpP0.Y = 0
         End Select
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
 

@@ -14,7 +14,7 @@ Partial Module modKnitPantStyles
         dpP0.Y = dFSideseamLength
         dpP1.X = FSideHip.X - udtSetting.PantPanelWidth
         dpP1.Y = dFSideseamLength
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         ' Waist styles 1, 3, 5 and 7 get a casing, and 2, 4 and 6 a plain line. Any other value
@@ -72,14 +72,14 @@ Partial Module modKnitPantStyles
             dpP1.Y = dpP4.Y - udtSetting.HemWidth
             Call DrawHemlineSeam(dpP0, dpP1)
         End If
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
         dpP0.X = FSideHip.X - (udtSetting.PantPanelWidth - 1)
         dpP0.Y = dFSideseamLength - 4.0
         gsPieceName = "Side Panel"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
         dpP0.X = -udtSetting.PantPanelWidth
         dpP0.Y = Ss.Y
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         Select Case giGarmentType
             Case 5  'Jumpsuit
                 Select Case udtStyle.ULength
@@ -91,14 +91,14 @@ Partial Module modKnitPantStyles
                         dpP0.Y = -(CfWaistPt.Y)
                 End Select
                 dpP0.X = 2
-                Call SeparatePieces(113, dpP0)
+                Call SeparatePieces(lyLSBack, dpP0)
         End Select
     End Sub
 
     Friend Sub PeggedSlacksFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, _
@@ -174,13 +174,13 @@ Partial Module modKnitPantStyles
             End If
 
             'Add the seams
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             'Add the text
             dpP0.X = FSideHip.X / 2.0
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1.0)
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             ' For a jumpsuit, the piece moves below the bodice by the waist height plus 3 or 7
             ' depending on ULength. The waist Y is kept in gdSloperYOffset.
@@ -197,8 +197,8 @@ Partial Module modKnitPantStyles
                             dpP0.X = 0
                             dpP0.Y = -CfWaistPt.Y
                     End Select
-                    Call SeparatePieces(108, dpP0)
-                    ChangeJumpsuitLayers(108, 100)
+                    Call SeparatePieces(lyLFront, dpP0)
+                    ChangeJumpsuitLayers(lyLFront, lyUFront)
                     gdSloperYOffset = CfWaistPt.Y
             End Select
 
@@ -213,7 +213,7 @@ Partial Module modKnitPantStyles
 
     Friend Sub PeggedSlacksBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, _
@@ -281,12 +281,12 @@ Partial Module modKnitPantStyles
         End If
 
         'Add the seams
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = CbWaistPt.Y - 4.0
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
         ' The jumpsuit offset uses the front waist Y, so the front and back land at the same
         ' height.
         Select Case giGarmentType
@@ -298,7 +298,7 @@ Partial Module modKnitPantStyles
                         dpP0.Y = -(CfWaistPt.Y + 7.0)
                     Case Else
                         dpP0.Y = -CfWaistPt.Y
-                        ChangeJumpsuitLayers(108, 100)
+                        ChangeJumpsuitLayers(lyLFront, lyUFront)
                 End Select
                 dpP0.X = gdBackXOffset
             Case Else
@@ -307,7 +307,7 @@ Partial Module modKnitPantStyles
                 dpP0.X = FSideHip.X
                 dpP0.Y = 0.0
         End Select
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
         ' This is set for every garment type, including non-jumpsuits, where gdBackXOffset was not
         ' used for the move.
         gdSloperXOffset = gdBackXOffset
@@ -319,7 +319,7 @@ Partial Module modKnitPantStyles
         Dim dX As Double = 0.0
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, _
@@ -439,13 +439,13 @@ Partial Module modKnitPantStyles
             End If
 
             'Add the seams
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             'Add the text
             dpP0.X = FSideHip.X / 2.0
             dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1.0)
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name

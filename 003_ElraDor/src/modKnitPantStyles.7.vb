@@ -1,7 +1,7 @@
 Partial Module modKnitPantStyles
 
     Friend Sub PegTopPantBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         ' Reloads every shared module point. The steps below overwrite several of them in
         ' place, so this call must come first.
@@ -128,23 +128,23 @@ Partial Module modKnitPantStyles
         ' The seam allowance is added only for a positive SeamAll. This runs after all
         ' outlines on layer 112 exist.
         If udtSetting.SeamAll > 0.0# Then
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 2.0#)
         dpP0.Y = CbWaistPt.Y - 2.0#
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
         dpP0.X = -10.0#
         dpP0.Y = 0.0#
         ' Called last so that everything drawn on layer 112 for this piece already exists.
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
     Friend Sub StretchYokePantFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
             SlackFrontPantLength(Ss, Inseam)
@@ -217,12 +217,12 @@ Partial Module modKnitPantStyles
             End If
 
             If udtSetting.SeamAll > 0.0# Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
             dpP0.X = FSideHip.X / 2.0#
             dpP0.Y = CfWaistPt.Y - 4.0#
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
             Exit Sub
 
         Catch ex As Exception
@@ -234,7 +234,7 @@ Partial Module modKnitPantStyles
 
     Friend Sub StretchYokePantBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
         SlackBackPantLength(Ss, Inseam)
@@ -298,12 +298,12 @@ Partial Module modKnitPantStyles
             DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
         End If
         If udtSetting.SeamAll > 0.0# Then
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 2.0#)
         dpP0.Y = CbWaistPt.Y - 4.0#
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
         ' Darted styles place the piece by PleatWidth. Other styles place it by the front side
         ' hip loaded above.
         If udtStyle.LDarts = enumLDarts.Darted Then
@@ -313,7 +313,7 @@ Partial Module modKnitPantStyles
             dpP0.X = FSideHip.X
             dpP0.Y = 0.0#
         End If
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -321,7 +321,7 @@ Partial Module modKnitPantStyles
 
         'remove side seams from trousers
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -447,7 +447,7 @@ Partial Module modKnitPantStyles
             gdpFInseam.Y = Inseam.Y
 
             If udtSetting.SeamAll > 0.0# Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
 
             ' The back is drafted inside this Try. Any exception it lets escape is reported

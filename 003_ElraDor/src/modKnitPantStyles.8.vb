@@ -11,7 +11,7 @@ Partial Module modKnitPantStyles
 
         HemDrop = 0
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         'get pant hem/crotch dimensions
@@ -155,11 +155,11 @@ Partial Module modKnitPantStyles
 
         Select Case udtStyle.PantLegStyle
             Case 2
-                AlignPieces(112, BSideHip, Ss, FSideHip, gdpFSsAtHem)
+                AlignPieces(lyLBack, BSideHip, Ss, FSideHip, gdpFSsAtHem)
             Case 4
                 dpP0.X = -(BCrotchWidth + 0.5)
                 dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
         End Select
 
         'step 5
@@ -172,7 +172,7 @@ Partial Module modKnitPantStyles
             Case 4
                 dpP0.X = 1.5 'backs
                 dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
 
         End Select
 
@@ -186,18 +186,18 @@ Partial Module modKnitPantStyles
         LegLength = LINELENGTH(dpP0, dpP1)
         DrawGrainline(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 7
         gsPieceName = "Front and Back"
-        DrawStyleText(dpP0, 108) 'changed to front so it prints out
+        DrawStyleText(dpP0, lyLFront) 'changed to front so it prints out
         bReturnVal = gActiveCAD.First(EHandle)
         While bReturnVal
 
             lLayer = gActiveCAD.GetLayer(EHandle)
-            If lLayer = 108 Then
-                gActiveCAD.SetLayer(EHandle, 108)
+            If lLayer = lyLFront Then
+                gActiveCAD.SetLayer(EHandle, lyLFront)
             End If
             bReturnVal = gActiveCAD.Next(EHandle)
         End While
@@ -207,8 +207,8 @@ Partial Module modKnitPantStyles
         While bReturnVal
 
             lLayer = gActiveCAD.GetLayer(EHandle)
-            If lLayer = 112 Then
-                gActiveCAD.SetLayer(EHandle, 108)
+            If lLayer = lyLBack Then
+                gActiveCAD.SetLayer(EHandle, lyLFront)
             End If
             bReturnVal = gActiveCAD.Next(EHandle)
         End While
@@ -227,7 +227,7 @@ NoSideseamSlacksBack_Error:
     Friend Sub CulottesFront()
         On Error GoTo CulottesFront_Error
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'get pant hem/crotch dimensions
@@ -343,7 +343,7 @@ NoSideseamSlacksBack_Error:
 
         If udtStyle.LClosure = 15 Then FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
         If udtStyle.PantsHemline = 3 Then
             LocateMid(CenterHem, FSideHem, P0)
@@ -365,7 +365,7 @@ NoSideseamSlacksBack_Error:
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 4
         gsPieceName = "Front"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
         Exit Sub
 
@@ -380,7 +380,7 @@ CulottesFront_Error:
     ''' length.
     ''' </summary>
     Friend Sub CulottesBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
 
@@ -483,7 +483,7 @@ CulottesFront_Error:
 
         If udtStyle.LClosure = 15 Then BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         If udtStyle.PantsHemline = 3 Then
             LocateMid(CenterHem, BSideHem, P0)
@@ -505,13 +505,13 @@ CulottesFront_Error:
         dpP0.X = CbWaistPt.X + 2
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' Spacing grows with flare. For example, PantFlare 2 shifts the back 9 to the left, and a
         ' PantFlare of zero does not move it.
         dpP0.X = -(4.5 * udtSetting.PantFlare)
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -523,7 +523,7 @@ CulottesFront_Error:
 
         On Error GoTo TieredSlacksFront_Error
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'get pant hem/crotch dimensions
@@ -599,41 +599,41 @@ CulottesFront_Error:
         DrawTieredPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
 
         ' Seams are added to each tier layer before the layers are moved apart.
-        If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(110, colLSSFront, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(111, colLCFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSSFront, colLSSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCFront, colLCFront, True)
 
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
                     Case 1, 3
-                        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 3)
-                        SeparatePieces(108, dpP0)
+                        SeparatePieces(lyLFront, dpP0)
                     Case 2
-                        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 7)
-                        SeparatePieces(108, dpP0)
+                        SeparatePieces(lyLFront, dpP0)
                     Case Else
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y)
-                        SeparatePieces(108, dpP0)
-                        ChangeJumpsuitLayers(108, 100)
+                        SeparatePieces(lyLFront, dpP0)
+                        ChangeJumpsuitLayers(lyLFront, lyUFront)
                         ' Records the shift applied to the upper front so other pieces can be
                         ' placed relative to it.
                         gdSloperYOffset = CfWaistPt.Y
-                        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
                 End Select
             Case Else
 
                 dpP0.X = FSideHip.X / 2
                 dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
                 gsPieceName = "Front"
-                DrawStyleText(dpP0, 108)
+                DrawStyleText(dpP0, lyLFront)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                 ' Starts the tier offsets from zero. The jumpsuit branches leave dpP0.Y at their
                 ' own shift instead.
                 dpP0.Y = 0
@@ -644,13 +644,13 @@ CulottesFront_Error:
         ' holds FSideHip.X / 2 from the label, so the tier layers also shift sideways by that
         ' amount. In the jumpsuit cases the tiers stack below the negative Y set there.
         dpP0.Y = dpP0.Y - 4
-        SeparatePieces(109, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
 
         dpP0.Y = dpP0.Y - 4
-        SeparatePieces(110, dpP0)
+        SeparatePieces(lyLSSFront, dpP0)
 
         dpP0.Y = dpP0.Y - 4
-        SeparatePieces(111, dpP0)
+        SeparatePieces(lyLCFront, dpP0)
 
 
         Exit Sub

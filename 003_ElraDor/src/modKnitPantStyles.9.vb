@@ -11,7 +11,7 @@ Partial Module modKnitPantStyles
     ''' seam allowances and then spreads the pieces apart.
     ''' </summary>
     Friend Sub TieredSlacksBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, modLayerConstants.colLBack)
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
         SlackBackPantLength(Ss, Inseam)
@@ -78,57 +78,57 @@ Partial Module modKnitPantStyles
         End If
         modPantLengths.DrawTieredPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
         ' Seams go on before SeparatePieces so the allowances move with their pieces.
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(114, colLSSBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(115, colLCBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSSBack, colLSSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCBack, colLCBack, True)
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
                     Case 1, 3
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CfWaistPt.Y + 3)
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case 2
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CfWaistPt.Y + 7)
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     ' Full-length jumpsuit backs are moved first and then relayered to 104. Seams
                     ' are added only afterward, so they land on 104 in the upper back colour
                     ' instead of 112.
                     Case Else
                         dpP0.Y = -CfWaistPt.Y
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
-                        ChangeJumpsuitLayers(112, 104)
-                        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+                        SeparatePieces(lyLBack, dpP0)
+                        ChangeJumpsuitLayers(lyLBack, lyUBack)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
                 End Select
                 ' dpP0 keeps the offset from the case above, so each piece lands 4 lower. For a
                 ' waist Y of 10 and ULength 1, the offsets are -13, -17, -21 and -25.
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(113, dpP0)
+                SeparatePieces(lyLSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(114, dpP0)
+                SeparatePieces(lyLSSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(115, dpP0)
+                SeparatePieces(lyLCBack, dpP0)
             Case Else
                 ' The label goes on before seams and separation so it moves with piece 112. Then
                 ' 112 sits at Y 0, and 113 to 115 sit at -4, -8 and -12, all at the same X.
                 dpP0.X = -(gdBodyWidth - 2)
                 dpP0.Y = CbWaistPt.Y - 4
                 gsPieceName = "Back"
-                modText.DrawText(dpP0, 112)
-                If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                modText.DrawText(dpP0, lyLBack)
+                If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                 dpP0.X = FSideHip.X
                 dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(113, dpP0)
+                SeparatePieces(lyLSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(114, dpP0)
+                SeparatePieces(lyLSSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(115, dpP0)
+                SeparatePieces(lyLCBack, dpP0)
         End Select
     End Sub
 
@@ -139,7 +139,7 @@ Partial Module modKnitPantStyles
         ' Failures here are reported through GeneralError under this method's name and are not
         ' rethrown.
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, modLayerConstants.colLFront)
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
             SlackFrontPantLength(Ss, Inseam)
@@ -207,36 +207,36 @@ Partial Module modKnitPantStyles
                 DrawPantsCrotchTuck(FMidHip, FSideHip)
             End If
             modPantLengths.DrawPuzzlePantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(110, colLSSFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(111, colLCFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSSFront, colLSSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLCFront, colLCFront, True)
             Select Case giGarmentType
                 Case 5
                     Select Case udtStyle.ULength
                         Case 1
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 3)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case 2 'Capri
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 7)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case 3 'romper same as pants
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 3)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case Else 'full length
                             dpP0.X = 0
                             dpP0.Y = -CfWaistPt.Y
-                            SeparatePieces(108, dpP0)
-                            ChangeJumpsuitLayers(108, 100)
+                            SeparatePieces(lyLFront, dpP0)
+                            ChangeJumpsuitLayers(lyLFront, lyUFront)
                             ' The waist Y is recorded only for the full-length jumpsuit, after 108
                             ' has been moved and relayered to 100.
                             gdSloperYOffset = CfWaistPt.Y
-                            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
                     End Select
                 Case Else
                     ' Outside a jumpsuit, piece 108 is labelled and seamed but not moved. dpP0 is
@@ -244,19 +244,19 @@ Partial Module modKnitPantStyles
                     dpP0.X = FSideHip.X / 2
                     dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
                     gsPieceName = "Front"
-                    DrawStyleText(dpP0, 108)
-                    If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                    DrawStyleText(dpP0, lyLFront)
+                    If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                     dpP0.X = 0
                     dpP0.Y = 0
             End Select
             ' For a jumpsuit, dpP0.Y still holds 108's offset, so 109 to 111 stack 4, 8 and 12
             ' below it.
             dpP0.Y = dpP0.Y - 4
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
             dpP0.Y = dpP0.Y - 4
-            SeparatePieces(110, dpP0)
+            SeparatePieces(lyLSSFront, dpP0)
             dpP0.Y = dpP0.Y - 4
-            SeparatePieces(111, dpP0)
+            SeparatePieces(lyLCFront, dpP0)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(st, ex)
@@ -267,7 +267,7 @@ Partial Module modKnitPantStyles
     ''' This routine has no Try, so an exception here reaches the caller.
     ''' </summary>
     Friend Sub PuzzleSlacksBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, modLayerConstants.colLBack)
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
         SlackBackPantLength(Ss, Inseam)
@@ -319,62 +319,62 @@ Partial Module modKnitPantStyles
         End If
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
         modPantLengths.DrawPuzzlePantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(114, colLSSBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(115, colLCBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSSBack, colLSSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLCBack, colLCBack, True)
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
                     Case 1
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CbWaistPt.Y + 3)
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case 2
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CbWaistPt.Y + 7)
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case 3
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CbWaistPt.Y + 3)
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case Else
                         dpP0.Y = -CbWaistPt.Y
                         dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
-                        ChangeJumpsuitLayers(112, 104)
-                        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+                        SeparatePieces(lyLBack, dpP0)
+                        ChangeJumpsuitLayers(lyLBack, lyUBack)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
                 End Select
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(113, dpP0)
+                SeparatePieces(lyLSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(114, dpP0)
+                SeparatePieces(lyLSSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(115, dpP0)
+                SeparatePieces(lyLCBack, dpP0)
             Case Else
                 dpP0.X = -(gdBodyWidth - 2)
                 dpP0.Y = CbWaistPt.Y - 4
                 gsPieceName = "Back"
-                modText.DrawText(dpP0, 112)
-                If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                modText.DrawText(dpP0, lyLBack)
+                If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                 dpP0.X = FSideHip.X
                 dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(113, dpP0)
+                SeparatePieces(lyLSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(114, dpP0)
+                SeparatePieces(lyLSSBack, dpP0)
                 dpP0.Y = dpP0.Y - 4
-                SeparatePieces(115, dpP0)
+                SeparatePieces(lyLCBack, dpP0)
         End Select
     End Sub
 
     '=========================================================================
     Friend Sub StraightDartedYokePantFront()
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, modLayerConstants.colLFront)
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                               FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -445,11 +445,11 @@ Partial Module modKnitPantStyles
                 DrawPantsCrotchTuck(FMidHip, FSideHip)
             End If
             ' This front is seamed and labelled in place. Nothing is separated or moved here.
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
             dpP0.X = FSideHip.X / 2
             dpP0.Y = P0.Y - 4
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(st, ex)

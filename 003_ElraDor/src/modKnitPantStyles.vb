@@ -130,7 +130,7 @@ Partial Module modKnitPantStyles
         Try
             ' Everything below draws to layer 108. AddSeams and SeparatePieces act on that layer
             ' number, so any new step must draw there too.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             '/* get slopers points */
             Call GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip,
@@ -266,32 +266,32 @@ Partial Module modKnitPantStyles
                             ' Seams are added on layer 108 before the piece is moved, so they move
                             ' with it. The drop is 3 below the waist for lengths 1 and 3, and 7
                             ' for length 2.
-                            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
                             dpP0.X = 0.0#
                             dpP0.Y = -(CfWaistPt.Y + 3.0#)
-                            Call SeparatePieces(108, dpP0)
+                            Call SeparatePieces(lyLFront, dpP0)
                         Case 2
-                            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
                             dpP0.X = 0.0#
                             dpP0.Y = -(CfWaistPt.Y + 7.0#)
-                            Call SeparatePieces(108, dpP0)
+                            Call SeparatePieces(lyLFront, dpP0)
                         Case Else
                             dpP0.X = 0.0#
                             dpP0.Y = -CfWaistPt.Y
-                            Call SeparatePieces(108, dpP0)
+                            Call SeparatePieces(lyLFront, dpP0)
                             ' For other jumpsuit lengths the front is first moved so the waist
                             ' lands at Y 0, then moved to the upper front layer. Seams are
                             ' therefore added afterwards on layer 100 rather than 108.
-                            ChangeJumpsuitLayers(108, 100)
-                            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+                            ChangeJumpsuitLayers(lyLFront, lyUFront)
+                            If udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
                             gdSloperYOffset = CfWaistPt.Y
                     End Select
                 Case Else
                     dpP0.X = FSideHip.X / 2.0#
                     dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1.0#)
                     gsPieceName = "Front"
-                    Call DrawStyleText(dpP0, 108)
-                    If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+                    Call DrawStyleText(dpP0, lyLFront)
+                    If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
             End Select
 
             Return
@@ -311,7 +311,7 @@ Partial Module modKnitPantStyles
     ''' toward negative X. This sub has no error handler, so exceptions reach the caller.
     ''' </summary>
     Friend Sub SlacksBack()
-        Call gActiveCAD.SetLayer(-1, 112)
+        Call gActiveCAD.SetLayer(-1, lyLBack)
         Call gActiveCAD.SetColor(-1, colLBack)
         '/* get slopers points */
         Call GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
@@ -420,18 +420,18 @@ Partial Module modKnitPantStyles
                 dpP0.X = gdBackXOffset
                 Select Case udtStyle.ULength
                     Case 1, 3
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
-                        Call SeparatePieces(112, dpP0)
+                        Call SeparatePieces(lyLBack, dpP0)
                     Case 2
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
-                        Call SeparatePieces(112, dpP0)
+                        Call SeparatePieces(lyLBack, dpP0)
                     Case Else
                         dpP0.Y = -(CfWaistPt.Y)
-                        Call SeparatePieces(112, dpP0)
-                        ChangeJumpsuitLayers(112, 104)
-                        If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+                        Call SeparatePieces(lyLBack, dpP0)
+                        ChangeJumpsuitLayers(lyLBack, lyUBack)
+                        If udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
                 End Select
             Case Else
                 ' The label sits left of the side hip by the body width less 2, and 4 below the
@@ -439,11 +439,11 @@ Partial Module modKnitPantStyles
                 dpP0.X = -(gdBodyWidth - 2.0#)
                 dpP0.Y = CbWaistPt.Y - 4.0#
                 gsPieceName = "Back"
-                Call DrawText(dpP0, 112)
-                If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+                Call DrawText(dpP0, lyLBack)
+                If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
                 dpP0.X = FSideHip.X
                 dpP0.Y = 0.0#
-                Call SeparatePieces(112, dpP0)
+                Call SeparatePieces(lyLBack, dpP0)
         End Select
         ' Records the offset the pieces were last moved by: gdBackXOffset for a jumpsuit,
         ' FSideHip.X otherwise.
@@ -465,7 +465,7 @@ Partial Module modKnitPantStyles
             Call SlackFrontPantLength(Ss, Inseam)
             Call GetFrontKneeLine(FSideWaist, FSideHip, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee, InseamAtKnee)
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             FMidSideHip.X = FSideHip.X
             FMidSideHip.Y = FSideHip.Y + 0.25
@@ -508,7 +508,7 @@ Partial Module modKnitPantStyles
             If udtMeas.SeatedFigure Then Call DrawPantsCrotchTuck(FMidHip, FSideHip)
             If udtMeas.SeatedFigure Then Call DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
             ' Seams are added for every garment type before the piece is split or labeled.
-            If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
             Select Case giGarmentType
                 Case 5
                     Select Case udtStyle.ULength
@@ -522,13 +522,13 @@ Partial Module modKnitPantStyles
                             dpP0.X = 0.0#
                             dpP0.Y = -CfWaistPt.Y
                     End Select
-                    Call SeparatePieces(108, dpP0)
+                    Call SeparatePieces(lyLFront, dpP0)
                     gdSloperYOffset = CfWaistPt.Y
                 Case Else
                     dpP0.X = FSideHip.X / 2.0#
                     dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1.0#)
                     gsPieceName = "Front"
-                    Call DrawStyleText(dpP0, 108)
+                    Call DrawStyleText(dpP0, lyLFront)
             End Select
 
             Return
@@ -546,7 +546,7 @@ Partial Module modKnitPantStyles
     ''' here.
     ''' </summary>
     Friend Sub SidePlacketSlacksBack()
-        Call gActiveCAD.SetLayer(-1, 112)
+        Call gActiveCAD.SetLayer(-1, lyLBack)
         Call gActiveCAD.SetColor(-1, colLBack)
 
         'get slopers points
@@ -589,16 +589,16 @@ Partial Module modKnitPantStyles
         Call DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
         Call DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
         If giGarmentType <> 5 Then
             dpP0.X = -(gdBodyWidth - 2.0#)
             dpP0.Y = CbWaistPt.Y - 4.0#
             gsPieceName = "Back"
-            Call DrawText(dpP0, 112)
+            Call DrawText(dpP0, lyLBack)
 
             dpP0.X = FSideHip.X
             dpP0.Y = 0.0#
-            Call SeparatePieces(112, dpP0)
+            Call SeparatePieces(lyLBack, dpP0)
         End If
 
     End Sub

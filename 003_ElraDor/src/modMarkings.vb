@@ -806,7 +806,7 @@ Module modMarkings
             ' Only the two back layers, 104 and 112, record their move in gdSloperXOffset and
             ' gdSloperYOffset. The values are recorded even when SelectAll found nothing to move,
             ' so they always match the last MovePt requested for those layers.
-            If lLayerNum = 104 Or lLayerNum = 112 Then
+            If lLayerNum = lyUBack Or lLayerNum = lyLBack Then
                 gdSloperXOffset = MovePt.X
                 gdSloperYOffset = MovePt.Y
             End If
@@ -1392,7 +1392,7 @@ Module modMarkings
 
         ' All six entities go on layer 214. The lines are not coloured one by one, so they take
         ' the colMarking set here.
-        gActiveCAD.SetLayer(-1, 214)
+        gActiveCAD.SetLayer(-1, lyPrintRect)
         gActiveCAD.SetColor(-1, colMarking)
 
         ' The extents are read by selecting everything and zooming to it. The selection is cleared
@@ -1448,7 +1448,7 @@ Module modMarkings
         bReturnVal = gActiveCAD.DeSelectAll
         gActiveCAD.ZoomAllTool()
         ' BlockLayer runs only after the square and both labels are on layer 214.
-        Call BlockLayer(214, gActiveCAD)
+        Call BlockLayer(lyPrintRect, gActiveCAD)
 
 
     End Sub
@@ -1651,10 +1651,10 @@ Module modMarkings
         ' type keeps whatever layer was current. The front kick pleat never sets a layer.
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104) 'UBack
+                gActiveCAD.SetLayer(-1, lyUBack) 'UBack
                 gActiveCAD.SetColor(-1, colUBack)
             Case 3, 8
-                gActiveCAD.SetLayer(-1, 112) 'LBack
+                gActiveCAD.SetLayer(-1, lyLBack) 'LBack
                 gActiveCAD.SetColor(-1, colLBack)
         End Select
 
@@ -2912,7 +2912,7 @@ Module modMarkings
     Friend Sub TestRectangle(ByVal CenterPt As Point2d)
         ' The first square goes on layer 108 and the second on layer 112, so each layer can be
         ' moved on its own.
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         Dim dpP1 As New Point2d, dpP2 As New Point2d
@@ -2940,7 +2940,7 @@ Module modMarkings
         dpP2.Y = CenterPt.Y - 10
         Call AddLineBP(dpP1, dpP2)
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         dpP1.X = CenterPt.X + 10
@@ -2973,7 +2973,7 @@ Module modMarkings
         ' Layer 112 is one of the two layers SeparatePieces records. So besides shifting the
         ' second square 25 units left, this call also sets gdSloperXOffset to -25 and
         ' gdSloperYOffset to 0.
-        Call SeparatePieces(112, dpP1)
+        Call SeparatePieces(lyLBack, dpP1)
 
     End Sub
 
@@ -3085,52 +3085,52 @@ Module modMarkings
                     Case 1
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"
-                                iLayerNum = 108
+                                iLayerNum = lyLFront
                                 LayerColor = colLFront
                             Case Else
-                                iLayerNum = 100
+                                iLayerNum = lyUFront
                                 LayerColor = colUFront
                         End Select
 
                     Case 2, 4, 5, 7, 14
                         Select Case giComponentFlag
                             Case 2
-                                iLayerNum = 129
+                                iLayerNum = lyFacingFront
                                 LayerColor = colFacingFront
                             Case Else
-                                iLayerNum = 100
+                                iLayerNum = lyUFront
                                 LayerColor = colUFront
                         End Select
 
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 108
+                                iLayerNum = lyLFront
                                 LayerColor = colLFront
                             Case Else
                                 ' For garment type 20, a component flag other than 1, 2, 3 or 5
                                 ' sets nothing here.
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 100
+                                        iLayerNum = lyUFront
                                         LayerColor = colUFront
                                     Case 5
-                                        iLayerNum = 108
+                                        iLayerNum = lyLFront
                                         LayerColor = colLFront
                                 End Select
                         End Select
                     Case 3, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 100
+                                iLayerNum = lyUFront
                                 LayerColor = colUFront
                             Case 5
-                                iLayerNum = 108
+                                iLayerNum = lyLFront
                                 LayerColor = colLFront
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 108
+                        iLayerNum = lyLFront
                         LayerColor = colLFront
                 End Select
 
@@ -3139,28 +3139,28 @@ Module modMarkings
                     Case 1
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"
-                                iLayerNum = 112
+                                iLayerNum = lyLBack
                                 LayerColor = colLBack
                             Case Else
-                                iLayerNum = 104
+                                iLayerNum = lyUBack
                                 LayerColor = colUBack
                         End Select
 
                     Case 2, 4, 5, 7, 14
-                        iLayerNum = 104
+                        iLayerNum = lyUBack
                         LayerColor = colUBack
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 112
+                                iLayerNum = lyLBack
                                 LayerColor = colLBack
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 104
+                                        iLayerNum = lyUBack
                                         LayerColor = colUBack
                                     Case 5
-                                        iLayerNum = 112
+                                        iLayerNum = lyLBack
                                         LayerColor = colLBack
                                 End Select
                         End Select
@@ -3168,15 +3168,15 @@ Module modMarkings
                     Case 3, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 104
+                                iLayerNum = lyUBack
                                 LayerColor = colUBack
                             Case 5
-                                iLayerNum = 112
+                                iLayerNum = lyLBack
                                 LayerColor = colLBack
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 112
+                        iLayerNum = lyLBack
                         LayerColor = colLBack
                 End Select
 
@@ -3187,29 +3187,29 @@ Module modMarkings
                             Case 2
                                 Select Case udtStyleText.UStyle
                                     Case "Strapless"
-                                        iLayerNum = 102
+                                        iLayerNum = lyUSFront
                                         LayerColor = colUSFront
                                     Case Else
-                                        iLayerNum = 177
+                                        iLayerNum = lyFacingSideFront
                                         LayerColor = colFacingSideFront
                                 End Select
                             Case Else
-                                iLayerNum = 102
+                                iLayerNum = lyUSFront
                                 LayerColor = colUSFront
                         End Select
 
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 109
+                                iLayerNum = lyLSFront
                                 LayerColor = colLSFront
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 102
+                                        iLayerNum = lyUSFront
                                         LayerColor = colUSFront
                                     Case 5
-                                        iLayerNum = 109
+                                        iLayerNum = lyLSFront
                                         LayerColor = colLSFront
 
                                 End Select
@@ -3218,35 +3218,35 @@ Module modMarkings
                     Case 3, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 102
+                                iLayerNum = lyUSFront
                                 LayerColor = colUSFront
                             Case 5
-                                iLayerNum = 109
+                                iLayerNum = lyLSFront
                                 LayerColor = colLSFront
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 109
+                        iLayerNum = lyLSFront
                         LayerColor = colLSFront
                 End Select
 
             Case 8
                 Select Case giGarmentType
                     Case 1, 2, 4, 5, 7, 14
-                        iLayerNum = 105
+                        iLayerNum = lyUSBack
                         LayerColor = colUSBack
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 113
+                                iLayerNum = lyLSBack
                                 LayerColor = colLSBack
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 105
+                                        iLayerNum = lyUSBack
                                         LayerColor = colUSBack
                                     Case 5
-                                        iLayerNum = 113
+                                        iLayerNum = lyLSBack
                                         LayerColor = colLSBack
                                 End Select
                         End Select
@@ -3254,35 +3254,35 @@ Module modMarkings
                     Case 3, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 105
+                                iLayerNum = lyUSBack
                                 LayerColor = colUSBack
                             Case 5
-                                iLayerNum = 113
+                                iLayerNum = lyLSBack
                                 LayerColor = colLSBack
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 113
+                        iLayerNum = lyLSBack
                         LayerColor = colLSBack
                 End Select
 
             Case 3
                 Select Case giGarmentType
                     Case 1, 2, 4, 5, 7, 14
-                        iLayerNum = 101
+                        iLayerNum = lyUCFront
                         LayerColor = colUCFront
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 111
+                                iLayerNum = lyLCFront
                                 LayerColor = colLCFront
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 101
+                                        iLayerNum = lyUCFront
                                         LayerColor = colUCFront
                                     Case 5
-                                        iLayerNum = 111
+                                        iLayerNum = lyLCFront
                                         LayerColor = colLCFront
                                 End Select
                         End Select
@@ -3290,15 +3290,15 @@ Module modMarkings
                     Case 3, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 101
+                                iLayerNum = lyUCFront
                                 LayerColor = colUCFront
                             Case 5
-                                iLayerNum = 111
+                                iLayerNum = lyLCFront
                                 LayerColor = colLCFront
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 111
+                        iLayerNum = lyLCFront
                         LayerColor = colLCFront
 
                 End Select
@@ -3306,34 +3306,34 @@ Module modMarkings
             Case 4
                 Select Case giGarmentType
                     Case 1, 2, 4, 5, 7, 14
-                        iLayerNum = 107
+                        iLayerNum = lyUCBack
                         LayerColor = colUCBack
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 115
+                                iLayerNum = lyLCBack
                                 LayerColor = colLCBack
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 107
+                                        iLayerNum = lyUCBack
                                         LayerColor = colUCBack
                                     Case 5
-                                        iLayerNum = 115
+                                        iLayerNum = lyLCBack
                                         LayerColor = colLCBack
                                 End Select
                         End Select
                     Case 3, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 107
+                                iLayerNum = lyUCBack
                                 LayerColor = colUCBack
                             Case 5
-                                iLayerNum = 115
+                                iLayerNum = lyLCBack
                                 LayerColor = colLCBack
                         End Select
                     Case 8, 18
-                        iLayerNum = 115
+                        iLayerNum = lyLCBack
                         LayerColor = colLCBack
                 End Select
 
@@ -3342,15 +3342,15 @@ Module modMarkings
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 110
+                                iLayerNum = lyLSSFront
                                 LayerColor = colLSSFront
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 103
+                                        iLayerNum = lyUSSFront
                                         LayerColor = colUSSFront
                                     Case 5
-                                        iLayerNum = 110
+                                        iLayerNum = lyLSSFront
                                         LayerColor = colLSSFront
                                 End Select
                         End Select
@@ -3358,15 +3358,15 @@ Module modMarkings
                     Case 1, 2, 3, 4, 5, 7, 14, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 103
+                                iLayerNum = lyUSSFront
                                 LayerColor = colUSSFront
                             Case 5
-                                iLayerNum = 110
+                                iLayerNum = lyLSSFront
                                 LayerColor = colLSSFront
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 110
+                        iLayerNum = lyLSSFront
                         LayerColor = colLSSFront
                 End Select
 
@@ -3375,15 +3375,15 @@ Module modMarkings
                     Case 20
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
-                                iLayerNum = 114
+                                iLayerNum = lyLSSBack
                                 LayerColor = colLSSBack
                             Case Else
                                 Select Case giComponentFlag
                                     Case 1, 2, 3
-                                        iLayerNum = 106
+                                        iLayerNum = lyUSSBack
                                         LayerColor = colUSSBack
                                     Case 5
-                                        iLayerNum = 114
+                                        iLayerNum = lyLSSBack
                                         LayerColor = colLSSBack
                                 End Select
                         End Select
@@ -3391,49 +3391,49 @@ Module modMarkings
                     Case 1, 2, 3, 4, 5, 7, 14, 16, 19
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                iLayerNum = 106
+                                iLayerNum = lyUSSBack
                                 LayerColor = colUSSBack
                             Case 5
-                                iLayerNum = 114
+                                iLayerNum = lyLSSBack
                                 LayerColor = colLSSBack
                         End Select
 
                     Case 8, 18
-                        iLayerNum = 114
+                        iLayerNum = lyLSSBack
                         LayerColor = colLSSBack
                 End Select
 
             ' Codes 9 to 16 give a fixed layer whatever the garment type or component flag.
             Case 9
-                iLayerNum = 131
+                iLayerNum = lyYFront
                 LayerColor = colYFront
 
             Case 10
-                iLayerNum = 132
+                iLayerNum = lyYBack
                 LayerColor = colYBack
 
             Case 11
-                iLayerNum = 133
+                iLayerNum = lyYSFront
                 LayerColor = colYSFront
 
             Case 12
-                iLayerNum = 134
+                iLayerNum = lyYSBack
                 LayerColor = colYSBack
 
             Case 13
-                iLayerNum = 129
+                iLayerNum = lyFacingFront
                 LayerColor = colFacingFront
 
             Case 15
-                iLayerNum = 139
+                iLayerNum = lyFacingBack
                 LayerColor = colFacingBack
 
             Case 14
-                iLayerNum = 177
+                iLayerNum = lyFacingSideFront
                 LayerColor = colFacingSideFront
 
             Case 16
-                iLayerNum = 178
+                iLayerNum = lyFacingSideBack
                 LayerColor = colFacingSideBack
 
         End Select

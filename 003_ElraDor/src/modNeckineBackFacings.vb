@@ -68,7 +68,7 @@ Module modNeckineBackFacings
         ' HemAllowance starts at SeamAll. DrawCenterBackFacing passes it to GetHemAllowance before
         ' handing it to the closure routines.
         HemAllowance = udtSetting.SeamAll
-        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 139,
+        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyFacingBack,
                          colFacingBack)
         DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, BExtension)
         ' Necklines 13 and 16 draw their own shoulder-side line from gdpBShldPt or gdpBArmscyeInt
@@ -82,7 +82,7 @@ Module modNeckineBackFacings
 
         ' Seams are added after the outline edges are drawn and before the V hem, and only when
         ' SeamAll is positive.
-        If udtSetting.SeamAll > 0 Then AddSeams(139, colFacingBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyFacingBack, colFacingBack, True)
 
         Select Case udtStyle.HemShape
             Case 7, 9
@@ -103,7 +103,7 @@ Module modNeckineBackFacings
     ''' other routines here, it leaves layer 129 and the front colour active on exit.
     ''' </summary>
     Friend Sub DrawFacingBackShoulderLine(CbNeckPt As Point2d)
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
@@ -142,7 +142,7 @@ Module modNeckineBackFacings
                         AddLineBP(BShoulderPt, BNeckPt)
                 End Select
         End Select
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
     End Sub
 
@@ -156,11 +156,11 @@ Module modNeckineBackFacings
         Dim neckCurvePt As New Point2d
 
         If gbComboFacing Then
-            ComboSheathArmholeFacingBack(139, colFacingBack)
+            ComboSheathArmholeFacingBack(lyFacingBack, colFacingBack)
             Exit Sub
         End If
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         Select Case udtStyle.FNeckline
@@ -304,7 +304,7 @@ Module modNeckineBackFacings
                 End Select
         End Select
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
     End Sub
 
@@ -316,7 +316,7 @@ Module modNeckineBackFacings
         Dim vBackAlteration As New Point2d
         Dim neckCurvePt As New Point2d
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         Select Case udtStyle.BNeckline
@@ -494,7 +494,7 @@ Module modNeckineBackFacings
         End Select
 
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
     End Sub
 
@@ -507,7 +507,7 @@ Module modNeckineBackFacings
         Dim bNeck As Point2d = Nothing
         Dim bottom As Point2d = Nothing
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         GetHemAllowance(HemAllowance)
 
@@ -617,9 +617,9 @@ Module modNeckineBackFacings
         End Select
         ' The name is not passed to DrawText, and gsPieceName is set just before the call.
         gsPieceName = "Neck Facing Back"
-        DrawText(dpP0, 139)
+        DrawText(dpP0, lyFacingBack)
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
     End Sub
 

@@ -704,7 +704,7 @@ Module modNecklineBackStyles
         CircleMarking(CbWaistPt)
 
         ' The knot template is skipped when giComponentFlag is 2.
-        If giComponentFlag <> 2 Then RectangleTemplate(2, 2, "Knot", 131, colYFront)
+        If giComponentFlag <> 2 Then RectangleTemplate(2, 2, "Knot", lyYFront, colYFront)
 
     End Sub
 

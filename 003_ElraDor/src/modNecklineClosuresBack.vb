@@ -77,7 +77,7 @@ Module modNecklineClosuresBack
                     Call DrawHemlineSeam(dpP0, dpP1)
                     ' Layer 100 and colUFront stay active after this, so whatever is drawn next
                     ' does not go on iLayerNum.
-                    gActiveCAD.SetLayer(-1, 100)
+                    gActiveCAD.SetLayer(-1, lyUFront)
                     gActiveCAD.SetColor(-1, colUFront)
                 End If
             Else
@@ -435,7 +435,7 @@ Module modNecklineClosuresBack
             End If
             Call AddLineBP(CbNeckPt, dpP1)
             ' As in DrawCenterBack, layer 100 and colUFront are left active after the Cut On line.
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
         Else

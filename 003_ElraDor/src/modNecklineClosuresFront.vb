@@ -480,7 +480,7 @@ Module modNecklineClosuresFront
                                                     ' rule.
                                                     Case 8
 
-                                                        If udtSetting.SeamAll > 0 And iLayerNum <> 131 Then 'ncs
+                                                        If udtSetting.SeamAll > 0 And iLayerNum <> lyYFront Then 'ncs
                                                             'This draws the hemline
 
                                                             Call FinishFrontSeamAllowances(CfNeckPt, CfHem, FExtension)  'ncs
@@ -517,7 +517,7 @@ Module modNecklineClosuresFront
                                                         End If
                                                         ' A box pleat gets no seam allowance finish from
                                                         ' this branch.
-                                                        If udtSetting.SeamAll > 0 And iLayerNum <> 131 And Not udtStyle.CFBoxPleat Then 'ncs
+                                                        If udtSetting.SeamAll > 0 And iLayerNum <> lyYFront And Not udtStyle.CFBoxPleat Then 'ncs
                                                             'This draws the hemline
 
                                                             Call FinishFrontSeamAllowances(CfNeckPt, CfHem, FExtension)  'ncs

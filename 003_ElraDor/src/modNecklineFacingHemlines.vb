@@ -86,7 +86,7 @@ Module modNecklineFacingHemlines
 
         ' Everything drawn in this sub goes onto layer 214, the same number passed to AddSeams and
         ' SeparatePieces below. New outline lines belong before those calls.
-        gActiveCAD.SetLayer(-1, 214)   ' lower front
+        gActiveCAD.SetLayer(-1, lyFacingLowerFront)   ' lower front
         gActiveCAD.SetColor(-1, colFacingLowerFront)
         ' Get hip 
         GetHip(FHip, BHip)
@@ -163,13 +163,13 @@ Module modNecklineFacingHemlines
         dpP0.X = -3
         dpP0.Y = CfHem.Y + 2
         gsPieceName = "Front Hemline Facing"
-        Call modText.DrawText(dpP0, 214)
+        Call modText.DrawText(dpP0, lyFacingLowerFront)
 
 
         ' No seam allowance is added when SeamAll is zero or negative.
         If udtSetting.SeamAll > 0 Then
 
-            Call modMarkings.AddSeams(214, colFacingLowerFront, True)
+            Call modMarkings.AddSeams(lyFacingLowerFront, colFacingLowerFront, True)
         End If
         ' Sets the placement of the separated piece. This list adds 35 to the codes used for the
         ' facing edge.
@@ -183,7 +183,7 @@ Module modNecklineFacingHemlines
                 dpP0.Y = udtMeas.Cf
         End Select
 
-        SeparatePieces(214, dpP0)
+        SeparatePieces(lyFacingLowerFront, dpP0)
 
     End Sub
 
@@ -249,7 +249,7 @@ Module modNecklineFacingHemlines
 
     End Sub
     Friend Sub DrawWeskitHemShapeForZipper(ByVal FrontFinLength As Double)
-        gActiveCAD.SetLayer(-1, 214)   ' lower front
+        gActiveCAD.SetLayer(-1, lyFacingLowerFront)   ' lower front
         gActiveCAD.SetColor(-1, colFacingLowerFront)
         ' Get hip 
         Call GetHip(FHip, BHip)
@@ -306,12 +306,12 @@ Module modNecklineFacingHemlines
 
         gsPieceName = "Front Hemline Facing"
 
-        Call modText.DrawText(dpP0, 214)
+        Call modText.DrawText(dpP0, lyFacingLowerFront)
 
 
         If udtSetting.SeamAll > 0 Then
 
-            Call modMarkings.AddSeams(214, colFacingLowerFront, True)
+            Call modMarkings.AddSeams(lyFacingLowerFront, colFacingLowerFront, True)
         End If
         Select Case udtStyle.FNeckline
             Case 11, 12, 34, 35, 42
@@ -323,7 +323,7 @@ Module modNecklineFacingHemlines
                 dpP0.Y = udtMeas.Cf
         End Select
 
-        SeparatePieces(214, dpP0)
+        SeparatePieces(lyFacingLowerFront, dpP0)
 
     End Sub
 
@@ -381,7 +381,7 @@ Module modNecklineFacingHemlines
     End Sub
     Friend Sub DrawVFrontHemShapeForZipper(ByVal FrontFinLength As Double)
 
-        gActiveCAD.SetLayer(-1, 214)  ' lower front
+        gActiveCAD.SetLayer(-1, lyFacingLowerFront)  ' lower front
         gActiveCAD.SetColor(-1, colFacingLowerFront)
         ' Get hip 
         Call GetHip(FHip, BHip)
@@ -416,11 +416,11 @@ Module modNecklineFacingHemlines
         dpP0.X = -3
         dpP0.Y = CfHem.Y + 2
         gsPieceName = "Front Hemline Facing"
-        Call modText.DrawText(dpP0, 214)
+        Call modText.DrawText(dpP0, lyFacingLowerFront)
 
         If udtSetting.SeamAll > 0 Then
 
-            Call modMarkings.AddSeams(214, colFacingLowerFront, True)
+            Call modMarkings.AddSeams(lyFacingLowerFront, colFacingLowerFront, True)
         End If
 
         Select Case udtStyle.FNeckline
@@ -433,7 +433,7 @@ Module modNecklineFacingHemlines
                 dpP0.Y = udtMeas.Cf
         End Select
 
-        SeparatePieces(214, dpP0)
+        SeparatePieces(lyFacingLowerFront, dpP0)
 
     End Sub
 
@@ -464,7 +464,7 @@ Module modNecklineFacingHemlines
     End Sub
     Friend Sub DrawStraightFrontHemShapeForZipper(ByVal FrontFinLength As Double)
 
-        gActiveCAD.SetLayer(-1, 214) ' lower front
+        gActiveCAD.SetLayer(-1, lyFacingLowerFront) ' lower front
         gActiveCAD.SetColor(-1, colFacingLowerFront)
         ' Get hip 
         Call GetHip(FHip, BHip)
@@ -500,12 +500,12 @@ Module modNecklineFacingHemlines
         dpP0.X = -3
         dpP0.Y = CfHem.Y + 2
         gsPieceName = "Front Hemline Facing"
-        Call modText.DrawText(dpP0, 214)
+        Call modText.DrawText(dpP0, lyFacingLowerFront)
 
 
         If udtSetting.SeamAll > 0 Then
 
-            Call modMarkings.AddSeams(214, colFacingLowerFront, True)
+            Call modMarkings.AddSeams(lyFacingLowerFront, colFacingLowerFront, True)
         End If
         Select Case udtStyle.FNeckline
             Case 11, 12, 34, 35, 42
@@ -516,7 +516,7 @@ Module modNecklineFacingHemlines
                 dpP0.Y = 3
         End Select
 
-        SeparatePieces(214, dpP0)
+        SeparatePieces(lyFacingLowerFront, dpP0)
 
     End Sub
 
@@ -758,7 +758,7 @@ Module modNecklineFacingHemlines
 
         ' This sub draws on layer 139 with the back facing colour, not on the lower-back layer 215
         ' used by the other back subs.
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
 
@@ -809,7 +809,7 @@ Module modNecklineFacingHemlines
     End Sub
     Friend Sub DrawVBackHemShapeForZipper(ByVal FacingFinLength As Double)
 
-        gActiveCAD.SetLayer(-1, 215)  ' lower back
+        gActiveCAD.SetLayer(-1, lyFacingLowerBack)  ' lower back
         gActiveCAD.SetColor(-1, colFacingLowerBack)
         'get cb neck point
         Call GetCbNeckPoint(CbNeckPt)
@@ -846,18 +846,18 @@ Module modNecklineFacingHemlines
         dpP0.X = CbHem.X + 3
         dpP0.Y = CbHem.Y + 3
         gsPieceName = "Back Hemline Facing"
-        Call modText.DrawText(dpP0, 215)
+        Call modText.DrawText(dpP0, lyFacingLowerBack)
         If udtSetting.SeamAll > 0 Then
 
-            Call modMarkings.AddSeams(215, colFacingLowerBack, True)
+            Call modMarkings.AddSeams(lyFacingLowerBack, colFacingLowerBack, True)
         End If
         dpP0.X = 0
         dpP0.Y = udtMeas.Cb / 3
-        SeparatePieces(215, dpP0)
+        SeparatePieces(lyFacingLowerBack, dpP0)
 
     End Sub
     Friend Sub DrawStraightBackHemShape(ByVal FacingFinLength As Double)
-        gActiveCAD.SetLayer(-1, 215) ' lower back 
+        gActiveCAD.SetLayer(-1, lyFacingLowerBack) ' lower back 
         gActiveCAD.SetColor(-1, colFacingLowerBack)
 
         'get cb neck point
@@ -897,10 +897,10 @@ Module modNecklineFacingHemlines
         dpP0.X = CbHem.X + 3
         dpP0.Y = CbHem.Y + 2
         gsPieceName = "Back Hemline Facing"
-        Call modText.DrawText(dpP0, 215)
+        Call modText.DrawText(dpP0, lyFacingLowerBack)
         If udtSetting.SeamAll > 0 Then
 
-            Call modMarkings.AddSeams(215, colFacingLowerBack, True)
+            Call modMarkings.AddSeams(lyFacingLowerBack, colFacingLowerBack, True)
         End If
         ' The placement of the separated back piece depends on the back closure. Only BClosure 3
         ' uses the fixed offset.
@@ -911,7 +911,7 @@ Module modNecklineFacingHemlines
             dpP0.X = -3
             dpP0.Y = udtMeas.Cb / 3
         End If
-        SeparatePieces(215, dpP0)
+        SeparatePieces(lyFacingLowerBack, dpP0)
 
     End Sub
 

@@ -47,7 +47,7 @@ Module modNecklineFacingsSheaths
         Dim Adj As Double = 0
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             BustCupAdjustment(BustAdj)
@@ -151,14 +151,14 @@ Module modNecklineFacingsSheaths
                     AddLineBP(dpP0, CfHem)
             End Select
             'ADD SEAMS AND HEMS ALL AROUND
-            If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
             ' In the rounded case P0 was replaced by the arc control point, so where the label
             ' sits depends on the hem shape.
             dpP0.X = P0.X + 0.5
             dpP0.Y = P0.Y - 1
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
 
         Catch ex As Exception
             ' The error report names this method through reflection.
@@ -170,7 +170,7 @@ Module modNecklineFacingsSheaths
     Friend Sub SheathCrissCrossFacingFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             giFBodySide = 0
@@ -255,9 +255,9 @@ Module modNecklineFacingsSheaths
             dpP0.X = ShoulderRight.X + 1
             dpP0.Y = ShoulderRight.Y
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
             ' Garment type 5 gets no seam allowance even when SeamAll is above 0.
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -267,7 +267,7 @@ Module modNecklineFacingsSheaths
     Friend Sub DressCrissCrossFacingFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             giFBodySide = 0
@@ -337,8 +337,8 @@ Module modNecklineFacingsSheaths
             dpP0.X = ShoulderRight.X + 1
             dpP0.Y = ShoulderRight.Y
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            Call DrawText(dpP0, lyFacingFront)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -348,7 +348,7 @@ Module modNecklineFacingsSheaths
     Friend Sub SheathCrissCrossNoDartsFacingFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             giFBodySide = 0
@@ -421,8 +421,8 @@ Module modNecklineFacingsSheaths
             dpP0.X = ShoulderRight.X + 1
             dpP0.Y = ShoulderRight.Y - 1
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            Call DrawText(dpP0, lyFacingFront)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -432,7 +432,7 @@ Module modNecklineFacingsSheaths
     Friend Sub DressCrissCrossNoDartsFacingFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             giFBodySide = 0
@@ -506,8 +506,8 @@ Module modNecklineFacingsSheaths
             dpP0.X = ShoulderRight.X + 1
             dpP0.Y = ShoulderRight.Y - 1
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            Call DrawText(dpP0, lyFacingFront)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -553,9 +553,9 @@ Module modNecklineFacingsSheaths
 
         Call GetExtensions(FExtension, BExtension)
 
-        Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, udtSetting.SeamAll, 129, colFacingFront)
+        Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, udtSetting.SeamAll, lyFacingFront, colFacingFront)
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
 
         'and neckline of sundress front facing
@@ -607,14 +607,14 @@ Module modNecklineFacingsSheaths
         End Select
 
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
         ' The back is drawn before the front label. The back computes Depth with the same formula,
         ' so the label Y does not change.
         SundressSheathFacingBack()
         dpP0.X = -4
         dpP0.Y = Depth - 1
         gsPieceName = "Facing Front"
-        Call DrawText(dpP0, 129)
+        Call DrawText(dpP0, lyFacingFront)
 
     End Sub
     Friend Sub SundressSheathFacingBack()
@@ -653,7 +653,7 @@ Module modNecklineFacingsSheaths
 
         Call DrawAlternateCenterBack(CBSideWaist, BackFinLength, HemAllowance, BExtension, 139, colFacingBack)
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         BSideWaist.X = BArmDepth.X
@@ -690,10 +690,10 @@ Module modNecklineFacingsSheaths
         End Select
 
         'SEAMS AND HEMS
-        If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingBack, colFacingBack, True)
         dpP0.X = -FHip
         dpP0.Y = 0
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
         ' The back offset is taken from dpP0.X as it stands after SeparatePieces.
         gdBackXOffset = dpP0.X
     End Sub
@@ -726,7 +726,7 @@ Module modNecklineFacingsSheaths
             ' is passed on.
             DrawNecklineFront(0, FrontFinLength, BustAdj, HemAllowance, 129, colFacingFront)
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -775,12 +775,12 @@ Module modNecklineFacingsSheaths
 
 
             'ADD SEAM ALLOWANCE
-            If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
             SundressSheathFacingBack()
 
         Catch ex As Exception
@@ -795,7 +795,7 @@ Module modNecklineFacingsSheaths
         Dim Adj As Double = 0
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             ' FrontFinLength from this call is replaced below by the closure choice.
@@ -860,7 +860,7 @@ Module modNecklineFacingsSheaths
             'ADD FACING TO FACINGS AND ADD SEAMS TO SIDE AND FACING
 
             Call GetExtensions(FExtension, BExtension)
-            Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, udtSetting.SeamAll, 129, colFacingFront)
+            Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, udtSetting.SeamAll, lyFacingFront, colFacingFront)
 
             dpP1.X = -0.25
             dpP1.Y = CfNeckPt.Y
@@ -928,10 +928,10 @@ Module modNecklineFacingsSheaths
             dpP0.X = UArmMid.X + 2
             dpP0.Y = Depth
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
 
             'ADD SEAM ALLOWANCE
-            If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
             TieTopFacingBack()
 
         Catch ex As Exception
@@ -944,7 +944,7 @@ Module modNecklineFacingsSheaths
     Friend Sub TieTopFacingBack()
 
         Dim CenterBackLength As Double = 0
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         'FIND NEW FRONT NECKLINE DEPTH
         giBBodySide = 0
@@ -1014,7 +1014,7 @@ Module modNecklineFacingsSheaths
         Call GetExtensions(FExtension, BExtension)
         Call DrawAlternateCenterBack(CBNeckPt, CenterBackLength, HemAllowance, BExtension, 139, colFacingBack)
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         dpP1.X = -(gdBodyWidth - 0.25)
@@ -1079,19 +1079,19 @@ Module modNecklineFacingsSheaths
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = BArmDepth.Y
         gsPieceName = "Facing Back"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
 
         'ADD SEAM ALLOWANCE
-        If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingBack, colFacingBack, True)
         ' Unlike the other back facings, this one does not update gdBackXOffset.
         dpP0.X = -4
         dpP0.Y = 0
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
     End Sub
 
     Friend Sub SheathOffShoulderFacingFront()
         Try
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
             giFBodySide = 0
             BustCupAdjustment(BustAdj)
@@ -1124,9 +1124,9 @@ Module modNecklineFacingsSheaths
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 0.25
             ' The neckline call may change the layer, so the layer and colour are set again below.
-            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, 129, colFacingFront)
+            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, lyFacingFront, colFacingFront)
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             DrawLowerFrontArmhole(ArmscyeTop, FArmDepth)
@@ -1158,10 +1158,10 @@ Module modNecklineFacingsSheaths
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = FSideWaist.Y + 2
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
 
             ' ADD SEAM ALLOWANCE
-            If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
             SheathOffShoulderFacingBack()
 
         Catch ex As Exception
@@ -1171,7 +1171,7 @@ Module modNecklineFacingsSheaths
     End Sub
     Friend Sub SheathOffShoulderFacingBack()
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         giBBodySide = 0
         GetChest(FChest, BChest)
@@ -1200,9 +1200,9 @@ Module modNecklineFacingsSheaths
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 0.25
 
-        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, 139, colFacingBack)
+        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, lyFacingBack, colFacingBack)
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         ' The armhole is drawn after the neckline call, which sets the layer again.
         DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
@@ -1217,14 +1217,14 @@ Module modNecklineFacingsSheaths
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = BSideWaist.Y + 2
         gsPieceName = "Facing Back"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
 
         'TUFT BACK FRONT FACING
-        If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingBack, colFacingBack, True)
 
         dpP0.X = -FHip
         dpP0.Y = 0
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     Friend Sub StrappedSheathFacingFront()
@@ -1252,9 +1252,9 @@ Module modNecklineFacingsSheaths
 
             ' HemAllowance is not set in this procedure when there is no closure. It then holds
             ' the module value left by an earlier call.
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 129, colFacingFront)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyFacingFront, colFacingFront)
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -1310,12 +1310,12 @@ Module modNecklineFacingsSheaths
             End Select
 
             ' ADD SEAM ALLOWANCE
-            If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
 
             StrappedSheathFacingBack()
 
@@ -1354,9 +1354,9 @@ Module modNecklineFacingsSheaths
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
         ' The neckline call may change the layer, so the layer and colour are set again below.
-        StrappedBackNecklines(BackFinLength, HemAllowance, 139, colFacingBack)
+        StrappedBackNecklines(BackFinLength, HemAllowance, lyFacingBack, colFacingBack)
 
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
 
         ShoulderPt.X = gdpBShldPt.X
@@ -1412,15 +1412,15 @@ Module modNecklineFacingsSheaths
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Facing Back"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
 
         ' ADD SEAM ALLOWANCE
-        If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingBack, colFacingBack, True)
 
         ' The back is separated by the back hip width here, while other back facings use FHip.
         dpP0.X = -BHip
         dpP0.Y = 0
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 
@@ -1432,7 +1432,7 @@ Module modNecklineFacingsSheaths
             CalcNeckline()
             modNecklineCalculations.CalcNeckShoulderPoints(BustAdj)
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
             'PLOT FRONT FACING AT NECKLINE, AND SHOULDER AND VERTICAL DART
             NeckPt.X = gdpFNeckPt.X
@@ -1471,10 +1471,10 @@ Module modNecklineFacingsSheaths
             dpP0.X = FUDartPoint.X - 2
             dpP0.Y = FUDartPoint.Y - 0.5
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
 
             If udtSetting.SeamAll > 0.0 Then
-                Call AddSeams(129, colFacingFront, True)
+                Call AddSeams(lyFacingFront, colFacingFront, True)
             End If
 
             ' The back neckline facing is drawn after the front facing.
@@ -1493,7 +1493,7 @@ Module modNecklineFacingsSheaths
         Dim XIntFront As New Point2d
         Dim Fad As Double = 0
         Try
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             BustCupAdjustment(BustAdj)
@@ -1569,10 +1569,10 @@ Module modNecklineFacingsSheaths
             dpP0.X = FUDartPoint.X + 0.5
             dpP0.Y = FUDartPoint.Y
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
+            Call DrawText(dpP0, lyFacingFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(129, colFacingFront, True)
+                Call AddSeams(lyFacingFront, colFacingFront, True)
                 ' Short centre front marks are drawn beyond the top and bottom by SeamAll, past
                 ' the allowance just added.
                 dpP0.X = XIntFront.X
@@ -1603,7 +1603,7 @@ Module modNecklineFacingsSheaths
         Dim NK As Point2d
         Dim R As Long = 0
         Try
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
             giFBodySide = 0
             BustCupAdjustment(BustAdj)
@@ -1651,8 +1651,8 @@ Module modNecklineFacingsSheaths
             dpP0.X = gdpInt1.X - 0.5
             dpP0.Y = gdpInt1.Y + 0.25
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
-            If udtSetting.SeamAll > 0.0 Then Call AddSeams(129, colFacingFront, True)
+            Call DrawText(dpP0, lyFacingFront)
+            If udtSetting.SeamAll > 0.0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
             ' The back neckline facing is drawn after the front facing.
             BackNecklineFacings()

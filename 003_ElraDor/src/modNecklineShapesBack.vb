@@ -181,7 +181,7 @@ Friend Module modNecklineShapesBack
 				AddArcBP(dpCbNeck, dpP1, BNeckPt)
 		End Select
 		' Drawing ends back on layer 100 with the front colour, whichever neckline was drawn.
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 	End Sub
 
@@ -215,12 +215,12 @@ Friend Module modNecklineShapesBack
 					LegLength = LENGTHOFARC(dpP0, dpP1, gdpLeftBackDt)
 					Locate(gdpRightBackDt, BNeckPt, 0.25, P0)
 					P0.Y = P0.Y - 0.1
-					gActiveCAD.SetLayer(-1, 105)
+					gActiveCAD.SetLayer(-1, lyUSBack)
 					gActiveCAD.SetColor(-1, colUSBack)
 					' The part from the right dart leg to the neck point goes on layer 105. The
 					' neck length adds both arcs and leaves out the dart opening.
 					AddArcBP(gdpRightBackDt, P0, BNeckPt)
-					gActiveCAD.SetLayer(-1, 104)
+					gActiveCAD.SetLayer(-1, lyUBack)
 					gActiveCAD.SetColor(-1, colUBack)
 					gdpBNeckPt.X = BNeckPt.X
 					gdpBNeckPt.Y = BNeckPt.Y
@@ -499,7 +499,7 @@ Friend Module modNecklineShapesBack
 	End Sub
 
 	Friend Sub DrawRaglanBackNeckline()
-		gActiveCAD.SetLayer(-1, 104)
+		gActiveCAD.SetLayer(-1, lyUBack)
 		gActiveCAD.SetColor(-1, colUBack)
 		Dim dpYHem As New modStructures.Point2d
 		' dpYHem is still (0, 0), so the arc ends at Y 0. The neck end is the point 1.25 along it,
@@ -522,7 +522,7 @@ Friend Module modNecklineShapesBack
 			Case 4
 			Case 5
 		End Select
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 	End Sub
 
@@ -533,7 +533,7 @@ Friend Module modNecklineShapesBack
 		Dim dpYokeDart As New modStructures.Point2d
 		Dim dpEndYoke As New modStructures.Point2d
 		Dim dpCbNeck As New modStructures.Point2d
-		gActiveCAD.SetLayer(-1, 132)
+		gActiveCAD.SetLayer(-1, lyYBack)
 		gActiveCAD.SetColor(-1, colYBack)
 		GetCbNeckPoint(dpCbNeck)
 		'Step 2

@@ -1688,7 +1688,7 @@ Module modNecklineShapesFront
         Locate(NeckBottom, FUDartPoint, LegLength / 3, gdpNeckBottom)
 
         'draws Bottom of the neckband curve
-        gActiveCAD.SetLayer(-1, 101)
+        gActiveCAD.SetLayer(-1, lyUCFront)
         gActiveCAD.SetColor(-1, colUCFront)
         dpP1.X = gdpNeckTop.X - 1 / 4
         dpP1.Y = gdpNeckTop.Y
@@ -1774,7 +1774,7 @@ Module modNecklineShapesFront
 
         GetCfNeckPoint(dpCfNeckPnt)
         GetFrontDartPoint(FUDartPoint, FLDartPoint)
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
 
         dpNeck.X = gdpFNeckPt.X

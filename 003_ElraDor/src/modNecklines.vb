@@ -43,7 +43,7 @@ Module modNecklines
         CalcNeckShoulderPoints(0)
         If udtGlobal.InterfaceStyle = 1 Then Call AllFormSettings.EnableNeckShape()
         ' Unlike the front, only garment type 3 keeps the full back length here.
-        If giGarmentType = 3 Then DrawBackNeckline(BackFinLength, 104, colUBack) Else DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
+        If giGarmentType = 3 Then DrawBackNeckline(BackFinLength, lyUBack, colUBack) Else DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyUBack, colUBack)
         Select Case udtStyle.BNeckline
             Case 28, 30
                 ' Other upper lengths draw no centre back line for back necklines 28 and 30.
@@ -65,7 +65,7 @@ Module modNecklines
         If udtStyle.FNeckline <> 29 Then DrawRaglanFrontNeckline(FinLength, BustAdj)
         ' FShoulderAngle is always 0 here, so the centre front gets no side dart angle. It is
         ' drawn even for style 29.
-        DrawCenterFront(FShoulderAngle, BustAdj, FinLength - udtSetting.CfExtension, FExtension, HemAllowance, 100, colUFront)
+        DrawCenterFront(FShoulderAngle, BustAdj, FinLength - udtSetting.CfExtension, FExtension, HemAllowance, lyUFront, colUFront)
         Call DrawRaglanBackNeckline()
         DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
     End Sub
@@ -76,11 +76,11 @@ Module modNecklines
         ' This is set after the shoulder points are calculated and before drawing, so the back
         ' neckline uses the front neck height.
         gdpBNeckPt.Y = gdpFNeckPt.Y
-        If udtStyle.FNeckline <> 29 Then DrawFrontNeckline(0, 0, FrontFinLength, 100, colUFront)
+        If udtStyle.FNeckline <> 29 Then DrawFrontNeckline(0, 0, FrontFinLength, lyUFront, colUFront)
         ' The full front length is used here, with no bust adjustment and no centre front
         ' extension taken off.
-        DrawCenterFront(0, 0, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
-        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
+        DrawCenterFront(0, 0, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
+        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyUBack, colUBack)
         DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
     End Sub
     Friend Sub OversizedShirtBackNeckline(FrontFinLength As Double, BackFinLength As Double, HemAllowance As Double,
@@ -89,7 +89,7 @@ Module modNecklines
         CalcNeckShoulderPoints(0)
         Call GetExtensions(FExtension, BExtension)
         gdpBNeckPt.Y = gdpFNeckPt.Y
-        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
+        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyUBack, colUBack)
         DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
     End Sub
     Friend Sub AsianSheathNecklines(SideDartAngle As Double, FrontFinLength As Double, BackFinLength As Double,
@@ -99,8 +99,8 @@ Module modNecklines
         Call CalcNeckline()
         CalcNeckShoulderPoints(BustAdj)
         If udtStyle.FNeckline = 4 Or udtStyle.FNeckline = 17 Then BackCenterAdj = gdpBNeckPt.Y - 0.5
-        DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength, 100, colUFront)
-        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
+        DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength, lyUFront, colUFront)
+        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyUBack, colUBack)
         DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
     End Sub
     Friend Sub StrappedFrontNecklines(SideDartAngle As Double, FrontFinLength As Double, BustAdj As Double, HemAllowance As Double, iLayerNum As Integer, LayerColor As Color)
@@ -129,9 +129,9 @@ Module modNecklines
         ' This writes the module-level HemAllowance field.
         HemAllowance = udtSetting.SeamAll
         CalcNeckShoulderPoints(BustAdj)
-        DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength, 100, colUFront)
+        DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength, lyUFront, colUFront)
         DrawRightFrontNeckline(BustAdj, SideDartAngle, FrontFinLength)
-        DrawBackNeckline(BackFinLength, 104, colUBack)
+        DrawBackNeckline(BackFinLength, lyUBack, colUBack)
         ' BExtension is read fresh here for the current style.
         Call GetExtensions(FExtension, BExtension)
         DrawCenterBack(BackFinLength, udtSetting.SeamAll, BExtension, 104, colUBack)

@@ -364,7 +364,7 @@ Partial Module modPantLengths
                     ' The godet lines above are drawn once on the current layer and again on layer
                     ' 109. Everything after this, including the leg lines, goes only to layer 109,
                     ' and that layer stays set when the sub returns.
-                    gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+                    gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
                     AddLineBP(KneeSeatPt, GodetSeat)
                     AddLineBP(KneeInseamPt, GodetSeat)
                     AddLineBP(KneeSeatPt, Ss)
@@ -383,7 +383,7 @@ Partial Module modPantLengths
                     GodetSeat.Y = GodetSeat.Y - 4
                     AddLineBP(KneeSeatPt, GodetSeat)
                     AddLineBP(KneeInseamPt, GodetSeat)
-                    gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+                    gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
                     AddLineBP(KneeSeatPt, GodetSeat)
                     AddLineBP(KneeInseamPt, GodetSeat)
                     ' The side seam turns by -dAngle and the inseam by +dAngle, the reverse of the
@@ -409,7 +409,7 @@ Partial Module modPantLengths
                     GodetSeat.Y = GodetSeat.Y - 4
                     AddLineBP(KneeSeatPt, GodetSeat)
                     AddLineBP(KneeInseamPt, GodetSeat)
-                    gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+                    gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
                     AddLineBP(KneeSeatPt, GodetSeat)
                     AddLineBP(KneeInseamPt, GodetSeat)
                     dpP1.X = Ss.X : dpP1.Y = Ss.Y + 0.25

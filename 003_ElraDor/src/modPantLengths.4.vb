@@ -62,7 +62,7 @@ Partial Module modPantLengths
                     Call AddLineBP(BKneeLeft, Hem)
 
                     'add lining marks
-                    Call gActiveCAD.SetLayer(-1, 113)
+                    Call gActiveCAD.SetLayer(-1, lyLSBack)
                     Call gActiveCAD.SetColor(-1, colLSBack)
                     Call AddLineBP(BKneeRight, Hem)
                     Call AddLineBP(BKneeLeft, Hem)
@@ -102,7 +102,7 @@ Partial Module modPantLengths
                     Call AddLineBP(BKneeLeft, Hem)
 
                     'add lining marks
-                    Call gActiveCAD.SetLayer(-1, 113)
+                    Call gActiveCAD.SetLayer(-1, lyLSBack)
                     Call gActiveCAD.SetColor(-1, colLSBack)
                     Call AddLineBP(BKneeRight, Hem)
                     Call AddLineBP(BKneeLeft, Hem)
@@ -153,7 +153,7 @@ Partial Module modPantLengths
                     Call AddLineBP(BKneeLeft, Hem)
 
                     'add lining marks
-                    Call gActiveCAD.SetLayer(-1, 113)
+                    Call gActiveCAD.SetLayer(-1, lyLSBack)
                     Call gActiveCAD.SetColor(-1, colLSBack)
                     Call AddLineBP(BKneeRight, Hem)
                     Call AddLineBP(BKneeLeft, Hem)
@@ -253,7 +253,7 @@ Partial Module modPantLengths
         Call AddArcBP(FCrotchPt, dpP1, FKneeCrotch)
         Call AddLineBP(FHip, FKneeCrotch)
 
-        Call gActiveCAD.SetLayer(-1, 109)
+        Call gActiveCAD.SetLayer(-1, lyLSFront)
         Call gActiveCAD.SetColor(-1, colLSFront)
         ' LegLength is the unwidened tier width and stays fixed for all three tiers. Each tier
         ' moves its inseam edge another 1.5 * LegLength outward while the side-seam edge stays
@@ -269,11 +269,11 @@ Partial Module modPantLengths
         dpP0.X = FHip.X + gdtwo
         dpP0.Y = FHip.Y - gdOneInch
         gsPieceName = "Tier 1"
-        Call DrawText(dpP0, 109)
+        Call DrawText(dpP0, lyLSFront)
 
 
         'tier 2
-        Call gActiveCAD.SetLayer(-1, 110)
+        Call gActiveCAD.SetLayer(-1, lyLSSFront)
         Call gActiveCAD.SetColor(-1, colLSSFront)
         FKneeRight.X = FKneeRight.X + LegLength * 1.5
         FInseam.X = FKneeRight.X
@@ -285,10 +285,10 @@ Partial Module modPantLengths
         dpP0.X = FKneeLeft.X + gdtwo
         dpP0.Y = FKneeLeft.Y - gdOneInch
         gsPieceName = "Tier 2"
-        Call DrawText(dpP0, 110)
+        Call DrawText(dpP0, lyLSSFront)
 
         'tier 3
-        Call gActiveCAD.SetLayer(-1, 111)
+        Call gActiveCAD.SetLayer(-1, lyLCFront)
         Call gActiveCAD.SetColor(-1, colLCFront)
         FInseam.X = FInseam.X + LegLength * 1.5
         Inseam.X = FInseam.X
@@ -304,7 +304,7 @@ Partial Module modPantLengths
         dpP0.X = FSsx.X + gdtwo
         dpP0.Y = FSsx.Y - gdOneInch
         gsPieceName = "Tier 3"
-        Call DrawText(dpP0, 111)
+        Call DrawText(dpP0, lyLCFront)
     End Sub
 
 
@@ -357,7 +357,7 @@ Partial Module modPantLengths
 
 
         'Tier 1
-        Call gActiveCAD.SetLayer(-1, 113)
+        Call gActiveCAD.SetLayer(-1, lyLSBack)
         Call gActiveCAD.SetColor(-1, colLSBack)
         LegLength = LINELENGTH(BHip, BKneeCrotch)
         BKneeCrotch.X = BKneeCrotch.X - LegLength * 1.5
@@ -370,10 +370,10 @@ Partial Module modPantLengths
         dpP0.X = BHip.X - gdOneInch * 5
         dpP0.Y = BHip.Y - gdOneInch
         gsPieceName = "Tier 1"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
         ' tier 2
-        Call gActiveCAD.SetLayer(-1, 114)
+        Call gActiveCAD.SetLayer(-1, lyLSSBack)
         Call gActiveCAD.SetColor(-1, colLSSBack)
         BKneeLeft.X = BKneeLeft.X - LegLength * 1.5
         BKneeInseam.X = BKneeLeft.X
@@ -385,10 +385,10 @@ Partial Module modPantLengths
         dpP0.X = BKneeRight.X - gdOneInch * 5
         dpP0.Y = BKneeRight.Y - gdOneInch
         gsPieceName = "Tier 2"
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
 
         'tier 3
-        Call gActiveCAD.SetLayer(-1, 115)
+        Call gActiveCAD.SetLayer(-1, lyLCBack)
         Call gActiveCAD.SetColor(-1, colLCBack)
         BKneeInseam.X = BKneeInseam.X - LegLength * 1.5
         Inseam.X = BKneeInseam.X
@@ -401,7 +401,7 @@ Partial Module modPantLengths
         dpP0.X = BSsx.X - gdOneInch * 5
         dpP0.Y = BSsx.Y - gdOneInch
         gsPieceName = "Tier 3"
-        Call DrawText(dpP0, 115)
+        Call DrawText(dpP0, lyLCBack)
 
     End Sub
 
@@ -455,7 +455,7 @@ Partial Module modPantLengths
         dpP1.Y = FKneeCrotch.Y + gdQuarterInch
         Call AddArcBP(FCrotchPt, dpP1, FKneeCrotch)
         Call AddLineBP(FHip, FKneeCrotch)
-        Call gActiveCAD.SetLayer(-1, 109)
+        Call gActiveCAD.SetLayer(-1, lyLSFront)
         Call gActiveCAD.SetColor(-1, colLSFront)
         LegLength = LINELENGTH(FHip, FKneeCrotch)
         Call AddLineBP(FHip, FKneeCrotch)
@@ -465,9 +465,9 @@ Partial Module modPantLengths
         dpP0.X = FHip.X + gdTwo
         dpP0.Y = FHip.Y - gdFourInches
         gsPieceName = "Tier 1"
-        Call DrawText(dpP0, 109)
+        Call DrawText(dpP0, lyLSFront)
 
-        Call gActiveCAD.SetLayer(-1, 110)
+        Call gActiveCAD.SetLayer(-1, lyLSSFront)
         Call gActiveCAD.SetColor(-1, colLSSFront)
         Call AddLineBP(FKneeLeft, FKneeRight)
         Call AddLineBP(FKneeLeft, FSsx)
@@ -477,9 +477,9 @@ Partial Module modPantLengths
         dpP0.X = FKneeLeft.X + gdTwo
         dpP0.Y = FKneeLeft.Y - gdOneInch
         gsPieceName = "Tier 2"
-        Call DrawText(dpP0, 110)
+        Call DrawText(dpP0, lyLSSFront)
 
-        Call gActiveCAD.SetLayer(-1, 111)
+        Call gActiveCAD.SetLayer(-1, lyLCFront)
         Call gActiveCAD.SetColor(-1, colLCFront)
         Call AddLineBP(FSsx, FInseam)
         Call AddLineBP(FSsx, Ss)
@@ -510,7 +510,7 @@ Partial Module modPantLengths
         dpP0.X = FSsx.X + gdTwo
         dpP0.Y = FSsx.Y - gdFourInches
         gsPieceName = "Tier 3"
-        Call DrawText(dpP0, 111)
+        Call DrawText(dpP0, lyLCFront)
 
     End Sub
 
@@ -567,7 +567,7 @@ Partial Module modPantLengths
 
         'tier 1
 
-        Call gActiveCAD.SetLayer(-1, 113)
+        Call gActiveCAD.SetLayer(-1, lyLSBack)
         Call gActiveCAD.SetColor(-1, colLSBack)
         LegLength = LINELENGTH(BHip, BKneeCrotch)
         Call AddLineBP(BHip, BKneeCrotch)
@@ -578,10 +578,10 @@ Partial Module modPantLengths
         dpP0.X = BHip.X - gdOneInch * 5
         dpP0.Y = BHip.Y - gdFourInches
         gsPieceName = "Tier 1"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
         'tier 2
-        Call gActiveCAD.SetLayer(-1, 114)
+        Call gActiveCAD.SetLayer(-1, lyLSSBack)
         Call gActiveCAD.SetColor(-1, colLSSBack)
         Call AddLineBP(BKneeRight, BKneeLeft)
         Call AddLineBP(BKneeRight, BSsx)
@@ -591,11 +591,11 @@ Partial Module modPantLengths
         dpP0.X = BKneeRight.X - gdOneInch * 5
         dpP0.Y = BKneeRight.Y - gdTwoInches
         gsPieceName = "Tier 2"
-        Call DrawText(dpP0, 114)
+        Call DrawText(dpP0, lyLSSBack)
 
         'tier 3
 
-        Call gActiveCAD.SetLayer(-1, 115)
+        Call gActiveCAD.SetLayer(-1, lyLCBack)
         Call gActiveCAD.SetColor(-1, colLCBack)
         Call AddLineBP(BSsx, BKneeInseam)
         Call AddLineBP(BSsx, Ss)
@@ -624,7 +624,7 @@ Partial Module modPantLengths
         dpP0.X = BSsx.X - gdOneInch * 4
         dpP0.Y = BSsx.Y - gdFourInches
         gsPieceName = "Tier 3"
-        Call DrawText(dpP0, 115)
+        Call DrawText(dpP0, lyLCBack)
 
     End Sub
 

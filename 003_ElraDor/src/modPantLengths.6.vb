@@ -57,7 +57,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
                     Case 2 ''see comment 9231 in bug 3927
                         REM ***** UNDER LEG LINES *****
 
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                         dpP0.X = FSideHip.X       '101123 to make lning lines straight
                         ' The side seam starts 1 + HipShape below the hip point. Every branch uses
@@ -65,7 +65,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                         AddLineBP(dpP0, Ss)
 
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                         ' The crotch curve uses FCrotchExt both as an X position and as a depth.
                         ' Example: FCrotchExt 2 and a crotch Y of 10 put the middle point at (1.5,
@@ -85,7 +85,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
 
                         REM ***** UNDER LEG LINES ***** flare pants
 
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                         dpP0.X = FSideHip.X       '101223
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -99,7 +99,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         AddLineBP(dpP0, Ss)
 
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                         dpP0.X = FCrotchExt
                         dpP0.Y = FCrotchPt.Y
@@ -117,7 +117,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
 
                         REM ***** UNDER LEG LINES ***** flare pants
 
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                         dpP0.X = FSideHip.X       '101223
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -136,7 +136,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
                         LinePt(dpP0, Ss, LegLength, -dAngle, Ss)
                         AddLineBP(dpP0, Ss)
 
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                         dpP0.X = FCrotchExt
                         dpP0.Y = FCrotchPt.Y
@@ -158,7 +158,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
 
                         REM ***** UNDER LEG LINES ***** scoop pants
 
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                         dpP0.X = FSideHip.X       '101223
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -171,7 +171,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
                                 AddLineBP(dpP0, Ss)
                         End Select
 
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                         dpP0.X = FCrotchExt
                         dpP0.Y = FCrotchPt.Y
@@ -188,7 +188,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
 
                         REM ***** UNDER LEG LINES ***** bootcut pants
 
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                         dpP0.X = FSideHip.X       '101223
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -217,7 +217,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
                             AddArcBP(dpP0, dpP1, Ss)
                         End If
 
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                         dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop + 0.25
@@ -257,7 +257,7 @@ REM ***** PANTS FRONT LINES SS IWL *****
 
 REM ***** SS LINE *****
 
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
                 dpP0.X = FSideHip.X       '101223
                 dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -265,7 +265,7 @@ REM ***** SS LINE *****
 
 REM ***** IWL LINE *****
 
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
                 dpP0.X = FCrotchExt
                 dpP0.Y = FCrotchPt.Y
@@ -279,7 +279,7 @@ REM ***** PANTS FRONT HEMLINES *****
                 Case 1, 2, 5
                     Select Case udtStyleText.LStyle
                         Case "12 Gore", "Ruched"  'UL2295 Adding 12 gore pants hemline 21421
-                            gActiveCAD.SetLayer(-1, 110)
+                            gActiveCAD.SetLayer(-1, lyLSSFront)
                             gActiveCAD.SetColor(-1, colLSSFront)
                             ' Ruched also draws the fin-length edges from the hem points up to the
                             ' raised corners. 12 Gore corners lie on the hem, so only the hemline
@@ -290,12 +290,12 @@ REM ***** PANTS FRONT HEMLINES *****
                             End If
                             DrawHemline(cdstc, cdsth)
 
-                            gActiveCAD.SetLayer(-1, 109)
+                            gActiveCAD.SetLayer(-1, lyLSFront)
                             gActiveCAD.SetColor(-1, colLSFront)
                             ' For gored and ruched pants, the side seam hem ends at the panel hem
                             ' and the inseam hem at the center hem.
                             DrawHemline(Ss, FPanelHem)
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                             DrawHemline(Inseam, FCenterHem)
                         Case Else
@@ -305,25 +305,25 @@ REM ***** PANTS FRONT HEMLINES *****
                                         ' Garment type 5 with ULength 0 gets plain lines instead
                                         ' of hemlines.
                                         Case 0
-                                            gActiveCAD.SetLayer(-1, 109)
+                                            gActiveCAD.SetLayer(-1, lyLSFront)
                                             gActiveCAD.SetColor(-1, colLSFront)
                                             AddLineBP(Ss, FCenterHem)
-                                            gActiveCAD.SetLayer(-1, 108)
+                                            gActiveCAD.SetLayer(-1, lyLFront)
                                             gActiveCAD.SetColor(-1, colLFront)
                                             AddLineBP(Inseam, FCenterHem)
                                         Case Else
-                                            gActiveCAD.SetLayer(-1, 109)
+                                            gActiveCAD.SetLayer(-1, lyLSFront)
                                             gActiveCAD.SetColor(-1, colLSFront)
                                             DrawHemline(Ss, FCenterHem)
-                                            gActiveCAD.SetLayer(-1, 108)
+                                            gActiveCAD.SetLayer(-1, lyLFront)
                                             gActiveCAD.SetColor(-1, colLFront)
                                             DrawHemline(Inseam, FCenterHem)
                                     End Select
                                 Case Else
-                                    gActiveCAD.SetLayer(-1, 109)
+                                    gActiveCAD.SetLayer(-1, lyLSFront)
                                     gActiveCAD.SetColor(-1, colLSFront)
                                     DrawHemline(Ss, FCenterHem)
-                                    gActiveCAD.SetLayer(-1, 108)
+                                    gActiveCAD.SetLayer(-1, lyLFront)
                                     gActiveCAD.SetColor(-1, colLFront)
                                     DrawHemline(Inseam, FCenterHem)
                             End Select
@@ -332,7 +332,7 @@ REM ***** PANTS FRONT HEMLINES *****
                 Case 4
                     Select Case udtStyleText.LStyle
                         Case "12 Gore", "Ruched"  'UL2295 adding 12 gore pants hemline 21421
-                            gActiveCAD.SetLayer(-1, 110)
+                            gActiveCAD.SetLayer(-1, lyLSSFront)
                             gActiveCAD.SetColor(-1, colLSSFront)
                             Select Case udtStyle.PantsHemline
                                 Case 2 'straight hemline
@@ -366,7 +366,7 @@ REM ***** PANTS FRONT HEMLINES *****
 
                             End Select
 
-                            gActiveCAD.SetLayer(-1, 109)
+                            gActiveCAD.SetLayer(-1, lyLSFront)
                             gActiveCAD.SetColor(-1, colLSFront)
                             Select Case udtStyle.PantsHemline
                                 Case 2 'straight hemline
@@ -394,7 +394,7 @@ REM ***** PANTS FRONT HEMLINES *****
                                     End If
                             End Select
 
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                             dpP0.X = FCenterHem.X
                             dpP0.Y = Inseam.Y
@@ -425,7 +425,7 @@ REM ***** PANTS FRONT HEMLINES *****
                             ' leave gdFHemline unchanged.
                             gdFHemline = LINELENGTH(Ss, Inseam)
                         Case Else
-                            gActiveCAD.SetLayer(-1, 109)
+                            gActiveCAD.SetLayer(-1, lyLSFront)
                             gActiveCAD.SetColor(-1, colLSFront)
                             dpP0.X = FCenterHem.X
                             ' The side seam hem runs level from Ss across to the center hem X, and
@@ -468,7 +468,7 @@ REM ***** PANTS FRONT HEMLINES *****
 
 
 
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                             dpP0.X = FCenterHem.X
                             dpP0.Y = Inseam.Y
@@ -510,7 +510,7 @@ REM ***** PANTS FRONT HEMLINES *****
                 Case 3
                     Select Case udtStyleText.LStyle
                         Case "12 Gore", "Ruched"  'UL2295 Adding 12 gore pant hemline 21421
-                            gActiveCAD.SetLayer(-1, 110)
+                            gActiveCAD.SetLayer(-1, lyLSSFront)
                             gActiveCAD.SetColor(-1, colLSSFront)
                             If udtStyleText.LStyle = "Ruched" Then
                                 AddLineBP(FPanelHem, cdstc)
@@ -519,17 +519,17 @@ REM ***** PANTS FRONT HEMLINES *****
                             ' Leg style 3 uses only straight hem lines and never DrawHemline.
                             AddLineBP(cdstc, cdsth)
 
-                            gActiveCAD.SetLayer(-1, 109)
+                            gActiveCAD.SetLayer(-1, lyLSFront)
                             gActiveCAD.SetColor(-1, colLSFront)
                             AddLineBP(Ss, FPanelHem)
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                             AddLineBP(Inseam, FCenterHem)
                         Case Else
-                            gActiveCAD.SetLayer(-1, 109)
+                            gActiveCAD.SetLayer(-1, lyLSFront)
                             gActiveCAD.SetColor(-1, colLSFront)
                             AddLineBP(Ss, FCenterHem)
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                             AddLineBP(Inseam, FCenterHem)
                     End Select

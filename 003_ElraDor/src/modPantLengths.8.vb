@@ -57,7 +57,7 @@ Partial Module modPantLengths
         Select Case udtStyleText.LStyle
             Case "12 Gore", "Ruched"
                 'Draw Hemlines for Side Seam Components
-                gActiveCAD.SetLayer(-1, 110)
+                gActiveCAD.SetLayer(-1, lyLSSFront)
                 gActiveCAD.SetColor(-1, colLSSFront)
                 ' Each edge is set in by SeamAll so the hem lines start on the seam line, not the
                 ' cut edge.
@@ -71,7 +71,7 @@ Partial Module modPantLengths
                 dpP1.X = CFPanelHemHW.X - udtSetting.SeamAll : dpP1.Y = CFHemHW.Y - HemAllowance
                 DrawHemlineSeam(dpP0, dpP1)
                 'Draw Hemlines for Side Front
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
                 dpP0.X = Ss.X - udtSetting.SeamAll : dpP0.Y = Ss.Y
                 dpP1.X = FSideHip.X - udtSetting.SeamAll : dpP1.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -89,7 +89,7 @@ Partial Module modPantLengths
                 dpP0.X = FPanelHem.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
                 DrawHemlineSeam(dpP0, P2)
                 'Draw Hemlines for Front
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
                 P1.X = FCenterHem.X - udtSetting.SeamAll : P1.Y = Ss.Y - HemAllowance
                 dpP0.X = FCenterHem.X - udtSetting.SeamAll : dpP0.Y = Ss.Y
@@ -109,7 +109,7 @@ Partial Module modPantLengths
             ' Other styles have no side seam component. The side front hem therefore ends at the
             ' front centre hem, inset by SeamAll.
             Case Else
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
                 P1.X = FCenterHem.X - udtSetting.SeamAll : P1.Y = Ss.Y - HemAllowance
                 dpP0.X = FCenterHem.X - udtSetting.SeamAll : dpP0.Y = Ss.Y
@@ -123,7 +123,7 @@ Partial Module modPantLengths
                 DrawHemlineSeam(P1, P2)
                 dpP0.X = Inseam.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
                 DrawHemlineSeam(dpP0, P2)
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
                 dpP0.X = Ss.X - udtSetting.SeamAll : dpP0.Y = Ss.Y
                 dpP1.X = FSideHip.X - udtSetting.SeamAll : dpP1.Y = FSideHip.Y - (1 + udtSetting.HipShape)
@@ -165,7 +165,7 @@ Partial Module modPantLengths
         Select Case udtStyleText.LStyle
             Case "12 Gore", "Ruched"
                 'Draw Side Seam Component Lines
-                gActiveCAD.SetLayer(-1, 114)
+                gActiveCAD.SetLayer(-1, lyLSSBack)
                 gActiveCAD.SetColor(-1, colLSSBack)
                 dpP0.X = CBHemHW.X - udtSetting.SeamAll : dpP0.Y = CBHemHW.Y
                 dpP1.X = dpP0.X : dpP1.Y = CBHemHW.Y - HemAllowance
@@ -177,7 +177,7 @@ Partial Module modPantLengths
                 dpP1.X = CBPanelHemHW.X + udtSetting.SeamAll : dpP1.Y = CBHemHW.Y - HemAllowance
                 DrawHemlineSeam(dpP0, dpP1)
                 'Back Center Component Hemline
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
                 P1.X = BCenterHem.X + udtSetting.SeamAll : P1.Y = Ss.Y - HemAllowance
                 dpP0.X = BCenterHem.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
@@ -187,7 +187,7 @@ Partial Module modPantLengths
                 DrawHemlineSeam(dpP0, P2)
                 DrawHemlineSeam(P1, P2)
                 'Side Seam Component Culottes Hemline
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
                 dpP0.X = Ss.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
                 dpP1.X = BSideHip.X + udtSetting.SeamAll : dpP1.Y = BSideHip.Y - (1 + udtSetting.HipShape)
@@ -203,7 +203,7 @@ Partial Module modPantLengths
                 DrawHemlineSeam(P1, P2)
             Case Else
                 'Back Center Component Hemline
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
                 P1.X = BCenterHem.X + udtSetting.SeamAll : P1.Y = Ss.Y - HemAllowance
                 dpP0.X = BCenterHem.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
@@ -213,7 +213,7 @@ Partial Module modPantLengths
                 DrawHemlineSeam(dpP0, P2)
                 DrawHemlineSeam(P1, P2)
                 'Side Seam Component Cullottes Hemline
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
                 dpP0.X = Ss.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
                 dpP1.X = BSideHip.X + udtSetting.SeamAll : dpP1.Y = BSideHip.Y - (1 + udtSetting.HipShape)

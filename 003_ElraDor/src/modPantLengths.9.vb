@@ -451,7 +451,7 @@ Module modPantLengths
     Friend Sub DrawSideGusset()
         Dim GussetLength As Double = 0
 
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
 
         ' Triangle with its apex at the origin and a 6-wide base at HipDepth.
@@ -476,8 +476,8 @@ Module modPantLengths
         dpP0.X = -0.5
         dpP0.Y = dpP1.Y - 1
         gsPieceName = "Side Gusset"
-        DrawText(dpP0, 143)
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, True)
+        DrawText(dpP0, lyStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyStraps, colStraps, True)
 
         ' Costume pieces are placed from the module-level CfWaistPt and FinLength, shifted further
         ' in X for the "Puzzle" style. Other garments are placed from gdSideseam.
@@ -494,7 +494,7 @@ Module modPantLengths
                 dpP0.X = 10
                 dpP0.Y = gdSideseam - 5
         End Select
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
     End Sub
 
     Friend Sub PantGusset()
@@ -505,7 +505,7 @@ Module modPantLengths
         GussetHeight = udtMeas.CrotchLength / 4
         GussetWidth = GussetHeight / 2
 
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         dpP0.X = 0
@@ -532,15 +532,15 @@ Module modPantLengths
         FilledCircleMarking(dpP0)
         FilledCircleMarking(dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(114, colLSSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSSBack, colLSSBack, True)
         dpP0.X = -0.5
         dpP0.Y = 2
         gsPieceName = "Gusset"
-        DrawText(dpP0, 114)
+        DrawText(dpP0, lyLSSBack)
 
         dpP0.X = 5
         dpP0.Y = 10
-        SeparatePieces(114, dpP0)
+        SeparatePieces(lyLSSBack, dpP0)
     End Sub
 
     Friend Sub CrotchGusset()
@@ -548,7 +548,7 @@ Module modPantLengths
         ' are joined by points at (5, 7.5) and (5, -2.5), making a six-sided piece.
         Dim GussetHeight As Double = 5, GussetWidth As Double = 10
 
-        gActiveCAD.SetLayer(-1, 200)
+        gActiveCAD.SetLayer(-1, lyBlock1)
         gActiveCAD.SetColor(-1, colBlock1)
         dpP0.X = 0
         dpP0.Y = 0
@@ -589,15 +589,15 @@ Module modPantLengths
         dpP1.Y = -(GussetHeight / 2)
         AddLineBP(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(200, colBlock1, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyBlock1, colBlock1, True)
         dpP0.X = 2
         dpP0.Y = 2
         gsPieceName = "Crotch Gusset"
-        DrawText(dpP0, 200)
+        DrawText(dpP0, lyBlock1)
 
         dpP0.X = 10
         dpP0.Y = 18
-        SeparatePieces(200, dpP0)
+        SeparatePieces(lyBlock1, dpP0)
     End Sub
 
     Friend Sub PantLegGusset()
@@ -608,7 +608,7 @@ Module modPantLengths
         GussetHeight = udtSetting.KneeDepth / 2
         GussetWidth = 5
 
-        gActiveCAD.SetLayer(-1, 201)
+        gActiveCAD.SetLayer(-1, lyBlock2)
         gActiveCAD.SetColor(-1, colBlock2)
 
         dpP0.X = 0
@@ -629,16 +629,16 @@ Module modPantLengths
         dpP1.X = GussetWidth / 2
         dpP1.Y = GussetHeight
         AddLineBP(dpP0, dpP1)
-        If udtSetting.SeamAll > 0 Then AddSeams(201, colBlock2, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyBlock2, colBlock2, False)
 
         dpP0.X = 1
         dpP0.Y = 2
         gsPieceName = "Leg Gusset"
-        DrawText(dpP0, 201)
+        DrawText(dpP0, lyBlock2)
 
         dpP0.X = 12
         dpP0.Y = 30
-        SeparatePieces(201, dpP0)
+        SeparatePieces(lyBlock2, dpP0)
     End Sub
 
 End Module

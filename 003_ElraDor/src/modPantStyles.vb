@@ -67,7 +67,7 @@ Module modPantStyles
             BSideHem.X = BSideWaist.X : BSideHem.Y = 0
             BBackLocation.X = CbWaistPt.X - BCrotchExt : BBackLocation.Y = 0
 
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             'front centerline grain
             DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
             AddLineBP(FSideWaist, FSideHem)
@@ -91,7 +91,7 @@ Module modPantStyles
             DrawGrainline(dpP0, dpP1)
 
             'back centerline grain
-            gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+            gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
             DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
             AddLineBP(BSideWaist, BSideHem)
             FilledRectangleMarking(BSideHip)
@@ -110,21 +110,21 @@ Module modPantStyles
             DrawGrainline(dpP0, dpP1)
 
             'add seams 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
             'add labels
             dpP0.X = CfWaistPt.X - 4 : dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
             dpP0.X = CbWaistPt.X + 2 : dpP0.Y = CbWaistPt.Y - 2
             gsPieceName = "Back"
-            DrawText(dpP0, 112)
+            DrawText(dpP0, lyLBack)
 
             dpP0.X = 8 : dpP0.Y = 0
-            SeparatePieces(108, dpP0)
+            SeparatePieces(lyLFront, dpP0)
             dpP0.X = -8 : dpP0.Y = 0
-            SeparatePieces(112, dpP0)
+            SeparatePieces(lyLBack, dpP0)
 
             CrotchGusset()
             PantLegGusset()
@@ -170,7 +170,7 @@ Module modPantStyles
             End Select
 
             'front
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             'waist (diagonal so maybe add an arc for the seam)
             dpP0.X = 0 : dpP0.Y = CFront + SideseamWaist
             dpP1.X = -FWaist : dpP1.Y = SideLength + SideseamWaist
@@ -216,10 +216,10 @@ Module modPantStyles
             'label the piece
             dpP0.X = -4 : dpP0.Y = CFront - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             'back
-            gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+            gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
             'backside
             dpP0.X = -(gdBodyWidth - BHip) : dpP0.Y = SideLength + SideseamWaist
             dpP1.X = -gdBodyWidth : dpP1.Y = SideLength + SideseamWaist
@@ -264,17 +264,17 @@ Module modPantStyles
             AddLineBP(dpP0, dpP1)   'crotch line
 
             'add seams 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
             'add labels
             dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CFront - 2
             gsPieceName = "Back"
-            DrawText(dpP0, 112)
+            DrawText(dpP0, lyLBack)
 
             ' Only the back is moved; the front stays where it was drawn.
             dpP0.X = -8 : dpP0.Y = 0
-            SeparatePieces(112, dpP0)
+            SeparatePieces(lyLBack, dpP0)
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
@@ -301,7 +301,7 @@ Module modPantStyles
             Ss.X = FSideHip.X + 0.5 : Ss.Y = FCrotchPt.Y
             If udtStyleText.LStyle = "Side Placket" Then Ss.X = FSideHip.X
             'front
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             'waist and sideseam
             Select Case udtStyle.LWaist 'waistband or casing
                 ' Only the plain top edge records gdFWaistLength here.
@@ -365,28 +365,28 @@ Module modPantStyles
                 Case 5   ' jumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3  'Jumpsuit Capri Length
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             'add the separate view line
                             dpP0.X = 0 : dpP0.Y = -(CfWaistPt.Y + 3)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case 2 'Jumpsuit Shorts
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             'add the separate view line
                             dpP0.X = 0 : dpP0.Y = -(CfWaistPt.Y + 7)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case Else 'Jumpsuit Full Length
                             dpP0.X = 0 : dpP0.Y = -(CfWaistPt.Y)
-                            SeparatePieces(108, dpP0)
-                            ChangeJumpsuitLayers(108, 100)
-                            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+                            SeparatePieces(lyLFront, dpP0)
+                            ChangeJumpsuitLayers(lyLFront, lyUFront)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
                     End Select
                     ' This offset is set for every jumpsuit length.
                     gdSloperYOffset = CfWaistPt.Y ' resets the offset for the upper layer pattern
                 Case Else
                     dpP0.X = -4 : dpP0.Y = CfWaistPt.Y - 2
                     gsPieceName = "Front"
-                    DrawStyleText(dpP0, 108)
-                    If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                    DrawStyleText(dpP0, lyLFront)
+                    If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             End Select
 
@@ -415,7 +415,7 @@ Module modPantStyles
         Ss.X = BSideHip.X - 0.5 : Ss.Y = FCrotchPt.Y
         BMidSideHip.X = BSideHip.X : BMidSideHip.Y = BSideHip.Y + 0.25
         If udtStyleText.LStyle = "Side Placket" Then Ss.X = BSideHip.X
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         Select Case udtStyle.LWaist 'waistband or casing
             Case 1, 3 'waistband,cuff
                 DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
@@ -477,30 +477,30 @@ Module modPantStyles
             Case 5   ' jumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3  'Jumpsuit Capri Length
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         'add the separate view line for the back pieces
                         dpP0.X = gdBackXOffset : dpP0.Y = -(CfWaistPt.Y + 3)
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case 2 'Jumpsuit Shorts
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         'add the separate view line for the back pieces
                         dpP0.X = gdBackXOffset : dpP0.Y = -(CfWaistPt.Y + 7)
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case Else 'Jumpsuit Full Length
                         dpP0.Y = -(CfWaistPt.Y) : dpP0.X = gdBackXOffset
-                        SeparatePieces(112, dpP0)
-                        ChangeJumpsuitLayers(112, 104)
-                        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)  'Jumpsuit Upper Layer
+                        SeparatePieces(lyLBack, dpP0)
+                        ChangeJumpsuitLayers(lyLBack, lyUBack)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)  'Jumpsuit Upper Layer
                 End Select
 
             Case Else
                 dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CfWaistPt.Y - 2
                 gsPieceName = "Back"
-                DrawText(dpP0, 112)
-                If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                DrawText(dpP0, lyLBack)
+                If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                 ' The back moves by the front side hip X.
                 dpP0.X = FSideHip.X : dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
 
         End Select
 
@@ -524,7 +524,7 @@ Module modPantStyles
             Ss.X = FSideHip.X + 0.5 : Ss.Y = Inseam.Y
 
             'front
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             'waist and sideseam
             Select Case udtStyle.LWaist 'waistband or casing
                 ' LWaist values not listed draw no top edge at all.
@@ -568,27 +568,27 @@ Module modPantStyles
                 Case 5   ' jumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3  'Jumpsuit Capri Length
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             'add the separate view line
                             dpP0.X = 0 : dpP0.Y = -(CfWaistPt.Y + 3)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case 2 'Jumpsuit Shorts
-                            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
                             'add the separate view line
                             dpP0.X = 0 : dpP0.Y = -(CfWaistPt.Y + 7)
-                            SeparatePieces(108, dpP0)
+                            SeparatePieces(lyLFront, dpP0)
                         Case Else 'Jumpsuit Full Length
                             dpP0.X = 0 : dpP0.Y = -(CfWaistPt.Y)
-                            SeparatePieces(108, dpP0)
-                            ChangeJumpsuitLayers(108, 100)
-                            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+                            SeparatePieces(lyLFront, dpP0)
+                            ChangeJumpsuitLayers(lyLFront, lyUFront)
+                            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
                     End Select
                     gdSloperYOffset = CfWaistPt.Y ' resets the offset for the upper layer pattern
                 Case Else
                     dpP0.X = -4 : dpP0.Y = CfWaistPt.Y - 2
                     gsPieceName = "Front"
-                    DrawStyleText(dpP0, 108)
-                    If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+                    DrawStyleText(dpP0, lyLFront)
+                    If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
             End Select
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
@@ -609,7 +609,7 @@ Module modPantStyles
         Ss.X = BSideHip.X - 0.5 : Ss.Y = Inseam.Y
         BMidSideHip.X = BSideHip.X : BMidSideHip.Y = BSideHip.Y + 0.25
         'back
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         Select Case udtStyle.LWaist 'waistband or casing
             Case 1, 3, 5, 7 'waistband,cuff
                 DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
@@ -653,29 +653,29 @@ Module modPantStyles
             Case 5   ' jumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3  'Jumpsuit Capri Length
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         'add the separate view line for the back pieces
                         dpP0.X = gdBackXOffset : dpP0.Y = -(CfWaistPt.Y + 3)
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case 2 'Jumpsuit Shorts
-                        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                         'add the separate view line for the back pieces
                         dpP0.X = gdBackXOffset : dpP0.Y = -(CfWaistPt.Y + 7)
-                        SeparatePieces(112, dpP0)
+                        SeparatePieces(lyLBack, dpP0)
                     Case Else 'Jumpsuit Full Length
                         dpP0.X = gdBackXOffset : dpP0.Y = -(CfWaistPt.Y)
-                        SeparatePieces(112, dpP0)
-                        ChangeJumpsuitLayers(112, 104)
-                        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+                        SeparatePieces(lyLBack, dpP0)
+                        ChangeJumpsuitLayers(lyLBack, lyUBack)
+                        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
                 End Select
 
             Case Else
                 dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CfWaistPt.Y - 2
                 gsPieceName = "Back"
-                DrawText(dpP0, 112)
-                If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+                DrawText(dpP0, lyLBack)
+                If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
                 dpP0.X = FSideHip.X : dpP0.Y = 0
-                SeparatePieces(112, dpP0)
+                SeparatePieces(lyLBack, dpP0)
 
         End Select
 
@@ -697,7 +697,7 @@ Module modPantStyles
             ' The waist length is taken before the side moves out 1, so it leaves out that width.
             gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
             'front
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             ' The markings stay at the original side and hip. Casing styles get a second circle at
             ' the same point.
             CircleMarking(FSideWaist)
@@ -711,7 +711,7 @@ Module modPantStyles
             FSideWaist.X = FSideWaist.X - 1 : FSideHip.X = FSideHip.X - 1
             FMidSideHip.X = FSideHip.X
             Ss.X = Ss.X - 1
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             AddLineBP(CfWaistPt, FSideWaist)
             Select Case udtStyle.WaistFit
                 Case 3
@@ -736,15 +736,15 @@ Module modPantStyles
             LocateMid(Inseam, Ss, P0)
             dpP1.X = P0.X : dpP1.Y = Ss.Y + 0.5
             AddArcBP(Ss, dpP1, Inseam)
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
             dpP0.X = -4 : dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             'Drawn the leg in two pieces for Wrap Shorts
             dpP0.X = 0 : dpP0.Y = 4
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
@@ -766,7 +766,7 @@ Module modPantStyles
         ' The waist length is taken before the side moves out 1.
         gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         'back
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         CircleMarking(BSideWaist)
         RectangleMarking(BSideHip)
         Select Case udtStyle.LWaist 'waistband or casing
@@ -774,7 +774,7 @@ Module modPantStyles
                 CircleMarking(BSideWaist)
 
         End Select
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         ' The back side moves 1 away from center back, and the markings stay at the original side.
         BSideWaist.X = BSideWaist.X + 1 : BSideHip.X = BSideHip.X + 1
         BMidSideHip.X = BSideHip.X
@@ -810,18 +810,18 @@ Module modPantStyles
         AddLineBP(BMidHip, CbWaistPt)
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
         'add seams to back panels
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' The back moves left 7; layer 113 moves left 7 and up 4.
         dpP0.X = -7 : dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         dpP0.X = -7 : dpP0.Y = 4
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
     End Sub
 
@@ -834,7 +834,7 @@ Module modPantStyles
         'Returns: nothing
         Try 'LeggingsFront
             'have removed global points so must recalculate
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
 
             FWaist = (udtSetting.LowWaist + udtSetting.WaistEase) / 4
             BWaist = (udtSetting.LowWaist + udtSetting.WaistEase) / 4
@@ -942,7 +942,7 @@ Module modPantStyles
             AddArcBP(dpP0, dpP1, Ss)
             'hem
             AddLineBP(Ss, Inseam)
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             ' DrawDOGS runs from 1 plus GodetHeight above the hem midpoint down to Y = -3.
             LocateMid(Ss, Inseam, P0)
@@ -951,7 +951,7 @@ Module modPantStyles
             DrawDOGS(P0, dpP0)
             dpP0.X = -4 : dpP0.Y = -4
             gsPieceName = "Leggings"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
@@ -971,7 +971,7 @@ Module modPantStyles
             FSideHip.X = FSideWaist.X : FSideHip.Y = 0
 
             'waistline
-            gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
             Select Case udtStyle.LWaist 'waistband or casing
                 Case 1, 3, 5, 7 'waistband,cuff
                     DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
@@ -1027,9 +1027,9 @@ Module modPantStyles
             'label the piece
             dpP0.X = -4 : dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
@@ -1042,7 +1042,7 @@ Module modPantStyles
     ''' </summary>
     Friend Sub TapPantsBack()
         'back
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
 
         CbWaistPt.X = -gdBodyWidth : CbWaistPt.Y = udtSetting.HipDepth
         Dim HipArea As Double
@@ -1102,14 +1102,14 @@ Module modPantStyles
         DrawGrainline(dpP0, dpP1)
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         ' The back moves left 3. The sloper offset recorded afterwards is HipDepth, the back waist
         ' height.
         dpP0.X = -3 : dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         'record the sloper offset for future views
         gdSloperYOffset = CbWaistPt.Y

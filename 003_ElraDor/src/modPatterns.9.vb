@@ -231,23 +231,23 @@ Partial Module modPatterns
                 ' CInt rounds the length offset to a whole number first: Length 20 gives 14 *
                 ' 0.0357 + 1 = 1.4998.
                 ptScale.Y = CInt(udtAccess.Length - 6) * 0.0357 + 1
-                ScaleSelectedPieces(100, pt2, ptScale)
-                ScaleSelectedPieces(104, pt2, ptScale)
-                ScaleSelectedPieces(102, pt2, ptScale)
+                ScaleSelectedPieces(lyUFront, pt2, ptScale)
+                ScaleSelectedPieces(lyUBack, pt2, ptScale)
+                ScaleSelectedPieces(lyUSFront, pt2, ptScale)
                 ptScale.X = (udtAccess.Circum - 6) / 6
                 ptScale.X = Math.Round(ptScale.X, 4) + 1
                 ' Piece 101 scales its length linearly instead: Length 12 gives 1 + 1 = 2.
                 ptScale.Y = (udtAccess.Length - 6) / 6
                 ptScale.Y = Math.Round(ptScale.Y, 4) + 1
-                ScaleSelectedPieces(101, pt2, ptScale)
+                ScaleSelectedPieces(lyUCFront, pt2, ptScale)
                 ' The narrower seam must be set before AddSeams reads it; afterwards it is set back
                 ' to whatever it held before.
                 Dim dPrevSeam As Double = udtSetting.SeamAll
                 udtSetting.SeamAll = 0.125
-                AddSeams(100, colUFront, True)
-                AddSeams(102, colUSFront, True)
-                AddSeams(101, colUCFront, True)
-                AddSeams(104, colUBack, True)
+                AddSeams(lyUFront, colUFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
+                AddSeams(lyUCFront, colUCFront, True)
+                AddSeams(lyUBack, colUBack, True)
                 udtSetting.SeamAll = dPrevSeam
             Case "Thumbed Mitts"
                 ThumbedMitts()

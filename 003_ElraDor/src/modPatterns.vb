@@ -35,7 +35,7 @@ Partial Module modPatterns
                 FittedSleeve()
                 tempPoint2D.X = 15
                 tempPoint2D.Y = -5
-                SeparatePieces(119, tempPoint2D)
+                SeparatePieces(lySleeve, tempPoint2D)
 
             Case "Fitting Skirt"
                 StraightSkirtFront()

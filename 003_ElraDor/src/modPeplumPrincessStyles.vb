@@ -77,7 +77,7 @@ Module modPeplumPrincessStyles
     Friend Sub PeplumArmscyePrincessFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -185,7 +185,7 @@ Module modPeplumPrincessStyles
 
             ' Everything after this goes on layer 102 (side front) until AddSeams and
             ' SeparatePieces act on that layer.
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             modFunctionCalls.AddArcBP(ArmscyeBottom, LArmMid, FArmDepth)
@@ -273,27 +273,27 @@ Module modPeplumPrincessStyles
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            modText.DrawText(dpP0, 102)
+            modText.DrawText(dpP0, lyUSFront)
 
             ' Seam allowances are only added when SeamAll is positive. Layers 100 and 102 each get
             ' their own outline.
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(102, colUSFront, True)
+                modMarkings.AddSeams(lyUSFront, colUSFront, True)
             End If
 
             ' The side front on layer 102 is moved away from the front so the pieces do not
             ' overlap. Layer 100 stays in place.
             modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            modMarkings.SeparatePieces(102, dpP0)
+            modMarkings.SeparatePieces(lyUSFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             modErrorCodes.GeneralError(ProcName, ex)
@@ -308,7 +308,7 @@ Module modPeplumPrincessStyles
     Friend Sub PeplumArmscyePrincessBack()
         Dim sWrkStr As String
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -342,8 +342,8 @@ Module modPeplumPrincessStyles
         End If
 
         HemAllowance = udtSetting.SeamAll
-        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104)
+        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X
@@ -378,7 +378,7 @@ Module modPeplumPrincessStyles
         dpP0.Y = BackFinLength
         modFunctionCalls.AddLineBP(dpP0, WaistLeftDart)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         ' This places the underarm point so the back side seam matches the stored front length. A
@@ -453,28 +453,28 @@ Module modPeplumPrincessStyles
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        modText.DrawText(dpP0, 104)
+        modText.DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        modText.DrawText(dpP0, 105)
+        modText.DrawText(dpP0, lyUSBack)
 
         If udtSetting.SeamAll > 0 Then
-            modMarkings.AddSeams(104, colUBack, True)
+            modMarkings.AddSeams(lyUBack, colUBack, True)
         End If
         If udtSetting.SeamAll > 0 Then
-            modMarkings.AddSeams(105, colUSBack, True)
+            modMarkings.AddSeams(lyUSBack, colUSBack, True)
         End If
 
         ' The side back is moved by the stored offset, and the back goes 3 further left. Both X
         ' offsets are kept in globals for later use. Only this sub resets the Y of the back offset
         ' to zero.
         modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        modMarkings.SeparatePieces(105, dpP0)
+        modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
-        modMarkings.SeparatePieces(104, dpP0)
+        modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -484,7 +484,7 @@ Module modPeplumPrincessStyles
     Friend Sub PeplumShoulderPrincessFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -574,7 +574,7 @@ Module modPeplumPrincessStyles
             dpP0.Y = FrontFinLength
             modFunctionCalls.AddLineBP(dpP0, WaistRightDart)
 
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             ' The side front edge runs along the moved shoulder from ShoulderLeft to ShoulderPt,
@@ -659,23 +659,23 @@ Module modPeplumPrincessStyles
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            modText.DrawText(dpP0, 102)
+            modText.DrawText(dpP0, lyUSFront)
 
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(102, colUSFront, True)
+                modMarkings.AddSeams(lyUSFront, colUSFront, True)
             End If
 
             modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            modMarkings.SeparatePieces(102, dpP0)
+            modMarkings.SeparatePieces(lyUSFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             modErrorCodes.GeneralError(ProcName, ex)
@@ -687,7 +687,7 @@ Module modPeplumPrincessStyles
     ''' </summary>
     Friend Sub PeplumShoulderPrincessBack()
         Dim sWrkStr As String
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -705,8 +705,8 @@ Module modPeplumPrincessStyles
         BArmDepth.Y = Depth
         HemAllowance = udtSetting.SeamAll
         modDartCalculations.CalcBackShoulderDarts()
-        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104)
+        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         NeckPt.X = gdpBNeckPt.X
@@ -754,7 +754,7 @@ Module modPeplumPrincessStyles
         dpP0.Y = BackFinLength
         modFunctionCalls.AddLineBP(dpP0, WaistLeftDart)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         modFunctionCalls.AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -830,24 +830,24 @@ Module modPeplumPrincessStyles
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        modText.DrawText(dpP0, 104)
+        modText.DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        modText.DrawText(dpP0, 105)
+        modText.DrawText(dpP0, lyUSBack)
 
         If udtSetting.SeamAll > 0 Then
-            modMarkings.AddSeams(104, colUBack, True)
+            modMarkings.AddSeams(lyUBack, colUBack, True)
         End If
         If udtSetting.SeamAll > 0 Then
-            modMarkings.AddSeams(105, colUSBack, True)
+            modMarkings.AddSeams(lyUSBack, colUSBack, True)
         End If
 
         modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        modMarkings.SeparatePieces(105, dpP0)
+        modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        modMarkings.SeparatePieces(104, dpP0)
+        modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -857,7 +857,7 @@ Module modPeplumPrincessStyles
     Friend Sub PeplumNecklinePrincessFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -938,7 +938,7 @@ Module modPeplumPrincessStyles
             dpP0.Y = FrontFinLength
             modFunctionCalls.AddLineBP(dpP0, WaistRightDart)
 
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             modDrawShoulderlines.DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
@@ -1022,23 +1022,23 @@ Module modPeplumPrincessStyles
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            modText.DrawText(dpP0, 102)
+            modText.DrawText(dpP0, lyUSFront)
 
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(102, colUSFront, True)
+                modMarkings.AddSeams(lyUSFront, colUSFront, True)
             End If
 
             modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            modMarkings.SeparatePieces(102, dpP0)
+            modMarkings.SeparatePieces(lyUSFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             modErrorCodes.GeneralError(ProcName, ex)
@@ -1050,7 +1050,7 @@ Module modPeplumPrincessStyles
     ''' </summary>
     Friend Sub PeplumNecklinePrincessBack()
         Dim sWrkStr As String
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -1082,8 +1082,8 @@ Module modPeplumPrincessStyles
         End If
 
         HemAllowance = udtSetting.SeamAll
-        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104)
+        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         modFunctionCalls.AddLineBP(BUDartPoint, gdpLeftBackDt)
@@ -1099,7 +1099,7 @@ Module modPeplumPrincessStyles
         dpP0.Y = BackFinLength
         modFunctionCalls.AddLineBP(dpP0, WaistLeftDart)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         ShoulderPt.X = gdpBShldPt.X
@@ -1187,25 +1187,25 @@ Module modPeplumPrincessStyles
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        modText.DrawText(dpP0, 104)
+        modText.DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        modText.DrawText(dpP0, 105)
+        modText.DrawText(dpP0, lyUSBack)
 
         If udtSetting.SeamAll > 0 Then
-            modMarkings.AddSeams(104, colUBack, True)
+            modMarkings.AddSeams(lyUBack, colUBack, True)
         End If
 
         If udtSetting.SeamAll > 0 Then
-            modMarkings.AddSeams(105, colUSBack, True)
+            modMarkings.AddSeams(lyUSBack, colUSBack, True)
         End If
 
         modMarkings.GetSeparatePiecesBackOffset(dpP0)
-        modMarkings.SeparatePieces(105, dpP0)
+        modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        modMarkings.SeparatePieces(104, dpP0)
+        modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -1215,7 +1215,7 @@ Module modPeplumPrincessStyles
     Friend Sub PeplumPrincessPanelFront()
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -1314,7 +1314,7 @@ Module modPeplumPrincessStyles
             dpP0.Y = FrontFinLength
             modFunctionCalls.AddLineBP(WaistRightDart, dpP0)
 
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             modFunctionCalls.AddLineBP(ShoulderLeft, ShoulderPt)
@@ -1349,7 +1349,7 @@ Module modPeplumPrincessStyles
             ' belted waist length below.
             LegLength = modCalculations.LINELENGTH(SideWaistRightDart, WaistLeftDart)
 
-            gActiveCAD.SetLayer(-1, 103)
+            gActiveCAD.SetLayer(-1, lyUSSFront)
             gActiveCAD.SetColor(-1, colUSSFront)
             modFunctionCalls.AddLineBP(ArmscyeBottom, SideFUDartPoint)
             modMarkings.FilledRectangleMarking(SideFUDartPoint)
@@ -1391,26 +1391,26 @@ Module modPeplumPrincessStyles
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            modText.DrawStyleText(dpP0, 100)
+            modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = SideWaistRightDart.X + 0.5
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front Center Panel"
-            modText.DrawText(dpP0, 102)
+            modText.DrawText(dpP0, lyUSFront)
 
             dpP0.X = FArmDepth.X + 1
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            modText.DrawText(dpP0, 103)
+            modText.DrawText(dpP0, lyUSSFront)
 
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(102, colUSFront, True)
+                modMarkings.AddSeams(lyUSFront, colUSFront, True)
             End If
             If udtSetting.SeamAll > 0 Then
-                modMarkings.AddSeams(103, colUSSFront, True)
+                modMarkings.AddSeams(lyUSSFront, colUSSFront, True)
             End If
 
             If udtStyle.BeltedFront Then
@@ -1425,9 +1425,9 @@ Module modPeplumPrincessStyles
             ' Layer 102 is moved by the offset, and layer 103 goes 3 further along. Layer 100 is
             ' not moved.
             modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            modMarkings.SeparatePieces(102, dpP0)
+            modMarkings.SeparatePieces(lyUSFront, dpP0)
             dpP0.X = dpP0.X - 3
-            modMarkings.SeparatePieces(103, dpP0)
+            modMarkings.SeparatePieces(lyUSSFront, dpP0)
             ' Belt and peplum are drawn after the pieces are moved, so they are not part of the
             ' moved layers.
             If udtStyle.BeltedFront Then
@@ -1463,7 +1463,7 @@ Module modPeplumPrincessStyles
     ''' BUDartPoint, with its apex UBDartLength above.
     ''' </summary>
     Friend Sub PeplumPrincessPanelBack()
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -1518,8 +1518,8 @@ Module modPeplumPrincessStyles
         ' uses its Y, and here it is also lowered by Armdrop.
         modDartCalculations.CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         modDartCalculations.CalcBackShoulderDarts()
-        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104)
+        modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X
@@ -1545,7 +1545,7 @@ Module modPeplumPrincessStyles
         dpP0.Y = WaistLeftDart.Y
         modFunctionCalls.AddLineBP(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         modFunctionCalls.AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -1571,7 +1571,7 @@ Module modPeplumPrincessStyles
         ' LegLength keeps the back centre panel waist for the belted length.
         LegLength = modCalculations.LINELENGTH(WaistRightDart, SideWaistLeftDart)
 
-        gActiveCAD.SetLayer(-1, 106)
+        gActiveCAD.SetLayer(-1, lyUSSBack)
         gActiveCAD.SetColor(-1, colUSSBack)
 
         modFunctionCalls.AddLineBP(ArmscyeTop, SideBUDartPoint)
@@ -1594,25 +1594,25 @@ Module modPeplumPrincessStyles
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        modText.DrawText(dpP0, 104)
+        modText.DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 1
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Back Center Panel"
-        modText.DrawText(dpP0, 105)
+        modText.DrawText(dpP0, lyUSBack)
 
         dpP0.X = BArmDepth.X - 3
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Side Back"
-        modText.DrawText(dpP0, 106)
+        modText.DrawText(dpP0, lyUSSBack)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If udtSetting.SeamAll > 0 Then
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
         If udtSetting.SeamAll > 0 Then
-            AddSeams(106, colUSSBack, True)
+            AddSeams(lyUSSBack, colUSSBack, True)
         End If
 
         If udtStyle.BeltedBack Then
@@ -1641,12 +1641,12 @@ Module modPeplumPrincessStyles
         ' Layer 106 is moved first, then 105 and 104 each go 3 further. gdBackXOffset ends at the
         ' centre back piece's offset.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(106, dpP0)
+        SeparatePieces(lyUSSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 End Module

@@ -71,7 +71,7 @@ Module modPeplumStyles
         Dim dSWLength As Double = 0
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -276,12 +276,12 @@ Module modPeplumStyles
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y + 2
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, 100)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             'add seams to main body and detached top layer
             If udtSetting.SeamAll > 0 Then
                 'call seamall sub
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
 
             ' BeltFront reads gdEmpireFWaistLength and gdFWaistLength, so it is called only after
@@ -391,7 +391,7 @@ Module modPeplumStyles
             'DRAW front neckline 
             modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -549,13 +549,13 @@ Module modPeplumStyles
             'add seams to main body and detached top layer
             If udtSetting.SeamAll > 0 Then
                 'call seamall sub
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
 
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, 100)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             If udtStyle.BeltedFront = True Then
                 BeltFront()
@@ -577,7 +577,7 @@ Module modPeplumStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             ' giFBodySide is 0 for the first half and is set to 1 before the mirrored half.
@@ -658,10 +658,10 @@ Module modPeplumStyles
             dpP0.X = FArmDepth.X + 6
             dpP0.Y = ArmscyeTop.Y
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, 100)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             'do mirror image. time is money and space
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             giFBodySide = 1
@@ -765,7 +765,7 @@ Module modPeplumStyles
             'So some seam lines have to be created just to make this style work.
             If udtSetting.SeamAll > 0 Then
                 'call seamall sub
-                modMarkings.AddSeams(100, colUFront, True)
+                modMarkings.AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtStyle.BeltedFront = True Then
@@ -787,7 +787,7 @@ Module modPeplumStyles
         Dim bCreateSeamLine As Boolean = True
         Dim BackNeckPt As Point2d
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -838,9 +838,9 @@ Module modPeplumStyles
         WaistLeftDart.Y = BSideWaist.Y
 
         'DRAW back neckline
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         BackNeckPt.X = gdpBNeckPt.X
@@ -925,16 +925,16 @@ Module modPeplumStyles
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, 104)
+        Call modText.DrawText(dpP0, lyUBack)
 
         If udtSetting.SeamAll > 0 Then
             '    'call seamall sub
-            modMarkings.AddSeams(104, colUBack, True)
+            modMarkings.AddSeams(lyUBack, colUBack, True)
         End If
 
         'Move Back so that running lengths are seen distinctly separate 
         GetSeparatePiecesBackOffset(dpP0)
-        modMarkings.SeparatePieces(104, dpP0)
+        modMarkings.SeparatePieces(lyUBack, dpP0)
 
         'Create a Recording of the Back Offset Amount
         'This helps during future operations such as place front or backs next to each other
@@ -971,7 +971,7 @@ Module modPeplumStyles
         'creates two points just below waist at 1/2 waist dist from cf
         'if no front waist dart, use cf waist
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -1010,7 +1010,7 @@ Module modPeplumStyles
         FSideHem.X = -FHip
         FSideHem.Y = FrontFinLength
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         'side extension for peplum hem is that of Extension
@@ -1056,13 +1056,13 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(131, colYFront, True)
+            modMarkings.AddSeams(lyYFront, colYFront, True)
         End If
 
         dpP0.X = -4
         dpP0.Y = -2
         gsPieceName = "Peplum Front"
-        Call modText.DrawText(dpP0, 131)
+        Call modText.DrawText(dpP0, lyYFront)
 
         'Return printing location
         Select Case udtStyleText.MidriffStyle
@@ -1073,7 +1073,7 @@ Module modPeplumStyles
                 dpP0.X = 0
                 dpP0.Y = -4
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
     ''' <summary>
@@ -1085,7 +1085,7 @@ Module modPeplumStyles
         'creates two points just below waist at 1/2 waist dist from cf
         'if no front waist dart, use cf waist
 
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
 
         Select Case udtStyleText.PeplumStyle
@@ -1153,13 +1153,13 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             '    'call seamall sub
-            modMarkings.AddSeams(132, colYBack, True)
+            modMarkings.AddSeams(lyYBack, colYBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -2
         gsPieceName = "Peplum Back"
-        Call modText.DrawText(dpP0, 132)
+        Call modText.DrawText(dpP0, lyYBack)
 
         Select Case udtStyleText.MidriffStyle
             Case "Cummerbund" 'Cummerbund
@@ -1171,7 +1171,7 @@ Module modPeplumStyles
                 dpP0.Y = -4
         End Select
 
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -1181,7 +1181,7 @@ Module modPeplumStyles
     Friend Sub ScarfPeplumFront(FSideWaist As Point2d)
         'create a short peplum front which is gathered to 
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         Dim dRaise As Double
@@ -1220,7 +1220,7 @@ Module modPeplumStyles
         FSideHem.X = SsHem.X
         FSideHem.Y = FrontFinLength
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         CfWaistPt.X = 0
@@ -1240,26 +1240,26 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(131, colYFront, True)
+            modMarkings.AddSeams(lyYFront, colYFront, True)
         End If
 
         dpP0.X = -4
         dpP0.Y = -2
         gsPieceName = "Peplum Front"
-        Call modText.DrawText(dpP0, 131)
+        Call modText.DrawText(dpP0, lyYFront)
 
 
         ' The scarf front moves 5/4 of FHip to the right, 11.25 for an FHip of 9; the back moves
         ' 3/2 of FHip to the left.
         dpP0.X = FHip * 5 / 4   'distances apart from one another
         dpP0.Y = -4
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
     Friend Sub ScarfPeplumBack(BSideWaist As Point2d)
         'create a short peplum front which is gathered to 
 
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
 
         Dim ScBnlth As Double
@@ -1308,18 +1308,18 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(132, colYBack, True)
+            modMarkings.AddSeams(lyYBack, colYBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -2
         gsPieceName = "Peplum Back"
-        Call modText.DrawText(dpP0, 132)
+        Call modText.DrawText(dpP0, lyYBack)
 
         'Return printing location
         dpP0.X = -(FHip * 3 / 2)   'distances apart from one another
         dpP0.Y = -4
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -1331,7 +1331,7 @@ Module modPeplumStyles
         'Create a full circle for the last peplum layer
         'Use a straight front layer and a straight back layer
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         'declare extension at waist for peplum
@@ -1425,7 +1425,7 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(131, colYFront, False)
+            modMarkings.AddSeams(lyYFront, colYFront, False)
         End If
 
         'Return printing location
@@ -1438,9 +1438,9 @@ Module modPeplumStyles
                 dpP0.Y = -4
         End Select
 
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
 
         'Create straight line from on the Base Line this ends the front yoke layer  
@@ -1475,7 +1475,7 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(132, colYBack, False)
+            modMarkings.AddSeams(lyYBack, colYBack, False)
         End If
 
         'Return printing location
@@ -1490,7 +1490,7 @@ Module modPeplumStyles
                 dpP0.Y = -4
         End Select
 
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
     Friend Sub CircularPeplum()
@@ -1500,7 +1500,7 @@ Module modPeplumStyles
         ' edges.
         Dim RadialOffset As Integer                'radial distance apart the ends of curve are from other dressheight
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         'skip width of back as it is symmetrical
@@ -1624,19 +1624,19 @@ Module modPeplumStyles
         dpP0.X = RadialOffset + 5
         dpP0.Y = RadialOffset - 5
         gsPieceName = "Peplum Front and Back"
-        Call modText.DrawText(dpP0, 131)
+        Call modText.DrawText(dpP0, lyYFront)
 
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(131, colYFront, True)
+            modMarkings.AddSeams(lyYFront, colYFront, True)
         End If
 
         'Return printing location
         dpP0.X = -(FHip * 2) 'distances apart from one another
         dpP0.Y = -(udtSetting.FinLength * 2)
 
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
     ''' <summary>
@@ -1647,7 +1647,7 @@ Module modPeplumStyles
     Friend Sub PetalPeplumFront()
         '3) Arc based Front petal for basic application, circular for intensive applications
 
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -1726,13 +1726,13 @@ Module modPeplumStyles
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(131, colYFront, True)
+            modMarkings.AddSeams(lyYFront, colYFront, True)
         End If
 
         dpP0.X = -4
         dpP0.Y = -2
         gsPieceName = "Peplum Front"
-        Call modText.DrawText(dpP0, 131)
+        Call modText.DrawText(dpP0, lyYFront)
 
         'Return printing location
         Select Case udtStyleText.MidriffStyle
@@ -1744,7 +1744,7 @@ Module modPeplumStyles
                 dpP0.Y = -4
         End Select
 
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
     End Sub
     ''' <summary>
     ''' Draws the CF edge of a peplum front according to UClosure, or the split line for Split. The
@@ -1947,7 +1947,7 @@ Module modPeplumStyles
         '1)    layout a full rectangle for the belt and seperate if necessary into the front belt and back belt
         ' 2)    For a pleated and gathered version there will be no darts
         'Add a top extension in case the waist is shaped which will require a matching shape in the belt 
-        gActiveCAD.SetLayer(-1, 144)
+        gActiveCAD.SetLayer(-1, lyFBelt)
         gActiveCAD.SetColor(-1, colFBelt)
 
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -2202,12 +2202,12 @@ Module modPeplumStyles
 
         dpP0.X = -(dFbsLgb / 2)
         dpP0.Y = dFbsHgt / 2
-        Call modText.DrawText(dpP0, 144)
+        Call modText.DrawText(dpP0, lyFBelt)
 
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(144, colFBelt, True)
+            modMarkings.AddSeams(lyFBelt, colFBelt, True)
         End If
 
         'Return printing location
@@ -2219,7 +2219,7 @@ Module modPeplumStyles
                 dpP0.Y = -dFbsHgt   'distances apart from one another
         End Select
         dpP0.X = 0
-        SeparatePieces(144, dpP0)
+        SeparatePieces(lyFBelt, dpP0)
 
     End Sub
     ''' <summary>
@@ -2238,7 +2238,7 @@ Module modPeplumStyles
         Dim dBStWaistLen, dFStWaistLen As Double
 
         'this is a full band and must be separated
-        gActiveCAD.SetLayer(-1, 145)
+        gActiveCAD.SetLayer(-1, lyBBelt)
         gActiveCAD.SetColor(-1, colBPeplum)
 
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -2444,12 +2444,12 @@ Module modPeplumStyles
 
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = dBbsHgt / 2
-        Call modText.DrawText(dpP0, 145)
+        Call modText.DrawText(dpP0, lyBBelt)
 
         'add seams to main body and detached top layer
         If udtSetting.SeamAll > 0 Then
             'call seamall sub
-            modMarkings.AddSeams(145, colBPeplum, True)
+            modMarkings.AddSeams(lyBBelt, colBPeplum, True)
         End If
 
         'Return printing location
@@ -2457,17 +2457,17 @@ Module modPeplumStyles
             Case "Gathered", "Pleated"
                 dpP0.X = -(dBbsLgb + 2)
                 dpP0.Y = -dBbsHgt
-                SeparatePieces(145, dpP0)
+                SeparatePieces(lyBBelt, dpP0)
             Case "Straight"
                 ' Straight and cummerbund back belts take the same X offset as the back bodice in
                 ' PeplumBack; gathered and pleated ones move left by their length plus 2.
                 dpP0.X = gdBackXOffset
                 dpP0.Y = -dBbsHgt
-                SeparatePieces(145, dpP0)
+                SeparatePieces(lyBBelt, dpP0)
             Case "Cummerbund" 'Cummerbund
                 dpP0.X = gdBackXOffset
                 dpP0.Y = -dBbsHgt
-                SeparatePieces(145, dpP0)
+                SeparatePieces(lyBBelt, dpP0)
         End Select
 
     End Sub
@@ -2481,15 +2481,15 @@ Module modPeplumStyles
 
         Select Case giGarmentType
             Case 5
-                gActiveCAD.SetLayer(-1, 108)
+                gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
             Case Else
                 Select Case udtStyleText.LStyle
                     Case "Yoked", "Tiered", "Chevron"
-                        gActiveCAD.SetLayer(-1, 131)
+                        gActiveCAD.SetLayer(-1, lyYFront)
                         gActiveCAD.SetColor(-1, colYFront)
                     Case Else
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                 End Select
         End Select
@@ -2591,13 +2591,13 @@ Module modPeplumStyles
         ' at the top.
         Select Case giGarmentType
             Case 5
-                modMarkings.SeparatePieces(108, dpP0)
+                modMarkings.SeparatePieces(lyLFront, dpP0)
             Case Else
                 Select Case udtStyleText.LStyle
                     Case "Yoked", "Tiered", "Chevron"
-                        modMarkings.SeparatePieces(131, dpP0)
+                        modMarkings.SeparatePieces(lyYFront, dpP0)
                     Case Else
-                        modMarkings.SeparatePieces(108, dpP0)
+                        modMarkings.SeparatePieces(lyLFront, dpP0)
                 End Select
         End Select
 
@@ -2614,15 +2614,15 @@ Module modPeplumStyles
 
         Select Case giGarmentType
             Case 5
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
             Case Else
                 Select Case udtStyleText.LStyle
                     Case "Yoked", "Tiered", "Chevron"
-                        gActiveCAD.SetLayer(-1, 132)
+                        gActiveCAD.SetLayer(-1, lyYBack)
                         gActiveCAD.SetColor(-1, colYBack)
                     Case Else
-                        gActiveCAD.SetLayer(-1, 112)
+                        gActiveCAD.SetLayer(-1, lyLBack)
                         gActiveCAD.SetColor(-1, colLBack)
                 End Select
         End Select
@@ -2714,13 +2714,13 @@ Module modPeplumStyles
         ' The layer moved must match the layer chosen at the top.
         Select Case giGarmentType
             Case 5
-                modMarkings.SeparatePieces(112, dpP0)
+                modMarkings.SeparatePieces(lyLBack, dpP0)
             Case Else
                 Select Case udtStyleText.LStyle
                     Case "Yoked", "Tiered", "Chevron"
-                        modMarkings.SeparatePieces(132, dpP0)
+                        modMarkings.SeparatePieces(lyYBack, dpP0)
                     Case Else
-                        modMarkings.SeparatePieces(112, dpP0)
+                        modMarkings.SeparatePieces(lyLBack, dpP0)
                 End Select
         End Select
 
@@ -2738,7 +2738,7 @@ Module modPeplumStyles
         Dim dLDartPoint As Point2d, dRDartPoint As Point2d
         Dim dSFDartStart As Double = 0
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'declare extension at waist for peplum
@@ -2814,7 +2814,7 @@ Module modPeplumStyles
         dpP0.Y = 0 ' remains the armhole in and is the bottom of the dart which becomes a folded line
         AddLineBP(dpP0, dRDartZone)
 
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         dpP1.X = dFSideWaist
@@ -2833,10 +2833,10 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(108, dpP0)
+        modMarkings.SeparatePieces(lyLFront, dpP0)
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(109, dpP0)
+        modMarkings.SeparatePieces(lyLSFront, dpP0)
 
     End Sub
     ''' <summary>
@@ -2852,7 +2852,7 @@ Module modPeplumStyles
         Dim dLBDartPoint As Point2d, dRBDartPoint As Point2d
         Dim dBsDartStart As Double = 0
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Select Case giGarmentType
@@ -2952,7 +2952,7 @@ Module modPeplumStyles
         AddLineBP(dpP0, dRBDartZone)
 
         ' The side panel goes on layer 113 so it can be moved as its own piece.
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         dpP1.X = dBsWaist
@@ -2973,10 +2973,10 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(112, dpP0)
+        modMarkings.SeparatePieces(lyLBack, dpP0)
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(113, dpP0)
+        modMarkings.SeparatePieces(lyLSBack, dpP0)
 
 
     End Sub
@@ -2993,7 +2993,7 @@ Module modPeplumStyles
         Dim dSFWB As Double
         Dim dSFWC As Double 'the highest point
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'declare extension at waist for peplum
@@ -3064,10 +3064,10 @@ Module modPeplumStyles
 
         Select Case giGarmentType
             Case 5
-                gActiveCAD.SetLayer(-1, 110)
+                gActiveCAD.SetLayer(-1, lyLSSFront)
                 gActiveCAD.SetColor(-1, colLSSFront)
             Case Else
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
         End Select
 
@@ -3093,10 +3093,10 @@ Module modPeplumStyles
 
         Select Case giGarmentType
             Case 5
-                gActiveCAD.SetLayer(-1, 109)
+                gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
             Case Else
-                gActiveCAD.SetLayer(-1, 110)
+                gActiveCAD.SetLayer(-1, lyLSSFront)
                 gActiveCAD.SetColor(-1, colLSSFront)
         End Select
 
@@ -3123,12 +3123,12 @@ Module modPeplumStyles
         ' another.
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(108, dpP0)
-        modMarkings.SeparatePieces(109, dpP0)
-        modMarkings.SeparatePieces(110, dpP0)
+        modMarkings.SeparatePieces(lyLFront, dpP0)
+        modMarkings.SeparatePieces(lyLSFront, dpP0)
+        modMarkings.SeparatePieces(lyLSSFront, dpP0)
 
         ' Layer 108 is made current again on exit.
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
     End Sub
@@ -3142,7 +3142,7 @@ Module modPeplumStyles
         Dim dSBSWaist As Double
         Dim dSBSWStraigit As Double
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Select Case giGarmentType
@@ -3206,10 +3206,10 @@ Module modPeplumStyles
         'draw 2nd base line
         Select Case giGarmentType
             Case 5
-                gActiveCAD.SetLayer(-1, 114)
+                gActiveCAD.SetLayer(-1, lyLSSBack)
                 gActiveCAD.SetColor(-1, colLSSBack)
             Case Else
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
         End Select
 
@@ -3234,10 +3234,10 @@ Module modPeplumStyles
         'draw first back layer
         Select Case giGarmentType
             Case 5
-                gActiveCAD.SetLayer(-1, 113)
+                gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
             Case Else
-                gActiveCAD.SetLayer(-1, 114)
+                gActiveCAD.SetLayer(-1, lyLSSBack)
                 gActiveCAD.SetColor(-1, colLSSBack)
         End Select
 
@@ -3262,9 +3262,9 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(112, dpP0)
-        modMarkings.SeparatePieces(113, dpP0)
-        modMarkings.SeparatePieces(114, dpP0)
+        modMarkings.SeparatePieces(lyLBack, dpP0)
+        modMarkings.SeparatePieces(lyLSBack, dpP0)
+        modMarkings.SeparatePieces(lyLSSBack, dpP0)
     End Sub
     ''' <summary>
     ''' Draws only the centre front panel, CF to RDartPt, on layer 108.
@@ -3275,7 +3275,7 @@ Module modPeplumStyles
         Dim dFWB As Double
         Dim dFWC As Double 'the highest point
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'declare extension at waist for peplum
@@ -3331,7 +3331,7 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(108, dpP0)
+        modMarkings.SeparatePieces(lyLFront, dpP0)
 
     End Sub
     ''' <summary>
@@ -3343,7 +3343,7 @@ Module modPeplumStyles
         Dim dBWB As Double
         Dim dBWC As Double 'the highest point
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         dRaise = udtSetting.RaiseWaist
@@ -3385,7 +3385,7 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(112, dpP0)
+        modMarkings.SeparatePieces(lyLBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -3395,7 +3395,7 @@ Module modPeplumStyles
 
         Dim dRaise As Double
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         dRaise = udtSetting.RaiseWaist
@@ -3420,7 +3420,7 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(113, dpP0)
+        modMarkings.SeparatePieces(lyLSBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -3435,7 +3435,7 @@ Module modPeplumStyles
         Dim dFWB As Double
         Dim dFWC As Double 'the highest point
         Dim SideWaistAtFull As Point2d
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'declare extension at waist for peplum
@@ -3476,7 +3476,7 @@ Module modPeplumStyles
 
         dpP0.X = 0
         dpP0.Y = MovePt.Y
-        modMarkings.SeparatePieces(108, dpP0)
+        modMarkings.SeparatePieces(lyLFront, dpP0)
 
         'use pieces above belted style 108 => cfr to cbr and from cfl =>cbl (middle)
 

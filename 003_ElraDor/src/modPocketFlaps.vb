@@ -48,24 +48,24 @@ Module modPocketFlaps
         
         Select Case iFlap
             Case 5
-                FlapLayer = 170
+                FlapLayer = lyFlap5
                 FlapColor = colFlap5
-                FlapLayer2 = 170
+                FlapLayer2 = lyFlap5
                 FlapColor2 = colFlap5
             Case 6
-                FlapLayer = 171
+                FlapLayer = lyFlap6
                 FlapColor = colFlap6
-                FlapLayer2 = 171
+                FlapLayer2 = lyFlap6
                 FlapColor2 = colFlap6
             Case 7
-                FlapLayer = 172
+                FlapLayer = lyFlap7
                 FlapColor = colFlap7
-                FlapLayer2 = 172
+                FlapLayer2 = lyFlap7
                 FlapColor2 = colFlap7
             Case 8
-                FlapLayer = 173
+                FlapLayer = lyFlap8
                 FlapColor = colFlap8
-                FlapLayer2 = 173
+                FlapLayer2 = lyFlap8
                 FlapColor2 = colFlap8
         End Select
 

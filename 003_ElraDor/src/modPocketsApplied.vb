@@ -68,51 +68,51 @@ Module modPocketsApplied
     Friend Sub GetPocketLayer(ByVal iPocket As Integer)
         Select Case iPocket
             Case 1
-                PktLayer = 150
+                PktLayer = lyPocket1
                 PktColor = colPocket1
-                PktLayer2 = 158
+                PktLayer2 = lyPocket1A
                 PktColor2 = colPocket1A
                 PktText = udtStyleText.Pocket1
             Case 2
-                PktLayer = 151
+                PktLayer = lyPocket2
                 PktColor = colPocket2
-                PktLayer2 = 159
+                PktLayer2 = lyPocket2A
                 PktColor2 = colPocket2A
                 PktText = udtStyleText.Pocket2
             Case 3
-                PktLayer = 152
+                PktLayer = lyPocket3
                 PktColor = colPocket3
-                PktLayer2 = 160
+                PktLayer2 = lyPocket3A
                 PktColor2 = colPocket3A
                 PktText = udtStyleText.Pocket3
             Case 4
-                PktLayer = 153
+                PktLayer = lyPocket4
                 PktColor = colPocket4
-                PktLayer2 = 161
+                PktLayer2 = lyPocket4A
                 PktColor2 = colPocket4A
                 PktText = udtStyleText.Pocket4
             Case 5
-                PktLayer = 154
+                PktLayer = lyPocket5
                 PktColor = colPocket5
-                PktLayer2 = 162
+                PktLayer2 = lyPocket5A
                 PktColor2 = colPocket5A
                 PktText = udtStyleText.Pocket5
             Case 6
-                PktLayer = 155
+                PktLayer = lyPocket6
                 PktColor = colPocket6
-                PktLayer2 = 163
+                PktLayer2 = lyPocket6A
                 PktColor2 = colPocket6A
                 PktText = udtStyleText.Pocket6
             Case 7
-                PktLayer = 156
+                PktLayer = lyPocket7
                 PktColor = colPocket7
-                PktLayer2 = 164
+                PktLayer2 = lyPocket7A
                 PktColor2 = colPocket7A
                 PktText = udtStyleText.Pocket7
             Case 8
-                PktLayer = 157
+                PktLayer = lyPocket8
                 PktColor = colPocket8
-                PktLayer2 = 165
+                PktLayer2 = lyPocket8A
                 PktColor2 = colPocket8A
                 PktText = udtStyleText.Pocket8
         End Select
@@ -1164,7 +1164,7 @@ Module modPocketsApplied
     ''' so iPocket has no effect on layer, colour or label.
     ''' </summary>
     Friend Sub UpperZipPouchPocket(ByVal iPocket As Integer)
-        PktLayer = 149
+        PktLayer = lyPocketBag
         PktColor = colPocketBag
         gActiveCAD.SetLayer(-1, PktLayer)
         gActiveCAD.SetColor(-1, PktColor)
@@ -1250,7 +1250,7 @@ Module modPocketsApplied
     ''' Pouch" keeps PktOpen at least 5 and BagDepth at most 2.
     ''' </summary>
     Friend Sub ZipPouchPocket()
-        gActiveCAD.SetLayer(-1, 147)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
 
         dpP0.X = 0
@@ -1300,13 +1300,13 @@ Module modPocketsApplied
         dpP1.Y = -udtSetting.BagDepth
         AddLineBP(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(147, colLPocket)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLPocket, colLPocket)
 
         ' The label height is taken from LPocketHeight, not BagDepth.
         dpP0.X = (udtSetting.PktOpen + 2) * 0.25
         dpP0.Y = udtSetting.LPocketHeight * 0.5
         gsPieceName = udtStyleText.LPocket & " Pocket"
-        Call DrawText(dpP0, 147)
+        Call DrawText(dpP0, lyLPocket)
 
     End Sub
     ''' <summary>
@@ -1316,7 +1316,7 @@ Module modPocketsApplied
     Friend Sub UpperInseamPocket()
         Dim dPktHeight As Double = 0
         Dim dInseamDepth As Double = 0
-        gActiveCAD.SetLayer(-1, 147)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
 
         ' A short garment, with a finished length no more than hip depth plus 1, gets a bag 0.5
@@ -1352,13 +1352,13 @@ Module modPocketsApplied
         dpP2.Y = 0
         AddArcBP(dpP0, dpP1, dpP2)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(147, colLPocket, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyLPocket, colLPocket, True)
 
         ' The label position uses PktOpen and LPocketHeight, not the bag's own size.
         dpP0.X = (udtSetting.PktOpen + 2) * 0.25
         dpP0.Y = udtSetting.LPocketHeight * 0.5
         gsPieceName = udtStyleText.LPocket & " Pocket"
-        Call DrawText(dpP0, 147)
+        Call DrawText(dpP0, lyLPocket)
 
     End Sub
     ''' <summary>
@@ -1442,7 +1442,7 @@ Module modPocketsApplied
     ''' so the label uses the PktText left by the last GetPocketLayer call.
     ''' </summary>
     Friend Sub FrontHipPocket()
-        PktLayer = 149
+        PktLayer = lyPocketBag
         PktColor = colPocketBag
         gActiveCAD.SetLayer(-1, PktLayer)
         gActiveCAD.SetColor(-1, PktColor)
@@ -1502,7 +1502,7 @@ Module modPocketsApplied
     ''' welt on layer 148. GetDefaultPocketSizes with "Welt" keeps PktOpen and BagDepth at least 5.
     ''' </summary>
     Friend Sub WeltPocket()
-        PktLayer = 149
+        PktLayer = lyPocketBag
         PktColor = colPocketBag
         gActiveCAD.SetLayer(-1, PktLayer)
         gActiveCAD.SetColor(-1, PktColor)
@@ -1555,7 +1555,7 @@ Module modPocketsApplied
         dpP1.Y = udtSetting.BagDepth - 0.875
         DrawMarkings(dpP0, dpP1)
 
-        PktLayer2 = 148
+        PktLayer2 = lyLSPocket
         PktColor2 = colLSPocket
         gActiveCAD.SetLayer(-1, PktLayer2)
         gActiveCAD.SetColor(-1, PktColor2)
@@ -1614,7 +1614,7 @@ Module modPocketsApplied
     ''' BagDepth.
     ''' </summary>
     Friend Sub InseamPocket()
-        PktLayer = 149
+        PktLayer = lyPocketBag
         PktColor = colPocketBag
         gActiveCAD.SetLayer(-1, PktLayer)
         gActiveCAD.SetColor(-1, PktColor)

@@ -210,7 +210,7 @@ Module modShawlCollars
 
   Friend Sub ShawlFacing()
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -381,11 +381,11 @@ Module modShawlCollars
     dpP0.Y = CfNeckPt.Y + 1
     ' The piece name reaches DrawText through gsPieceName, so it must be assigned before the call.
     gsPieceName = "Shawl Collar Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     ' Seam allowances are added only when a positive allowance is set. Zero leaves the bare
     ' outline.
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     ' The back neckline facings are drawn only after the front facing is complete and its seams
@@ -522,7 +522,7 @@ Module modShawlCollars
   ''' </summary>
   Friend Sub ScallopedShawlFacing()
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -684,9 +684,9 @@ Module modShawlCollars
     dpP0.X = -(udtSetting.FacingWidth + 0.5)
     dpP0.Y = CfNeckPt.Y + 1
     gsPieceName = "Shawl Collar Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     Call BackNecklineFacings()            'do the neckline back facings
@@ -882,7 +882,7 @@ Module modShawlCollars
   ''' </summary>
   Friend Sub NotchedShawlFacing()
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -1086,9 +1086,9 @@ Module modShawlCollars
     dpP0.X = -(udtSetting.FacingWidth + 0.5)
     dpP0.Y = CfNeckPt.Y + 1
     gsPieceName = "Shawl Collar Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     Call BackNecklineFacings()            'do the neckline back facings
@@ -1203,7 +1203,7 @@ Module modShawlCollars
   ''' </summary>
   Friend Sub WingShawlFacing()
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -1349,9 +1349,9 @@ Module modShawlCollars
     dpP0.X = -(udtSetting.FacingWidth + 0.5)
     dpP0.Y = CfNeckPt.Y + 1
     gsPieceName = "Shawl Collar Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     Call BackNecklineFacings()            'do the neckline back facings
@@ -1364,7 +1364,7 @@ Module modShawlCollars
   ''' </summary>
   Friend Sub BandNeckline(ByVal FinLength As Double, ByVal BustAdj As Double)
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 100)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyUFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colUFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -1503,7 +1503,7 @@ Module modShawlCollars
   ''' </summary>
   Friend Sub BandNeckFacing()
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -1677,9 +1677,9 @@ Module modShawlCollars
     dpP0.X = -1
     dpP0.Y = CfNeckPt.Y + 1
     gsPieceName = "Band Collar Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     Call BackNecklineFacings()          'do the neckline back facings
@@ -1800,7 +1800,7 @@ Module modShawlCollars
   Friend Sub ShelleyNecklineFacing()
     Dim dIntersect As Point2d
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -1957,9 +1957,9 @@ Module modShawlCollars
     dpP0.X = -(udtSetting.FacingWidth + 0.5)
     dpP0.Y = udtMeas.Cf + 2
     gsPieceName = "Shelley Neck Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     Call BackNecklineFacings()            'do the neckline back facings
@@ -1973,7 +1973,7 @@ Module modShawlCollars
   Friend Sub ShawlVestCollar()
     Dim dAngle As Double
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 100)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyUFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colUFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -1988,7 +1988,7 @@ Module modShawlCollars
     ' has its own neck edge.
     Call AddLineBP(gdpFNeckPt, CfNeckPt)
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 116)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyUCollar)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colUCollar)
 
     Call AddLineBP(FNeckPt, CfNeckPt)
@@ -2014,16 +2014,16 @@ Module modShawlCollars
     dpP0.X = FNeckPt.X + 1
     dpP0.Y = FNeckPt.Y - 1
     gsPieceName = "Collar"
-    Call DrawText(dpP0, 116)
+    Call DrawText(dpP0, lyUCollar)
 
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(116, colUCollar, TRUE)
+      Call AddSeams(lyUCollar, colUCollar, TRUE)
     End If
 
     ' Offsets the collar piece 5 in X from the front.
     dpP0.X = 5
     dpP0.Y = 0
-    Call SeparatePieces(116, dpP0)
+    Call SeparatePieces(lyUCollar, dpP0)
 
   End Sub
 
@@ -2092,7 +2092,7 @@ Module modShawlCollars
   ''' </summary>
   Friend Sub SallyNecklineFacing()       '          facing
 
-    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, 129)
+    gActiveCAD.SetLayer(AcObjectID.acInvalidObjectID, lyFacingFront)
     gActiveCAD.SetColor(AcObjectID.acInvalidObjectID, colFacingFront)
 
     Call GetExtensions(FExtension, BExtension)
@@ -2208,9 +2208,9 @@ Module modShawlCollars
     dpP0.X = -(udtSetting.FacingWidth - 0.25)
     dpP0.Y = CfNeckPt.Y - 1
     gsPieceName = "Sally Neck Facing"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, TRUE)
+      Call AddSeams(lyFacingFront, colFacingFront, TRUE)
     End If
 
     Call BackNecklineFacings()            'do the neckline back facings

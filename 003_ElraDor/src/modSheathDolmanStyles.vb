@@ -138,7 +138,7 @@ Module modSheathDolmanStyles
 		
         Try
 			
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 			
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -179,7 +179,7 @@ Module modSheathDolmanStyles
 			
             ' Fills MidSidePt and may move FSideWaist. The hem allowance, the convertible sleeve
             ' and the skirt below all read them, so this call must come first.
-            Call DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, 100, colUFront)
+            Call DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, lyUFront, colUFront)
             If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If modStructures.udtStyle.SleeveDetachable = True Then
                 Call ConvertibleDolmanSleeveFront(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderPt, MidSidePt, FArmDepth)
@@ -207,11 +207,11 @@ Module modSheathDolmanStyles
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 			
             ' Seam allowances are added while the pieces still sit in drafting position;
             ' SeparatePieces moves them afterwards.
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 			
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 			
@@ -219,7 +219,7 @@ Module modSheathDolmanStyles
                 dpP0.X = -5
                 dpP0.Y = 0
                 ' Only the short sleeve front layer is moved; the front itself stays in place.
-                Call SeparatePieces(126, dpP0)
+                Call SeparatePieces(lySleeveShort, dpP0)
             End If
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -247,7 +247,7 @@ Module modSheathDolmanStyles
         ElbowDepth = modStructures.udtSetting.ButtonWidth + CDbl(0.25)
 
         'set the layers and colors
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         ' Back routines have no Try block, unlike the front ones, so an exception here reaches the
         ' caller instead of GeneralError.
         gActiveCAD.SetColor(-1, colUBack)
@@ -265,10 +265,10 @@ Module modSheathDolmanStyles
         'bodice back 2inches above 1/3 bust measurement
         BArmDepth.Y = Depth - 2 - modStructures.udtSetting.Armdrop
         'drawing - draw 'back neckline
-        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        Call DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
         'draw the back underarm to the side waist. Straight line for Western Dolmans, Radial Dolman's, and Concave Dolman's
         'drawing - draw  the back underarm seam
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         NeckPt.X = modGlobals.gdpBNeckPt.X
@@ -287,7 +287,7 @@ Module modSheathDolmanStyles
         ' The back passes +gdRAngle where the front routines pass -gdRAngle, turning the wrist
         ' line to the opposite side.
         Call LinePt(TopWristPt, BottomWristPt, modStructures.udtSetting.SleeveHemCir / 2, gdRAngle, BottomWristPt)
-        Call DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, 104, colUBack)
+        Call DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, lyUBack, colUBack)
         'drawing - draw the back bodice waist darts
         If modStructures.udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
         'drawing- draw lines to shoulder seamline
@@ -295,7 +295,7 @@ Module modSheathDolmanStyles
             Call ConvertibleDolmanSleeveBack(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderLeft, MidSidePt, BArmDepth)
             ' With a detachable sleeve the placket goes on the back short sleeve layer; otherwise
             ' it goes on the back layer, at the end of the other branch.
-            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, 127, colSleeveShortBack)
+            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, lySleeveShortBack, colSleeveShortBack)
         Else
             Call DrawBackShoulderLinePlacket(NeckPt, TopWristPt, ShoulderRight, ShoulderLeft) 'call back shoulder line
             If udtStyle.SleeveCuff = 0 Then
@@ -304,7 +304,7 @@ Module modSheathDolmanStyles
             Else
                 Call AddLineBP(TopWristPt, BottomWristPt)
             End If
-            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, 104, colUBack)
+            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, lyUBack, colUBack)
         End If
 
         gdBArmLength = LINELENGTH(ShoulderPt, BArmDepth)             'measure the back underarm seamline
@@ -315,23 +315,23 @@ Module modSheathDolmanStyles
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
         'drawing - add seamline to back 'Back side sleeve- sep piece
         '   Note the 1.5 separation is not needed
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         ' With SleeveLength 10, the detachable sleeve moves to X = -44 and the back to -49;
         ' otherwise the back moves to -36.
         If modStructures.udtStyle.SleeveDetachable = True Then
             dpP0.X = -((modStructures.udtSetting.SleeveLength + 12) * 2)
             dpP0.Y = 0
-            Call SeparatePieces(127, dpP0)
+            Call SeparatePieces(lySleeveShortBack, dpP0)
             dpP0.X = -((modStructures.udtSetting.SleeveLength + 12) * 2 + 5)
             dpP0.Y = 0
-            Call SeparatePieces(104, dpP0)
+            Call SeparatePieces(lyUBack, dpP0)
         Else
             dpP0.X = -((modStructures.udtSetting.SleeveLength + 8) * 2)
             dpP0.Y = 0
-            Call SeparatePieces(104, dpP0)
+            Call SeparatePieces(lyUBack, dpP0)
         End If
 		
         ' The back is the last piece moved in both branches, so gdBackXOffset always takes the
@@ -363,7 +363,7 @@ Module modSheathDolmanStyles
 		
         Try
 			
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 			
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -420,7 +420,7 @@ Module modSheathDolmanStyles
             Call FilledRectangleMarking(P0)
             Call FilledRectangleMarking(P1)
 			
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 			
             Call Locate(FUDartPoint, ShoulderLeft, 2, P0)
@@ -437,11 +437,11 @@ Module modSheathDolmanStyles
 			
             Call FilledRectangleMarking(ShoulderPt)
 			
-            Call DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, 102, colUSFront)
+            Call DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, lyUSFront, colUSFront)
 			
             If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
 			
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             If modStructures.udtStyle.SleeveDetachable = True Then
                 Call ConvertibleDolmanSleeveFront(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderRight, MidSidePt, FArmDepth)
@@ -450,7 +450,7 @@ Module modSheathDolmanStyles
 				
                 ' The layer is reasserted, because the shoulder-line or convertible sleeve routine
                 ' can leave another layer active.
-                gActiveCAD.SetLayer(-1, 102)
+                gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
                 If modStructures.udtStyle.SleeveCuff = 0 Then
                     Call DrawHemline(TopWristPt, BottomWristPt)
@@ -462,7 +462,7 @@ Module modSheathDolmanStyles
 			
             ' The convertible sleeve leaves the short sleeve layer active, so the side front layer
             ' is set again before the grainline and measurements.
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
             gdFinWrist = LINELENGTH(TopWristPt, BottomWristPt) * 2
@@ -485,24 +485,24 @@ Module modSheathDolmanStyles
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             'label the side front
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y + 2
             gsPieceName = "Side Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
 			
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 			
             dpP0.X = -4
             dpP0.Y = 0
             ' The side front moves 4 away from the centre front; the short sleeve moves 10.
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
             If modStructures.udtStyle.SleeveDetachable = True Then
                 dpP0.X = -10
                 dpP0.Y = 0
-                Call SeparatePieces(126, dpP0)
+                Call SeparatePieces(lySleeveShort, dpP0)
             End If
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
         Catch ex As Exception
@@ -523,7 +523,7 @@ Module modSheathDolmanStyles
         ElbowDepth = modStructures.udtSetting.ButtonWidth + CDbl(0.25)
 		
         'set the layers and colors
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 		
         Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -545,11 +545,11 @@ Module modSheathDolmanStyles
         WaistRightDart.Y = 0
 		
         'drawing - draw 'back neckline
-        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        Call DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 		
         'draw the back underarm to the side waist. Straight line for Western Dolmans, Radial Dolman's, and Concave Dolman's
         'drawing - draw  the back underarm seam
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 		
         NeckPt.X = modGlobals.gdpBNeckPt.X
@@ -577,7 +577,7 @@ Module modSheathDolmanStyles
         ' point 0.25 off in Y up to the shared shoulder point.
         Call AddArcBP(BUDartPoint, dpP0, ShoulderLeft)
 		
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 		
         Call FilledRectangleMarking(ShoulderPt) 'make sure that starts at the correct place
@@ -596,20 +596,20 @@ Module modSheathDolmanStyles
         dpP1.Y = BackFinLength + 2
         Call DrawGrainline(dpP0, dpP1)
 		
-        Call DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, 105, colUSBack)
+        Call DolmanUnderarmSeamBack(BArmDepth, BSideWaist, BottomWristPt, MidSidePt, lyUSBack, colUSBack)
 		
         'drawing - draw the back bodice waist darts
         If modStructures.udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
 		
         'drawing- draw lines to shoulder seamline
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         If modStructures.udtStyle.SleeveDetachable = True Then
             Call ConvertibleDolmanSleeveBack(NeckPt, ShoulderPt, TopWristPt, BottomWristPt, ShoulderLeft, MidSidePt, BArmDepth)
-            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, 127, colSleeveShortBack)
+            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, lySleeveShortBack, colSleeveShortBack)
         Else
             Call DrawBackShoulderLinePlacket(NeckPt, TopWristPt, ShoulderRight, ShoulderLeft) 'call back shoulder line
-            gActiveCAD.SetLayer(-1, 105)
+            gActiveCAD.SetLayer(-1, lyUSBack)
             gActiveCAD.SetColor(-1, colUSBack)
             If udtStyle.SleeveCuff = 0 Then
                 Call DrawHemline(TopWristPt, BottomWristPt)
@@ -617,10 +617,10 @@ Module modSheathDolmanStyles
             Else
                 Call AddLineBP(TopWristPt, BottomWristPt)
             End If
-            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, 105, colUSBack)
+            If modStructures.udtStyle.SleeveCuff > 0 Then Call DolmanSleevePlacket(TopWristPt, BottomWristPt, lyUSBack, colUSBack)
         End If
 		
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         'Back side shoulder length
         gdBArmLength = LINELENGTH(ShoulderPt, BArmDepth) 'measure the back underarm seamline
@@ -633,15 +633,15 @@ Module modSheathDolmanStyles
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
         'label the side back
         dpP0.X = BUDartPoint.X + 1
         dpP0.Y = Depth + 2
         gsPieceName = "Side Back"
-        Call DrawText(dpP0, 105)
+        Call DrawText(dpP0, lyUSBack)
 		
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
 		
         'drawing - add seamline to back 'Back side sleeve- sep piece
         '   Note the 1.5 separation is not needed
@@ -651,13 +651,13 @@ Module modSheathDolmanStyles
             ' the side back goes to -42 and the back to -49.
             dpP0.X = -(10 + ((modStructures.udtSetting.SleeveLength + 6) * 2))
             dpP0.Y = 0
-            Call SeparatePieces(127, dpP0)
+            Call SeparatePieces(lySleeveShortBack, dpP0)
         Else
             dpP0.X = -(5 + ((modStructures.udtSetting.SleeveLength + 6) * 2))
         End If
         dpP0.X = dpP0.X - 5
         dpP0.Y = 0
-        Call SeparatePieces(105, dpP0)
+        Call SeparatePieces(lyUSBack, dpP0)
 		
         ' Saved before the last shift, so gdSideBackXOffset is the side back's offset and
         ' gdBackXOffset the back's.
@@ -665,7 +665,7 @@ Module modSheathDolmanStyles
 		
         dpP0.X = dpP0.X - 7
         dpP0.Y = 0
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 		
         gdBackXOffset = dpP0.X
 		
@@ -747,7 +747,7 @@ Module modSheathDolmanStyles
             End Select
 			
             '***neckline
-            gActiveCAD.SetLayer(-1, 131)
+            gActiveCAD.SetLayer(-1, lyYFront)
             gActiveCAD.SetColor(-1, colYFront)
             Call DrawYokeFrontNeckline(YokeTuckPoint.Y, BustAdj)
 			
@@ -788,9 +788,9 @@ Module modSheathDolmanStyles
                     Call AddArcBP(dpP0, dpP1, YokeTuckPoint)
             End Select
 			
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            Call DrawAlternateCenterFront(YokeTuckPoint, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(YokeTuckPoint, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Call DrawBustPt(BustAdj)
 			
             'modifies the side dolman edge based on the yoke 'drop' angle
@@ -863,21 +863,21 @@ Module modSheathDolmanStyles
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = YokeTuckPoint.Y - 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = YokeTuckPoint.Y + 4
             gsPieceName = "Yoke Front"
-            Call DrawText(dpP0, 131)
+            Call DrawText(dpP0, lyYFront)
 			
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(131, colYFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyYFront, colYFront, True)
 			
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 			
             dpP0.X = 0
             dpP0.Y = 4
             ' Only the yoke moves, 4 along Y; the front keeps its place.
-            Call SeparatePieces(131, dpP0)
+            Call SeparatePieces(lyYFront, dpP0)
 			
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -942,7 +942,7 @@ Module modSheathDolmanStyles
         End Select
 		
         'draw neckline
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
         Call DrawYokeBackNeckline(LWaist.Y)
 		
@@ -982,7 +982,7 @@ Module modSheathDolmanStyles
         End Select
 		
         ' The yoke seam is repeated on the back layer, so the back and the yoke both carry it.
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call DrawAlternateCenterBack(LWaist, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 		
@@ -1098,22 +1098,22 @@ Module modSheathDolmanStyles
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = LWaist.Y - 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = LWaist.Y + 4
         gsPieceName = "Yoke Back"
-        Call DrawText(dpP0, 132)
+        Call DrawText(dpP0, lyYBack)
 		
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(132, colYBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyYBack, colYBack, True)
         ' The back and the yoke move to the same X, -32 for SleeveLength 10, and the yoke moves a
         ' further 4 along Y.
         dpP0.X = -((modStructures.udtSetting.SleeveLength + 6) * 2)
         dpP0.Y = 0
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         dpP0.X = -((modStructures.udtSetting.SleeveLength + 6) * 2)
         dpP0.Y = 4
-        Call SeparatePieces(132, dpP0)
+        Call SeparatePieces(lyYBack, dpP0)
 		
         gdBackXOffset = dpP0.X
 		
@@ -1173,7 +1173,7 @@ Module modSheathDolmanStyles
             YokeTuckPoint.Y = FrontMidDropPt.Y + CDbl(1.5)
 			
             '***neckline
-            gActiveCAD.SetLayer(-1, 131)
+            gActiveCAD.SetLayer(-1, lyYFront)
             gActiveCAD.SetColor(-1, colYFront)
             Call DrawYokeFrontNeckline(YokeTuckPoint.Y, BustAdj)
 			
@@ -1205,9 +1205,9 @@ Module modSheathDolmanStyles
             '***yoke seamline to create the modified Dolman sleeve edge.
             Call AddLineBP(dpP0, YokeTuckPoint)
 			
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            Call DrawAlternateCenterFront(YokeTuckPoint, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(YokeTuckPoint, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Call DrawBustPt(BustAdj)
 			
             ' The princess seam starts at the yoke seam height, straight above FUDartPoint.
@@ -1233,7 +1233,7 @@ Module modSheathDolmanStyles
             Call FilledRectangleMarking(P0)
             Call FilledRectangleMarking(P1)
 			
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 			
             Call Locate(FUDartPoint, ShoulderLeft, 2, P0)
@@ -1307,29 +1307,29 @@ Module modSheathDolmanStyles
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = YokeTuckPoint.Y - 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             dpP0.X = ShoulderLeft.X - 3
             dpP0.Y = YokeTuckPoint.Y - 2
             ' The side front piece is also labelled "Front".
             gsPieceName = "Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = YokeTuckPoint.Y + 4
             gsPieceName = "Yoke Front"
-            Call DrawText(dpP0, 131)
+            Call DrawText(dpP0, lyYFront)
 			
-            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
-            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(131, colYFront, True)
+            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyYFront, colYFront, True)
 			
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 			
             dpP0.X = -4
             dpP0.Y = 0
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
             dpP0.X = 0
             dpP0.Y = 4
-            Call SeparatePieces(131, dpP0)
+            Call SeparatePieces(lyYFront, dpP0)
 			
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -1398,7 +1398,7 @@ Module modSheathDolmanStyles
         ShoulderRight.Y = LWaist.Y
 		
         'draw neckline
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
         Call DrawYokeBackNeckline(LWaist.Y)
 		
@@ -1424,7 +1424,7 @@ Module modSheathDolmanStyles
         Call AddArcBP(dpP0, dpP1, FrontMidDropPt)
         Call AddLineBP(dpP0, LWaist)
 		
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call DrawAlternateCenterBack(LWaist, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 		
@@ -1436,7 +1436,7 @@ Module modSheathDolmanStyles
         dpP0.Y = BUDartPoint.Y + 0.25
         Call AddArcBP(BUDartPoint, dpP0, ShoulderLeft)
 		
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 		
         dpP0.X = ShoulderPt.X
@@ -1548,38 +1548,38 @@ Module modSheathDolmanStyles
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = LWaist.Y - 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 1
         dpP0.Y = LWaist.Y - 2
         gsPieceName = "Side Back"
-        Call DrawText(dpP0, 105)
+        Call DrawText(dpP0, lyUSBack)
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = LWaist.Y + 4
         gsPieceName = "Yoke Back"
-        Call DrawText(dpP0, 132)
+        Call DrawText(dpP0, lyYBack)
 		
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(132, colYBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyYBack, colYBack, True)
 		
         ' With SleeveLength 10 the back moves to -32, the side back to -20, and the yoke to -32,
         ' shifted 4 along Y.
         dpP0.X = -((modStructures.udtSetting.SleeveLength + 6) * 2)
         dpP0.Y = 0
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 		
         ' Saved before the side back moves, so this is the back's offset.
         gdBackXOffset = dpP0.X
 		
         dpP0.X = -(modStructures.udtSetting.SleeveLength * 2)
         dpP0.Y = 0
-        Call SeparatePieces(105, dpP0)
+        Call SeparatePieces(lyUSBack, dpP0)
 		
         gdSideBackXOffset = dpP0.X
 		
         dpP0.X = -((modStructures.udtSetting.SleeveLength + 6) * 2)
         dpP0.Y = 4
-        Call SeparatePieces(132, dpP0)
+        Call SeparatePieces(lyYBack, dpP0)
 		
     End Sub
     '****************************************************************************************************
@@ -1627,7 +1627,7 @@ Module modSheathDolmanStyles
             Call CalcNeckline()
             Call CalcNeckShoulderPoints(BustAdj)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             NeckPt.X = modGlobals.gdpFNeckPt.X
             NeckPt.Y = modGlobals.gdpFNeckPt.Y
@@ -1664,7 +1664,7 @@ Module modSheathDolmanStyles
             Call FilledRectangleMarking(P0)
             Call FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call Locate(FUDartPoint, ShoulderLeft, 2, P0)
             Call Locate(FUDartPoint, WaistLeftDart, 2, P1)
@@ -1740,14 +1740,14 @@ Module modSheathDolmanStyles
             dpP0.X = ShoulderRight.X + 3
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             dpP0.X = 0
@@ -1824,13 +1824,13 @@ Module modSheathDolmanStyles
                 End If
             End If
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             dpP0.X = -4
             dpP0.Y = 0
             ' The side front moves 4; the centre front stays in place.
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
 
             If modStructures.udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 
@@ -1917,7 +1917,7 @@ Module modSheathDolmanStyles
 
         ' From here on everything lands on the short sleeve layer, which stays active after
         ' return. Callers that draw more bodice lines must set their layer again.
-        gActiveCAD.SetLayer(-1, 126)
+        gActiveCAD.SetLayer(-1, lySleeveShort)
         gActiveCAD.SetColor(-1, colSleeveShort)
         ' The short hem line is drawn again on this layer, so both the bodice and the detached
         ' sleeve carry the join line.
@@ -1955,7 +1955,7 @@ Module modSheathDolmanStyles
         End Select
 
         ' Seam allowance here depends only on SeamAll; the garment type is not checked.
-        If modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(126, colSleeveShort, True)
+        If modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lySleeveShort, colSleeveShort, True)
 
     End Sub
 
@@ -2001,7 +2001,7 @@ Module modSheathDolmanStyles
         P1.Y = ShortBottomPt.Y
         Call DrawMarkings(P0, P1)
 
-        gActiveCAD.SetLayer(-1, 127)
+        gActiveCAD.SetLayer(-1, lySleeveShortBack)
         gActiveCAD.SetColor(-1, colSleeveShortBack)
         Call DrawHemline(ShortTopPt, ShortBottomPt)
         Call AddLineBP(BottomWristPt, ShortBottomPt)
@@ -2036,7 +2036,7 @@ Module modSheathDolmanStyles
                 Call DrawBackShoulderLineDolman(NeckPt, TopWristPt, ShortTopPt)
         End Select
 
-        If modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(127, colSleeveShortBack, True)
+        If modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lySleeveShortBack, colSleeveShortBack, True)
 
     End Sub
 

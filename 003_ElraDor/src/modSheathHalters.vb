@@ -124,7 +124,7 @@ Module modSheathHalters
 
     Friend Sub HalterSheathFront()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             GetSkirtFinLength(FrontFinLength, BackFinLength, 0.0, 0.0, HemAllowance)
@@ -226,13 +226,13 @@ Module modSheathHalters
 
             ' When giGarmentType is 5, no skirt portion and no seam allowance are added.
             If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             ' dpP0 is shared with the back routines, so it is set just before the label is drawn.
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             ' The back is drafted after the front because it reads gdFSideseamLength from it.
             ' HalterSheathBack has no Try, so its exceptions reach this routine's handler.
@@ -251,7 +251,7 @@ Module modSheathHalters
     Friend Sub HalterSheathFrontDarts()
 
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             GetSkirtFinLength(FrontFinLength, BackFinLength, 0.0, 0.0, HemAllowance)
@@ -366,7 +366,7 @@ Module modSheathHalters
             End If
 
             If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             Select Case udtStyle.BDarts
                 Case 1
@@ -378,7 +378,7 @@ Module modSheathHalters
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
         Catch ex As Exception
             Dim sProcName = MethodBase.GetCurrentMethod().Name
@@ -417,7 +417,7 @@ Module modSheathHalters
             ArmEnd.X = -gdBodyWidth
             ArmEnd.Y = BArmDepth.Y
 
-            .SetLayer(-1, 104)
+            .SetLayer(-1, lyUBack)
             .SetColor(-1, colUBack)
             DrawAlternateCenterBack(ArmEnd, BackFinLength, HemAllowance, BExtension, 104, colUBack)
             ' The top edge of the back runs straight across at arm depth to center back, with no
@@ -437,19 +437,19 @@ Module modSheathHalters
             dpP0.X = -(gdBodyWidth - 2)
             dpP0.Y = BArmDepth.Y - 2
             gsPieceName = "Back"
-            DrawText(dpP0, 104)
+            DrawText(dpP0, lyUBack)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
             ' gdBackXOffset keeps the shift used for the back so later pieces can be placed
             ' relative to it.
             GetSeparatePiecesBackOffset(dpP0)
-            SeparatePieces(104, dpP0)
+            SeparatePieces(lyUBack, dpP0)
             gdBackXOffset = dpP0.X
         End With
     End Sub
     Friend Sub HalterTie()
 
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
         dpP0.X = 0
         dpP0.Y = 0
@@ -474,21 +474,21 @@ Module modSheathHalters
         dpP1.Y = 0
         AddLineBP(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyStraps, colStraps, True)
         dpP0.X = 0.25
         dpP0.Y = 7
 
         gsPieceName = "Tie"
-        DrawText(dpP0, 143)
+        DrawText(dpP0, lyStraps)
         dpP0.X = 5
         dpP0.Y = 0
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
     End Sub
     Friend Sub HalterSheathArmscyePrincessFront()
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, 0.0, 0.0, HemAllowance)
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -567,7 +567,7 @@ Module modSheathHalters
 
             ' Everything drawn from here on goes to layer 102, the Side Front piece. Lines drawn
             ' before this belong to the Front on layer 100.
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             dpP1.X = FArmDepth.X + 0.25
             dpP1.Y = FArmDepth.Y + 0.15
@@ -612,17 +612,17 @@ Module modSheathHalters
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+            DrawText(dpP0, lyUSFront)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
             ' Only the Side Front layer is moved off. The Front stays where it was drafted.
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
             Select Case (udtStyle.BDarts)
                 Case 1
                     HalterSheathArmscyePrincessBack()
@@ -636,7 +636,7 @@ Module modSheathHalters
     End Sub
     Friend Sub HalterSheathArmscyePrincessBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Dim BLDartPoint As Point2d
         Dim BackDart As Point2d
@@ -683,7 +683,7 @@ Module modSheathHalters
 
         ' Lines from here on belong to the Side Back on layer 105. Lines before this form the
         ' center back on layer 104.
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         AddLineBP(BArmDepth, BUDartPoint)
 
@@ -712,21 +712,21 @@ Module modSheathHalters
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Side Back"
-        DrawText(dpP0, 105)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, True)
+        DrawText(dpP0, lyUSBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUSBack, colUSBack, True)
         ' Side Back is placed first and its offset kept. The Back then goes 3 further left; for
         ' example, an offset X of 10 puts it at 7.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 End Module

@@ -426,7 +426,7 @@ Module modSheathHemlineShapes
 	''' dpP2 are module fields overwritten here.
 	''' </summary>
 	Friend Sub WeskitHemlineFront(ByRef FArmDepth As modStructures.Point2d, ByRef FSideWaist As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FSideHem As modStructures.Point2d)
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		FrontFinLength = -(udtSetting.FinLength)
 		DartPoint.X = udtMeas.BustPoint
@@ -504,7 +504,7 @@ Module modSheathHemlineShapes
 		LDartPoint.X = DartPoint.X
 		' The lower dart end sits straight below the dart point, LFDartLength under the waist.
 		LDartPoint.Y = -udtSetting.LFDartLength
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		' A hem above the dart end cuts the leg where it crosses a horizontal line at
 		' FrontFinLength.
@@ -545,7 +545,7 @@ Module modSheathHemlineShapes
         dpP1.Y = FrontFinLength - 3
         AddLineBP(dpP0, dpP1)
         '****add sidefront bodice geometry
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
 		gActiveCAD.SetColor(-1, colUSFront)
         If FrontFinLength >= -udtSetting.LFDartLength Then
             P0.X = 0.0#
@@ -645,7 +645,7 @@ Module modSheathHemlineShapes
 	''' below the finished length, joined straight to FSideHem. HemAllowance becomes HemWidth.
 	''' </summary>
 	Friend Sub VHemlineFront(ByRef FArmDepth As modStructures.Point2d, ByRef FSideWaist As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FSideHem As modStructures.Point2d)
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		FrontFinLength = -udtSetting.FinLength
 		HemAllowance = udtSetting.HemWidth
@@ -927,15 +927,15 @@ Module modSheathHemlineShapes
         ' current layer.
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 103)
+                gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 103)
+                        gActiveCAD.SetLayer(-1, lyUSSFront)
                         gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 110)
+                        gActiveCAD.SetLayer(-1, lyLSSFront)
                         gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
         End Select
@@ -963,15 +963,15 @@ Module modSheathHemlineShapes
         Xleng = LINELENGTH(FSideHem, FPanelHem)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 102)
+                gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                 End Select
         End Select
@@ -1009,15 +1009,15 @@ Module modSheathHemlineShapes
         gdFHemline = LINELENGTH(FPanelHem, FCenterHem) + Xleng
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 100)
+                gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                 End Select
         End Select
@@ -1070,15 +1070,15 @@ Module modSheathHemlineShapes
     Friend Sub SkirtBackPrincessPanelHemShapes(ByRef CbHem As modStructures.Point2d, ByRef BCenterHem As modStructures.Point2d, ByRef BPanelHem As modStructures.Point2d, ByRef WaistLeftDart As modStructures.Point2d, ByRef WaistRightDart As modStructures.Point2d, ByRef SideWaistRightDart As modStructures.Point2d, ByRef SideWaistLeftDart As modStructures.Point2d, ByRef BLDartPoint As modStructures.Point2d, ByRef SideBLDartPoint As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 106)
+                gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 106)
+                        gActiveCAD.SetLayer(-1, lyUSSBack)
                         gActiveCAD.SetColor(-1, colUSSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 114)
+                        gActiveCAD.SetLayer(-1, lyLSSBack)
                         gActiveCAD.SetColor(-1, colLSSBack)
                 End Select
         End Select
@@ -1101,15 +1101,15 @@ Module modSheathHemlineShapes
         Xleng = LINELENGTH(BSideHem, BPanelHem)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 105)
+                gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 113)
+                        gActiveCAD.SetLayer(-1, lyLSBack)
                         gActiveCAD.SetColor(-1, colLSBack)
                 End Select
         End Select
@@ -1139,15 +1139,15 @@ Module modSheathHemlineShapes
         gdBHemline = LINELENGTH(BPanelHem, BCenterHem) + Xleng
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104)
+                gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 112)
+                        gActiveCAD.SetLayer(-1, lyLBack)
                         gActiveCAD.SetColor(-1, colLBack)
                 End Select
         End Select
@@ -1199,15 +1199,15 @@ Module modSheathHemlineShapes
 
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 103)
+                gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 103)
+                        gActiveCAD.SetLayer(-1, lyUSSFront)
                         gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 110)
+                        gActiveCAD.SetLayer(-1, lyLSSFront)
                         gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
         End Select
@@ -1233,15 +1233,15 @@ Module modSheathHemlineShapes
 
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 102)
+                gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                 End Select
         End Select
@@ -1277,15 +1277,15 @@ Module modSheathHemlineShapes
         gdFHemline = LINELENGTH(FPanelHem, FCenterHem) + Xleng
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 100)
+                gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                 End Select
         End Select
@@ -1342,15 +1342,15 @@ Module modSheathHemlineShapes
         End Select
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 106)
+                gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 106)
+                        gActiveCAD.SetLayer(-1, lyUSSBack)
                         gActiveCAD.SetColor(-1, colUSSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 114)
+                        gActiveCAD.SetLayer(-1, lyLSSBack)
                         gActiveCAD.SetColor(-1, colLSSBack)
                 End Select
         End Select
@@ -1372,15 +1372,15 @@ Module modSheathHemlineShapes
         Xleng = LINELENGTH(BSideHem, BPanelHem)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 105)
+                gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 113)
+                        gActiveCAD.SetLayer(-1, lyLSBack)
                         gActiveCAD.SetColor(-1, colLSBack)
                 End Select
         End Select
@@ -1410,15 +1410,15 @@ Module modSheathHemlineShapes
         gdBHemline = LINELENGTH(BPanelHem, BCenterHem) + Xleng
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104)
+                gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 3
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 112)
+                        gActiveCAD.SetLayer(-1, lyLBack)
                         gActiveCAD.SetColor(-1, colLBack)
                 End Select
         End Select
@@ -1452,7 +1452,7 @@ Module modSheathHemlineShapes
     ''' </summary>
     Friend Sub SheathShirtTailHemShapeFront(ByRef FSideWaist As modStructures.Point2d, ByVal FHip As Double)
         Dim Addfit As Double = 0.0#
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         FrontFinLength = -(udtSetting.FinLength)
         ' Fitted waists (WaistFit other than 3) get 0.5 extra width at the hip end of the curve.
@@ -1527,7 +1527,7 @@ Module modSheathHemlineShapes
         HemAllowance = udtSetting.SeamAll
         LDartPoint.X = DartPoint.X
         LDartPoint.Y = -udtSetting.LFDartLength
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         ' A hem above the dart end cuts the leg at the hem. Otherwise the leg runs to the dart end
         ' and a vertical drops to the hem.
@@ -1564,7 +1564,7 @@ Module modSheathHemlineShapes
             dpP1.Y = FrontFinLength - HemAllowance
             DrawHemlineSeam(dpP0, dpP1)
         End If
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         If FrontFinLength >= -udtSetting.LFDartLength Then
             P0.X = 0.0#
@@ -1623,7 +1623,7 @@ Module modSheathHemlineShapes
         HemAllowance = udtSetting.SeamAll
         LDartPoint.X = BUDartPoint.X
         LDartPoint.Y = -udtSetting.LBDartLength
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         ' The comparison is strict, so a back hem exactly at the dart end takes the dart-end
         ' branch.
@@ -1659,7 +1659,7 @@ Module modSheathHemlineShapes
             dpP1.Y = BackFinLength - HemAllowance
             DrawHemlineSeam(dpP0, dpP1)
         End If
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         If BackFinLength > -udtSetting.LBDartLength Then
             P0.X = -gdBodyWidth
@@ -1762,7 +1762,7 @@ Module modSheathHemlineShapes
 	''' 20 end the curve at (9.5, -17).
 	''' </summary>
 	Friend Sub SheathShirtTailRightHemShapeFront(ByRef FSideWaist As modStructures.Point2d, ByVal FHip As Double)
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		FrontFinLength = -(udtSetting.FinLength)
 		dpP0.X = 0

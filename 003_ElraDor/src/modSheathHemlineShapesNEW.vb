@@ -404,7 +404,7 @@ Module modSheathHemlineShapesNEW
 		LDartPoint.X = DartPoint.X
 		LDartPoint.Y = -udtSetting.LFDartLength
 		'Front Lining
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		' When the hem sits at or above the dart tip, the leg stops where it meets the hem line.
 		' When the hem is below the tip, the leg runs to the tip, the tip is marked, and a
@@ -446,7 +446,7 @@ Module modSheathHemlineShapesNEW
 		End If
 
 		'Underlining
-		gActiveCAD.SetLayer(-1, 102)
+		gActiveCAD.SetLayer(-1, lyUSFront)
 		gActiveCAD.SetColor(-1, colUSFront)
 		If FrontFinLength >= -udtSetting.LFDartLength Then
 			P0.X = 0.0#
@@ -507,7 +507,7 @@ Module modSheathHemlineShapesNEW
 		LDartPoint.X = BUDartPoint.X
 		LDartPoint.Y = -(udtSetting.LBDartLength)
 		'Back Lining
-		gActiveCAD.SetLayer(-1, 104)
+		gActiveCAD.SetLayer(-1, lyUBack)
 		gActiveCAD.SetColor(-1, colUBack)
 		' This uses a strict comparison, so a hem exactly at -LBDartLength draws the full dart to
 		' its marked tip, where the front version would cut the leg.
@@ -545,7 +545,7 @@ Module modSheathHemlineShapesNEW
 		End If
 
 		'Backing
-		gActiveCAD.SetLayer(-1, 105)
+		gActiveCAD.SetLayer(-1, lyUSBack)
 		gActiveCAD.SetColor(-1, colUSBack)
 		If BackFinLength > -udtSetting.LBDartLength Then
 			P0.X = -gdBodyWidth
@@ -605,7 +605,7 @@ Module modSheathHemlineShapesNEW
 		LDartPoint.X = DartPoint.X
 		LDartPoint.Y = -udtSetting.LFDartLength
 		'Front Lining
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		If FrontFinLength >= -udtSetting.LFDartLength Then
 			P0.X = 0.0#
@@ -641,7 +641,7 @@ Module modSheathHemlineShapesNEW
 		End If
 
 		'Underlining
-		gActiveCAD.SetLayer(-1, 102)
+		gActiveCAD.SetLayer(-1, lyUSFront)
 		gActiveCAD.SetColor(-1, colUSFront)
 		If FrontFinLength >= -udtSetting.LFDartLength Then
 			P0.X = 0.0#
@@ -697,7 +697,7 @@ Module modSheathHemlineShapesNEW
 		LDartPoint.X = BUDartPoint.X
 		LDartPoint.Y = -(udtSetting.LBDartLength)
 		'Back Lining
-		gActiveCAD.SetLayer(-1, 104)
+		gActiveCAD.SetLayer(-1, lyUBack)
 		gActiveCAD.SetColor(-1, colUBack)
 		If BackFinLength > -udtSetting.LBDartLength Then
 			P0.X = -gdBodyWidth
@@ -733,7 +733,7 @@ Module modSheathHemlineShapesNEW
 		End If
 
 		'Backing
-		gActiveCAD.SetLayer(-1, 105)
+		gActiveCAD.SetLayer(-1, lyUSBack)
 		gActiveCAD.SetColor(-1, colUSBack)
 		If BackFinLength > -udtSetting.LBDartLength Then
 			P0.X = -gdBodyWidth
@@ -785,7 +785,7 @@ Module modSheathHemlineShapesNEW
 	''' from udtMeas.BustPoint, which the point construction at the end reads.
 	''' </summary>
 	Friend Sub NEWWeskitHemlineFront(ByRef FArmDepth As modStructures.Point2d, ByRef FSideWaist As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FSideHem As modStructures.Point2d)
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		FrontFinLength = -(udtSetting.FinLength)
 		DartPoint.X = udtMeas.BustPoint
@@ -869,7 +869,7 @@ Module modSheathHemlineShapesNEW
 		LDartPoint.X = DartPoint.X
 		LDartPoint.Y = -udtSetting.LFDartLength
 		'Front Lining
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		If FrontFinLength >= -udtSetting.LFDartLength Then
 			P0.X = 0.0#
@@ -910,7 +910,7 @@ Module modSheathHemlineShapesNEW
 		AddLineBP(dpP0, dpP1)
 
 		'Underlining
-		gActiveCAD.SetLayer(-1, 102)
+		gActiveCAD.SetLayer(-1, lyUSFront)
 		gActiveCAD.SetColor(-1, colUSFront)
 		AddLineBP(FArmDepth, FSideWaist)
 		'Princess Seam
@@ -1015,7 +1015,7 @@ Module modSheathHemlineShapesNEW
 	''' or 2, and every other fit gets straight lines.
 	''' </summary>
 	Friend Sub NEWVHemlineFront(ByRef FArmDepth As modStructures.Point2d, ByRef FSideWaist As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FSideHem As modStructures.Point2d)
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		FrontFinLength = -(udtSetting.FinLength)
 		HemAllowance = udtSetting.HemWidth
@@ -1335,15 +1335,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 103)
+				gActiveCAD.SetLayer(-1, lyUSSFront)
 				gActiveCAD.SetColor(-1, colUSSFront)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 103)
+						gActiveCAD.SetLayer(-1, lyUSSFront)
 						gActiveCAD.SetColor(-1, colUSSFront)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 110)
+						gActiveCAD.SetLayer(-1, lyLSSFront)
 						gActiveCAD.SetColor(-1, colLSSFront)
 				End Select
 		End Select
@@ -1376,15 +1376,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 102)
+				gActiveCAD.SetLayer(-1, lyUSFront)
 				gActiveCAD.SetColor(-1, colUSFront)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 102)
+						gActiveCAD.SetLayer(-1, lyUSFront)
 						gActiveCAD.SetColor(-1, colUSFront)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 109)
+						gActiveCAD.SetLayer(-1, lyLSFront)
 						gActiveCAD.SetColor(-1, colLSFront)
 				End Select
 		End Select
@@ -1431,15 +1431,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 100)
+				gActiveCAD.SetLayer(-1, lyUFront)
 				gActiveCAD.SetColor(-1, colUFront)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 100)
+						gActiveCAD.SetLayer(-1, lyUFront)
 						gActiveCAD.SetColor(-1, colUFront)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 108)
+						gActiveCAD.SetLayer(-1, lyLFront)
 						gActiveCAD.SetColor(-1, colLFront)
 				End Select
 		End Select
@@ -1499,15 +1499,15 @@ Module modSheathHemlineShapesNEW
 	Friend Sub NEWSkirtBackPrincessPanelHemShapes(ByRef CbHem As modStructures.Point2d, ByRef BCenterHem As modStructures.Point2d, ByRef BPanelHem As modStructures.Point2d, ByRef WaistLeftDart As modStructures.Point2d, ByRef WaistRightDart As modStructures.Point2d, ByRef SideWaistRightDart As modStructures.Point2d, ByRef SideWaistLeftDart As modStructures.Point2d, ByRef BLDartPoint As modStructures.Point2d, ByRef SideBLDartPoint As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 106)
+				gActiveCAD.SetLayer(-1, lyUSSBack)
 				gActiveCAD.SetColor(-1, colUSSBack)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 106)
+						gActiveCAD.SetLayer(-1, lyUSSBack)
 						gActiveCAD.SetColor(-1, colUSSBack)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 114)
+						gActiveCAD.SetLayer(-1, lyLSSBack)
 						gActiveCAD.SetColor(-1, colLSSBack)
 				End Select
 		End Select
@@ -1536,15 +1536,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 105)
+				gActiveCAD.SetLayer(-1, lyUSBack)
 				gActiveCAD.SetColor(-1, colUSBack)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 105)
+						gActiveCAD.SetLayer(-1, lyUSBack)
 						gActiveCAD.SetColor(-1, colUSBack)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 113)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 				End Select
 		End Select
@@ -1581,15 +1581,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 104)
+				gActiveCAD.SetLayer(-1, lyUBack)
 				gActiveCAD.SetColor(-1, colUBack)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 104)
+						gActiveCAD.SetLayer(-1, lyUBack)
 						gActiveCAD.SetColor(-1, colUBack)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 112)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 				End Select
 		End Select
@@ -1654,15 +1654,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 103)
+				gActiveCAD.SetLayer(-1, lyUSSFront)
 				gActiveCAD.SetColor(-1, colUSSFront)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 103)
+						gActiveCAD.SetLayer(-1, lyUSSFront)
 						gActiveCAD.SetColor(-1, colUSSFront)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 110)
+						gActiveCAD.SetLayer(-1, lyLSSFront)
 						gActiveCAD.SetColor(-1, colLSSFront)
 				End Select
 		End Select
@@ -1691,15 +1691,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 102)
+				gActiveCAD.SetLayer(-1, lyUSFront)
 				gActiveCAD.SetColor(-1, colUSFront)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 102)
+						gActiveCAD.SetLayer(-1, lyUSFront)
 						gActiveCAD.SetColor(-1, colUSFront)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 109)
+						gActiveCAD.SetLayer(-1, lyLSFront)
 						gActiveCAD.SetColor(-1, colLSFront)
 				End Select
 		End Select
@@ -1745,15 +1745,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 100)
+				gActiveCAD.SetLayer(-1, lyUFront)
 				gActiveCAD.SetColor(-1, colUFront)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 100)
+						gActiveCAD.SetLayer(-1, lyUFront)
 						gActiveCAD.SetColor(-1, colUFront)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 108)
+						gActiveCAD.SetLayer(-1, lyLFront)
 						gActiveCAD.SetColor(-1, colLFront)
 				End Select
 		End Select
@@ -1815,15 +1815,15 @@ Module modSheathHemlineShapesNEW
 		End Select
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 106)
+				gActiveCAD.SetLayer(-1, lyUSSBack)
 				gActiveCAD.SetColor(-1, colUSSBack)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 106)
+						gActiveCAD.SetLayer(-1, lyUSSBack)
 						gActiveCAD.SetColor(-1, colUSSBack)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 114)
+						gActiveCAD.SetLayer(-1, lyLSSBack)
 						gActiveCAD.SetColor(-1, colLSSBack)
 				End Select
 		End Select
@@ -1852,15 +1852,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 105)
+				gActiveCAD.SetLayer(-1, lyUSBack)
 				gActiveCAD.SetColor(-1, colUSBack)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 105)
+						gActiveCAD.SetLayer(-1, lyUSBack)
 						gActiveCAD.SetColor(-1, colUSBack)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 113)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 				End Select
 		End Select
@@ -1899,15 +1899,15 @@ Module modSheathHemlineShapesNEW
 
 		Select Case giGarmentType
 			Case 2, 4, 7
-				gActiveCAD.SetLayer(-1, 104)
+				gActiveCAD.SetLayer(-1, lyUBack)
 				gActiveCAD.SetColor(-1, colUBack)
 			Case 3, 8
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
-						gActiveCAD.SetLayer(-1, 104)
+						gActiveCAD.SetLayer(-1, lyUBack)
 						gActiveCAD.SetColor(-1, colUBack)
 					Case L_SECTION
-						gActiveCAD.SetLayer(-1, 112)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 				End Select
 		End Select
@@ -1948,7 +1948,7 @@ Module modSheathHemlineShapesNEW
 	''' give (0,-21) to (-3,-21), then (-6.03,-18.5), then (-9.5,-17).
 	''' </summary>
 	Friend Sub NEWSheathShirtTailHemShapeFront(ByRef FSideWaist As modStructures.Point2d, FHip As Double)
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		FrontFinLength = -(udtSetting.FinLength)
 

@@ -56,7 +56,7 @@ Module modSheathKimonoStyles
 
 		'*************************** DRAW FRONT FRONT SLEEVE ************************************************************************
 
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 
 		' Locate necks here
@@ -158,9 +158,9 @@ Module modSheathKimonoStyles
 		dpP0.X = gdpFShldPt.X + 2
 		dpP0.Y = Depth + 2
 		gsPieceName = "Front"
-		DrawStyleText(dpP0, 100)
+		DrawStyleText(dpP0, lyUFront)
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(100, colUFront, True)
+			AddSeams(lyUFront, colUFront, True)
 		End If
 		' Only style 2, constructed through the arm depth, needs a gusset. It is drawn from each
 		' front routine and not from the backs.
@@ -193,11 +193,11 @@ Module modSheathKimonoStyles
 		BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
 		' DRAW NECK LINE ****************************************************************************************************
-		DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+		DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
 		'*************************** DRAW BACK SLEEVE ************************************************************************
 
-		gActiveCAD.SetLayer(-1, 104)
+		gActiveCAD.SetLayer(-1, lyUBack)
 		gActiveCAD.SetColor(-1, colUBack)
 
 		' Locate necks here
@@ -340,14 +340,14 @@ Module modSheathKimonoStyles
 		dpP0.X = -(gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		gsPieceName = "Back"
-		DrawText(dpP0, 104)
+		DrawText(dpP0, lyUBack)
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(104, colUBack, True)
+			AddSeams(lyUBack, colUBack, True)
 		End If
 		' The back is shifted left by twice SleeveLength plus 6 so that it clears the front's
 		' sleeve. For example, SleeveLength 20 gives -52. The shift is kept in gdBackXOffset.
 		dpP0.X = -((udtSetting.SleeveLength + 6) * 2) : dpP0.Y = 0
-		SeparatePieces(104, dpP0)
+		SeparatePieces(lyUBack, dpP0)
 		gdBackXOffset = dpP0.X
 		Exit Sub
 
@@ -398,7 +398,7 @@ Module modSheathKimonoStyles
 
 		'*************************** DRAW FRONT FRONT SLEEVE ************************************************************************
 
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 
 		' Locate necks here
@@ -437,7 +437,7 @@ Module modSheathKimonoStyles
 		FilledRectangleMarking(P1)		' side notches for fac to dart triangle
 
 		'  Draw line form waist to fudartpt - left shoulder dart on Front Princess piece
-		gActiveCAD.SetLayer(-1, 102)
+		gActiveCAD.SetLayer(-1, lyUSFront)
 		gActiveCAD.SetColor(-1, colUSFront)
 		' On the side front, the dart legs stop 2 short of the dart point and are joined by an arc
 		' through a point 1.75 down the waist leg. This rounds the bust.
@@ -531,23 +531,23 @@ Module modSheathKimonoStyles
 		dpP0.X = ShoulderRight.X + 2
 		dpP0.Y = Depth + 2
 		gsPieceName = "Front"
-		DrawStyleText(dpP0, 100)
+		DrawStyleText(dpP0, lyUFront)
 
 		'************ PLACE SIDE FRONT PIECE DESCRIPTION 'SIDE FRONT' *************************
 		dpP0.X = FArmDepth.X + 2
 		dpP0.Y = FArmDepth.Y + 2
 		gsPieceName = "Side Front"
-		DrawText(dpP0, 102)
+		DrawText(dpP0, lyUSFront)
 
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(100, colUFront, True)
+			AddSeams(lyUFront, colUFront, True)
 		End If
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(102, colUSFront, True)
+			AddSeams(lyUSFront, colUSFront, True)
 		End If
 		' Only the side front is moved. The front stays in place.
 		dpP0.X = -3 : dpP0.Y = 0
-		SeparatePieces(102, dpP0)
+		SeparatePieces(lyUSFront, dpP0)
 
 		' Now Draw Gusset if required
 		If udtStyle.KimonoStyle = 2 Then
@@ -596,11 +596,11 @@ Module modSheathKimonoStyles
 		BUDartPoint.Y = BArmDepth.Y
 
 		' DRAW NECK LINE ****************************************************************************************************
-		DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+		DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
 		'*************************** DRAW BACK SLEEVE ************************************************************************
 
-		gActiveCAD.SetLayer(-1, 104)
+		gActiveCAD.SetLayer(-1, lyUBack)
 		gActiveCAD.SetColor(-1, colUBack)
 
 		' Locate necks here
@@ -639,7 +639,7 @@ Module modSheathKimonoStyles
 
 		' From here the sleeve, hem, placket and the right dart leg are drawn on the side back
 		' layer 105.
-		gActiveCAD.SetLayer(-1, 105)
+		gActiveCAD.SetLayer(-1, lyUSBack)
 		gActiveCAD.SetColor(-1, colUSBack)
 
 		' DRAW shoulder seam line for princess back
@@ -773,28 +773,28 @@ Module modSheathKimonoStyles
 		dpP0.X = -(gdBodyWidth - 1)
 		dpP0.Y = Depth + 2
 		gsPieceName = "Back"
-		DrawText(dpP0, 104)
+		DrawText(dpP0, lyUBack)
 
 		'************ PLACE SIDE BACK PIECE DESCRIPTION 'SIDE BACK' *************************
 		dpP0.X = BUDartPoint.X + 1
 		dpP0.Y = Depth + 2
 		gsPieceName = "Side Back"
-		DrawText(dpP0, 105)
+		DrawText(dpP0, lyUSBack)
 
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(104, colUBack, True)
+			AddSeams(lyUBack, colUBack, True)
 		End If
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(105, colUSBack, True)
+			AddSeams(lyUSBack, colUSBack, True)
 		End If
 		' The back is moved 3 further than the side back, so the two pieces don't overlap. Each
 		' offset is stored for later use.
 		dpP0.X = -(3 + ((udtSetting.SleeveLength + 6) * 2)) : dpP0.Y = 0
-		SeparatePieces(104, dpP0)
+		SeparatePieces(lyUBack, dpP0)
 		gdBackXOffset = dpP0.X
 
 		dpP0.X = -((udtSetting.SleeveLength + 6) * 2) : dpP0.Y = 0
-		SeparatePieces(105, dpP0)
+		SeparatePieces(lyUSBack, dpP0)
 		gdSideBackXOffset = dpP0.X
 
 		Exit Sub
@@ -805,7 +805,7 @@ Module modSheathKimonoStyles
 	''' way). It is drawn only for kimono style 2.
 	''' </summary>
 	Friend Sub DrawGusset()
-		gActiveCAD.SetLayer(-1, 129)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 
 		Dim LeftWaistPt As Point2d, len1 As Double, len2 As Double
@@ -839,14 +839,14 @@ Module modSheathKimonoStyles
 		RectangleMarking(dpP0)
 
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(129, colFacingFront, False)   ' Gusset
+			AddSeams(lyFacingFront, colFacingFront, False)   ' Gusset
 		End If
 		'******************************************************
 		'**************** SEPARATE FACING PIECES **************
 		'******************************************************
 
 		dpP0.X = 5 : dpP0.Y = 1
-		SeparatePieces(129, dpP0)
+		SeparatePieces(lyFacingFront, dpP0)
 
 	End Sub
 
@@ -896,7 +896,7 @@ Module modSheathKimonoStyles
 
 		'*************************** DRAW FRONT FRONT SLEEVE ************************************************************************
 
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 
 		' Locate necks here
@@ -939,7 +939,7 @@ Module modSheathKimonoStyles
 		FilledRectangleMarking(P1)		' side notches for fac to dart triangle
 
 		'  Draw line form waist to fudartpt - left shoulder dart on Front Princess piece
-		gActiveCAD.SetLayer(-1, 102)
+		gActiveCAD.SetLayer(-1, lyUSFront)
 		gActiveCAD.SetColor(-1, colUSFront)
 		Locate(FUDartPoint, ShoulderLeft, 2, P0)
 		Locate(FUDartPoint, WaistLeftDart, 2, P1)			' 1/2 shoulder dart
@@ -1028,16 +1028,16 @@ Module modSheathKimonoStyles
 		dpP0.X = ShoulderRight.X + 3
 		dpP0.Y = FArmDepth.Y - 1
 		gsPieceName = "Front"
-		DrawStyleText(dpP0, 100)
+		DrawStyleText(dpP0, lyUFront)
 
 		'************ PLACE SIDE FRONT PIECE DESCRIPTION 'SIDE FRONT' *************************
 		dpP0.X = FArmDepth.X + 4
 		dpP0.Y = FArmDepth.Y - 1
 		gsPieceName = "Side Front"
-		DrawText(dpP0, 102)
+		DrawText(dpP0, lyUSFront)
 
 		' Draw CF Stright Grain Line `
-		gActiveCAD.SetLayer(-1, 100)
+		gActiveCAD.SetLayer(-1, lyUFront)
 		gActiveCAD.SetColor(-1, colUFront)
 		' The centre front grain line runs from the hem up to the upper dart point's height.
 		dpP0.X = 0 : dpP0.Y = FrontFinLength
@@ -1110,13 +1110,13 @@ Module modSheathKimonoStyles
 			End If
 		End If
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(100, colUFront, True)
+			AddSeams(lyUFront, colUFront, True)
 		End If
 		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
-			AddSeams(102, colUSFront, True)
+			AddSeams(lyUSFront, colUSFront, True)
 		End If
 		dpP0.X = -4 : dpP0.Y = 0
-		SeparatePieces(102, dpP0)
+		SeparatePieces(lyUSFront, dpP0)
 
 		If udtStyle.KimonoStyle = 2 Then
 			DrawGusset()

@@ -90,7 +90,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathArmscyePrincessFront()
         Try
-            gActiveCAD.SetLayer(-1, 100.0R)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             ' This refills the shared lengths, including any FrontFinLength left changed by
             ' SheathRuchedSidePanel.
@@ -175,7 +175,7 @@ Module modSheathPrincess
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             DrawLowerFrontArmhole(ArmscyeBottom, FArmDepth)
 
@@ -217,22 +217,22 @@ Module modSheathPrincess
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 102)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             ' Seam allowances are added per layer and only when SeamAll is positive.
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
 
             ' Only the side front moves. The centre front stays where it was drafted.
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -245,7 +245,7 @@ Module modSheathPrincess
     ''' no exception handler, so an error reaches the caller.
     ''' </summary>
     Friend Sub SheathArmscyePrincessBack()
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -266,9 +266,9 @@ Module modSheathPrincess
 
         ' Layer and colour are set again after DrawNecklineBack so the dart lines land on layer
         ' 104.
-        DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         WaistLeftDart.X = BUDartPoint.X - BWDart / 2 : WaistLeftDart.Y = 0
         WaistRightDart.X = BUDartPoint.X + BWDart / 2 : WaistRightDart.Y = 0
@@ -299,7 +299,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - (1 / 4) : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
 
@@ -325,25 +325,25 @@ Module modSheathPrincess
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Side Back" : DrawText(dpP0, 105)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         ' The side back moves to the offset, and the centre back goes 3 further toward negative X.
         ' Both final X offsets are kept in globals after this routine returns.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3 : dpP0.Y = 0
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -353,7 +353,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathShoulderPrincessFront()
         Try
-            gActiveCAD.SetLayer(-1, 100.0R)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
@@ -410,7 +410,7 @@ Module modSheathPrincess
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             ' The side-front shoulder runs from its seam point to the turned shoulder point.
             AddLineBP(ShoulderLeft, ShoulderPt)
@@ -444,20 +444,20 @@ Module modSheathPrincess
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 102)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
 
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -470,7 +470,7 @@ Module modSheathPrincess
     ''' and curves from gdpBShoulderDtPt to the apex through a point 1/4 above it.
     ''' </summary>
     Friend Sub SheathShoulderPrincessBack()
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Depth = udtMeas.Cb / 2
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -484,9 +484,9 @@ Module modSheathPrincess
         BWDart = GetBackDartWidth(BWaist, BHip)
         BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
 
-        DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         WaistLeftDart.X = BUDartPoint.X - BWDart / 2 : WaistLeftDart.Y = 0
         WaistRightDart.X = BUDartPoint.X + BWDart / 2 : WaistRightDart.Y = 0
@@ -514,7 +514,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - 1 / 4 : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         ' The side back takes the right dart leg out to the shoulder point.
         AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -540,22 +540,22 @@ Module modSheathPrincess
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Side Back" : DrawText(dpP0, 105)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -565,7 +565,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathNecklinePrincessFront()
         Try
-            gActiveCAD.SetLayer(-1, 100.0R)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -608,7 +608,7 @@ Module modSheathPrincess
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
@@ -642,20 +642,20 @@ Module modSheathPrincess
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 102)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
 
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -668,7 +668,7 @@ Module modSheathPrincess
     ''' gdpLeftBackDt and gdpRightBackDt.
     ''' </summary>
     Friend Sub SheathNecklinePrincessBack()
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -683,9 +683,9 @@ Module modSheathPrincess
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
 
-        DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         WaistLeftDart.X = BUDartPoint.X - BWDart / 2 : WaistLeftDart.Y = 0
         WaistRightDart.X = BUDartPoint.X + BWDart / 2 : WaistRightDart.Y = 0
@@ -696,7 +696,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - 1 / 4 : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         AddLineBP(BUDartPoint, gdpRightBackDt)
         DrawBackShoulderLine(gdpBNeckPt, gdpBShldPt)
@@ -730,22 +730,22 @@ Module modSheathPrincess
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Side Back" : DrawText(dpP0, 105)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -756,7 +756,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathPrincessPanelFront()
         Try
-            gActiveCAD.SetLayer(-1, 100.0R)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -819,7 +819,7 @@ Module modSheathPrincess
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             AddLineBP(ShoulderLeft, ShoulderPt)
             DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
@@ -846,7 +846,7 @@ Module modSheathPrincess
             AddLineBP(SideFUDartPoint, SideWaistRightDart)
             FilledRectangleMarking(ArmscyeBottom)
             FilledRectangleMarking(SideFUDartPoint)
-            gActiveCAD.SetLayer(-1, 103.0R)
+            gActiveCAD.SetLayer(-1, lyUSSFront)
             gActiveCAD.SetColor(-1, colUSSFront)
             AddLineBP(ArmscyeBottom, SideFUDartPoint)
             FilledRectangleMarking(SideFUDartPoint)
@@ -866,29 +866,29 @@ Module modSheathPrincess
                 DrawSheathPrincessPanelFrontSkirt(FUDartPoint, SideFUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = SideWaistRightDart.X + 1 / 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front Center Panel" : DrawText(dpP0, 102)
+            gsPieceName = "Front Center Panel" : DrawText(dpP0, lyUSFront)
             dpP0.X = FArmDepth.X + 1 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 103)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(103, colUSSFront, True)
+                AddSeams(lyUSSFront, colUSSFront, True)
             End If
 
             ' The centre panel moves to the offset and the side front goes 3 further toward
             ' negative X.
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
-            dpP0.X = dpP0.X - 3 : SeparatePieces(103, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
+            dpP0.X = dpP0.X - 3 : SeparatePieces(lyUSSFront, dpP0)
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             GeneralError(MethodName, ex)
@@ -900,7 +900,7 @@ Module modSheathPrincess
     ''' centre panel (105) and side back (106).
     ''' </summary>
     Friend Sub SheathPrincessPanelBack()
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -912,9 +912,9 @@ Module modSheathPrincess
         Depth = udtMeas.Cb / 2
         BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
 
-        DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
+        DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         BWDart = GetBackDartWidth(BWaist, BHip)
@@ -943,7 +943,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - 1 / 4 : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -965,7 +965,7 @@ Module modSheathPrincess
         AddLineBP(SideBUDartPoint, SideWaistLeftDart)
         FilledCircleMarking(ArmscyeTop)
 
-        gActiveCAD.SetLayer(-1, 106.0R)
+        gActiveCAD.SetLayer(-1, lyUSSBack)
         gActiveCAD.SetColor(-1, colUSSBack)
         AddLineBP(ArmscyeTop, SideBUDartPoint)
         AddLineBP(SideBUDartPoint, SideWaistRightDart)
@@ -988,32 +988,32 @@ Module modSheathPrincess
             DrawSheathPrincessPanelBackSkirt(BUDartPoint, SideBUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 1 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Back Center Panel" : DrawText(dpP0, 105)
+        gsPieceName = "Back Center Panel" : DrawText(dpP0, lyUSBack)
         dpP0.X = BArmDepth.X - 3 : dpP0.Y = BArmDepth.Y - 2
-        gsPieceName = "Side Back" : DrawText(dpP0, 106)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSSBack)
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(106, colUSSBack, True)
+            AddSeams(lyUSSBack, colUSSBack, True)
         End If
 
         ' The side back goes to the offset, the centre panel 3 further and the centre back 3 more.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(106, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
 
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -1023,7 +1023,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathOffShoulderArmscyePrincessFront()
         Try
-            gActiveCAD.SetLayer(-1, 100.0R)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -1048,7 +1048,7 @@ Module modSheathPrincess
             ArmscyeTop.X = gdpFShldPt.X + 0.375 - udtSetting.FChestWidth
             ArmscyeTop.Y = gdpFShldPt.Y - ((gdpFShldPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel + (BustAdj * 2)
             LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
-            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, 100, colUFront)
+            OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, lyUFront, colUFront)
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
             gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
@@ -1068,7 +1068,7 @@ Module modSheathPrincess
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             DrawLowerFrontArmhole(ArmscyeBottom, FArmDepth)
 
@@ -1102,20 +1102,20 @@ Module modSheathPrincess
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = WaistRightDart.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 102)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
 
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -1124,7 +1124,7 @@ Module modSheathPrincess
     End Sub
 
     Friend Sub SheathOffShoulderArmscyePrincessBack()
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -1146,7 +1146,7 @@ Module modSheathPrincess
         LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
 
         CalcBackShoulderDarts()
-        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, 104, colUBack)
+        OffShoulderBackNeckline(ArmscyeTop, BackFinLength, lyUBack, colUBack)
 
         AddLineBP(BUDartPoint, WaistLeftDart)
         ' The centre-back princess curve leaves ArmscyeTop through a point 1/4 toward the centre
@@ -1157,7 +1157,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - (1 / 4) : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         ' The underarm is worked out only after the centre back lines are drawn, so it shapes only
         ' the side back.
@@ -1187,24 +1187,24 @@ Module modSheathPrincess
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Side Back" : DrawText(dpP0, 105)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
 
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3 : dpP0.Y = 0
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -1215,7 +1215,7 @@ Module modSheathPrincess
     Friend Sub SheathInsetPanelFront()
         Try
             Dim FinLengthAdj As Double = 0
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -1283,7 +1283,7 @@ Module modSheathPrincess
             FilledRectangleMarking(P0)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             AddLineBP(ShoulderLeft, ShoulderPt)
             DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
@@ -1308,7 +1308,7 @@ Module modSheathPrincess
             AddLineBP(SideFUDartPoint, SideWaistRightDart)
             FilledRectangleMarking(ArmscyeBottom)
             FilledRectangleMarking(SideFUDartPoint)
-            gActiveCAD.SetLayer(-1, 103.0R)
+            gActiveCAD.SetLayer(-1, lyUSSFront)
             gActiveCAD.SetColor(-1, colUSSFront)
             AddLineBP(ArmscyeBottom, SideFUDartPoint)
             FilledRectangleMarking(SideFUDartPoint)
@@ -1327,27 +1327,27 @@ Module modSheathPrincess
                 DrawSheathPrincessPanelFrontSkirt(FUDartPoint, SideFUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = SideWaistRightDart.X + 1 / 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front Center Panel" : DrawText(dpP0, 102)
+            gsPieceName = "Front Center Panel" : DrawText(dpP0, lyUSFront)
             dpP0.X = FArmDepth.X + 1 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 103)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(103, colUSSFront, True)
+                AddSeams(lyUSSFront, colUSSFront, True)
             End If
 
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
-            dpP0.X = dpP0.X - 3 : SeparatePieces(103, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
+            dpP0.X = dpP0.X - 3 : SeparatePieces(lyUSSFront, dpP0)
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             GeneralError(MethodName, ex)
@@ -1360,7 +1360,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathInsetPanelBack()
         Dim FinLengthAdj As Double = 0
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -1408,7 +1408,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - 1 / 4 : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
@@ -1430,7 +1430,7 @@ Module modSheathPrincess
         AddLineBP(SideBUDartPoint, SideWaistLeftDart)
         FilledCircleMarking(ArmscyeTop)
 
-        gActiveCAD.SetLayer(-1, 106.0R)
+        gActiveCAD.SetLayer(-1, lyUSSBack)
         gActiveCAD.SetColor(-1, colUSSBack)
         AddLineBP(ArmscyeTop, SideBUDartPoint)
         AddLineBP(SideBUDartPoint, SideWaistRightDart)
@@ -1447,30 +1447,30 @@ Module modSheathPrincess
             DrawSheathPrincessPanelBackSkirt(BUDartPoint, SideBUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 1 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Back Center Panel" : DrawText(dpP0, 105)
+        gsPieceName = "Back Center Panel" : DrawText(dpP0, lyUSBack)
         dpP0.X = BArmDepth.X - 3 : dpP0.Y = BArmDepth.Y - 2
-        gsPieceName = "Side Back" : DrawText(dpP0, 106)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSSBack)
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(106, colUSSBack, True)
+            AddSeams(lyUSSBack, colUSSBack, True)
         End If
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(106, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -1485,7 +1485,7 @@ Module modSheathPrincess
             Dim DartHemPt As modStructures.Point2d
             Dim CenterHemPt As modStructures.Point2d
             Dim FinLengthAdj As Double = 0
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
@@ -1536,7 +1536,7 @@ Module modSheathPrincess
             Else
                 Int2.Y = ((udtMeas.Cf) - udtSetting.FNeckDepth)
             End If
-            DrawAlternateCenterFront(Int2, FinLengthAdj, 0, HemAllowance, 100, colUFront)
+            DrawAlternateCenterFront(Int2, FinLengthAdj, 0, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
@@ -1589,7 +1589,7 @@ Module modSheathPrincess
                 DrawHemline(dpP0, dpP1)
             End If
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             AddLineBP(ShoulderLeft, ShoulderPt)
@@ -1703,19 +1703,19 @@ Module modSheathPrincess
             End If
 
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 102)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -1728,7 +1728,7 @@ Module modSheathPrincess
     ''' sized from the front.
     ''' </summary>
     Friend Sub SheathRuchedInsetBack()
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Dim CBpt As modStructures.Point2d
 
@@ -1780,7 +1780,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X : dpP0.Y = 0
         AddLineBP(BUDartPoint, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
         AddLineBP(ShoulderPt, gdpRightBackDt)
@@ -1812,21 +1812,21 @@ Module modSheathPrincess
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Side Back" : DrawText(dpP0, 105)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 
@@ -1837,7 +1837,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathRuchedSideFront()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
@@ -1916,10 +1916,10 @@ Module modSheathPrincess
 
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             dpP0.X = ArmscyeTop.X / 2 : dpP0.Y = ArmscyeTop.Y
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             ' The front armhole point is passed on so the side panel's front edge lines up with
             ' it.
             SheathRuchedSideBack(ArmscyeTop)
@@ -1934,7 +1934,7 @@ Module modSheathPrincess
     ''' Ruched side back, the mirror of the front. It ends by drawing the side panel.
     ''' </summary>
     Friend Sub SheathRuchedSideBack(ByVal FArmPoint As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -1954,8 +1954,8 @@ Module modSheathPrincess
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth - udtSetting.Armdrop
 
-        DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104.0R)
+        DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -2002,16 +2002,16 @@ Module modSheathPrincess
         End Select
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If udtStyle.BKickPleat Then
             DrawBackKickPleat(FrontFinLength)
         End If
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = Depth
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         ' The back piece moves to the armhole X.
         dpP0.X = ArmscyeTop.X : dpP0.Y = 0
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         Dim ArmscyePoint As modStructures.Point2d
         ArmscyePoint.X = ArmscyeTop.X : ArmscyePoint.Y = ArmscyeTop.Y
         SheathRuchedSidePanel(FArmPoint, ArmscyePoint)
@@ -2042,7 +2042,7 @@ Module modSheathPrincess
             FrontFinLength = -(LegLength * 2 - udtSetting.FinLength) 'Ruching Extension
         End If
 
-        gActiveCAD.SetLayer(-1, 102.0R)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         dpP1.X = FArmPoint.X - 1 / 20 : dpP1.Y = FArmPoint.Y - 1 / 4
         AddArcBP(FArmPoint, dpP1, FArmDepth)
@@ -2106,14 +2106,14 @@ Module modSheathPrincess
 
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(102, colUSFront, True)
+            AddSeams(lyUSFront, colUSFront, True)
         End If
         dpP0.X = BArmPoint.X + 1 : dpP0.Y = FArmDepth.Y - 2
-        gsPieceName = "Side Panel" : DrawText(dpP0, 102)
+        gsPieceName = "Side Panel" : DrawText(dpP0, lyUSFront)
 
         ' The panel moves by 4 plus half the chest ease. For example, ChestEase 3 gives -5.5.
         dpP0.X = -(4 + udtSetting.ChestEase / 2) : dpP0.Y = 0
-        SeparatePieces(102, dpP0)
+        SeparatePieces(lyUSFront, dpP0)
 
     End Sub
 
@@ -2125,7 +2125,7 @@ Module modSheathPrincess
         Try
             Dim Int2 As modStructures.Point2d
             Dim BackExt As Double = 0
-            gActiveCAD.SetLayer(-1, 100.0R)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             GetExtensions(FExtension, BackExt)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -2161,7 +2161,7 @@ Module modSheathPrincess
 
             ' The top edge of the centre front sits 1 above the underarm point.
             Int2.X = 0 : Int2.Y = FArmDepth.Y + 1
-            DrawAlternateCenterFront(Int2, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            DrawAlternateCenterFront(Int2, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             ' This replaces the turned shoulder points. On both pieces the top of the princess
             ' seam is at the bust-point X at underarm height.
@@ -2183,7 +2183,7 @@ Module modSheathPrincess
             Locate(FUDartPoint, WaistRightDart, 2, P1)
             FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 102.0R)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             dpP0.X = FArmDepth.X : dpP0.Y = FArmDepth.Y + 1
@@ -2220,19 +2220,19 @@ Module modSheathPrincess
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
             dpP0.X = ShoulderRight.X + 1 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front" : DrawStyleText(dpP0, 100)
+            gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 2 : dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Side Front" : DrawText(dpP0, 102)
+            gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
             Else
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -2246,7 +2246,7 @@ Module modSheathPrincess
     ''' </summary>
     Friend Sub SheathBandeauShoulderPrincessBack()
         Dim CBpt As modStructures.Point2d
-        gActiveCAD.SetLayer(-1, 104.0R)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Depth = udtMeas.Cb / 2
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -2290,7 +2290,7 @@ Module modSheathPrincess
         dpP0.X = WaistLeftDart.X - (1 / 4) : dpP0.Y = WaistLeftDart.Y
         DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105.0R)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         dpP0.X = ShoulderRight.X : dpP0.Y = ShoulderRight.Y + 1
         dpP1.X = BArmDepth.X : dpP1.Y = BArmDepth.Y + 1
@@ -2322,23 +2322,23 @@ Module modSheathPrincess
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Back" : DrawText(dpP0, 104)
+        gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
-        gsPieceName = "Side Back" : DrawText(dpP0, 105)
+        gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
 
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
         Else
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0) : gdSideBackXOffset = dpP0.X
+        SeparatePieces(lyUSBack, dpP0) : gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        SeparatePieces(104, dpP0) : gdBackXOffset = dpP0.X
+        SeparatePieces(lyUBack, dpP0) : gdBackXOffset = dpP0.X
 
     End Sub
 End Module

@@ -77,7 +77,7 @@ Friend Module modSheathRaglanStyles
             RaglanNecklines(BustAdj, FrontFinLength, BackFinLength, HemAllowance)
 
             'raglan armhole shapes
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             ' These offsets, 1/8 out and 3/4 down from the shoulder point, match UarmMid in
             ' CalcRaglanSleeveFrontArmhole, so the curve used for placement is the one that gets
@@ -151,7 +151,7 @@ Friend Module modSheathRaglanStyles
 
             If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             'Draw back pattern shape
             SheathRaglanBack()
@@ -160,7 +160,7 @@ Friend Module modSheathRaglanStyles
             dpP0.X = gdpFShldPt.X
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             'update armhole info
             CalcRaglanSleeveFrontArmhole(FArmDepth)
@@ -177,7 +177,7 @@ Friend Module modSheathRaglanStyles
     ''' that name.
     ''' </summary>
     Friend Sub SheathRaglanBack()
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         'parameters for front skirt finishing
@@ -239,13 +239,13 @@ Friend Module modSheathRaglanStyles
         dpP0.Y = Depth + 2
 
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
 
         'separate pieces
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
         'Update info for sleeve
@@ -257,7 +257,7 @@ Friend Module modSheathRaglanStyles
         Try
             Dim dpInt As Point2d  'used only for locating
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             'add casing width for raised hip 
@@ -307,14 +307,14 @@ Friend Module modSheathRaglanStyles
             GetExtensions(FExtension, BExtension)
 
             'draw neckline closures
-            DrawCenterFront(0, BustAdj, (FrontFinLength - udtSetting.CfExtension), FExtension, HemAllowance, 100, colUFront)
+            DrawCenterFront(0, BustAdj, (FrontFinLength - udtSetting.CfExtension), FExtension, HemAllowance, lyUFront, colUFront)
 
             'extra neckline for Tight necklines
             FMidNeck.X = gdpFNeckPt.X + 0.6875 + udtSetting.FNeckWidth
             FMidNeck.Y = CfNeckPt.Y + 0.8125 + udtSetting.FNeckHeight
 
             'draw lower neckline on sleeve layer
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
             dpP1.X = gdpFNeckPt.X + 0.25
             dpP1.Y = CfNeckPt.Y + 1.75
@@ -359,7 +359,7 @@ Friend Module modSheathRaglanStyles
             AddLineBP(BottomWristPt, P1)
             FilledCircleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             'add bigger tight neckline detail on pattern layer
             dpP0.X = 0
@@ -397,17 +397,17 @@ Friend Module modSheathRaglanStyles
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
 
             'add seam Allowance
-            If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             dpP0.X = 0                  'sets where pieces will be aligned
             dpP0.Y = FTopWrist.Y
             dpP1.X = 0
             dpP1.Y = 0
 
-            AlignPieces(120, gdpFNeckPt, FTopWrist, dpP0, dpP1)
+            AlignPieces(lyUSleeve, gdpFNeckPt, FTopWrist, dpP0, dpP1)
 
             dpP0.X = 0                  'add grainlines
             dpP0.Y = FTopWrist.Y - 3
@@ -473,7 +473,7 @@ Friend Module modSheathRaglanStyles
         'draw back closure lines
         DrawCenterBack(BackFinLength, HemAllowance, BExtension, 104, colUBack)
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         dpP1.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
         dpP1.Y = CbNeckPt.Y + udtSetting.BNeckHeight
@@ -486,7 +486,7 @@ Friend Module modSheathRaglanStyles
         gdBNeckLength = LENGTHOFARC(CbNeckPt, dpP1, NeckPt)
 
         'extra neckline for thigh necklines
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
         gActiveCAD.SetColor(-1, colSleeve)
 
         dpP0.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth        'this point follow back neck curve
@@ -580,7 +580,7 @@ Friend Module modSheathRaglanStyles
 
         'Draw Back sleeve shape ----------------------------------------------------
         'Draw upper curve of sleeve at new back neckline
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         LocatePtArc(P0, P2, P1, 0.25, P4)               'add scoop
         AddArcBP(P0, P4, P2)
@@ -606,37 +606,37 @@ Friend Module modSheathRaglanStyles
         dpP1.X = 0
         dpP1.Y = 0
 
-        AlignPieces(119, gdpBNeckPt, TopWristPt, dpP0, dpP1)
+        AlignPieces(lySleeve, gdpBNeckPt, TopWristPt, dpP0, dpP1)
 
         'add piece name for sleeve
         dpP0.X = 1
         dpP0.Y = CbNeckPt.Y / 6
         gsPieceName = "Sleeve"
-        DrawText(dpP0, 119)
+        DrawText(dpP0, lySleeve)
 
-        ChangeLayers(119, 120, colUSleeve)
+        ChangeLayers(lySleeve, lyUSleeve, colUSleeve)
 
         'Draw back text
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbNeckPt.Y / 2
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         'Draw seam Allowance
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
         ' Seams on layer 120 come after ChangeLayers, so they cover both the front and back sleeve
         ' parts.
-        If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
 
         'separate pieces
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
         'separate sleeve
         dpP0.X = FHip * 1.5
         dpP0.Y = 10
-        SeparatePieces(120, dpP0)
+        SeparatePieces(lyUSleeve, dpP0)
     End Sub
 
     ''' <summary>

@@ -306,22 +306,22 @@ Module modSheathSkirts
     Friend Sub SheathStraightSkirtFront(ByRef FSideWaist As modStructures.Point2d, ByVal FHip As Double)
         Select Case udtStyleText.UStyle
             Case "Side Placket"
-                Call SheathStraightSkirtFrontForSidePlacket(FSideWaist, FHip, 100, colUFront)
+                Call SheathStraightSkirtFrontForSidePlacket(FSideWaist, FHip, lyUFront, colUFront)
             Case Else
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
                         ' Chooses the layer and colour for the drawing calls that follow. Garment
                         ' types not listed, and type 3 or 8 with component flags other than 1, 2,
                         ' 3 or 5, keep whatever layer was chosen before.
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 100)
+                                gActiveCAD.SetLayer(-1, lyUFront)
                                 gActiveCAD.SetColor(-1, colUFront)
                             Case 5
-                                gActiveCAD.SetLayer(-1, 108)
+                                gActiveCAD.SetLayer(-1, lyLFront)
                                 gActiveCAD.SetColor(-1, colLFront)
                         End Select
                 End Select
@@ -578,19 +578,19 @@ Module modSheathSkirts
         Dim dpBHem As New modStructures.Point2d
         Select Case udtStyleText.UStyle
             Case "Side Placket"
-                SheathStraightSkirtBackForSidePlacket(BSideWaist, BHip, 104, colUBack)
+                SheathStraightSkirtBackForSidePlacket(BSideWaist, BHip, lyUBack, colUBack)
             Case Else
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 104)
+                                gActiveCAD.SetLayer(-1, lyUBack)
                                 gActiveCAD.SetColor(-1, colUBack)
                             Case 5
-                                gActiveCAD.SetLayer(-1, 112)
+                                gActiveCAD.SetLayer(-1, lyLBack)
                                 gActiveCAD.SetColor(-1, colLBack)
                         End Select
                 End Select
@@ -805,14 +805,14 @@ Module modSheathSkirts
     ''' colUFront, and the hip point lies straight under the waist.
     ''' </summary>
     Friend Sub SheathStraightSkirtFrontForSidePlacket(ByVal FSideWaist As modStructures.Point2d, ByVal FHip As Double, ByVal iLayerNum As Integer, ByVal LayerColor As System.Drawing.Color)
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         FSideHip.X = FSideWaist.X
         FSideHip.Y = -udtSetting.HipDepth
         Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
         ' The marking runs from the side waist to the side hem before the vent is drawn.
         Call DrawMarkings(FSideWaist, FSideHem)
-        Call DrawFrontSideVent(FSideHem.Y, FSideWaist, FSideHip, FSideHem, 100, colUFront)
+        Call DrawFrontSideVent(FSideHem.Y, FSideWaist, FSideHip, FSideHem, lyUFront, colUFront)
         Call SkirtFrontHemShapes(CfHem, FSideHem)
         If udtStyle.FKickPleat Then
             Call DrawFrontKickPleat(0)
@@ -823,12 +823,12 @@ Module modSheathSkirts
     ''' by DrawSheathBackSkirt or the princess routines.
     ''' </summary>
     Friend Sub SheathStraightSkirtBackForSidePlacket(ByVal BSideWaist As modStructures.Point2d, ByVal BHip As Double, ByVal iLayerNum As Integer, ByVal LayerColor As System.Drawing.Color)
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         BSideHip.X = BSideWaist.X
         Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
         Call DrawMarkings(BSideWaist, BSideHem)
-        Call DrawBackSideVent(BSideHem.Y, BSideWaist, BSideHip, BSideHem, 104, colUBack)
+        Call DrawBackSideVent(BSideHem.Y, BSideWaist, BSideHip, BSideHem, lyUBack, colUBack)
         Call SkirtBackHemShapes(CbHem, BSideHem)
         If udtStyle.BKickPleat Then
             Call DrawBackKickPleat(BSideHem.Y)
@@ -845,15 +845,15 @@ Module modSheathSkirts
         Call GetExtensions(dNeckOffset, dNeckAngle)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 100)
+                gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                 End Select
         End Select
@@ -974,15 +974,15 @@ Module modSheathSkirts
     Friend Sub SheathFlaredSkirtBack(ByRef CbHem As modStructures.Point2d, ByRef BSideWaist As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104)
+                gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 112)
+                        gActiveCAD.SetLayer(-1, lyLBack)
                         gActiveCAD.SetColor(-1, colLBack)
                 End Select
         End Select
@@ -1091,7 +1091,7 @@ Module modSheathSkirts
         Dim dpFHem As New modStructures.Point2d
         Select Case udtStyleText.UStyle
             Case "Side Placket"
-                Call SheathStraightSkirtFrontForSidePlacket(FSideWaist, FHip, 100, colUFront)
+                Call SheathStraightSkirtFrontForSidePlacket(FSideWaist, FHip, lyUFront, colUFront)
             Case Else
                 If udtStyle.WaistFit = 3 Then
                     FSideHip.X = FSideWaist.X
@@ -1150,14 +1150,14 @@ Module modSheathSkirts
                     Case 3
                         Select Case udtStyle.ULength
                             Case 4
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                             Case Else
-                                gActiveCAD.SetLayer(-1, 109)
+                                gActiveCAD.SetLayer(-1, lyLSFront)
                                 gActiveCAD.SetColor(-1, colLSFront)
                         End Select
                     Case Else
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                 End Select
                 If FSideHem.Y >= -udtSetting.LFDartLength Then
@@ -1242,14 +1242,14 @@ Module modSheathSkirts
                             Case 3
                                 Select Case udtStyle.ULength
                                     Case 4
-                                        gActiveCAD.SetLayer(-1, 100)
+                                        gActiveCAD.SetLayer(-1, lyUFront)
                                         gActiveCAD.SetColor(-1, colUFront)
                                     Case Else
-                                        gActiveCAD.SetLayer(-1, 108)
+                                        gActiveCAD.SetLayer(-1, lyLFront)
                                         gActiveCAD.SetColor(-1, colLFront)
                                 End Select
                             Case Else
-                                gActiveCAD.SetLayer(-1, 100)
+                                gActiveCAD.SetLayer(-1, lyUFront)
                                 gActiveCAD.SetColor(-1, colUFront)
                         End Select
                         dpP0.X = 0
@@ -1273,14 +1273,14 @@ Module modSheathSkirts
                             Case 3
                                 Select Case udtStyle.ULength
                                     Case 4
-                                        gActiveCAD.SetLayer(-1, 102)
+                                        gActiveCAD.SetLayer(-1, lyUSFront)
                                         gActiveCAD.SetColor(-1, colUSFront)
                                     Case Else
-                                        gActiveCAD.SetLayer(-1, 109)
+                                        gActiveCAD.SetLayer(-1, lyLSFront)
                                         gActiveCAD.SetColor(-1, colLSFront)
                                 End Select
                             Case Else
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                         End Select
                         dpP0.X = FLDartPoint.X
@@ -1325,7 +1325,7 @@ Module modSheathSkirts
         Dim dpBHem As New modStructures.Point2d
         Select Case udtStyleText.UStyle
             Case "Side Placket"
-                SheathStraightSkirtBackForSidePlacket(BSideWaist, BHip, 104, colUBack)
+                SheathStraightSkirtBackForSidePlacket(BSideWaist, BHip, lyUBack, colUBack)
             Case Else
                 If udtStyle.WaistFit = 3 Then
                     BSideHip.X = BSideWaist.X
@@ -1356,7 +1356,7 @@ Module modSheathSkirts
                         CalcBackSkirtHemline(dpBHem, BSideHip, BSideHem)
                         ' Other garment types put the kick pleat on layer 104 at the side hem
                         ' level. The side-back layer is chosen only afterwards.
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                         If udtStyle.BKickPleat Then
                             Call DrawBackKickPleat(BSideHem.Y)
@@ -1398,14 +1398,14 @@ Module modSheathSkirts
                     Case 3
                         Select Case udtStyle.ULength
                             Case 4
-                                gActiveCAD.SetLayer(-1, 105)
+                                gActiveCAD.SetLayer(-1, lyUSBack)
                                 gActiveCAD.SetColor(-1, colUSBack)
                             Case Else
-                                gActiveCAD.SetLayer(-1, 113)
+                                gActiveCAD.SetLayer(-1, lyLSBack)
                                 gActiveCAD.SetColor(-1, colLSBack)
                         End Select
                     Case Else
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                 End Select
                 If BSideHem.Y >= -udtSetting.LBDartLength Then
@@ -1534,15 +1534,15 @@ Module modSheathSkirts
             'Front Flared Princess Skirt
             Select Case giGarmentType
                 Case 1, 2, 4, 7
-                    gActiveCAD.SetLayer(-1, 102)
+                    gActiveCAD.SetLayer(-1, lyUSFront)
                     gActiveCAD.SetColor(-1, colUSFront)
                 Case 3, 8
                     Select Case giComponentFlag
                         Case 1, 2, 3
-                            gActiveCAD.SetLayer(-1, 102)
+                            gActiveCAD.SetLayer(-1, lyUSFront)
                             gActiveCAD.SetColor(-1, colUSFront)
                         Case 5
-                            gActiveCAD.SetLayer(-1, 109)
+                            gActiveCAD.SetLayer(-1, lyLSFront)
                             gActiveCAD.SetColor(-1, colLSFront)
                     End Select
             End Select
@@ -1690,15 +1690,15 @@ Module modSheathSkirts
             gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
             Select Case giGarmentType
                 Case 1, 2, 4, 7
-                    gActiveCAD.SetLayer(-1, 100)
+                    gActiveCAD.SetLayer(-1, lyUFront)
                     gActiveCAD.SetColor(-1, colUFront)
                 Case 3, 8
                     Select Case giComponentFlag
                         Case 1, 2, 3
-                            gActiveCAD.SetLayer(-1, 100)
+                            gActiveCAD.SetLayer(-1, lyUFront)
                             gActiveCAD.SetColor(-1, colUFront)
                         Case 5
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                     End Select
             End Select
@@ -1771,15 +1771,15 @@ Module modSheathSkirts
             'Back Flared Princess Skirt
             Select Case giGarmentType
                 Case 1, 2, 4, 7
-                    gActiveCAD.SetLayer(-1, 105)
+                    gActiveCAD.SetLayer(-1, lyUSBack)
                     gActiveCAD.SetColor(-1, colUSBack)
                 Case 3, 8
                     Select Case giComponentFlag
                         Case 1, 2, 3
-                            gActiveCAD.SetLayer(-1, 105)
+                            gActiveCAD.SetLayer(-1, lyUSBack)
                             gActiveCAD.SetColor(-1, colUSBack)
                         Case 5
-                            gActiveCAD.SetLayer(-1, 113)
+                            gActiveCAD.SetLayer(-1, lyLSBack)
                             gActiveCAD.SetColor(-1, colLSBack)
                     End Select
             End Select
@@ -1912,15 +1912,15 @@ Module modSheathSkirts
             gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
             Select Case giGarmentType
                 Case 1, 2, 4, 7
-                    gActiveCAD.SetLayer(-1, 104)
+                    gActiveCAD.SetLayer(-1, lyUBack)
                     gActiveCAD.SetColor(-1, colUBack)
                 Case 3, 8
                     Select Case giComponentFlag
                         Case 1, 2, 3
-                            gActiveCAD.SetLayer(-1, 104)
+                            gActiveCAD.SetLayer(-1, lyUBack)
                             gActiveCAD.SetColor(-1, colUBack)
                         Case 5
-                            gActiveCAD.SetLayer(-1, 112)
+                            gActiveCAD.SetLayer(-1, lyLBack)
                             gActiveCAD.SetColor(-1, colLBack)
                     End Select
             End Select
@@ -1989,7 +1989,7 @@ Module modSheathSkirts
     ''' </summary>
     Friend Sub SheathStraightSkirtForWaist(ByRef FUDartPoint As modStructures.Point2d, ByVal dAngle As Double, ByRef FSideWaist As modStructures.Point2d)
         Dim dpZero As New modStructures.Point2d
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
@@ -2133,7 +2133,7 @@ Module modSheathSkirts
     ''' </summary>
     Friend Sub SheathRightStraightSkirtForWaist(ByRef DartPoint As modStructures.Point2d, ByVal dAngle As Double, ByRef FSideWaist As modStructures.Point2d)
         Dim dpZero As New modStructures.Point2d
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
@@ -2282,7 +2282,7 @@ Module modSheathSkirts
     ''' flared about the side waist.
     ''' </summary>
     Friend Sub SheathFlaredSkirtForWaist(ByRef DartPoint As modStructures.Point2d, ByVal dAngle As Double, ByRef FSideWaist As modStructures.Point2d, ByRef BSideWaist As modStructures.Point2d, ByVal FHip As Double)
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         FrontFinLength = -udtSetting.FinLength
         Select Case giFBodySide
@@ -2414,14 +2414,14 @@ Module modSheathSkirts
             Case 3
                 Select Case udtStyle.ULength
                     Case 4
-                        gActiveCAD.SetLayer(-1, 103)
+                        gActiveCAD.SetLayer(-1, lyUSSFront)
                         gActiveCAD.SetColor(-1, colUSSFront)
                     Case Else
-                        gActiveCAD.SetLayer(-1, 110)
+                        gActiveCAD.SetLayer(-1, lyLSSFront)
                         gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
             Case Else
-                gActiveCAD.SetLayer(-1, 103)
+                gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
         End Select
         If FSideHem.Y >= -udtSetting.LFDartLength Then
@@ -2543,14 +2543,14 @@ Module modSheathSkirts
             Case 3
                 Select Case udtStyle.ULength
                     Case 4
-                        gActiveCAD.SetLayer(-1, 106)
+                        gActiveCAD.SetLayer(-1, lyUSSBack)
                         gActiveCAD.SetColor(-1, colUSSBack)
                     Case Else
-                        gActiveCAD.SetLayer(-1, 114)
+                        gActiveCAD.SetLayer(-1, lyLSSBack)
                         gActiveCAD.SetColor(-1, colLSSBack)
                 End Select
             Case Else
-                gActiveCAD.SetLayer(-1, 106)
+                gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
         End Select
         If BSideHem.Y >= -udtSetting.LBDartLength Then
@@ -2670,15 +2670,15 @@ Module modSheathSkirts
         FSideHem.Y = 0
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 103)
+                gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 103)
+                        gActiveCAD.SetLayer(-1, lyUSSFront)
                         gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 110)
+                        gActiveCAD.SetLayer(-1, lyLSSFront)
                         gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
         End Select
@@ -2822,15 +2822,15 @@ Module modSheathSkirts
         dSideHemLength = LINELENGTH(FSideHem, dp2)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 102)
+                gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 109)
+                        gActiveCAD.SetLayer(-1, lyLSFront)
                         gActiveCAD.SetColor(-1, colLSFront)
                 End Select
         End Select
@@ -2913,15 +2913,15 @@ Module modSheathSkirts
         dSideFrontHemLength = LINELENGTH(dpSideHem, SideFrontHem)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 100)
+                gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 108)
+                        gActiveCAD.SetLayer(-1, lyLFront)
                         gActiveCAD.SetColor(-1, colLFront)
                 End Select
         End Select
@@ -3003,15 +3003,15 @@ Module modSheathSkirts
         BSideHip.Y = -udtSetting.HipDepth
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 106)
+                gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 106)
+                        gActiveCAD.SetLayer(-1, lyUSSBack)
                         gActiveCAD.SetColor(-1, colUSSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 114)
+                        gActiveCAD.SetLayer(-1, lyLSSBack)
                         gActiveCAD.SetColor(-1, colLSSBack)
                 End Select
         End Select
@@ -3145,15 +3145,15 @@ Module modSheathSkirts
         dSideHemLength = LINELENGTH(BSideHem, dp2)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 105)
+                gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 113)
+                        gActiveCAD.SetLayer(-1, lyLSBack)
                         gActiveCAD.SetColor(-1, colLSBack)
                 End Select
         End Select
@@ -3238,15 +3238,15 @@ Module modSheathSkirts
         dSideBackHemLength = LINELENGTH(dpSideHem, SideBackHem)
         Select Case giGarmentType
             Case 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104)
+                gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 112)
+                        gActiveCAD.SetLayer(-1, lyLBack)
                         gActiveCAD.SetColor(-1, colLBack)
                 End Select
         End Select

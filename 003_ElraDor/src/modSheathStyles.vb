@@ -346,7 +346,7 @@ Module modSheathStyles
 		'=========================================================================================
 
 		' Back layer
-		modGlobals.gActiveCAD.SetLayer(-1, 104)
+		modGlobals.gActiveCAD.SetLayer(-1, lyUBack)
 		' The layer above is set by number, and it is set again to ciUBack further down before the
 		' shoulder line.
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)

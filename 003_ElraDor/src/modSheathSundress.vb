@@ -51,7 +51,7 @@ Module modSheathSundress
                     DimPt2.Y = FArmDepth.Y
             End Select
             Call GetExtensions(FExtension, BExtension)
-            Call DrawAlternateCenterFront(DimPt2, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(DimPt2, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Call DrawBustPt(BustAdj)
             Select Case udtStyle.FNeckline
                 Case 22
@@ -125,7 +125,7 @@ Module modSheathSundress
             End If
             'Add Seams
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             'JOIN CBACK
@@ -133,7 +133,7 @@ Module modSheathSundress
             dpP0.X = -4
             dpP0.Y = Depth - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
         Catch ex As Exception
             ' The failing routine's name is passed on for the error report.
@@ -166,7 +166,7 @@ Module modSheathSundress
         Origin.X = -gdBodyWidth
         Origin.Y = BArmDepth.Y - 2
 
-        Call gActiveCAD.SetLayer(-1, 104)
+        Call gActiveCAD.SetLayer(-1, lyUBack)
         Call gActiveCAD.SetColor(-1, colUBack)
 
         Call GetExtensions(FExtension, BExtension)
@@ -174,7 +174,7 @@ Module modSheathSundress
 
         ' The layer and colour are set again so the armhole arc lands on layer 104 whatever
         ' DrawAlternateCenterBack left active.
-        Call gActiveCAD.SetLayer(-1, 104)
+        Call gActiveCAD.SetLayer(-1, lyUBack)
         Call gActiveCAD.SetColor(-1, colUBack)
         dpP1.X = -(gdBodyWidth - 1 / 4)
         dpP1.Y = Origin.Y
@@ -190,16 +190,16 @@ Module modSheathSundress
             Call DrawSheathBackSkirt(BSideWaist, BHip)
         End If
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         ' The same offset both separates the back piece and is recorded as gdBackXOffset.
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 
@@ -254,7 +254,7 @@ Module modSheathSundress
             FinPt.Y = FrontFinLength - udtSetting.CfExtension
             BaseLine.X = 0
             BaseLine.Y = YokeDepth
-            Call gActiveCAD.SetLayer(-1, 131)
+            Call gActiveCAD.SetLayer(-1, lyYFront)
             Call gActiveCAD.SetColor(-1, colYFront)
 
             'Draw the Yoke
@@ -348,7 +348,7 @@ Module modSheathSundress
                     Call AddLineBP(BaseLine, MidArcPt)
             End Select
 
-            Call gActiveCAD.SetLayer(-1, 100)
+            Call gActiveCAD.SetLayer(-1, lyUFront)
             Call gActiveCAD.SetColor(-1, colUFront)
             Call LocatePtArc(ArmscyeTop, LArmMid, FArmDepth, LegLength / 2 + 1 / 4, ArcPt)
 
@@ -372,7 +372,7 @@ Module modSheathSundress
                     LegLength = LINELENGTH(FArmDepth, FSideWaist)
                     Call LinePt(FSideWaist, FArmDepth, LegLength, dAngle, FArmDepth)
             End Select
-            Call DrawAlternateCenterFront(BaseLine, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(BaseLine, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.YokeStyle
                 Case 2
                     dpP1.X = -1 / 4
@@ -404,21 +404,21 @@ Module modSheathSundress
             dpP0.X = -4
             dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             dpP0.X = -4
             dpP0.Y = P0.Y - 1 / 4
             gsPieceName = "Yoke Front"
-            Call DrawText(dpP0, 131)
+            Call DrawText(dpP0, lyYFront)
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(131, colYFront, True)
+                Call AddSeams(lyYFront, colYFront, True)
             End If
             ' The front yoke is moved 4 in Y before the back is drafted.
             dpP0.X = 0
             dpP0.Y = 4
-            Call SeparatePieces(131, dpP0)
+            Call SeparatePieces(lyYFront, dpP0)
             Call SundressYokedBack()
 
         Catch ex As Exception
@@ -479,7 +479,7 @@ Module modSheathSundress
         Wpt.Y = YokeDepth
 
         'Draw the Yoke
-        Call gActiveCAD.SetLayer(-1, 132)
+        Call gActiveCAD.SetLayer(-1, lyYBack)
         Call gActiveCAD.SetColor(-1, colYBack)
         P0.X = -gdBodyWidth
         Select Case udtStyle.YokeStyle
@@ -522,7 +522,7 @@ Module modSheathSundress
             Case Else
                 Call AddLineBP(Wpt, MidArcPt)
         End Select
-        Call gActiveCAD.SetLayer(-1, 104)
+        Call gActiveCAD.SetLayer(-1, lyUBack)
         Call gActiveCAD.SetColor(-1, colUBack)
         Call LocatePtArc(ArmscyeTop, LArmMid, BArmDepth, LegLength / 2 + 1 / 4, ArcPt)
         Select Case udtStyle.WaistFit
@@ -568,22 +568,22 @@ Module modSheathSundress
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = P0.Y - 1 / 4
         gsPieceName = "Yoke Back"
-        Call DrawText(dpP0, 132)
+        Call DrawText(dpP0, lyYBack)
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            Call AddSeams(132, colYBack, True)
+            Call AddSeams(lyYBack, colYBack, True)
         End If
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         ' The yoke back keeps the back's X offset and only moves 4 in Y.
         dpP0.Y = 4
-        Call SeparatePieces(132, dpP0)
+        Call SeparatePieces(lyYBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub

@@ -308,7 +308,7 @@ Module modSheathWaistDarts
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.FDarts
                     Case 8, 9, 12
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                 End Select
             End If
@@ -539,7 +539,7 @@ Module modSheathWaistDarts
         End Select
         ' Puts layer 100 and colUFront back, including after the switch above. The narrow-dart
         ' exit earlier returns before any layer change is made.
-        Call modGlobals.gActiveCAD.SetLayer(-1, 100)
+        Call modGlobals.gActiveCAD.SetLayer(-1, lyUFront)
         Call modGlobals.gActiveCAD.SetColor(-1, colUFront)
 
     End Sub
@@ -738,7 +738,7 @@ Module modSheathWaistDarts
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.BDarts
                     Case 1 To 3
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                 End Select
             End If
@@ -966,7 +966,7 @@ Module modSheathWaistDarts
         End Select
         ' Puts back layer 104 and colUBack after any switch above. The narrow-dart exit returns
         ' before any switch.
-        Call modGlobals.gActiveCAD.SetLayer(-1, 104)
+        Call modGlobals.gActiveCAD.SetLayer(-1, lyUBack)
         Call modGlobals.gActiveCAD.SetColor(-1, colUBack)
     End Sub
     ''' <summary>
@@ -1158,7 +1158,7 @@ Module modSheathWaistDarts
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.FDarts
                     Case 8, 9, 12
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                 End Select
             End If
@@ -1525,7 +1525,7 @@ Module modSheathWaistDarts
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.BDarts
                     Case 1 To 3
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                 End Select
             End If

@@ -107,9 +107,9 @@ Module modSheathYoked
             ExtendedSeamlinePt.Y = YokeDepth
             ' Everything drawn after this goes to layer 100, the front; 101 is upper front, 102
             ' side front, 104 back and 105 side back.
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            Call DrawAlternateCenterFront(ExtendedSeamlinePt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(ExtendedSeamlinePt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             ' Semi-fitted (3) shifts the points sideways by YokeGathers. Other fits rotate each
             ' point about FSideWaist by dAngle, keeping its distance from FSideWaist. Subtracting
@@ -196,8 +196,8 @@ Module modSheathYoked
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -242,7 +242,7 @@ Module modSheathYoked
         GrainlineTop.Y = BackFinLength - udtSetting.CbExtension
         ExtendedSeamlinePt.X = -gdBodyWidth
         ExtendedSeamlinePt.Y = YokeDepth
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call DrawAlternateCenterBack(ExtendedSeamlinePt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
         ' This mirrors the front. Back X grows from centre back toward the side, so gathers are
@@ -302,11 +302,11 @@ Module modSheathYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        Call DrawText(dpP0, lyUBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 
@@ -364,9 +364,9 @@ Module modSheathYoked
             GrainlineTop.Y = FrontFinLength - udtSetting.CfExtension
             ExtendedSeamlinePt.X = 0
             ExtendedSeamlinePt.Y = YokeDepth
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            Call DrawAlternateCenterFront(ExtendedSeamlinePt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(ExtendedSeamlinePt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.WaistFit
                 Case 3
                     ArmscyeTop.X = ArmscyeTop.X - udtSetting.YokeGathers
@@ -423,8 +423,8 @@ Module modSheathYoked
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -468,7 +468,7 @@ Module modSheathYoked
         CbNeckPt.X = -gdBodyWidth : CbNeckPt.Y = YokeDepth
         GrainlineTop.X = -gdBodyWidth : GrainlineTop.Y = BackFinLength - udtSetting.CbExtension
         ExtendedSeamlinePt.X = -gdBodyWidth : ExtendedSeamlinePt.Y = YokeDepth
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call DrawAlternateCenterBack(ExtendedSeamlinePt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
         Select Case udtStyle.WaistFit
@@ -516,11 +516,11 @@ Module modSheathYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        Call DrawText(dpP0, lyUBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 
@@ -542,7 +542,7 @@ Module modSheathYoked
             Call CalcNeckShoulderPoints(BustAdj)
 
             ' This front routine also draws the back neckline and centre back, on layer 104.
-            Call DrawBackNeckline(BackFinLength, 104, colUBack)
+            Call DrawBackNeckline(BackFinLength, lyUBack, colUBack)
             Call DrawCenterBack(BackFinLength, HemAllowance, BExtension, 104, colUBack)
 
             Depth = udtMeas.Cb / 2
@@ -588,7 +588,7 @@ Module modSheathYoked
             ' front's edges meet here.
             CrossPt.X = -2
             CrossPt.Y = YokeDepth + 2
-            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
             Call LocateMid(NeckPt, ShoulderPt, MidShlth)
             Call AddLineBP(CrossPt, MidShlth)
@@ -616,7 +616,7 @@ Module modSheathYoked
             Call Locate(FArmDepth, FSideWaist, gdFSideseamLength / 2, SideSeamPt)
             Call AddLineBP(CrossPt, SideSeamPt)
             Call AddLineBP(FArmDepth, SideSeamPt)
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             ' DartIntersectPt is where the line through WaistRightDart and FUDartPoint meets the
             ' line from CrossPt to SideSeamPt.
@@ -649,7 +649,7 @@ Module modSheathYoked
             ' The right dart leg bounds the front piece and the left leg bounds the side front.
             ' The waist between WaistLeftDart and WaistRightDart therefore lies on neither piece.
             Call AddLineBP(WaistRightDart, FUDartPoint)
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             ' The edge from DartIntersectPt to FUDartPoint is drawn a second time, here on layer
             ' 102. That way the side front is closed along the edge it shares with the front on
@@ -666,27 +666,27 @@ Module modSheathYoked
             dpP0.X = DartIntersectPt.X + 1
             dpP0.Y = Depth
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = DartIntersectPt.Y + 1
             gsPieceName = "Upper Front"
-            Call DrawText(dpP0, 101) ' Draw text
+            Call DrawText(dpP0, lyUCFront) ' Draw text
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = SideSeamPt.Y - 1
             gsPieceName = "Side Front"
-            Call DrawText(dpP0, 102) ' Draw text
+            Call DrawText(dpP0, lyUSFront) ' Draw text
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUCFront, colUCFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             dpP0.X = -4
             dpP0.Y = 4
             ' The upper front moves by a fixed (-4, 4). The side front then uses the general front
             ' offset, which overwrites dpP0.
-            Call SeparatePieces(101, dpP0)
+            Call SeparatePieces(lyUCFront, dpP0)
             Call GetSeparatePiecesFrontOffset(dpP0)
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -747,9 +747,9 @@ Module modSheathYoked
                 Case Else 'case 1 square
             End Select
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            Call DrawAlternateCenterFront(ptSeamline, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(ptSeamline, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             Select Case udtStyle.YokeStyle
                 Case 2
@@ -779,8 +779,8 @@ Module modSheathYoked
             dpP0.X = -4
             dpP0.Y = ptSeamline.Y - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -830,7 +830,7 @@ Module modSheathYoked
             Case Else
                 'yoke style 1
         End Select
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call DrawAlternateCenterBack(ExtendedSeamlinePt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
         Select Case udtStyle.YokeStyle
@@ -859,10 +859,10 @@ Module modSheathYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = ExtendedSeamlinePt.Y - 1
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        Call DrawText(dpP0, lyUBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 
@@ -908,9 +908,9 @@ Module modSheathYoked
             ExtendedSeamlinePt.X = 0
             ExtendedSeamlinePt.Y = CfNeckPt.Y
             Call NecklineYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, BustAdj, CfNeckPt.Y)
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            Call DrawAlternateCenterFront(ExtendedSeamlinePt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(ExtendedSeamlinePt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.WaistFit
                 Case 3
                     ArmscyeTop.X = ArmscyeTop.X - udtSetting.YokeGathers
@@ -948,8 +948,8 @@ Module modSheathYoked
             End If
             dpP0.X = -4 : dpP0.Y = Depth
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -993,7 +993,7 @@ Module modSheathYoked
         Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         Call GetExtensions(FExtension, BExtension)
         Call NecklineYokeBack(BNeckPt, ShoulderPt, UArmMid, ArmscyeTop, BArmDepth, CbNeckPt.Y)
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         Call DrawAlternateCenterBack(ExtendedSeamlinePt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
@@ -1032,10 +1032,10 @@ Module modSheathYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        Call DrawText(dpP0, lyUBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 
@@ -1092,12 +1092,12 @@ Module modSheathYoked
             YokeDepth = udtMeas.Cf - udtSetting.FNeckDepth - udtSetting.FYokeDepth
 
             Call TuxedoYokeFront(NeckPt, ShoulderDartPt, BustAdj, YokeDepth)
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             Dim CfNeckPt As Point2d
             CfNeckPt.X = 0
             CfNeckPt.Y = YokeDepth
-            Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             Select Case udtStyle.WaistFit
                 Case 3
@@ -1187,8 +1187,8 @@ Module modSheathYoked
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = Depth
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -1253,12 +1253,12 @@ Module modSheathYoked
 
             Call ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, BustAdj, YokeDepth)
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             CfNeckPt.X = 0
             CfNeckPt.Y = ArmscyeTop.Y
 
-            Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
+            Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             dpP1.X = 0 : dpP1.Y = YokeDepth
             Call AddLineBP(ShoulderRight, dpP1)
             Call AddLineBP(ShoulderRight, FUDartPoint)
@@ -1276,7 +1276,7 @@ Module modSheathYoked
             Call Locate(FUDartPoint, WaistRightDart, 2, P1)
             Call FilledRectangleMarking(P0)
             Call FilledRectangleMarking(P1)
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call AddLineBP(ShoulderLeft, ArmscyeTop)
             gdFSideseamLength = LINELENGTH(FSideWaist, FArmDepth)
@@ -1330,17 +1330,17 @@ Module modSheathYoked
             dpP0.X = FUDartPoint.X + 0.5
             dpP0.Y = Depth
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100) ' Draw text
+            Call DrawStyleText(dpP0, lyUFront) ' Draw text
             dpP0.X = FArmDepth.X + 4.25
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             Call GetSeparatePiecesFrontOffset(dpP0)
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -1403,7 +1403,7 @@ Module modSheathYoked
         Call GetExtensions(FExtension, BExtension)
         ' This receives BNeckPt and the ShoulderPt relocated to gdFShLth.
         Call ArmscyeYokeBack(BNeckPt, ShoulderPt, UArmMid, ArmscyeTop, BArmDepth, YokeDepth)
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Dim CbYokePt As Point2d
         CbYokePt.X = -gdBodyWidth : CbYokePt.Y = ShoulderLeft.Y
@@ -1421,7 +1421,7 @@ Module modSheathYoked
         dpP0.Y = WaistLeftDart.Y
         Call DrawNotch(WaistLeftDart, dpP0)
 
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
 
         ' The side back's yoke edge starts at ArmscyeTop's X and ends where the princess seam
@@ -1475,22 +1475,22 @@ Module modSheathYoked
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        Call DrawText(dpP0, 105)
+        Call DrawText(dpP0, lyUSBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
 
         ' The side back is separated first and its offset saved. The back then moves 3 less in X
         ' than that offset, and gdBackXOffset records this second value.
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(105, dpP0)
+        Call SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 

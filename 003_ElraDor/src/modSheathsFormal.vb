@@ -76,7 +76,7 @@ Module modSheathsFormal
 
     Friend Sub SheathOffShoulderFront()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -97,7 +97,7 @@ Module modSheathsFormal
             ArmscyeTop.Y = gdpFShldPt.Y - ((gdpFShldPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel + (BustAdj * 2)
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - (0.25)
-            Call OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, 100, colUFront)
+            Call OffShoulderFrontNeckline(BustAdj, ArmscyeTop, FrontFinLength, lyUFront, colUFront)
             Call DrawBustPt(BustAdj)
             Call DrawLowerFrontArmhole(ArmscyeTop, FArmDepth)
             Call DrawFrontUpperDarts(NeckPt, FUDartPoint, SideTop, SideBottom, ShoulderLeft, ShoulderRight,
@@ -132,11 +132,11 @@ Module modSheathsFormal
             ' The skirt is left out when giGarmentType is 5. Seams are then also skipped, because
             ' AddSeams would otherwise run on the bodice alone.
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
             dpP0.X = FUDartPoint.X
             dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
         Catch ex As Exception
             ' The error is reported under this routine's name, found through reflection.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -147,7 +147,7 @@ Module modSheathsFormal
     ''' This routine has no error handler, so any exception passes to the caller.
     ''' </summary>
     Friend Sub SheathOffShoulderBack()
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         giBBodySide = 0
         Call GetChest(FChest, BChest)
@@ -165,7 +165,7 @@ Module modSheathsFormal
         ArmscyeTop.Y = gdpBShldPt.Y - ((gdpBShldPt.Y - BArmDepth.Y) / 2)
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - (0.25)
-        Call OffShoulderBackNeckline(ArmscyeTop, BackFinLength, 104, colUBack)
+        Call OffShoulderBackNeckline(ArmscyeTop, BackFinLength, lyUBack, colUBack)
         Call DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
         If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BArmDepth.X
@@ -178,15 +178,15 @@ Module modSheathsFormal
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        Call DrawText(dpP0, lyUBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     Friend Sub SheathCrissCrossFront()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -258,7 +258,7 @@ Module modSheathsFormal
             dpP0.X = -3
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
@@ -300,7 +300,7 @@ Module modSheathsFormal
             Call FilledCircleMarking(P1)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -331,7 +331,7 @@ Module modSheathsFormal
             End If
             Call CalcNeckline()
             Call CalcNeckShoulderPoints(BustAdj)
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -387,7 +387,7 @@ Module modSheathsFormal
 
             ' From here until the layer is reset, everything is drawn on layer 102, the side front
             ' piece.
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call AddLineBP(ShoulderLeft, ShoulderPt)
             Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
@@ -428,15 +428,15 @@ Module modSheathsFormal
             dpP0.X = ShoulderRight.X + 3
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, lyUSFront)
 
             ' Back on layer 100 to finish the centre front. Only the right dart leg is mirrored
             ' because the left leg is not used again.
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             dpP0.X = 0
             dpP0.Y = FrontFinLength
@@ -491,11 +491,11 @@ Module modSheathsFormal
                     Call DrawMarkings(dpP0, dpP1)
                 End If
             End If
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
             ' Only the side front layer is moved apart. The centre front stays in place.
             Call GetSeparatePiecesFrontOffset(dpP0)
-            Call SeparatePieces(102, dpP0)
+            Call SeparatePieces(lyUSFront, dpP0)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -503,7 +503,7 @@ Module modSheathsFormal
     End Sub
     Friend Sub SheathCrissCrossNoDarts()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -553,7 +553,7 @@ Module modSheathsFormal
             dpP0.X = -3
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
@@ -588,7 +588,7 @@ Module modSheathsFormal
             End If
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(X1, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -597,7 +597,7 @@ Module modSheathsFormal
 
     Friend Sub SheathOneShoulderFront()
         Try
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength,
@@ -668,7 +668,7 @@ Module modSheathsFormal
             dpP0.X = -3
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
@@ -707,7 +707,7 @@ Module modSheathsFormal
             End Select
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
+            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -715,7 +715,7 @@ Module modSheathsFormal
     End Sub
 
     Friend Sub SheathOneShoulderBack()
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         giBBodySide = 0
         Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
@@ -790,16 +790,16 @@ Module modSheathsFormal
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
+        Call DrawText(dpP0, lyUBack)
+        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         ' The offset used for separation is kept in gdBackXOffset for later placement.
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     Friend Sub SheathOneShoulderFacingFront()
         Try
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
             giFBodySide = 0
             Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -844,8 +844,8 @@ Module modSheathsFormal
             dpP0.X = ShoulderRight.X + 1
             dpP0.Y = ShoulderRight.Y
             gsPieceName = "Facing Front"
-            Call DrawText(dpP0, 129)
-            If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
+            Call DrawText(dpP0, lyFacingFront)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
             ' The back facing is always drawn right after the front facing. It has no handler of
             ' its own, so its errors are reported under this routine's name.
             Call SheathOneShoulderFacingBack()
@@ -855,7 +855,7 @@ Module modSheathsFormal
         End Try
     End Sub
     Friend Sub SheathOneShoulderFacingBack()
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         giBBodySide = 0
         Call GetChest(FChest, BChest)
@@ -896,9 +896,9 @@ Module modSheathsFormal
         dpP0.X = -gdBodyWidth
         dpP0.Y = Depth + 2
         gsPieceName = "Facing Back"
-        Call DrawText(dpP0, 139)
-        If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
+        Call DrawText(dpP0, lyFacingBack)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingBack, colFacingBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
     End Sub
 End Module

@@ -94,8 +94,8 @@ Module modSheathsStrapped
 
             Depth = udtMeas.Cb / 2
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
-            gActiveCAD.SetLayer(-1, 100)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
@@ -175,12 +175,12 @@ Module modSheathsStrapped
             End If
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
@@ -206,8 +206,8 @@ Module modSheathsStrapped
 
             Depth = udtMeas.Cb / 2
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
-            gActiveCAD.SetLayer(-1, 100)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
@@ -279,12 +279,12 @@ Module modSheathsStrapped
             End If
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             dpP0.X = FArmDepth.X + 2 : dpP0.Y = FUDartPoint.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
@@ -306,8 +306,8 @@ Module modSheathsStrapped
         BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
         ' Fits the back side seam to the front length stored in gdFSideseamLength.
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
-        StrappedBackNecklines(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104)
+        StrappedBackNecklines(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -351,15 +351,15 @@ Module modSheathsStrapped
 
         dpP0.X = -(gdBodyWidth - 3) : dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
 
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         ' Moves the back layer clear of the front. The offset is kept in gdBackXOffset.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     Friend Sub StrappedSheathArmscyePrincessFront()
@@ -384,8 +384,8 @@ Module modSheathsStrapped
             WaistRightDart.X = FUDartPoint.X + FWDart / 2 : WaistRightDart.Y = 0
             WaistLeftDart.X = FUDartPoint.X - FWDart / 2 : WaistLeftDart.Y = 0
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, 100, colUFront)
-            gActiveCAD.SetLayer(-1, 100)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
@@ -431,7 +431,7 @@ Module modSheathsStrapped
             FilledRectangleMarking(P1)
 
             ' Everything from here to the labels goes on the side front layer 102.
-            gActiveCAD.SetLayer(-1, 102)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             AddArcBP(ArmscyeBottom, LArmMid, FArmDepth)
             gdFArmBot = LENGTHOFARC(ArmscyeBottom, LArmMid, FArmDepth)
@@ -477,22 +477,22 @@ Module modSheathsStrapped
 
             dpP0.X = FUDartPoint.X + 1 / 2 : dpP0.Y = FUDartPoint.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, 100)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            DrawText(dpP0, 102)
+            DrawText(dpP0, lyUSFront)
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront, True)
+                AddSeams(lyUFront, colUFront, True)
             End If
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                AddSeams(102, colUSFront, True)
+                AddSeams(lyUSFront, colUSFront, True)
             End If
 
             GetSeparatePiecesFrontOffset(dpP0)
             ' Only the side front is moved apart. The centre front stays in place.
-            SeparatePieces(102, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
@@ -519,8 +519,8 @@ Module modSheathsStrapped
         ' The side back is 0.25 wider at the armhole than the chest alone, set after
         ' CalcBackArmDepth so that call uses the unwidened point.
         BArmDepth.X = -(gdBodyWidth - (BChest + 0.0625 * 4))
-        StrappedBackNecklines(BackFinLength, HemAllowance, 104, colUBack)
-        gActiveCAD.SetLayer(-1, 104)
+        StrappedBackNecklines(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -548,7 +548,7 @@ Module modSheathsStrapped
 
         ' The same seam is drawn again on the side back layer 105, so both pieces carry an
         ' identical seam line.
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
 
@@ -581,26 +581,26 @@ Module modSheathsStrapped
 
         dpP0.X = -(gdBodyWidth - 1) : dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, 104)
+        DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back"
-        DrawText(dpP0, 105)
+        DrawText(dpP0, lyUSBack)
 
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack, True)
+            AddSeams(lyUBack, colUBack, True)
         End If
 
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            AddSeams(105, colUSBack, True)
+            AddSeams(lyUSBack, colUSBack, True)
         End If
 
         ' The side back is separated first. The back is then placed 3 to the left of the side
         ' back's offset, at Y 0.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3 : dpP0.Y = 0
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
 End Module

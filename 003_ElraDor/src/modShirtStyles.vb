@@ -92,7 +92,7 @@ Module modShirtStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, 0, 0, HemAllowance)
@@ -176,10 +176,10 @@ Module modShirtStyles
 
             gsPieceName = "Front"
 
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             Call OversizedShirtBack()
@@ -195,7 +195,7 @@ Module modShirtStyles
     ''' </summary>
     Friend Sub OversizedShirtBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         Call GetSkirtFinLength(FrontFinLength, BackFinLength, 0, 0, HemAllowance)
@@ -268,14 +268,14 @@ Module modShirtStyles
 
         gsPieceName = "Back"
 
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 
     End Sub
 
@@ -286,7 +286,7 @@ Module modShirtStyles
             Dim Aa As Double
             Dim Bb As Double
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, 0, 0, HemAllowance)
@@ -348,10 +348,10 @@ Module modShirtStyles
 
             gsPieceName = "Front"
 
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             Call CaftanBack()
@@ -364,7 +364,7 @@ Module modShirtStyles
 
     Friend Sub CaftanBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         BChest = (udtMeas.ChestCir + udtSetting.ChestEase) / 4
@@ -412,14 +412,14 @@ Module modShirtStyles
         dpP0.Y = Depth
 
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 
     End Sub
 
@@ -427,7 +427,7 @@ Module modShirtStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Dim HemPt As Point2d
@@ -472,10 +472,10 @@ Module modShirtStyles
             dpP0.Y = Depth
 
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             Call HandkerchiefShirtBack()
@@ -488,7 +488,7 @@ Module modShirtStyles
 
     Friend Sub HandkerchiefShirtBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         BHip = (udtMeas.HipCir + udtSetting.HipEase) / 4
@@ -520,14 +520,14 @@ Module modShirtStyles
         dpP0.Y = Depth
 
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 
     End Sub
 
@@ -539,7 +539,7 @@ Module modShirtStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, 0, 0, HemAllowance)
@@ -660,10 +660,10 @@ Module modShirtStyles
             dpP0.Y = Depth
 
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             Call PleatedTunicBack()
@@ -676,7 +676,7 @@ Module modShirtStyles
 
     Friend Sub PleatedTunicBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         Call GetChest(FChest, BChest)
@@ -729,14 +729,14 @@ Module modShirtStyles
         dpP0.Y = Depth
 
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 
     End Sub
 
@@ -744,7 +744,7 @@ Module modShirtStyles
 
         Try
 
-            Call gActiveCAD.SetLayer(-1, 100)
+            Call gActiveCAD.SetLayer(-1, lyUFront)
             Call gActiveCAD.SetColor(-1, colUFront)
 
             Call GetChest(FChest, BChest)
@@ -880,10 +880,10 @@ Module modShirtStyles
             dpP0.Y = FArmDepth.Y
 
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             Call YogaShirtBack()
@@ -896,7 +896,7 @@ Module modShirtStyles
 
     Friend Sub YogaShirtBack()
 
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         Call GetChest(FChest, BChest)
@@ -1008,14 +1008,14 @@ Module modShirtStyles
         dpP0.Y = BArmDepth.Y
 
         gsPieceName = "Back"
-        Call DrawText(dpP0, 104)
+        Call DrawText(dpP0, lyUBack)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(104, colUBack, True)
+            Call AddSeams(lyUBack, colUBack, True)
         End If
 
         Call GetSeparatePiecesBackOffset(dpP0)
-        Call SeparatePieces(104, dpP0)
+        Call SeparatePieces(lyUBack, dpP0)
 
     End Sub
 
@@ -1023,7 +1023,7 @@ Module modShirtStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -1115,10 +1115,10 @@ Module modShirtStyles
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             ' The belt is drawn only for ULength 2.
@@ -1136,7 +1136,7 @@ Module modShirtStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -1234,10 +1234,10 @@ Module modShirtStyles
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             If udtStyle.ULength = 2 Then
@@ -1254,7 +1254,7 @@ Module modShirtStyles
 
         Try
 
-            gActiveCAD.SetLayer(-1, 100)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 0
 
@@ -1340,14 +1340,14 @@ Module modShirtStyles
             End If
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
-                Call AddSeams(100, colUFront, True)
+                Call AddSeams(lyUFront, colUFront, True)
             End If
 
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = FArmDepth.Y - 1
 
             gsPieceName = "Front"
-            Call DrawStyleText(dpP0, 100)
+            Call DrawStyleText(dpP0, lyUFront)
 
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)

@@ -776,15 +776,15 @@ Module modSkirtHemlineShapes
                 ' colour.
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 109)
+                                gActiveCAD.SetLayer(-1, lyLSFront)
                                 gActiveCAD.SetColor(-1, colLSFront)
                         End Select
                 End Select
@@ -844,14 +844,14 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 3, 8
                         If giComponentFlag = 5 Then
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                         Else
-                            gActiveCAD.SetLayer(-1, 100)
+                            gActiveCAD.SetLayer(-1, lyUFront)
                             gActiveCAD.SetColor(-1, colUFront)
                         End If
                 End Select
@@ -955,15 +955,15 @@ Module modSkirtHemlineShapes
             Case 3, 9
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 109)
+                                gActiveCAD.SetLayer(-1, lyLSFront)
                                 gActiveCAD.SetColor(-1, colLSFront)
                         End Select
                 End Select
@@ -986,15 +986,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 100)
+                                gActiveCAD.SetLayer(-1, lyUFront)
                                 gActiveCAD.SetColor(-1, colUFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 108)
+                                gActiveCAD.SetLayer(-1, lyLFront)
                                 gActiveCAD.SetColor(-1, colLFront)
                         End Select
                 End Select
@@ -1012,15 +1012,15 @@ Module modSkirtHemlineShapes
             Case Is = 4
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 109)
+                                gActiveCAD.SetLayer(-1, lyLSFront)
                                 gActiveCAD.SetColor(-1, colLSFront)
                         End Select
                 End Select
@@ -1045,15 +1045,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 100)
+                                gActiveCAD.SetLayer(-1, lyUFront)
                                 gActiveCAD.SetColor(-1, colUFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 108)
+                                gActiveCAD.SetLayer(-1, lyLFront)
                                 gActiveCAD.SetColor(-1, colLFront)
                         End Select
                 End Select
@@ -1091,15 +1091,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 109)
+                                gActiveCAD.SetLayer(-1, lyLSFront)
                                 gActiveCAD.SetColor(-1, colLSFront)
                         End Select
                 End Select
@@ -1116,15 +1116,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 100)
+                                gActiveCAD.SetLayer(-1, lyUFront)
                                 gActiveCAD.SetColor(-1, colUFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 108)
+                                gActiveCAD.SetLayer(-1, lyLFront)
                                 gActiveCAD.SetColor(-1, colLFront)
                         End Select
                 End Select
@@ -1150,15 +1150,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 102)
+                        gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 102)
+                                gActiveCAD.SetLayer(-1, lyUSFront)
                                 gActiveCAD.SetColor(-1, colUSFront)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 109)
+                                gActiveCAD.SetLayer(-1, lyLSFront)
                                 gActiveCAD.SetColor(-1, colLSFront)
                         End Select
                 End Select
@@ -1180,14 +1180,14 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 100)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case 3, 8
                         If giComponentFlag = 5 Then
-                            gActiveCAD.SetLayer(-1, 108)
+                            gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
                         Else
-                            gActiveCAD.SetLayer(-1, 100)
+                            gActiveCAD.SetLayer(-1, lyUFront)
                             gActiveCAD.SetColor(-1, colUFront)
                         End If
                 End Select
@@ -1222,15 +1222,15 @@ Module modSkirtHemlineShapes
             Case 1, 8, 11
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 105)
+                                gActiveCAD.SetLayer(-1, lyUSBack)
                                 gActiveCAD.SetColor(-1, colUSBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 113)
+                                gActiveCAD.SetLayer(-1, lyLSBack)
                                 gActiveCAD.SetColor(-1, colLSBack)
                         End Select
                 End Select
@@ -1275,15 +1275,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 104)
+                                gActiveCAD.SetLayer(-1, lyUBack)
                                 gActiveCAD.SetColor(-1, colUBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 112)
+                                gActiveCAD.SetLayer(-1, lyLBack)
                                 gActiveCAD.SetColor(-1, colLBack)
                         End Select
                 End Select
@@ -1335,15 +1335,15 @@ Module modSkirtHemlineShapes
             Case 3, 4
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 105)
+                                gActiveCAD.SetLayer(-1, lyUSBack)
                                 gActiveCAD.SetColor(-1, colUSBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 113)
+                                gActiveCAD.SetLayer(-1, lyLSBack)
                                 gActiveCAD.SetColor(-1, colLSBack)
                         End Select
                 End Select
@@ -1372,15 +1372,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 104)
+                                gActiveCAD.SetLayer(-1, lyUBack)
                                 gActiveCAD.SetColor(-1, colUBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 112)
+                                gActiveCAD.SetLayer(-1, lyLBack)
                                 gActiveCAD.SetColor(-1, colLBack)
                         End Select
                 End Select
@@ -1403,15 +1403,15 @@ Module modSkirtHemlineShapes
             Case 7, 9
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 105)
+                                gActiveCAD.SetLayer(-1, lyUSBack)
                                 gActiveCAD.SetColor(-1, colUSBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 113)
+                                gActiveCAD.SetLayer(-1, lyLSBack)
                                 gActiveCAD.SetColor(-1, colLSBack)
                         End Select
                 End Select
@@ -1433,15 +1433,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 104)
+                                gActiveCAD.SetLayer(-1, lyUBack)
                                 gActiveCAD.SetColor(-1, colUBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 112)
+                                gActiveCAD.SetLayer(-1, lyLBack)
                                 gActiveCAD.SetColor(-1, colLBack)
                         End Select
                 End Select
@@ -1459,15 +1459,15 @@ Module modSkirtHemlineShapes
             Case Is = 5
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 105)
+                        gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 105)
+                                gActiveCAD.SetLayer(-1, lyUSBack)
                                 gActiveCAD.SetColor(-1, colUSBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 113)
+                                gActiveCAD.SetLayer(-1, lyLSBack)
                                 gActiveCAD.SetColor(-1, colLSBack)
                         End Select
                 End Select
@@ -1492,15 +1492,15 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     Case 1, 2, 4, 7
-                        gActiveCAD.SetLayer(-1, 104)
+                        gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
                     Case 3, 8
                         Select Case giComponentFlag
                             Case 1, 2, 3
-                                gActiveCAD.SetLayer(-1, 104)
+                                gActiveCAD.SetLayer(-1, lyUBack)
                                 gActiveCAD.SetColor(-1, colUBack)
                             Case Is = 5
-                                gActiveCAD.SetLayer(-1, 112)
+                                gActiveCAD.SetLayer(-1, lyLBack)
                                 gActiveCAD.SetColor(-1, colLBack)
                         End Select
                 End Select

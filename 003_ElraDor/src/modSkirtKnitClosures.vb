@@ -200,7 +200,7 @@ Module modSkirtKnitClosures
                     End Select
             End Select
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             ' The hem point drops by the front hem depth for HemShape 3, or by the CF extension
@@ -820,7 +820,7 @@ Module modSkirtKnitClosures
 
             ' Set again at the end so the front layer and colour are active when this method
             ' returns.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
         Catch ex As Exception
             Dim strMsg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -875,7 +875,7 @@ Module modSkirtKnitClosures
                         HemAllowance = udtSetting.SeamAll
                 End Select
 
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
 
                 ' A cut-on train draws CB from the waist to the hem and nothing else.
@@ -1189,7 +1189,7 @@ Module modSkirtKnitClosures
                             End If
                     End Select
 
-                    gActiveCAD.SetLayer(-1, 112)
+                    gActiveCAD.SetLayer(-1, lyLBack)
                     gActiveCAD.SetColor(-1, colLBack)
                 End If
             Catch ex As Exception
@@ -1240,7 +1240,7 @@ Module modSkirtKnitClosures
                 End Select
         End Select
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         ' A cut-on train draws only CB and leaves the method, after the layer has been set.
@@ -1419,7 +1419,7 @@ Module modSkirtKnitClosures
                 End If
         End Select
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
     End Sub

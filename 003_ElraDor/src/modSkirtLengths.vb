@@ -129,15 +129,15 @@ DONTHANG:
     Friend Sub DrawStraightPrincessFrontHemline(ByVal CfHem As Point2d, ByVal FSideHem As Point2d, ByVal FCenterHem As Point2d)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
+                gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
                 HemAllowance = udtSetting.HemWidth
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
+                        gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
                         HemAllowance = udtSetting.SeamAll
                     Case 5
-                        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+                        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
                         HemAllowance = udtSetting.HemWidth
                 End Select
         End Select
@@ -168,13 +168,13 @@ DONTHANG:
         End If
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 102) : gActiveCAD.SetColor(-1, colUSFront)
+                gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 102) : gActiveCAD.SetColor(-1, colUSFront)
+                        gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+                        gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
                 End Select
         End Select
         ' The side front piece is drawn only when there is no centre front extension and no tummy
@@ -205,15 +205,15 @@ DONTHANG:
     Friend Sub DrawStraightPrincessBackHemline(ByVal CbHem As Point2d, ByVal BSideHem As Point2d, ByVal BCenterHem As Point2d)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
+                gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
                 HemAllowance = udtSetting.HemWidth
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
+                        gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
                         HemAllowance = udtSetting.SeamAll
                     Case 5
-                        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+                        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
                         HemAllowance = udtSetting.HemWidth
                 End Select
         End Select
@@ -272,13 +272,13 @@ DONTHANG:
         End Select
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
+                gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
+                        gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 113) : gActiveCAD.SetColor(-1, colLSBack)
+                        gActiveCAD.SetLayer(-1, lyLSBack) : gActiveCAD.SetColor(-1, colLSBack)
                 End Select
         End Select
         ' The side back piece is drawn only when the centre back extension is zero.
@@ -308,15 +308,15 @@ DONTHANG:
                                                      ByRef FPanelHem As Point2d, ByRef FSideHem As Point2d)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
+                gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
                 HemAllowance = udtSetting.HemWidth
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
+                        gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
                         HemAllowance = udtSetting.SeamAll
                     Case 5
-                        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+                        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
                         HemAllowance = udtSetting.HemWidth
                 End Select
         End Select
@@ -339,13 +339,13 @@ DONTHANG:
         DrawHemlineSeam(dpP0, dpP1)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 102) : gActiveCAD.SetColor(-1, colUSFront)
+                gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 102) : gActiveCAD.SetColor(-1, colUSFront)
+                        gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+                        gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
                 End Select
         End Select
         ' A ruched style moves the panel hem up from the hem to the ruche line. The full
@@ -388,13 +388,13 @@ DONTHANG:
         ' Garment types 1, 2, 4 and 7 switch to layer 103 for the side piece.
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 103) : gActiveCAD.SetColor(-1, colUSSFront)
+                gActiveCAD.SetLayer(-1, lyUSSFront) : gActiveCAD.SetColor(-1, colUSSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 103) : gActiveCAD.SetColor(-1, colUSSFront)
+                        gActiveCAD.SetLayer(-1, lyUSSFront) : gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 110) : gActiveCAD.SetColor(-1, colLSSFront)
+                        gActiveCAD.SetLayer(-1, lyLSSFront) : gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
         End Select
         If Not udtStyle.SsBoxPleat Then
@@ -420,15 +420,15 @@ DONTHANG:
                                                     ByRef BPanelHem As Point2d, ByRef BSideHem As Point2d)
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
+                gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
                 HemAllowance = udtSetting.HemWidth
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
+                        gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
                         HemAllowance = udtSetting.SeamAll
                     Case 5
-                        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+                        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
                         HemAllowance = udtSetting.HemWidth
                 End Select
         End Select
@@ -442,13 +442,13 @@ DONTHANG:
         End If
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
+                gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
+                        gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 113) : gActiveCAD.SetColor(-1, colLSBack)
+                        gActiveCAD.SetLayer(-1, lyLSBack) : gActiveCAD.SetColor(-1, colLSBack)
                 End Select
         End Select
         Select Case udtStyleText.LStyle
@@ -487,13 +487,13 @@ DONTHANG:
         ' Garment types 1, 2, 4 and 7 move to layer 106 for the side piece.
         Select Case giGarmentType
             Case 1, 2, 4, 7
-                gActiveCAD.SetLayer(-1, 106) : gActiveCAD.SetColor(-1, colUSSBack)
+                gActiveCAD.SetLayer(-1, lyUSSBack) : gActiveCAD.SetColor(-1, colUSSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1, 2, 3
-                        gActiveCAD.SetLayer(-1, 106) : gActiveCAD.SetColor(-1, colUSSBack)
+                        gActiveCAD.SetLayer(-1, lyUSSBack) : gActiveCAD.SetColor(-1, colUSSBack)
                     Case 5
-                        gActiveCAD.SetLayer(-1, 114) : gActiveCAD.SetColor(-1, colLSSBack)
+                        gActiveCAD.SetLayer(-1, lyLSSBack) : gActiveCAD.SetColor(-1, colLSSBack)
                 End Select
         End Select
         If Not udtStyle.SsBoxPleat Then
@@ -628,8 +628,8 @@ DONTHANG:
         ' Component flags other than 1 and 5 leave the CAD layer and colour as the previous call
         ' set them.
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
-            Case 5 : gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
         End Select
         ' Only hem shape 1 with no hemline treatment gets the full hem width. A train style of 1
         ' then forces the seam allowance regardless.
@@ -670,8 +670,8 @@ DONTHANG:
         If udtStyle.SkirtWrapShape = 1 Then DrawHemlineSeam(P0, SkirtCFHemLine)
         'Draw Upper Body
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 102) : gActiveCAD.SetColor(-1, colUSFront)
-            Case 5 : gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
         End Select
         Locate(SideFrontHem, SideFrontHip, udtSetting.SeamAll, SkirtFrontHemLine)
         LinePt(SideFrontHem, SkirtFrontHemLine, udtSetting.SeamAll, -gdRAngle, SkirtFrontHemLine)
@@ -699,8 +699,8 @@ DONTHANG:
                            ByRef SideBackHem As Point2d, ByRef SideHem As Point2d, ByRef FinLength As Double)
         Dim SkirtBackHipLine, SkirtBackHemLine, SkirtCBHemLine As Point2d
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
-            Case 5 : gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         End Select
         If udtStyle.HemShape <> 1 Or udtStyle.HemlineTreatment > 0 Then
             HemAllowance = udtSetting.SeamAll
@@ -734,8 +734,8 @@ DONTHANG:
         DrawHemlineSeam(P0, SkirtCBHemLine)
         'Draw Upper Body
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
-            Case 5 : gActiveCAD.SetLayer(-1, 113) : gActiveCAD.SetColor(-1, colLSBack)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLSBack) : gActiveCAD.SetColor(-1, colLSBack)
         End Select
         Locate(SideBackHem, SideBackHip, udtSetting.SeamAll, SkirtBackHemLine)
         LinePt(SideBackHem, SkirtBackHemLine, udtSetting.SeamAll, gdRAngle, SkirtBackHemLine)
@@ -764,8 +764,8 @@ DONTHANG:
                                                    ByVal PanelHem As Point2d, ByVal SidePanelHem As Point2d, _
                                                    ByVal FinLength As Double)
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
-            Case 5 : gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
         End Select
         If udtStyle.HemShape <> 1 Or udtStyle.HemlineTreatment > 0 Then
             HemAllowance = udtSetting.SeamAll
@@ -786,8 +786,8 @@ DONTHANG:
         DrawHemlineSeam(P0, Int1)
         'Draw Upper Body & Princess
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 102) : gActiveCAD.SetColor(-1, colUSFront)
-            Case 5 : gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
         End Select
         Locate(SideFrontHem, SideFrontHip, udtSetting.SeamAll, P0)
         LinePt(SideFrontHem, P0, udtSetting.SeamAll, -gdRAngle, P0)
@@ -803,8 +803,8 @@ DONTHANG:
         DrawHemlineSeam(P0, Int2)
         DrawHemlineSeam(Int1, Int2)
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 103) : gActiveCAD.SetColor(-1, colUSSFront)
-            Case 5 : gActiveCAD.SetLayer(-1, 110) : gActiveCAD.SetColor(-1, colLSSFront)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUSSFront) : gActiveCAD.SetColor(-1, colUSSFront)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLSSFront) : gActiveCAD.SetColor(-1, colLSSFront)
         End Select
         'Draw Princess
         Locate(SidePanelHem, PanelHip, udtSetting.SeamAll, P0)
@@ -837,8 +837,8 @@ DONTHANG:
                                                    ByVal PanelHem As Point2d, ByVal SidePanelHem As Point2d, _
                                                    ByVal FinLength As Double)
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, colUBack)
-            Case 5 : gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         End Select
         If udtStyle.HemShape <> 1 Or udtStyle.HemlineTreatment > 0 Then
             HemAllowance = udtSetting.SeamAll
@@ -857,8 +857,8 @@ DONTHANG:
         DrawHemlineSeam(P0, Int1)
         'Draw Upper Body & Princess
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 105) : gActiveCAD.SetColor(-1, colUSBack)
-            Case 5 : gActiveCAD.SetLayer(-1, 113) : gActiveCAD.SetColor(-1, colLSBack)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLSBack) : gActiveCAD.SetColor(-1, colLSBack)
         End Select
         Locate(SideBackHem, SideBackHip, udtSetting.SeamAll, P0)
         LinePt(SideBackHem, P0, udtSetting.SeamAll, gdRAngle, P0)
@@ -877,8 +877,8 @@ DONTHANG:
         DrawHemlineSeam(P0, Int2)
         DrawHemlineSeam(Int1, Int2)
         Select Case giComponentFlag
-            Case 1 : gActiveCAD.SetLayer(-1, 106) : gActiveCAD.SetColor(-1, colUSSBack)
-            Case 5 : gActiveCAD.SetLayer(-1, 114) : gActiveCAD.SetColor(-1, colLSSBack)
+            Case 1 : gActiveCAD.SetLayer(-1, lyUSSBack) : gActiveCAD.SetColor(-1, colUSSBack)
+            Case 5 : gActiveCAD.SetLayer(-1, lyLSSBack) : gActiveCAD.SetColor(-1, colLSSBack)
         End Select
         'Draw Princess
         Locate(SidePanelHem, PanelHip, udtSetting.SeamAll, P0)
@@ -902,7 +902,7 @@ DONTHANG:
     ''' </summary>
     Friend Sub DrawStraightSideFrontHemline(ByRef SidePt As Double, ByRef FSideHip As Point2d, ByRef FinLength As Double)
         Dim FSideHip2 As Double
-        gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
+        gActiveCAD.SetLayer(-1, lyLFront) : gActiveCAD.SetColor(-1, colLFront)
         Select Case udtStyleText.LStyle
             Case "Side Placket"
                 dPlacketWidth = udtSetting.ButtonWidth * 2 + 0.375 + udtSetting.SeamAll
@@ -916,7 +916,7 @@ DONTHANG:
         dpP0.X = SidePt - udtSetting.SeamAll : dpP0.Y = FinLength - udtSetting.HemWidth
         dpP1.X = 0 : dpP1.Y = FinLength - udtSetting.HemWidth
         DrawHemlineSeam(dpP0, dpP1)
-        gActiveCAD.SetLayer(-1, 109) : gActiveCAD.SetColor(-1, colLSFront)
+        gActiveCAD.SetLayer(-1, lyLSFront) : gActiveCAD.SetColor(-1, colLSFront)
         ' With hemline sweep 3, FSideHip is ByRef, so the +1 shift changes the caller's point. For
         ' example, X 10 becomes 11, while FSideHip2 is 10.85.
         If udtStyle.HemlineSweep = 3 Then
@@ -944,7 +944,7 @@ DONTHANG:
     ''' </summary>
     Friend Sub DrawStraightSideBackHemline(ByRef SidePt As Double, ByRef BSideHip As Point2d, ByRef FinLength As Double)
         Dim BSideHip2 As Double
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         ' An inset hem leaves the lining back piece without side seam or hem lines. The side back
         ' piece below is still drawn.
         If udtStyleText.LStyle <> "Inset Hem" Then
@@ -955,7 +955,7 @@ DONTHANG:
             dpP1.X = -gdBodyWidth : dpP1.Y = FinLength - udtSetting.HemWidth
             DrawHemlineSeam(dpP0, dpP1)
         End If
-        gActiveCAD.SetLayer(-1, 113) : gActiveCAD.SetColor(-1, colLSBack)
+        gActiveCAD.SetLayer(-1, lyLSBack) : gActiveCAD.SetColor(-1, colLSBack)
         If udtStyle.HemlineSweep = 3 Then
             ' With hemline sweep 3, BSideHip.X is moved 1 toward centre back, which changes the
             ' caller's point. BSideHip2 moves 0.85.

@@ -8,7 +8,7 @@ Partial Module modSkirtStyles
 	Friend Sub StraightTenGoredSkirtFront()
 		Try
 			' DrawCASchool 2 - Sketch 2.11.9
-			gActiveCAD.SetLayer(-1, 108)
+			gActiveCAD.SetLayer(-1, lyLFront)
 			gActiveCAD.SetColor(-1, colLFront)
 
 			GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -116,9 +116,9 @@ Partial Module modSkirtStyles
 			dpP0.X = DartPt1.X + 0.5
 			dpP0.Y = CfWaistPt.Y - 4.0#
 			gsPieceName = "Skirt Front"
-			DrawStyleText(dpP0, 108)
+			DrawStyleText(dpP0, lyLFront)
 
-			gActiveCAD.SetLayer(-1, 109)
+			gActiveCAD.SetLayer(-1, lyLSFront)
 			gActiveCAD.SetColor(-1, colLSFront)
 
 			If giGarmentType = 3 Then
@@ -144,7 +144,7 @@ Partial Module modSkirtStyles
 			dpP0.X = DartPt2.X + 0.5
 			dpP0.Y = CfWaistPt.Y - 4.0#
 			gsPieceName = "Center Front"
-			DrawText(dpP0, 109)
+			DrawText(dpP0, lyLSFront)
 
 			' Grainline
 			dpP0.X = DartPt2.X + 1.0#
@@ -154,7 +154,7 @@ Partial Module modSkirtStyles
 			dpP1.Y = 1
 			DrawGrainline(dpP0, dpP1)
 
-			gActiveCAD.SetLayer(-1, 110)
+			gActiveCAD.SetLayer(-1, lyLSSFront)
 			gActiveCAD.SetColor(-1, colLSSFront)
 
 			If giGarmentType = 3 Then
@@ -214,7 +214,7 @@ Partial Module modSkirtStyles
 			dpP0.X = FSideHip.X + 1.0#
 			dpP0.Y = CfWaistPt.Y - 4.0#
 			gsPieceName = "Skirt Side Front"
-			DrawText(dpP0, 110)
+			DrawText(dpP0, lyLSSFront)
 
 			' Hem shaping runs after every seam line exists, because it receives all the dart and
 			' side points.
@@ -226,20 +226,20 @@ Partial Module modSkirtStyles
 
 			' Add Seam Allowance
 			If udtSetting.SeamAll > 0.0# Then
-				AddSeams(108, colLFront, True)
-				AddSeams(109, colLSFront, True)
-				AddSeams(110, colLSSFront, True)
+				AddSeams(lyLFront, colLFront, True)
+				AddSeams(lyLSFront, colLSFront, True)
+				AddSeams(lyLSSFront, colLSSFront, True)
 			End If
 
 			dpP0.X = -6.0#
 			dpP0.Y = 0.0#
 			' Each panel is shifted left by a fixed offset so the three front pieces do not
 			' overlap.
-			SeparatePieces(109, dpP0)
+			SeparatePieces(lyLSFront, dpP0)
 
 			dpP0.X = -11.0#
 			dpP0.Y = 0.0#
-			SeparatePieces(110, dpP0)
+			SeparatePieces(lyLSSFront, dpP0)
 
 			Exit Sub
 
@@ -257,7 +257,7 @@ Partial Module modSkirtStyles
 	Friend Sub StraightTenGoredSkirtBack()
 		' This routine has no error handler, so exceptions reach the caller. It refills all module
 		' points first, just as the front does.
-		gActiveCAD.SetLayer(-1, 112)
+		gActiveCAD.SetLayer(-1, lyLBack)
 		gActiveCAD.SetColor(-1, colLBack)
 
 		GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -347,10 +347,10 @@ Partial Module modSkirtStyles
 		dpP0.X = -(gdBodyWidth - 0.5)
 		dpP0.Y = CbWaistPt.Y - 4.0#
 		gsPieceName = "Skirt Back"
-		DrawText(dpP0, 112)
+		DrawText(dpP0, lyLBack)
 
 		' Get the Side Back  Front
-		gActiveCAD.SetLayer(-1, 113)
+		gActiveCAD.SetLayer(-1, lyLSBack)
 		gActiveCAD.SetColor(-1, colLSBack)
 
 		If giGarmentType = 3 Then
@@ -377,10 +377,10 @@ Partial Module modSkirtStyles
 		dpP0.X = DartPt1.X + 0.5
 		dpP0.Y = CbWaistPt.Y - 4.0#
 		gsPieceName = "Center Back"
-		DrawText(dpP0, 113)
+		DrawText(dpP0, lyLSBack)
 
 		' Get the Side Side Back  Front
-		gActiveCAD.SetLayer(-1, 114)
+		gActiveCAD.SetLayer(-1, lyLSSBack)
 		gActiveCAD.SetColor(-1, colLSSBack)
 
 		If giGarmentType = 3 Then
@@ -432,7 +432,7 @@ Partial Module modSkirtStyles
 		dpP0.X = DartPt2.X + 0.5
 		dpP0.Y = CbWaistPt.Y - 4.0#
 		gsPieceName = "Skirt Side Back"
-		DrawText(dpP0, 114)
+		DrawText(dpP0, lyLSSBack)
 
 		SkirtBackPrincessPanelHemShapes(CbHem, BCenterHem, BPanelHem, LDart1, RDart1, RDart2, LDart2, DartPt1, DartPt2, BSideHip, BSideHem)
 
@@ -446,24 +446,24 @@ Partial Module modSkirtStyles
 
 		' Add Seam Allowance
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(112, colLBack, True)
-			AddSeams(113, colLSBack, True)
-			AddSeams(114, colLSSBack, True)
+			AddSeams(lyLBack, colLBack, True)
+			AddSeams(lyLSBack, colLSBack, True)
+			AddSeams(lyLSSBack, colLSSBack, True)
 		End If
 
 		' The back offsets are measured from the front side-hip X, which GetKnitSkirtDimensions
 		' also filled in this routine. This keeps front and back pieces in one layout.
 		dpP0.X = FSideHip.X - 15.0#
 		dpP0.Y = 0.0#
-		SeparatePieces(113, dpP0)
+		SeparatePieces(lyLSBack, dpP0)
 
 		dpP0.X = FSideHip.X - 22.0#
 		dpP0.Y = 0
-		SeparatePieces(112, dpP0)
+		SeparatePieces(lyLBack, dpP0)
 
 		dpP0.X = FSideHip.X - 9.0#
 		dpP0.Y = 0
-		SeparatePieces(114, dpP0)
+		SeparatePieces(lyLSSBack, dpP0)
 	End Sub
 
 	''' <summary>
@@ -472,7 +472,7 @@ Partial Module modSkirtStyles
 	Friend Sub RuchedSkirtFront()
 		Try
 			' DrawCASchool 2 - Sketch 2.11.9
-			gActiveCAD.SetLayer(-1, 108)
+			gActiveCAD.SetLayer(-1, lyLFront)
 			gActiveCAD.SetColor(-1, colLFront)
 
 			GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -565,9 +565,9 @@ Partial Module modSkirtStyles
 			dpP0.X = DartPt1.X + 0.5
 			dpP0.Y = CfWaistPt.Y - 4.0#
 			gsPieceName = "Skirt Front"
-			DrawStyleText(dpP0, 108)
+			DrawStyleText(dpP0, lyLFront)
 
-			gActiveCAD.SetLayer(-1, 109)
+			gActiveCAD.SetLayer(-1, lyLSFront)
 			gActiveCAD.SetColor(-1, colLSFront)
 
 			If giGarmentType = 3 Then
@@ -590,7 +590,7 @@ Partial Module modSkirtStyles
 			dpP0.X = DartPt2.X + 0.5
 			dpP0.Y = CfWaistPt.Y - 4.0#
 			gsPieceName = "Center Front"
-			DrawText(dpP0, 109)
+			DrawText(dpP0, lyLSFront)
 
 			' Grainline
 			dpP0.X = DartPt2.X + 1.0#
@@ -599,7 +599,7 @@ Partial Module modSkirtStyles
 			dpP1.Y = 1
 			DrawGrainline(dpP0, dpP1)
 
-			gActiveCAD.SetLayer(-1, 110)
+			gActiveCAD.SetLayer(-1, lyLSSFront)
 			gActiveCAD.SetColor(-1, colLSSFront)
 
 			If giGarmentType = 3 Then
@@ -657,7 +657,7 @@ Partial Module modSkirtStyles
 			dpP0.X = FSideHip.X + 1.0#
 			dpP0.Y = CfWaistPt.Y - 4.0#
 			gsPieceName = "Skirt Side Front"
-			DrawText(dpP0, 110)
+			DrawText(dpP0, lyLSSFront)
 
 			' Ruched hem shaping replaces the princess-panel shaping; the rest of the front is
 			' unchanged.
@@ -669,18 +669,18 @@ Partial Module modSkirtStyles
 
 			' Add Seam Allowance
 			If udtSetting.SeamAll > 0.0# Then
-				AddSeams(108, colLFront, True)
-				AddSeams(109, colLSFront, True)
-				AddSeams(110, colLSSFront, True)
+				AddSeams(lyLFront, colLFront, True)
+				AddSeams(lyLSFront, colLSFront, True)
+				AddSeams(lyLSSFront, colLSSFront, True)
 			End If
 
 			dpP0.X = -6.0#
 			dpP0.Y = 0.0#
-			SeparatePieces(109, dpP0)
+			SeparatePieces(lyLSFront, dpP0)
 
 			dpP0.X = -11.0#
 			dpP0.Y = 0.0#
-			SeparatePieces(110, dpP0)
+			SeparatePieces(lyLSSFront, dpP0)
 
 			Exit Sub
 

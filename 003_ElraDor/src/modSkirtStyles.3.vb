@@ -7,7 +7,7 @@ Partial Module modSkirtStyles
 	
 	Friend Sub RuchedSkirtBack()
 
-		gActiveCAD.SetLayer(-1, 112)
+		gActiveCAD.SetLayer(-1, lyLBack)
 		gActiveCAD.SetColor(-1, colLBack)
 
 		GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -118,11 +118,11 @@ Partial Module modSkirtStyles
 		dpP0.X = -(gdBodyWidth - 0.5)
 		dpP0.Y = CbWaistPt.Y - 4
 		gsPieceName = "Skirt Back"
-		DrawText(dpP0, 112)
+		DrawText(dpP0, lyLBack)
 
 		'BACK SIDE SKIRT
 
-		gActiveCAD.SetLayer(-1, 113)
+		gActiveCAD.SetLayer(-1, lyLSBack)
 		gActiveCAD.SetColor(-1, colLSBack)
 
 		If giGarmentType = gGarmentStyle.cSkirt Then
@@ -161,11 +161,11 @@ Partial Module modSkirtStyles
 		dpP0.X = DartPt1.X + 0.5
 		dpP0.Y = CbWaistPt.Y - 4
 		gsPieceName = "Skirt Side Back"
-		DrawText(dpP0, 113)
+		DrawText(dpP0, lyLSBack)
 
 
 		'BACK SIDE SEAMLINE
-		gActiveCAD.SetLayer(-1, 114)
+		gActiveCAD.SetLayer(-1, lyLSSBack)
 		gActiveCAD.SetColor(-1, colLSSBack)
 
 		If giGarmentType = gGarmentStyle.cSkirt Then
@@ -236,7 +236,7 @@ Partial Module modSkirtStyles
 		dpP0.X = DartPt2.X + 0.5
 		dpP0.Y = CbWaistPt.Y - 4
 		gsPieceName = "Skirt Side Back"
-		DrawText(dpP0, 114)
+		DrawText(dpP0, lyLSSBack)
 
 		SkirtBackRuchedHemShapes(CbHem, BCenterHem, BPanelHem, LDart1, RDart1, RDart2, LDart2, DartPt1, DartPt2, BSideHip, BSideHem)
 
@@ -247,22 +247,22 @@ Partial Module modSkirtStyles
 		' Seams are added while the three layers still share their edges. Placement then uses
 		' offsets from FSideHip.X.
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(112, colLBack, True)
-			AddSeams(113, colLSBack, True)
-			AddSeams(114, colLSSBack, True)
+			AddSeams(lyLBack, colLBack, True)
+			AddSeams(lyLSBack, colLSBack, True)
+			AddSeams(lyLSSBack, colLSSBack, True)
 		End If
 
 		dpP0.X = FSideHip.X - 13
 		dpP0.Y = 0
-		SeparatePieces(113, dpP0)
+		SeparatePieces(lyLSBack, dpP0)
 
 		dpP0.X = FSideHip.X - 19
 		dpP0.Y = 0
-		SeparatePieces(112, dpP0)
+		SeparatePieces(lyLBack, dpP0)
 
 		dpP0.X = FSideHip.X - 9
 		dpP0.Y = 0
-		SeparatePieces(114, dpP0)
+		SeparatePieces(lyLSSBack, dpP0)
 
 	End Sub
 
@@ -274,7 +274,7 @@ Partial Module modSkirtStyles
 
 		Try
 
-			gActiveCAD.SetLayer(-1, 108)
+			gActiveCAD.SetLayer(-1, lyLFront)
 			gActiveCAD.SetColor(-1, colLFront)
 
 			dArc = 0
@@ -379,13 +379,13 @@ Partial Module modSkirtStyles
 
 			If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
 
-			If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+			If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
 			'PIECE NAME
 			dpP0.X = -4
 			dpP0.Y = CfWaistPt.Y - 4
 			gsPieceName = "Skirt Front"
-			DrawStyleText(dpP0, 108)
+			DrawStyleText(dpP0, lyLFront)
 
 			' The front call also drafts the back. The back re-runs GetKnitSkirtDimensions, so
 			' every module field is refilled from the measurements.
@@ -409,7 +409,7 @@ Partial Module modSkirtStyles
 
 		Try
 
-			gActiveCAD.SetLayer(-1, 112)
+			gActiveCAD.SetLayer(-1, lyLBack)
 			gActiveCAD.SetColor(-1, colLBack)
 
 			GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -524,7 +524,7 @@ Partial Module modSkirtStyles
 					SkirtBackHemShapes(CbHem, BSideHem)
 			End Select
 
-			If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+			If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
 			If udtStyle.BKickPleat Then DrawBackKickPleat(0)
 
@@ -532,11 +532,11 @@ Partial Module modSkirtStyles
 			dpP0.X = -(gdBodyWidth - 2)
 			dpP0.Y = CbWaistPt.Y - 4
 			gsPieceName = "Skirt Back"
-			DrawText(dpP0, 112)
+			DrawText(dpP0, lyLBack)
 
 			dpP0.X = FSideHip.X
 			dpP0.Y = 0
-			SeparatePieces(112, dpP0)
+			SeparatePieces(lyLBack, dpP0)
 
 
 		Catch ex As Exception
@@ -562,7 +562,7 @@ Partial Module modSkirtStyles
 			If udtSetting.ButtonWidth < 0.75 Then ButtonSpacing = 0.25
 			If udtSetting.ButtonWidth >= 0.75 Then ButtonSpacing = 0.5
 
-			gActiveCAD.SetLayer(-1, 108)
+			gActiveCAD.SetLayer(-1, lyLFront)
 			gActiveCAD.SetColor(-1, colLFront)
 
 			' The piece is a quarter of the gathered waist. For example, waist 28, ease 1 and
@@ -651,13 +651,13 @@ Partial Module modSkirtStyles
 
 			End Select
 
-			If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+			If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
 			'PIECE NAME
 			dpP0.X = -4
 			dpP0.Y = CfWaistPt.Y - 4
 			gsPieceName = "Skirt Front"
-			DrawStyleText(dpP0, 108)
+			DrawStyleText(dpP0, lyLFront)
 
 
 		Catch ex As Exception
@@ -680,7 +680,7 @@ Partial Module modSkirtStyles
 			'*************************************************************
 
 			'BACK SKIRT STYLE
-			gActiveCAD.SetLayer(-1, 112)
+			gActiveCAD.SetLayer(-1, lyLBack)
 			gActiveCAD.SetColor(-1, colLBack)
 
 			PanelWidth = (udtSetting.SkirtGathers * (udtMeas.WaistCir + udtSetting.WaistEase)) / 4
@@ -762,17 +762,17 @@ Partial Module modSkirtStyles
 
 			End Select
 
-			If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+			If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
 			dpP0.X = CbWaistPt.X + 4
 			dpP0.Y = CbWaistPt.Y - 4
 			gsPieceName = "Skirt Back"
-			DrawText(dpP0, 112)
+			DrawText(dpP0, lyLBack)
 
 
 			dpP0.X = -(PanelWidth * 1.5)
 			dpP0.Y = 0
-			SeparatePieces(112, dpP0)
+			SeparatePieces(lyLBack, dpP0)
 
 		Catch ex As Exception
 
@@ -791,7 +791,7 @@ Partial Module modSkirtStyles
 			'LAST UPDATED:  May, 2008
 			'*************************************************************
 
-			gActiveCAD.SetLayer(-1, 108)
+			gActiveCAD.SetLayer(-1, lyLFront)
 			gActiveCAD.SetColor(-1, colLFront)
 
 			GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -890,7 +890,7 @@ Partial Module modSkirtStyles
 
 			If udtSetting.SeamAll > 0 Then
 				DrawStraightFrontHemline(FSideHem)
-				AddSeams(108, colLFront, True)
+				AddSeams(lyLFront, colLFront, True)
 			End If
 
 			If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
@@ -903,7 +903,7 @@ Partial Module modSkirtStyles
 			dpP0.X = -4
 			dpP0.Y = CfWaistPt.Y - 4
 			gsPieceName = "Skirt Front"
-			DrawStyleText(dpP0, 108)
+			DrawStyleText(dpP0, lyLFront)
 
 		Catch ex As Exception
 

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Module modSkirtStyles
 
     Friend Sub InsetPleatsSkirtSideBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist,
                                BWaist)
@@ -82,7 +82,7 @@ Partial Module modSkirtStyles
 
         If udtSetting.SeamAll > 0 Then
             DrawStraightBackHemline(CbHem, BSideHem)
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
         End If
 
         If udtStyle.BKickPleat Then DrawBackKickPleat(0)
@@ -90,12 +90,12 @@ Partial Module modSkirtStyles
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' Example: FInsetLength 3 and PleatWidth 2 place the separation point at X -17.
         dpP0.X = -(FInsetLength + 7 * udtSetting.PleatWidth)
         dpP0.Y = 0
-        SeparatePieces(112, dpP0) 'Separation lines across pleat panels
+        SeparatePieces(lyLBack, dpP0) 'Separation lines across pleat panels
 
         ' This call must stay last. SideseamInsetPanel reads BInsetLength from above and
         ' overwrites the module-level BDartPt1 and dPanelHeight.
@@ -103,7 +103,7 @@ Partial Module modSkirtStyles
     End Sub
 
     Friend Sub SideseamInsetPanel()
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         '   Inset pleats( box & lap style - by itself within side panel)
@@ -293,23 +293,23 @@ Partial Module modSkirtStyles
             dpP1.Y = -udtSetting.HemWidth
             DrawHemlineSeam(dpP0, dpP1)
 
-            AddSeams(109, colLSFront, False)
+            AddSeams(lyLSFront, colLSFront, False)
         End If
 
         '   Add Text
         dpP0.X = DartPt1.X - 3
         dpP0.Y = dPanelHeight - 2
         gsPieceName = "Pleated Panel"
-        DrawText(dpP0, 109)
+        DrawText(dpP0, lyLSFront)
 
         dpP0.X = -4
         dpP0.Y = -2
-        SeparatePieces(109, dpP0) 'Separation lines across pleat panels
+        SeparatePieces(lyLSFront, dpP0) 'Separation lines across pleat panels
     End Sub
 
     Friend Sub InsetPleatsSkirtFront()
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist,
                                BWaist)
@@ -392,7 +392,7 @@ Partial Module modSkirtStyles
                 DrawMarkings(dpP0, dpP1)
             End If
             ' From here on everything goes to layer 109, which the pleated panel also uses.
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             '   Draw Front inset box pleat side panel
@@ -435,26 +435,26 @@ Partial Module modSkirtStyles
             If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 109, colLSFront)
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
                 DrawStraightSideFrontHemline(DartPt1.X, FSideHip, 0)
-                AddSeams(109, colLSFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
             End If
 
             '   Add Text
             dpP0.X = DartPt1.X + 0.5
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             dpP0.X = FSideHip.X + 2
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Side Front"
 
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(109, dpP0) 'Separation lines across pleat panels
+            SeparatePieces(lyLSFront, dpP0) 'Separation lines across pleat panels
 
         Catch ex As Exception
             ' Exceptions are passed to GeneralError with this sub's name instead of propagating.
@@ -465,7 +465,7 @@ Partial Module modSkirtStyles
     End Sub
 
     Friend Sub InsetPleatsSkirtBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 
@@ -541,7 +541,7 @@ Partial Module modSkirtStyles
             DrawCB(dpP0, dpP1)
         End If
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         ' Only styles 2, 4 and 6 get a plain side back waist line here.
@@ -586,9 +586,9 @@ Partial Module modSkirtStyles
         If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(112, colLBack, True)
+            AddSeams(lyLBack, colLBack, True)
             DrawStraightSideBackHemline(DartPt1.X, BSideHip, 0)
-            AddSeams(113, colLSBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
         End If
 
         '   Add Text
@@ -596,20 +596,20 @@ Partial Module modSkirtStyles
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
 
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        SeparatePieces(113, dpP0) 'Separation lines across pleat panels
+        SeparatePieces(lyLSBack, dpP0) 'Separation lines across pleat panels
 
         dpP0.X = FSideHip.X - 3
         dpP0.Y = 0
-        SeparatePieces(112, dpP0) 'Separation lines across pleat panels
+        SeparatePieces(lyLBack, dpP0) 'Separation lines across pleat panels
 
         BackInsetPanelBtns()
     End Sub

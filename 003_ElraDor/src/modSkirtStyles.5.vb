@@ -9,7 +9,7 @@ Partial Module modSkirtStyles
 	
 	
 	Friend Sub BackInsetPanelBtns()
-		gActiveCAD.SetLayer(-1, 132)
+		gActiveCAD.SetLayer(-1, lyYBack)
 		gActiveCAD.SetColor(-1, colYBack)
 		Dim PanelWidth As Double
 		Dim NumPleats As Integer
@@ -182,17 +182,17 @@ Partial Module modSkirtStyles
 			DrawHemlineSeam(dpP0, dpP1)
 			' Layer 132 and colYBack must match the layer set at the top so the seams go onto this
 			' piece.
-			AddSeams(132, colYBack, False)
+			AddSeams(lyYBack, colYBack, False)
 		End If
 		
 		' The label is placed 2 in from the left end of the panel's top edge and 2 below it.
 		dpP0.X = BDartPt1.X + 2
 		dpP0.Y = BDartPt1.Y - 2
 		gsPieceName = "Pleated Panel"
-		DrawText(dpP0, 132)
+		DrawText(dpP0, lyYBack)
 		dpP0.X = -15
 		dpP0.Y = -2
-		SeparatePieces(132, dpP0)
+		SeparatePieces(lyYBack, dpP0)
 	End Sub
 	
 	Friend Sub CircleSkirt()
@@ -205,7 +205,7 @@ Partial Module modSkirtStyles
         Dim dWidth As Double
         Dim lCF As Integer
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         GetExtensions(FExtension, BExtension)
@@ -377,15 +377,15 @@ Partial Module modSkirtStyles
         dpP0.Y = lH - 10
         gsPieceName = "Skirt Front/Back"
         giBodySideXData = 209
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(108, colLFront, True)
+            AddSeams(lyLFront, colLFront, True)
         End If
         ' Yoked pieces are separated downward by the full finished length.
         If udtStyleText.LStyle = "Yoked" Then
             dpP0.X = 0.0#
             dpP0.Y = -udtSetting.FinLength
-            SeparatePieces(108, dpP0)
+            SeparatePieces(lyLFront, dpP0)
         End If
 		
 	End Sub
@@ -396,7 +396,7 @@ Partial Module modSkirtStyles
         Dim lCF As Integer
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetExtensions(FExtension, BExtension)
@@ -572,12 +572,12 @@ Partial Module modSkirtStyles
             bReturnVal = gActiveCAD.Last(glEHandle0)
             SetNumCopiesXData(glEHandle0, 3)
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
             dpP0.X = dWidth
             dpP0.Y = -dWidth
             gsPieceName = "Handkerchief Skirt"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -590,7 +590,7 @@ Partial Module modSkirtStyles
 		Dim pSideTier2Hem As Point2d
 		Dim pSideHem As Point2d
 		
-		gActiveCAD.SetLayer(-1, 108)
+		gActiveCAD.SetLayer(-1, lyLFront)
 		gActiveCAD.SetColor(-1, colLFront)
 		
 		GetHip(FHip, BHip)
@@ -663,12 +663,12 @@ Partial Module modSkirtStyles
 		AddLineBP(FSideWaist, pSideTier2Hem)
 		AddLineBP(pTier2Hem, pSideTier2Hem)
 		If udtSetting.SeamAll > 0 Then
-			AddSeams(108, colLFront, False)
+			AddSeams(lyLFront, colLFront, False)
 		End If
 		dpP0.X = -3
 		dpP0.Y = CfWaistPt.Y - 0.25
 		gsPieceName = "Skirt Front"
-		DrawText(dpP0, 108)
+		DrawText(dpP0, lyLFront)
 		' gsPieceName is reused for the cut instruction, drawn one line below the piece name.
 		dpP0.Y = dpP0.Y - 2
 		Select Case udtStyle.NumTiers

@@ -6,7 +6,7 @@ Partial Module modSkirtStyles
         Dim ChevronP3 As Point2d
         Dim ChevronP4 As Point2d
 
-        gActiveCAD.SetLayer(-1, 112) : gActiveCAD.SetColor(-1, colLBack)
+        gActiveCAD.SetLayer(-1, lyLBack) : gActiveCAD.SetColor(-1, colLBack)
         GetHip(FHip, BHip)
         ' lKnitAngle is set here but not read again in this method.
         lKnitAngle = 0.0#
@@ -78,7 +78,7 @@ Partial Module modSkirtStyles
 
         ' A zero or negative allowance skips seams. They are added only once the outline is
         ' complete.
-        If udtSetting.SeamAll > 0.0# Then AddSeams(112, colLBack)
+        If udtSetting.SeamAll > 0.0# Then AddSeams(lyLBack, colLBack)
 
         ' The label sits 2 in from centre back and just below the centre back waist; the cut note
         ' goes 2 lower.
@@ -86,7 +86,7 @@ Partial Module modSkirtStyles
         dpP0.Y = CbWaistPt.Y - 0.25
         gsPieceName = "Skirt Back"
 
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.Y = dpP0.Y - 2.0#
         ' Cut counts are NumTiers + 2. LClosure 1 draws a plain centre back line, so those notes
@@ -113,7 +113,7 @@ Partial Module modSkirtStyles
         ' The separation offset is fixed at 4 to the left for the chevron back.
         dpP0.X = -4.0#
         dpP0.Y = 0.0#
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
     End Sub
 
     Friend Sub FlouncedSkirtFront()
@@ -121,7 +121,7 @@ Partial Module modSkirtStyles
         Try
             Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 
-            Call gActiveCAD.SetLayer(-1, 108)
+            Call gActiveCAD.SetLayer(-1, lyLFront)
             Call gActiveCAD.SetColor(-1, colLFront)
 
             ' Any waist code outside 1 to 7 draws no waist edge and leaves gdFWaistLength
@@ -257,12 +257,12 @@ Partial Module modSkirtStyles
             ' add hemline allowance to cutting instructions
             gdFHemline = LINELENGTH(FSideHem, dpP1)
 
-            If udtSetting.SeamAll > 0.0# Then Call AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0.0# Then Call AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = -6.0#
             dpP0.Y = CfWaistPt.Y - 4.0#
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             ' FlouncedSkirtBack has no handler of its own, so an error there lands in the Catch
             ' below, is reported under this method's name and skips every flounce call.
@@ -289,7 +289,7 @@ Partial Module modSkirtStyles
 
     Friend Sub FlouncedSkirtBack()
         Dim FlounceDepth As Double
-        Call gActiveCAD.SetLayer(-1, 112)
+        Call gActiveCAD.SetLayer(-1, lyLBack)
         Call gActiveCAD.SetColor(-1, colLBack)
 
         ' Dimensions are fetched again here rather than reusing the values the front left in the
@@ -469,12 +469,12 @@ Partial Module modSkirtStyles
         ' add hemline allowance to cutting instructions
         gdBHemline = LINELENGTH(BSideHem, dpP1) + gdBHemlineExt
 
-        If udtSetting.SeamAll > 0.0# Then Call AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0.0# Then Call AddSeams(lyLBack, colLBack, True)
         dpP0.X = -(gdBodyWidth - 2.0#)
         dpP0.Y = CbWaistPt.Y - 4.0#
         gsPieceName = "Skirt Back"
 
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' With LStyle 2 the separation offset grows with PleatWidth, 6 + PleatWidth to the left.
         ' Other styles use the side hip X.
@@ -485,13 +485,13 @@ Partial Module modSkirtStyles
             dpP0.X = BSideHip.X
             dpP0.Y = 0.0#
         End If
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
     End Sub
 
     Friend Sub SarongSkirtFront()
         Try
 
-            Call gActiveCAD.SetLayer(-1, 108)
+            Call gActiveCAD.SetLayer(-1, lyLFront)
             Call gActiveCAD.SetColor(-1, colLFront)
             Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             ' The wrap extension ends 2 short of the front waist width past centre front. With
@@ -536,13 +536,13 @@ Partial Module modSkirtStyles
             dpP0.X = -4.0# : dpP0.Y = CfWaistPt.Y - 4.0#
             gsPieceName = "Right Front"
 
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
-            If udtSetting.SeamAll > 0.0# Then Call AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0.0# Then Call AddSeams(lyLFront, colLFront, True)
 
             ' The right front is flipped only after its outline, label and seams are in place. The
             ' left front and back are drawn after the flip.
-            FlipSelected(108)
+            FlipSelected(lyLFront)
 
             Call SarongLeftSkirtFront()
             Call SarongSkirtBack()

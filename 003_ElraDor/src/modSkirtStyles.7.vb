@@ -95,18 +95,18 @@ Partial Module modSkirtStyles
 
         ' A SeamAll of zero or less skips seam allowances entirely.
         If udtSetting.SeamAll > 0 Then AddSeams(LAYERSKIRTLS1_FRONT, colLSFront, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
 
         ' Math.Abs keeps the offset positive on either side of X = 0. FSideHip.X -10 gives 22.
         dpP0.X = Math.Abs(FSideHip.X) + 12 : dpP0.Y = 0
         SeparatePieces(LAYERSKIRTLS1_FRONT, dpP0)
 
         dpP0.X = Math.Abs(FSideHip.X) + 16 : dpP0.Y = -5
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
     End Sub
 
     Friend Sub SarongSkirtBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -134,12 +134,12 @@ Partial Module modSkirtStyles
 
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -5 : dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
     End Sub
 
     Friend Sub PanelSkirtFront()
@@ -292,7 +292,7 @@ Partial Module modSkirtStyles
         Dim LYokeLength As Double
 
         Try
-            gActiveCAD.SetLayer(-1, 111)
+            gActiveCAD.SetLayer(-1, lyLCFront)
             gActiveCAD.SetColor(-1, colLCFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -365,7 +365,7 @@ Partial Module modSkirtStyles
 
             dpP0.X = -6 : dpP0.Y = CfHem.Y + 4
             gsPieceName = "Left Front"
-            DrawStyleText(dpP0, 111)
+            DrawStyleText(dpP0, lyLCFront)
 
             If udtSetting.SeamAll > 0 Then
                 ' Only the "None" treatment gets explicit hem-seam lines. Other treatments rely on
@@ -382,7 +382,7 @@ Partial Module modSkirtStyles
                     DrawHemlineSeam(dpP0, dpP1)      'Right Side
                 End If
 
-                AddSeams(111, colLCFront, True)
+                AddSeams(lyLCFront, colLCFront, True)
             End If
 
             '***LEFT SIDE***
@@ -456,7 +456,7 @@ Partial Module modSkirtStyles
 
     Friend Sub AsymmetricalYokeWaistlineFacing(ByVal dFacingWidth As Double, ByVal LYokeLength As Double, ByVal RYokeLength As Double)
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         ' This call refills the shared fields, replacing what the skirt front left in them.
@@ -556,14 +556,14 @@ Partial Module modSkirtStyles
 
         AddLineBP(LSideHip, P0)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
         dpP0.X = -(udtSetting.FDartPosition + 0.5) : dpP0.Y = CfWaistPt.Y - 1
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 108)
+        DrawText(dpP0, lyLFront)
 
         dpP0.X = 0 : dpP0.Y = 6
-        SeparatePieces(108, dpP0)
+        SeparatePieces(lyLFront, dpP0)
     End Sub
 
 End Module

@@ -10,7 +10,7 @@ Partial Module modSkirtStyles
     Dim Radian As Double = 0
 
     'Set layer to Marking layer color
-    gActiveCAD.SetLayer(-1, 129)
+    gActiveCAD.SetLayer(-1, lyFacingFront)
     gActiveCAD.SetColor(-1, colFacingFront)
 
     ' Exits after the layer and colour are already set, so nothing is drawn for this style.
@@ -263,11 +263,11 @@ Partial Module modSkirtStyles
 
     dpP0.X = 1 : dpP0.Y = CfWaistPt.Y - 2
     gsPieceName = "Wrap Facing Front"
-    Call DrawText(dpP0, 129)
+    Call DrawText(dpP0, lyFacingFront)
 
     'draws seam allowances
     If udtSetting.SeamAll > 0 Then
-      Call AddSeams(129, colFacingFront, True)
+      Call AddSeams(lyFacingFront, colFacingFront, True)
     End If
     ' Garment type 6 moves the piece farther along X (35 against 20) when the layer is separated.
     Select Case giGarmentType
@@ -276,7 +276,7 @@ Partial Module modSkirtStyles
       Case Else
         dpP0.X = 20 : dpP0.Y = 0
     End Select
-    Call SeparatePieces(129, dpP0)
+    Call SeparatePieces(lyFacingFront, dpP0)
   End Sub
 
   ''' <summary>

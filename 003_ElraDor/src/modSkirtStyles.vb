@@ -39,7 +39,7 @@ Partial Module modSkirtStyles
     ''' </summary>
     Friend Sub StraightSkirtFront()
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -114,11 +114,11 @@ Partial Module modSkirtStyles
             End If
             If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
             ' Seam allowance is added only after the whole layer-108 outline is drawn.
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
             'Add pc names 
             dpP0.X = -6 : dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
             If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
 
         Catch ex As Exception
@@ -133,7 +133,7 @@ Partial Module modSkirtStyles
     ''' its centre fold at X = -gdBodyWidth.
     ''' </summary>
     Friend Sub StraightSkirtBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -183,16 +183,16 @@ Partial Module modSkirtStyles
             BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
         End If
         If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
         If udtStyle.BKickPleat Then DrawBackKickPleat(0) 'draw design for center back then make it the pattern
         'Add pc names 
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
         ' The offset is the front side hip X with Y = 0, so layer 112 is separated horizontally
         ' only. This call comes after all layer-112 drawing, including the label.
         dpP0.X = FSideHip.X : dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
     End Sub
     ''' <summary>
     ''' Gored front: the centre front panel goes on layer 108 and the side front panel on layer 109.
@@ -200,7 +200,7 @@ Partial Module modSkirtStyles
     ''' </summary>
     Friend Sub StraightGoredSkirtFront()
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -286,7 +286,7 @@ Partial Module modSkirtStyles
             End If
             If udtStyle.FKickPleat Then DrawFrontKickPleat(0) 'draw design for center front then make it the pattern
             'draw side front
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             ' For a culotte (garment type 3) the side front waist line is drawn unless ULength is
             ' 3. For other garments it is drawn only for LWaist 2, 4 and 6.
@@ -358,18 +358,18 @@ Partial Module modSkirtStyles
             If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(DartPt1, FSideHip)
             If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 109, colLSFront)
             ' Seams for both panels are added only after both outlines are drawn.
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
             'Add pc names 
             dpP0.X = DartPt1.X + 1 : dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
             dpP0.X = FSideHip.X + 1 : dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
             ' The separating offset for layer 109 is also kept in gdSideFrontXOffset.
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
             gdSideFrontXOffset = dpP0.X
         Catch ex As Exception
             Dim message As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -381,7 +381,7 @@ Partial Module modSkirtStyles
     ''' LDart1 bounds the centre back panel and RDart1 the side back, the mirror of the front.
     ''' </summary>
     Friend Sub StraightGoredSkirtBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -424,7 +424,7 @@ Partial Module modSkirtStyles
                 DrawBackKickPleat(0)
             End If
         End If
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         If giGarmentType = 3 Then
             If udtStyle.ULength <> 3 Then
@@ -479,28 +479,28 @@ Partial Module modSkirtStyles
                 SkirtBackPrincessHemShapes(CbHem, BCenterHem, LDart1, RDart1, DartPt1, BSideHip, BSideHem)
         End Select
         If udtSetting.SeamAll > 0 Then
-            AddSeams(112, colLBack, True)
-            AddSeams(113, colLSBack, True)
+            AddSeams(lyLBack, colLBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
         End If
         'Add pc names 
         dpP0.X = -(gdBodyWidth - 0.5) : dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
         dpP0.X = -(gdBodyWidth - 5) : dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
         ' The side back is separated first. Its offset is then pushed further, by three pleat
         ' widths for a box pleat or by 3 otherwise, and reused with Y = 0 for the centre back.
         ' Example: PleatWidth 1.5 moves it 4.5 further toward negative X.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
         If udtStyle.SsBoxPleat Then
             dpP0.X = dpP0.X - (udtSetting.PleatWidth * 3)
         Else
             dpP0.X = dpP0.X - 3
         End If
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
     End Sub
 
 

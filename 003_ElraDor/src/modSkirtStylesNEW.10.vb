@@ -27,7 +27,7 @@ Partial Module modSkirtStylesNEW
         'SKT-W106
         '----------------------------------------------------
 
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         'Get the pattern dimensions
@@ -119,7 +119,7 @@ Partial Module modSkirtStylesNEW
 
         ' The tie end is rebuilt from the same points on its own layer. Its edges then match the
         ' front exactly where the two pieces join.
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         dpP0.X = 0
@@ -173,26 +173,26 @@ Partial Module modSkirtStylesNEW
         dpP0.X = -4
         dpP0.Y = CfWaistPt.Y - 6
         gsPieceName = "Left Front"
-        DrawText(dpP0, 109)
+        DrawText(dpP0, lyLSFront)
 
         dpP0.X = P3.X + 1
         dpP0.Y = P3.Y - 1
         gsPieceName = "Right Tie End"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         'Seams
-        If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
         ' Seams are added while both pieces still share coordinates, before each layer is moved
         ' apart.
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
 
         'Separate pieces
         dpP0.X = Math.Abs(FSideHip.X) + 12
         dpP0.Y = 0
-        SeparatePieces(109, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
         dpP0.X = Math.Abs(FSideHip.X) + 16
         dpP0.Y = -5
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
     End Sub
 
     Friend Sub NEWSarongSkirtBack()
@@ -200,7 +200,7 @@ Partial Module modSkirtStylesNEW
         'SKT-W107
         '----------------------------------------------------
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip,
@@ -244,14 +244,14 @@ Partial Module modSkirtStylesNEW
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         'Seams
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -5
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -261,7 +261,7 @@ Partial Module modSkirtStylesNEW
             'This is a New 8 Panel Code in development that will be available to the User but will not be part of
             'Any Basic building blocks either in DorriNor or other aspects of the HX and Pattern Maker
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             '--------------------------------------------------------------
@@ -374,12 +374,12 @@ Partial Module modSkirtStylesNEW
             FilledCircleMarking(FFacing2)
 
             'Seams
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = FSideHip.X + 1
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Eight Panel"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             'Draw the facing piece
             modSkirtStyles.EightPanelFacing(FSideHip, FSideHem, FFacing1, FFacing2)
@@ -399,7 +399,7 @@ Partial Module modSkirtStylesNEW
     Friend Sub NEWEightPanelFacing(ByVal FSideHip As Point2d, ByVal FSideHem As Point2d, ByVal RFSideHip As Point2d, ByVal RFSideHem As Point2d)
         Try
 
-            gActiveCAD.SetLayer(-1, 129)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             '----------------------------------------------------
@@ -434,16 +434,16 @@ Partial Module modSkirtStylesNEW
             dpP1.Y = FSideHem.Y - 1
             DrawGrainline(dpP0, dpP1)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(129, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyFacingFront, colFacingFront, True)
 
             dpP0.X = FSideHip.X + 1
             dpP0.Y = FSideHip.Y - 1
             gsPieceName = "Eight Panel Facing"
-            DrawText(dpP0, 129)
+            DrawText(dpP0, lyFacingFront)
 
             dpP0.X = FSideHip.X - 8
             dpP0.Y = 0
-            SeparatePieces(129, dpP0)
+            SeparatePieces(lyFacingFront, dpP0)
 
         Catch ex As Exception
             Dim sProcName As String
@@ -460,7 +460,7 @@ Partial Module modSkirtStylesNEW
             '----------------------------------------------------
             Dim FacingWidth As Double
 
-            gActiveCAD.SetLayer(-1, 111)
+            gActiveCAD.SetLayer(-1, lyLCFront)
             gActiveCAD.SetColor(-1, colLCFront)
 
             ' The qualified names fill the module fields. The locals of the same name declared
@@ -561,7 +561,7 @@ Partial Module modSkirtStylesNEW
             dpP0.X = -6
             dpP0.Y = CfHem.Y + 4
             gsPieceName = "Left Front"
-            DrawStyleText(dpP0, 111)
+            DrawStyleText(dpP0, lyLCFront)
 
             '---Seams
             If udtSetting.SeamAll > 0 Then
@@ -583,13 +583,13 @@ Partial Module modSkirtStylesNEW
                     DrawHemlineSeam(dpP0, dpP1)
                 End If
 
-                AddSeams(111, colLCFront, True)
+                AddSeams(lyLCFront, colLCFront, True)
             End If
 
             '----------------------------------------
             'Draw Right Front Here
             '----------------------------------------
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             'Side Indicator
@@ -629,7 +629,7 @@ Partial Module modSkirtStylesNEW
             dpP0.X = 6
             dpP0.Y = CfHem.Y + 4
             gsPieceName = "Right Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             '---Seams
             If udtSetting.SeamAll > 0 Then
@@ -653,12 +653,12 @@ Partial Module modSkirtStylesNEW
                     DrawHemlineSeam(dpP0, dpP1)
                 End If
 
-                AddSeams(109, colLSFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
             End If
 
             dpP0.X = 3
             dpP0.Y = 0
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             ' The facing takes the same depth and edge lengths as the fronts, so its seams match
             ' theirs.
@@ -681,7 +681,7 @@ Partial Module modSkirtStylesNEW
         '----------------------------------------------------
         'Draws Asymmetrical Yoke Facing
         '----------------------------------------------------
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'Get the pattern dimensions
@@ -814,16 +814,16 @@ Partial Module modSkirtStylesNEW
         AddLineBP(LSideHip, P0)
 
         '---Seams
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
         dpP0.X = -(udtSetting.FDartPosition + 0.5)
         dpP0.Y = CfWaistPt.Y - 1
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 108)
+        DrawText(dpP0, lyLFront)
 
         dpP0.X = 0
         dpP0.Y = 6
-        SeparatePieces(108, dpP0)
+        SeparatePieces(lyLFront, dpP0)
 
     End Sub
 

@@ -24,7 +24,7 @@ Partial Module modSkirtStylesNEW
         ' color active.
         If udtStyleText.SkirtWrapShape = "Straight" Then Exit Sub
 
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
 
         ' A shape not listed here draws no outline, but the grainline, label, seams and piece
@@ -186,8 +186,8 @@ Partial Module modSkirtStylesNEW
         dpP0.X = 3
         dpP0.Y = CfWaistPt.Y - 2
         gsPieceName = "Wrap Facing Front"
-        DrawText(dpP0, 129)
-        If udtSetting.SeamAll > 0 Then AddSeams(129, colFacingFront, True)
+        DrawText(dpP0, lyFacingFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyFacingFront, colFacingFront, True)
         Select Case giGarmentType
             Case 6
                 dpP0.X = 35
@@ -196,7 +196,7 @@ Partial Module modSkirtStylesNEW
                 dpP0.X = 15
                 dpP0.Y = 0
         End Select
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
     End Sub
 
 #End Region

@@ -171,7 +171,7 @@ Partial Module modSkirtStylesNEW
             End Select 'Select Case giGarmentType
 
             ' Everything drawn below goes on this layer and in the left-front colour.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             'GENERAL LAYOUT- FRONT LEFT
@@ -730,7 +730,7 @@ Partial Module modSkirtStylesNEW
 
             ' The layer and colour are re-applied after the facing call, so they are the same on
             ' exit.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
         Catch ex As Exception
             ' Exceptions go to GeneralError with this method's name and are not rethrown here.

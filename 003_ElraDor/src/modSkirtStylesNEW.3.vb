@@ -72,7 +72,7 @@ Partial Module modSkirtStylesNEW
                         HemAllowance = udtSetting.SeamAll
                 End Select
 
-                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
                 ' A cut-on train gets only the bare centre-back line. No darts, seams or hem
                 ' allowance are drawn, even though the hem allowance was already chosen.
@@ -439,7 +439,7 @@ Partial Module modSkirtStylesNEW
 
 
             ' Leaves the back layer and colour active when the Try block ends normally.
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
 
         Catch ex As Exception
@@ -497,7 +497,7 @@ Partial Module modSkirtStylesNEW
         End Select
 
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         If udtStyleText.TrainStyle = "Cut On" Then
             DrawCB(CbWaistPt, CbHem)
@@ -688,7 +688,7 @@ Partial Module modSkirtStylesNEW
 
         ' Leaves the back layer and colour active on exit. An exception skips this and goes to the
         ' caller.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
 

@@ -16,7 +16,7 @@ Partial Module modSkirtStylesNEW
 
             'draw the front pattern
 
-            gActiveCAD.SetLayer(-1, 108)                     'Front layer
+            gActiveCAD.SetLayer(-1, lyLFront)                     'Front layer
             gActiveCAD.SetColor(-1, colLFront)
 
 
@@ -158,12 +158,12 @@ Partial Module modSkirtStylesNEW
 
             ' Seam allowance is added after every outline line on the layer is drawn, and before
             ' the label.
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
 
@@ -181,7 +181,7 @@ Partial Module modSkirtStylesNEW
 
         'draw the back pattern
 
-        gActiveCAD.SetLayer(-1, 112)                     'Back layer
+        gActiveCAD.SetLayer(-1, lyLBack)                     'Back layer
         ' This sub has no Try block, so unlike the front an exception here reaches the caller.
         gActiveCAD.SetColor(-1, colLBack)
 
@@ -282,7 +282,7 @@ Partial Module modSkirtStylesNEW
 
         If udtMeas.SeatedFigure Then DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
 
         If udtStyle.BKickPleat Then DrawBackKickPleat(0)
@@ -290,13 +290,13 @@ Partial Module modSkirtStylesNEW
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' The back layer's offset is the front side hip X with no vertical change. For example,
         ' FSideHip.X of 10 gives an offset of (10, 0).
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
 
     End Sub
@@ -309,7 +309,7 @@ Partial Module modSkirtStylesNEW
 
             'draw the front pattern
 
-            gActiveCAD.SetLayer(-1, 108)                     'Front layer
+            gActiveCAD.SetLayer(-1, lyLFront)                     'Front layer
             gActiveCAD.SetColor(-1, colLFront)
 
             'calculate the Front and back waist and hip points
@@ -482,7 +482,7 @@ Partial Module modSkirtStylesNEW
 
 
             'draw the side goring
-            gActiveCAD.SetLayer(-1, 109)                     'Front side layer
+            gActiveCAD.SetLayer(-1, lyLSFront)                     'Front side layer
             gActiveCAD.SetColor(-1, colLSFront)
 
 
@@ -628,24 +628,24 @@ Partial Module modSkirtStylesNEW
             If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 109, colLSFront)
 
             ' Seams for both layers are added only after both outlines are complete.
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
 
 
             dpP0.X = DartPt1.X + 1
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
 
             dpP0.X = FSideHip.X + 1
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             'separate the pieces
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             gdSideFrontXOffset = dpP0.X
 
@@ -662,7 +662,7 @@ Partial Module modSkirtStylesNEW
     Friend Sub NEWStraightGoredSkirtBack()
 
 
-        gActiveCAD.SetLayer(-1, 112)                     'Back layer
+        gActiveCAD.SetLayer(-1, lyLBack)                     'Back layer
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -752,7 +752,7 @@ Partial Module modSkirtStylesNEW
             End If
         End If
 
-        gActiveCAD.SetLayer(-1, 113)                     'Back side layer
+        gActiveCAD.SetLayer(-1, lyLSBack)                     'Back side layer
         gActiveCAD.SetColor(-1, colLSBack)
 
         'draw the CB to the dart
@@ -872,8 +872,8 @@ Partial Module modSkirtStylesNEW
 
         If udtSetting.SeamAll > 0 Then
 
-            AddSeams(112, colLBack, True)
-            AddSeams(113, colLSBack, True)
+            AddSeams(lyLBack, colLBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
 
         End If
 
@@ -881,19 +881,19 @@ Partial Module modSkirtStylesNEW
         dpP0.X = -(gdBodyWidth - 0.5)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = -(gdBodyWidth - 5)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         'separate the pieces
         GetSeparatePiecesBackOffset(dpP0)
 
         ' The side back is separated first, using the offset GetSeparatePiecesBackOffset places in
         ' dpP0.
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
 
         ' The back is separated after the side back and pushed further along X. It moves by 3
@@ -914,7 +914,7 @@ Partial Module modSkirtStylesNEW
         ' Y is reset so the back piece offset has no vertical part, whatever
         ' GetSeparatePiecesBackOffset left there.
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
 
     End Sub

@@ -7,7 +7,7 @@ Partial Module modSkirtStylesNEW
             ' Each piece lives on its own layer (108, 109, 110). AddSeams and SeparatePieces pick
             ' pieces by these layer numbers, so the layer has to be set before its lines are
             ' drawn.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -129,12 +129,12 @@ Partial Module modSkirtStylesNEW
             dpP0.Y = CfWaistPt.Y - 4
 
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
 
             ' ~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
             ' ------------Skirt l front Left Center Front-----------------
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             ' With garment type 3 and ULength 3, the empire helper has already drawn this waist
@@ -160,7 +160,7 @@ Partial Module modSkirtStylesNEW
             dpP0.X = DartPt2.X + 0.5
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Center Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             dpP0.X = DartPt2.X + 1
             dpP0.Y = FSideWaist.Y - 1
@@ -172,7 +172,7 @@ Partial Module modSkirtStylesNEW
 
             ' ~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
             ' --------------skirt front left side front--------------------------
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
             If giGarmentType = 3 Then
@@ -246,7 +246,7 @@ Partial Module modSkirtStylesNEW
             dpP0.Y = CfWaistPt.Y - 4
 
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, 110)
+            DrawText(dpP0, lyLSSFront)
 
             ' Hem shaping runs after every straight edge is in place. It receives each seam point
             ' of all three pieces.
@@ -261,20 +261,20 @@ Partial Module modSkirtStylesNEW
             ' Seam allowances are added while the pieces still overlap, before SeparatePieces
             ' shifts layers 109 and 110.
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
-                AddSeams(109, colLSFront, True)
-                AddSeams(110, colLSSFront, True)
+                AddSeams(lyLFront, colLFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
+                AddSeams(lyLSSFront, colLSSFront, True)
             End If
 
             ' Layer 108 stays where it is. The center front moves 6 units and the side front 11
             ' units toward negative X.
             dpP0.X = -6
             dpP0.Y = 0
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             dpP0.X = -11
             dpP0.Y = 0
-            SeparatePieces(110, dpP0)
+            SeparatePieces(lyLSSFront, dpP0)
 
         Catch ex As Exception
             ' The method name is passed so GeneralError can report which pattern routine failed.
@@ -290,7 +290,7 @@ Partial Module modSkirtStylesNEW
     ''' </summary>
     Friend Sub NEWStraightTenGoredSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -388,10 +388,10 @@ Partial Module modSkirtStylesNEW
         dpP0.Y = CbWaistPt.Y - 4
 
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' ~~~~~~~~~~~~~~~` Back 10 Gored Left Center Panel` (Fabric)
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         If giGarmentType = 3 Then
@@ -425,10 +425,10 @@ Partial Module modSkirtStylesNEW
         dpP0.Y = CbWaistPt.Y - 4
 
         gsPieceName = "Center Back"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         ' ~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~' 10 Gored back left outside panel
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         If giGarmentType = 3 Then
@@ -490,7 +490,7 @@ Partial Module modSkirtStylesNEW
         dpP0.Y = CbWaistPt.Y - 4
 
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, 114)
+        DrawText(dpP0, lyLSSBack)
 
         SkirtBackPrincessPanelHemShapes(CbHem, BCenterHem, BPanelHem, LDart1, RDart1, RDart2,
                                         LDart2, DartPt1, DartPt2, BSideHip, BSideHem)
@@ -508,24 +508,24 @@ Partial Module modSkirtStylesNEW
 
         End If
         If udtSetting.SeamAll > 0 Then
-            AddSeams(112, colLBack, True)
-            AddSeams(113, colLSBack, True)
-            AddSeams(114, colLSSBack, True)
+            AddSeams(lyLBack, colLBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
+            AddSeams(lyLSSBack, colLSSBack, True)
         End If
 
         ' The back pieces are spaced from the front side hip point that GetKnitSkirtDimensions
         ' filled in this call. Layer 112 goes 22 units left of it, 113 goes 15, and 114 goes 9.
         dpP0.X = FSideHip.X - 15
         dpP0.Y = 0
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
         dpP0.X = FSideHip.X - 22
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         dpP0.X = FSideHip.X - 9
         dpP0.Y = 0
-        SeparatePieces(114, dpP0)
+        SeparatePieces(lyLSSBack, dpP0)
 
     End Sub
 
@@ -538,7 +538,7 @@ Partial Module modSkirtStylesNEW
 
         Try
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -635,12 +635,12 @@ Partial Module modSkirtStylesNEW
             dpP0.Y = CfWaistPt.Y - 4
 
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
 
             ' ~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
             ' ------------Skirt l front Left Center Front-----------------
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             If giGarmentType = 3 Then
@@ -663,7 +663,7 @@ Partial Module modSkirtStylesNEW
             dpP0.X = DartPt2.X + 0.5
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Center Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             dpP0.X = DartPt2.X + 1
             dpP0.Y = FSideWaist.Y - 1
@@ -675,7 +675,7 @@ Partial Module modSkirtStylesNEW
 
             ' ~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
             ' --------------skirt front left side front--------------------------
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
             If giGarmentType = 3 Then
@@ -743,7 +743,7 @@ Partial Module modSkirtStylesNEW
             dpP0.Y = CfWaistPt.Y - 4
 
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, 110)
+            DrawText(dpP0, lyLSSFront)
 
 
             ' This is the only step that differs from the straight ten-gored front: the hem is
@@ -757,18 +757,18 @@ Partial Module modSkirtStylesNEW
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
-                AddSeams(109, colLSFront, True)
-                AddSeams(110, colLSSFront, True)
+                AddSeams(lyLFront, colLFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
+                AddSeams(lyLSSFront, colLSSFront, True)
             End If
 
             dpP0.X = -6
             dpP0.Y = 0
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             dpP0.X = -11
             dpP0.Y = 0
-            SeparatePieces(110, dpP0)
+            SeparatePieces(lyLSSFront, dpP0)
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

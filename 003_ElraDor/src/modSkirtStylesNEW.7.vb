@@ -8,7 +8,7 @@ Partial Module modSkirtStylesNEW
         Try
             ' The layer number names the piece. AddSeams and SeparatePieces later act on the same
             ' layer number, so the numbers must match.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
@@ -89,7 +89,7 @@ Partial Module modSkirtStylesNEW
 
             If udtSetting.SeamAll > 0 Then
                 Call DrawStraightFrontHemline(FSideHem)
-                Call AddSeams(108, colLFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
             End If
 
             If udtMeas.SeatedFigure Then Call DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
@@ -98,7 +98,7 @@ Partial Module modSkirtStylesNEW
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             Call GeneralError(st, ex)
@@ -110,7 +110,7 @@ Partial Module modSkirtStylesNEW
     ''' its own and uses the dPanelHeight left by the side-front draft.
     ''' </summary>
     Friend Sub NEWInsetPleatsSkirtSideBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -181,7 +181,7 @@ Partial Module modSkirtStylesNEW
 
         If udtSetting.SeamAll > 0 Then
             Call DrawStraightBackHemline(CbHem, BSideHem)
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
         End If
 
         If udtStyle.BKickPleat Then
@@ -191,13 +191,13 @@ Partial Module modSkirtStylesNEW
         dpP0.X = -gdBodyWidth + 2
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         ' The back piece is shifted left by the front inset plus seven pleat widths. Example:
         ' FInsetLength 3 and PleatWidth 1 give an offset of -10.
         dpP0.X = -(FInsetLength + 7 * udtSetting.PleatWidth)
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
         Call SideseamInsetPanel()
     End Sub
 
@@ -207,7 +207,7 @@ Partial Module modSkirtStylesNEW
     ''' </summary>
     Friend Sub NEWSideseamInsetPanel()
 
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
         dPanelHeight = udtSetting.KickPleatHeight
         If dPanelHeight > FSideHip.Y Then dPanelHeight = FSideHip.Y
@@ -390,17 +390,17 @@ Partial Module modSkirtStylesNEW
             dpP1.X = BDartPt1.X - udtSetting.SeamAll
             dpP1.Y = -udtSetting.HemWidth
             Call DrawHemlineSeam(dpP0, dpP1)
-            Call AddSeams(109, colLSFront, False)
+            Call AddSeams(lyLSFront, colLSFront, False)
         End If
 
         dpP0.X = DartPt1.X - 3
         dpP0.Y = dPanelHeight - 2
         gsPieceName = "Pleated Panel"
-        Call DrawText(dpP0, 109)
+        Call DrawText(dpP0, lyLSFront)
         dpP0.X = -4
         dpP0.Y = -2
 
-        Call SeparatePieces(109, dpP0)
+        Call SeparatePieces(lyLSFront, dpP0)
     End Sub
 
     ''' <summary>
@@ -410,7 +410,7 @@ Partial Module modSkirtStylesNEW
     Friend Sub NEWInsetPleatsSkirtFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
@@ -492,7 +492,7 @@ Partial Module modSkirtStylesNEW
             End If
 
             ' Everything drawn after this goes to the side-front piece until the layer changes.
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             ' Casing styles are left out, so only these waist types draw the side-front waist
             ' segment.
@@ -530,23 +530,23 @@ Partial Module modSkirtStylesNEW
 
             If udtSetting.SeamAll > 0 Then
 
-                Call AddSeams(108, colLFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
                 Call DrawStraightSideFrontHemline(DartPt1.X, FSideHip, 0)
-                Call AddSeams(109, colLSFront, True)
+                Call AddSeams(lyLSFront, colLSFront, True)
 
             End If
 
             dpP0.X = DartPt1.X + 0.5
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
             dpP0.X = FSideHip.X + 2
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Side Front"
-            Call DrawText(dpP0, 109)
+            Call DrawText(dpP0, lyLSFront)
             dpP0.X = -3
             dpP0.Y = 0
-            Call SeparatePieces(109, dpP0)
+            Call SeparatePieces(lyLSFront, dpP0)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             Call GeneralError(st, ex)
@@ -559,7 +559,7 @@ Partial Module modSkirtStylesNEW
     ''' </summary>
     Friend Sub NEWInsetPleatsSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         Call GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         Call Locate(CbWaistPt, BSideWaist, udtSetting.BDartPosition, LDart1)
@@ -638,7 +638,7 @@ Partial Module modSkirtStylesNEW
         End If
 
         ' Everything drawn after this goes to the side-back piece.
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         Select Case udtStyle.LWaist
@@ -671,29 +671,29 @@ Partial Module modSkirtStylesNEW
         If udtMeas.SeatedFigure Then Call DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
         If udtSetting.SeamAll > 0 Then
 
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
             Call DrawStraightSideBackHemline(DartPt1.X, BSideHip, 0)
-            Call AddSeams(113, colLSBack, True)
+            Call AddSeams(lyLSBack, colLSBack, True)
 
         End If
 
         dpP0.X = -gdBodyWidth + 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         dpP0.X = -gdBodyWidth + udtSetting.BTorsoDartPosition
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
         ' The side back is moved by FSideHip.X, and the back by 3 less than that.
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
         dpP0.X = FSideHip.X - 3
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
         Call BackInsetPanelBtns()
     End Sub
 End Module

@@ -17,7 +17,7 @@ Partial Module modSkirtStylesNEW
         Dim temp1 As Point2d
 
 
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
 
         ' The pleat positions below are written out for exactly five pleats: the centre one, then
@@ -167,18 +167,18 @@ Partial Module modSkirtStylesNEW
             dpP1.X = BDartPt1.X - udtSetting.SeamAll
             dpP1.Y = -udtSetting.HemWidth
             DrawHemlineSeam(dpP0, dpP1)
-            AddSeams(132, colYBack, False)
+            AddSeams(lyYBack, colYBack, False)
         End If
         dpP0.X = BDartPt1.X + 2
         dpP0.Y = BDartPt1.Y - 2
         gsPieceName = "Pleated Panel"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         'Separate pieces
         dpP0.X = -15
         dpP0.Y = -2
         ' Layer 132 is used for the whole panel, so SetLayer, AddSeams, DrawText and
         ' SeparatePieces must all agree on it.
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
     End Sub
 
     ''' <summary>
@@ -193,7 +193,7 @@ Partial Module modSkirtStylesNEW
         Dim Circumference As Double
         Dim iClosureType As Integer
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         GetExtensions(FExtension, BExtension)
         'Length
@@ -370,17 +370,17 @@ Partial Module modSkirtStylesNEW
         dpP0.Y = SkirtLen - 10
         gsPieceName = "Skirt Front/Back"
         giBodySideXData = 209
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(108, colLFront, True)
+            AddSeams(lyLFront, colLFront, True)
         End If
 
         ' Only the yoked style separates pieces, offset down by the finished length.
         If udtStyleText.LStyle = "Yoked" Then
             dpP0.X = 0
             dpP0.Y = -udtSetting.FinLength
-            SeparatePieces(108, dpP0)
+            SeparatePieces(lyLFront, dpP0)
         End If
     End Sub
 
@@ -396,7 +396,7 @@ Partial Module modSkirtStylesNEW
         Dim iClosureType As Integer
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetExtensions(FExtension, BExtension)
             'Length
@@ -562,13 +562,13 @@ Partial Module modSkirtStylesNEW
             SetNumCopiesXData(glEHandle0, 3)
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(108, colLFront, True)
+                AddSeams(lyLFront, colLFront, True)
             End If
 
             dpP0.X = Radius
             dpP0.Y = -Radius
             gsPieceName = "Handkerchief Skirt"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
         Catch ex As Exception
             ' Errors are reported through GeneralError. Anything drawn before the failure stays on
@@ -591,7 +591,7 @@ Partial Module modSkirtStylesNEW
 
         Dim tempDouble As Double
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
         GetHip(FHip, BHip)
 
@@ -664,13 +664,13 @@ Partial Module modSkirtStylesNEW
         End Select
         AddLineBP(FSideWaist, FSideHip)
         AddLineBP(FSideHem, FSideHip)
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, False)
 
         'Text
         dpP0.X = -3
         dpP0.Y = CfWaistPt.Y - (1 / 4)
         gsPieceName = "Skirt Front"
-        DrawText(dpP0, 108)
+        DrawText(dpP0, lyLFront)
         dpP0.Y = dpP0.Y - 2
         ' Cut counts run two above the tier count, and "On Fold" is added only for closures 1 and
         ' 6. Any other tier count leaves gsPieceName as "Skirt Front".

@@ -11,7 +11,7 @@ Partial Module modSkirtStylesNEW
         Dim ChevR1 As New modStructures.Point2d
         Dim dTemp As Double
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         modDartCalculations.GetHip(FHip, BHip)
@@ -104,12 +104,12 @@ Partial Module modSkirtStylesNEW
         modFunctionCalls.AddLineBP(ChevL1, ChevR1)
 
         ' Seams are added only when SeamAll is positive.
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, False)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 0.25
         gsPieceName = "Skirt Back"
-        modText.DrawText(dpP0, 112)
+        modText.DrawText(dpP0, lyLBack)
 
         dpP0.Y = dpP0.Y - 2
         Select Case udtStyle.NumTiers
@@ -140,7 +140,7 @@ Partial Module modSkirtStylesNEW
 
         dpP0.X = -4
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -154,7 +154,7 @@ Partial Module modSkirtStylesNEW
             ' this call must come first.
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, modLayerConstants.colLFront)
 
             ' LWaist values outside 1 to 7 draw no waist edge and leave gdFWaistLength unchanged.
@@ -304,13 +304,13 @@ Partial Module modSkirtStylesNEW
             ' the drawn edge, not the full-length hem.
             gdFHemline = LINELENGTH(FSideHem, dpP1)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             ' Label the pattern piece.
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            modText.DrawStyleText(dpP0, 108)
+            modText.DrawStyleText(dpP0, lyLFront)
 
             ' Draw the back skirt
             modSkirtStyles.FlouncedSkirtBack()
@@ -340,7 +340,7 @@ Partial Module modSkirtStylesNEW
 
     Friend Sub NEWFlouncedSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         ' The back uses the same dimension call as the front. Center back lines run at X =
@@ -535,12 +535,12 @@ Partial Module modSkirtStylesNEW
         ' drawn one.
         gdBHemline = LINELENGTH(BSideHem, dpP1) + gdBHemlineExt
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        modText.DrawText(dpP0, 112)
+        modText.DrawText(dpP0, lyLBack)
 
         ' Separate the pattern piece.
         If udtStyle.LStyle = 2 Then
@@ -551,7 +551,7 @@ Partial Module modSkirtStylesNEW
             dpP0.Y = 0
         End If
 
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -560,7 +560,7 @@ Partial Module modSkirtStylesNEW
         Try
 
             ' Make sure that everything drawn is drawn on the left front layer with the correct color.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, modLayerConstants.colLFront)
 
             modCalcSkirtDarts.GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -615,13 +615,13 @@ Partial Module modSkirtStylesNEW
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Right Front"
-            modText.DrawStyleText(dpP0, 108)
+            modText.DrawStyleText(dpP0, lyLFront)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             ' The right front is flipped before the left front and back are drawn, so those later
             ' pieces are not part of the selection.
-            modMarkings.FlipSelected(108)
+            modMarkings.FlipSelected(lyLFront)
 
             modSkirtStyles.SarongLeftSkirtFront()
             modSkirtStyles.SarongSkirtBack()

@@ -54,7 +54,7 @@ Module modSkirtsFlared
     Friend Sub FlaredSkirtFront()
         Dim dpP3 As Point2d
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             ' Every piece routine calls this first, before any shared point below is moved.
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -245,12 +245,12 @@ knit:
                     Case "Straight"
                         Call DrawSheathFlaredFrontHemline(FSideHip, FSideHem, CfHem.Y)
                 End Select
-                Call AddSeams(108, colLFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
             End If
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(ProcName, ex)
@@ -263,7 +263,7 @@ knit:
     ''' </summary>
     Friend Sub FlaredSkirtBack()
         Dim dpP3 As Point2d
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -412,17 +412,17 @@ knit:
         End If
         If udtSetting.SeamAll > 0 Then
             Call DrawSheathFlaredBackHemline(BSideHip, BSideHem, CbHem.Y)
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         ' Layer 112 is passed to SeparatePieces with an X offset of -25.
         dpP0.X = -25
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -431,7 +431,7 @@ knit:
     ''' </summary>
     Friend Sub FlaredYokeSkirtFront()
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
@@ -493,12 +493,12 @@ knit:
             gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
             If udtSetting.SeamAll > 0 Then
                 Call DrawSheathFlaredFrontHemline(FSideHip, FSideHem, CfHem.Y)
-                Call AddSeams(108, colLFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
             End If
             dpP0.X = -6
             dpP0.Y = FSideHip.Y - 2
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(ProcName, ex)
@@ -511,7 +511,7 @@ knit:
     ''' stretch-yoke front routine stored. There is no Try block, so exceptions go to the caller.
     ''' </summary>
     Friend Sub FlaredYokeSkirtBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -557,17 +557,17 @@ knit:
         gdBHemline = LENGTHOFARC(CbHem, dpP1, BSideHem) + gdBHemlineExt
         If udtSetting.SeamAll > 0 Then
             Call DrawSheathFlaredBackHemline(BSideHip, BSideHem, CbHem.Y)
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
         End If
         ' FSideHip.Y comes from the GetKnitSkirtDimensions call at the top of this routine.
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = FSideHip.Y - 2
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
 
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -577,7 +577,7 @@ knit:
     ''' </summary>
     Friend Sub StretchYokeFlaredSkirtFront()
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
@@ -611,12 +611,12 @@ knit:
             gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
             If udtSetting.SeamAll > 0 Then
                 Call DrawSheathFlaredFrontHemline(FSideHip, FSideHem, CfHem.Y)
-                Call AddSeams(108, colLFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
             End If
             dpP0.X = -6
             dpP0.Y = FSideHip.Y - 2
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(ProcName, ex)
@@ -629,7 +629,7 @@ knit:
     ''' block, so exceptions go to the caller.
     ''' </summary>
     Friend Sub StretchYokeFlaredSkirtBack()
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -659,15 +659,15 @@ knit:
         gdBHemline = LENGTHOFARC(CbHem, dpP1, BSideHem) + gdBHemlineExt
         If udtSetting.SeamAll > 0 Then
             Call DrawSheathFlaredBackHemline(BSideHip, BSideHem, CbHem.Y)
-            Call AddSeams(112, colLBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = FSideHip.Y - 2
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         dpP0.X = FSideHip.X - 2
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
 
     End Sub
     ''' <summary>
@@ -695,7 +695,7 @@ knit:
             SideFrontHem.Y = CfDartHem.Y
             gdpEmpireFRDart.X = RDart1.X
             gdpEmpireFLDart.X = LDart1.X
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             Select Case udtStyle.LWaist
@@ -707,7 +707,7 @@ knit:
             End Select
             Call SkirtFrontSeams(CfWaistPt, CfDartHem)
             'Left Side of Skirt
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             ' For the yoke styles, only the side panel's waist piece is drawn here.
             Select Case udtStyle.LWaist
@@ -871,7 +871,7 @@ knit:
             ' dpP1, which sits 3 toward center and 0.25 below SideFrontHem, even though the line
             ' itself is drawn straight.
             gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             'right side
             If udtSetting.FlareDepth = 0 Then
@@ -935,23 +935,23 @@ knit:
                 Call DrawFlaredGoredFrontHemline(CfDartHem, DartPt1, DartPt1, FSideHip, FCenterHem, SideFrontHem, FSideHem, 0)
             End If
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(108, colLFront, True)
-                Call AddSeams(109, colLSFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
+                Call AddSeams(lyLSFront, colLSFront, True)
             End If
             dpP0.X = -2
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
 
             dpP0.X = FSideHip.X + 3
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Side Front"
-            Call DrawText(dpP0, 109)
+            Call DrawText(dpP0, lyLSFront)
 
             ' Layer 109 is offset -10 in X. Layer 108 stays where it is.
             dpP0.X = -10
             dpP0.Y = 0
-            Call SeparatePieces(109, dpP0)
+            Call SeparatePieces(lyLSFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(ProcName, ex)
@@ -966,7 +966,7 @@ knit:
     Friend Sub FlaredGoredSkirtBack()
         Dim FlarePt2 As New Point2d
         Dim LeftRightBWaist As New Point2d
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -991,7 +991,7 @@ knit:
         End Select
         Call SkirtBackSeams(CbWaistPt, CbHem)
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         Select Case udtStyle.LWaist
             Case KnitGatheredYokeCz, ElasticYokeStyle, FacedCasing
@@ -1145,7 +1145,7 @@ knit:
         dpP1.X = LDart1.X + 2
         dpP1.Y = BSideHem.Y + 2
         Call DrawGrainline(dpP0, dpP1)
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         If udtSetting.FlareDepth = 0 Then
@@ -1205,25 +1205,25 @@ knit:
             Call DrawFlaredGoredBackHemline(CbHem, DartPt1, DartPt1, FlarePt2, BCenterHem, SideBackHem, BSideHem, 0)
         End If
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(112, colLBack, True)
-            Call AddSeams(113, colLSBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
+            Call AddSeams(lyLSBack, colLSBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         dpP0.X = RDart1.X + 1
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
         ' The side back is offset -20 in X and the back -35, so the two panels land apart.
         dpP0.X = -20
         dpP0.Y = 0
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
 
         dpP0.X = -35
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
     End Sub
     ''' <summary>
     ''' This builds the ten-gored front on three layers. Layer 110 holds the side piece beyond
@@ -1237,7 +1237,7 @@ knit:
         Dim LeftDartLeftWaist As New Point2d
         Dim LeftSideLeftWaist As New Point2d
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             CalcFrontSkirtHemline(CfDartHem, FSideHip, FSideHem)
@@ -1268,7 +1268,7 @@ knit:
             LeftSideLeftWaist.X = DartPt2.X
             LeftSideLeftWaist.Y = 0
 
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
             Select Case udtStyle.LWaist
                 Case KnitGatheredYokeCz, ElasticYokeStyle, FacedCasing
@@ -1428,9 +1428,9 @@ knit:
             dpP0.X = FSideHip.X + 1
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Side Front"
-            Call DrawText(dpP0, 110)
+            Call DrawText(dpP0, lyLSSFront)
             'this is the second lower panel
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             SideFrontHem.X = DartPt1.X
             SideFrontHem.Y = 0
@@ -1514,8 +1514,8 @@ knit:
             dpP0.X = RDart2.X + 0.5
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Center Front"
-            Call DrawText(dpP0, 109)
-            gActiveCAD.SetLayer(-1, 108)
+            Call DrawText(dpP0, lyLSFront)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             Select Case udtStyle.LWaist
                 Case LayeredPantsWB, Straight, KnitYokeStyle, LayeredYoke
@@ -1561,24 +1561,24 @@ knit:
             dpP0.X = -3
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            Call DrawStyleText(dpP0, 108)
+            Call DrawStyleText(dpP0, lyLFront)
             If udtSetting.SeamAll > 0 Then
                 Call DrawFlaredPrincessPanelFrontHemline(CfDartHem, DartPt1, DartPt1, FlarePt2, LeftDartLeftWaist, FCenterHem, SideFrontHem, FSideHem, FPanelHem, LeftSideLeftWaist, CfDartHem.Y)
             End If
             If udtSetting.SeamAll > 0 Then
-                Call AddSeams(108, colLFront, True)
-                Call AddSeams(109, colLSFront, True)
-                Call AddSeams(110, colLSSFront, True)
+                Call AddSeams(lyLFront, colLFront, True)
+                Call AddSeams(lyLSFront, colLSFront, True)
+                Call AddSeams(lyLSSFront, colLSSFront, True)
             End If
 
             ' Layers 109 and 110 are offset -10 and -20 in X.
             dpP0.X = -10
             dpP0.Y = 0
-            Call SeparatePieces(109, dpP0)
+            Call SeparatePieces(lyLSFront, dpP0)
 
             dpP0.X = -20
             dpP0.Y = 0
-            Call SeparatePieces(110, dpP0)
+            Call SeparatePieces(lyLSSFront, dpP0)
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(ProcName, ex)
@@ -1595,7 +1595,7 @@ knit:
         Dim FlarePt1 As New Point2d
         Dim RightDartLeftWaist As New Point2d
         Dim LeftSideLeftWaist As New Point2d
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -1621,7 +1621,7 @@ knit:
         LeftSideLeftWaist.X = DartPt2.X
         ' This panel's hem height comes from BSideHem as set by CalcBackSkirtHemline.
         LeftSideLeftWaist.Y = BSideHem.Y
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
         Select Case udtStyle.LWaist
             Case KnitGatheredYokeCz, ElasticYokeStyle, FacedCasing
@@ -1780,8 +1780,8 @@ knit:
         dpP0.X = RDart2.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Side Back"
-        Call DrawText(dpP0, 114)
-        gActiveCAD.SetLayer(-1, 113)
+        Call DrawText(dpP0, lyLSSBack)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         SideBackHem.X = DartPt1.X
         SideBackHem.Y = 0
@@ -1855,9 +1855,9 @@ knit:
         dpP0.X = LDart2.X - 0.5
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Center Back"
-        Call DrawText(dpP0, 113)
+        Call DrawText(dpP0, lyLSBack)
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         Select Case udtStyle.LWaist
@@ -1905,26 +1905,26 @@ knit:
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        Call DrawText(dpP0, 112)
+        Call DrawText(dpP0, lyLBack)
         If udtSetting.SeamAll > 0 Then
             Call DrawFlaredPrincessPanelBackHemline(CbHem, DartPt1, DartPt1, FlarePt2, RightDartLeftWaist, BCenterHem, SideBackHem, BSideHem, BPanelHem, LeftSideLeftWaist, 0)
         End If
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(112, colLBack, True)
-            Call AddSeams(113, colLSBack, True)
-            Call AddSeams(114, colLSSBack, True)
+            Call AddSeams(lyLBack, colLBack, True)
+            Call AddSeams(lyLSBack, colLSBack, True)
+            Call AddSeams(lyLSSBack, colLSSBack, True)
         End If
         ' Layers 114, 113 and 112 are offset -30, -40 and -50 in X.
         dpP0.X = -30
         dpP0.Y = 0
-        Call SeparatePieces(114, dpP0)
+        Call SeparatePieces(lyLSSBack, dpP0)
 
         dpP0.X = -40
         dpP0.Y = 0
-        Call SeparatePieces(113, dpP0)
+        Call SeparatePieces(lyLSBack, dpP0)
 
         dpP0.X = -50
         dpP0.Y = 0
-        Call SeparatePieces(112, dpP0)
+        Call SeparatePieces(lyLBack, dpP0)
     End Sub
 End Module

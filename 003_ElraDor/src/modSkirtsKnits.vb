@@ -52,7 +52,7 @@ Module modSkirtsKnits
     Friend Sub StretchYokeSkirtFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 
@@ -84,13 +84,13 @@ Module modSkirtsKnits
                 Case Else
                     SkirtFrontHemShapes(CfHem, FSideHem)
             End Select
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
 
             'Skirt Front grain line
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
 
@@ -111,7 +111,7 @@ Module modSkirtsKnits
     ''' </summary>
     Friend Sub StretchYokeSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -140,7 +140,7 @@ Module modSkirtsKnits
                 SkirtBackHemShapes(CbHem, BSideHem)
         End Select
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack)
 
         If udtStyle.BKickPleat Then DrawBackKickPleat(0)
 
@@ -148,11 +148,11 @@ Module modSkirtsKnits
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -160,7 +160,7 @@ Module modSkirtsKnits
 
         Try
             giFBodySide = 0
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 
@@ -268,14 +268,14 @@ Module modSkirtsKnits
                     SkirtFrontHemShapes(CfHem, RFSideHem)
             End Select
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
 
 
             'Skirt Front grain line
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
         Catch ex As Exception
             'handles exceptions by calling GeneralError and passing to it
@@ -291,7 +291,7 @@ Module modSkirtsKnits
 
     Friend Sub SkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
         giBBodySide = 0
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -384,17 +384,17 @@ Module modSkirtsKnits
                 SkirtBackHemShapes(CbHem, RBSideHem)
         End Select
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack)
 
         'Skirt Back grain line text and seperate pieces
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -450,7 +450,7 @@ Module modSkirtsKnits
 
             'Front Waistline
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             Select Case udtStyle.LWaist
@@ -502,7 +502,7 @@ Module modSkirtsKnits
             DrawDiamondMarking(CfWaistPoint)
 
             'Left Side front puzzle
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             Select Case udtStyle.WaistFit
                 Case 3
@@ -524,7 +524,7 @@ Module modSkirtsKnits
             RectangleMarking(Sup2)
 
             'Left Side front puzzle side panel
-            gActiveCAD.SetLayer(-1, 110)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
             AddLineBP(Sup3, FSideHem)
             AddLineBP(Sup2, Sup3)
@@ -535,7 +535,7 @@ Module modSkirtsKnits
             FilledCircleMarking(Sup6)
 
             'Right side center front back puzzle
-            gActiveCAD.SetLayer(-1, 111)
+            gActiveCAD.SetLayer(-1, lyLCFront)
             gActiveCAD.SetColor(-1, colLCFront)
             Select Case udtStyle.WaistFit
                 Case 3
@@ -561,7 +561,7 @@ Module modSkirtsKnits
             DrawTriangleMarking(Sup5)
 
             'Back right puzzle
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
             AddLineBP(Sup5, Sup4)
             AddLineBP(Sup4, RFSideHem)
@@ -570,7 +570,7 @@ Module modSkirtsKnits
             DrawTriangleMarking(Sup5)
 
             'Puzzle front left back
-            gActiveCAD.SetLayer(-1, 113)
+            gActiveCAD.SetLayer(-1, lyLSBack)
             gActiveCAD.SetColor(-1, colLSBack)
             AddLineBP(Sup6, CenterHem)
             AddLineBP(CenterHem, RFSideHem)
@@ -578,66 +578,66 @@ Module modSkirtsKnits
             FilledRectangleMarking(Sup4)
             FilledCircleMarking(Sup6)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront)
-            If udtSetting.SeamAll > 0 Then AddSeams(110, colLSSFront)
-            If udtSetting.SeamAll > 0 Then AddSeams(111, colLCFront)
-            If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack)
-            If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSSFront, colLSSFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLCFront, colLCFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack)
 
             'Puzzle Section 1 text and SeperatePieces
             dpP0.X = 0
             dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Section 1"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             'Puzzle Section 2 text and SeperatePieces
             dpP0.X = FSideHip.X + 2
             dpP0.Y = FSideHip.Y + 1
             gsPieceName = "Section 2"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             'Puzzle Section 3 text and SeperatePieces
             dpP0.X = CfWaistPoint.X
             dpP0.Y = CfWaistPoint.Y - 2
             gsPieceName = "Section 3"
-            DrawText(dpP0, 111)
+            DrawText(dpP0, lyLCFront)
 
             'Puzzle Section 4 text and SeperatePieces
             dpP0.X = FSideHem.X + 3
             dpP0.Y = FSideHem.Y + 5
             gsPieceName = "Section 4"
-            DrawText(dpP0, 110)
+            DrawText(dpP0, lyLSSFront)
 
             'Puzzle Section 6 text and SeperatePieces
             dpP0.X = Sup6.X
             dpP0.Y = Sup6.Y - 3
             gsPieceName = "Section 6"
-            DrawText(dpP0, 113)
+            DrawText(dpP0, lyLSBack)
 
             dpP0.X = Sup4.X + 1
             dpP0.Y = Sup4.Y + 1
             gsPieceName = "Section 5"
-            DrawText(dpP0, 112)
+            DrawText(dpP0, lyLBack)
 
             dpP0.X = 0
             dpP0.Y = 10
-            SeparatePieces(108, dpP0)
+            SeparatePieces(lyLFront, dpP0)
             dpP0.X = -6
             dpP0.Y = 3
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
             dpP0.X = 0
             dpP0.Y = 3
-            SeparatePieces(111, dpP0)
+            SeparatePieces(lyLCFront, dpP0)
             dpP0.X = -6
             dpP0.Y = -4
-            SeparatePieces(110, dpP0)
+            SeparatePieces(lyLSSFront, dpP0)
             dpP0.X = 6
             dpP0.Y = -4
-            SeparatePieces(112, dpP0)
+            SeparatePieces(lyLBack, dpP0)
             dpP0.X = 0
             dpP0.Y = -4
-            SeparatePieces(113, dpP0)
+            SeparatePieces(lyLSBack, dpP0)
 
         Catch ex As Exception
             'handles exceptions by calling GeneralError and passing to it
@@ -654,7 +654,7 @@ Module modSkirtsKnits
     Friend Sub SidePanelSkirtFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -718,13 +718,13 @@ Module modSkirtsKnits
                     SkirtFrontHemShapes(CfHem, FSideHem)
             End Select
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
 
             'Skirt Front grain line
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
 
@@ -742,7 +742,7 @@ Module modSkirtsKnits
 
     Friend Sub SidePanelSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -797,7 +797,7 @@ Module modSkirtsKnits
                 SkirtBackHemShapes(CbHem, BSideHem)
         End Select
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack)
 
         If udtStyle.BKickPleat Then DrawBackKickPleat(0)
 
@@ -805,11 +805,11 @@ Module modSkirtsKnits
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = FSideHip.X - udtSetting.PantPanelWidth
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         ' FSideHip is not shifted by half the panel width in this routine. FSideHem is not
         ' assigned here at all, so it still holds whatever value a front routine of this module
@@ -826,7 +826,7 @@ Module modSkirtsKnits
     Friend Sub SkirtSidePanel(ByVal FSideHip As Point2d, ByVal FSideHem As Point2d)
 
         'Add side panel
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         'Get Pant Waistline piece horizontal
         dpP0.X = FSideHip.X
@@ -854,7 +854,7 @@ Module modSkirtsKnits
         End Select
 
         'Get Pant Waistline piece Sideseam
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         dpP0.X = FSideHip.X
         dpP0.Y = dFSideseamLength
@@ -881,7 +881,7 @@ Module modSkirtsKnits
             DrawHemline(dpP0, dpP1)
         End If
         If udtSetting.SeamAll > 0 Then
-            AddSeams(113, colLSBack)
+            AddSeams(lyLSBack, colLSBack)
             If udtStyleText.HemShape = "Straight" Then
                 'Left seam
                 dpP0.X = FSideHip.X - udtSetting.SeamAll - udtSetting.PantPanelWidth
@@ -908,11 +908,11 @@ Module modSkirtsKnits
         dpP0.X = (FSideHip.X) - (udtSetting.PantPanelWidth - 1)
         dpP0.Y = FSideWaist.Y - 5
         gsPieceName = "Side Panel"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = -udtSetting.PantPanelWidth
         dpP0.Y = 0
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
     End Sub
 
@@ -921,7 +921,7 @@ Module modSkirtsKnits
     ''' </summary>
     Friend Sub SlashWaistSkirt()
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -968,18 +968,18 @@ Module modSkirtsKnits
         LinePt(LineStartPt, Sp1, LegLength / 2, DEG2RAD(45), Sp1)
         DrawMarkings(sp0, Sp1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, False)
 
         'Text
         dpP0.X = udtSetting.FinLength
         dpP0.Y = udtSetting.FinLength / 2
         gsPieceName = "Slash Waist Skirt"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, lyLFront)
 
         'Seperated text
         dpP0.X = 5
         dpP0.Y = 0
-        SeparatePieces(108, dpP0)
+        SeparatePieces(lyLFront, dpP0)
 
     End Sub
 
@@ -987,7 +987,7 @@ Module modSkirtsKnits
 
         Try
             giFBodySide = 0
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
 
@@ -1098,13 +1098,13 @@ Module modSkirtsKnits
             AddLineBP(RFSideHem, sp3)
             AddLineBP(FSideHem, RFSideHem)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
 
             'Skirt Front grain line
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Shirred Skirt Front and Back"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 8
             ' CInt rounds to whole display units. For example, FinLength 24.6 with dUnits 1 shows
@@ -1128,7 +1128,7 @@ Module modSkirtsKnits
 
         Try
             giFBodySide = 0
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -1236,7 +1236,7 @@ Module modSkirtsKnits
                     End Select
             End Select
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             Select Case udtStyle.WaistFit
@@ -1278,23 +1278,23 @@ Module modSkirtsKnits
                 DrawHemlineSeam(dpP0, dpP1)
             End If
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront)
 
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             dpP0.X = RFSideHip.X - 4
             dpP0.Y = CfWaistPt.Y - 8
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
 
             dpP0.X = 6
             dpP0.Y = 0
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             Select Case udtStyleText.SkirtFlounce
                 Case "Circular"
@@ -1320,7 +1320,7 @@ Module modSkirtsKnits
     Friend Sub ContouredSkirtFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -1377,7 +1377,7 @@ Module modSkirtsKnits
                 DrawHemlineSeam(dpP0, dpP1)
             End If
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             ' The side front reuses P2, P1 and P0 so its style seam matches the front. The filled
@@ -1420,25 +1420,25 @@ Module modSkirtsKnits
                 DrawHemlineSeam(dpP0, dpP1)
             End If
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
-            If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront)
 
             'Text
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
             'Text
             dpP0.X = FSideHip.X + 1
             dpP0.Y = FSideHip.Y
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, 109)
+            DrawText(dpP0, lyLSFront)
 
             'Seperated text
             dpP0.X = FSideHip.X + 4
             dpP0.Y = 0
-            SeparatePieces(109, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
 
@@ -1456,7 +1456,7 @@ Module modSkirtsKnits
 
     Friend Sub ContouredSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -1507,7 +1507,7 @@ Module modSkirtsKnits
             DrawHemlineSeam(dpP0, dpP1)
         End If
 
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         Select Case udtStyle.WaistFit
@@ -1552,8 +1552,8 @@ Module modSkirtsKnits
             DrawHemlineSeam(dpP0, dpP1)
         End If
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack)
 
         If udtStyle.BKickPleat Then DrawBackKickPleat(0)
 
@@ -1561,27 +1561,27 @@ Module modSkirtsKnits
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         dpP0.X = BSideHip.X - 3
         dpP0.Y = BSideHip.Y
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, 113)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = FSideHip.X - 4
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
         dpP0.X = FSideHip.X
         dpP0.Y = 0
-        SeparatePieces(113, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
     End Sub
 
     Friend Sub ScarfHemSkirtFront()
 
         Try
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -1638,13 +1638,13 @@ Module modSkirtsKnits
                 AddLineBP(CfHem, FSideHem)
             End If
 
-            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront)
 
             'Skirt Front grain line
             dpP0.X = -6
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, 108)
+            DrawStyleText(dpP0, lyLFront)
 
         Catch ex As Exception
             'handles exceptions by calling GeneralError and passing to it
@@ -1659,7 +1659,7 @@ Module modSkirtsKnits
     End Sub
     Friend Sub ScarfHemSkirtBack()
 
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -1708,7 +1708,7 @@ Module modSkirtsKnits
             AddLineBP(CbHem, BSideHem)
         End If
 
-        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack)
 
         If udtStyle.BKickPleat Then DrawBackKickPleat(0)
 
@@ -1716,12 +1716,12 @@ Module modSkirtsKnits
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, 112)
+        DrawText(dpP0, lyLBack)
 
         ' The separation offset is taken from the front waist, FWaist × 3 to the left.
         dpP0.X = -(FWaist * 3)
         dpP0.Y = 0
-        SeparatePieces(112, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 

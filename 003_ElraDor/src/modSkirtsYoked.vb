@@ -16,7 +16,7 @@ Module modSkirtsYoked
 #Region "Skirt Yoke"
     Friend Sub SkirtYokeFront()
         Try
-            gActiveCAD.SetLayer(-1, 131)
+            gActiveCAD.SetLayer(-1, lyYFront)
             gActiveCAD.SetColor(-1, colYFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             GetSkirtYokeFrontHemline(CfWaistPt, CfHem, FSideHem)
@@ -63,14 +63,14 @@ Module modSkirtsYoked
                 FilledRectangleMarking(FSideHem)
             End If
             AddLineBP(CfHem, FSideHem)
-            If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyYFront, colYFront, True)
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 2
             gsPieceName = "Yoke Front"
-            DrawText(dpP0, 131)
+            DrawText(dpP0, lyYFront)
             dpP0.X = 0
             dpP0.Y = 4
-            SeparatePieces(131, dpP0)
+            SeparatePieces(lyYFront, dpP0)
 
             ' Drawing the front always draws the back too. Because the call is inside this Try,
             ' exceptions from the back are reported under this method's name.
@@ -81,7 +81,7 @@ Module modSkirtsYoked
         End Try
     End Sub
     Friend Sub SkirtYokeBack()
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         GetSkirtYokeBackHemline(CbWaistPt, CbHem, BSideHem)
@@ -118,22 +118,22 @@ Module modSkirtsYoked
             FilledRectangleMarking(BSideHem)
         End If
         AddLineBP(CbHem, BSideHem)
-        If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyYBack, colYBack, True)
         ' The label sits 2 inside center back.
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 2
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         dpP0.X = -4
         dpP0.Y = 4
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
     End Sub
 #End Region
 #Region "Chevron"
 #Region "Skirt Yoke"
     Friend Sub ChevronSkirtYokeFront()
         Try
-            gActiveCAD.SetLayer(-1, 131)
+            gActiveCAD.SetLayer(-1, lyYFront)
             gActiveCAD.SetColor(-1, colYFront)
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
             GetSkirtYokeFrontHemline(CfWaistPt, CfHem, FSideHem)
@@ -184,14 +184,14 @@ Module modSkirtsYoked
             End If
             gdFYokeLength = LENGTHOFARC(FSideWaist, FMidHip, FSideHem)
             AddLineBP(CfHem, FSideHem)
-            If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyYFront, colYFront, True)
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Yoke Front"
-            DrawText(dpP0, 131)
+            DrawText(dpP0, lyYFront)
             dpP0.X = 0
             dpP0.Y = 4
-            SeparatePieces(131, dpP0)
+            SeparatePieces(lyYFront, dpP0)
 
             ChevronSkirtYokeBack()
         Catch ex As Exception
@@ -200,7 +200,7 @@ Module modSkirtsYoked
         End Try
     End Sub
     Friend Sub ChevronSkirtYokeBack()
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         GetSkirtYokeBackHemline(CbWaistPt, CbHem, BSideHem)
@@ -246,14 +246,14 @@ Module modSkirtsYoked
         End If
         gdBYokeLength = LENGTHOFARC(BSideWaist, BMidHip, BSideHem)
         AddLineBP(CbHem, BSideHem)
-        If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyYBack, colYBack, True)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         dpP0.X = -4
         dpP0.Y = 4
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
     End Sub
 #End Region
 #End Region
@@ -267,7 +267,7 @@ Module modSkirtsYoked
         ' The two tests cover every width: under 0.75 gives 0.25, anything else 0.5.
         If udtSetting.ButtonWidth < 0.75 Then MirrorOffset = 0.25
         If udtSetting.ButtonWidth >= 0.75 Then MirrorOffset = 0.5
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         ' Other garment types and other lower closures leave cfExt and BackOffset at 0.
@@ -334,12 +334,12 @@ Module modSkirtsYoked
         End Select
         ' Set again so the caller keeps drawing on layer 131 with the front color, whatever the
         ' helpers above left active.
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
     End Sub
     Friend Sub SkirtYokeBackSeams(ByRef CbWaistPt As modStructures.Point2d, ByRef CbHem As modStructures.Point2d)
         Dim BackOffset As Double, CfExt As Double
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
 
         GetExtensions(CfExt, BackOffset)
@@ -404,7 +404,7 @@ Module modSkirtsYoked
                         SetMirrorLineXData(glEHandle0)
                 End Select
         End Select
-        gActiveCAD.SetLayer(-1, 132)
+        gActiveCAD.SetLayer(-1, lyYBack)
         gActiveCAD.SetColor(-1, colYBack)
     End Sub
     Friend Sub GetSkirtYokeFrontHemline(ByRef CfWaistPt As modStructures.Point2d, ByRef CfHem As modStructures.Point2d, ByRef FSideHem As modStructures.Point2d)

@@ -22,7 +22,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub ShirtCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         ' A Tailored placket adds a fixed 1 to the length. Any other placket adds half the button
@@ -101,18 +101,18 @@ Module modSleeveCuffs
         dpP0.Y = CuffWidth - 1
         ' DrawText is not given the name, so gsPieceName must be set before each call.
         gsPieceName = "Shirt Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         ' Seams are added only when SeamAll is above zero. Zero or a negative value leaves the
         ' bare outline.
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         ' The piece is moved 2.5 cuff lengths along X. With CuffLength 10.25 that is 25.625.
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -121,7 +121,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub AngledCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         Select Case udtStyleText.SleevePlacket
@@ -186,15 +186,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Angled Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -204,7 +204,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub TabbedCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         Select Case udtStyleText.SleevePlacket
@@ -289,15 +289,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Tab Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -306,7 +306,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub BarrelCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         Select Case udtStyleText.SleevePlacket
@@ -356,15 +356,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Barrel Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -374,7 +374,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub FrenchCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -447,15 +447,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "French Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -464,7 +464,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub MockFrenchCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         ' With a Tailored placket the extension is folded into CuffLength and only an end line is
@@ -555,15 +555,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Mock French Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -573,7 +573,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub KnitCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth * 2
@@ -611,15 +611,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Knit Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -629,7 +629,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub WesternCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         Select Case udtStyleText.SleevePlacket
@@ -707,15 +707,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Western Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -729,7 +729,7 @@ Module modSleeveCuffs
         Dim CuffWidth As Double
         Dim CuffLength As Double
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -771,7 +771,7 @@ Module modSleeveCuffs
         dpP0.X = 0 + (dRadius + 0.5)
         dpP0.Y = 0
         gsPieceName = "Flounce Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         gsPieceName = "1/4 in (.6 cm) Hem"
         dpP0.Y = dpP0.Y - 1
@@ -780,7 +780,7 @@ Module modSleeveCuffs
         ' The offset uses SleeveHemCir + CuffWidth, not the length that includes seams.
         dpP0.X = udtSetting.SleeveHemCir + CuffWidth
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -796,7 +796,7 @@ Module modSleeveCuffs
         Dim CuffWidth As Double
         Dim CuffLength As Double
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -834,11 +834,11 @@ Module modSleeveCuffs
         dpP0.X = dRadius + 0.5
         dpP0.Y = 0
         gsPieceName = "Flounce Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         dpP0.X = udtSetting.SleeveHemCir * 2
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -852,7 +852,7 @@ Module modSleeveCuffs
         Dim CuffWidth As Double
         Dim CuffLength As Double
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -897,13 +897,13 @@ Module modSleeveCuffs
             dpP1.X = -dRadius + udtSetting.SeamAll
             dpP1.Y = 0
             AddCircleBP(dpP0, dpP1)
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = dRadius + 0.25
         dpP0.Y = 0
         gsPieceName = "Handkerchief Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         gsPieceName = "1/4 in (.6 cm) Hem"
         dpP0.Y = dpP0.Y - 1
@@ -911,7 +911,7 @@ Module modSleeveCuffs
 
         dpP0.X = udtSetting.SleeveHemCir + CuffWidth
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -921,7 +921,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub WingCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -963,15 +963,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Wing Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff, True)
+            AddSeams(lyCuff, colCuff, True)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -990,7 +990,7 @@ Module modSleeveCuffs
         Dim Point5 As Point2d
         Dim Point6 As Point2d
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         ' When gdFinWrist is zero it is filled from SleeveCuffLength. The global keeps that value
@@ -1048,15 +1048,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Stand Out Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -1071,7 +1071,7 @@ Module modSleeveCuffs
         Dim dWidth As Double = 4.75
         Dim dAngle As Double
 
-        gActiveCAD.SetLayer(-1, 125)
+        gActiveCAD.SetLayer(-1, lyPlacket)
         gActiveCAD.SetColor(-1, colPlacket)
 
         ' The lower edge sits at −SeamAll, so the piece reaches one seam allowance below y = 0.
@@ -1223,16 +1223,16 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = 1
         gsPieceName = "Placket"
-        DrawText(dpP0, 125)
+        DrawText(dpP0, lyPlacket)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(125, colPlacket, True)
+            AddSeams(lyPlacket, colPlacket, True)
         End If
 
         ' Plackets are moved by SleeveHemCir + 2, not by their own size.
         dpP0.X = udtSetting.SleeveHemCir + 2
         dpP0.Y = 0
-        SeparatePieces(125, dpP0)
+        SeparatePieces(lyPlacket, dpP0)
 
     End Sub
 
@@ -1241,7 +1241,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub StraightPlacket()
 
-        gActiveCAD.SetLayer(-1, 125)
+        gActiveCAD.SetLayer(-1, lyPlacket)
         gActiveCAD.SetColor(-1, colPlacket)
 
         dpP0.X = 0
@@ -1271,15 +1271,15 @@ Module modSleeveCuffs
         dpP0.X = 0.25
         dpP0.Y = 1
         gsPieceName = "Placket"
-        DrawText(dpP0, 125)
+        DrawText(dpP0, lyPlacket)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(125, colPlacket)
+            AddSeams(lyPlacket, colPlacket)
         End If
 
         dpP0.X = udtSetting.SleeveHemCir + 2
         dpP0.Y = 0
-        SeparatePieces(125, dpP0)
+        SeparatePieces(lyPlacket, dpP0)
 
     End Sub
 
@@ -1288,7 +1288,7 @@ Module modSleeveCuffs
         Dim dWidth As Double
         Dim dLength As Double
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         If dLength = 0 Then dLength = 2
@@ -1328,17 +1328,17 @@ Module modSleeveCuffs
         DrawMarkings(dpP0, dpP1)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = 2
         dpP0.Y = dLength - 1
         gsPieceName = "Rib Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         dpP0.X = dWidth * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -1359,7 +1359,7 @@ Module modSleeveCuffs
         Dim Point7 As Point2d
         Dim Point8 As Point2d
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         If gdFinWrist = 0 Then gdFinWrist = udtSetting.SleeveCuffLength
@@ -1415,21 +1415,21 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Petal Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
     Friend Sub RuffleCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth * 2
@@ -1469,10 +1469,10 @@ Module modSleeveCuffs
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
 
@@ -1480,7 +1480,7 @@ Module modSleeveCuffs
 
     Friend Sub TieCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth * 2
@@ -1542,15 +1542,15 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = CuffWidth - 1
         gsPieceName = "Tie Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -1560,7 +1560,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub PleatedCuff()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -1625,17 +1625,17 @@ Module modSleeveCuffs
         Next
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = 1
         dpP0.Y = CuffWidth - 0.5
         gsPieceName = "Pleated Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         dpP0.X = CuffLength * 2.5
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -1646,7 +1646,7 @@ Module modSleeveCuffs
 
         Dim dHeight As Double = 0
 
-        gActiveCAD.SetLayer(-1, 125)
+        gActiveCAD.SetLayer(-1, lyPlacket)
         gActiveCAD.SetColor(-1, colPlacket)
 
         dHeight = 6
@@ -1680,7 +1680,7 @@ Module modSleeveCuffs
             dpP0.X = 0.25
             dpP0.Y = 1
             gsPieceName = "Belt Loops"
-            DrawText(dpP0, 125)
+            DrawText(dpP0, lyPlacket)
         Else
             dpP0.X = 0.25
             dpP0.Y = dHeight
@@ -1703,10 +1703,10 @@ Module modSleeveCuffs
             dpP0.X = 0.25
             dpP0.Y = 1
             gsPieceName = "Placket"
-            DrawText(dpP0, 125)
+            DrawText(dpP0, lyPlacket)
         End If
         If udtSetting.SeamAll > 0 Then
-            AddSeams(125, colPlacket)
+            AddSeams(lyPlacket, colPlacket)
         End If
 
         Select Case udtStyleText.LStyle
@@ -1717,7 +1717,7 @@ Module modSleeveCuffs
                 dpP0.X = udtSetting.SleeveHemCir + 2
                 dpP0.Y = 0
         End Select
-        SeparatePieces(125, dpP0)
+        SeparatePieces(lyPlacket, dpP0)
 
     End Sub
 
@@ -1727,7 +1727,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub FacingPlacket()
 
-        gActiveCAD.SetLayer(-1, 125)
+        gActiveCAD.SetLayer(-1, lyPlacket)
         gActiveCAD.SetColor(-1, colPlacket)
 
         dpP0.X = 0
@@ -1775,15 +1775,15 @@ Module modSleeveCuffs
         dpP0.X = 0.25
         dpP0.Y = 1
         gsPieceName = "Placket"
-        DrawText(dpP0, 125)
+        DrawText(dpP0, lyPlacket)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(125, colPlacket, True)
+            AddSeams(lyPlacket, colPlacket, True)
         End If
 
         dpP0.X = udtSetting.SleeveHemCir + 2
         dpP0.Y = 0
-        SeparatePieces(125, dpP0)
+        SeparatePieces(lyPlacket, dpP0)
 
     End Sub
 
@@ -1793,7 +1793,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub CapeFacingPlacket()
 
-        gActiveCAD.SetLayer(-1, 125)
+        gActiveCAD.SetLayer(-1, lyPlacket)
         gActiveCAD.SetColor(-1, colPlacket)
 
         dpP0.X = 0
@@ -1853,15 +1853,15 @@ Module modSleeveCuffs
         dpP0.X = 0.25
         dpP0.Y = 1
         gsPieceName = "Slit Facing"
-        DrawText(dpP0, 125)
+        DrawText(dpP0, lyPlacket)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(125, colPlacket, True)
+            AddSeams(lyPlacket, colPlacket, True)
         End If
 
         dpP0.X = udtSetting.SleeveHemCir + 2
         dpP0.Y = 0
-        SeparatePieces(125, dpP0)
+        SeparatePieces(lyPlacket, dpP0)
 
     End Sub
 
@@ -1875,7 +1875,7 @@ Module modSleeveCuffs
         Dim dLength As Double = 0
         Dim dWidth As Double = 0
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
         dLength = gdFinWrist
         dWidth = udtSetting.SleeveCuffWidth
@@ -1936,16 +1936,16 @@ Module modSleeveCuffs
         dpP0.X = 2
         dpP0.Y = dWidth - 1
         gsPieceName = "Cuff"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         ' The offset here is one length, not 2.5.
         dpP0.X = dLength * 1
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -1955,7 +1955,7 @@ Module modSleeveCuffs
     ''' </summary>
     Friend Sub Mittens()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         CuffWidth = udtSetting.SleeveCuffWidth
@@ -1993,15 +1993,15 @@ Module modSleeveCuffs
         dpP0.X = 0.5
         dpP0.Y = CuffWidth - 0.5
         gsPieceName = "Mittens"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
         dpP0.X = 10
         dpP0.Y = 0
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
@@ -2014,7 +2014,7 @@ Module modSleeveCuffs
         Dim dWidth As Double = 0
         Dim dLength As Double = 0
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
         dWidth = udtSetting.SleeveCuffWidth * 2
         dLength = gdFinWrist
@@ -2055,7 +2055,7 @@ Module modSleeveCuffs
         AddTextBP(dpP0, gsPieceName)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(124, colCuff)
+            AddSeams(lyCuff, colCuff)
         End If
 
     End Sub

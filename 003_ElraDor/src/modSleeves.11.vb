@@ -103,7 +103,7 @@ Partial Module modSleeves
                         End If
 
                         'Sleeve Layer
-                        gActiveCAD.SetLayer(-1, 126)
+                        gActiveCAD.SetLayer(-1, lySleeveShort)
                         gActiveCAD.SetColor(-1, colSleeveShort)
 
                         'Sleeve Wrist
@@ -203,7 +203,7 @@ Partial Module modSleeves
                         End If
 
                         'Interfacing Layer
-                        gActiveCAD.SetLayer(-1, 119)
+                        gActiveCAD.SetLayer(-1, lySleeve)
                         gActiveCAD.SetColor(-1, colSleeve)
                     Else
 
@@ -363,7 +363,7 @@ Partial Module modSleeves
 
         Try
 
-            gActiveCAD.SetLayer(-1, 124)
+            gActiveCAD.SetLayer(-1, lyCuff)
             gActiveCAD.SetColor(-1, colCuff)
 
             If udtSetting.SleevePleatWidth = 0 Then udtSetting.SleevePleatWidth = 1
@@ -627,23 +627,23 @@ Partial Module modSleeves
             End Select
 
             'ADDING SEAMS TO ALL SLEEVE PATTERNS
-            If udtSetting.SeamAll > 0 Then AddSeams(124, colCuff, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyCuff, colCuff, True)
 
             dpP0.X = BWristPt.X + 2
             dpP0.Y = 2
             ' DrawText takes no name argument, so the name goes through gsPieceName first.
             gsPieceName = "Sleeve" + " " + "Hem Facing"
-            DrawText(dpP0, 124)
+            DrawText(dpP0, lyCuff)
 
             ' The facing is moved right by twice the hem circumference, so SleeveHemCir 10 shifts
             ' it by 20.
             dpP0.X = udtSetting.SleeveHemCir * 2
             dpP0.Y = 0
-            SeparatePieces(124, dpP0)
+            SeparatePieces(lyCuff, dpP0)
 
             ' This restores the sleeve layer and colour, as at the end of the placket branch, so
             ' the next drawing does not land on the facing layer.
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
         Catch ex As Exception

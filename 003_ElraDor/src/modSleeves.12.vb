@@ -382,7 +382,7 @@ Partial Module modSleeves
 
             '----------------------------------------------------------------------------------------
             'DRAW BACK SLEEVE CAP
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             dpP1.X = -(BBicep - 0.25)
@@ -440,7 +440,7 @@ Partial Module modSleeves
 
             '-----------------------------------------------------------------------------------------
             'DRAW FRONT SLEEVE
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             '----------------------------------------------------------------------------------------
@@ -556,20 +556,20 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve Front"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
             dpP0.X = Cap1.X
             dpP0.Y = Cap2.Y - 5
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve Back"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' Seam allowances are added only when SeamAll is positive.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
 
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(119, dpP0)
+            SeparatePieces(lySleeve, dpP0)
 
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -117,7 +117,7 @@ Partial Module modSleeves
             MidHem.X = 0
             MidHem.Y = FWristPt.Y + 1 / 2
             'DRAW SIDE VIEW SKEVE LINES	SC154
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
             'WRIST POINT BACK CONNECT WRIST LINE		SC140
             dpP0.X = 0
@@ -174,9 +174,9 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 1
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            Call modText.DrawText(dpP0, 119)
+            Call modText.DrawText(dpP0, lySleeve)
             If (udtSetting.SeamAll > 0) Then
-                Call modMarkings.AddSeams(119, colSleeve, True)
+                Call modMarkings.AddSeams(lySleeve, colSleeve, True)
             End If
         Catch ex As System.Exception
             Dim procName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -189,7 +189,7 @@ Partial Module modSleeves
 		Dim dRadius As Double
 		gbShirtSleeve = False
 		Try
-			gActiveCAD.SetLayer(-1, 119)
+			gActiveCAD.SetLayer(-1, lySleeve)
 			gActiveCAD.SetColor(-1, colSleeve)
 			' Dividing the combined armhole length by 2π and doubling gives radius = length / π,
 			' so the inner half circle, πr long, equals the whole armhole. Example: 18.85 gives a
@@ -231,9 +231,9 @@ Partial Module modSleeves
 			dpP0.X = 5
             dpP0.Y = lSleeveLength - 10
             gsPieceName = "Half Circle Sleeve"
-            Call modText.DrawStyleText(dpP0, 119)
+            Call modText.DrawStyleText(dpP0, lySleeve)
             If (udtSetting.SeamAll > 0) Then
-                Call modMarkings.AddSeams(119, colSleeve, True)
+                Call modMarkings.AddSeams(lySleeve, colSleeve, True)
             End If
         Catch ex As System.Exception
             Dim procName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -268,7 +268,7 @@ Partial Module modSleeves
             CenterBicep = -(BBicep - (Bicep / 2))
             ShldElbow = UArmLength - udtSetting.SleeveElbowDepth
             Wrist = udtSetting.SleeveHemCir / 4
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
             'CENTERPOINT ff CURVE FCCC		SC109
             dpP0.X = -(BBicep - (BBicep / 8))
@@ -414,13 +414,13 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = (SlvLength - 3)
             gsPieceName = udtStyleText.SleeveStyle & " Upper Sleeve"
-            Call modText.DrawText(dpP0, 119)
+            Call modText.DrawText(dpP0, lySleeve)
             ' Seams are added while layer 119 is still active, before the switch to the lower
             ' piece's layer.
             If (udtSetting.SeamAll > 0) Then
-                Call modMarkings.AddSeams(119, colSleeve, True)
+                Call modMarkings.AddSeams(lySleeve, colSleeve, True)
             End If
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
             CenterBicep = -(BBicep - (Bicep / 2))
             Wrist = Bicep / 2
@@ -474,14 +474,14 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = FWristPt.Y + 3
             gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
-            Call modText.DrawText(dpP0, 120)
+            Call modText.DrawText(dpP0, lyUSleeve)
             If (udtSetting.SeamAll > 0) Then
-                Call modMarkings.AddSeams(120, colUSleeve, True)
+                Call modMarkings.AddSeams(lyUSleeve, colUSleeve, True)
             End If
             dpP0.X = 0
             dpP0.Y = -4
             ' Runs last so that everything on layer 120, seams included, is already drawn.
-            Call modMarkings.SeparatePieces(120, dpP0)
+            Call modMarkings.SeparatePieces(lyUSleeve, dpP0)
         Catch ex As System.Exception
             Dim procName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(procName, ex)

@@ -105,7 +105,7 @@ Partial Module modSleeves
             Select Case udtStyle.ArmholeType
                 Case 1, 2
 
-                    gActiveCAD.SetLayer(-1, 119) ' Sleeve
+                    gActiveCAD.SetLayer(-1, lySleeve) ' Sleeve
                     gActiveCAD.SetColor(-1, colSleeve)
                     dpP1.X = BUArmPt.X + 0.25
                     dpP1.Y = BUArmPt.Y
@@ -148,10 +148,10 @@ Partial Module modSleeves
                     dpP0.X = dpP0.X - 2
                     dpP0.Y = SlvLength - 6
                     gsPieceName = udtStyleText.SleeveStyle & " Back Sleeve"
-                    DrawText(dpP0, 119)
+                    DrawText(dpP0, lySleeve)
 
                     ' Draw Front, Mid and Under Arm
-                    gActiveCAD.SetLayer(-1, 120) ' USleeve
+                    gActiveCAD.SetLayer(-1, lyUSleeve) ' USleeve
                     gActiveCAD.SetColor(-1, colUSleeve)
                     ' Back Cap
                     dpP0.X = 0
@@ -196,10 +196,10 @@ Partial Module modSleeves
                     dpP0.X = -1
                     dpP0.Y = SlvLength - 3
                     gsPieceName = udtStyleText.SleeveStyle & " Mid Sleeve"
-                    DrawText(dpP0, 120)
+                    DrawText(dpP0, lyUSleeve)
 
                     ' Draw Front Upper Arm
-                    gActiveCAD.SetLayer(-1, 101) ' UCFRONT
+                    gActiveCAD.SetLayer(-1, lyUCFront) ' UCFRONT
                     gActiveCAD.SetColor(-1, colUCFront)
                     AddLineBP(Cap4, Cap5) ' FCap2
                     FCap2 = LINELENGTH(Cap4, Cap5)
@@ -233,7 +233,7 @@ Partial Module modSleeves
                     DrawGrainline(dpP0, dpP1)
                     dpP0.Y = SlvLength - 6
                     gsPieceName = udtStyleText.SleeveStyle & " Front Sleeve"
-                    DrawText(dpP0, 101)
+                    DrawText(dpP0, lyUCFront)
 
                 ' A single arc forms the whole cap, so its length goes to the front total and the
                 ' back total is zeroed.
@@ -269,14 +269,14 @@ Partial Module modSleeves
             End Select
             Select Case udtStyle.ArmholeType
                 Case 1, 2
-                    gActiveCAD.SetLayer(-1, 120) ' USleeve
+                    gActiveCAD.SetLayer(-1, lyUSleeve) ' USleeve
                     gActiveCAD.SetColor(-1, colUSleeve)
                     dpP0.X = -(CapDiff)
                     dpP0.Y = SlvLength
                     dpP1.X = -(CapDiff)
                     dpP1.Y = SlvLength - 0.25
                     DrawNotch(dpP0, dpP1)
-                    gActiveCAD.SetLayer(-1, 101) ' UCFRONT
+                    gActiveCAD.SetLayer(-1, lyUCFront) ' UCFRONT
                     gActiveCAD.SetColor(-1, colUCFront)
                 Case 3 ' Back Cap Ease
                     CapDiff = 0
@@ -285,18 +285,18 @@ Partial Module modSleeves
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             'Add seams to pattern
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, True)
 
             ' This shifts the back layer 6 left and the front layer 6 right. The mid panel stays
             ' at the origin.
             dpP0.X = -6
             dpP0.Y = 0
-            SeparatePieces(119, dpP0)
+            SeparatePieces(lySleeve, dpP0)
             dpP0.X = 6
             dpP0.Y = 0
-            SeparatePieces(101, dpP0)
+            SeparatePieces(lyUCFront, dpP0)
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
@@ -390,7 +390,7 @@ Partial Module modSleeves
             FWristPt.X = FUarmPt.X
             FWristPt.Y = 0
             ' Draw Back Upper Arm
-            gActiveCAD.SetLayer(-1, 119) ' Sleeve
+            gActiveCAD.SetLayer(-1, lySleeve) ' Sleeve
             gActiveCAD.SetColor(-1, colSleeve)
             dpP1.X = BUArmPt.X + 0.25
             dpP1.Y = BUArmPt.Y
@@ -495,9 +495,9 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
             'Add seams to pattern
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
         Catch ex As Exception
             Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try

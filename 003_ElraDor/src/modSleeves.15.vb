@@ -97,7 +97,7 @@ Partial Module modSleeves
 			FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
 			' Layer 119 holds the back piece and layer 120 the front.
-			gActiveCAD.SetLayer(-1, 119)
+			gActiveCAD.SetLayer(-1, lySleeve)
 			gActiveCAD.SetColor(-1, colSleeve)
 			' Armhole type 3 uses a single arc with no cap segments. The whole cap length goes to
 			' the front and the back length is 0.
@@ -177,7 +177,7 @@ Partial Module modSleeves
 			dpP1.X = -1.0
 			dpP1.Y = SlvLength - 2.0
 			DrawGrainline(dpP0, dpP1)
-			gActiveCAD.SetLayer(-1, 120)
+			gActiveCAD.SetLayer(-1, lyUSleeve)
 			gActiveCAD.SetColor(-1, colUSleeve)
 
 			Select Case udtStyle.ArmholeType
@@ -248,18 +248,18 @@ Partial Module modSleeves
 			dpP0.X = -1.0
 			dpP0.Y = SlvLength - 3.0
 			gsPieceName = udtStyleText.SleeveStyle & " Sleeve Front"
-			DrawText(dpP0, 120)
+			DrawText(dpP0, lyUSleeve)
 			dpP0.X = Cap1.X
 			dpP0.Y = Cap2.Y - 5.0
 			gsPieceName = udtStyleText.SleeveStyle & " Sleeve Back"
-			DrawText(dpP0, 119)
+			DrawText(dpP0, lySleeve)
 			' Seam allowances are added only when SeamAll is positive.
-			If udtSetting.SeamAll > 0.0 Then AddSeams(119, colSleeve, True)
-			If udtSetting.SeamAll > 0.0 Then AddSeams(120, colUSleeve, True)
+			If udtSetting.SeamAll > 0.0 Then AddSeams(lySleeve, colSleeve, True)
+			If udtSetting.SeamAll > 0.0 Then AddSeams(lyUSleeve, colUSleeve, True)
 
 			dpP0.X = -3.0
 			dpP0.Y = 0.0
-			SeparatePieces(119, dpP0)
+			SeparatePieces(lySleeve, dpP0)
 			' Overarm length equals SlvLength because the hem is at Y = 0. For example, cap 5 plus
 			' length 23 gives 28.
 			gdSleeveOverarmLength = SlvLength - BWristPt.Y
@@ -359,7 +359,7 @@ Partial Module modSleeves
 			' passed its own distance from cP1, so that distance is kept.
 			dAngle = CalcAngle(cP1, P1, P2)
 
-			gActiveCAD.SetLayer(-1, 119)
+			gActiveCAD.SetLayer(-1, lySleeve)
 			gActiveCAD.SetColor(-1, colSleeve)
 			' LegLength is scratch here and must be re-measured before every LinePt call.
 			LegLength = LINELENGTH(cP1, BUArmPt)
@@ -402,7 +402,7 @@ Partial Module modSleeves
 			dpP1.X = BWristPt.X + 1.5
 			dpP1.Y = BWristPt.Y + 1.0
 			DrawGrainline(dpP2, dpP1)
-			gActiveCAD.SetLayer(-1, 120)
+			gActiveCAD.SetLayer(-1, lyUSleeve)
 			gActiveCAD.SetColor(-1, colUSleeve)
 			AddArcBP(FUarmPt, FElbowPt, tPt)
 			dpP1.X = Cap2.X + 0.23
@@ -470,16 +470,16 @@ Partial Module modSleeves
 			dpP0.X = -1.0
 			dpP0.Y = SlvLength - 3.0
 			gsPieceName = "Sleeve Front"
-			DrawText(dpP0, 120)
+			DrawText(dpP0, lyUSleeve)
 			dpP0.X = Cap1.X + 0.5
 			dpP0.Y = Cap2.Y - 6.0
 			gsPieceName = "Sleeve Back"
-			DrawText(dpP0, 119)
-			If udtSetting.SeamAll > 0.0 Then AddSeams(119, colSleeve, True)
-			If udtSetting.SeamAll > 0.0 Then AddSeams(120, colUSleeve, True)
+			DrawText(dpP0, lySleeve)
+			If udtSetting.SeamAll > 0.0 Then AddSeams(lySleeve, colSleeve, True)
+			If udtSetting.SeamAll > 0.0 Then AddSeams(lyUSleeve, colUSleeve, True)
 			dpP0.X = -3.0
 			dpP0.Y = 0.0
-			SeparatePieces(119, dpP0)
+			SeparatePieces(lySleeve, dpP0)
 		Catch ex As Exception
 			Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
 			GeneralError(st, ex)

@@ -131,7 +131,7 @@ Partial Module modSleeves
             ' Layer numbers 119, 120 and 101 must match the ones later passed to DrawText,
             ' AddSeams and SeparatePieces. Each piece is whatever is drawn while its layer is
             ' active.
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             ' LegLength is measured again before every LinePt call, because each point keeps its
@@ -193,7 +193,7 @@ Partial Module modSleeves
             dpP1.Y = prvArc.Y + 1
             DrawGrainline(dpP2, dpP1)
 
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             dpP0.X = Cap2.X + 0.23
@@ -234,7 +234,7 @@ Partial Module modSleeves
             '*************************************************************************************
             'Front Cap
             '*************************************************************************************
-            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
 
             AddLineBP(prvArc, BWristPt)
@@ -279,7 +279,7 @@ Partial Module modSleeves
                     gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
             End Select
 
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             dpP0.X = -CapDiff
@@ -294,7 +294,7 @@ Partial Module modSleeves
             dpP1.Y = SlvLength - 1 / 4
             DrawNotch(dpP0, dpP1)
 
-            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
 
             gdSleeveSloperYOffset = SlvLength
@@ -309,33 +309,33 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = pStartArc.Y - 3
             gsPieceName = "Sleeve Front"
-            DrawText(dpP0, 101)
+            DrawText(dpP0, lyUCFront)
 
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = "Mid Sleeve"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
             dpP0.X = Cap1.X + (1 / 2)
             dpP0.Y = Cap2.Y - 6
             gsPieceName = "Sleeve Back"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' Seams are added only after every entity of a piece is drawn, and before the pieces
             ' are moved apart.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, True)
 
             ' The back gets an X offset of -6 and the front +6. The mid piece on layer 120 gets no
             ' offset.
             dpP0.X = -6
             dpP0.Y = 0.0
-            SeparatePieces(119, dpP0)
+            SeparatePieces(lySleeve, dpP0)
 
             dpP0.X = 6
             dpP0.Y = 0.0
-            SeparatePieces(101, dpP0)
+            SeparatePieces(lyUCFront, dpP0)
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod.Name
@@ -385,7 +385,7 @@ Partial Module modSleeves
             ShldElbow = (UArmLength / 2) + 1
 
 
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             dpP0.X = -(BBicep - (BBicep / 8))
@@ -520,9 +520,9 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = Cap5.Y - 5
             gsPieceName = "Left Sleeve"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
 
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
@@ -532,7 +532,7 @@ Partial Module modSleeves
             If udtStyleText.UStyle = "Shoulder Cut Out" Then
                 dpP0.X = 20
                 dpP0.Y = 0.0
-                SeparatePieces(120, dpP0)
+                SeparatePieces(lyUSleeve, dpP0)
             End If
 
         Catch ex As System.Exception

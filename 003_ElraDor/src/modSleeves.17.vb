@@ -102,7 +102,7 @@ Partial Module modSleeves
             Locate(FWristPt, BWristPt, udtSetting.SleeveHemCir / 3, FWristPt2)
 
             'Sleeve Markings
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             dpP1.X = BUArmPt.X + 0.25
@@ -137,11 +137,11 @@ Partial Module modSleeves
             dpP0.X = dpP0.X - 2
             dpP0.Y = SlvLength - 6
             gsPieceName = udtStyleText.SleeveStyle + " Back Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
 
             'Armhole Markings
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             dpP0.X = 0
@@ -176,10 +176,10 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle + " Mid Sleeve"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
             'Curved Armhole
-            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
 
             AddLineBP(Cap4, Cap5)
@@ -208,7 +208,7 @@ Partial Module modSleeves
 
             dpP0.Y = SlvLength - 6
             gsPieceName = udtStyleText.SleeveStyle + " Front Sleeve"
-            DrawText(dpP0, 101)
+            DrawText(dpP0, lyUCFront)
 
             ' Ease is cap length minus armhole length per side. CapDiff is half the
             ' front-minus-back difference, and gdCapDiff is their sum. Example: front 0.6 and back
@@ -233,7 +233,7 @@ Partial Module modSleeves
                 gdCapDiff = 0
             End If
 
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             dpP0.X = -CapDiff
@@ -242,22 +242,22 @@ Partial Module modSleeves
             dpP1.Y = SlvLength - 0.25
             DrawNotch(dpP0, dpP1)
 
-            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
 
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             ' Seams are added while all three pieces still overlap. The back and front are moved 6
             ' left and right afterwards, and the mid piece stays in place.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, True)
             dpP0.X = -6
             dpP0.Y = 0
-            SeparatePieces(119, dpP0)
+            SeparatePieces(lySleeve, dpP0)
             dpP0.X = 6
             dpP0.Y = 0
-            SeparatePieces(101, dpP0)
+            SeparatePieces(lyUCFront, dpP0)
         Catch ex As Exception
             Dim procName As String
             procName = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -273,7 +273,7 @@ Partial Module modSleeves
         Dim Line1 As Double = Nothing
         Dim LineWidth As Double = Nothing
         Try
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             Line1 = gdFArmLength + gdBArmLength
@@ -305,12 +305,12 @@ Partial Module modSleeves
             dpP1.Y = LineWidth / 2
             DrawMarkings(dpP0, dpP1)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, False)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, False)
             ' The label starts just past the back-armhole length along the strip.
             dpP0.X = gdBArmLength + 1
             dpP0.Y = LineWidth / 3
             gsPieceName = "Armhole Binding"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
         Catch ex As Exception
             Dim procName As String
             procName = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -323,7 +323,7 @@ Partial Module modSleeves
     ''' This sub has no Try/Catch, so an exception goes to the caller instead of GeneralError.
     ''' </summary>
     Friend Sub ChemiseSleeve()
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
         gActiveCAD.SetColor(-1, colSleeve)
         P0.X = 0
         P0.Y = 0
@@ -367,12 +367,12 @@ Partial Module modSleeves
         dpP0.X = P1.X / 2
         dpP0.Y = P2.Y - 3
         gsPieceName = "Sleeve"
-        DrawText(dpP0, 119)
+        DrawText(dpP0, lySleeve)
 
         ' This records only the straight side length and excludes the 2 dip.
         gdSleeveOverarmLength = P2.Y
 
-        If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
     End Sub
 
     Friend Sub PuffedCapSleeve()
@@ -474,7 +474,7 @@ Partial Module modSleeves
             Pivot2.Y = 0
 
             DartAngle = INCHtoRAD(Pivot1, Cap2, GAmount)
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             LegLength = LINELENGTH(Pivot1, BUArmPt)
@@ -549,9 +549,9 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle + " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
             ' No cap ease is reported for this sleeve.
             gdCapDiff = 0
             gdSleeveSloperYOffset = SlvLength
@@ -606,7 +606,7 @@ Partial Module modSleeves
         Dim CenterPt As Point2d = Nothing
         Dim LowerPt As Point2d = Nothing
 
-        gActiveCAD.SetLayer(-1, 128)
+        gActiveCAD.SetLayer(-1, lySleeveGusset)
         gActiveCAD.SetColor(-1, colSleeveGusset)
         StartPt.X = 0
         StartPt.Y = 0
@@ -636,10 +636,10 @@ Partial Module modSleeves
         dpP0.X = CenterPt.X - 1
         dpP0.Y = 0.5
         gsPieceName = "Sleeve Gusset"
-        DrawText(dpP0, 128)
+        DrawText(dpP0, lySleeveGusset)
         DrawBiasGrainline(CenterPt, LowerPt, -gdRAngle)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(128, colSleeveGusset, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lySleeveGusset, colSleeveGusset, True)
 
         ' A ribbed cuff sleeve moves the gusset farther away (22 against 8).
         Select Case udtStyle.SleeveStyle
@@ -650,7 +650,7 @@ Partial Module modSleeves
                 dpP0.X = 8
                 dpP0.Y = 0
         End Select
-        SeparatePieces(128, dpP0)
+        SeparatePieces(lySleeveGusset, dpP0)
     End Sub
 
 

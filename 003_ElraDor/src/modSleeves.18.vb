@@ -111,7 +111,7 @@ Partial Module modSleeves
             GetWristPts(SlvLength, 0, BWristPt, FWristPt)
 
             ' back sleeve
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             ' For armhole type 3 the cap is one arc from underarm to underarm, so the whole arc
@@ -189,7 +189,7 @@ Partial Module modSleeves
             DrawCircleMarking(dpP0, dpP1)
 
             ' Upper sleeve
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             Select Case udtStyle.ArmholeType
@@ -265,28 +265,28 @@ Partial Module modSleeves
             dpP0.X = ptMid.X + 2
             dpP0.Y = SlvLength - 3
             gsPieceName = "Sleeve Front"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
             dpP0.X = ptMid.X - 3
             dpP0.Y = SlvLength - 3
             gsPieceName = "Sleeve Back"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' This runs only after both cap halves are drafted, because it needs both underarm
             ' points.
             CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(119, colSleeve, True)
+                AddSeams(lySleeve, colSleeve, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(120, colUSleeve, True)
+                AddSeams(lyUSleeve, colUSleeve, True)
             End If
             dpP0.X = -5
             dpP0.Y = 0
             ' Seams are already added to layer 119, so they move with the back piece when it is
             ' offset 5 to the left.
-            SeparatePieces(119, dpP0)
+            SeparatePieces(lySleeve, dpP0)
         Catch ex As Exception
             Dim strProcName As String
             strProcName = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -296,7 +296,7 @@ Partial Module modSleeves
     Friend Sub JacketUpperSleeve()
         Try
 
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             ' Example: armhole lengths of 9 and 9.5 with 0.5 ease give caplines of 9.65 and 10.15,
@@ -518,13 +518,13 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = gdShWrist - 3
             gsPieceName = "Upper Sleeve"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
             gdFCapLength = FCap1 + FCap2 + FCap3
             gdSleeveSloperYOffset = SlvLength
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(120, colUSleeve, True)
+                AddSeams(lyUSleeve, colUSleeve, True)
             End If
 
             JacketUnderSleeve(Cap1,
@@ -539,7 +539,7 @@ Partial Module modSleeves
                               MidWrist)
             ' JacketUnderSleeve leaves another layer active, so the upper sleeve layer and colour
             ' are set again before the notch is drawn.
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             dpP0.X = CapDiff

@@ -30,7 +30,7 @@ Partial Module modSleeves
         ' later placed at the original arc length along the new seam curve.
         Dim dLenOfArc As Double = LENGTHOFARC(FCapUnderInt, FElbowUnderInt, FWristUnderInt)
         'Draw the front under sleeve pattern piece
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
         gActiveCAD.SetColor(-1, colSleeve)
         FCapline = (gdFArmLength + 0.15 + udtSetting.SleeveCapEase)
         BCapline = (gdBArmLength + 0.15 + udtSetting.SleeveCapEase)
@@ -196,15 +196,15 @@ Partial Module modSleeves
         End Select
 
         ' The seams are added before the flip, and the label is added after it.
-        If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-        FlipSelected(119)
+        If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+        FlipSelected(lySleeve)
         dpP0.X = -1
         dpP0.Y = gdShWrist - 8
         gsPieceName = "Under Sleeve"
-        DrawText(dpP0, 119)
+        DrawText(dpP0, lySleeve)
         dpP0.X = 15
         dpP0.Y = 0
-        SeparatePieces(119, dpP0)
+        SeparatePieces(lySleeve, dpP0)
 
     End Sub
 
@@ -218,7 +218,7 @@ Partial Module modSleeves
 
         Try
 
-            gActiveCAD.SetLayer(-1, 124)
+            gActiveCAD.SetLayer(-1, lyCuff)
             gActiveCAD.SetColor(-1, colCuff)
 
             ' This writes back into the shared settings, so a pleat width of zero stays 1 for all
@@ -330,20 +330,20 @@ Partial Module modSleeves
             DrawMarkings(P1, dpP0)
             DrawMarkings(P1, dpP1)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(124, colCuff, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyCuff, colCuff, True)
 
             dpP0.X = FWristPt.X - 2.5
             dpP0.Y = SFacingPt2.Y - 0.5
             gsPieceName = "Sleeve Hem Facing"
-            DrawText(dpP0, 124)
+            DrawText(dpP0, lyCuff)
 
             dpP0.X = udtSetting.SleeveHemCir * 2
             dpP0.Y = 0
-            SeparatePieces(124, dpP0)
+            SeparatePieces(lyCuff, dpP0)
 
             ' The sleeve layer and color are restored so that callers keep drawing on the sleeve
             ' piece.
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
         Catch ex As Exception
@@ -489,7 +489,7 @@ Partial Module modSleeves
             '*****************BACK**************************
             '*************************DRAW**********************************
             'Draw the back sleeve pattern
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             'Draw the back underarm curve
@@ -545,7 +545,7 @@ Partial Module modSleeves
             '*****************FRONT**************************
             '*************************DRAW**********************************
             'Draw the front sleeve pattern
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             'Draw the front underarm curve
@@ -597,22 +597,22 @@ Partial Module modSleeves
             dpP0.X = 1
             dpP0.Y = SlvLength - 3
             gsPieceName = "Sleeve Front"
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
             'Label the pattern
             dpP0.X = -3
             dpP0.Y = SlvLength - 3
             gsPieceName = "Sleeve Back"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
             '*****************FRONT END**************************
             '*************************DRAW END******************************
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
 
             dpP0.X = -3
             dpP0.Y = 0
-            SeparatePieces(119, dpP0)
+            SeparatePieces(lySleeve, dpP0)
 
             ' The overarm length is measured from the cap top down to the wrist line.
             gdSleeveOverarmLength = SlvLength - BWristPt.Y

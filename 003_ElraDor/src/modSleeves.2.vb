@@ -99,7 +99,7 @@ Partial Module modSleeves
             FElbowPt.Y = ShldElbow
             FWristPt.X = FBicep
             FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             'Notched and Eased Bicep
@@ -305,10 +305,10 @@ Partial Module modSleeves
             dpP0.X = -2
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            modText.DrawText(dpP0, 119)
+            modText.DrawText(dpP0, lySleeve)
 
             ' Seams are added last, after every outline on layer 119 is drawn.
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lySleeve, colSleeve, True)
 
         Catch ex As Exception
             Dim sProcName As String
@@ -363,7 +363,7 @@ Partial Module modSleeves
                 DartLegLen = 2.5
             End If
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             'Notched and Eased Bicep
@@ -446,7 +446,7 @@ Partial Module modSleeves
             dpP0.X = -2
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            modText.DrawText(dpP0, 119)
+            modText.DrawText(dpP0, lySleeve)
 
             ' The notch X here comes from CalcSleeveCapDiff and not from the unit-based block the
             ' other two drafts use.
@@ -457,7 +457,7 @@ Partial Module modSleeves
             dpP1.Y = SlvLength - 0.25
             modMarkings.DrawNotch(dpP0, dpP1)
 
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lySleeve, colSleeve, True)
         Catch ex As Exception
             Dim sProcName As String
             sProcName = System.Reflection.MethodInfo.GetCurrentMethod.Name()
@@ -561,7 +561,7 @@ Partial Module modSleeves
             modCalculations.LinePt(BWristPt, BUArmPt, 0.5, -gdRAngle, MidHem)
 
             MidHem.Y = MidHem.Y - 0.1
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             'Notched and Eased Bicep
@@ -656,9 +656,9 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 1
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            modText.DrawText(dpP0, 119)
+            modText.DrawText(dpP0, lySleeve)
 
-            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then modMarkings.AddSeams(lySleeve, colSleeve, True)
 
         Catch ex As Exception
             Dim sProcName As String

@@ -37,7 +37,7 @@ Partial Module modSleeves
 
         Try
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, modLayerConstants.colSleeve)
             dlength = gdBArmLength + gdFArmLength
             ' The radius makes the inner circle's circumference equal to the armhole. For example,
@@ -78,7 +78,7 @@ Partial Module modSleeves
             dpP0.X = radius + 2
             dpP0.Y = 0.0
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
         Catch ex As Exception
             ' Errors are passed to GeneralError with the method name, and any entities already
@@ -102,7 +102,7 @@ Partial Module modSleeves
         dpCapTop = New Point2d
 
         Try
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, modLayerConstants.colSleeve)
             dlength = gdBArmLength + gdFArmLength
             radius = dlength / (2 * Math.PI)
@@ -162,7 +162,7 @@ Partial Module modSleeves
             dpP0.X = radius + 2
             dpP0.Y = 0.0
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             gdCapDiff = 0
             gdBCapDiff = 0
@@ -317,7 +317,7 @@ Partial Module modSleeves
             Pivot1.X = Cap2.X : Pivot1.Y = 0 : Pivot2.X = Cap4.X : Pivot2.Y = 0
             DartAngle = INCHtoRAD(Pivot1, Cap2, GAmount)
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, modLayerConstants.colSleeve)
 
             'pivot left 
@@ -408,11 +408,11 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' Seams are added only after the whole outline exists, on the same layer and colour as
             ' the piece.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, modLayerConstants.colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, modLayerConstants.colSleeve, True)
             gdCapDiff = 0
             ' These values feed later drafting. The bicep width is measured between the pivoted
             ' underarm points, so it includes the spread from pivoting and not just Bicep.
@@ -466,7 +466,7 @@ Partial Module modSleeves
             ' 3 for the front wrist and also sets the size of the wrist curve.
             Wrist = udtSetting.SleeveHemCir / 4 'wrist circumferance, only used in the leg o'mutton
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, modLayerConstants.colSleeve)
             'Back Cap Calculations
             'move 1/8 of the length of the back biceps inwards and up
@@ -700,9 +700,9 @@ Partial Module modSleeves
             dpP0.Y = SlvLength - 3
 
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, modLayerConstants.colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, modLayerConstants.colSleeve, True)
 
         Catch ex As Exception
             Dim strProcName As String = Reflection.MethodBase.GetCurrentMethod().Name

@@ -95,7 +95,7 @@ Partial Module modSleeves
             Locate(BUArmPt, BElbowPt, 3, SPt)
             Locate(FUarmPt, FElbowPt, 3, EPt)
             'Draw Upper Back Sleeve
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
             LegLength = LINELENGTH(SPt, BUArmPt)
             ' The rotated point overwrites BUArmPt. Every later use, including gdBicepWidth, sees
@@ -176,8 +176,8 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3.0#
             gsPieceName = udtStyleText.SleeveStyle & " Upper Sleeve"
-            DrawText(dpP0, 120)
-            gActiveCAD.SetLayer(-1, 119)
+            DrawText(dpP0, lyUSleeve)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
             Select Case udtStyle.SleeveStyle
                 Case 14
@@ -250,18 +250,18 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = ShldElbow - 3.0#
             gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
             ' These globals are read by later steps. The Y offset places the sleeve relative to
             ' the cap top, and the bicep width is taken from the rotated underarm points.
             gdCapDiff = 0
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             ' Seam allowance is added to each layer only when SeamAll is above zero.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
             dpP0.X = 0.0#
             dpP0.Y = 3
-            SeparatePieces(120, dpP0)
+            SeparatePieces(lyUSleeve, dpP0)
         Catch ex As Exception
             Dim Caption As String
             Caption = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -351,7 +351,7 @@ Partial Module modSleeves
             FElbowPt.Y = ShldElbow
             FWristPt.X = Wrist
             FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
             dpP1.X = 0
             dpP1.Y = BUArmPt.Y
@@ -463,8 +463,8 @@ Partial Module modSleeves
             dpP0.X = -1.0#
             dpP0.Y = SlvLength - 3.0#
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            DrawText(dpP0, lySleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
         Catch ex As Exception
             Dim Caption As String
             Caption = System.Reflection.MethodBase.GetCurrentMethod.Name

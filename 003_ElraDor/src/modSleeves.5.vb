@@ -43,7 +43,7 @@ Partial Module modSleeves
             Wrist = udtSetting.SleeveHemCir / 4
 
             'set layer for sleeve pieces
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
 
             'set color
             gActiveCAD.SetColor(-1, colSleeve)
@@ -288,10 +288,10 @@ Partial Module modSleeves
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
 
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' A seam allowance of zero or less adds no seams.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
 
         Catch ex As Exception
             ' An exception midway leaves anything already drawn on layer 119 and any globals
@@ -342,7 +342,7 @@ Partial Module modSleeves
             End If
 
             'set layer for all sleeve pieces
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
 
             'set color
             gActiveCAD.SetColor(-1, colSleeve)
@@ -538,9 +538,9 @@ Partial Module modSleeves
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
 
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
 
         Catch ex As Exception
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -118,7 +118,7 @@ Partial Module modSleeves
             FWristPt.X = Wrist
             FWristPt.Y = 0
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             ' The +0.5 moves the point toward the centre line, because the back side lies on
@@ -229,11 +229,11 @@ Partial Module modSleeves
             dpP0.X = -1
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Back Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' Everything drawn from here on goes to the front layer, so the back piece must be
             ' complete before this switch.
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             Call Locate(FUarmPt, FWristPt, 1.5, FEasePt)
@@ -338,11 +338,11 @@ Partial Module modSleeves
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Front Sleeve"
 
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
             If (udtSetting.SeamAll > 0) Then
-                Call AddSeams(119, colSleeve, True)
-                Call AddSeams(120, colUSleeve, True)
+                Call AddSeams(lySleeve, colSleeve, True)
+                Call AddSeams(lyUSleeve, colUSleeve, True)
             End If
 
             gdSleeveSloperYOffset = SlvLength
@@ -350,7 +350,7 @@ Partial Module modSleeves
 
             dpP0.X = 10#
             dpP0.Y = 0#
-            SeparatePieces(120, dpP0)
+            SeparatePieces(lyUSleeve, dpP0)
 
         Catch ex As Exception
             ' Any exception is reported and swallowed. Whatever was already drawn stays on the
@@ -370,7 +370,7 @@ Partial Module modSleeves
         Dim ulvl As Double = 0
         Try
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             gbShirtSleeve = False
@@ -429,14 +429,14 @@ Partial Module modSleeves
             dpP0.Y = ulvl - 2
 
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             ' With no cap there is no cap ease to report.
             gdCapDiff = 0 : gdBCapDiff = 0
             gdSleeveSloperYOffset = ulvl
 
             If (udtSetting.SeamAll > 0) Then
-                Call AddSeams(119, colSleeve, True)
+                Call AddSeams(lySleeve, colSleeve, True)
             End If
 
             If udtStyle.SleeveDetachable = True Then
@@ -446,22 +446,22 @@ Partial Module modSleeves
                 dpP0.Y = FWristPt.Y + 4
                 gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
 
-                DrawText(dpP0, 126)
+                DrawText(dpP0, lySleeveShort)
 
                 If (udtSetting.SeamAll > 0) Then
-                    Call AddSeams(126, colSleeveShort, True)
+                    Call AddSeams(lySleeveShort, colSleeveShort, True)
                 End If
 
                 dpP0.X = 0
                 dpP0.Y = -5
 
-                SeparatePieces(126, dpP0)
+                SeparatePieces(lySleeveShort, dpP0)
             End If
 
             If udtStyleText.UStyle = "Hoodie" Then
                 dpP0.X = 12
                 dpP0.Y = 0
-                SeparatePieces(119, dpP0)
+                SeparatePieces(lySleeve, dpP0)
             End If
 
         Catch ex As Exception
@@ -572,7 +572,7 @@ Partial Module modSleeves
             EasePt.X = CenterBicep : EasePt.Y = FUarmPt.Y + Cap
 
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             dpP1.X = BUArmPt.X + 0.25 : dpP1.Y = BUArmPt.Y
@@ -706,10 +706,10 @@ Partial Module modSleeves
             dpP0.X = CenterBicep
             dpP0.Y = 5
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             If (udtSetting.SeamAll > 0) Then
-                Call AddSeams(119, colSleeve, True)
+                Call AddSeams(lySleeve, colSleeve, True)
             End If
 
             If udtStyle.SleeveDetachable = True Then
@@ -718,15 +718,15 @@ Partial Module modSleeves
                 dpP0.X = -1
                 dpP0.Y = FWristPt.Y + 4
                 gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
-                DrawText(dpP0, 126)
+                DrawText(dpP0, lySleeveShort)
 
                 If (udtSetting.SeamAll > 0) Then
-                    Call AddSeams(126, colSleeveShort, True)
+                    Call AddSeams(lySleeveShort, colSleeveShort, True)
                 End If
 
                 dpP0.X = 0
                 dpP0.Y = -5
-                SeparatePieces(126, dpP0)
+                SeparatePieces(lySleeveShort, dpP0)
             End If
 
             ' The raglan reports no cap ease difference.

@@ -97,7 +97,7 @@ Partial Module modSleeves
             FElbowPt.Y = ShldElbow
 
             ' back sleeve
-            Call gActiveCAD.SetLayer(-1, 119)
+            Call gActiveCAD.SetLayer(-1, lySleeve)
             Call gActiveCAD.SetColor(-1, colSleeve)
             dpP1.X = BUArmPt.X + 0.25
             dpP1.Y = BUArmPt.Y
@@ -160,7 +160,7 @@ Partial Module modSleeves
             MidChest.X = MidChest.X + CenterBicep / 2
 
             ' front sleeve
-            Call gActiveCAD.SetLayer(-1, 120)
+            Call gActiveCAD.SetLayer(-1, lyUSleeve)
             Call gActiveCAD.SetColor(-1, colUSleeve)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
@@ -343,7 +343,7 @@ Partial Module modSleeves
             End Select
 
             ' The back layer is reselected, so entities drawn from here belong to piece 119.
-            Call gActiveCAD.SetLayer(-1, 119)
+            Call gActiveCAD.SetLayer(-1, lySleeve)
             Call gActiveCAD.SetColor(-1, colSleeve)
             ' After their different rotations, both underarm points take the front Y. This makes
             ' gdBicepWidth span one level and lines the back wrist up with the front wrist.
@@ -436,7 +436,7 @@ Partial Module modSleeves
                         Call modMarkings.DrawHemlineSeam(P3, dpP0)
                     End If
             End Select
-            Call gActiveCAD.SetLayer(-1, 119)
+            Call gActiveCAD.SetLayer(-1, lySleeve)
             Call gActiveCAD.SetColor(-1, colSleeve)
 
             gdBicepWidth = modCalculations.LINELENGTH(BUArmPt, FUarmPt)
@@ -444,22 +444,22 @@ Partial Module modSleeves
             dpP0.X = ShldPt.X - 3
             dpP0.Y = ShldPt.Y - 5
             gsPieceName = udtStyleText.SleeveStyle & " Back Sleeve"
-            Call modText.DrawText(dpP0, 119)
+            Call modText.DrawText(dpP0, lySleeve)
 
             dpP0.X = FShldPt.X + 1
             dpP0.Y = FShldPt.Y - 5
             gsPieceName = udtStyleText.SleeveStyle & " Front Sleeve"
-            Call modText.DrawText(dpP0, 120)
+            Call modText.DrawText(dpP0, lyUSleeve)
 
             ' Seam lines are added only when SeamAll is positive. Otherwise only the net pattern
             ' is drawn.
-            If (udtSetting.SeamAll > 0) Then Call modMarkings.AddSeams(119, colSleeve, True)
-            If (udtSetting.SeamAll > 0) Then Call modMarkings.AddSeams(120, colUSleeve, True)
+            If (udtSetting.SeamAll > 0) Then Call modMarkings.AddSeams(lySleeve, colSleeve, True)
+            If (udtSetting.SeamAll > 0) Then Call modMarkings.AddSeams(lyUSleeve, colUSleeve, True)
 
             ' Moves the front piece 5 across so the two pieces do not overlap.
             dpP0.X = 5
             dpP0.Y = 0
-            Call modMarkings.SeparatePieces(120, dpP0)
+            Call modMarkings.SeparatePieces(lyUSleeve, dpP0)
 
             ' Cap-difference globals are cleared after each draft.
             gdCapDiff = 0

@@ -143,7 +143,7 @@ Partial Module modSleeves
 			FElbowPt.y = ShldElbow
 
 			' Back Sleeve Line
-			gActiveCAD.SetLayer(-1, 119)
+			gActiveCAD.SetLayer(-1, lySleeve)
 			gActiveCAD.SetColor(-1, colSleeve)
 
 			dpP1.x = BUArmPt.x + 0.25R
@@ -368,10 +368,10 @@ Partial Module modSleeves
 			dpP0.y = dpFShldTie.y - 5
 
 			gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-			Call DrawText(dpP0, 119)
+			Call DrawText(dpP0, lySleeve)
 
 			If udtSetting.SeamAll > 0 Then
-				Call AddSeams(119, colSleeve, True)
+				Call AddSeams(lySleeve, colSleeve, True)
 			End If
 
 			If udtStyle.SleeveDetachable Then
@@ -379,16 +379,16 @@ Partial Module modSleeves
 				dpP0.y = FWristPt.y + 4
 
 				gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
-				Call DrawText(dpP0, 126)
+				Call DrawText(dpP0, lySleeveShort)
 
 				If udtSetting.SeamAll > 0 Then
-					Call AddSeams(126, colSleeveShort, True)
+					Call AddSeams(lySleeveShort, colSleeveShort, True)
 				End If
 
 				dpP0.x = 0
 				dpP0.y = -5
 
-				Call SeparatePieces(126, dpP0)
+				Call SeparatePieces(lySleeveShort, dpP0)
 			End If
 
 			' The raglan has no separate cap measured against the armhole, so both cap-difference
@@ -529,7 +529,7 @@ Partial Module modSleeves
 
 			' First Moving Front and Back Caps- Add Arc
 
-			gActiveCAD.SetLayer(-1, 119)
+			gActiveCAD.SetLayer(-1, lySleeve)
 			gActiveCAD.SetColor(-1, colSleeve)
 
 			dpP1.x = -(BBicep - 0.25R)
@@ -585,7 +585,7 @@ Partial Module modSleeves
 
 			Call DrawGrainline(dpP0, dpP1)
 
-			gActiveCAD.SetLayer(-1, 120)
+			gActiveCAD.SetLayer(-1, lyUSleeve)
 			gActiveCAD.SetColor(-1, colUSleeve)
 
 			dpP0.x = 0
@@ -683,27 +683,27 @@ Partial Module modSleeves
 			dpP0.y = SlvLength - 3
 
 			gsPieceName = "Sleeve Front"
-			Call DrawText(dpP0, 120)
+			Call DrawText(dpP0, lyUSleeve)
 
 			'' Back sleeve text
 			dpP0.x = Cap1.x
 			dpP0.y = Cap2.y - 5
 
 			gsPieceName = "Sleeve Back"
-			Call DrawText(dpP0, 119)
+			Call DrawText(dpP0, lySleeve)
 
 			If udtSetting.SeamAll > 0 Then
-				Call AddSeams(119, colSleeve, True)
+				Call AddSeams(lySleeve, colSleeve, True)
 			End If
 
 			If udtSetting.SeamAll > 0 Then
-				Call AddSeams(120, colUSleeve, True)
+				Call AddSeams(lyUSleeve, colUSleeve, True)
 			End If
 
 			dpP0.x = -3
 			dpP0.y = 0
 
-			Call SeparatePieces(119, dpP0)
+			Call SeparatePieces(lySleeve, dpP0)
 
 
 		Catch ex As Exception
@@ -721,7 +721,7 @@ Partial Module modSleeves
 
 		Try
 
-			gActiveCAD.SetLayer(-1, 120)
+			gActiveCAD.SetLayer(-1, lyUSleeve)
 			gActiveCAD.SetColor(-1, colUSleeve)
 
 			' Worked example: arm tops of 4 and 4 give a piece 20 long with x = 5. The straight
@@ -823,19 +823,19 @@ Partial Module modSleeves
 			Call AddArcBP(dpP0, dpP1, dpP2)
 
 			If udtSetting.SeamAll > 0 Then
-				Call AddSeams(120, colUSleeve, True)
+				Call AddSeams(lyUSleeve, colUSleeve, True)
 			End If
 
 			'' Draw Sleeve Text
 			dpP0.x = SleeveLength / 2
 			dpP0.y = DartDepth / 2
 			gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-			Call DrawText(dpP0, 120)
+			Call DrawText(dpP0, lyUSleeve)
 
 			dpP0.x = 5
 			dpP0.y = 4
 
-			Call SeparatePieces(120, dpP0)
+			Call SeparatePieces(lyUSleeve, dpP0)
 
 			'' Draw Facing
 			Call BoundArmholeFacing()
@@ -855,7 +855,7 @@ Partial Module modSleeves
 
 		Try
 
-			gActiveCAD.SetLayer(-1, 120)
+			gActiveCAD.SetLayer(-1, lyUSleeve)
 			gActiveCAD.SetColor(-1, colUSleeve)
 
 			' The piece is as long as the two arm tops together. The cap seam markings run at mid
@@ -929,19 +929,19 @@ Partial Module modSleeves
 			Call AddLineBP(dpP0, dpP1)
 
 			If udtSetting.SeamAll > 0 Then
-				Call AddSeams(120, colUSleeve, False)
+				Call AddSeams(lyUSleeve, colUSleeve, False)
 			End If
 
 			'' Draw Sleeve Text
 			dpP0.x = SleeveLength / 2
 			dpP0.y = 2
 			gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
-			Call DrawText(dpP0, 120)
+			Call DrawText(dpP0, lyUSleeve)
 
 			dpP0.x = 5
 			dpP0.y = 0
 
-			Call SeparatePieces(120, dpP0)
+			Call SeparatePieces(lyUSleeve, dpP0)
 
 			'' Draw Facing
 			Call BoundArmholeFacing()

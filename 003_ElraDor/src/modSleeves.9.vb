@@ -49,7 +49,7 @@ Partial Module modSleeves
         Wrist = udtSetting.SleeveHemCir / 4
         ' Layer 119 matches the layer passed to DrawText and AddSeams at the end, so all parts of
         ' the piece land together.
-        gActiveCAD.SetLayer(-1, 119)
+        gActiveCAD.SetLayer(-1, lySleeve)
 		gActiveCAD.SetColor(-1, colSleeve)
 
         'Draw "Cap Line" for pleat placement
@@ -240,9 +240,9 @@ Partial Module modSleeves
         gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
 
         'Name the Piece
-        Call DrawText(dpP0, 119)
+        Call DrawText(dpP0, lySleeve)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(119, colSleeve, True)
+            Call AddSeams(lySleeve, colSleeve, True)
         End If
 		Catch ex As Exception
         ' Errors are reported rather than thrown. Globals assigned before the failure keep their

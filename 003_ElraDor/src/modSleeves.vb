@@ -149,7 +149,7 @@ Partial Module modSleeves
             ShldElbow = UArmLength - udtSetting.SleeveElbowDepth
             'START DRAWING CAP & FRONT SIDE OF SLEEVE
 
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             'find back armscythe break point
@@ -333,26 +333,26 @@ Partial Module modSleeves
             ' DrawText takes no name, so gsPieceName must be set before each call.
             gsPieceName = udtStyleText.SleeveStyle & " Sleeve"
 
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             'ADD SEAMS
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
 
             If udtStyle.SleeveDetachable = True Then
                 'ADD TEXT
                 dpP0.X = -1
                 dpP0.Y = FWristPt.Y + 4
                 gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
-                DrawText(dpP0, 126)
+                DrawText(dpP0, lySleeveShort)
 
                 'ADD SEAMS
-                If udtSetting.SeamAll > 0 Then AddSeams(126, colSleeveShort, True)
+                If udtSetting.SeamAll > 0 Then AddSeams(lySleeveShort, colSleeveShort, True)
 
                 '*** Separate the Pieces
                 dpP0.X = 0
                 dpP0.Y = -5
                 ' Layer 126 is separated with an offset of (0, -5).
-                SeparatePieces(126, dpP0)
+                SeparatePieces(lySleeveShort, dpP0)
             End If
 
         Catch excError As Exception
@@ -465,7 +465,7 @@ Partial Module modSleeves
             FWristPt.Y = (BUArmPt.Y - udtSetting.SleeveLength)
 
             'START DRAWING THE PATTERN
-            gActiveCAD.SetLayer(-1, 119)
+            gActiveCAD.SetLayer(-1, lySleeve)
             gActiveCAD.SetColor(-1, colSleeve)
 
             '*** Calibrate the Sleeve Pieces
@@ -609,10 +609,10 @@ Partial Module modSleeves
             dpP0.X = -2
             dpP0.Y = SlvLength - 3
             gsPieceName = udtStyleText.SleeveStyle & " Upper Sleeve"
-            DrawText(dpP0, 119)
+            DrawText(dpP0, lySleeve)
 
             '****** START DRAWING LOWER SLEEVE *******
-            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetLayer(-1, lyUSleeve)
             gActiveCAD.SetColor(-1, colUSleeve)
 
             Cap6.X = -((udtSetting.SleeveHemCir / 2) + 6)
@@ -668,16 +668,16 @@ Partial Module modSleeves
             dpP0.Y = 4
             gsPieceName = udtStyleText.SleeveStyle & " Lower Sleeve"
 
-            DrawText(dpP0, 120)
+            DrawText(dpP0, lyUSleeve)
 
 
             'ADD SEAMS
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lySleeve, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSleeve, colUSleeve, True)
 
             dpP0.X = 0
             dpP0.Y = -6
-            SeparatePieces(120, dpP0)
+            SeparatePieces(lyUSleeve, dpP0)
 
         Catch excError As Exception
             '*** ERROR:	General Purpose Error (Dimensions)

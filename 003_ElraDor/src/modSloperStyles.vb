@@ -537,14 +537,14 @@ Module modSloperStyles
                 Select Case udtStyleText.UStyle
                     Case "Overalls", "Coveralls"
                         dpP0.X = gdSloperXOffset : dpP0.Y = 0
-                        SeparatePieces(196, dpP0)
+                        SeparatePieces(lySloperBack, dpP0)
                     Case Else
                         dpP0.X = gdSloperXOffset : dpP0.Y = 0
-                        SeparatePieces(196, dpP0)
+                        SeparatePieces(lySloperBack, dpP0)
                 End Select
             Case Else
                 dpP0.X = gdSloperXOffset : dpP0.Y = 0
-                SeparatePieces(196, dpP0)
+                SeparatePieces(lySloperBack, dpP0)
         End Select
 
     End Sub
@@ -663,7 +663,7 @@ Module modSloperStyles
             AddLineBP(RightSeamPt, LeftSeamPt)
             ' Moves the cap top to gdSleeveSloperYOffset.
             dpP0.X = 0 : dpP0.Y = SleeveHtLine : dpP1.X = 0 : dpP1.Y = gdSleeveSloperYOffset
-            MoveSelectedPiece(199, dpP0, dpP1)
+            MoveSelectedPiece(lySloperSleeve, dpP0, dpP1)
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(strProcName, ex)
@@ -697,17 +697,17 @@ Module modSloperStyles
                     Select Case udtStyle.ULength
                         Case 1, 2, 3
                             dpP0.X = 0 : dpP0.Y = udtSetting.FinLength - udtShell.FinLength
-                            SeparatePieces(197, dpP0)
+                            SeparatePieces(lySloperLowerFront, dpP0)
                         Case Else
                             dpP0.X = 0 : dpP0.Y = -CfWaistPt.Y
-                            SeparatePieces(197, dpP0)
+                            SeparatePieces(lySloperLowerFront, dpP0)
                     End Select
                 Case eGarmentType.Skirt
                     dpP0.X = 0 : dpP0.Y = udtSetting.FinLength - udtShell.FinLength
-                    SeparatePieces(197, dpP0)
+                    SeparatePieces(lySloperLowerFront, dpP0)
                 Case Else
                     dpP0.X = 0 : dpP0.Y = -CfWaistPt.Y
-                    SeparatePieces(197, dpP0)
+                    SeparatePieces(lySloperLowerFront, dpP0)
             End Select
 
             ' The back recomputes every point itself, using the values this front call wrote into
@@ -744,17 +744,17 @@ Module modSloperStyles
                 Select Case udtStyle.ULength
                     Case 1, 2, 3
                         dpP0.X = gdSloperXOffset : dpP0.Y = udtSetting.FinLength - udtShell.FinLength
-                        SeparatePieces(198, dpP0)
+                        SeparatePieces(lySloperLowerBack, dpP0)
                     Case Else
                         dpP0.X = gdSloperXOffset : dpP0.Y = -CbWaistPt.Y
-                        SeparatePieces(198, dpP0)
+                        SeparatePieces(lySloperLowerBack, dpP0)
                 End Select
             Case eGarmentType.Skirt
                 dpP0.X = gdSloperXOffset : dpP0.Y = udtSetting.FinLength - udtShell.FinLength
-                SeparatePieces(198, dpP0)
+                SeparatePieces(lySloperLowerBack, dpP0)
             Case Else
                 dpP0.X = gdSloperXOffset : dpP0.Y = -CbWaistPt.Y
-                SeparatePieces(198, dpP0)
+                SeparatePieces(lySloperLowerBack, dpP0)
         End Select
 
     End Sub
@@ -826,21 +826,21 @@ Module modSloperStyles
             AddLineBP(Inseam, Ss)
 
             Select Case giGarmentType
-                Case eGarmentType.Shorts : dpP0.X = 0 : dpP0.Y = gdSloperYOffset : SeparatePieces(197, dpP0)
+                Case eGarmentType.Shorts : dpP0.X = 0 : dpP0.Y = gdSloperYOffset : SeparatePieces(lySloperLowerFront, dpP0)
                 Case eGarmentType.Pants
                     Select Case udtStyleText.LStyle
                         Case "Classic"
                         Case "Leggings"
                             dpP0.X = 0 : dpP0.Y = -(udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase + udtSetting.WaistbandWidth * 2)
-                            SeparatePieces(197, dpP0)
+                            SeparatePieces(lySloperLowerFront, dpP0)
                         Case "Sweat Pants", "Work Out"
                             SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase + udtSetting.WaistbandWidth * 2
                             dpP0.X = 0 : dpP0.Y = -(CFront - SideLength)
-                            SeparatePieces(197, dpP0)
+                            SeparatePieces(lySloperLowerFront, dpP0)
                         Case "Tap Shorts"
                             SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase + udtSetting.WaistbandWidth * 2
                             dpP0.X = 0 : dpP0.Y = -(SideLength - gdSloperYOffset)
-                            SeparatePieces(197, dpP0)
+                            SeparatePieces(lySloperLowerFront, dpP0)
                     End Select
             End Select
             PantsSloperBack()
@@ -913,23 +913,23 @@ Module modSloperStyles
         AddLineBP(BMidHip, CbWaistPt)
 
         Select Case giGarmentType
-            Case eGarmentType.Shorts : dpP0.X = gdSloperXOffset : dpP0.Y = gdSloperYOffset : SeparatePieces(198, dpP0)
+            Case eGarmentType.Shorts : dpP0.X = gdSloperXOffset : dpP0.Y = gdSloperYOffset : SeparatePieces(lySloperLowerBack, dpP0)
             Case eGarmentType.Pants
                 Select Case udtStyleText.LStyle
                     Case "Leggings"
                         dpP0.X = 0 : dpP0.Y = -(udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase + udtSetting.WaistbandWidth * 2)
-                        SeparatePieces(198, dpP0)
+                        SeparatePieces(lySloperLowerBack, dpP0)
                     Case "Sweat Pants", "Work Out"
                         SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase + udtSetting.WaistbandWidth * 2
                         dpP0.X = gdSloperXOffset : dpP0.Y = -(CFront - SideLength)
-                        SeparatePieces(198, dpP0)
+                        SeparatePieces(lySloperLowerBack, dpP0)
                     Case "Tap Shorts"
                         SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase + udtSetting.WaistbandWidth * 2
                         dpP0.X = gdSloperXOffset : dpP0.Y = -(SideLength - gdSloperYOffset)
-                        SeparatePieces(198, dpP0)
+                        SeparatePieces(lySloperLowerBack, dpP0)
                     Case Else
                         dpP0.X = gdSloperXOffset : dpP0.Y = 0
-                        SeparatePieces(198, dpP0)
+                        SeparatePieces(lySloperLowerBack, dpP0)
                 End Select
         End Select
 

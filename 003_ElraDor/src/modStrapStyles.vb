@@ -11,7 +11,7 @@ Friend Module modStrapStyles
 
         ' The layer number here must match the one passed to AddSeams, DrawText and SeparatePieces
         ' below.
-        gActiveCAD.SetLayer(-1, 144)
+        gActiveCAD.SetLayer(-1, lyFBelt)
         gActiveCAD.SetColor(-1, colFBelt)
 
         Dim lnWth, lnHt As Double
@@ -31,22 +31,22 @@ Friend Module modStrapStyles
         dpP0.X = 0 : dpP0.Y = lnHt : dpP1.X = -(lnWth) : dpP1.Y = lnHt
         AddLineBP(dpP0, dpP1)
         ' Seams are added only for a positive allowance; zero or less leaves the bare outline.
-        If udtSetting.SeamAll > 0 Then AddSeams(144, colFBelt, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyFBelt, colFBelt, False)
 
         dpP0.X = -(lnWth / 2) : dpP0.Y = lnHt / 2
         gsPieceName = "Belt"
-        DrawText(dpP0, 144)
+        DrawText(dpP0, lyFBelt)
 
         ' Offsets differ per piece: belt Cf+5, epaulettes Cf+5+3×StrapWidth, sleeve straps
         ' Cf+5+5×StrapWidth.
         dpP0.X = 0 : dpP0.Y = udtMeas.Cf + 5
-        SeparatePieces(144, dpP0)
+        SeparatePieces(lyFBelt, dpP0)
 
     End Sub
 
     Friend Sub TrenchCoatSleeveStraps()
 
-        gActiveCAD.SetLayer(-1, 124)
+        gActiveCAD.SetLayer(-1, lyCuff)
         gActiveCAD.SetColor(-1, colCuff)
 
         Dim lnWth, lnHt As Double
@@ -61,20 +61,20 @@ Friend Module modStrapStyles
         AddLineBP(dpP0, dpP1)
         dpP0.X = 0 : dpP0.Y = lnHt : dpP1.X = -(lnWth) : dpP1.Y = lnHt
         AddLineBP(dpP0, dpP1)
-        If udtSetting.SeamAll > 0 Then AddSeams(124, colCuff, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyCuff, colCuff, False)
 
         dpP0.X = -(lnWth / 2) : dpP0.Y = lnHt / 2
         gsPieceName = "Sleeve Straps"
-        DrawText(dpP0, 124)
+        DrawText(dpP0, lyCuff)
 
         dpP0.X = 0 : dpP0.Y = udtMeas.Cf + 5 + (udtSetting.StrapWidth * 5)
-        SeparatePieces(124, dpP0)
+        SeparatePieces(lyCuff, dpP0)
 
     End Sub
 
     Friend Sub TrenchCoatEpaulettes()
 
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
 
         Dim lnWth, lnHt As Double
@@ -92,20 +92,20 @@ Friend Module modStrapStyles
         AddLineBP(dpP0, dpP1)
         dpP0.X = 0 : dpP0.Y = lnHt : dpP1.X = -(lnWth) : dpP1.Y = lnHt
         AddLineBP(dpP0, dpP1)
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyStraps, colStraps, False)
 
         dpP0.X = -(lnWth / 2) : dpP0.Y = lnHt / 2
         gsPieceName = "Epaulette"
-        DrawText(dpP0, 143)
+        DrawText(dpP0, lyStraps)
 
         dpP0.X = 0 : dpP0.Y = udtMeas.Cf + 5 + (udtSetting.StrapWidth * 3)
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
 
     End Sub
 
     Friend Sub TrenchCoatBeltLoops()
 
-        gActiveCAD.SetLayer(-1, 135)
+        gActiveCAD.SetLayer(-1, lyWaistband)
         gActiveCAD.SetColor(-1, colWaistband)
 
         Dim lnWth, lnHt As Double
@@ -120,16 +120,16 @@ Friend Module modStrapStyles
         AddLineBP(dpP0, dpP1)
         dpP0.X = 0 : dpP0.Y = lnHt : dpP1.X = -(lnWth) : dpP1.Y = lnHt
         AddLineBP(dpP0, dpP1)
-        If udtSetting.SeamAll > 0 Then AddSeams(135, colWaistband, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyWaistband, colWaistband, False)
 
         ' The label sits at two-thirds of the width, e.g. x = -3.33 for width 5.
         dpP0.X = -(lnWth / 1.5) : dpP0.Y = lnHt / 2
         gsPieceName = "Belt Loops"
-        DrawText(dpP0, 135)
+        DrawText(dpP0, lyWaistband)
 
         ' Also shifted left by three widths, since its Y offset equals the epaulettes'.
         dpP0.X = -(lnWth * 3) : dpP0.Y = udtMeas.Cf + 5 + (udtSetting.StrapWidth * 3)
-        SeparatePieces(135, dpP0)
+        SeparatePieces(lyWaistband, dpP0)
 
     End Sub
 
@@ -138,7 +138,7 @@ Friend Module modStrapStyles
         Dim lnWth, lnHt As Double
         lnWth = 0 : lnHt = 0
 
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
 
         Select Case udtStyle.StrapStyle
@@ -165,7 +165,7 @@ Friend Module modStrapStyles
         dpP0.X = 0 : dpP0.Y = lnHt : dpP1.X = -(lnWth) : dpP1.Y = lnHt
         AddLineBP(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyStraps, colStraps, False)
 
         dpP0.X = -(lnWth / 2) : dpP0.Y = lnHt / 2
 
@@ -178,10 +178,10 @@ Friend Module modStrapStyles
                 gsPieceName = "Straps"
         End Select
 
-        DrawText(dpP0, 143)
+        DrawText(dpP0, lyStraps)
 
         dpP0.X = 0 : dpP0.Y = udtMeas.Cf + 5
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
 
     End Sub
 
@@ -190,7 +190,7 @@ Friend Module modStrapStyles
     ''' </summary>
     Friend Sub TieFrontLoop()
 
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
 
         Dim lnWth, lnHt As Double
@@ -205,7 +205,7 @@ Friend Module modStrapStyles
         dpP0.X = 0 : dpP0.Y = lnHt : dpP1.X = lnWth : dpP1.Y = lnHt
         AddLineBP(dpP0, dpP1) : CircleMarking(dpP0) : CircleMarking(dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyStraps, colStraps, False)
 
         dpP0.X = 0.25 : dpP0.Y = lnHt / 2
         gsPieceName = "Loop"
@@ -213,7 +213,7 @@ Friend Module modStrapStyles
         AddTextBP(dpP0, gsPieceName)
 
         dpP0.X = 2 : dpP0.Y = udtMeas.Cf + 8
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
 
     End Sub
 

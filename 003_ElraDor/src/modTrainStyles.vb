@@ -33,7 +33,7 @@ Module modTrainStyles
     ''' to SeparatePieces.
     ''' </summary>
     Friend Sub DrawTrain()
-        Call gActiveCAD.SetLayer(Layer:=146)
+        Call gActiveCAD.SetLayer(Layer:=lyBTrain)
         Call gActiveCAD.SetColor(Color:=colBTrain)
 
         ' A quarter of the eased waist. Example: WaistCir 28 and WaistEase 1 give 7.25.
@@ -153,14 +153,14 @@ Module modTrainStyles
         dpP0.X = CbWaist.X + 2
         dpP0.Y = -5
         gsPieceName = "Train"
-        Call DrawText(dpP0, 146)
+        Call DrawText(dpP0, lyBTrain)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(146, colBTrain, True)
+            Call AddSeams(lyBTrain, colBTrain, True)
         End If
 
         dpP0.X = 15
         dpP0.Y = udtSetting.FinLength / 2
-        Call SeparatePieces(146, dpP0)
+        Call SeparatePieces(lyBTrain, dpP0)
     End Sub
 
     ''' <summary>
@@ -312,15 +312,15 @@ Module modTrainStyles
         ' keeps whatever layer was set before.
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=102)
+                Call gActiveCAD.SetLayer(Layer:=lyUSFront)
                 Call gActiveCAD.SetColor(Color:=colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=102)
+                        Call gActiveCAD.SetLayer(Layer:=lyUSFront)
                         Call gActiveCAD.SetColor(Color:=colUSFront)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=109)
+                        Call gActiveCAD.SetLayer(Layer:=lyLSFront)
                         Call gActiveCAD.SetColor(Color:=colLSFront)
                 End Select
         End Select
@@ -350,15 +350,15 @@ Module modTrainStyles
         '-----Side Mark
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=100)
+                Call gActiveCAD.SetLayer(Layer:=lyUFront)
                 Call gActiveCAD.SetColor(Color:=colUFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=100)
+                        Call gActiveCAD.SetLayer(Layer:=lyUFront)
                         Call gActiveCAD.SetColor(Color:=colUFront)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=108)
+                        Call gActiveCAD.SetLayer(Layer:=lyLFront)
                         Call gActiveCAD.SetColor(Color:=colLFront)
                 End Select
         End Select
@@ -428,15 +428,15 @@ Module modTrainStyles
 
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=105)
+                Call gActiveCAD.SetLayer(Layer:=lyUSBack)
                 Call gActiveCAD.SetColor(Color:=colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=105)
+                        Call gActiveCAD.SetLayer(Layer:=lyUSBack)
                         Call gActiveCAD.SetColor(Color:=colUSBack)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=113)
+                        Call gActiveCAD.SetLayer(Layer:=lyLSBack)
                         Call gActiveCAD.SetColor(Color:=colLSBack)
                 End Select
         End Select
@@ -466,15 +466,15 @@ Module modTrainStyles
         Call Locate(FlareTop, P0, LegLength + udtSetting.TrainLength, P1)
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=104)
+                Call gActiveCAD.SetLayer(Layer:=lyUBack)
                 Call gActiveCAD.SetColor(Color:=colUBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=104)
+                        Call gActiveCAD.SetLayer(Layer:=lyUBack)
                         Call gActiveCAD.SetColor(Color:=colUBack)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=112)
+                        Call gActiveCAD.SetLayer(Layer:=lyLBack)
                         Call gActiveCAD.SetColor(Color:=colLBack)
                 End Select
         End Select
@@ -496,7 +496,7 @@ Module modTrainStyles
     End Sub
 
     Friend Sub CutOnTrainEmpireYokedPrincessFront(CfHem As Point2D, FCenterHem As Point2D, FSideHem As Point2D)
-        Call gActiveCAD.SetLayer(Layer:=133)
+        Call gActiveCAD.SetLayer(Layer:=lyYSFront)
         Call gActiveCAD.SetColor(Color:=colYSFront)
         Dim FrontTrainHem As Point2D
         Dim Intersection As Point2D
@@ -524,7 +524,7 @@ Module modTrainStyles
         '-----Side Mark
         Call AddLineBP(FCenterHem, APC1)
         '-----FLARE-----
-        Call gActiveCAD.SetLayer(Layer:=131)
+        Call gActiveCAD.SetLayer(Layer:=lyYFront)
         Call gActiveCAD.SetColor(Color:=colYFront)
         Call AddLineBP(FCenterHem, APC1)
         dpP0.X = CfHem.X - 0.25
@@ -545,7 +545,7 @@ Module modTrainStyles
         ' The center back starts FYokeDepth below 0, whatever the garment type.
         CbWaist.Y = -udtSetting.FYokeDepth
 
-        Call gActiveCAD.SetLayer(Layer:=134)
+        Call gActiveCAD.SetLayer(Layer:=lyYSBack)
         Call gActiveCAD.SetColor(Color:=colYSBack)
         Intersection.X = BSideHem.X
         Intersection.Y = BSideHem.Y - udtSetting.TrainLength / 2
@@ -571,7 +571,7 @@ Module modTrainStyles
         LegLength = LINELENGTH(FlareTop, CbHem)
         Call LinePt(FlareTop, CbHem, LegLength, DEG2RAD(-45), P0)
         Call Locate(FlareTop, P0, LegLength + udtSetting.TrainLength, P1)
-        Call gActiveCAD.SetLayer(Layer:=132)
+        Call gActiveCAD.SetLayer(Layer:=lyYBack)
         Call gActiveCAD.SetColor(Color:=colYBack)
         Call AddLineBP(APC1, BCenterHem)
         Call AddArcBP(BackTrainHem, P3, APC1)
@@ -665,15 +665,15 @@ Module modTrainStyles
     Friend Sub CutOnTrainFlaredPrincessFront(CfHem As Point2D, FCenterHem As Point2D, SideFrontHem As Point2D, CenterPivot As Point2D, FSidePivot As Point2D, FSideHem As Point2D)
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=102)
+                Call gActiveCAD.SetLayer(Layer:=lyUSFront)
                 Call gActiveCAD.SetColor(Color:=colUSFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=102)
+                        Call gActiveCAD.SetLayer(Layer:=lyUSFront)
                         Call gActiveCAD.SetColor(Color:=colUSFront)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=109)
+                        Call gActiveCAD.SetLayer(Layer:=lyLSFront)
                         Call gActiveCAD.SetColor(Color:=colLSFront)
                 End Select
         End Select
@@ -693,15 +693,15 @@ Module modTrainStyles
         '-----Side Mark
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=100)
+                Call gActiveCAD.SetLayer(Layer:=lyUFront)
                 Call gActiveCAD.SetColor(Color:=colUFront)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=100)
+                        Call gActiveCAD.SetLayer(Layer:=lyUFront)
                         Call gActiveCAD.SetColor(Color:=colUFront)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=108)
+                        Call gActiveCAD.SetLayer(Layer:=lyLFront)
                         Call gActiveCAD.SetColor(Color:=colLFront)
                 End Select
         End Select
@@ -758,15 +758,15 @@ Module modTrainStyles
 
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=105)
+                Call gActiveCAD.SetLayer(Layer:=lyUSBack)
                 Call gActiveCAD.SetColor(Color:=colUSBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=105)
+                        Call gActiveCAD.SetLayer(Layer:=lyUSBack)
                         Call gActiveCAD.SetColor(Color:=colUSBack)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=113)
+                        Call gActiveCAD.SetLayer(Layer:=lyLSBack)
                         Call gActiveCAD.SetColor(Color:=colLSBack)
                 End Select
         End Select
@@ -789,15 +789,15 @@ Module modTrainStyles
         Call Locate(FlareTop, P0, LegLength + udtSetting.TrainLength, P1)
         Select Case giGarmentType
             Case 2
-                Call gActiveCAD.SetLayer(Layer:=104)
+                Call gActiveCAD.SetLayer(Layer:=lyUBack)
                 Call gActiveCAD.SetColor(Color:=colUBack)
             Case 3, 8
                 Select Case giComponentFlag
                     Case 1
-                        Call gActiveCAD.SetLayer(Layer:=104)
+                        Call gActiveCAD.SetLayer(Layer:=lyUBack)
                         Call gActiveCAD.SetColor(Color:=colUBack)
                     Case 5
-                        Call gActiveCAD.SetLayer(Layer:=112)
+                        Call gActiveCAD.SetLayer(Layer:=lyLBack)
                         Call gActiveCAD.SetColor(Color:=colLBack)
                 End Select
         End Select
@@ -811,7 +811,7 @@ Module modTrainStyles
     End Sub
 
     Friend Sub CutOnTrainEmpireYokedFlaredPrincessFront(CfHem As Point2D, FCenterHem As Point2D, SideFrontHem As Point2D, CenterPivot As Point2D, FSidePivot As Point2D, FSideHem As Point2D)
-        Call gActiveCAD.SetLayer(Layer:=133)
+        Call gActiveCAD.SetLayer(Layer:=lyYSFront)
         Call gActiveCAD.SetColor(Color:=colYSFront)
 
         Dim FTHem As Point2D
@@ -825,7 +825,7 @@ Module modTrainStyles
         dpP0.X = FTHem1.X - 0.25
         dpP0.Y = FTHem1.Y
         Call AddArcBP(FTHem1, dpP0, FTHem)
-        Call gActiveCAD.SetLayer(Layer:=131)
+        Call gActiveCAD.SetLayer(Layer:=lyYFront)
         Call gActiveCAD.SetColor(Color:=colYFront)
         Call Locate(FCenterHem, CenterPivot, -(udtSetting.TrainLength / 4), Intersection)
         Call AddLineBP(FCenterHem, Intersection)
@@ -847,7 +847,7 @@ Module modTrainStyles
         CbWaist.X = -gdBodyWidth
         CbWaist.Y = -udtSetting.FYokeDepth
 
-        Call gActiveCAD.SetLayer(Layer:=134)
+        Call gActiveCAD.SetLayer(Layer:=lyYSBack)
         Call gActiveCAD.SetColor(Color:=colYSBack)
         Call Locate(SideBackHem, CenterPivot, -udtSetting.TrainLength, FTHem1)
         Call AddLineBP(SideBackHem, FTHem1)
@@ -861,7 +861,7 @@ Module modTrainStyles
         LegLength = LINELENGTH(FlareTop, CbHem)
         Call LinePt(FlareTop, CbHem, LegLength, DEG2RAD(-45), P0)
         Call Locate(FlareTop, P0, LegLength + udtSetting.TrainLength, P1)
-        Call gActiveCAD.SetLayer(Layer:=132)
+        Call gActiveCAD.SetLayer(Layer:=lyYBack)
         Call gActiveCAD.SetColor(Color:=colYBack)
         Call Locate(BCenterHem, CenterPivot, -udtSetting.TrainLength, Intersection)
         Call AddLineBP(BCenterHem, Intersection)
@@ -876,7 +876,7 @@ Module modTrainStyles
     ''' Draws a wedge-shaped train godet on layer 146 with the origin at the middle of its hem.
     ''' </summary>
     Friend Sub DrawTrainTriangleGodet()
-        Call gActiveCAD.SetLayer(Layer:=146)
+        Call gActiveCAD.SetLayer(Layer:=lyBTrain)
         Call gActiveCAD.SetColor(Color:=colBTrain)
 
         ' The apex sits GodetHeight + TrainLength above the origin. The sides are GodetHeight long
@@ -899,14 +899,14 @@ Module modTrainStyles
         dpP0.X = 0
         dpP0.Y = 2
         gsPieceName = "Train"
-        Call DrawText(dpP0, 146)
+        Call DrawText(dpP0, lyBTrain)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(146, colBTrain, True)
+            Call AddSeams(lyBTrain, colBTrain, True)
         End If
 
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(146, dpP0)
+        Call SeparatePieces(lyBTrain, dpP0)
     End Sub
 
     ''' <summary>
@@ -914,7 +914,7 @@ Module modTrainStyles
     ''' the origin.
     ''' </summary>
     Friend Sub DrawTrainCircularGodet()
-        Call gActiveCAD.SetLayer(Layer:=146)
+        Call gActiveCAD.SetLayer(Layer:=lyBTrain)
         Call gActiveCAD.SetColor(Color:=colBTrain)
 
         dpP0.X = 0
@@ -931,21 +931,21 @@ Module modTrainStyles
         dpP0.X = 0
         dpP0.Y = 1
         gsPieceName = "Train"
-        Call DrawText(dpP0, 146)
+        Call DrawText(dpP0, lyBTrain)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(146, colBTrain, True)
+            Call AddSeams(lyBTrain, colBTrain, True)
         End If
         ' The piece offset is 1.5 times GodetHeight + TrainLength. Example: 10 and 5 give 22.5.
         dpP0.X = (udtSetting.GodetHeight + udtSetting.TrainLength) * 1.5
         dpP0.Y = 0
-        Call SeparatePieces(146, dpP0)
+        Call SeparatePieces(lyBTrain, dpP0)
     End Sub
 
     ''' <summary>
     ''' Draws a train godet on layer 146 as a straight edge along Y = 0 closed by an arc.
     ''' </summary>
     Friend Sub DrawTrainSemiCircleGodet()
-        Call gActiveCAD.SetLayer(Layer:=146)
+        Call gActiveCAD.SetLayer(Layer:=lyBTrain)
         Call gActiveCAD.SetColor(Color:=colBTrain)
 
         ' The straight edge runs from 2 * (GodetHeight + TrainLength) back to the origin, and the
@@ -970,12 +970,12 @@ Module modTrainStyles
         dpP0.X = udtSetting.GodetHeight
         dpP0.Y = udtSetting.GodetHeight / 2
         gsPieceName = "Train"
-        Call DrawText(dpP0, 146)
+        Call DrawText(dpP0, lyBTrain)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(146, colBTrain, True)
+            Call AddSeams(lyBTrain, colBTrain, True)
         End If
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(146, dpP0)
+        Call SeparatePieces(lyBTrain, dpP0)
     End Sub
 End Module

@@ -27,7 +27,7 @@ Module modVintagePurses
     Sub TieredScallopsPurse()
 
         '*************   FRONT OF LOWER SECTION   *************
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         '*************   FRONT LEFT SIDE ***********************
         dpP0.X = 1.5
@@ -90,12 +90,12 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Tiered Scallops Bag - Lower Section"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
 
         '************* FRONT OF SECOND SECTION **************
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         '*************   FRONT TOP LEFT  ONE ***********************
         dpP0.X = 1.5
@@ -153,10 +153,10 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Tiered Scallops Bag - Middle Section"
-        DrawAccessoryText(dpP0, 102)
+        DrawAccessoryText(dpP0, lyUSFront)
 
         '************* FRONT OF THIRD SECTION **************
-        gActiveCAD.SetLayer(-1, 101)
+        gActiveCAD.SetLayer(-1, lyUCFront)
         gActiveCAD.SetColor(-1, colUCFront)
         '*************   FRONT TOP LEFT  ONE ***********************
         dpP0.X = 1.5
@@ -213,10 +213,10 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = (udtAccess.Height * 0.67) + 2
         gsPieceName = "Tiered Scallops Bag - Upper Section"
-        DrawAccessoryText(dpP0, 101)
+        DrawAccessoryText(dpP0, lyUCFront)
 
         '****************** BOTTOM 4 LINING **********************
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         '*************   FRONT BOTTOM   ***********************
         dpP0.X = 1.5
@@ -253,9 +253,9 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Tiered Scallops Bag - Lining"
-        DrawAccessoryText(dpP0, 104)
+        DrawAccessoryText(dpP0, lyUBack)
         '************************************************
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         '*************   FILL IN DART  ***********************
         dpP0.X = 0
@@ -310,9 +310,9 @@ Module modVintagePurses
         ' left side. That step must run first, and P0 must not be reassigned in between.
         dpP0.Y = P0.Y - 2
         gsPieceName = "Tiered Scallops Bag - Lower Section Facing"
-        DrawAccessoryText(dpP0, 105)
+        DrawAccessoryText(dpP0, lyUSBack)
         '************ COIN PURSE PANEL BACK ************
-        gActiveCAD.SetLayer(-1, 107)
+        gActiveCAD.SetLayer(-1, lyUCBack)
         gActiveCAD.SetColor(-1, colUCBack)
         '************* Side 1  ************
         dpP0.X = 0
@@ -362,16 +362,16 @@ Module modVintagePurses
         dpP0.X = 4
         dpP0.Y = 2
         gsPieceName = "Coin Purse"
-        DrawAccessoryText(dpP0, 107)
+        DrawAccessoryText(dpP0, lyUCBack)
 
         ' Seams are added per layer only when a seam allowance is set. They are added before
         ' SeparatePieces moves the layers.
-        If (udtSetting.SeamAll > 0) Then AddSeams(100, colUFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(102, colUSFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(101, colUCFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(104, colUBack, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(105, colUSBack, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(107, colUCBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUFront, colUFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUSFront, colUSFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUCFront, colUCFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUBack, colUBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUSBack, colUSBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUCBack, colUCBack, True)
 
         ' GeneralFacing reads these globals and gsPieceName, so all three must be set before the
         ' call.
@@ -384,22 +384,22 @@ Module modVintagePurses
         ' the origin.
         dpP0.X = -5
         dpP0.Y = 0
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
         dpP0.X = udtAccess.Width + 3
         dpP0.Y = (udtAccess.Height * 1.5)
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         dpP0.X = udtAccess.Width + 3
         dpP0.Y = 0
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         dpP0.X = 0
         dpP0.Y = (udtAccess.Height * 2) + 3
-        SeparatePieces(101, dpP0)
+        SeparatePieces(lyUCFront, dpP0)
         dpP0.X = 0
         dpP0.Y = udtAccess.Height + 3
-        SeparatePieces(102, dpP0)
+        SeparatePieces(lyUSFront, dpP0)
         dpP0.X = udtAccess.Width + 3
         dpP0.Y = (udtAccess.Height * 2) + 3
-        SeparatePieces(107, dpP0)
+        SeparatePieces(lyUCBack, dpP0)
 
     End Sub
 	
@@ -409,7 +409,7 @@ Module modVintagePurses
 	''' </summary>
 	Sub ScallopedClutch()
         '************* FRONT OF ONE USF CUr + 1/3 USF Body 10  **************
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         '*************   Center Fold ***********************
         dpP0.X = 0
@@ -449,11 +449,11 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 4
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Scalloped Clutch - Front"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
         '************* BACK OF TWO, TREIR **************
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         '*************   left  ***********************
         dpP0.X = 0
@@ -510,11 +510,11 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 4
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Scalloped Clutch - Back and Flap"
-        DrawAccessoryText(dpP0, 104)
+        DrawAccessoryText(dpP0, lyUBack)
 
 
         '************* UPPER SIDE FLAP  **************
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         '*************   left CF  ***********************
         dpP0.X = 0
@@ -567,9 +567,9 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 4
         dpP0.Y = (udtAccess.Height) + 2
         gsPieceName = "Scalloped Clutch - Flap Facing"
-        DrawAccessoryText(dpP0, 105)
+        DrawAccessoryText(dpP0, lyUSBack)
         '************* BASE OF EIGHT **************
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         '*************   start point of Fold ***********************
         dpP0.X = 0
@@ -592,10 +592,10 @@ Module modVintagePurses
         dpP0.X = 1
         dpP0.Y = -0.5
         gsPieceName = "Scalloped Clutch - Tab"
-        DrawAccessoryText(dpP0, 102)
+        DrawAccessoryText(dpP0, lyUSFront)
 
         '************ PANEL BACK ************
-        gActiveCAD.SetLayer(-1, 107)
+        gActiveCAD.SetLayer(-1, lyUCBack)
         gActiveCAD.SetColor(-1, colUCBack)
         '************* LEFT CF ************
         dpP0.X = 0
@@ -627,28 +627,28 @@ Module modVintagePurses
 		dpP0.X = 1
         dpP0.Y = udtAccess.Depth - 0.5
         gsPieceName = "Scalloped Clutch - Bag Base"
-        DrawAccessoryText(dpP0, 107)
+        DrawAccessoryText(dpP0, lyUCBack)
 
-        If (udtSetting.SeamAll > 0) Then AddSeams(100, colUFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(104, colUBack, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(107, colUCBack, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(102, colUSFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(105, colUSBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUFront, colUFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUBack, colUBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUCBack, colUCBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUSFront, colUSFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUSBack, colUSBack, True)
 
         ' Layer 100 stays at the origin, and the other layers are offset by multiples of Width and
         ' Depth.
         dpP0.X = (udtAccess.Width * 2)
         dpP0.Y = 0
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
         dpP0.X = (udtAccess.Width * 2)
         dpP0.Y = (udtAccess.Depth * 3)
-        SeparatePieces(102, dpP0)
+        SeparatePieces(lyUSFront, dpP0)
         dpP0.X = (udtAccess.Width)
         dpP0.Y = 0
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         dpP0.X = (udtAccess.Width * 2)
         dpP0.Y = 0
-        SeparatePieces(107, dpP0)
+        SeparatePieces(lyUCBack, dpP0)
     End Sub
 	
 	''' <summary>
@@ -656,7 +656,7 @@ Module modVintagePurses
 	''' </summary>
 	Sub ClamShellPurse()
         '************* FRONT OF A FOLDED PURSE **************
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         '*************   semi-circle   ***********************
         dpP0.X = 0
@@ -746,10 +746,10 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 4
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Clam Shell Purse"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
-        If (udtSetting.SeamAll > 0) Then AddSeams(100, colUFront, True)
+        DrawCopyrightText(dpP0, lyUFront)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUFront, colUFront, True)
     End Sub
 	
 	''' <summary>
@@ -759,7 +759,7 @@ Module modVintagePurses
 	Sub GatheredClutch()
         
         '*************   FRONT O F 3 BODY   ***********************
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         dpP0.X = 0
         dpP0.Y = 0
@@ -808,11 +808,11 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = (udtAccess.Height / 2) - 1
         gsPieceName = "Gathered Clutch - Body"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
         '*************   BASE OF TWO  ***********************
-        gActiveCAD.SetLayer(-1, 101)
+        gActiveCAD.SetLayer(-1, lyUCFront)
         gActiveCAD.SetColor(-1, colUCFront)
         '*************   left side  ***********************
         dpP0.X = 0
@@ -861,9 +861,9 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 3
         dpP0.Y = udtAccess.Depth / 4
         gsPieceName = "Gathered Clutch - Bottom"
-        DrawAccessoryText(dpP0, 101)
+        DrawAccessoryText(dpP0, lyUCFront)
         '*************  TOP Band OF 4 3 of  **************
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         '*************   Length 1   ***********************
         dpP0.X = 0
@@ -908,9 +908,9 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 3
         dpP0.Y = 0.25
         gsPieceName = "Gathered Clutch - Top Band"
-        DrawAccessoryText(dpP0, 104)
+        DrawAccessoryText(dpP0, lyUBack)
         '************ FSIDE 5 Side of  ************
-        gActiveCAD.SetLayer(-1, 105)
+        gActiveCAD.SetLayer(-1, lyUSBack)
         gActiveCAD.SetColor(-1, colUSBack)
         '************* lal  ************
         dpP0.X = 0
@@ -956,24 +956,24 @@ Module modVintagePurses
         dpP0.X = 0.5
         dpP0.Y = 1
         gsPieceName = "Gathered Clutch - Side"
-        DrawAccessoryText(dpP0, 105)
+        DrawAccessoryText(dpP0, lyUSBack)
 
-        If (udtSetting.SeamAll > 0) Then AddSeams(100, colUFront, False)
-        If (udtSetting.SeamAll > 0) Then AddSeams(105, colUSBack, False)
-        If (udtSetting.SeamAll > 0) Then AddSeams(104, colUBack, False)
-        If (udtSetting.SeamAll > 0) Then AddSeams(101, colUCFront, False)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUFront, colUFront, False)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUSBack, colUSBack, False)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUBack, colUBack, False)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUCFront, colUCFront, False)
 
         ' The base is placed Depth + 2 below the body and the band 6 + Depth below it, so the two
         ' never overlap for any Depth.
         dpP0.X = 0
         dpP0.Y = -(udtAccess.Depth + 2)
-        SeparatePieces(101, dpP0)
+        SeparatePieces(lyUCFront, dpP0)
         dpP0.X = 0
         dpP0.Y = -(6 + udtAccess.Depth)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         dpP0.X = (udtAccess.Width + 3)
         dpP0.Y = 0
-        SeparatePieces(105, dpP0)
+        SeparatePieces(lyUSBack, dpP0)
     End Sub
 	
 	''' <summary>
@@ -986,7 +986,7 @@ Module modVintagePurses
         ' is scaled from it. Example: Circum 22 gives a CircumCalc of about 7.00.
         CircumCalc = udtAccess.Circum / (6.28318530717958 / 2)
         '************* MAKE 5 SIDE CF RETICILE ************
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         '*************   START POINT OF FOLD   ***********************
         dpP0.X = 0
@@ -1058,12 +1058,12 @@ Module modVintagePurses
         dpP0.X = (CircumCalc / 2) + 0.25
         dpP0.Y = udtAccess.Height / 4
         gsPieceName = "Barrel Purse"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
 
         '************* MAKE LINING **************
-        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         '*************   HEIGHT   ***********************
         dpP0.X = 0
@@ -1104,14 +1104,14 @@ Module modVintagePurses
         dpP0.X = 2
         dpP0.Y = 0.25
         gsPieceName = "Barrel Reticule - Ruffle"
-        DrawAccessoryText(dpP0, 104)
+        DrawAccessoryText(dpP0, lyUBack)
 
-        If (udtSetting.SeamAll > 0) Then AddSeams(100, colUFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(104, colUBack, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUFront, colUFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUBack, colUBack, True)
 
         dpP0.X = 0
         dpP0.Y = -(udtAccess.Width)
-        SeparatePieces(104, dpP0)
+        SeparatePieces(lyUBack, dpP0)
     End Sub
 	
 	''' <summary>
@@ -1120,7 +1120,7 @@ Module modVintagePurses
 	''' </summary>
 	Sub MuffReticule()
         '************* MAKE 2 UPPER 5 SIDE CF RETICILE ************
-        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         '*************   Height   ***********************
         dpP0.X = 1.5
@@ -1171,12 +1171,12 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Muff Reticule"
-        DrawAccessoryText(dpP0, 100)
+        DrawAccessoryText(dpP0, lyUFront)
         dpP0.Y = dpP0.Y - 0.625
-        DrawCopyrightText(dpP0, 100)
+        DrawCopyrightText(dpP0, lyUFront)
 		
 		'************* MAKE 5 SIDE UPPER LINING SIDE FACING SIDE   ************
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         '*************   Height   ***********************
         dpP0.X = 1.5
@@ -1217,10 +1217,10 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height - 2
         gsPieceName = "Muff Reticule"
-        DrawAccessoryText(dpP0, 102)
+        DrawAccessoryText(dpP0, lyUSFront)
 		
         '************* MAKE 14 UPPER LINING SIDE FACING CENTER   ************
-        gActiveCAD.SetLayer(-1, 101)
+        gActiveCAD.SetLayer(-1, lyUCFront)
         gActiveCAD.SetColor(-1, colUCFront)
         '*************   Height   ***********************
         dpP0.X = 1.5
@@ -1265,20 +1265,20 @@ Module modVintagePurses
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
         gsPieceName = "Muff Reticule - Pocket"
-        DrawAccessoryText(dpP0, 101)
+        DrawAccessoryText(dpP0, lyUCFront)
 
-        If (udtSetting.SeamAll > 0) Then AddSeams(100, colUFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(101, colUCFront, True)
-        If (udtSetting.SeamAll > 0) Then AddSeams(102, colUSFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUFront, colUFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUCFront, colUCFront, True)
+        If (udtSetting.SeamAll > 0) Then AddSeams(lyUSFront, colUSFront, True)
 
         ' Layer 100 stays at the origin. The facing goes above it and the pocket to its right,
         ' each 3 clear.
         dpP0.X = 0
         dpP0.Y = udtAccess.Height + 3
-        SeparatePieces(102, dpP0)
+        SeparatePieces(lyUSFront, dpP0)
         dpP0.X = udtAccess.Width + 3
         dpP0.Y = 0
-        SeparatePieces(101, dpP0)
+        SeparatePieces(lyUCFront, dpP0)
     End Sub
 	
 End Module

@@ -599,10 +599,10 @@ DrawSkirtBackCasingContinue:
                     ' segment goes to its own piece's layer, and the layer and color are set back
                     ' to 108 and colLFront afterwards.
                     AddLineBP(CfWaistPt, RDart1)
-                    gActiveCAD.SetLayer(-1, 109)
+                    gActiveCAD.SetLayer(-1, lyLSFront)
                     gActiveCAD.SetColor(-1, colLSFront)
                     AddLineBP(FSideWaist, RDart1)
-                    gActiveCAD.SetLayer(-1, 108)
+                    gActiveCAD.SetLayer(-1, lyLFront)
                     gActiveCAD.SetColor(-1, colLFront)
                     If udtStyleText.LStyle <> "Side Panel" Then
                         'empire waist peplum
@@ -762,7 +762,7 @@ DrawSkirtBackCasingContinue:
                     End If
             End Select
             'draw dart legs
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             ' The waist between the dart and the side seam is a marking line on the side piece.
             DrawMarkings(RDart1, FSideWaist)
@@ -801,7 +801,7 @@ DrawSkirtBackCasingContinue:
             AddLineBP(RDart1, RDartMidPt)
             ' Layer and color go back to the front piece values, which were active before the dart
             ' legs were drawn.
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
         End If
     End Sub
@@ -828,10 +828,10 @@ DrawSkirtBackCasingContinue:
                     ' Cameo short lengths split the back waist at LDart1 across layers 112 and
                     ' 113, then restore 112 and colLBack.
                     AddLineBP(CbWaistPt, LDart1)
-                    gActiveCAD.SetLayer(-1, 113)
+                    gActiveCAD.SetLayer(-1, lyLSBack)
                     gActiveCAD.SetColor(-1, colLSBack)
                     AddLineBP(LDart1, BSideWaist)
-                    gActiveCAD.SetLayer(-1, 112)
+                    gActiveCAD.SetLayer(-1, lyLBack)
                     gActiveCAD.SetColor(-1, colLBack)
                     If udtStyleText.LStyle <> "Side Panel" Then
                         'empire waist peplum
@@ -962,7 +962,7 @@ DrawSkirtBackCasingContinue:
                     End If
             End Select
             'draw dart legs
-            gActiveCAD.SetLayer(-1, 113)
+            gActiveCAD.SetLayer(-1, lyLSBack)
             gActiveCAD.SetColor(-1, colLSBack)
             DrawMarkings(LDart1, BSideWaist)
             If udtStyleText.LStyle = "Side Placket" Then
@@ -992,7 +992,7 @@ DrawSkirtBackCasingContinue:
             End Select
             AddLineBP(LDart1, LDartMidPt)
             ' Layer and color go back to the back piece values.
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
         End If
     End Sub
@@ -1150,7 +1150,7 @@ DrawSkirtBackCasingContinue:
                 End If
         End Select
         'draw dart legs
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
         DrawMarkings(RDart1, RDart2)
         AddLineBP(RDart1, RDartMidPt)
@@ -1163,7 +1163,7 @@ DrawSkirtBackCasingContinue:
         End Select
         AddLineBP(RDart2, RDart2MidPt)
         ' The side piece is drawn on layer 110 and ends with its own copy of the RDart2 seam.
-        gActiveCAD.SetLayer(-1, 110)
+        gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
         DrawMarkings(RDart2, FSideWaist)
         ' Here the Side Placket style takes the closure-dependent lines. Every other style draws
@@ -1202,7 +1202,7 @@ DrawSkirtBackCasingContinue:
         End Select
         AddLineBP(RDart2, RDart2MidPt)
         ' Layer and color go back to the CF piece values.
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
     End Sub
 
@@ -1341,7 +1341,7 @@ DrawSkirtBackCasingContinue:
                 End If
         End Select
         'draw dart legs
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         DrawMarkings(LDart1, LDart2)
         ' The middle back piece's edges are drawn on layer 113: the LDart2 seam, the top between
@@ -1354,7 +1354,7 @@ DrawSkirtBackCasingContinue:
         End Select
         AddLineBP(LDart1, LDartMidPt)
         ' The side back piece is drawn on layer 114.
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
         DrawMarkings(LDart2, BSideWaist)
         If udtStyleText.LStyle = "Side Placket" Then
@@ -1382,7 +1382,7 @@ DrawSkirtBackCasingContinue:
         End Select
         AddLineBP(LDart2, LDart2MidPt)
         ' Layer and color go back to the CB piece values.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
     End Sub
 
@@ -1845,10 +1845,10 @@ DrawPantsBackCasingContinue:
             Select Case udtStyle.ULength
                 Case 1, 2
                     AddLineBP(CfWaistPt, RDart1)
-                    gActiveCAD.SetLayer(-1, 109)
+                    gActiveCAD.SetLayer(-1, lyLSFront)
                     gActiveCAD.SetColor(-1, colLSFront)
                     AddLineBP(FSideWaist, RDart1)
-                    gActiveCAD.SetLayer(-1, 108)
+                    gActiveCAD.SetLayer(-1, lyLFront)
                     gActiveCAD.SetColor(-1, colLFront)
                     If udtStyleText.LStyle <> "Side Panel" Then
                         'empire waist peplum
@@ -1964,7 +1964,7 @@ DrawPantsBackCasingContinue:
             ' The CF edge is a plain line in every case here.
             AddLineBP(CfWaistPt, CfTopPt)
             'draw dart legs
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             DrawMarkings(RDart1, FSideWaist)
             Select Case udtStyle.LClosure
@@ -1986,7 +1986,7 @@ DrawPantsBackCasingContinue:
                     DrawMarkings(SsMidPt, FMidPt)
             End Select
             AddLineBP(RDart1, RDartMidPt)
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
         End If
     End Sub
@@ -2008,10 +2008,10 @@ DrawPantsBackCasingContinue:
             Select Case udtStyle.ULength
                 Case 1, 2
                     AddLineBP(CbWaistPt, LDart1)
-                    gActiveCAD.SetLayer(-1, 113)
+                    gActiveCAD.SetLayer(-1, lyLSBack)
                     gActiveCAD.SetColor(-1, colLSBack)
                     AddLineBP(LDart1, BSideWaist)
-                    gActiveCAD.SetLayer(-1, 112)
+                    gActiveCAD.SetLayer(-1, lyLBack)
                     gActiveCAD.SetColor(-1, colLBack)
                     If udtStyleText.LStyle <> "Side Panel" Then
                         'empire waist peplum
@@ -2125,7 +2125,7 @@ DrawPantsBackCasingContinue:
             ' The CB edge is a plain line in every case here.
             AddLineBP(CbWaistPt, CbTopPt)
             'draw dart legs
-            gActiveCAD.SetLayer(-1, 113)
+            gActiveCAD.SetLayer(-1, lyLSBack)
             gActiveCAD.SetColor(-1, colLSBack)
             DrawMarkings(LDart1, BSideWaist)
             If udtStyleText.LStyle = "Side Placket" Then
@@ -2152,7 +2152,7 @@ DrawPantsBackCasingContinue:
                     DrawMarkings(SsMidPt, BMidPt)
             End Select
             AddLineBP(LDart1, LDartMidPt)
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
         End If
     End Sub
@@ -2286,7 +2286,7 @@ DrawPantsBackCasingContinue:
         End Select
         AddLineBP(CfWaistPt, CfTopPt)
         'draw dart legs
-        gActiveCAD.SetLayer(-1, 110)
+        gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
         DrawMarkings(RDart1, RDart2)
         AddLineBP(RDart1, RDartMidPt)
@@ -2297,7 +2297,7 @@ DrawPantsBackCasingContinue:
         End Select
         AddLineBP(RDart2, RDart2MidPt)
         ' The side piece is drawn on layer 109.
-        gActiveCAD.SetLayer(-1, 109)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
         DrawMarkings(RDart2, FSideWaist)
         Select Case udtStyle.LClosure
@@ -2319,7 +2319,7 @@ DrawPantsBackCasingContinue:
                 DrawMarkings(SsMidPt, FMid2Pt)
         End Select
         AddLineBP(RDart2, RDart2MidPt)
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
     End Sub
 
@@ -2444,7 +2444,7 @@ DrawPantsBackCasingContinue:
         End Select
         AddLineBP(CbWaistPt, CbTopPt)
         'draw dart legs
-        gActiveCAD.SetLayer(-1, 114)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
         DrawMarkings(LDart1, LDart2)
         AddLineBP(LDart2, LDart2MidPt)
@@ -2454,7 +2454,7 @@ DrawPantsBackCasingContinue:
                 DrawMarkings(BMidPt, BMid2Pt)
         End Select
         AddLineBP(LDart1, LDartMidPt)
-        gActiveCAD.SetLayer(-1, 113)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         DrawMarkings(LDart2, BSideWaist)
         If udtStyleText.LStyle = "Side Placket" Then
@@ -2481,7 +2481,7 @@ DrawPantsBackCasingContinue:
                 DrawMarkings(SsMidPt, BMid2Pt)
         End Select
         AddLineBP(LDart2, LDart2MidPt)
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
     End Sub
 
@@ -2498,7 +2498,7 @@ DrawPantsBackCasingContinue:
         ' dpP0 takes the back outputs, which are not needed. It is overwritten before any read, so
         ' the values are discarded.
         Call GetKnitSkirtDimensions(CfWaistPt, dpP0, SsWaistPt, dpP0, FSideHip, dpP0, dFNetWidth, dBNetWidth)
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
         ' FExtension is reset to 0 here, which also changes the value DrawPocketCasing will read
         ' later.
@@ -2568,10 +2568,10 @@ DrawPantsBackCasingContinue:
         dpP0.X = SsWaistPt.X + 1
         dpP0.Y = CfTopPt.Y - 1
         gsPieceName = "Front Facing"
-        DrawText(dpP0, 129)
+        DrawText(dpP0, lyFacingFront)
         ' Seam allowance is added to layer 129 only when SeamAll is positive.
         If udtSetting.SeamAll > 0 Then
-            AddSeams(129, colFacingFront, True)
+            AddSeams(lyFacingFront, colFacingFront, True)
         End If
         ' Garment type 6 places the separated piece 3 beyond the CF waist Y. Other types use a
         ' fixed Y of 5.
@@ -2583,7 +2583,7 @@ DrawPantsBackCasingContinue:
                 dpP0.X = 0
                 dpP0.Y = 5
         End Select
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
         ' The back facing is always drawn right after the front.
         DrawDetachedBackCasing()
     End Sub
@@ -2600,7 +2600,7 @@ DrawPantsBackCasingContinue:
         Dim dFNetWidth, dBNetWidth As Double
         ' dpP0 takes the front outputs, which are not needed, and is overwritten before any read.
         Call GetKnitSkirtDimensions(dpP0, CbWaistPt, dpP0, SsWaistPt, dpP0, BSideHip, dFNetWidth, dBNetWidth)
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         dWaistHeight = udtSetting.FacingWidth
         dpP1.X = BSideHip.X
@@ -2639,9 +2639,9 @@ DrawPantsBackCasingContinue:
         dpP0.X = CbWaistPt.X + 1
         dpP0.Y = CbTopPt.Y - 1
         gsPieceName = "Back Waistband"
-        DrawText(dpP0, 139)
+        DrawText(dpP0, lyFacingBack)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(139, colFacingBack, True)
+            AddSeams(lyFacingBack, colFacingBack, True)
         End If
         ' The back piece is separated at BSideHip.X, so it sits beside the front piece, which uses
         ' X = 0.
@@ -2653,7 +2653,7 @@ DrawPantsBackCasingContinue:
                 dpP0.X = BSideHip.X
                 dpP0.Y = 5
         End Select
-        SeparatePieces(139, dpP0)
+        SeparatePieces(lyFacingBack, dpP0)
     End Sub
 
     ''' <summary>
@@ -3154,7 +3154,7 @@ DrawPantsBackCasingContinue:
         Dim dFNetWidth, dBNetWidth As Double
         ' dpP0 takes the back outputs, which are not needed, and is overwritten before any read.
         Call GetKnitSkirtDimensions(CfWaistPt, dpP0, FSideWaist, dpP0, FSideHip, dpP0, dFNetWidth, dBNetWidth)
-        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetLayer(-1, lyFacingFront)
         gActiveCAD.SetColor(-1, colFacingFront)
         CfTopPt.X = CfWaistPt.X
         ' This facing hangs below the waist, at CfWaistPt.Y minus FacingWidth. The casing routines
@@ -3189,9 +3189,9 @@ DrawPantsBackCasingContinue:
         dpP0.X = FSideWaist.X + 1
         dpP0.Y = CfWaistPt.Y - 0.5
         gsPieceName = "Front Facing"
-        DrawText(dpP0, 129)
+        DrawText(dpP0, lyFacingFront)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(129, colFacingFront, True)
+            AddSeams(lyFacingFront, colFacingFront, True)
         End If
         ' Garment type 6 places the piece 3 beyond the CF waist Y. Other types use a fixed Y of 5.
         Select Case giGarmentType
@@ -3202,7 +3202,7 @@ DrawPantsBackCasingContinue:
                 dpP0.X = 0
                 dpP0.Y = 5
         End Select
-        SeparatePieces(129, dpP0)
+        SeparatePieces(lyFacingFront, dpP0)
         ' The back facing is always drawn right after the front.
         DrawSkirtBackFacing()
     End Sub
@@ -3221,7 +3221,7 @@ DrawPantsBackCasingContinue:
         Dim dFNetWidth, dBNetWidth As Double
         ' dpP0 takes the front outputs, which are not needed, and is overwritten before any read.
         Call GetKnitSkirtDimensions(dpP0, CbWaistPt, dpP0, BSideWaist, dpP0, BSideHip, dFNetWidth, dBNetWidth)
-        gActiveCAD.SetLayer(-1, 139)
+        gActiveCAD.SetLayer(-1, lyFacingBack)
         gActiveCAD.SetColor(-1, colFacingBack)
         CbTopPt.X = CbWaistPt.X
         CbTopPt.Y = CbWaistPt.Y - udtSetting.FacingWidth
@@ -3249,9 +3249,9 @@ DrawPantsBackCasingContinue:
         dpP0.X = CbWaistPt.X + 1
         dpP0.Y = CbWaistPt.Y - 0.5
         gsPieceName = "Back Waistband"
-        DrawText(dpP0, 139)
+        DrawText(dpP0, lyFacingBack)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(139, colFacingBack, True)
+            AddSeams(lyFacingBack, colFacingBack, True)
         End If
         ' The back facing is separated at BSideHip.X, which keeps it clear of the front facing
         ' placed at X = 0.
@@ -3263,7 +3263,7 @@ DrawPantsBackCasingContinue:
                 dpP0.X = BSideHip.X
                 dpP0.Y = 5
         End Select
-        SeparatePieces(139, dpP0)
+        SeparatePieces(lyFacingBack, dpP0)
     End Sub
 
 End Module

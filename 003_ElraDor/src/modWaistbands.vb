@@ -29,7 +29,7 @@ Module modWaistbands
     Friend Sub RibbingWaistband()
 
         Dim ribbing As Double = 0.0
-        gActiveCAD.SetLayer(-1, 135)
+        gActiveCAD.SetLayer(-1, lyWaistband)
         gActiveCAD.SetColor(-1, colWaistband)
 
         ' With a front waist of 8 and a back waist of 9 this gives (8 + 9 * 0.8) * 2 = 30.4. Only
@@ -63,12 +63,12 @@ Module modWaistbands
         AddLineBP(dpP0, dpP1)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(135, colWaistband)
+            AddSeams(lyWaistband, colWaistband)
         End If
 
         dpP0.X = -(ribbing - 4) : dpP0.Y = (udtSetting.WaistbandWidth * 2) - 1
         gsPieceName = "Ribbing Waistband"
-        DrawText(dpP0, 135)
+        DrawText(dpP0, lyWaistband)
 
         ' For garment types other than 5, 6 and 8, dpP0 still holds the label point, and
         ' SeparatePieces receives that.
@@ -89,7 +89,7 @@ Module modWaistbands
                 End Select
         End Select
 
-        SeparatePieces(135, dpP0)
+        SeparatePieces(lyWaistband, dpP0)
 
     End Sub
     ''' <summary>
@@ -99,7 +99,7 @@ Module modWaistbands
     ''' </summary>
     Friend Sub PantWaistband()
 
-        gActiveCAD.SetLayer(-1, 135)
+        gActiveCAD.SetLayer(-1, lyWaistband)
         gActiveCAD.SetColor(-1, colWaistband)
 
         WaistbandExtensions(FExtension, BExtension)
@@ -396,12 +396,12 @@ Module modWaistbands
         ' AddSeams runs once the whole outline is on layer 135. With SeamAll zero or negative no
         ' allowance is added.
         If udtSetting.SeamAll > 0 Then
-            AddSeams(135, colWaistband)
+            AddSeams(lyWaistband, colWaistband)
         End If
 
         dpP0.X = -4 : dpP0.Y = udtSetting.WaistbandWidth
         gsPieceName = "Waistband"
-        DrawText(dpP0, 135)
+        DrawText(dpP0, lyWaistband)
 
         ' Placement depends on garment type and style. For garment types 5 and 7, and for a type 1
         ' style not listed, dpP0 still holds the label point (-4, WaistbandWidth), and that is
@@ -447,7 +447,7 @@ Module modWaistbands
             Case 7
         End Select
 
-        SeparatePieces(135, dpP0)
+        SeparatePieces(lyWaistband, dpP0)
 
         ' Loops are drawn only after the band has been placed, and they go on their own layer,
         ' 143.
@@ -465,7 +465,7 @@ Module modWaistbands
         Dim XDist, YDist As Double
         XDist = 1.5
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         XDist = 1.5
@@ -493,7 +493,7 @@ Module modWaistbands
         Dim XDist As Double
         XDist = 1.5
 
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         dpP1.X = CfWaistPt.X + XDist : dpP1.Y = CfWaistPt.Y
@@ -518,7 +518,7 @@ Module modWaistbands
 
         Dim YDist, XDist As Double
 
-        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
 
         XDist = 1.5
@@ -559,15 +559,15 @@ Module modWaistbands
         AddLineBP(dpP0, dpP1)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(102, colUSFront, True)
+            AddSeams(lyUSFront, colUSFront, True)
         End If
 
-        FlipSelected(102)
+        FlipSelected(lyUSFront)
 
         dpP0.X = -1 : dpP0.Y = -1
 
         gsPieceName = "Fly"
-        DrawText(dpP0, 102)
+        DrawText(dpP0, lyUSFront)
 
         ' For garment types other than 5, 6 and 8, dpP0 keeps the label point (-1, -1).
         Select Case giGarmentType
@@ -577,7 +577,7 @@ Module modWaistbands
                 dpP0.X = 4 : dpP0.Y = udtSetting.FinLength
         End Select
 
-        SeparatePieces(102, dpP0)
+        SeparatePieces(lyUSFront, dpP0)
 
     End Sub
     ''' <summary>
@@ -590,7 +590,7 @@ Module modWaistbands
         Dim WaistHeight As Double
 
 
-        gActiveCAD.SetLayer(-1, 135)
+        gActiveCAD.SetLayer(-1, lyWaistband)
         gActiveCAD.SetColor(-1, colWaistband)
 
         ' LWaist 12 zeroes only the back extension.
@@ -806,14 +806,14 @@ Module modWaistbands
         End Select
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(135, colWaistband)
+            AddSeams(lyWaistband, colWaistband)
         End If
 
         ' The label sits 4 in from the left end and 1 below the top edge. A band shorter than 4
         ' puts it right of X = 0.
         dpP0.X = -(WaistLength - 4) : dpP0.Y = (udtSetting.WaistbandWidth * 2) - 1
         gsPieceName = "Waistband"
-        DrawText(dpP0, 135)
+        DrawText(dpP0, lyWaistband)
 
         ' Here the handle is read after the outline, seams and label are drawn, not after the
         ' first edge as in the other bands.
@@ -827,7 +827,7 @@ Module modWaistbands
                 Select Case udtStyleText.LStyle
                     Case "Pull On"
                         dpP0.X = 0 : dpP0.Y = gdSideseam + 5 + 2
-                        SeparatePieces(135, dpP0)
+                        SeparatePieces(lyWaistband, dpP0)
                     Case Else
                         ' Princess darts skip the separate back band for pants that are not
                         ' pull-on.
@@ -835,7 +835,7 @@ Module modWaistbands
                             ElasticBackWaistband()
                         End If
                         dpP0.X = 0 : dpP0.Y = gdSideseam + 5 + 2
-                        SeparatePieces(135, dpP0)
+                        SeparatePieces(lyWaistband, dpP0)
                 End Select
             Case 8
                 Select Case udtStyleText.LStyle
@@ -846,7 +846,7 @@ Module modWaistbands
                     Case Else
                         dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + 5
                 End Select
-                SeparatePieces(135, dpP0)
+                SeparatePieces(lyWaistband, dpP0)
                 Select Case udtStyleText.LStyle
                     Case "Classic", "Pleated", "Yoked", "Inset Hem", "Gored"
                         ' LWaist 1 skips the back band for these skirt styles.
@@ -866,7 +866,7 @@ Module modWaistbands
     ''' </summary>
     Friend Sub ElasticBackWaistband()
 
-        gActiveCAD.SetLayer(-1, 136)
+        gActiveCAD.SetLayer(-1, lyBWaistband)
         gActiveCAD.SetColor(-1, colBWaistband)
 
         ' LWaist 10 zeroes the back extension instead of calling WaistbandExtensions.
@@ -922,9 +922,9 @@ Module modWaistbands
 
         dpP0.X = -(gdBWaistLength - 4) : dpP0.Y = (udtSetting.WaistbandWidth * 2) - 1
         gsPieceName = "Waistband"
-        DrawText(dpP0, 136)
+        DrawText(dpP0, lyBWaistband)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(136, colBWaistband)
+            AddSeams(lyBWaistband, colBWaistband)
         End If
         ' For garment types other than 6 and 8, dpP0 still holds the label point when
         ' SeparatePieces is called.
@@ -941,7 +941,7 @@ Module modWaistbands
                         dpP0.X = -(gdBodyWidth - 3) : dpP0.Y = udtSetting.FinLength + 5
                 End Select
         End Select
-        SeparatePieces(136, dpP0)
+        SeparatePieces(lyBWaistband, dpP0)
 
     End Sub
     ''' <summary>
@@ -1030,7 +1030,7 @@ Module modWaistbands
     ''' </summary>
     Friend Sub PeplumWaistband()
 
-        gActiveCAD.SetLayer(-1, 135)
+        gActiveCAD.SetLayer(-1, lyWaistband)
         gActiveCAD.SetColor(-1, colWaistband)
 
         GetExtensions(FExtension, BExtension)
@@ -1096,22 +1096,22 @@ Module modWaistbands
         DrawNotch(dpP0, dpP1)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(135, colWaistband)
+            AddSeams(lyWaistband, colWaistband)
         End If
 
 
         dpP0.X = -4 : dpP0.Y = udtSetting.BeltWidth
         gsPieceName = "Waistband"
-        DrawText(dpP0, 135)
+        DrawText(dpP0, lyWaistband)
 
         ' The peplum band is placed FinLength + 3 below the origin.
         dpP0.X = 0 : dpP0.Y = -(3 + udtSetting.FinLength)
-        SeparatePieces(135, dpP0)
+        SeparatePieces(lyWaistband, dpP0)
 
     End Sub
     Friend Sub StretchYokeWaistband()
 
-        gActiveCAD.SetLayer(-1, 135)
+        gActiveCAD.SetLayer(-1, lyWaistband)
         gActiveCAD.SetColor(-1, colWaistband)
 
         Dim WaistLength As Double
@@ -1148,18 +1148,18 @@ Module modWaistbands
 
         dpP0.X = -(WaistLength - 4) : dpP0.Y = (udtSetting.LYokeDepth * 2) - 1
         gsPieceName = "Stretch Yoke on fold from stretch fabric"
-        DrawText(dpP0, 135)
+        DrawText(dpP0, lyWaistband)
         If udtSetting.SeamAll > 0 Then
-            AddSeams(135, colWaistband)
+            AddSeams(lyWaistband, colWaistband)
         End If
 
         Select Case giGarmentType
             Case 6
                 dpP0.X = 0 : dpP0.Y = gdSideseam + 5
-                SeparatePieces(135, dpP0)
+                SeparatePieces(lyWaistband, dpP0)
             Case 8
                 dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + 5
-                SeparatePieces(135, dpP0)
+                SeparatePieces(lyWaistband, dpP0)
         End Select
 
     End Sub
@@ -1167,7 +1167,7 @@ Module modWaistbands
 
         Dim XDist, YDist As Double
 
-        gActiveCAD.SetLayer(-1, 143)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
 
         ' Each loop is WaistbandWidth + 0.5 long plus seam allowance at both ends, and the strip
@@ -1213,7 +1213,7 @@ Module modWaistbands
 
         dpP0.X = 1 : dpP0.Y = YDist * 0.6
         gsPieceName = "Belt Loops"
-        DrawText(dpP0, 143)
+        DrawText(dpP0, lyStraps)
 
         Select Case giGarmentType
             Case 5, 6
@@ -1230,7 +1230,7 @@ Module modWaistbands
                 ' FinLength plus five band widths.
                 dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2) : dpP0.Y = udtSetting.FinLength + (udtSetting.WaistbandWidth * 5)
         End Select
-        SeparatePieces(143, dpP0)
+        SeparatePieces(lyStraps, dpP0)
 
     End Sub
 End Module

@@ -57,17 +57,17 @@ Module modWaistlineFacings
         Call AddLineBP(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(129, colFacingFront, True)
+            Call AddSeams(lyFacingFront, colFacingFront, True)
         End If
 
         dpP0.X = FCwd - 0.5
         dpP0.Y = CfWaistPt.Y - 1
         gsPieceName = "Front Facing"
-        Call DrawText(dpP0, 129)
+        Call DrawText(dpP0, lyFacingFront)
 
         dpP0.X = 0
         dpP0.Y = 8
-        Call SeparatePieces(129, dpP0)
+        Call SeparatePieces(lyFacingFront, dpP0)
 
         Call GetLayer(iLayerNum, colLayerColor, 15) 'Layer Back Facing
         ' The 0.25 offsets only give directions: a horizontal line through BCrotchPt and a
@@ -124,13 +124,13 @@ Module modWaistlineFacings
         dpP0.X = -(gdBodyWidth - 1.5)
         dpP0.Y = CbWaistPt.Y - 1
         gsPieceName = "Back Facing"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(139, colFacingBack, True)
+            Call AddSeams(lyFacingBack, colFacingBack, True)
         End If
         dpP0.X = -4
         dpP0.Y = 8
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
     End Sub
 
     ''' <summary>
@@ -237,12 +237,12 @@ Module modWaistlineFacings
         End Select
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(129, colFacingFront, True)
+            Call AddSeams(lyFacingFront, colFacingFront, True)
         End If
         dpP0.X = -(FCwd + 0.5)
         dpP0.Y = CfWaistPt.Y - 1
         gsPieceName = "Facing Front"
-        Call DrawText(dpP0, 129)
+        Call DrawText(dpP0, lyFacingFront)
 
         Select Case udtStyleText.LStyle
             Case "Flared Hip Yoke"
@@ -263,7 +263,7 @@ Module modWaistlineFacings
                 dpP0.X = 0
                 dpP0.Y = 8
         End Select
-        Call SeparatePieces(129, dpP0) 'Seperates Pieces
+        Call SeparatePieces(lyFacingFront, dpP0) 'Seperates Pieces
 
         Call GetLayer(iLayerNum, colLayerColor, 15) 'Layer Back Facing
         ' Like the front side waist, this changes the module-level point itself.
@@ -328,10 +328,10 @@ Module modWaistlineFacings
         dpP0.X = CbWaistPt.X + 2
         dpP0.Y = CbWaistPt.Y - 1
         gsPieceName = "Back Facing"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(139, colFacingBack, True)
+            Call AddSeams(lyFacingBack, colFacingBack, True)
         End If
 
         Select Case udtStyleText.LStyle
@@ -351,7 +351,7 @@ Module modWaistlineFacings
                 dpP0.X = -3
                 dpP0.Y = 8
         End Select
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
     End Sub
 
     ''' <summary>
@@ -406,9 +406,9 @@ Module modWaistlineFacings
         dpP0.X = -(gdBodyWidth - 1.5)
         dpP0.Y = CbWaistPt.Y - 1
         gsPieceName = "Back Facing"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(139, colFacingBack, True)
+            Call AddSeams(lyFacingBack, colFacingBack, True)
         End If
 
         Select Case udtStyleText.LStyle
@@ -419,7 +419,7 @@ Module modWaistlineFacings
                 dpP0.X = -4
                 dpP0.Y = 8
         End Select
-        Call SeparatePieces(139, dpP0)
+        Call SeparatePieces(lyFacingBack, dpP0)
     End Sub
 
     ''' <summary>
@@ -521,7 +521,7 @@ Module modWaistlineFacings
         LeftSeat1.Y = CfWaistPt.Y + SeatInc
         ' The layer is set directly here, not through GetLayer, and is switched to the front
         ' lining before the sub returns.
-        gActiveCAD.SetLayer(-1, 129) 'Layer Front Facing
+        gActiveCAD.SetLayer(-1, lyFacingFront) 'Layer Front Facing
         gActiveCAD.SetColor(-1, colFacingFront)
 
         Call Locate(FSideWaist, LeftBot, SeatInc, P0)
@@ -561,16 +561,16 @@ Module modWaistlineFacings
         dpP0.X = -2
         dpP0.Y = LeftSeat1.Y - 2
         gsPieceName = "Skirt Facing"
-        Call DrawText(dpP0, 129)
+        Call DrawText(dpP0, lyFacingFront)
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(129, colFacingFront, True)
+            Call AddSeams(lyFacingFront, colFacingFront, True)
         End If
 
         dpP0.X = 0
         dpP0.Y = 10
-        Call SeparatePieces(129, dpP0) 'Seperates Pieces
+        Call SeparatePieces(lyFacingFront, dpP0) 'Seperates Pieces
         ' Later drawing goes to the front lining layer, not the facing layer.
-        gActiveCAD.SetLayer(-1, 108) 'Layer Front Lining
+        gActiveCAD.SetLayer(-1, lyLFront) 'Layer Front Lining
         gActiveCAD.SetColor(-1, colLFront)
     End Sub
 
@@ -594,7 +594,7 @@ Module modWaistlineFacings
         LeftSeat.Y = BustPoint.Y
         LeftSeat1.X = CbWaistPt.X
         LeftSeat1.Y = CbWaistPt.Y + 2.5
-        gActiveCAD.SetLayer(-1, 139) 'Layer Back Facing
+        gActiveCAD.SetLayer(-1, lyFacingBack) 'Layer Back Facing
         gActiveCAD.SetColor(-1, colFacingBack)
 
         Call Locate(BSideWaist, LeftBot, SeatInc, P0)
@@ -648,18 +648,18 @@ Module modWaistlineFacings
         Call AddLineBP(LeftSeat, BustPoint)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(139, colFacingBack, True)
+            Call AddSeams(lyFacingBack, colFacingBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = LeftSeat1.Y - 2
         gsPieceName = "Skirt Facing"
-        Call DrawText(dpP0, 139)
+        Call DrawText(dpP0, lyFacingBack)
         ' The back piece is moved left by the hip extension so it clears the front pieces.
         dpP0.X = -dHipExt
         dpP0.Y = 10
-        Call SeparatePieces(139, dpP0) 'Seperates Pieces
+        Call SeparatePieces(lyFacingBack, dpP0) 'Seperates Pieces
         ' Later drawing goes to the back lining layer, not the facing layer.
-        gActiveCAD.SetLayer(-1, 112) 'Layer Back Lining
+        gActiveCAD.SetLayer(-1, lyLBack) 'Layer Back Lining
         gActiveCAD.SetColor(-1, colLBack)
     End Sub
 End Module

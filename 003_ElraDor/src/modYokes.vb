@@ -24,7 +24,7 @@ Module modYokes
                                                            ByVal YokeDepth As Double)
 
         ' ----- Draw Neckline -----
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
         DrawYokeFrontNeckline(YokeDepth, BustAdj)
 
@@ -46,12 +46,12 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -4 : dpP0.Y = YokeDepth
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 131)
+        DrawText(dpP0, lyYFront)
 
         ' The seam allowance is built once the outline is complete. Separation comes after it, so
         ' the allowance moves with the piece.
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(131, colYFront, True)
+            AddSeams(lyYFront, colYFront, True)
         End If
 
         ' Garment type 5 gets a Y offset of 10, and every other type gets 5.
@@ -62,7 +62,7 @@ Module modYokes
                 dpP0.X = 0 : dpP0.Y = 5
 
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
 
@@ -99,9 +99,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -(gdBodyWidth - 3) : dpP0.Y = YokeDepth
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(132, colYBack, True)
+            AddSeams(lyYBack, colYBack, True)
         End If
 
         Select Case giGarmentType
@@ -112,7 +112,7 @@ Module modYokes
             Case Else
                 dpP0.X = gdBackXOffset : dpP0.Y = 5
         End Select
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
 
@@ -126,7 +126,7 @@ Module modYokes
                                                            ByVal YokeDepth As Double)
 
         ' ----- Draw Neckline -----
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
         DrawYokeFrontNeckline(YokeDepth, BustAdj)
 
@@ -157,10 +157,10 @@ Module modYokes
         ' The label is placed 2 above ArmscyeTop instead of at yoke depth.
         dpP0.X = -4 : dpP0.Y = ArmscyeTop.Y + 2
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 131)
+        DrawText(dpP0, lyYFront)
 
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(131, colYFront, True)
+            AddSeams(lyYFront, colYFront, True)
         End If
 
         Select Case giGarmentType
@@ -169,7 +169,7 @@ Module modYokes
             Case Else
                 dpP0.X = 0 : dpP0.Y = 5
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
 
@@ -210,9 +210,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = ArmscyeTop.Y + 2
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(132, colYBack, True)
+            AddSeams(lyYBack, colYBack, True)
         End If
 
         ' Only Y is set below, so X keeps whatever dpP0 holds after this call. Without the call, X
@@ -224,7 +224,7 @@ Module modYokes
             Case Else
                 dpP0.Y = 5
         End Select
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
 
@@ -239,7 +239,7 @@ Module modYokes
         Dim dCfLth As Double = 0
 
         ' ----- Draw Neckline -----
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
         Select Case udtStyle.YokeStyle
             Case 2, 3
@@ -294,9 +294,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -4 : dpP0.Y = ArmscyeTop.Y
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 131)
+        DrawText(dpP0, lyYFront)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(131, colYFront, True)
+            AddSeams(lyYFront, colYFront, True)
         End If
 
         Select Case giGarmentType
@@ -305,7 +305,7 @@ Module modYokes
             Case Else
                 dpP0.X = 0 : dpP0.Y = 5
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
 
@@ -368,9 +368,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = YokeSsPt.Y + 2
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(132, colYBack, True)
+            AddSeams(lyYBack, colYBack, True)
         End If
         GetSeparatePiecesBackOffset(dpP0)
         Select Case giGarmentType
@@ -379,7 +379,7 @@ Module modYokes
             Case Else
                 dpP0.Y = 5
         End Select
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
 
@@ -393,7 +393,7 @@ Module modYokes
                                                             ByVal YokeDepth As Double)
 
         ' ----- Draw Neckline -----
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
         DrawYokeFrontNeckline(YokeDepth, BustAdj)
 
@@ -417,9 +417,9 @@ Module modYokes
         YokeCfLength = udtSetting.FYokeDepth - udtSetting.FNeckDepth
         dpP0.X = -4 : dpP0.Y = ShoulderPt.Y - 1
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 131)
+        DrawText(dpP0, lyYFront)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(131, colYFront, True)
+            AddSeams(lyYFront, colYFront, True)
         End If
         Select Case giGarmentType
             Case 5
@@ -428,7 +428,7 @@ Module modYokes
                 ' The Y offset here is 4, against 5 on the back shoulder yoke.
                 dpP0.X = 0 : dpP0.Y = 4
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
 
@@ -463,9 +463,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = ShoulderPt.Y
         gsPieceName = "Yoke Back"
-        DrawText(dpP0, 132)
+        DrawText(dpP0, lyYBack)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(132, colYBack, True)
+            AddSeams(lyYBack, colYBack, True)
         End If
         GetSeparatePiecesBackOffset(dpP0)
         Select Case giGarmentType
@@ -474,7 +474,7 @@ Module modYokes
             Case Else
                 dpP0.Y = 5
         End Select
-        SeparatePieces(132, dpP0)
+        SeparatePieces(lyYBack, dpP0)
 
     End Sub
 
@@ -490,7 +490,7 @@ Module modYokes
 
         ' ----- Draw Neckline -----
         dCfLth = 0
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
         ' Example: Cf 16 and FNeckDepth 3 give dCfLth 8, so the diagonal meets centre front at 12.
         dCfLth = udtMeas.Cf - udtSetting.FNeckDepth - 5
@@ -544,9 +544,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -4 : dpP0.Y = SideNeckPt.Y - 1
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 131)
+        DrawText(dpP0, lyYFront)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(131, colYFront, True)
+            AddSeams(lyYFront, colYFront, True)
         End If
         Select Case giGarmentType
             Case 5
@@ -554,7 +554,7 @@ Module modYokes
             Case Else
                 dpP0.X = 0 : dpP0.Y = 4
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
 
@@ -563,7 +563,7 @@ Module modYokes
                                                              ByVal BustAdj As Double, _
                                                              ByVal YokeDepth As Double)
         ' ----- Draw Neckline -----
-        gActiveCAD.SetLayer(-1, 131)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
         DrawYokeFrontNeckline(YokeDepth, BustAdj)
 
@@ -607,9 +607,9 @@ Module modYokes
         '----- Place Piece Label ---
         dpP0.X = -4 : dpP0.Y = MidShlth.Y - 1
         gsPieceName = "Yoke Front"
-        DrawText(dpP0, 131)
+        DrawText(dpP0, lyYFront)
         If (udtSetting.SeamAll > 0) Then
-            AddSeams(131, colYFront, True)
+            AddSeams(lyYFront, colYFront, True)
         End If
 
         Select Case giGarmentType
@@ -620,7 +620,7 @@ Module modYokes
             Case Else
                 dpP0.X = 4 : dpP0.Y = 4
         End Select
-        SeparatePieces(131, dpP0)
+        SeparatePieces(lyYFront, dpP0)
 
     End Sub
 
