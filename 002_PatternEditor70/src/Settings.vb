@@ -45,7 +45,7 @@ Module Settings
         LineStyleArray(7) = 26
         '   SET DEFAULT DRAWING OBJECT PROPERTIES
         Obj.Type = 0
-        Obj.Layer = 14
+        Obj.Layer = lySewLine
 
         Try
 

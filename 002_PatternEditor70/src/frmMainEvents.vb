@@ -113,7 +113,7 @@ Partial Friend Class frmMain
 
             ' The layer must be set before the SetLayer call below, which applies the Obj values
             ' to the CAD control.
-            Obj.Layer = 14 'set current layer
+            Obj.Layer = lySewLine 'set current layer
 
             gActiveCAD.ShowScrollBars(True)
             gActiveCAD.SetConstructionPoint(True)

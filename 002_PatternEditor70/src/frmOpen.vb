@@ -658,10 +658,10 @@ Public Class frmOpen
                     gActiveCAD.ExplodeTool()
                     bIsValid = gActiveCAD.DeSelectAll()
                     gActiveCAD.UnloadUnusedSymbolDefinitions()
-                    If gActiveCAD.GetLayerHasData(18) = True Then
-                        gActiveCAD.SetLayerLock(18, True)
-                        gActiveCAD.SetLayerDisplay(18, True)
-                        gActiveCAD.SetLayer(-1, 14)
+                    If gActiveCAD.GetLayerHasData(lyGrid) = True Then
+                        gActiveCAD.SetLayerLock(lyGrid, True)
+                        gActiveCAD.SetLayerDisplay(lyGrid, True)
+                        gActiveCAD.SetLayer(-1, lySewLine)
                     End If
                     giUndoLevel = giUndoLevel + 1
                     ' A tool is recorded only for levels below 25.

@@ -165,7 +165,7 @@ Public Class frmTextEditor
             gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
             gActiveCAD.SetTextAngle(-1, udtText.TextAngle)
             gActiveCAD.SetColor(-1, udtText.TextColor)
-            gActiveCAD.SetLayer(-1, 15)
+            gActiveCAD.SetLayer(-1, lyText)
             gActiveCAD.SetTextJustification(-1, iJustify)
 
         Catch ex As System.Exception

@@ -372,7 +372,7 @@ Friend Module modPECommands
                 ' Layer 8 is the one GetObjectType reports as Internal Line. Layer and colour are
                 ' set before PointTool starts and are then put back to Obj.Layer and Obj.Color.
                 Case 2181 ' draw internal line (placed on layer 8, but retains entity values for subsequent draws)
-                    gActiveCAD.SetLayer(-1, 8)
+                    gActiveCAD.SetLayer(-1, lyInternalLine)
                     gActiveCAD.SetColor(-1, colInternalLine)
                     gActiveCAD.PointTool()
                     glToolID = gActiveCAD.GetCurrentToolId()

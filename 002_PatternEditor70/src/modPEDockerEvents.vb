@@ -410,7 +410,7 @@ Module modPEDockerEvents
             ' Every selected entity is moved to layer 8 with the internal line colour before the
             ' definition is made and saved.
             Do Until bBoolRtn = False
-                modPEGlobals.gActiveCAD.SetLayer(lEHandle1, 8)  'internal lines
+                modPEGlobals.gActiveCAD.SetLayer(lEHandle1, lyInternalLine)  'internal lines
                 modPEGlobals.gActiveCAD.SetColor(lEHandle1, colInternalLine)
                 bBoolRtn = modPEGlobals.gActiveCAD.NextSelected(lEHandle1)
             Loop
@@ -745,7 +745,7 @@ Module modPEDockerEvents
 
             ' Layer 1 and the boundary colour are set before the allowance is created, so the new
             ' entities get them.
-            modPEGlobals.gActiveCAD.SetSeamAllowanceLayer(1)
+            modPEGlobals.gActiveCAD.SetSeamAllowanceLayer(lyBoundary)
             modPEGlobals.gActiveCAD.SetSeamAllowanceColor(colBoundary)
             ' bSeamMitre is passed straight through to CreateSeamAllowanceFromSelected.
             bRtn = modPEGlobals.gActiveCAD.CreateSeamAllowanceFromSelected(dDistance, bSeamMitre)
@@ -1139,7 +1139,7 @@ Module modPEDockerEvents
                     If bColor Then modPEGlobals.gActiveCAD.SetColor(lEHandle1, modPEStructures.udtText.TextColor)
                     ' Every selected text entity is put on layer 15, even when none of the four
                     ' properties changed. Entities of other kinds are skipped and stay selected.
-                    modPEGlobals.gActiveCAD.SetLayer(lEHandle1, 15)
+                    modPEGlobals.gActiveCAD.SetLayer(lEHandle1, lyText)
                 End If
                 bBoolRtn = modPEGlobals.gActiveCAD.NextSelected(lEHandle1)
             Loop

@@ -148,15 +148,15 @@ Module modPEFileTools
 				Select Case iResponse
 					Case 2
 						'check to see if grid is displayed, if so, ask the user if the grid should print...
-						If (gActiveCAD.GetLayerHasData(18) And gActiveCAD.GetLayerDisplay(18)) Then
+						If (gActiveCAD.GetLayerHasData(lyGrid) And gActiveCAD.GetLayerDisplay(lyGrid)) Then
 							sMsg = "The grid is currently visible.  Print the grid?"
 							iResponse = CustomBox(sMsg, 2)
 							Select Case iResponse
 								Case 1
 									' Declining the grid unlocks and hides layer 18 so it does not
 									' print. The layer is not shown again after printing.
-									gActiveCAD.SetLayerLock(18, False)
-									gActiveCAD.SetLayerDisplay(18, False)
+									gActiveCAD.SetLayerLock(lyGrid, False)
+									gActiveCAD.SetLayerDisplay(lyGrid, False)
 									gActiveCAD.RedrawTool()
 							End Select
 						End If
@@ -197,13 +197,13 @@ Module modPEFileTools
 				End Select
 			Else
 
-				If (gActiveCAD.GetLayerHasData(18) And gActiveCAD.GetLayerDisplay(18)) Then
+				If (gActiveCAD.GetLayerHasData(lyGrid) And gActiveCAD.GetLayerDisplay(lyGrid)) Then
 					sMsg = "The grid is currently visible.  Print the grid?"
 					iResponse = CustomBox(sMsg, 2)
 					Select Case iResponse
 						Case 1
-							gActiveCAD.SetLayerLock(18, False)
-							gActiveCAD.SetLayerDisplay(18, False)
+							gActiveCAD.SetLayerLock(lyGrid, False)
+							gActiveCAD.SetLayerDisplay(lyGrid, False)
 							gActiveCAD.RedrawTool()
 					End Select
 				End If

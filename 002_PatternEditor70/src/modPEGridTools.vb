@@ -89,14 +89,14 @@ Module modPEGridTools
     ''' </summary>
     Friend Sub DrawGrid()
         'is there an existing grid?
-        If gActiveCAD.GetLayerHasData(18) Then
+        If gActiveCAD.GetLayerHasData(lyGrid) Then
             'yes, toggle hide/show grid
-            If gActiveCAD.GetLayerDisplay(18) Then
-                gActiveCAD.SetLayerLock(18, False)
-                gActiveCAD.SetLayerDisplay(18, False)
+            If gActiveCAD.GetLayerDisplay(lyGrid) Then
+                gActiveCAD.SetLayerLock(lyGrid, False)
+                gActiveCAD.SetLayerDisplay(lyGrid, False)
             Else
-                gActiveCAD.SetLayerLock(18, True)
-                gActiveCAD.SetLayerDisplay(18, True)
+                gActiveCAD.SetLayerLock(lyGrid, True)
+                gActiveCAD.SetLayerDisplay(lyGrid, True)
             End If
 
             'redraw to display change
@@ -114,13 +114,13 @@ Module modPEGridTools
         Dim b As Boolean
 
         'Is there an existing grid?
-        If gActiveCAD.GetLayerHasData(18) = True Then
+        If gActiveCAD.GetLayerHasData(lyGrid) = True Then
 
             'Yes, turn off lock
-            gActiveCAD.SetLayerLock(18, False)
+            gActiveCAD.SetLayerLock(lyGrid, False)
 
             'Set selection filter
-            b = gActiveCAD.SetSelectionFilter(-1, 18, -1, -1, -1)
+            b = gActiveCAD.SetSelectionFilter(-1, lyGrid, -1, -1, -1)
 
             'Activate Selection Filter
             gActiveCAD.SetSelectionFilterActive(True)

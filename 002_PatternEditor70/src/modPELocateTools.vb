@@ -348,7 +348,7 @@ Module modPELocateTools
 
         ' The midpoint goes on layer 8 in colInternalLine. Layer and colour are then restored from
         ' Obj, so later entities are unaffected.
-        gActiveCAD.SetLayer(-1, 8)
+        gActiveCAD.SetLayer(-1, lyInternalLine)
         gActiveCAD.SetColor(-1, colInternalLine)
         LocateMid(gdpP0, gdpP1, dpReturn)
         AddPointBP(dpReturn)

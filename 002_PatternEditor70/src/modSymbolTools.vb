@@ -372,7 +372,7 @@ Module modSymbolTools
 
         With gActiveCAD
 
-            gActiveCAD.SetLayer(lEHandle, 13)
+            gActiveCAD.SetLayer(lEHandle, lyDrillHole)
             gActiveCAD.SetColor(lEHandle, colNotches)
 
             .SetCurrentEntity(lEHandle)
@@ -1143,32 +1143,32 @@ Module modSymbolTools
                 ' colour.
                 Select Case sSymbolPicked
                     Case "Sew Lines"
-                        gActiveCAD.SetLayer(lEHandle, 14)
+                        gActiveCAD.SetLayer(lEHandle, lySewLine)
                         gActiveCAD.SetColor(lEHandle, objCameo.SEColor)
                     Case "Cut Lines"
-                        gActiveCAD.SetLayer(lEHandle, 1)
+                        gActiveCAD.SetLayer(lEHandle, lyBoundary)
                         gActiveCAD.SetColor(lEHandle, objCameo.CEColor)
                     Case "Internal Lines"
-                        gActiveCAD.SetLayer(lEHandle, 8)
+                        gActiveCAD.SetLayer(lEHandle, lyInternalLine)
                         gActiveCAD.SetColor(lEHandle, objCameo.IEColor)
                     Case "Internal Cut Out"
-                        gActiveCAD.SetLayer(lEHandle, 14)
+                        gActiveCAD.SetLayer(lEHandle, lySewLine)
                         gActiveCAD.SetColor(lEHandle, objCameo.OEColor)
                     Case "Notches"
-                        gActiveCAD.SetLayer(lEHandle, 14)
+                        gActiveCAD.SetLayer(lEHandle, lySewLine)
                         gActiveCAD.SetColor(lEHandle, objCameo.NEColor)
                     Case "DartLeg"
-                        gActiveCAD.SetLayer(lEHandle, 40)
+                        gActiveCAD.SetLayer(lEHandle, lyDartLeg)
                         gActiveCAD.SetColor(lEHandle, objCameo.DEColor)
                         'pen flag 6 code no drawing grow in symbol
                         iGetFlag = 6
                     Case "FoldLine"
-                        gActiveCAD.SetLayer(lEHandle, 49)
+                        gActiveCAD.SetLayer(lEHandle, lyFoldline)
                         gActiveCAD.SetColor(lEHandle, objCameo.FEColor)
                         'pen flag 8 code no drawing grow
                         iGetFlag = 8
                     Case "Grainline"
-                        gActiveCAD.SetLayer(lEHandle, 7)
+                        gActiveCAD.SetLayer(lEHandle, lyGrainline)
                         gActiveCAD.SetColor(lEHandle, objCameo.GEColor)
                         'pen flag 203 code no drawing grow
                         iGetFlag = 203
