@@ -110,7 +110,7 @@ Module Settings
         End If
 
         ' This runs on every load, whether or not the database read succeeded.
-        Obj.Layer = 48
+        Obj.Layer = lyLayout
 
         GetScreenResolution()
 

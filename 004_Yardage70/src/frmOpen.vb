@@ -485,7 +485,7 @@ Public Class frmOpen
             bReply = gActiveCAD.SaveLAS(sUndoFileName)
             ' Data on layer 48 of the main form's CAD1 is treated as a saved layout. In that case
             ' the rotate-on-open setting is not applied.
-            If frmYardageMain.CAD1.GetLayerHasData(48) Then
+            If frmYardageMain.CAD1.GetLayerHasData(lyLayout) Then
                 gbLayoutSet = True
                 sMessage = "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"
                 iResponse = CustomBox(sMessage, 2)

@@ -192,7 +192,7 @@ Public Class frmYardageMain
         Try
 
             ' Data on layer 48 marks the drawing as a saved layout and sets gbLayoutSet.
-            If gActiveCAD.GetLayerHasData(48) Then
+            If gActiveCAD.GetLayerHasData(lyLayout) Then
                 gbLayoutSet = True
 
                 sMsg = "You have a selected a saved layout. To edit a saved layout, the fabric rectangle and layout text will be deleted.  Do you wish to edit the saved layout?"
@@ -210,7 +210,7 @@ Public Class frmYardageMain
                 Else
                     ' If the user declines, layer 48 is locked so the saved layout stays
                     ' unchanged.
-                    gActiveCAD.SetLayerLock(48, True)
+                    gActiveCAD.SetLayerLock(lyLayout, True)
                 End If
             Else
                 ' Rotation on open only happens when no saved layout is present. It turns

@@ -686,7 +686,7 @@ Module modYCStripesDBRecords
         Try
             ' Layer 41 holds the stripe lines, and the selection filter below relies on it to
             ' rotate and move only the pattern.
-            gActiveCAD.SetLayer(-1, 41) 'Set the layer to draw the stripe on
+            gActiveCAD.SetLayer(-1, lyStripes) 'Set the layer to draw the stripe on
             ' The pattern is reloaded from the database by udtStripe.StripePlaidName, so that
             ' name must be set first and unsaved form edits are not used.
             gActiveCAD.SetLineWidth(-1, 1)
@@ -722,7 +722,7 @@ Module modYCStripesDBRecords
                         pte.X = (udtStripe.StripeWidth(iStripeCntr) / (udtGlobal.dUnits) + dx)
                         ' Vertical lines run the full fabric length, not one repeat.
                         pte.Y = -udtStripe.StripeFLength
-                        gActiveCAD.SetLayer(-1, 41)
+                        gActiveCAD.SetLayer(-1, lyStripes)
                         gActiveCAD.SetColor(-1, (udtStripe.WidthColor(iStripeCntr)))
                         AddLineBP(pts, pte)
                     End If
@@ -741,7 +741,7 @@ Module modYCStripesDBRecords
                         ' Horizontal lines span dWidth, the patterned width.
                         pte.X = dWidth
                         pte.Y = -(((udtStripe.StripeLength(iStripeCntr)) / udtGlobal.dUnits) + dy)
-                        gActiveCAD.SetLayer(-1, 41)
+                        gActiveCAD.SetLayer(-1, lyStripes)
                         gActiveCAD.SetColor(-1, (udtStripe.LengthColor(iStripeCntr)))
                         AddLineBP(pts, pte)
                     End If
@@ -752,7 +752,7 @@ Module modYCStripesDBRecords
             deg = DEG2RAD(90)
 
             'Rotate all pattern points around 0,0
-            bRet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bRet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             ' The filter limits SelectAll to layer 41 so other layout geometry is not rotated.
             gActiveCAD.SetSelectionFilterActive(True)
             bRet = gActiveCAD.SelectAll()
@@ -762,7 +762,7 @@ Module modYCStripesDBRecords
 
             ' Layer 41 is filtered and selected again before the move, rather than relying on
             ' the selection left after the rotation.
-            bRet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bRet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
             bRet = gActiveCAD.SelectAll()
             pte.X = 0
@@ -774,7 +774,7 @@ Module modYCStripesDBRecords
             gActiveCAD.SetSelectionFilterActive(False)
             ' Drawing returns to layer 0 so later geometry does not land on the pattern layer.
             gActiveCAD.SetLayer(-1, 0)
-            gActiveCAD.SetLayerLock(41, True)
+            gActiveCAD.SetLayerLock(lyStripes, True)
 
         Catch ex As Exception
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -792,12 +792,12 @@ Module modYCStripesDBRecords
     Friend Sub EraseStripePlaid() 'Erases the objects on layer 41
         Dim bRet As Boolean 'Return boolean used by CADEngine methods
         'unlock layer 41 in data CAD
-        gActiveCAD.SetLayerLock(41, False)
+        gActiveCAD.SetLayerLock(lyStripes, False)
         bRet = gActiveCAD.DeSelectAll()
 
-        bRet = gActiveCAD.GetLayerHasData(41)
+        bRet = gActiveCAD.GetLayerHasData(lyStripes)
         If bRet = True Then 'There is something on layer 41.
-            bRet = gActiveCAD.SetSelectionFilter(-1, 41, -1, -1, -1)
+            bRet = gActiveCAD.SetSelectionFilter(-1, lyStripes, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
             gActiveCAD.SelectAll()
 

@@ -199,7 +199,7 @@ Module modYardage
             bp3.X = 0
             bp3.Y = -dTempFw
 
-            gActiveCAD.SetLayer(-1, 48)
+            gActiveCAD.SetLayer(-1, lyLayout)
             gActiveCAD.SetColor(-1, Color.Blue)
             gActiveCAD.SetLineWidth(-1, 2)
             AddLineBP(bp3, bp0)
@@ -279,7 +279,7 @@ Module modYardage
             gActiveCAD.ZoomAllTool()
             ' Layer 48 stays locked after drawing. EraseWalls unlocks it, so redraws must go
             ' through EraseWalls first.
-            gActiveCAD.SetLayerLock(48, True)
+            gActiveCAD.SetLayerLock(lyLayout, True)
 
 
         Catch exp As Exception
@@ -294,18 +294,18 @@ Module modYardage
         Dim Ok As Boolean
 
         ' The layer must be unlocked before its data can be erased. DrawRectangle locks it again.
-        gActiveCAD.SetLayerLock(48, False)
+        gActiveCAD.SetLayerLock(lyLayout, False)
 
         'DESELECT EVERYTHING
         Ok = gActiveCAD.DeSelectAll
 
         'DETERMINE IF THERE IS ANY DATA ON THE LAYER
-        Ok = gActiveCAD.GetLayerHasData(48)
+        Ok = gActiveCAD.GetLayerHasData(lyLayout)
 
         If Ok = True Then
 
             'SET FILTER TO ALL DATA ON THIS LAYER
-            Ok = gActiveCAD.SetSelectionFilter(-1, 48, -1, -1, -1)
+            Ok = gActiveCAD.SetSelectionFilter(-1, lyLayout, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             'SELECT ALL DATA ON THE LAYER
@@ -337,12 +337,12 @@ Module modYardage
         Ok = gActiveCAD.DeSelectAll
 
         'DETERMINE IF THERE IS ANY DATA ON THE LAYER
-        Ok = gActiveCAD.GetLayerHasData(15)
+        Ok = gActiveCAD.GetLayerHasData(lyText)
 
         If Ok Then
 
             'SET FILTER TO ALL DATA ON THIS LAYER
-            Ok = gActiveCAD.SetSelectionFilter(-1, 15, -1, -1, -1)
+            Ok = gActiveCAD.SetSelectionFilter(-1, lyText, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             'SELECT ALL DATA ON THE LAYER
@@ -429,11 +429,11 @@ Module modYardage
             udtLayout.FLength = Math.Round(udtLayout.MaxX, 2)
 
             ' Old labels on layer 15 are removed so repeated calls do not stack text.
-            If gActiveCAD.GetLayerHasData(15) = True Then
+            If gActiveCAD.GetLayerHasData(lyText) = True Then
                 EraseText()
             End If
 
-            gActiveCAD.SetLayer(-1, 15)
+            gActiveCAD.SetLayer(-1, lyText)
             gActiveCAD.SetTextHeight(-1, 1)
 
             'LENGTH USING UNITS
@@ -495,7 +495,7 @@ Module modYardage
                 gsPieceName = "Foldline"
                 gActiveCAD.SetTextAngle(-1, 0)
                 gActiveCAD.SetTextHeight(-1, 1)
-                gActiveCAD.SetLayer(-1, 48)
+                gActiveCAD.SetLayer(-1, lyLayout)
                 AddTextBP(pText, gsPieceName)
 
             End If
