@@ -8,7 +8,7 @@ Partial Module modCollars
         d = 0.0#
         ' Layer and colour are set first because every line, arc, marking and label drawn below
         ' goes onto the current layer.
-        gActiveCAD.SetLayer(-1, enumLayerNames.ucollar)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         GetExtensions(FExtension, BExtension)
@@ -118,16 +118,16 @@ Partial Module modCollars
         dpP0.Y = udtSetting.CollarWidth
         ' DrawText is given no name, so gsPieceName has to be set before it.
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, enumLayerNames.ucollar)
+        DrawText(dpP0, lyUCollar)
         ' A SeamAll of zero or less draws no seam allowance.
-        If udtSetting.SeamAll > 0 Then AddSeams(enumLayerNames.ucollar, colUCollar, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
 
     End Sub
 
     Friend Sub SquareCollar()
         Dim d As Double
         d = 0.0#
-        gActiveCAD.SetLayer(-1, enumLayerNames.ucollar)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Ff = udtMeas.Cf + 2.75
@@ -221,15 +221,15 @@ Partial Module modCollars
         dpP0.X = P0.X + 0.5
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, enumLayerNames.ucollar)
-        If udtSetting.SeamAll > 0 Then AddSeams(enumLayerNames.ucollar, colUCollar, True)
+        DrawText(dpP0, lyUCollar)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
 
     End Sub
 
     Friend Sub FlatCollar()
         Dim d As Double, b As Point2d
         d = 0.0#
-        gActiveCAD.SetLayer(-1, enumLayerNames.ucollar)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Ff = udtMeas.Cf + 2.75
@@ -304,15 +304,15 @@ Partial Module modCollars
         dpP0.X = P0.X + 1.5
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, enumLayerNames.ucollar)
-        If udtSetting.SeamAll > 0 Then AddSeams(enumLayerNames.ucollar, colUCollar, True)
+        DrawText(dpP0, lyUCollar)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
 
     End Sub
 
     Friend Sub BellCollar()
         Dim d As Double
         d = 0.0#
-        gActiveCAD.SetLayer(-1, enumLayerNames.ucollar)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Ff = udtMeas.Cf + 2.75
@@ -410,14 +410,14 @@ Partial Module modCollars
         dpP0.X = P1.X + 1.5
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, enumLayerNames.ucollar)
-        If udtSetting.SeamAll > 0 Then AddSeams(enumLayerNames.ucollar, colUCollar, True)
+        DrawText(dpP0, lyUCollar)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
 
     End Sub
 
     Friend Sub PeterPanCollar()
         Dim b As Point2d
-        gActiveCAD.SetLayer(-1, enumLayerNames.ucollar)
+        gActiveCAD.SetLayer(-1, lyUCollar)
         gActiveCAD.SetColor(-1, colUCollar)
 
         Ff = udtMeas.Cf + 2.75
@@ -508,8 +508,8 @@ Partial Module modCollars
         dpP0.X = P0.X + 1.5
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle + " Collar"
-        DrawText(dpP0, enumLayerNames.ucollar)
-        If udtSetting.SeamAll > 0 Then AddSeams(enumLayerNames.ucollar, colUCollar, True)
+        DrawText(dpP0, lyUCollar)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUCollar, colUCollar, True)
 
     End Sub
 

@@ -126,9 +126,9 @@ Module modDressBodicesYoked
             dpCfYoke.Y = YokeDepth
             ' The layer set before each AddLineBP/AddArcBP decides which piece a line belongs to.
             ' AddSeams and SeparatePieces later work per layer.
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, CAVLayers.UFRONT, colUFront)
+            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.WaistFit
                 Case Is = CAVWaistFit.EMPIRE
                     ' With an empire waist, gathers are a plain shift. Every point above the side
@@ -203,9 +203,9 @@ Module modDressBodicesYoked
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
+            DrawStyleText(dpP0, lyUFront)
             'Add ADVU seam allowance
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim Message As String
             ' Reports this method's name with the exception. Drafting stops at the failing step,
@@ -261,9 +261,9 @@ Module modDressBodicesYoked
         dpCbBottom.Y = BackFinLength - udtSetting.CbExtension
         dpCbYoke.X = -gdBodyWidth
         dpCbYoke.Y = YokeDepth
-        gActiveCAD.SetLayer(-1, CAVLayers.UBACK)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
-        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, CAVLayers.UBACK, colUBack)
+        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, lyUBack, colUBack)
         ' Empire: points move YokeGathers away from center back, in positive X. This branch runs
         ' even with zero gathers. BArmDepth.Y is reset to Depth, dropping the Y from the side-seam
         ' Locate, so only its X remains.
@@ -313,12 +313,12 @@ Module modDressBodicesYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, CAVLayers.UBACK)
-        If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UBACK, colUBack, True)
+        DrawText(dpP0, lyUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
         ' dpP0 is reused once the label is placed. SeparatePieces moves the UBACK layer by this
         ' offset, and gdBackXOffset keeps its X.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(CAVLayers.UBACK, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -374,9 +374,9 @@ Module modDressBodicesYoked
             dpCfBottom.Y = FrontFinLength - udtSetting.CfExtension
             dpCfYoke.X = 0
             dpCfYoke.Y = YokeDepth
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, CAVLayers.UFRONT, colUFront)
+            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             ' Only the armhole below the yoke is on this piece, so gathers move just ArmscyeTop
             ' and FArmDepth.
             Select Case udtStyle.WaistFit
@@ -428,8 +428,8 @@ Module modDressBodicesYoked
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
+            DrawStyleText(dpP0, lyUFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim Message As String
             Message = Reflection.MethodBase.GetCurrentMethod().Name
@@ -479,9 +479,9 @@ Module modDressBodicesYoked
         dpCbBottom.Y = BackFinLength - udtSetting.CbExtension
         dpCbYoke.X = -gdBodyWidth
         dpCbYoke.Y = YokeDepth
-        gActiveCAD.SetLayer(-1, CAVLayers.UBACK)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
-        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, CAVLayers.UBACK, colUBack)
+        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, lyUBack, colUBack)
         ' Only ArmscyeTop and BArmDepth are on this piece, so only they take the gathers.
         Select Case udtStyle.WaistFit
             Case Is = CAVWaistFit.EMPIRE
@@ -518,10 +518,10 @@ Module modDressBodicesYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, CAVLayers.UBACK)
-        If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UBACK, colUBack, True)
+        DrawText(dpP0, lyUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(CAVLayers.UBACK, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -567,9 +567,9 @@ Module modDressBodicesYoked
             dpCfYoke.X = 0
             dpCfYoke.Y = dpCfTop.Y
             NecklineYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, BustAdj, dpCfTop.Y)
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, CAVLayers.UFRONT, colUFront)
+            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.WaistFit
                 Case Is = CAVWaistFit.EMPIRE
                     ArmscyeTop.X = ArmscyeTop.X - udtSetting.YokeGathers
@@ -605,9 +605,9 @@ Module modDressBodicesYoked
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
+            DrawStyleText(dpP0, lyUFront)
             'Add ADVU seam allowance
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim Message As String
             Message = Reflection.MethodBase.GetCurrentMethod().Name
@@ -648,9 +648,9 @@ Module modDressBodicesYoked
         dpCbYoke.Y = dpCbTop.Y
         GetExtensions(FExtension, BExtension)
         NecklineYokeBack(BNeckPt, ShoulderPt, UArmMid, ArmscyeTop, BArmDepth, dpCbTop.Y)
-        gActiveCAD.SetLayer(-1, CAVLayers.UBACK)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
-        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, CAVLayers.UBACK, colUBack)
+        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, lyUBack, colUBack)
         Select Case udtStyle.WaistFit
             Case Is = CAVWaistFit.EMPIRE
                 ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
@@ -679,10 +679,10 @@ Module modDressBodicesYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, CAVLayers.UBACK)
-        If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UBACK, colUBack, True)
+        DrawText(dpP0, lyUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(CAVLayers.UBACK, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -713,9 +713,9 @@ Module modDressBodicesYoked
             CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
             ' DrawBackNeckline gets BackFinLength before GetEmpireFinLength updates it;
             ' DrawCenterBack gets it after.
-            DrawBackNeckline(BackFinLength, CAVLayers.UBACK, colUBack)
+            DrawBackNeckline(BackFinLength, lyUBack, colUBack)
             GetEmpireFinLength(FrontFinLength, BackFinLength)
-            DrawCenterBack(BackFinLength, HemAllowance, BExtension, CAVLayers.UBACK, colUBack)
+            DrawCenterBack(BackFinLength, HemAllowance, BExtension, lyUBack, colUBack)
             FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
             ' Dart legs as left by CalcEmpireFrontDarts above.
             WaistRightDart.X = gdpEmpireFRDart.X
@@ -748,7 +748,7 @@ Module modDressBodicesYoked
             Dim dpYokeCorner As POINT2D
             dpYokeCorner.X = -2
             dpYokeCorner.Y = YokeDepth + 2
-            gActiveCAD.SetLayer(-1, CAVLayers.UCFRONT)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
             ' The parentheses pass a copy of ShoulderPt, so LocateMid cannot change it even
             ' through a ByRef parameter.
@@ -777,7 +777,7 @@ Module modDressBodicesYoked
             Locate(FArmDepth, FSideWaist, gdFSideseamLength / 2, dpSideSeam)
             AddLineBP(dpYokeCorner, dpSideSeam)
             AddLineBP(FArmDepth, dpSideSeam)
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             ' dpSeamInt is where the dart leg WaistRightDart–FUDartPoint meets the yoke line
             ' dpYokeCorner–dpSideSeam. The front and side-front outlines both meet there.
@@ -809,7 +809,7 @@ Module modDressBodicesYoked
             AddLineBP(WaistRightDart, FUDartPoint)
             ' The shared edge dpSeamInt–FUDartPoint is drawn again on USFRONT, so both the front
             ' and the side-front layers hold that edge.
-            gActiveCAD.SetLayer(-1, CAVLayers.USFRONT)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             AddLineBP(dpSeamInt, FUDartPoint)
             AddLineBP(WaistLeftDart, FUDartPoint)
@@ -824,26 +824,26 @@ Module modDressBodicesYoked
             dpP0.X = dpSeamInt.X + 1
             dpP0.Y = Depth
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
+            DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = dpSeamInt.Y + 1
             gsPieceName = "Upper Front"
-            DrawText(dpP0, CAVLayers.UCFRONT)
+            DrawText(dpP0, lyUCFront)
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = dpSideSeam.Y - 1
             gsPieceName = "Side Front"
-            DrawText(dpP0, CAVLayers.USFRONT)
+            DrawText(dpP0, lyUSFront)
             'Add ADVU seam allowance
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UCFRONT, colUCFront, True)
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.USFRONT, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUCFront, colUCFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
             ' UCFRONT moves by a fixed (-4, 4) and USFRONT by GetSeparatePiecesFrontOffset. UFRONT
             ' stays where it was drafted.
             dpP0.X = -4
             dpP0.Y = 4
-            SeparatePieces(CAVLayers.UCFRONT, dpP0)
+            SeparatePieces(lyUCFront, dpP0)
             GetSeparatePiecesFrontOffset(dpP0)
-            SeparatePieces(CAVLayers.USFRONT, dpP0)
+            SeparatePieces(lyUSFront, dpP0)
             If udtStyle.ULength = CAVUlength.PEPLUM Then BeltFront()
         Catch ex As Exception
             Dim Message As String
@@ -912,9 +912,9 @@ Module modDressBodicesYoked
                 Case CAVYokeStyle.DEEP_HIGH, CAVYokeStyle.DEEP_LOW
                     dpCfYoke.Y = dpYokeSide.Y - udtSetting.FYokeDepth
             End Select
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, CAVLayers.UFRONT, colUFront)
+            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.YokeStyle
                 Case CAVYokeStyle.DEEP_HIGH
                     dpP1.X = -0.25
@@ -941,8 +941,8 @@ Module modDressBodicesYoked
             dpP0.X = -5
             dpP0.Y = dpCfYoke.Y
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
+            DrawStyleText(dpP0, lyUFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim Message As String
             Message = Reflection.MethodBase.GetCurrentMethod().Name
@@ -990,9 +990,9 @@ Module modDressBodicesYoked
             Case CAVYokeStyle.DEEP_HIGH, CAVYokeStyle.DEEP_LOW
                 dpCbYoke.Y = dpYokeSide.Y - udtSetting.BYokeDepth
         End Select
-        gActiveCAD.SetLayer(-1, CAVLayers.UBACK)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
-        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, CAVLayers.UBACK, colUBack)
+        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, lyUBack, colUBack)
         ' STRAIGHT and the default both draw a straight edge. Only DEEP curves it, through a point
         ' 0.25 in from center back.
         Select Case udtStyle.YokeStyle
@@ -1015,11 +1015,11 @@ Module modDressBodicesYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = dpCbYoke.Y - 1
         gsPieceName = "Back"
-        DrawText(dpP0, CAVLayers.UBACK)
-        If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UBACK, colUBack, True)
+        DrawText(dpP0, lyUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
 
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(CAVLayers.UBACK, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -1103,9 +1103,9 @@ Module modDressBodicesYoked
             dpCfYoke.X = 0
             dpCfYoke.Y = dpCfTop.Y
             NecklineYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, BustAdj, dpCfTop.Y)
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, CAVLayers.UFRONT, colUFront)
+            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.WaistFit
                 Case Is = CAVWaistFit.EMPIRE
                     ArmscyeTop.X = ArmscyeTop.X - udtSetting.YokeGathers
@@ -1150,8 +1150,8 @@ Module modDressBodicesYoked
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
+            DrawStyleText(dpP0, lyUFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
             ' Overwrites the waist lengths with FWaist whatever the branch above stored, so
             ' BeltFront is built from the full front waist.
             If udtStyle.ULength = CAVUlength.PEPLUM Then
@@ -1234,9 +1234,9 @@ Module modDressBodicesYoked
         dpCbYoke.Y = dpCbTop.Y
         GetExtensions(FExtension, BExtension)
         NecklineYokeBack(BNeckPt, ShoulderPt, UArmMid, ArmscyeTop, BArmDepth, dpCbTop.Y)
-        gActiveCAD.SetLayer(-1, CAVLayers.UBACK)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
-        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, CAVLayers.UBACK, colUBack)
+        DrawAlternateCenterBack(dpCbYoke, BackFinLength, HemAllowance, BExtension, lyUBack, colUBack)
         Select Case udtStyle.WaistFit
             Case Is = CAVWaistFit.EMPIRE
                 ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
@@ -1283,11 +1283,11 @@ Module modDressBodicesYoked
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, CAVLayers.UBACK)
-        If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UBACK, colUBack, True)
+        DrawText(dpP0, lyUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
         If udtStyle.ULength = CAVUlength.PEPLUM Then BeltBack()
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(CAVLayers.UBACK, dpP0)
+        SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
     ''' <summary>
@@ -1370,9 +1370,9 @@ Module modDressBodicesYoked
             dpCfBottom.Y = FrontFinLength - udtSetting.CfExtension
             dpCfYoke.X = 0
             dpCfYoke.Y = YokeDepth
-            gActiveCAD.SetLayer(-1, CAVLayers.UFRONT)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
-            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, CAVLayers.UFRONT, colUFront)
+            DrawAlternateCenterFront(dpCfYoke, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
             Select Case udtStyle.WaistFit
                 Case Is = CAVWaistFit.EMPIRE
                     If udtSetting.YokeGathers <> 0 Then
@@ -1469,8 +1469,8 @@ Module modDressBodicesYoked
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = Depth
             gsPieceName = "Front"
-            DrawStyleText(dpP0, CAVLayers.UFRONT)
-            If udtSetting.SeamAll > 0 Then AddSeams(CAVLayers.UFRONT, colUFront, True)
+            DrawStyleText(dpP0, lyUFront)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
             ' Overwrites the waist lengths with FWaist before BeltFront, whatever the branch above
             ' stored.
             If udtStyle.ULength = CAVUlength.PEPLUM Then

@@ -227,7 +227,7 @@ Module modDressDropSkirts
 
         ' Layer and colour are chosen only after the calculations, so every line drawn from here
         ' on belongs to the front skirt.
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'Draft Center Front Seam
@@ -513,7 +513,7 @@ Module modDressDropSkirts
 
         ' Set again so that drawing after this call lands on the front layer, whatever the calls
         ' above left active.
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
     End Sub
@@ -530,7 +530,7 @@ Module modDressDropSkirts
         If giGarmentType = 3 Then
             DressDropSkirtBackSeams(CbWaistPt, CbHem)
         Else
-            gActiveCAD.SetLayer(-1, LBackS)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
 
             CbWaistPt.X = -gdBodyWidth
@@ -672,7 +672,7 @@ Module modDressDropSkirts
                     End If
             End Select
 
-            gActiveCAD.SetLayer(-1, LBackS)
+            gActiveCAD.SetLayer(-1, lyLBack)
             gActiveCAD.SetColor(-1, colLBack)
         End If
 
@@ -684,7 +684,7 @@ Module modDressDropSkirts
     ''' </summary>
     Friend Sub DressDropSkirtBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d)
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         CbWaistPt.X = -gdBodyWidth
@@ -913,7 +913,7 @@ Module modDressDropSkirts
                 End If
         End Select
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
     End Sub
@@ -931,7 +931,7 @@ Module modDressDropSkirts
         CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
         DropSkirtFrontSeams(CfWaistPt, CfHem)
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         AddLineBP(CfWaistPt, FSideWaist)
@@ -955,9 +955,9 @@ Module modDressDropSkirts
         dpP0.X = -4.0
         dpP0.Y = CfWaistPt.Y - 4.0
         gsPieceName = "Skirt Front"
-        DrawText(dpP0, LFrontS)
+        DrawText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LFrontS, colLFront, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLFront, colLFront, True)
 
         ' The back is drafted last and re-reads the hip widths itself.
         DropSkirtStraightBack()
@@ -966,7 +966,7 @@ Module modDressDropSkirts
 
     Friend Sub DropSkirtStraightBack()
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetHip(FHip, BHip)
@@ -1017,14 +1017,14 @@ Module modDressDropSkirts
             Case Else
                 gsPieceName = "Skirt Back"
         End Select
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LBackS, colLBack, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLBack, colLBack, True)
 
         ' Offset for the back pieces so they are laid out apart from the front.
         dpP0.X = -4.0
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1038,7 +1038,7 @@ Module modDressDropSkirts
     ''' </summary>
     Friend Sub DropSkirtFlared()
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         GetHip(FHip, BHip)
@@ -1105,9 +1105,9 @@ Module modDressDropSkirts
         dpP0.X = -4.0
         dpP0.Y = CfWaistPt.Y - 2.0
         gsPieceName = "Skirt Front"
-        DrawText(dpP0, LFrontS)
+        DrawText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LFrontS, colLFront, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLFront, colLFront, True)
 
         DropSkirtFlaredBack()
 
@@ -1115,7 +1115,7 @@ Module modDressDropSkirts
 
     Friend Sub DropSkirtFlaredBack()
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetHip(FHip, BHip)
@@ -1170,15 +1170,15 @@ Module modDressDropSkirts
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LBackS, colLBack, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLBack, colLBack, True)
 
         ' The offset grows with the flare so wider pieces move further apart; a HemFlare of 2
         ' gives -10.
         dpP0.X = -udtSetting.HemFlare * 5
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1188,7 +1188,7 @@ Module modDressDropSkirts
 
     Friend Sub DropSkirtGatheredFront()
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         GetHip(FHip, BHip)
@@ -1197,7 +1197,7 @@ Module modDressDropSkirts
         CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
         DropSkirtFrontSeams(CfWaistPt, CfHem)
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         ' The width at waist and hem is the quarter front hip times the gather factor, and the
@@ -1224,9 +1224,9 @@ Module modDressDropSkirts
         dpP0.X = -4.0
         dpP0.Y = CfWaistPt.Y - 4.0
         gsPieceName = "Skirt Front"
-        DrawText(dpP0, LFrontS)
+        DrawText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LFrontS, colLFront, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLFront, colLFront, True)
 
         DropSkirtGatheredBack()
 
@@ -1234,7 +1234,7 @@ Module modDressDropSkirts
 
     Friend Sub DropSkirtGatheredBack()
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetHip(FHip, BHip)
@@ -1263,15 +1263,15 @@ Module modDressDropSkirts
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = BSideHem.Y + 2.0
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LBackS, colLBack, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLBack, colLBack, False)
 
         'Draft Gathered Back Piece Separations
         dpP0.X = -(udtSetting.SkirtGathers * BHip) * 2
         dpP0.Y = 0.0
         ' The offset is twice the gathered back width, -30 for BHip 10 and SkirtGathers 1.5.
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1305,7 +1305,7 @@ Module modDressDropSkirts
         FCenterHem.X = WaistRightDart.X
         FCenterHem.Y = CfHem.Y
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'Lines to Center Front Piece
@@ -1315,7 +1315,7 @@ Module modDressDropSkirts
         FilledCircleMarking(WaistRightDart)
 
         'Draft FSide Pieces
-        gActiveCAD.SetLayer(-1, LSFrontS)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
         AddLineBP(WaistLeftDart, FSideWaist)
         FilledRectangleMarking(FSideWaist)
@@ -1339,21 +1339,21 @@ Module modDressDropSkirts
         dpP0.X = -2.0
         dpP0.Y = FSideHem.Y + 2.0
         gsPieceName = "Skirt Front"
-        DrawText(dpP0, LFrontS)
+        DrawText(dpP0, lyLFront)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LFrontS, colLFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLFront, colLFront, False)
 
         dpP0.X = FSideHip.X + 1.0
         dpP0.Y = FSideHem.Y + 2.0
         gsPieceName = "Skirt Side Front"
-        DrawText(dpP0, LSFrontS)
+        DrawText(dpP0, lyLSFront)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSFrontS, colLSFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSFront, colLSFront, False)
 
         ' The side front is laid out 6 to the left of the front.
         dpP0.X = -6.0
         dpP0.Y = 0.0
-        SeparatePieces(LSFrontS, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
 
         DropSkirtGoredBack()
 
@@ -1361,7 +1361,7 @@ Module modDressDropSkirts
 
     Friend Sub DropSkirtGoredBack()
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetHip(FHip, BHip)
@@ -1392,7 +1392,7 @@ Module modDressDropSkirts
         FilledCircleMarking(WaistLeftDart)
 
         'Draft Side Back Piece
-        gActiveCAD.SetLayer(-1, LSBackS)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
         AddLineBP(WaistRightDart, BSideWaist)
         FilledRectangleMarking(BSideWaist)
@@ -1413,28 +1413,28 @@ Module modDressDropSkirts
         End Select
 
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(LBackS, colLBack, False)
-            AddSeams(LSBackS, colLSBack, False)
+            AddSeams(lyLBack, colLBack, False)
+            AddSeams(lyLSBack, colLSBack, False)
         End If
 
         dpP0.X = WaistRightDart.X + 2.0
         dpP0.Y = BSideHem.Y + 2.0
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, LSBackS)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = -(gdBodyWidth - 1.0)
         dpP0.Y = BSideHem.Y + 2.0
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
         ' Side back moves by -11 and back by -18, so the pieces do not overlap.
         dpP0.X = -11.0
         dpP0.Y = 0.0
-        SeparatePieces(LSBackS, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
         dpP0.X = -18.0
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1450,7 +1450,7 @@ Module modDressDropSkirts
 
         Try
 
-            gActiveCAD.SetLayer(-1, LFrontS)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetHip(FHip, BHip)
@@ -1500,7 +1500,7 @@ Module modDressDropSkirts
             ' Starts the front hemline total. The side arc and gdFHemlineExt are added below.
             gdFHemline = LENGTHOFARC(CfHem, dpP0, FCenterHem)
 
-            gActiveCAD.SetLayer(-1, LSFrontS)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(WaistLeftDart, FSideWaist)
             FilledRectangleMarking(FSideWaist)
@@ -1552,24 +1552,24 @@ Module modDressDropSkirts
             End If
 
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(LFrontS, colLFront, True)
-                AddSeams(LSFrontS, colLSFront, True)
+                AddSeams(lyLFront, colLFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
             End If
 
             dpP0.X = -3.0
             dpP0.Y = FSideHem.Y + 2.0
             gsPieceName = "Skirt Front"
-            DrawText(dpP0, LFrontS)
+            DrawText(dpP0, lyLFront)
 
             dpP0.X = FSideHip.X + 1.0
             dpP0.Y = FSideHem.Y + 2.0
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, LSFrontS)
+            DrawText(dpP0, lyLSFront)
 
             ' The offset grows with the flare: 2.5 times HemFlare.
             dpP0.X = -(2.5 * udtSetting.HemFlare)
             dpP0.Y = 0.0
-            SeparatePieces(LSFrontS, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             DropSkirtFlaredGoredBack()
 
@@ -1583,7 +1583,7 @@ Module modDressDropSkirts
 
     Friend Sub DropSkirtFlaredGoredBack()
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetHip(FHip, BHip)
@@ -1631,7 +1631,7 @@ Module modDressDropSkirts
         ' Holds the centre back arc so the side back arc can be added to it.
         gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
 
-        gActiveCAD.SetLayer(-1, LSBackS)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         SideBackHem.X = WaistRightDart.X
@@ -1681,28 +1681,28 @@ Module modDressDropSkirts
         End If
 
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(LBackS, colLBack, True)
-            AddSeams(LSBackS, colLSBack, True)
+            AddSeams(lyLBack, colLBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
         End If
 
         dpP0.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
         dpP0.Y = BSideHem.Y + 2.0
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, LSBackS)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = -(gdBodyWidth - 1.0)
         dpP0.Y = BSideHem.Y + 2.0
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
         ' Offsets of 6 and 9 times HemFlare keep the flared back pieces apart.
         dpP0.X = -6 * udtSetting.HemFlare
         dpP0.Y = 0.0
-        SeparatePieces(LSBackS, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
         dpP0.X = -9 * udtSetting.HemFlare
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -1716,7 +1716,7 @@ Module modDressDropSkirts
     ''' </summary>
     Friend Sub DropSkirtTieredFront()
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         GetHip(FHip, BHip)
@@ -1881,17 +1881,17 @@ Module modDressDropSkirts
         AddLineBP(FSideWaist, FMidSideHem)
         AddLineBP(CfMidHem, FMidSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LFrontS, colLFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLFront, colLFront, False)
 
         dpP0.X = -4.0
         dpP0.Y = CfWaistPt.Y - 2.0
         gsPieceName = "Tier One"
-        DrawText(dpP0, LFrontS)
+        DrawText(dpP0, lyLFront)
 
         ' Each tier widens by one more multiple of the gathered quarter hip: tier n is
         ' SkirtGathers * n * FHip wide. For FHip 10 and SkirtGathers 1.5 that is 15, 30, 45, 60
         ' and 75.
-        gActiveCAD.SetLayer(-1, LSFrontS)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         'Draft Tier Two
@@ -1903,19 +1903,19 @@ Module modDressDropSkirts
         AddLineBP(FMidSideHem, FSideHem)
         AddLineBP(CfHem, FSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSFrontS, colLSFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSFront, colLSFront, False)
 
         dpP0.X = -4.0
         dpP0.Y = CfHem.Y + 2.0
         gsPieceName = "Tier Two"
-        DrawText(dpP0, LSFrontS)
+        DrawText(dpP0, lyLSFront)
 
         ' Each further tier is laid out 15 lower than the one before it: -15, -30, -45, -60.
         dpP0.X = 0.0
         dpP0.Y = -15.0
-        SeparatePieces(LSFrontS, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
 
-        gActiveCAD.SetLayer(-1, LSSFrontS)
+        gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
 
         'Draft Tier Three
@@ -1930,18 +1930,18 @@ Module modDressDropSkirts
         dpP0.X = -4.0
         dpP0.Y = CfHem.Y + 2.0
         gsPieceName = "Tier Three"
-        DrawText(dpP0, LSSFrontS)
+        DrawText(dpP0, lyLSSFront)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSSFrontS, colLSSFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSSFront, colLSSFront, False)
 
         dpP0.X = 0.0
         dpP0.Y = -30.0
-        SeparatePieces(LSSFrontS, dpP0)
+        SeparatePieces(lyLSSFront, dpP0)
 
         'Draft Tier Four
         If udtStyle.NumTiers = 2 Or udtStyle.NumTiers = 3 Then
             ' Tier four is drawn only for NumTiers 2 or 3.
-            gActiveCAD.SetLayer(-1, LUCFrontS)
+            gActiveCAD.SetLayer(-1, lyUCFront)
             gActiveCAD.SetColor(-1, colUCFront)
 
             FSideHem.X = -(udtSetting.SkirtGathers * 4 * FHip)
@@ -1952,22 +1952,22 @@ Module modDressDropSkirts
             AddLineBP(FMidSideHem, FSideHem)
             AddLineBP(CfHem, FSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then AddSeams(LUCFrontS, colUCFront, False)
+            If udtSetting.SeamAll > 0.0 Then AddSeams(lyUCFront, colUCFront, False)
 
             dpP0.X = -4.0
             dpP0.Y = CfHem.Y + 2.0
             gsPieceName = "Tier Four"
-            DrawText(dpP0, LUCFrontS)
+            DrawText(dpP0, lyUCFront)
 
             dpP0.X = 0.0
             dpP0.Y = -45.0
-            SeparatePieces(LUCFrontS, dpP0)
+            SeparatePieces(lyUCFront, dpP0)
         End If
 
         'Draft Tier Five
         If udtStyle.NumTiers = 3 Then
             ' Tier five is drawn only for NumTiers 3.
-            gActiveCAD.SetLayer(-1, LLCFrontS)
+            gActiveCAD.SetLayer(-1, lyLCFront)
             gActiveCAD.SetColor(-1, colLCFront)
 
             FSideHem.X = -(udtSetting.SkirtGathers * 5 * FHip)
@@ -1978,16 +1978,16 @@ Module modDressDropSkirts
             AddLineBP(FMidSideHem, FSideHem)
             AddLineBP(CfHem, FSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then AddSeams(LLCFrontS, colLCFront, False)
+            If udtSetting.SeamAll > 0.0 Then AddSeams(lyLCFront, colLCFront, False)
 
             dpP0.X = -4.0
             dpP0.Y = CfHem.Y + 2.0
             gsPieceName = "Tier Five"
-            DrawText(dpP0, LLCFrontS)
+            DrawText(dpP0, lyLCFront)
 
             dpP0.X = 0.0
             dpP0.Y = -60.0
-            SeparatePieces(LLCFrontS, dpP0)
+            SeparatePieces(lyLCFront, dpP0)
         End If
 
         DropSkirtTieredBack()
@@ -2000,7 +2000,7 @@ Module modDressDropSkirts
     ''' </summary>
     Friend Sub DropSkirtTieredBack()
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         GetHip(FHip, BHip)
@@ -2161,20 +2161,20 @@ Module modDressDropSkirts
         AddLineBP(BSideWaist, BMidSideHem)
         AddLineBP(CBMidHem, BMidSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LBackS, colLBack, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLBack, colLBack, False)
 
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = CfWaistPt.Y - 2.0
         gsPieceName = "Tier One"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
         ' Back tier offsets are twice each tier's gathered width, and tier one uses a factor of
         ' 1.5. For BHip 10 and SkirtGathers 1.5, tier one moves by -45 and tier two by -60.
         dpP0.X = -(udtSetting.SkirtGathers * 1.5 * BHip * 2.0)
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
-        gActiveCAD.SetLayer(-1, LSBackS)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         'Draft Tier Two
@@ -2186,18 +2186,18 @@ Module modDressDropSkirts
         AddLineBP(BMidSideHem, BSideHem)
         AddLineBP(CbHem, BSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSBackS, colLSBack, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSBack, colLSBack, False)
 
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = CbHem.Y + 2.0
         gsPieceName = "Tier Two"
-        DrawText(dpP0, LSBackS)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = -(udtSetting.SkirtGathers * 2.0 * BHip * 2.0)
         dpP0.Y = -15.0
-        SeparatePieces(LSBackS, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
-        gActiveCAD.SetLayer(-1, LSSBackS)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         'Draft Tier Three
@@ -2209,20 +2209,20 @@ Module modDressDropSkirts
         AddLineBP(BMidSideHem, BSideHem)
         AddLineBP(CbHem, BSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSSBackS, colLSSBack, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSSBack, colLSSBack, False)
 
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = CbHem.Y + 2.0
         gsPieceName = "Tier Three"
-        DrawText(dpP0, LSSBackS)
+        DrawText(dpP0, lyLSSBack)
 
         dpP0.X = -(udtSetting.SkirtGathers * 3.0 * BHip * 2.0)
         dpP0.Y = -30.0
-        SeparatePieces(LSSBackS, dpP0)
+        SeparatePieces(lyLSSBack, dpP0)
 
         'Draft Tier Four
         If udtStyle.NumTiers = 2 Or udtStyle.NumTiers = 3 Then
-            gActiveCAD.SetLayer(-1, LUCBackS)
+            gActiveCAD.SetLayer(-1, lyUCBack)
             gActiveCAD.SetColor(-1, colUCBack)
 
             BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * 4.0 * BHip))
@@ -2233,21 +2233,21 @@ Module modDressDropSkirts
             AddLineBP(BMidSideHem, BSideHem)
             AddLineBP(CbHem, BSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then AddSeams(LUCBackS, colUCBack, False)
+            If udtSetting.SeamAll > 0.0 Then AddSeams(lyUCBack, colUCBack, False)
 
             dpP0.X = -(gdBodyWidth - 2.0)
             dpP0.Y = CbHem.Y + 2.0
             gsPieceName = "Tier Four"
-            DrawText(dpP0, LUCBackS)
+            DrawText(dpP0, lyUCBack)
 
             dpP0.X = -(udtSetting.SkirtGathers * 4.0 * BHip * 2.0)
             dpP0.Y = -45.0
-            SeparatePieces(LUCBackS, dpP0)
+            SeparatePieces(lyUCBack, dpP0)
         End If
 
         'Draft Tier Five
         If udtStyle.NumTiers = 3 Then
-            gActiveCAD.SetLayer(-1, LLCBackS)
+            gActiveCAD.SetLayer(-1, lyLCBack)
             gActiveCAD.SetColor(-1, colLCBack)
 
             BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * 5.0 * BHip))
@@ -2258,16 +2258,16 @@ Module modDressDropSkirts
             AddLineBP(BMidSideHem, BSideHem)
             AddLineBP(CbHem, BSideHem)
 
-            If udtSetting.SeamAll > 0.0 Then AddSeams(LLCBackS, colLCBack, False)
+            If udtSetting.SeamAll > 0.0 Then AddSeams(lyLCBack, colLCBack, False)
 
             dpP0.X = -(gdBodyWidth - 2.0)
             dpP0.Y = CbHem.Y + 2.0
             gsPieceName = "Tier Five"
-            DrawText(dpP0, LLCBackS)
+            DrawText(dpP0, lyLCBack)
 
             dpP0.X = -(udtSetting.SkirtGathers * 5 * BHip * 2.0)
             dpP0.Y = -60.0
-            SeparatePieces(LLCBackS, dpP0)
+            SeparatePieces(lyLCBack, dpP0)
         End If
 
     End Sub
@@ -2406,7 +2406,7 @@ Module modDressDropSkirts
     Friend Sub DropDrapedSkirt()
 
         'Draft Front
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         GetHip(FHip, BHip)
@@ -2476,20 +2476,20 @@ Module modDressDropSkirts
             dpP1.Y = FSideHem.Y - udtSetting.HemWidth
             DrawHemlineSeam(dpP, dpP1)
 
-            AddSeams(LFrontS, colLFront, False)
+            AddSeams(lyLFront, colLFront, False)
         End If
 
         dpP.X = -4.0
         dpP.Y = CfWaistPt.Y - 3.0
         gsPieceName = "Draped Front"
-        DrawText(dpP, LFrontS)
+        DrawText(dpP, lyLFront)
 
         dpP.X = FHip + 3.0
         dpP.Y = 0.0
-        SeparatePieces(LFrontS, dpP)
+        SeparatePieces(lyLFront, dpP)
 
         'Draft Back Pieces
-        gActiveCAD.SetLayer(-1, LLCBackS)
+        gActiveCAD.SetLayer(-1, lyLCBack)
         gActiveCAD.SetColor(-1, colLCBack)
 
         ' CbWaistPt is not set in this routine; it holds the value left by the last back routine
@@ -2524,17 +2524,17 @@ Module modDressDropSkirts
             dpP1.Y = CbHem.Y - udtSetting.HemWidth
             DrawHemlineSeam(dpP, dpP1)
 
-            AddSeams(LLCBackS, colLCBack, False)
+            AddSeams(lyLCBack, colLCBack, False)
         End If
 
         dpP.X = -(gdBodyWidth - 2.0)
         dpP.Y = CfWaistPt.Y - 3.0
         gsPieceName = "Draped Right Back"
-        DrawText(dpP, LLCBackS)
+        DrawText(dpP, lyLCBack)
 
         dpP.X = -(FHip * 3.2)
         dpP.Y = 0.0
-        SeparatePieces(LLCBackS, dpP)
+        SeparatePieces(lyLCBack, dpP)
 
         DropSkirtStraightBack()
 
@@ -2577,7 +2577,7 @@ Module modDressDropSkirts
         FPanelHem.X = WaistLeftDart.X
         FPanelHem.Y = CfHem.Y
 
-        gActiveCAD.SetLayer(-1, LFrontS)
+        gActiveCAD.SetLayer(-1, lyLFront)
         gActiveCAD.SetColor(-1, colLFront)
 
         'Draft Center Front Piece
@@ -2587,9 +2587,9 @@ Module modDressDropSkirts
         dpP0.X = WaistRightDart.X + 0.5
         dpP0.Y = CfWaistPt.Y - 2.0
         gsPieceName = "Skirt Front"
-        DrawText(dpP0, LFrontS)
+        DrawText(dpP0, lyLFront)
 
-        gActiveCAD.SetLayer(-1, LSFrontS)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         'Draft Center Side Front Piece
@@ -2597,9 +2597,9 @@ Module modDressDropSkirts
         dpP0.X = WaistLeftDart.X + 0.5
         dpP0.Y = CfWaistPt.Y - 2.0
         gsPieceName = "Skirt Center Front"
-        DrawText(dpP0, LSFrontS)
+        DrawText(dpP0, lyLSFront)
 
-        gActiveCAD.SetLayer(-1, LSSFrontS)
+        gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
 
         'Draft Side Side Front Piece
@@ -2612,21 +2612,21 @@ Module modDressDropSkirts
         dpP0.X = FSideWaist.X + 0.5
         dpP0.Y = CfWaistPt.Y - 2.0
         gsPieceName = "Skirt Side Front"
-        DrawText(dpP0, LSSFrontS)
+        DrawText(dpP0, lyLSSFront)
 
         SkirtFrontPrincessPanelHemShapes(CfHem, FCenterHem, FPanelHem, WaistRightDart, WaistRightDart, WaistLeftDart, WaistLeftDart, WaistRightDart, WaistLeftDart, FSideHip, FSideHem)
 
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LFrontS, colLFront, False)
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSFrontS, colLSFront, False)
-        If udtSetting.SeamAll > 0.0 Then AddSeams(LSSFrontS, colLSSFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLFront, colLFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSFront, colLSFront, False)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(lyLSSFront, colLSSFront, False)
 
         dpP0.X = -6.0
         dpP0.Y = 0.0
-        SeparatePieces(LSFrontS, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
 
         dpP0.X = -9.0
         dpP0.Y = 0.0
-        SeparatePieces(LSSFrontS, dpP0)
+        SeparatePieces(lyLSSFront, dpP0)
 
         DropSkirtTenGoredBack()
 
@@ -2663,7 +2663,7 @@ Module modDressDropSkirts
         BPanelHem.X = WaistRightDart.X
         BPanelHem.Y = CbHem.Y
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         'Draft Center Back Piece
@@ -2673,9 +2673,9 @@ Module modDressDropSkirts
         dpP0.X = -(gdBodyWidth - 0.5)
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
-        gActiveCAD.SetLayer(-1, LSBackS)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         'Draft Center Side Back Piece
@@ -2683,9 +2683,9 @@ Module modDressDropSkirts
         dpP0.X = WaistLeftDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Skirt Center Back"
-        DrawText(dpP0, LSBackS)
+        DrawText(dpP0, lyLSBack)
 
-        gActiveCAD.SetLayer(-1, LSSBackS)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         'Draft Side Side Back Piece
@@ -2698,28 +2698,28 @@ Module modDressDropSkirts
         dpP0.X = WaistRightDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, LSSBackS)
+        DrawText(dpP0, lyLSSBack)
 
         SkirtBackPrincessPanelHemShapes(CbHem, BCenterHem, BPanelHem, WaistLeftDart, WaistLeftDart, WaistRightDart, WaistRightDart, WaistLeftDart, WaistRightDart, BSideHip, BSideHem)
 
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(LBackS, colLBack, False)
-            AddSeams(LSBackS, colLSBack, False)
-            AddSeams(LSSBackS, colLSSBack, False)
+            AddSeams(lyLBack, colLBack, False)
+            AddSeams(lyLSBack, colLSBack, False)
+            AddSeams(lyLSSBack, colLSSBack, False)
         End If
 
         ' Layout offsets for the three back pieces, each further left than the last.
         dpP0.X = -(13.0)
         dpP0.Y = 0.0
-        SeparatePieces(LSSBackS, dpP0)
+        SeparatePieces(lyLSSBack, dpP0)
 
         dpP0.X = -(18.0)
         dpP0.Y = 0.0
-        SeparatePieces(LSBackS, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
 
         dpP0.X = -(21.0)
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 
@@ -2736,7 +2736,7 @@ Module modDressDropSkirts
         Dim SideSideFrontHem As Point2d
 
         Try
-            gActiveCAD.SetLayer(-1, LFrontS)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             GetHip(FHip, BHip)
@@ -2787,7 +2787,7 @@ Module modDressDropSkirts
             DrawHemlineCurve(CfHem, dpP0, FCenterHem)
             gdFHemline = LENGTHOFARC(CfHem, dpP0, FCenterHem)
 
-            gActiveCAD.SetLayer(-1, LSFrontS)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(WaistLeftDart, WaistRightDart)
 
@@ -2828,7 +2828,7 @@ Module modDressDropSkirts
             DrawHemlineCurve(FPanelHem, dpP0, SideFrontHem)
             gdFHemline = gdFHemline + LENGTHOFARC(FPanelHem, dpP0, SideFrontHem)
 
-            gActiveCAD.SetLayer(-1, LSSFrontS)
+            gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
             AddLineBP(WaistLeftDart, FSideWaist)
 
@@ -2875,34 +2875,34 @@ Module modDressDropSkirts
             End If
 
             If udtSetting.SeamAll > 0.0 Then
-                AddSeams(LFrontS, colLFront, True)
-                AddSeams(LSFrontS, colLSFront, True)
-                AddSeams(LSSFrontS, colLSSFront, True)
+                AddSeams(lyLFront, colLFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
+                AddSeams(lyLSSFront, colLSSFront, True)
             End If
 
             dpP0.X = -3.0
             dpP0.Y = CfWaistPt.Y - 2.0
             gsPieceName = "Skirt Front"
-            DrawText(dpP0, LFrontS)
+            DrawText(dpP0, lyLFront)
 
             dpP0.X = WaistLeftDart.X + 0.5
             dpP0.Y = CfWaistPt.Y - 2.0
             gsPieceName = "Center Front"
-            DrawText(dpP0, LSFrontS)
+            DrawText(dpP0, lyLSFront)
 
             dpP0.X = FSideHip.X + 0.5
             dpP0.Y = CfWaistPt.Y - 2.0
             gsPieceName = "Skirt Side Front"
-            DrawText(dpP0, LSSFrontS)
+            DrawText(dpP0, lyLSSFront)
 
             ' Offsets scale with HemFlare: 2.5 and 4.5 times.
             dpP0.X = -(2.5 * udtSetting.HemFlare)
             dpP0.Y = 0.0
-            SeparatePieces(LSFrontS, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             dpP0.X = -(4.5 * udtSetting.HemFlare)
             dpP0.Y = 0.0
-            SeparatePieces(LSSFrontS, dpP0)
+            SeparatePieces(lyLSSFront, dpP0)
 
             DropSkirtFlaredTenGoredBack()
 
@@ -2944,7 +2944,7 @@ Module modDressDropSkirts
         BPanelHem.X = WaistRightDart.X
         BPanelHem.Y = CbHem.Y
 
-        gActiveCAD.SetLayer(-1, LBackS)
+        gActiveCAD.SetLayer(-1, lyLBack)
         gActiveCAD.SetColor(-1, colLBack)
 
         dAngle = INCHtoRAD(WaistLeftDart, BCenterHem, udtSetting.HemFlare / 2)
@@ -2970,7 +2970,7 @@ Module modDressDropSkirts
         DrawHemlineCurve(CbHem, dpP1, BCenterHem)
         gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
 
-        gActiveCAD.SetLayer(-1, LSBackS)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         SideBackHem.X = WaistLeftDart.X
@@ -3012,7 +3012,7 @@ Module modDressDropSkirts
         DrawHemlineCurve(BPanelHem, dpP1, SideBackHem)
         gdBHemline = LENGTHOFARC(BPanelHem, dpP1, SideBackHem) + gdHemLength + gdBHemlineExt
 
-        gActiveCAD.SetLayer(-1, LSSBackS)
+        gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
         ' Inner hem point of the side back piece. It starts under the side gore line before it is
@@ -3063,36 +3063,36 @@ Module modDressDropSkirts
         End If
 
         If udtSetting.SeamAll > 0.0 Then
-            AddSeams(LBackS, colLBack, True)
-            AddSeams(LSBackS, colLSBack, True)
-            AddSeams(LSSBackS, colLSSBack, True)
+            AddSeams(lyLBack, colLBack, True)
+            AddSeams(lyLSBack, colLSBack, True)
+            AddSeams(lyLSSBack, colLSSBack, True)
         End If
 
         dpP0.X = WaistLeftDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Center Back"
-        DrawText(dpP0, LSBackS)
+        DrawText(dpP0, lyLSBack)
 
         dpP0.X = WaistRightDart.X + 0.5
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Skirt Side Back"
-        DrawText(dpP0, LSSBackS)
+        DrawText(dpP0, lyLSSBack)
 
         dpP0.X = -(gdBodyWidth - 0.5)
         dpP0.Y = CbWaistPt.Y - 2.0
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, LBackS)
+        DrawText(dpP0, lyLBack)
 
         ' Offsets of 6, 8 and 10 times HemFlare lay the three back pieces apart.
         dpP0.X = -6 * udtSetting.HemFlare
         dpP0.Y = 0.0
-        SeparatePieces(LSSBackS, dpP0)
+        SeparatePieces(lyLSSBack, dpP0)
         dpP0.X = -8 * udtSetting.HemFlare
         dpP0.Y = 0.0
-        SeparatePieces(LSBackS, dpP0)
+        SeparatePieces(lyLSBack, dpP0)
         dpP0.X = -10 * udtSetting.HemFlare
         dpP0.Y = 0.0
-        SeparatePieces(LBackS, dpP0)
+        SeparatePieces(lyLBack, dpP0)
 
     End Sub
 

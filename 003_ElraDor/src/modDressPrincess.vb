@@ -28,7 +28,7 @@ Module modDressPrincess
         ' Any exception stops drawing part-way and is passed to GeneralError with this method's
         ' name. Nothing here removes entities already added to the drawing.
         Try
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             '       For calculation purposes measurements at the A-Line Dress will be treated like Blouse Measurements.
@@ -65,7 +65,7 @@ Module modDressPrincess
 
             '       Draw Collar - Call Draw Neckline in ModNecklines
             '       This aesthetic style line is the outline of the Under Collar and the Outer Collar of the complete closed Collar assembly.
-            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lnFrontP, colUFront)
+            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -120,7 +120,7 @@ Module modDressPrincess
             Call modMarkings.FilledRectangleMarking(P0)
             Call modMarkings.FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, lnUSFront)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call modArmholeCalculations.DrawLowerFrontArmhole(ArmscyeBottom, FArmDepth)
             Call modCalculations.Locate(FUDartPoint, ArmscyeBottom, 2, P0)
@@ -160,23 +160,23 @@ Module modDressPrincess
             ' gsPieceName is a global read by the text call, so it must be set immediately before
             ' each DrawText or DrawStyleText call.
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = (FArmDepth.X + 4)
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call modText.DrawText(dpP0, lnUSFront)
+            Call modText.DrawText(dpP0, lyUSFront)
 
             '       Add Seamlines to Patterns
             '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
             ' A zero or negative SeamAll skips seam allowances on both layers, but the pieces are
             ' still separated.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
             ' Only the Side Front layer is moved by the returned offset. The Front layer stays
             ' where it was drawn.
             Call modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As System.Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -190,7 +190,7 @@ Module modDressPrincess
     ''' </summary>
     Friend Sub DressArmscyePrincessBack()
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         Call modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -216,10 +216,10 @@ Module modDressPrincess
         gdpBSideWaist.Y = BSideWaist.Y
 
         '       Identify Neckline Coordinates
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lnBackP, colUBack)
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
         ' Layer and color are set again after DrawNecklineBack, so the following lines go to
-        ' lnBackP whatever that routine left active.
-        gActiveCAD.SetLayer(-1, lnBackP)
+        ' lyUBack whatever that routine left active.
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -270,7 +270,7 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
@@ -279,7 +279,7 @@ Module modDressPrincess
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         ' Side Back moves first, and its offset is kept in gdSideBackXOffset. Back then moves 3
         ' units further left, and its offset is kept in gdBackXOffset. An offset X of -10 puts
@@ -289,7 +289,7 @@ Module modDressPrincess
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
 
         gdBackXOffset = dpP0.X
 
@@ -300,7 +300,7 @@ Module modDressPrincess
             '       This version is taken and excerpted from Function GetGarmentRegion()
             '       For calculation purposes A-Line Dress measurements will be modified to be treated as Blouse Measurements.
 
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -326,7 +326,7 @@ Module modDressPrincess
 
             '       Draw Collar - Call Draw Neckline in ModNecklines
             '       This aesthetic style line is the outline of the Under Collar and the Outer Collar of the complete closed Collar assembly.
-            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lnFrontP, colUFront)
+            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -376,7 +376,7 @@ Module modDressPrincess
 
             '       End Right Side Dart draw
 
-            gActiveCAD.SetLayer(-1, lnUSFront)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call modFunctionCalls.AddLineBP(ShoulderLeft, ShoulderPt)
             Call modArmholeCalculations.DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
@@ -406,19 +406,19 @@ Module modDressPrincess
             dpP0.X = (ShoulderRight.X + 2)
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = (FArmDepth.X + 4)
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call modText.DrawText(dpP0, lnUSFront)
+            Call modText.DrawText(dpP0, lyUSFront)
 
             '       Add Seamlines to Patterns
             '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
             Call modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As System.Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -428,7 +428,7 @@ Module modDressPrincess
 
     Friend Sub DressShoulderPrincessBack()
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         Call modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -456,8 +456,8 @@ Module modDressPrincess
         ' The globals gdpLeftBackDt, gdpRightBackDt and gdpBShoulderDtPt used below are read after
         ' CalcBackShoulderDarts and the neckline call, so both calls must stay ahead of the
         ' shoulder lines.
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lnBackP, colUBack)
-        gActiveCAD.SetLayer(-1, lnBackP)
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -502,7 +502,7 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
@@ -511,14 +511,14 @@ Module modDressPrincess
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
         Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
 
         gdBackXOffset = dpP0.X
 
@@ -527,7 +527,7 @@ Module modDressPrincess
     Friend Sub DressNecklinePrincessFront()
         Try
             '       For calculation purposes measurements at the A-Line Dress will be treated like Blouse Measurements.
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -551,7 +551,7 @@ Module modDressPrincess
             WaistLeftDart.X = gdpEmpireFLDart.X : WaistLeftDart.Y = gdpEmpireFLDart.Y
             Call modEmpireWaistlines.GetEmpireFinLength(FrontFinLength, BackFinLength)
 
-            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lnFrontP, colUFront)
+            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -577,7 +577,7 @@ Module modDressPrincess
             Call modMarkings.FilledRectangleMarking(P0)
             Call modMarkings.FilledRectangleMarking(P1)
 
-            gActiveCAD.SetLayer(-1, lnUSFront)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call modDrawShoulderlines.DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
             Call modArmholeCalculations.DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
@@ -610,19 +610,19 @@ Module modDressPrincess
             dpP0.Y = FArmDepth.Y - 1
 
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 4
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call modText.DrawText(dpP0, lnUSFront)
+            Call modText.DrawText(dpP0, lyUSFront)
 
             '       Add Seamlines to Patterns
             '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
             Call modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As System.Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -632,7 +632,7 @@ Module modDressPrincess
 
     Friend Sub DressNecklinePrincessBack()
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         Call modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -649,9 +649,9 @@ Module modDressPrincess
         gdpBSideWaist.X = BSideWaist.X
         gdpBSideWaist.Y = BSideWaist.Y
         Call modCalculations.Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lnBackP, colUBack)
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         ' The seam runs straight from the neckline dart leg to BUDartPoint on each piece, without
         ' the shoulder-dart curve of the Shoulder variant.
@@ -688,7 +688,7 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
@@ -697,25 +697,25 @@ Module modDressPrincess
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
         Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
 
         gdBackXOffset = dpP0.X
 
     End Sub ' end DressNecklinePrincessBack()
 
     Friend Sub DressPrincessPanelFront()
-        ' Draws three front pieces: the Front, the Front Center Panel on lnUSFront and the Side
-        ' Front on lnSFront. Unlike the empire routines, this one keeps the dress waist length and
+        ' Draws three front pieces: the Front, the Front Center Panel on lyUSFront and the Side
+        ' Front on lyUSSFront. Unlike the empire routines, this one keeps the dress waist length and
         ' takes Blousing off the fin lengths instead of the side waist.
         Try
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -763,7 +763,7 @@ Module modDressPrincess
             SideFUDartPoint.X = FUDartPoint.X - 3
             SideFUDartPoint.Y = FUDartPoint.Y - udtSetting.UFDartLength - 1
 
-            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lnFrontP, colUFront)
+            Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -826,7 +826,7 @@ Module modDressPrincess
             Call modFunctionCalls.AddLineBP(WaistRightDart, dpP0)
             Dim SideWaistRightLength As Double = modCalculations.LINELENGTH(WaistRightDart, dpP0)
 
-            gActiveCAD.SetLayer(-1, lnUSFront)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
 
             Call modFunctionCalls.AddLineBP(ShoulderLeft, ShoulderPt)
@@ -861,7 +861,7 @@ Module modDressPrincess
             ' and the bust dart leg.
             Dim SideFrontLeng As Double = modCalculations.LINELENGTH(SideWaistRightDart, WaistLeftDart)
 
-            gActiveCAD.SetLayer(-1, lnSFront)
+            gActiveCAD.SetLayer(-1, lyUSSFront)
             gActiveCAD.SetColor(-1, colUSSFront)
             Call modFunctionCalls.AddLineBP(ArmscyeBottom, SideFUDartPoint)
             Call modMarkings.FilledRectangleMarking(SideFUDartPoint)
@@ -901,29 +901,29 @@ Module modDressPrincess
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = SideWaistRightDart.X + 0.5
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front Center Panel"
-            Call modText.DrawText(dpP0, lnUSFront)
+            Call modText.DrawText(dpP0, lyUSFront)
 
             dpP0.X = FArmDepth.X + 1
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call modText.DrawText(dpP0, lnSFront)
+            Call modText.DrawText(dpP0, lyUSSFront)
 
             '       Add Seamlines to Patterns
             '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnSFront, colUSSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSSFront, colUSSFront, True)
             Call modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSFront, dpP0)
             ' The Front Center Panel moves by the returned offset and the Side Front moves 3 units
             ' further left. The Front stays in place.
             dpP0.X = dpP0.X - 3
-            Call modMarkings.SeparatePieces(lnSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSSFront, dpP0)
         Catch ex As System.Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             Call modErrorCodes.GeneralError(sProcName, ex)
@@ -935,7 +935,7 @@ Module modDressPrincess
     ''' </summary>
     Friend Sub DressPrincessPanelBack()
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         FrontFinLength = FrontFinLength - udtSetting.Blousing
@@ -989,8 +989,8 @@ Module modDressPrincess
 
         '       Identify Dart Shape
         Call modDartCalculations.CalcBackShoulderDarts()
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lnBackP, colUBack)
-        gActiveCAD.SetLayer(-1, lnBackP)
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
@@ -1075,7 +1075,7 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 1
         dpP0.Y = BUDartPoint.Y + 1
@@ -1090,7 +1090,7 @@ Module modDressPrincess
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSSBack, colUSSBack, True)
         ' Each piece steps 3 units further left. An offset X of -10 puts Side Back at -10, the
@@ -1102,7 +1102,7 @@ Module modDressPrincess
         dpP0.X = dpP0.X - 3
         Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
     End Sub ' end DressPrincesssPanelBack()
@@ -1116,7 +1116,7 @@ Module modDressPrincess
         Dim RuchingExt As Double = 0
 
         Try
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
             Call modDartCalculations.GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -1155,7 +1155,7 @@ Module modDressPrincess
             End Select
             ' fnBoleroLapel2 used for the Ruched Blouse example
 
-            Call modNecklineClosuresFront.DrawAlternateCenterFront(P0, RuchingExt, FExtension, HemAllowance, lnFrontP, colUFront)
+            Call modNecklineClosuresFront.DrawAlternateCenterFront(P0, RuchingExt, FExtension, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -1231,7 +1231,7 @@ Module modDressPrincess
             Call modFunctionCalls.AddLineBP(dpP0, dpP1)
 
             '       Draw Armhole details
-            gActiveCAD.SetLayer(-1, lnUSFront)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             Call modFunctionCalls.AddLineBP(ShoulderLeft, ShoulderPt)
 
@@ -1288,21 +1288,21 @@ Module modDressPrincess
             '       fnames - 2nd quadrant
             dpP0.X = ShoulderRight.X + 2 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call modText.DrawText(dpP0, lnUSFront)
+            Call modText.DrawText(dpP0, lyUSFront)
 
             '       Add Seamlines to Patterns
             '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
 
             If udtStyle.ULength = 2 Then Call modPeplumStyles.BeltFront()
             Call modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As System.Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -1316,7 +1316,7 @@ Module modDressPrincess
     ''' </summary>
     Friend Sub DressRuchedInsetBack()
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         Call modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -1332,7 +1332,7 @@ Module modDressPrincess
         PtOne.X = -gdBodyWidth
         ' The center-back origin sits at Cb - BNeckDepth on the center back line X = -gdBodyWidth.
         PtOne.Y = udtMeas.Cb - udtSetting.BNeckDepth
-        Call modNecklineClosuresBack.DrawAlternateCenterBack(PtOne, BackFinLength, HemAllowance, 0, lnBackP, colUBack)
+        Call modNecklineClosuresBack.DrawAlternateCenterBack(PtOne, BackFinLength, HemAllowance, 0, lyUBack, colUBack)
         Depth = udtMeas.Cb / 2
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
@@ -1398,7 +1398,7 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
@@ -1407,7 +1407,7 @@ Module modDressPrincess
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         If udtStyle.ULength = 2 Then Call modPeplumStyles.BeltBack()
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
@@ -1415,7 +1415,7 @@ Module modDressPrincess
         gdSideBackXOffset = dpP0.X
 
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub ' end DressRuchedInsetBack()
 
@@ -1429,7 +1429,7 @@ Module modDressPrincess
         '       used for all Ruched Side Dresses including Bra2Minidress
 
         Try
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
             Call modDartCalculations.GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -1454,7 +1454,7 @@ Module modDressPrincess
             HemAllowance = udtSetting.SeamAll
 
             ' An angle of 0 is passed, so no side bust dart is pivoted in this style.
-            Call modNecklines.DrawNecklineFront(0, FrontFinLength, BustAdj, HemAllowance, lnFrontP, colUFront)
+            Call modNecklines.DrawNecklineFront(0, FrontFinLength, BustAdj, HemAllowance, lyUFront, colUFront)
 
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y ' Note new point names replace the existing points names NeckTop & NeckBottom at the Outer Collar location.
 
@@ -1503,9 +1503,9 @@ Module modDressPrincess
             ' The label sits halfway between center front and the side edge.
             dpP0.X = ArmscyeTop.X / 2 : dpP0.Y = ArmscyeTop.Y
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
 
             If udtStyle.BeltedFront = True Or udtStyle.ULength = 2 Then Call modPeplumStyles.BeltFront()
 
@@ -1524,7 +1524,7 @@ Module modDressPrincess
     Friend Sub DressRuchedSideBack(ByVal FArmPoint As modStructures.Point2d)
         Dim BArmPoint As modStructures.Point2d
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -1544,8 +1544,8 @@ Module modDressPrincess
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth - CbWaist - udtSetting.Armdrop ' Set the DepthMeasirement value here
 
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lnBackP, colUBack)
-        gActiveCAD.SetLayer(-1, lnBackP)
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, lyUBack, colUBack)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
 
@@ -1571,12 +1571,12 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         '       Separate the front & back groups
         dpP0.X = ArmscyeTop.X * 0.67 : dpP0.Y = 0
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
 
         BArmPoint.X = ArmscyeTop.X : BArmPoint.Y = ArmscyeTop.Y
@@ -1615,7 +1615,7 @@ Module modDressPrincess
         End If
 
         '       Draw upper side shell
-        gActiveCAD.SetLayer(-1, lnUSFront)
+        gActiveCAD.SetLayer(-1, lyUSFront)
         gActiveCAD.SetColor(-1, colUSFront)
         dpP1.X = FArmPoint.X - 0.05 : dpP1.Y = FArmPoint.Y - 0.25
         Call modFunctionCalls.AddArcBP(FArmPoint, dpP1, FArmDepth)
@@ -1660,7 +1660,7 @@ Module modDressPrincess
         dpP1.X = FArmDepth.X : dpP1.Y = FrontFinLength + 2
         Call modMarkings.DrawGrainline(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
 
         ' Half of the panel hem is credited to each of the front and back hemlines. A 4-unit panel
         ' hem adds 2 to each.
@@ -1668,12 +1668,12 @@ Module modDressPrincess
         gdBHemline = gdBHemline + (LegLength / 2)
         dpP0.X = BArmPoint.X + 1 : dpP0.Y = FArmDepth.Y - 2
         gsPieceName = "Side Panel"
-        Call modText.DrawText(dpP0, lnUSFront)
+        Call modText.DrawText(dpP0, lyUSFront)
 
         '       Separate the front & back groups
         dpP0.X = -(4 + (udtSetting.ChestEase / 2)) : dpP0.Y = 0
         ' The offset grows with chest ease. ChestEase 2 moves the panel by -5.
-        Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+        Call modMarkings.SeparatePieces(lyUSFront, dpP0)
 
     End Sub ' end DressRuchedSidePanel()
 
@@ -1685,7 +1685,7 @@ Module modDressPrincess
         Try
             Dim CenterFrontPt As modStructures.Point2d
 
-            gActiveCAD.SetLayer(-1, lnFrontP)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             Call modNecklineCalculations.GetExtensions(FExtension, 0)
             Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
@@ -1739,7 +1739,7 @@ Module modDressPrincess
             ' The center-front origin sits 1 unit toward the hem from armhole depth, level with
             ' the top edge drawn next.
             CenterFrontPt.X = 0 : CenterFrontPt.Y = FArmDepth.Y + 1
-            Call modNecklineClosuresFront.DrawAlternateCenterFront(CenterFrontPt, FrontFinLength, FExtension, HemAllowance, lnFrontP, colUFront)
+            Call modNecklineClosuresFront.DrawAlternateCenterFront(CenterFrontPt, FrontFinLength, FExtension, HemAllowance, lyUFront, colUFront)
 
             ' The princess seam now starts straight above FUDartPoint at armhole depth, and the
             ' Front and Side Front share this point.
@@ -1765,7 +1765,7 @@ Module modDressPrincess
             Call modMarkings.FilledRectangleMarking(P1)
 
             '       NOTE:   Here is an example of what the Dart will look like generated in 3D Body " BusStopRightPoint"
-            gActiveCAD.SetLayer(-1, lnUSFront)
+            gActiveCAD.SetLayer(-1, lyUSFront)
             gActiveCAD.SetColor(-1, colUSFront)
             '       draw line from shoulder left down to armscyebottom.
             dpP0.X = FArmDepth.X : dpP0.Y = FArmDepth.Y + 1
@@ -1804,19 +1804,19 @@ Module modDressPrincess
             dpP0.X = ShoulderRight.X + 1
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Front"
-            Call modText.DrawStyleText(dpP0, fnFrontP)
+            Call modText.DrawStyleText(dpP0, lyUFront)
 
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
-            Call modText.DrawText(dpP0, lnUSFront)
+            Call modText.DrawText(dpP0, lyUSFront)
 
             '       Add Seamlines to Patterns
             '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnFrontP, colUFront, True)
-            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnUSFront, colUSFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUFront, colUFront, True)
+            If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSFront, colUSFront, True)
             Call modMarkings.GetSeparatePiecesFrontOffset(dpP0)
-            Call modMarkings.SeparatePieces(lnUSFront, dpP0)
+            Call modMarkings.SeparatePieces(lyUSFront, dpP0)
 
         Catch ex As System.Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -1832,7 +1832,7 @@ Module modDressPrincess
 
         Dim CenterBackPt As modStructures.Point2d
 
-        gActiveCAD.SetLayer(-1, lnBackP)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
         Call modSheathHemlineShapes.GetDressWaistLength(FrontFinLength, BackFinLength)
         Call modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
@@ -1854,7 +1854,7 @@ Module modDressPrincess
         CenterBackPt.X = -gdBodyWidth : CenterBackPt.Y = BArmDepth.Y + 1
         '       place origin of this neckline drawing proc one inch above the inner armhole of the side back
 
-        Call modNecklineClosuresBack.DrawAlternateCenterBack(CenterBackPt, BackFinLength, HemAllowance, 0, lnBackP, colUBack)
+        Call modNecklineClosuresBack.DrawAlternateCenterBack(CenterBackPt, BackFinLength, HemAllowance, 0, lyUBack, colUBack)
 
         ' ShoulderRight is reused as the top of the princess seam, at BUDartPoint.X and armhole
         ' depth.
@@ -1908,7 +1908,7 @@ Module modDressPrincess
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Back"
-        Call modText.DrawText(dpP0, lnBackP)
+        Call modText.DrawText(dpP0, lyUBack)
 
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = BUDartPoint.Y + 1
@@ -1917,13 +1917,13 @@ Module modDressPrincess
 
         '       Add Seamlines to Patterns
         '       Topstitching markings for a Jacket will not be tested for at this time and are added to all Pattern Pieces.
-        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lnBackP, colUBack, True)
+        If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUBack, colUBack, True)
         If udtSetting.SeamAll > 0 Then Call modMarkings.AddSeams(lyUSBack, colUSBack, True)
         Call modMarkings.GetSeparatePiecesBackOffset(dpP0)
         Call modMarkings.SeparatePieces(lyUSBack, dpP0)
         gdSideBackXOffset = dpP0.X
         dpP0.X = dpP0.X - 3
-        Call modMarkings.SeparatePieces(lnBackP, dpP0)
+        Call modMarkings.SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
     End Sub ' end DressBandeauShoulderPrincessBack()
 End Module ' end module modDressPrinces()

@@ -133,21 +133,21 @@ Module modNecklineFacings
 						' The swing design draws both the front and back pieces itself, seams
 						' included, and then leaves the sub. The back-facing choice and piece
 						' separation below never run for it.
-						DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength - udtSetting.CfExtension, glLAY_FACING_FRONT, colFacingFront)
+						DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength - udtSetting.CfExtension, lyFacingFront, colFacingFront)
 						DrawCenterFrontFacing(BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension)
 						DrawFacingFrontShoulderLine(CfNeckPt)
 						TunicNecklineFrontFacing()
 						If udtSetting.SeamAll > 0 Then
-							AddSeams(glLAY_FACING_FRONT, colFacingFront, True)
+							AddSeams(lyFacingFront, colFacingFront, True)
 						End If
 						'draw the back facing part
-						DrawBackNeckline(BackFinLength - udtSetting.CbExtension, glLAY_FACING_BACK, colFacingBack)
+						DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyFacingBack, colFacingBack)
 						DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, BExtension)
 						DrawFacingBackShoulderLine(CbNeckPt)
 						DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
 						DrawBackLowerOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
 						If udtSetting.SeamAll > 0 Then
-							AddSeams(glLAY_FACING_BACK, colFacingBack, True)
+							AddSeams(lyFacingBack, colFacingBack, True)
 
 						End If
 						Exit Sub 'with asymetrical fronts
@@ -164,7 +164,7 @@ Module modNecklineFacings
 						' lower edges below still apply.
 						PleatedFrontNeckFacing()
 					Case Else
-						DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength - udtSetting.CfExtension, glLAY_FACING_FRONT, colFacingFront)
+						DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength - udtSetting.CfExtension, lyFacingFront, colFacingFront)
 				End Select
 				' Order matters here. DrawCenterFrontFacing rewrites the module CfNeckPt that is
 				' passed on next, and the shoulder line sets FShoulderPt for DrawLowerOutsideEdge.
@@ -172,7 +172,7 @@ Module modNecklineFacings
 				DrawFacingFrontShoulderLine(CfNeckPt)
 				DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 				If udtSetting.SeamAll > 0 Then 'draws seamline for the front facing only
-					AddSeams(glLAY_FACING_FRONT, colFacingFront, True)
+					AddSeams(lyFacingFront, colFacingFront, True)
 				End If
 		End Select
 
@@ -201,16 +201,16 @@ Module modNecklineFacings
 
 				dpP0.X = MaxZoom.X + 25
 				dpP0.Y = 0.0#
-				SeparatePieces(glLAY_FACING_FRONT, dpP0)
+				SeparatePieces(lyFacingFront, dpP0)
 				dpP0.Y = 0.0#
-				SeparatePieces(glLAY_FACING_BACK, dpP0)
+				SeparatePieces(lyFacingBack, dpP0)
 			Case Else
 				' With hem shape 7 or 9 the back layer is shifted here. If gbComboFacing is also
 				' set, it is shifted a second time below.
 				If udtStyle.HemShape = 7 Or udtStyle.HemShape = 9 Then
 					dpP0.X = -3
 					dpP0.Y = 0.0#
-					SeparatePieces(glLAY_FACING_BACK, dpP0)
+					SeparatePieces(lyFacingBack, dpP0)
 				End If
 		End Select
 
@@ -218,7 +218,7 @@ Module modNecklineFacings
 			'separate them along the y axis to see both pieces:
 			dpP0.X = -3
 			dpP0.Y = 0.0#
-			SeparatePieces(glLAY_FACING_BACK, dpP0)
+			SeparatePieces(lyFacingBack, dpP0)
 		End If
 	End Sub
 
@@ -228,7 +228,7 @@ Module modNecklineFacings
 	''' </summary>
 	Friend Sub PleatedFrontNeckFacing()
 
-		gActiveCAD.SetLayer(-1, glLAY_FACING_FRONT)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 		' Refetched so that the arcs do not depend on whatever CfNeckPt the caller left.
 		GetCfNeckPoint(CfNeckPt)
@@ -286,13 +286,13 @@ Module modNecklineFacings
 			Case 24 'pleated front facing
 				PleatedFrontNeckFacing()
 			Case Else
-				DrawFrontNeckline(BustAdj, 0, FrontFinLength - udtSetting.CfExtension, glLAY_FACING_FRONT, colFacingFront)
+				DrawFrontNeckline(BustAdj, 0, FrontFinLength - udtSetting.CfExtension, lyFacingFront, colFacingFront)
 		End Select
 		DrawCenterFrontFacing(BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension)
 		DrawFacingFrontShoulderLine(CfNeckPt)
 		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 		If udtSetting.SeamAll > 0 Then 'draws seamline for the front facing only
-			AddSeams(glLAY_FACING_FRONT, colFacingFront, True)
+			AddSeams(lyFacingFront, colFacingFront, True)
 		End If
 
 		'back neck facings
@@ -357,7 +357,7 @@ Module modNecklineFacings
 			Case 24 'pleated front facing
 				PleatedFrontNeckFacing()
 			Case Else
-				DrawFrontNeckline(BustAdj, 0, FrontFinLength - udtSetting.CfExtension, glLAY_FACING_FRONT, colFacingFront)
+				DrawFrontNeckline(BustAdj, 0, FrontFinLength - udtSetting.CfExtension, lyFacingFront, colFacingFront)
 		End Select
 		DrawCenterFrontFacing(BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension)
 		DrawFacingFrontShoulderLine(CfNeckPt)
@@ -365,7 +365,7 @@ Module modNecklineFacings
 		' The tie front facing gets no seam allowance here.
 		If udtStyleText.UStyle <> "Tie Front" Then
 			If udtSetting.SeamAll > 0 Then 'draws seamline for the front facing only
-				AddSeams(glLAY_FACING_FRONT, colFacingFront, True)
+				AddSeams(lyFacingFront, colFacingFront, True)
 			End If
 		End If
 		'back neck facings
@@ -384,7 +384,7 @@ Module modNecklineFacings
 			'separate them along the y axis to see both pieces:
 			dpP0.X = -3
 			dpP0.Y = 0.0#
-			SeparatePieces(glLAY_FACING_BACK, dpP0)
+			SeparatePieces(lyFacingBack, dpP0)
 		End If
 
 	End Sub
@@ -396,7 +396,7 @@ Module modNecklineFacings
 	''' </summary>
 	Friend Sub DrawFacingFrontShoulderLine(CfNeckPt As Point2d)
 
-		gActiveCAD.SetLayer(-1, glLAY_FACING_FRONT)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 		'draw the shoulder line of the facing
 		Select Case udtStyle.FNeckline
@@ -441,7 +441,7 @@ Module modNecklineFacings
 		Dim P1 As Point2d = Nothing
 		Dim FacingWidth As Double = Nothing
 
-		gActiveCAD.SetLayer(-1, glLAY_FACING_FRONT)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 
 		' Combo facings replace the whole neckline-based outline.
@@ -449,9 +449,9 @@ Module modNecklineFacings
 			'Create the front facings
 			Select Case udtStyle.FDarts
 				Case 0	'no darts
-					ComboNoDartArmholeFacingFront(glLAY_FACING_FRONT, colFacingFront)
+					ComboNoDartArmholeFacingFront(lyFacingFront, colFacingFront)
 				Case Else
-					ComboSheathArmholeFacingFront(glLAY_FACING_FRONT, colFacingFront)
+					ComboSheathArmholeFacingFront(lyFacingFront, colFacingFront)
 			End Select
 		Else
 			' This waist-point swap is repeated in DrawLowerOutsideEdge and DrawCenterFrontFacing.
@@ -741,7 +741,7 @@ Module modNecklineFacings
 		'----------------------------------------------------------------------------------
 		Dim FacingWidth As Double = Nothing
 
-		gActiveCAD.SetLayer(-1, glLAY_FACING_FRONT)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 
 		'get the front and back hip sideseam points
@@ -1152,7 +1152,7 @@ Module modNecklineFacings
 	End Sub 'draws the lower outside edge of the FRONT facing
 
 	Friend Sub DrawCenterFrontFacing(BustAdj As Double, FrontFinLength As Double, FExtension As Double)
-		gActiveCAD.SetLayer(-1, glLAY_FACING_FRONT)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 		'--------------------------------
 
@@ -1207,16 +1207,16 @@ Module modNecklineFacings
 						CfHem.X = 0
 						CfHem.Y = CfNeckPt.Y - udtSetting.FacingWidth
 				End Select
-				DrawFrontNoClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, 0.0#, glLAY_FACING_FRONT, colFacingFront)
+				DrawFrontNoClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, 0.0#, lyFacingFront, colFacingFront)
 
 			Case 3, 4
-				DrawSingleBreastedClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+				DrawSingleBreastedClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 
 			Case 100, 2
 				If udtStyleText.UStyle = "Jeans" And udtSetting.ZipperType = 3 Then
 					CfHem.X = 0
 					CfHem.Y = FrontFinLength
-					DrawSingleBreastedClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+					DrawSingleBreastedClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 				Else
 					CfHem.X = 0
 					CfHem.Y = CfNeckPt.Y - udtSetting.FacingWidth
@@ -1225,7 +1225,7 @@ Module modNecklineFacings
 							CfHem.X = 0
 							CfHem.Y = CfNeckPt.Y - udtSetting.FacingWidth - 2 + udtSetting.FNeckHeight
 					End Select
-					DrawFrontZipperClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, 0.0#, glLAY_FACING_FRONT, colFacingFront)
+					DrawFrontZipperClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, 0.0#, lyFacingFront, colFacingFront)
 				End If
 
 			Case 17
@@ -1233,25 +1233,25 @@ Module modNecklineFacings
 					Case "Pie Wedge Top"
 						CfHem.X = 0
 						CfHem.Y = CfNeckPt.Y - udtSetting.FacingWidth
-						DrawFrontZipperClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, 0.0#, glLAY_FACING_FRONT, colFacingFront)
+						DrawFrontZipperClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, 0.0#, lyFacingFront, colFacingFront)
 					Case Else
-						DrawSingleBreastedClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+						DrawSingleBreastedClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 				End Select
 
 			Case 12
-				DrawSurpliceClosure(FExtension, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+				DrawSurpliceClosure(FExtension, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 
 			Case 5
-				DrawButtonPlacketClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+				DrawButtonPlacketClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 
 			Case 8
-				DrawHiddenPlacketClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+				DrawHiddenPlacketClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 
 			Case 10 'vee front closure
-				DrawVeeFrontClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, glLAY_FACING_FRONT, colFacingFront)
+				DrawVeeFrontClosure(FExtension, CfNeckPt, FNeckPt, CfHem, HemAllowance, lyFacingFront, colFacingFront)
 
 			Case 11 'diagonal closure
-				DrawDiagonalClosure(FExtension, CfNeckPt, CfHem, glLAY_FACING_FRONT, colFacingFront)
+				DrawDiagonalClosure(FExtension, CfNeckPt, CfHem, lyFacingFront, colFacingFront)
 			' Other closures draw no center front edge, only the label.
 			Case Else
 
@@ -1261,7 +1261,7 @@ Module modNecklineFacings
 		dpP0.Y = CfNeckPt.Y - 0.5
 		' DrawText reads gsPieceName, so the name must be set first.
 		gsPieceName = "Neck Facing Front"
-		DrawText(dpP0, glLAY_FACING_FRONT)
+		DrawText(dpP0, lyFacingFront)
 
 	End Sub 'center front facing
 
@@ -1348,7 +1348,7 @@ Module modNecklineFacings
 		Dim p10 As Point2d = Nothing
 		Dim p11 As Point2d = Nothing
 
-		gActiveCAD.SetLayer(-1, glLAY_FACING_FRONT)
+		gActiveCAD.SetLayer(-1, lyFacingFront)
 		gActiveCAD.SetColor(-1, colFacingFront)
 
 		' Refetched, so any waist-point swap made by DrawCenterFrontFacing does not carry over.

@@ -338,16 +338,16 @@ Module modNecklineShapesFront
                         gdpNeckBottom.Y = NeckBottom.Y
                         ' Pieces other than facings draw this arc on the diamond mark layer.
                         If giComponentFlag <> FacingPatternPiece Then
-                            gActiveCAD.SetLayer(-1, idiamondmark)
+                            gActiveCAD.SetLayer(-1, lyUSFront)
                             gActiveCAD.SetColor(-1, colUSFront)
                         End If
                         NeckTop.X = NeckTop.X
                         NeckTop.Y = NeckTop.Y
                         AddArcBP(NeckTop, dpP1, FNeckPt)
                         gdFNeckLength = LengthOfArc(NeckTop, dpP1, FNeckPt)
-                        ' Layer and colour are forced to iMainLayer afterwards, whatever layer the
+                        ' Layer and colour are forced to lyUFront afterwards, whatever layer the
                         ' caller chose.
-                        gActiveCAD.SetLayer(-1, iMainLayer)
+                        gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
                     Case Else
                         'marks above neck
@@ -364,7 +364,7 @@ Module modNecklineShapesFront
                 End Select
                 ' Facings draw the CF arc that follows on the mirror layer.
                 If giComponentFlag = FacingPatternPiece Then
-                    gActiveCAD.SetLayer(-1, iMirror)
+                    gActiveCAD.SetLayer(-1, lyFacingFront)
                     gActiveCAD.SetColor(-1, colFacingFront)
                 End If
 
@@ -1695,7 +1695,7 @@ Module modNecklineShapesFront
         AddArcBP(gdpFNeckPt, dpP1, gdpNeckTop)
 
         'draws Center front lines for the neckband
-        gActiveCAD.SetLayer(-1, iMainLayer)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
         ' The CF neck point is placed 3 below the neck bottom point.
         CfNeckPt.Y = gdpNeckBottom.Y - 3
@@ -1896,7 +1896,7 @@ samevee:
         Dim dpNeck As New Point2d
         Dim dpCfYoke As New Point2d
 
-        gActiveCAD.SetLayer(-1, iYoke)
+        gActiveCAD.SetLayer(-1, lyYFront)
         gActiveCAD.SetColor(-1, colYFront)
 
         GetCfNeckPoint(dpCfNeck)
@@ -1969,13 +1969,13 @@ samevee:
                 If udtStyle.YokeSeam <> giYokeSeamSlant Then
                     Select Case udtStyle.UClosure
                         Case 5
-                            DrawButtonPlacketClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, iYoke, colYFront)
+                            DrawButtonPlacketClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, lyYFront, colYFront)
                         Case 3, 4, 8, 10, 11
-                            DrawSingleBreastedClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, iYoke, colYFront)
+                            DrawSingleBreastedClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, lyYFront, colYFront)
                         Case 2, 17
-                            DrawFrontZipperClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, 0, iYoke, colYFront)
+                            DrawFrontZipperClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, 0, lyYFront, colYFront)
                         Case giClosure_None, giClosure_NoneWithLine
-                            DrawFrontNoClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, 0, iYoke, colYFront)
+                            DrawFrontNoClosure(FExtension, dpCfNeck, dpNeck, dpCfYoke, udtSetting.SeamAll, 0, lyYFront, colYFront)
                             If udtSetting.SeamAll > 0 Then
                                 'left top
                                 dpP1.X = dpCfNeck.X
@@ -2005,7 +2005,7 @@ samevee:
         CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth
         GetCfNeckPoint(CfNeckPt)
         GetExtensions(FExtension, BExtension)
-        DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, udtSetting.SeamAll, iMainLayer, colUFront)
+        DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, udtSetting.SeamAll, lyUFront, colUFront)
         ' BustAdj is filled only here, after the CF line is drawn, and is then passed to the neck
         ' routines.
         BustCupAdjustment(BustAdj)
@@ -2051,7 +2051,7 @@ shsameasjeweledvee:
         dpBack.Y = gdpFNeckPt.Y
         dpFShoulder.X = -gdpFShldPt.X
         dpFShoulder.Y = gdpFShldPt.Y
-        gActiveCAD.SetLayer(-1, iMainLayer)
+        gActiveCAD.SetLayer(-1, lyUFront)
         gActiveCAD.SetColor(-1, colUFront)
 
         Select Case udtStyle.FNeckline

@@ -66,16 +66,16 @@ Partial Module modPantLengths
 				Case 2 'Slim
 					' The layer and colour must be set before each segment. Side seam pieces go on
 					' Substrate, and inseam and crotch pieces go on fabric.
-					gActiveCAD.SetLayer(-1, _Str.Substrate)
+					gActiveCAD.SetLayer(-1, lyLSBack)
 					gActiveCAD.SetColor(-1, colLSBack)
 					dpP0.X = BSideHip.X
 					dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
 					AddLineBP(dpP0, Ss)
-					gActiveCAD.SetLayer(-1, _Str.fabric)
+					gActiveCAD.SetLayer(-1, lyLBack)
 					gActiveCAD.SetColor(-1, colLBack)
 					AddLineBP(Inseam, BCrotchPt)
 				Case 1 'Bell
-					gActiveCAD.SetLayer(-1, _Str.Substrate)
+					gActiveCAD.SetLayer(-1, lyLSBack)
 					gActiveCAD.SetColor(-1, colLSBack)
 					dpP0.X = BSideHip.X
 					dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
@@ -85,7 +85,7 @@ Partial Module modPantLengths
 					dpP0.X = BSideHip.X - BGrain + (BHem / 2) + udtSetting.KneeCir
 					dpP0.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 					AddLineBP(dpP0, Ss)
-					gActiveCAD.SetLayer(-1, _Str.fabric)
+					gActiveCAD.SetLayer(-1, lyLBack)
 					gActiveCAD.SetColor(-1, colLBack)
 					dpP0.X = BSideHip.X - BGrain - (BHem / 2) - udtSetting.KneeCir
 					dpP0.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
@@ -98,7 +98,7 @@ Partial Module modPantLengths
 					dpP1.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 					AddLineBP(Inseam, dpP1)
 				Case 3 'Flare
-					gActiveCAD.SetLayer(-1, _Str.Substrate)
+					gActiveCAD.SetLayer(-1, lyLSBack)
 					gActiveCAD.SetColor(-1, colLSBack)
 					dpP0.X = BSideHip.X
 					dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
@@ -115,7 +115,7 @@ Partial Module modPantLengths
 					LinePt(dpP0, Ss, LegLength, dAngle, Ss)
 					AddLineBP(dpP0, Ss)
 
-					gActiveCAD.SetLayer(-1, _Str.fabric)
+					gActiveCAD.SetLayer(-1, lyLBack)
 					gActiveCAD.SetColor(-1, colLBack)
 					dpP1.X = BSideHip.X - BGrain - (BHem / 2) - udtSetting.KneeCir
 					dpP1.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop + 0.25
@@ -131,7 +131,7 @@ Partial Module modPantLengths
 					LinePt(dpP0, Inseam, LegLength, -dAngle, Inseam)
 					AddLineBP(dpP0, Inseam)
 				Case 4 'Straight
-					gActiveCAD.SetLayer(-1, _Str.Substrate)
+					gActiveCAD.SetLayer(-1, lyLSBack)
 					gActiveCAD.SetColor(-1, colLSBack)
 					dpP0.X = BSideHip.X
 					dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
@@ -142,7 +142,7 @@ Partial Module modPantLengths
 					Else
 						AddLineBP(dpP0, Ss)
 					End If
-					gActiveCAD.SetLayer(-1, _Str.fabric)
+					gActiveCAD.SetLayer(-1, lyLBack)
 					gActiveCAD.SetColor(-1, colLBack)
 					' For the straight leg, the knee X comes from body width and crotch extension,
 					' not from BSideHip and BGrain as in the other styles.
@@ -153,7 +153,7 @@ Partial Module modPantLengths
 					AddArcBP(BCrotchPt, dpP1, dpP2)
 					AddLineBP(Inseam, dpP2)
 				Case 5 'SkinnyBell
-					gActiveCAD.SetLayer(-1, _Str.Substrate)
+					gActiveCAD.SetLayer(-1, lyLSBack)
 					gActiveCAD.SetColor(-1, colLSBack)
 					dpP0.X = BSideHip.X
 					dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
@@ -179,7 +179,7 @@ Partial Module modPantLengths
 					End If
 
 
-					gActiveCAD.SetLayer(-1, _Str.fabric)
+					gActiveCAD.SetLayer(-1, lyLBack)
 					gActiveCAD.SetColor(-1, colLBack)
 					dpP0.X = BSideHip.X - BGrain - (BHem / 2) - udtSetting.KneeCir
 					dpP0.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
@@ -210,13 +210,13 @@ Partial Module modPantLengths
 					End If
 			End Select
 		Else
-			gActiveCAD.SetLayer(-1, _Str.Substrate)
+			gActiveCAD.SetLayer(-1, lyLSBack)
 			gActiveCAD.SetColor(-1, colLSBack)
 			dpP0.X = BSideHip.X
 			dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
 			AddLineBP(dpP0, Ss)
 
-			gActiveCAD.SetLayer(-1, _Str.fabric)
+			gActiveCAD.SetLayer(-1, lyLBack)
 			gActiveCAD.SetColor(-1, colLBack)
 			AddLineBP(Inseam, BCrotchPt)
 		End If
@@ -226,7 +226,7 @@ Partial Module modPantLengths
 			Case 1, 2, 5
 				Select Case udtStyleText.LStyle
 					Case "12 Gore", "Ruched"
-						gActiveCAD.SetLayer(-1, _Str.SplitLining)
+						gActiveCAD.SetLayer(-1, lyLSSBack)
 						gActiveCAD.SetColor(-1, colLSSBack)
 						If udtStyleText.LStyle = "Ruched" Then
 							AddLineBP(BPanelHem, BHemP1)
@@ -234,11 +234,11 @@ Partial Module modPantLengths
 						End If
 						DrawHemline(BHemP1, BHemP2)
 
-						gActiveCAD.SetLayer(-1, _Str.Substrate)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 						DrawHemline(Ss, BPanelHem)
 
-						gActiveCAD.SetLayer(-1, _Str.fabric)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 						DrawHemline(BCenterHem, Inseam)
 					Case Else
@@ -246,25 +246,25 @@ Partial Module modPantLengths
 							Case MidLayer
 								Select Case udtStyle.ULength
 									Case 0 'W
-										gActiveCAD.SetLayer(-1, _Str.Substrate)
+										gActiveCAD.SetLayer(-1, lyLSBack)
 										gActiveCAD.SetColor(-1, colLSBack)
 										AddLineBP(Ss, BCenterHem)
-										gActiveCAD.SetLayer(-1, _Str.fabric)
+										gActiveCAD.SetLayer(-1, lyLBack)
 										gActiveCAD.SetColor(-1, colLBack)
 										AddLineBP(BCenterHem, Inseam)
 									Case Else
-										gActiveCAD.SetLayer(-1, _Str.Substrate)
+										gActiveCAD.SetLayer(-1, lyLSBack)
 										gActiveCAD.SetColor(-1, colLSBack)
 										DrawHemline(Ss, BCenterHem)
-										gActiveCAD.SetLayer(-1, _Str.fabric)
+										gActiveCAD.SetLayer(-1, lyLBack)
 										gActiveCAD.SetColor(-1, colLBack)
 										DrawHemline(BCenterHem, Inseam)
 								End Select
 							Case Else
-								gActiveCAD.SetLayer(-1, _Str.Substrate)
+								gActiveCAD.SetLayer(-1, lyLSBack)
 								gActiveCAD.SetColor(-1, colLSBack)
 								DrawHemline(Ss, BCenterHem)
-								gActiveCAD.SetLayer(-1, _Str.fabric)
+								gActiveCAD.SetLayer(-1, lyLBack)
 								gActiveCAD.SetColor(-1, colLBack)
 								DrawHemline(BCenterHem, Inseam)
 						End Select
@@ -273,7 +273,7 @@ Partial Module modPantLengths
 			Case 4
 				Select Case udtStyleText.LStyle
 					Case "12 Gore", "Ruched"
-						gActiveCAD.SetLayer(-1, _Str.SplitLining)
+						gActiveCAD.SetLayer(-1, lyLSSBack)
 						gActiveCAD.SetColor(-1, colLSSBack)
 						If udtStyleText.LStyle = "Ruched" Then
 							AddLineBP(BPanelHem, BHemP1)
@@ -307,7 +307,7 @@ Partial Module modPantLengths
 							End If
 						End If
 
-						gActiveCAD.SetLayer(-1, _Str.Substrate)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 						If udtStyle.PantsHemline = 2 Then
 							AddLineBP(Ss, BPanelHem)
@@ -335,7 +335,7 @@ Partial Module modPantLengths
 							End If
 						End If
 
-						gActiveCAD.SetLayer(-1, _Str.fabric)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 						If udtStyle.PantsHemline = 2 Then
 							AddLineBP(BCenterHem, Inseam)
@@ -363,7 +363,7 @@ Partial Module modPantLengths
 						' value in place.
 						gdBHemline = LINELENGTH(Ss, Inseam)
 					Case Else
-						gActiveCAD.SetLayer(-1, _Str.Substrate)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 						If udtStyle.PantsHemline = 2 Then
 							AddLineBP(Ss, BCenterHem)
@@ -397,7 +397,7 @@ Partial Module modPantLengths
 								DrawHemline(dpP0, dpP1)
 							End If
 						End If
-						gActiveCAD.SetLayer(-1, _Str.fabric)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 						If udtStyle.PantsHemline = 2 Then
 							AddLineBP(BCenterHem, Inseam)
@@ -439,7 +439,7 @@ Partial Module modPantLengths
 			Case 3
 				Select Case udtStyleText.LStyle
 					Case "12 Gore", "Ruched"
-						gActiveCAD.SetLayer(-1, _Str.SplitLining)
+						gActiveCAD.SetLayer(-1, lyLSSBack)
 						gActiveCAD.SetColor(-1, colLSSBack)
 						If udtStyleText.LStyle = "Ruched" Then
 							AddLineBP(BPanelHem, BHemP1)
@@ -447,19 +447,19 @@ Partial Module modPantLengths
 						End If
 						AddLineBP(BHemP2, BHemP1)
 
-						gActiveCAD.SetLayer(-1, _Str.Substrate)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 						AddLineBP(Ss, BPanelHem)
 
-						gActiveCAD.SetLayer(-1, _Str.fabric)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 						AddLineBP(Inseam, BCenterHem)
 					Case Else
-						gActiveCAD.SetLayer(-1, _Str.Substrate)
+						gActiveCAD.SetLayer(-1, lyLSBack)
 						gActiveCAD.SetColor(-1, colLSBack)
 						AddLineBP(Ss, BCenterHem)
 
-						gActiveCAD.SetLayer(-1, _Str.fabric)
+						gActiveCAD.SetLayer(-1, lyLBack)
 						gActiveCAD.SetColor(-1, colLBack)
 						AddLineBP(Inseam, BCenterHem)
 				End Select
@@ -468,7 +468,7 @@ Partial Module modPantLengths
 	End Sub
 
 	Friend Sub DrawPantStraightFrontHemline(ByRef FSideHip As Point2d, ByRef FinLength As Double)
-		gActiveCAD.SetLayer(-1, _Str.Lining)
+		gActiveCAD.SetLayer(-1, lyLFront)
 		gActiveCAD.SetColor(-1, colLFront)
 
 		' With sweep 3, the hem end moves out 1 but the allowance end only 0.85, so the allowance

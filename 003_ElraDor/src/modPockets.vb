@@ -95,7 +95,7 @@ Module modPockets
     End Sub
 
     Friend Sub PocketBag()
-        gActiveCAD.SetLayer(-1, eLayers.PocketBag)
+        gActiveCAD.SetLayer(-1, lyPocketBag)
         gActiveCAD.SetColor(-1, colPocketBag)
         CalcPockets(FSideWaist, CfWaistPt, FSideHip, FWaist)
         CalcPocketWaistline(CfWaistPt, FSideWaist, FSideHip, RPocketWaist, MidPocketWaist, CfHem, SideAtHem)
@@ -189,13 +189,13 @@ Skip:
         ' Seam allowance is only added when SeamAll is positive. Zero or a negative value leaves
         ' the piece without it.
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.PocketBag, colPocketBag, True)
+            Call AddSeams(lyPocketBag, colPocketBag, True)
         End If
 
         dpP0.X = FSideHip.X + 3
         dpP0.Y = CfWaistPt.Y - 3
         gsPieceName = "Pocket Facing"
-        Call DrawText(dpP0, eLayers.PocketBag)
+        Call DrawText(dpP0, lyPocketBag)
 
         ' A pocket style not listed here draws no second piece.
         Select Case udtStyleText.LPocket
@@ -213,7 +213,7 @@ Skip:
     End Sub
 
     Friend Sub ControlPocketBag()
-        gActiveCAD.SetLayer(-1, eLayers.PocketBag)
+        gActiveCAD.SetLayer(-1, lyPocketBag)
         gActiveCAD.SetColor(-1, colPocketBag)
         CalcPockets(FSideWaist, CfWaistPt, FSideHip, FWaist)
         CalcPocketWaistline(CfWaistPt, FSideWaist, FSideHip, RPocketWaist, MidPocketWaist, CfHem, SideAtHem)
@@ -291,18 +291,18 @@ Skip:
         Call DrawMarkings(RPocketWaist, RPocketBottom)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.PocketBag, colPocketBag, False)
+            Call AddSeams(lyPocketBag, colPocketBag, False)
         End If
 
         dpP0.X = FSideHip.X + 3
         dpP0.Y = CfWaistPt.Y - 3
         gsPieceName = "Pocket Facing"
-        Call DrawText(dpP0, eLayers.PocketBag)
+        Call DrawText(dpP0, lyPocketBag)
         Call LinedPocketFacing(FSideWaist, CfWaistPt, FSideHip, FWaist, RPocketWaist, MidPocketWaist, CfHem, SideAtHem)
     End Sub
 
     Friend Sub SlashPocket()
-        gActiveCAD.SetLayer(-1, eLayers.PocketBag)
+        gActiveCAD.SetLayer(-1, lyPocketBag)
         gActiveCAD.SetColor(-1, colPocketBag)
         CalcPockets(FSideWaist, CfWaistPt, FSideHip, FWaist)
         CalcPocketWaistline(CfWaistPt, FSideWaist, FSideHip, RPocketWaist, MidPocketWaist, CfHem, SideAtHem)
@@ -369,14 +369,14 @@ Skip:
         Call DrawMarkings(P2, P3)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.PocketBag, colPocketBag, True)
+            Call AddSeams(lyPocketBag, colPocketBag, True)
         End If
 
         dpP0.X = FSideHip.X + 3
         dpP0.Y = CfWaistPt.Y - 3
         gsPieceName = "Slash Pocket Bag"
-        Call DrawText(dpP0, eLayers.PocketBag)
-        gActiveCAD.SetLayer(-1, eLayers.LSPocket)
+        Call DrawText(dpP0, lyPocketBag)
+        gActiveCAD.SetLayer(-1, lyLSPocket)
         gActiveCAD.SetColor(-1, colLSPocket)
         ' The welt is drawn at the origin on its own layer, apart from the bag. Its size is
         ' PktOpen + 0.75 wide and twice LPocketHeight plus 0.25 tall. With PktOpen 6 and
@@ -411,10 +411,10 @@ Skip:
         dpP0.X = udtSetting.PktOpen / 2 + 0.25
         dpP0.Y = 0.75
         gsPieceName = "Welt"
-        Call DrawText(dpP0, eLayers.LSPocket)
+        Call DrawText(dpP0, lyLSPocket)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LSPocket, colLSPocket, True)
+            Call AddSeams(lyLSPocket, colLSPocket, True)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Skip:
     ''' fields ByRef, so any write here changes the module state.
     ''' </summary>
     Friend Sub TrouserPocket(ByRef FSideWaist As modStructures.Point2d, ByRef CfWaistPt As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FWaist As Double, ByRef RPocketWaist As modStructures.Point2d, ByRef MidPocketWaist As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, eLayers.LPocket)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
         Call Locate(FSideWaist, RPocketWaist, udtSetting.PktOpen, LPocketWaist)
         Call AddLineBP(RPocketWaist, LPocketWaist)
@@ -511,20 +511,20 @@ Skip:
         Call DrawGrainline(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LPocket, colLPocket, True)
+            Call AddSeams(lyLPocket, colLPocket, True)
         End If
 
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
         gsPieceName = "Trouser Pocket Bag"
-        Call DrawText(dpP0, eLayers.LPocket)
+        Call DrawText(dpP0, lyLPocket)
         dpP0.X = 17
         dpP0.Y = 0
-        Call SeparatePieces(eLayers.LPocket, dpP0)
+        Call SeparatePieces(lyLPocket, dpP0)
     End Sub
 
     Friend Sub WesternPocket(ByRef FSideWaist As modStructures.Point2d, ByRef CfWaistPt As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FWaist As Double, ByRef RPocketWaist As modStructures.Point2d, ByRef MidPocketWaist As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, eLayers.LPocket)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
         RPocketBottom.X = RPocketWaist.X
         RPocketBottom.Y = FSideHip.Y - udtSetting.BagDepth
@@ -574,20 +574,20 @@ Skip:
         Call DrawGrainline(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LPocket, colLPocket, True)
+            Call AddSeams(lyLPocket, colLPocket, True)
         End If
 
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
         gsPieceName = "Western Pocket Bag"
-        Call DrawText(dpP0, eLayers.LPocket)
+        Call DrawText(dpP0, lyLPocket)
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(eLayers.LPocket, dpP0)
+        Call SeparatePieces(lyLPocket, dpP0)
     End Sub
 
     Friend Sub ScoopPocket(ByRef FSideWaist As modStructures.Point2d, ByRef CfWaistPt As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FWaist As Double, ByRef RPocketWaist As modStructures.Point2d, ByRef MidPocketWaist As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, eLayers.LPocket)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
         RPocketBottom.X = RPocketWaist.X
         RPocketBottom.Y = FSideHip.Y - udtSetting.BagDepth
@@ -634,20 +634,20 @@ Skip:
         Call DrawGrainline(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LPocket, colLPocket, True)
+            Call AddSeams(lyLPocket, colLPocket, True)
         End If
 
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
         gsPieceName = "Scoop Pocket Bag"
-        Call DrawText(dpP0, eLayers.LPocket)
+        Call DrawText(dpP0, lyLPocket)
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(eLayers.LPocket, dpP0)
+        Call SeparatePieces(lyLPocket, dpP0)
     End Sub
 
     Friend Sub JeansPocket(ByRef FSideWaist As modStructures.Point2d, ByRef CfWaistPt As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FWaist As Double, ByRef RPocketWaist As modStructures.Point2d, ByRef MidPocketWaist As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, eLayers.LPocket)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
         RPocketBottom.X = RPocketWaist.X
         RPocketBottom.Y = FSideHip.Y - udtSetting.BagDepth
@@ -706,20 +706,20 @@ Skip:
         Call DrawGrainline(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LPocket, colLPocket, True)
+            Call AddSeams(lyLPocket, colLPocket, True)
         End If
 
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
         gsPieceName = "Jeans Pocket Bag"
-        Call DrawText(dpP0, eLayers.LPocket)
+        Call DrawText(dpP0, lyLPocket)
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(eLayers.LPocket, dpP0)
+        Call SeparatePieces(lyLPocket, dpP0)
     End Sub
 
     Friend Sub PointPocket(ByRef FSideWaist As modStructures.Point2d, ByRef CfWaistPt As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FWaist As Double, ByRef RPocketWaist As modStructures.Point2d, ByRef MidPocketWaist As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, eLayers.LPocket)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
         RPocketBottom.X = RPocketWaist.X
         RPocketBottom.Y = FSideHip.Y - udtSetting.BagDepth
@@ -776,20 +776,20 @@ Skip:
         Call DrawGrainline(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LPocket, colLPocket, True)
+            Call AddSeams(lyLPocket, colLPocket, True)
         End If
 
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
         gsPieceName = "Jeans Pocket Bag"
-        Call DrawText(dpP0, eLayers.LPocket)
+        Call DrawText(dpP0, lyLPocket)
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(eLayers.LPocket, dpP0)
+        Call SeparatePieces(lyLPocket, dpP0)
     End Sub
 
     Friend Sub LinedPocketFacing(ByRef FSideWaist As modStructures.Point2d, ByRef CfWaistPt As modStructures.Point2d, ByRef FSideHip As modStructures.Point2d, ByRef FWaist As Double, ByRef RPocketWaist As modStructures.Point2d, ByRef MidPocketWaist As modStructures.Point2d, ByRef CfHem As modStructures.Point2d, ByRef SideAtHem As modStructures.Point2d)
-        gActiveCAD.SetLayer(-1, eLayers.LPocket)
+        gActiveCAD.SetLayer(-1, lyLPocket)
         gActiveCAD.SetColor(-1, colLPocket)
         CalcPockets(FSideWaist, CfWaistPt, FSideHip, FWaist)
         ' The literal Nothing goes ByRef into a temporary, so the RPocketWaist found by FindInt in
@@ -850,13 +850,13 @@ Skip:
         Call DrawGrainline(P0, P1)
 
         If udtSetting.SeamAll > 0 Then
-            Call AddSeams(eLayers.LPocket, colLPocket, True)
+            Call AddSeams(lyLPocket, colLPocket, True)
         End If
 
         dpP0.X = RPocketWaist.X - 4
         dpP0.Y = CfWaistPt.Y - 3
         gsPieceName = "Pocket Bag"
-        Call DrawText(dpP0, eLayers.LPocket)
+        Call DrawText(dpP0, lyLPocket)
         RPocketWaist.X = RPocketWaist.X
         MidPocketWaist.X = MidPocketWaist.X
         ' CfHem is ByRef, so after this call the caller's CfHem holds RPocketBottom and no longer
@@ -867,6 +867,6 @@ Skip:
         SideAtHem.X = SideAtHem.X
         dpP0.X = 15
         dpP0.Y = 0
-        Call SeparatePieces(eLayers.LPocket, dpP0)
+        Call SeparatePieces(lyLPocket, dpP0)
     End Sub
 End Module

@@ -128,7 +128,7 @@ Module modSheathStyles
 		Try
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			' Calculate body and skirt fin lengths
@@ -160,7 +160,7 @@ Module modSheathStyles
 			FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
 			modNecklines.DrawNecklineFront(
-				SideDartAngle, FrontFinLength, BustAdj, HemAllowance, modLayerConstants.ciUFront, modLayerConstants.colUFront)
+				SideDartAngle, FrontFinLength, BustAdj, HemAllowance, modLayerConstants.lyUFront, modLayerConstants.colUFront)
 
 			' Front neck point
 			NeckPt.X = modGlobals.gdpFNeckPt.X
@@ -314,14 +314,14 @@ Module modSheathStyles
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
 				' Seams are added only when the garment is not a leotard and SeamAll is positive.
 				' Not applies to the comparison alone, and And evaluates both sides.
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Write text on pattern
 			dpP0.X = FArmDepth.X + 4.0#
 			dpP0.Y = FArmDepth.Y
 			modGlobals.gsPieceName = "Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 		Catch ex As Exception
 			' The exception is logged and not rethrown, so the caller carries on with whatever has
@@ -347,7 +347,7 @@ Module modSheathStyles
 
 		' Back layer
 		modGlobals.gActiveCAD.SetLayer(-1, lyUBack)
-		' The layer above is set by number, and it is set again to ciUBack further down before the
+		' The layer above is set by number, and it is set again to lyUBack further down before the
 		' shoulder line.
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
@@ -388,12 +388,12 @@ Module modSheathStyles
 			GetExtensions(0, BExtension)
 
 			' Draw the back neckline
-			modNecklineShapesBack.DrawBackNeckline(BackFinLength, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			modNecklineShapesBack.DrawBackNeckline(BackFinLength, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
-			modNecklineClosuresBack.DrawCenterBack(BackFinLength, HemAllowance, BExtension, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			modNecklineClosuresBack.DrawCenterBack(BackFinLength, HemAllowance, BExtension, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
 			' Back layer
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		End If
@@ -413,9 +413,9 @@ Module modSheathStyles
 			modDartCalculations.CalcBackArmDepth(modGlobals.gdFSideseamLength, BSideWaist, BArmDepth)
 		End If
 
-		modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+		modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
-		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		dpCenter.X = modGlobals.gdpBNeckPt.X
@@ -484,17 +484,17 @@ Module modSheathStyles
 		End If
 
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		' The label sits 3 in from the center back and 2 above Depth.
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		' The offset returned for the back is kept in gdBackXOffset for later use.
 		modGlobals.gdBackXOffset = dpP0.X
 
@@ -515,7 +515,7 @@ Module modSheathStyles
 
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
@@ -543,11 +543,11 @@ Module modSheathStyles
 			SideDartAngle = modCalculations.CalcAngle(FUDartPoint, SideTop, SideBottom)
 
 			modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj,
-											HemAllowance, modLayerConstants.ciUFront, modLayerConstants.colUFront)
+											HemAllowance, modLayerConstants.lyUFront, modLayerConstants.colUFront)
 
 			' The layer is restored after the neckline call so that the rest of the front lands on
 			' the front layer.
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			' Front neck point
@@ -602,7 +602,7 @@ Module modSheathStyles
 			dpP0.X = FArmDepth.X + 6.0#
 			dpP0.Y = ArmscyeTop.Y
 			modGlobals.gsPieceName = "Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 			' Draws middle front waist darts
 			If udtStyle.NumFTorsoDarts > 0 Then
@@ -769,7 +769,7 @@ Module modSheathStyles
 			' Front Seamlines for sewing
 			'
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 		Catch ex As Exception
@@ -789,7 +789,7 @@ Module modSheathStyles
 		'=========================================================================================
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
@@ -817,7 +817,7 @@ Module modSheathStyles
 			FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
 			modNecklines.DrawNecklineFront(
-				SideDartAngle, FrontFinLength, BustAdj, HemAllowance, modLayerConstants.ciUFront, modLayerConstants.colUFront)
+				SideDartAngle, FrontFinLength, BustAdj, HemAllowance, modLayerConstants.lyUFront, modLayerConstants.colUFront)
 
 			' Front neck point
 			NeckPt.X = modGlobals.gdpFNeckPt.X
@@ -1024,17 +1024,17 @@ Module modSheathStyles
 			' Front Seamlines for sewing
 			'
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Write text on pattern
 			dpP0.X = FArmDepth.X + 4.0#
 			dpP0.Y = FArmDepth.Y
 			modGlobals.gsPieceName = "Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 			' Front layer
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 		Catch ex As Exception
@@ -1054,7 +1054,7 @@ Module modSheathStyles
 		'=========================================================================================
 
 		' Back layer
-		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Body side in symmetry
@@ -1088,12 +1088,12 @@ Module modSheathStyles
 			GetExtensions(0, BExtension)
 
 			' Draw the back neckline
-			modNecklineShapesBack.DrawBackNeckline(BackFinLength, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			modNecklineShapesBack.DrawBackNeckline(BackFinLength, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
-			modNecklineClosuresBack.DrawCenterBack(BackFinLength, HemAllowance, BExtension, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			modNecklineClosuresBack.DrawCenterBack(BackFinLength, HemAllowance, BExtension, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
 			' Back layer
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		End If
@@ -1228,13 +1228,13 @@ Module modSheathStyles
 		End If
 
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		' This offset reuses dpP0. Mermaid and asymmetric sweeps move the pieces by -FHip, and
 		' trapeze by -HemFlare * 5 (a flare of 2 gives -10). Any other sweep keeps the label
@@ -1253,7 +1253,7 @@ Module modSheathStyles
 		End Select
 
 		' Separate the pieces
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		modGlobals.gdBackXOffset = dpP0.X
 
 	End Sub
@@ -1269,7 +1269,7 @@ Module modSheathStyles
 
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
@@ -1378,7 +1378,7 @@ Module modSheathStyles
 			dpP0.X = -3.0#
 			dpP0.Y = FArmDepth.Y
 			gsPieceName = "Front"
-			DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard Then
 				modSheathSkirts.DrawSheathFrontSkirt(FSideWaist, FHip)
@@ -1420,7 +1420,7 @@ Module modSheathStyles
 			' Front Seamlines for sewing
 			'
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Make the back
@@ -1445,7 +1445,7 @@ Module modSheathStyles
 		'=========================================================================================
 
 		' Back layer
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		giBBodySide = modBBPieceConstants.ciLeft
@@ -1562,15 +1562,15 @@ Module modSheathStyles
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		' Separate the pieces
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		gdBackXOffset = dpP0.X
 
 	End Sub
@@ -1583,7 +1583,7 @@ Module modSheathStyles
 		' Written On:   February 16, 2021
 		' Purpose:      Draws the infinity sheath piece.
 		'=========================================================================================
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 		giFBodySide = modFBPieceConstants.ciRight
 
@@ -1644,21 +1644,21 @@ Module modSheathStyles
 		dpP0.X = -5.0#
 		dpP0.Y = 10.0#
 		modGlobals.gsPieceName = "Infinity"
-		modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+		modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 		'---------------------------------------------------------------------------------------
 		' Bodice Seamlines for sewing
 		'
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
 			' Front Seamlines for sewing
-			modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+			modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 		End If
 
 		'----------------------------------------------------------------------------------------------
 		' Separate the piece for output
 		dpP0.X = 0.0#
 		dpP0.Y = 4.0#
-		modMarkings.SeparatePieces(modLayerConstants.ciUFront, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUFront, dpP0)
 
 		' The belt pieces are drawn after the front layer has been separated, so that offset does
 		' not move them.
@@ -1679,7 +1679,7 @@ Module modSheathStyles
 		'=========================================================================================
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
@@ -1776,7 +1776,7 @@ Module modSheathStyles
 			End With
 
 			modNecklines.DrawNecklineFront(
-				SideDartAngle, FrontFinLength, BustAdj, HemAllowance, modLayerConstants.ciUFront, modLayerConstants.colUFront)
+				SideDartAngle, FrontFinLength, BustAdj, HemAllowance, modLayerConstants.lyUFront, modLayerConstants.colUFront)
 
 
 			'----------------------------------------------------------------------------------
@@ -1875,10 +1875,10 @@ Module modSheathStyles
 			dpP0.X = ArmscyeTop.X + 6.0#
 			dpP0.Y = ArmscyeTop.Y
 			modGlobals.gsPieceName = "Top Section"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 			' Middle Left Front layer
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUSFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUSFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUSFront)
 			modFunctionCalls.AddLineBP(ArmscyeTop, RFUDartPoint)
 
@@ -1905,10 +1905,10 @@ Module modSheathStyles
 			dpP0.X = ArmscyeTop.X + 2.0#
 			dpP0.Y = ArmscyeTop.Y - 4.0#
 			modGlobals.gsPieceName = "Middle Left Section"
-			modText.DrawText(dpP0, modLayerConstants.ciUSFront)
+			modText.DrawText(dpP0, modLayerConstants.lyUSFront)
 
 			' Middle Right Front layer
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUSSFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUSSFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUSSFront)
 
 			modFunctionCalls.AddLineBP(RFUDartPoint, RArmscyeTop)
@@ -1932,11 +1932,11 @@ Module modSheathStyles
 			dpP0.X = RArmscyeTop.X - 2.0#
 			dpP0.Y = RArmscyeTop.Y - 4.0#
 			modGlobals.gsPieceName = "Middle Right Section"
-			modText.DrawText(dpP0, modLayerConstants.ciUSSFront)
+			modText.DrawText(dpP0, modLayerConstants.lyUSSFront)
 
 
 			' Lower Left Front layer
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUCFront)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUCFront)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUCFront)
 			' Fitted and baseball waists curve from the waist out to the hip; other fits use a
 			' straight line.
@@ -1968,10 +1968,10 @@ Module modSheathStyles
 			dpP0.X = FSideHip.X + 3.0#
 			dpP0.Y = FSideWaist.Y - 4.0#
 			modGlobals.gsPieceName = "Lower Left Section"
-			modText.DrawText(dpP0, modLayerConstants.ciUCFront)
+			modText.DrawText(dpP0, modLayerConstants.lyUCFront)
 
 			' Lower Right Front layer
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciLFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyLFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colLFront)
 
 			Select Case udtStyle.WaistFit
@@ -2002,7 +2002,7 @@ Module modSheathStyles
 			dpP0.X = dpFSideHipEnd.X - 3.0#
 			dpP0.Y = FSideWaist.Y - 4.0#
 			modGlobals.gsPieceName = "Lower Right Section"
-			modText.DrawText(dpP0, modLayerConstants.ciLFront)
+			modText.DrawText(dpP0, modLayerConstants.lyLFront)
 
 			'---------------------------------------------------------------------------------------
 			' Seamlines for sewing
@@ -2010,50 +2010,50 @@ Module modSheathStyles
 
 			' Top front layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Middle left front layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUSFront, modLayerConstants.colUSFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUSFront, modLayerConstants.colUSFront, True)
 			End If
 
 			' Middle right front layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUSSFront, modLayerConstants.colUSSFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUSSFront, modLayerConstants.colUSSFront, True)
 			End If
 
 			' Lower left front layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUCFront, modLayerConstants.colUCFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUCFront, modLayerConstants.colUCFront, True)
 			End If
 
 			' Lower right front layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciLFront, modLayerConstants.colLFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyLFront, modLayerConstants.colLFront, True)
 			End If
 
 			' Each section is moved by its own offset: the top up 8, the middle sections 3 out to
 			' each side and up 4, and the lower sections 3 out and down 1.
 			dpP0.X = 0.0#
 			dpP0.Y = 8.0#
-			modMarkings.SeparatePieces(modLayerConstants.ciUFront, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyUFront, dpP0)
 
 			dpP0.X = -3.0#
 			dpP0.Y = 4.0#
-			modMarkings.SeparatePieces(modLayerConstants.ciUSFront, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyUSFront, dpP0)
 
 			dpP0.X = 3.0#
 			dpP0.Y = 4.0#
-			modMarkings.SeparatePieces(modLayerConstants.ciUSSFront, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyUSSFront, dpP0)
 
 			dpP0.X = -3.0#
 			dpP0.Y = -1.0#
-			modMarkings.SeparatePieces(modLayerConstants.ciUCFront, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyUCFront, dpP0)
 
 			dpP0.X = 3.0#
 			dpP0.Y = -1.0#
-			modMarkings.SeparatePieces(modLayerConstants.ciLFront, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyLFront, dpP0)
 
 		Catch ex As Exception
 			Dim sProc As String = Reflection.MethodInfo.GetCurrentMethod.Name
@@ -2071,7 +2071,7 @@ Module modSheathStyles
 		' Purpose:      To create the back of the sheath puzzle
 		'=========================================================================================
 		' Back layer
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Body side in symmetry
@@ -2105,12 +2105,12 @@ Module modSheathStyles
 			GetExtensions(0, BExtension)
 
 			' Draw the back neckline
-			modNecklineShapesBack.DrawBackNeckline(BackFinLength, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			modNecklineShapesBack.DrawBackNeckline(BackFinLength, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
-			modNecklineClosuresBack.DrawCenterBack(BackFinLength, HemAllowance, BExtension, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			modNecklineClosuresBack.DrawCenterBack(BackFinLength, HemAllowance, BExtension, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
 			' Back layer
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		End If
@@ -2197,18 +2197,18 @@ Module modSheathStyles
 		End If
 
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		' Write text on pattern
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		' Separate the pieces
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		gdBackXOffset = dpP0.X
 
 	End Sub
@@ -2224,7 +2224,7 @@ Module modSheathStyles
 		'=========================================================================================
 
 		Try
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			giFBodySide = modFBPieceConstants.ciRight
@@ -2470,7 +2470,7 @@ Module modSheathStyles
 
 			'****************************************************************
 			' Draw the straps
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUSFront)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUSFront)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUSFront)
 
 			modFunctionCalls.AddArcBP(RShoulderPt, RUArmMid, RArmscyeTop)
@@ -2495,31 +2495,31 @@ Module modSheathStyles
 
 			' Front layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Front strap layer
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUSFront, modLayerConstants.colUSFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUSFront, modLayerConstants.colUSFront, True)
 			End If
 
 			' Write text on pattern
 			dpP0.X = FArmDepth.X + 4.0#
 			dpP0.Y = FArmDepth.Y
 			modGlobals.gsPieceName = "Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 			' Write text on pattern
 			dpP0.X = RNeckPt.X + 0.25
 			dpP0.Y = RNeckPt.Y - 1
 			modGlobals.gsPieceName = "Front Strap"
-			modText.DrawText(dpP0, modLayerConstants.ciUSFront)
+			modText.DrawText(dpP0, modLayerConstants.lyUSFront)
 
 			' Separate the pieces
 			dpP0.X = 0
 			dpP0.Y = 3
 			' Only the strap layer is moved, 3 upward; the front body stays where it was drawn.
-			modMarkings.SeparatePieces(modLayerConstants.ciUSFront, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyUSFront, dpP0)
 
 		Catch ex As Exception
 			Dim sProc As String = Reflection.MethodInfo.GetCurrentMethod.Name
@@ -2540,7 +2540,7 @@ Module modSheathStyles
 		Dim dCB As Double
 
 		' Back layer
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Body side in symmetry
@@ -2719,7 +2719,7 @@ Module modSheathStyles
 
 
 		' Draw the back strap
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUSBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUSBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUSBack)
 
 		modFunctionCalls.AddLineBP(LNeckPt, LShoulderPt)
@@ -2740,32 +2740,32 @@ Module modSheathStyles
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		' Write text on pattern
 		dpP0.X = LShoulderPt.X + 0.25
 		dpP0.Y = LShoulderPt.Y - 1
 		modGlobals.gsPieceName = "Back Strap"
-		modText.DrawText(dpP0, modLayerConstants.ciUSBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUSBack)
 
 		' Add the seamlines
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUSBack, modLayerConstants.colUSBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUSBack, modLayerConstants.colUSBack, True)
 		End If
 
 		' Separate the pieces
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		modGlobals.gdBackXOffset = dpP0.X
 
 		' X keeps the gdBackXOffset value just returned, so the back strap moves with the back
 		' piece and 3 higher.
 		dpP0.Y = 3
-		modMarkings.SeparatePieces(modLayerConstants.ciUSBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUSBack, dpP0)
 
 	End Sub
 
@@ -2780,7 +2780,7 @@ Module modSheathStyles
 		'=========================================================================================
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
@@ -2958,14 +2958,14 @@ Module modSheathStyles
 			' Front Seamlines for sewing
 			'
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Write text on pattern
 			dpP0.X = FArmDepth.X + 4.0#
 			dpP0.Y = FArmDepth.Y
 			modGlobals.gsPieceName = "Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 		Catch ex As Exception
 			Dim sProc As String = Reflection.MethodInfo.GetCurrentMethod.Name
@@ -2985,7 +2985,7 @@ Module modSheathStyles
 		Dim dCB As Double
 
 		' Back layer
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Body side in symmetry
@@ -3116,18 +3116,18 @@ Module modSheathStyles
 
 		' Add the seamlines
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		' Write text on pattern
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		' Separate the pieces
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		modGlobals.gdBackXOffset = dpP0.X
 
 	End Sub
@@ -3143,7 +3143,7 @@ Module modSheathStyles
 		Dim dpCenter As modStructures.Point2d
 
 		' Back layer
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Body side in symmetry
@@ -3182,9 +3182,9 @@ Module modSheathStyles
 			BSideWaist.X = BArmDepth.X
 		End If
 
-		modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+		modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
-		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Back neckpoint
@@ -3247,17 +3247,17 @@ Module modSheathStyles
 
 		' Add the seamlines
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		dpP0.X = -(modGlobals.gdBodyWidth - 1)
 		dpP0.Y = BArmDepth.Y
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		' Separate the pieces
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		modGlobals.gdBackXOffset = dpP0.X
 
 	End Sub
@@ -3272,7 +3272,7 @@ Module modSheathStyles
 		'=========================================================================================
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			' Body side in symmetry
@@ -3322,7 +3322,7 @@ Module modSheathStyles
 			End Select
 
 			modNecklineClosuresFront.DrawAlternateCenterFront(
-				dpCenter, FrontFinLength, FExtension, HemAllowance, modLayerConstants.ciUFront, modLayerConstants.colUFront)
+				dpCenter, FrontFinLength, FExtension, HemAllowance, modLayerConstants.lyUFront, modLayerConstants.colUFront)
 
 
 			' Draws the bust
@@ -3429,14 +3429,14 @@ Module modSheathStyles
 			' Front Seamlines for sewing
 			'
 			If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			' Write text on pattern
 			dpP0.X = FArmDepth.X + 4.0#
 			dpP0.Y = FArmDepth.Y - 2
 			modGlobals.gsPieceName = "Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 		Catch ex As Exception
 			Dim sProc As String = Reflection.MethodInfo.GetCurrentMethod.Name
@@ -3455,7 +3455,7 @@ Module modSheathStyles
 		'=========================================================================================
 
 		' Back layer
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUBack)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUBack)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
 
 		' Body side in symmetry
@@ -3506,7 +3506,7 @@ Module modSheathStyles
 		End Select
 
 		modNecklineClosuresBack.DrawAlternateCenterBack(
-			dpCenter, BackFinLength, HemAllowance, BExtension, modLayerConstants.ciUBack, modLayerConstants.colUBack)
+			dpCenter, BackFinLength, HemAllowance, BExtension, modLayerConstants.lyUBack, modLayerConstants.colUBack)
 
 
 		Select Case udtStyle.CollarStyle
@@ -3553,18 +3553,18 @@ Module modSheathStyles
 		End If
 
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUBack, modLayerConstants.colUBack, True)
+			modMarkings.AddSeams(modLayerConstants.lyUBack, modLayerConstants.colUBack, True)
 		End If
 
 		' Write text on pattern
 		dpP0.X = -(modGlobals.gdBodyWidth - 3)
 		dpP0.Y = BArmDepth.Y - 2
 		modGlobals.gsPieceName = "Back"
-		modText.DrawText(dpP0, modLayerConstants.ciUBack)
+		modText.DrawText(dpP0, modLayerConstants.lyUBack)
 
 		' Separate the pieces
 		modMarkings.GetSeparatePiecesBackOffset(dpP0)
-		modMarkings.SeparatePieces(modLayerConstants.ciUBack, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUBack, dpP0)
 		modGlobals.gdBackXOffset = dpP0.X
 	End Sub
 
@@ -3589,7 +3589,7 @@ Module modSheathStyles
 		DBodyWidth = modStructures.udtMeas.Cb
 
 		'----------------------------------------------------------------------------------
-		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+		modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 		modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 		' Calculate chest sizes for the front and back panels
@@ -3740,8 +3740,8 @@ Module modSheathStyles
 		dpP0.X = FArmDepth.X + 2.0#
 		dpP0.Y = FArmDepth.Y
 		gsPieceName = "Front/Back"
-		DrawStyleText(dpP0, modLayerConstants.ciUFront)
-		gActiveCAD.SetLayer(-1, modLayerConstants.ciUCFront)
+		DrawStyleText(dpP0, modLayerConstants.lyUFront)
+		gActiveCAD.SetLayer(-1, modLayerConstants.lyUCFront)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUCFront)
 
 		' Draw the lines
@@ -3784,19 +3784,19 @@ Module modSheathStyles
 		dpP0.X = dpP1.X
 		dpP0.Y = udtSetting.StrapWidth / 2
 		modGlobals.gsPieceName = "Shoulder Strap"
-		modText.DrawText(dpP0, modLayerConstants.ciUCFront)
+		modText.DrawText(dpP0, modLayerConstants.lyUCFront)
 
 		'---------------------------------------------------------------------------------------
 		' Bodice Seamlines for sewing
 		'
 		' Front Seamlines for sewing
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+			modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 		End If
 
 		' Strap Seamlines for sewing
 		If Not modGlobals.giGarmentType = modGarmentConstants.iLeotard And udtSetting.SeamAll > 0 Then
-			modMarkings.AddSeams(modLayerConstants.ciUCFront, modLayerConstants.colUCFront, True)
+			modMarkings.AddSeams(modLayerConstants.lyUCFront, modLayerConstants.colUCFront, True)
 		End If
 
 
@@ -3813,19 +3813,19 @@ Module modSheathStyles
 		' Strap layer
 		dpP0.X = 0
 		dpP0.Y = 20
-		modMarkings.SeparatePieces(modLayerConstants.ciUCFront, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyUCFront, dpP0)
 
 
 		' Binding layer
 		dpP0.X = -(BChest * 2.5)
 		dpP0.Y = 20
-		modMarkings.SeparatePieces(modLayerConstants.ciBinding, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lyFacingFront, dpP0)
 
 		'----------------------------------------------------------------------------------------------
 		' Separate the sleeve piece for output
 		dpP0.X = LNeckPt.X + 10
 		dpP0.Y = 0
-		modMarkings.SeparatePieces(modLayerConstants.ciSleeveL, dpP0)
+		modMarkings.SeparatePieces(modLayerConstants.lySleeve, dpP0)
 
 	End Sub
 
@@ -3843,7 +3843,7 @@ Module modSheathStyles
 
 		Try
 
-			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			modGlobals.gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modGlobals.giFBodySide = modFBPieceConstants.ciRight
@@ -3949,7 +3949,7 @@ Module modSheathStyles
 			dpP0.X = -3.0#
 			dpP0.Y = FArmDepth.Y
 			gsPieceName = "Front"
-			DrawStyleText(dpP0, modLayerConstants.ciUFront)
+			DrawStyleText(dpP0, modLayerConstants.lyUFront)
 
 			'---------------------------------------------------------------------------------------
 			If udtStyle.NumFTorsoDarts > 0 Then
@@ -4024,14 +4024,14 @@ Module modSheathStyles
 			'
 			If udtSetting.SeamAll > 0 Then
 				' Unlike the other routines, this seam test does not exclude the leotard.
-				modMarkings.AddSeams(modLayerConstants.ciUFront, modLayerConstants.colUFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyUFront, modLayerConstants.colUFront, True)
 			End If
 
 			'-----------------------------------------------------------------------
 			' (5a) Draw the upper cowl and top armhole curves
 			'-----------------------------------------------------------------------
 			'
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciPFrontBorder3)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyYFront)
 			gActiveCAD.SetColor(-1, modLayerConstants.colYFront)
 
 			' *** Flip the points to the left from center to mirror the right side
@@ -4083,28 +4083,28 @@ Module modSheathStyles
 
 
 			'--------------------------------------------------------------------------
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciUFront)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyUFront)
 			gActiveCAD.SetColor(-1, modLayerConstants.colUFront)
 
 			modMarkings.CircleMarking(Int1)
 
-			gActiveCAD.SetLayer(-1, modLayerConstants.ciPFrontBorder3)
+			gActiveCAD.SetLayer(-1, modLayerConstants.lyYFront)
 			gActiveCAD.SetColor(-1, modLayerConstants.colYFront)
 
 
 			' Front Border 3 layer for hidden seamlines
 			If udtSetting.SeamAll > 0 Then
-				modMarkings.AddSeams(modLayerConstants.ciPFrontBorder3, modLayerConstants.colYFront, True)
+				modMarkings.AddSeams(modLayerConstants.lyYFront, modLayerConstants.colYFront, True)
 			End If
 
 			dpP0.X = 3.0#
 			dpP0.Y = FArmDepth.Y + 3.0#
 			modGlobals.gsPieceName = "Upper Front"
-			modText.DrawStyleText(dpP0, modLayerConstants.ciPFrontBorder3)
+			modText.DrawStyleText(dpP0, modLayerConstants.lyYFront)
 
 			dpP0.X = 3.0#
 			dpP0.Y = 3.0#
-			modMarkings.SeparatePieces(modLayerConstants.ciPFrontBorder3, dpP0)
+			modMarkings.SeparatePieces(modLayerConstants.lyYFront, dpP0)
 
 		Catch ex As Exception
 			Dim sProc As String = Reflection.MethodInfo.GetCurrentMethod.Name

@@ -1,7 +1,7 @@
 Partial Module modSkirtStyles
 
     Friend Sub SarongLeftSkirtFront()
-        gActiveCAD.SetLayer(-1, LAYERSKIRTLS1_FRONT)
+        gActiveCAD.SetLayer(-1, lyLSFront)
         gActiveCAD.SetColor(-1, colLSFront)
 
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
@@ -52,7 +52,7 @@ Partial Module modSkirtStyles
         dpP1.X = FExtension : dpP1.Y = 5.0#
         AddLineBP(dpP0, dpP1)
 
-        gActiveCAD.SetLayer(-1, LAYERSKIRTLS1_BACK)
+        gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
         dpP0.X = 0 : dpP0.Y = CfWaistPt.Y
@@ -88,18 +88,18 @@ Partial Module modSkirtStyles
 
         dpP0.X = -4.0# : dpP0.Y = CfWaistPt.Y - 6.0#
         gsPieceName = "Left Front"
-        DrawText(dpP0, LAYERSKIRTLS1_FRONT)
+        DrawText(dpP0, lyLSFront)
         dpP0.X = P3.X + 1 : dpP0.Y = P3.Y - 1
         gsPieceName = "Right Tie End"
-        DrawText(dpP0, LAYERSKIRTLS1_BACK)
+        DrawText(dpP0, lyLSBack)
 
         ' A SeamAll of zero or less skips seam allowances entirely.
-        If udtSetting.SeamAll > 0 Then AddSeams(LAYERSKIRTLS1_FRONT, colLSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(lyLSFront, colLSFront, True)
         If udtSetting.SeamAll > 0 Then AddSeams(lyLSBack, colLSBack, True)
 
         ' Math.Abs keeps the offset positive on either side of X = 0. FSideHip.X -10 gives 22.
         dpP0.X = Math.Abs(FSideHip.X) + 12 : dpP0.Y = 0
-        SeparatePieces(LAYERSKIRTLS1_FRONT, dpP0)
+        SeparatePieces(lyLSFront, dpP0)
 
         dpP0.X = Math.Abs(FSideHip.X) + 16 : dpP0.Y = -5
         SeparatePieces(lyLSBack, dpP0)
@@ -145,7 +145,7 @@ Partial Module modSkirtStyles
     Friend Sub PanelSkirtFront()
 
         Try
-            gActiveCAD.SetLayer(-1, LAYERSKIRTPANEL_FRONT)
+            gActiveCAD.SetLayer(-1, lyLFront)
             gActiveCAD.SetColor(-1, colLFront)
 
             Dim LEG As Double = udtSetting.FinLength + 3
@@ -230,11 +230,11 @@ Partial Module modSkirtStyles
             FilledCircleMarking(FSideHem)
             FilledCircleMarking(P2)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(LAYERSKIRTPANEL_FRONT, colLFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
 
             dpP0.X = FSideHip.X + 1 : dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Eight Panel"
-            DrawStyleText(dpP0, LAYERSKIRTPANEL_FRONT)
+            DrawStyleText(dpP0, lyLFront)
 
             EightPanelFacing(FSideHip, FSideHem, P1, P2)
 
@@ -247,7 +247,7 @@ Partial Module modSkirtStyles
     Friend Sub EightPanelFacing(ByVal FSideHip As Point2d, ByVal FSideHem As Point2d, ByVal RFSideHip As Point2d, ByVal RFSideHem As Point2d)
 
         Try
-            gActiveCAD.SetLayer(-1, LAYERSKIRTPANEL__OVERLAY)
+            gActiveCAD.SetLayer(-1, lyFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
 
             ' FSideHip is reused as the facing's top corner, FacingWidth up the side seam from the
@@ -273,14 +273,14 @@ Partial Module modSkirtStyles
             dpP1.X = FSideHip.X / 2 : dpP1.Y = FSideHem.Y - 1
             DrawGrainline(dpP0, dpP1)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(LAYERSKIRTPANEL__OVERLAY, colFacingFront, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(lyFacingFront, colFacingFront, True)
 
             dpP0.X = FSideHip.X + 1 : dpP0.Y = FSideHip.Y - 1
             gsPieceName = "Eight Panel Facing"
-            DrawText(dpP0, LAYERSKIRTPANEL__OVERLAY)
+            DrawText(dpP0, lyFacingFront)
 
             dpP0.X = FSideHip.X - 8 : dpP0.Y = 0
-            SeparatePieces(LAYERSKIRTPANEL__OVERLAY, dpP0)
+            SeparatePieces(lyFacingFront, dpP0)
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -386,7 +386,7 @@ Partial Module modSkirtStyles
             End If
 
             '***LEFT SIDE***
-            gActiveCAD.SetLayer(-1, LAYERSKIRTLS1_FRONT)
+            gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
             giFBodySide = 1
@@ -418,7 +418,7 @@ Partial Module modSkirtStyles
 
             dpP0.X = 6 : dpP0.Y = CfHem.Y + 4
             gsPieceName = "Right Front"
-            DrawText(dpP0, LAYERSKIRTLS1_FRONT)
+            DrawText(dpP0, lyLSFront)
 
             If udtSetting.SeamAll > 0 Then
                 If udtStyleText.HemlineTreatment = "None" Then
@@ -435,11 +435,11 @@ Partial Module modSkirtStyles
                     DrawHemlineSeam(dpP0, dpP1)      'Right Side
                 End If
 
-                AddSeams(LAYERSKIRTLS1_FRONT, colLSFront, True)
+                AddSeams(lyLSFront, colLSFront, True)
             End If
 
             dpP0.X = 3 : dpP0.Y = 0
-            SeparatePieces(LAYERSKIRTLS1_FRONT, dpP0)
+            SeparatePieces(lyLSFront, dpP0)
 
             ' This must follow both fronts, because it takes the yoke lengths measured from their
             ' waist lines.

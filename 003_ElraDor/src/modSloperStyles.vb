@@ -234,7 +234,7 @@ Module modSloperStyles
         BodiceSloperBackArmhole()
     End Sub
     Friend Sub BodiceSloperBackArmhole()
-        gActiveCAD.SetLayer(-1, CADLayerEnum.cfBSlopeRight)
+        gActiveCAD.SetLayer(-1, lySloperBack)
         gActiveCAD.SetColor(-1, colSloper)
         '*************************** 2006 *****************************
         If gbFBSplit = True Then
@@ -291,7 +291,7 @@ Module modSloperStyles
     ''' </summary>
     Friend Sub SheathSloperFront()
         Try
-            gActiveCAD.SetLayer(-1, CADLayerEnum.cfFSlopeRight)
+            gActiveCAD.SetLayer(-1, lySloperFront)
             gActiveCAD.SetColor(-1, colSloper)
 
             SloperBustCupAdjustment(BustAdj)
@@ -425,7 +425,7 @@ Module modSloperStyles
     ''' handler here, so an exception goes to the caller.
     ''' </summary>
     Friend Sub SheathSloperBack()
-        gActiveCAD.SetLayer(-1, CADLayerEnum.cfBSlopeRight)
+        gActiveCAD.SetLayer(-1, lySloperBack)
         gActiveCAD.SetColor(-1, colSloper)
         If udtShell.FinLength = 0 Then udtShell.FinLength = udtShell.KneeDepth
         Cb = udtMeas.Cb
@@ -569,7 +569,7 @@ Module modSloperStyles
             Dim BottomRight As modStructures.Point2d
             Dim TopLeft As modStructures.Point2d
             Dim TopRight As modStructures.Point2d
-            gActiveCAD.SetLayer(-1, CADLayerEnum.cfSleeve)
+            gActiveCAD.SetLayer(-1, lySloperSleeve)
             gActiveCAD.SetColor(-1, colSloper)
 
             'If they enter a value for Length or Hem and then chage their mind then hit 
@@ -672,7 +672,7 @@ Module modSloperStyles
 
     Friend Sub SkirtSloperFront()
         Try
-            gActiveCAD.SetLayer(-1, CADLayerEnum.cfFSkirt)
+            gActiveCAD.SetLayer(-1, lySloperLowerFront)
             gActiveCAD.SetColor(-1, colSloper)
 
             Select Case giGarmentType
@@ -722,7 +722,7 @@ Module modSloperStyles
 
 
     Friend Sub SkirtSloperBack()
-        gActiveCAD.SetLayer(-1, CADLayerEnum.cfBSkirt)
+        gActiveCAD.SetLayer(-1, lySloperLowerBack)
         gActiveCAD.SetColor(-1, colSloper)
         Select Case giGarmentType
             Case eGarmentType.Skirt
@@ -760,7 +760,7 @@ Module modSloperStyles
     End Sub
     Friend Sub PantsSloperFront()
         Try
-            gActiveCAD.SetLayer(-1, CADLayerEnum.cfFSkirt)
+            gActiveCAD.SetLayer(-1, lySloperLowerFront)
             gActiveCAD.SetColor(-1, colSloper)
 
             If udtShell.PantsFinLength = 0 Then udtShell.PantsFinLength = udtSetting.PantsFinLength
@@ -850,7 +850,7 @@ Module modSloperStyles
         End Try
     End Sub
     Friend Sub PantsSloperBack()
-        gActiveCAD.SetLayer(-1, CADLayerEnum.cfBSkirt)
+        gActiveCAD.SetLayer(-1, lySloperLowerBack)
         gActiveCAD.SetColor(-1, colSloper)
         Dim BKnee As Double
 
