@@ -65,7 +65,7 @@ Public Class frmChange
                         bRet = .FirstSelected(uID)
                         Do While bRet
                             ObjKind = .GetKind(uID)
-                            If ObjKind = eGeType.Symbol Then
+                            If ObjKind = objSymbols Then
                                 bHasSymbol = True
                             Else
                                 ' A width of -1 leaves the line width unchanged.
@@ -82,7 +82,7 @@ Public Class frmChange
                     bRet = .FirstSelected(uID)
                     Do While bRet
                         ObjKind = .GetKind(uID)
-                        If ObjKind = eGeType.Symbol Then
+                        If ObjKind = objSymbols Then
                             bHasSymbol = True
                         Else
                             .SetColor(uID, Obj.Color)

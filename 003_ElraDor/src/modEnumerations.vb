@@ -153,9 +153,6 @@ Module modEnumerations
         Facing = FacingPatternPiece
         Lower = LOWERFLAG
     End Enum
-    Friend Enum eGeType
-        Symbol = objSymbols
-    End Enum
     Friend Enum eSelTool
         Pointer = NO_Tool
     End Enum
