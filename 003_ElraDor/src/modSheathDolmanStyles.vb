@@ -134,7 +134,7 @@ Module modSheathDolmanStyles
 		
         Dim ElbowDepth As Double
 		
-        ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + CDbl(0.375) 'defines the length of the elbow dart, two buttons and 3/8 inch
+        ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + 0.375 'defines the length of the elbow dart, two buttons and 3/8 inch
 		
         Try
 			
@@ -244,7 +244,7 @@ Module modSheathDolmanStyles
         Dim ElbowDepth As Double
 
         'set the button width for the bottom width of the dart used for doman sleeves
-        ElbowDepth = modStructures.udtSetting.ButtonWidth + CDbl(0.25)
+        ElbowDepth = modStructures.udtSetting.ButtonWidth + 0.25
 
         'set the layers and colors
         gActiveCAD.SetLayer(-1, lyUBack)
@@ -359,7 +359,7 @@ Module modSheathDolmanStyles
         ' on layer 102. The seam runs from the shoulder through FUDartPoint to the waist dart.
         Dim ElbowDepth As Double
 		
-        ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + CDbl(0.375) 'defines the length of the elbow dart, two buttons and 3/8 inch
+        ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + 0.375 'defines the length of the elbow dart, two buttons and 3/8 inch
 		
         Try
 			
@@ -520,7 +520,7 @@ Module modSheathDolmanStyles
         Dim ElbowDepth As Double
 		
         'set the button width for the bottom width of the dart used for doman sleeves
-        ElbowDepth = modStructures.udtSetting.ButtonWidth + CDbl(0.25)
+        ElbowDepth = modStructures.udtSetting.ButtonWidth + 0.25
 		
         'set the layers and colors
         gActiveCAD.SetLayer(-1, lyUBack)
@@ -741,9 +741,9 @@ Module modSheathDolmanStyles
             ' leaves YokeTuckPoint.Y at 0.
             Select Case modStructures.udtStyle.YokeStyle
                 Case 1, 4
-                    YokeTuckPoint.Y = FrontMidDropPt.Y + CDbl(1.5)
+                    YokeTuckPoint.Y = FrontMidDropPt.Y + 1.5
                 Case 2, 3
-                    YokeTuckPoint.Y = FrontMidDropPt.Y + CDbl(1.5) - modStructures.udtSetting.FYokeDepth
+                    YokeTuckPoint.Y = FrontMidDropPt.Y + 1.5 - modStructures.udtSetting.FYokeDepth
             End Select
 			
             '***neckline
@@ -772,7 +772,7 @@ Module modSheathDolmanStyles
             ' The arc and yoke seam are drawn here on the yoke layer and again below on the front
             ' layer, so both pieces carry the shared edge.
             dpP0.X = ShoulderPt.X
-            dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+            dpP0.Y = FrontMidDropPt.Y + 1.5
             dpP1.X = ShoulderPt.X - 0.25
             dpP1.Y = dpP0.Y
             'draw the arc used to determine the length of the yoke length
@@ -795,7 +795,7 @@ Module modSheathDolmanStyles
 			
             'modifies the side dolman edge based on the yoke 'drop' angle
             dpP0.X = ShoulderPt.X
-            dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+            dpP0.Y = FrontMidDropPt.Y + 1.5
             dpP1.X = ShoulderPt.X - 0.25
             dpP1.Y = dpP0.Y
             'draw the arc used to determine the length of the yoke length
@@ -936,9 +936,9 @@ Module modSheathDolmanStyles
         ' LWaist.Y at 0.
         Select Case modStructures.udtStyle.YokeStyle
             Case 1, 4
-                LWaist.Y = FrontMidDropPt.Y + CDbl(1.5)
+                LWaist.Y = FrontMidDropPt.Y + 1.5
             Case 2, 3
-                LWaist.Y = FrontMidDropPt.Y + CDbl(1.5) - modStructures.udtSetting.BYokeDepth
+                LWaist.Y = FrontMidDropPt.Y + 1.5 - modStructures.udtSetting.BYokeDepth
         End Select
 		
         'draw neckline
@@ -962,7 +962,7 @@ Module modSheathDolmanStyles
         Call FilledCircleMarking(FrontMidDropPt)
 		
         dpP0.X = ShoulderPt.X
-        dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+        dpP0.Y = FrontMidDropPt.Y + 1.5
         ' The back arc bulges 0.25 toward +X, opposite the front.
         dpP1.X = ShoulderPt.X + 0.25
         dpP1.Y = dpP0.Y
@@ -987,7 +987,7 @@ Module modSheathDolmanStyles
         Call DrawAlternateCenterBack(LWaist, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 		
         dpP0.X = ShoulderPt.X
-        dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+        dpP0.Y = FrontMidDropPt.Y + 1.5
         dpP1.X = ShoulderPt.X + 0.25
         dpP1.Y = dpP0.Y
         'draw the arc used to determine the length of the yoke length
@@ -1041,7 +1041,7 @@ Module modSheathDolmanStyles
         bLength = LINELENGTH(TopWristPt, BottomWristPt)
         ' This uses the same placket layout as DolmanSleevePlacket, drawn on the back layer.
         Call Locate(BottomWristPt, TopWristPt, bLength / 4, PlacketPt)
-        Call Locate(BottomWristPt, TopWristPt, bLength / 4 - CDbl(0.5), PlacketSidePt)
+        Call Locate(BottomWristPt, TopWristPt, bLength / 4 - 0.5, PlacketSidePt)
         Call Locate(PlacketPt, TopWristPt, 1, PlacketTopPt)
         Call Locate(PlacketPt, TopWristPt, 1.5, PlacketMarkPt)
 		
@@ -1170,7 +1170,7 @@ Module modSheathDolmanStyles
             YokeTuckPoint.X = 0
             ' This variant has one yoke height only, 1.5 past the drop point, whatever YokeStyle
             ' is set.
-            YokeTuckPoint.Y = FrontMidDropPt.Y + CDbl(1.5)
+            YokeTuckPoint.Y = FrontMidDropPt.Y + 1.5
 			
             '***neckline
             gActiveCAD.SetLayer(-1, lyYFront)
@@ -1196,7 +1196,7 @@ Module modSheathDolmanStyles
             Call FilledCircleMarking(FrontMidDropPt)
 			
             dpP0.X = ShoulderPt.X
-            dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+            dpP0.Y = FrontMidDropPt.Y + 1.5
             dpP1.X = ShoulderPt.X - 0.25
             dpP1.Y = dpP0.Y
             'draw the arc used to determine the length of the yoke length
@@ -1252,7 +1252,7 @@ Module modSheathDolmanStyles
             Call FilledRectangleMarking(P1)
             '***yoke seamline to create the modified Dolman sleeve edge.
             dpP0.X = ShoulderPt.X
-            dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+            dpP0.Y = FrontMidDropPt.Y + 1.5
             dpP1.X = ShoulderPt.X - 0.25
             dpP1.Y = dpP0.Y
             'draw the arc used to determine the length of the yoke length
@@ -1389,7 +1389,7 @@ Module modSheathDolmanStyles
 		
         LWaist.X = -gdBodyWidth
         ' The yoke is always 1.5 past the drop point here; YokeStyle is not read.
-        LWaist.Y = FrontMidDropPt.Y + CDbl(1.5)
+        LWaist.Y = FrontMidDropPt.Y + 1.5
 		
         ' Both princess points share BUDartPoint.X at yoke height.
         ShoulderLeft.X = BUDartPoint.X
@@ -1417,7 +1417,7 @@ Module modSheathDolmanStyles
         Call AddLineBP(BottomWristPt, FrontMidDropPt)
 		
         dpP0.X = ShoulderPt.X
-        dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+        dpP0.Y = FrontMidDropPt.Y + 1.5
         dpP1.X = ShoulderPt.X + 0.25
         dpP1.Y = dpP0.Y
         'draw the arc used to determine the length of the yoke length
@@ -1440,7 +1440,7 @@ Module modSheathDolmanStyles
         gActiveCAD.SetColor(-1, colUSBack)
 		
         dpP0.X = ShoulderPt.X
-        dpP0.Y = FrontMidDropPt.Y + CDbl(1.5)
+        dpP0.Y = FrontMidDropPt.Y + 1.5
         dpP1.X = ShoulderPt.X + 0.25
         dpP1.Y = dpP0.Y
         'draw the arc used to determine the length of the yoke length
@@ -1495,7 +1495,7 @@ Module modSheathDolmanStyles
         'drawing - draw 'hem line
         bLength = LINELENGTH(TopWristPt, BottomWristPt)
         Call Locate(BottomWristPt, TopWristPt, bLength / 4, PlacketPt)
-        Call Locate(BottomWristPt, TopWristPt, bLength / 4 - CDbl(0.5), PlacketSidePt)
+        Call Locate(BottomWristPt, TopWristPt, bLength / 4 - 0.5, PlacketSidePt)
         Call Locate(PlacketPt, TopWristPt, 1, PlacketTopPt)
         Call Locate(PlacketPt, TopWristPt, 1.5, PlacketMarkPt)
 		
@@ -1866,7 +1866,7 @@ Module modSheathDolmanStyles
         '   the full length sleeve if the customer preferes. The sleeve MUST BE DRAWN IN THE EXACT CODE TO THE
         '   UNDERARM SEAM
 
-        Dim ElbowDepth As Double = (modStructures.udtSetting.ButtonWidth * 2) + CDbl(0.375) 'defines the length of the elbow dart, two buttons and 3/8 inch
+        Dim ElbowDepth As Double = (modStructures.udtSetting.ButtonWidth * 2) + 0.375 'defines the length of the elbow dart, two buttons and 3/8 inch
 
         ' ShortTopPt uses the default short sleeve length, not the style's SleeveLength, so the
         ' break for the detachable part does not move when the sleeve length changes. It sits
@@ -1934,7 +1934,7 @@ Module modSheathDolmanStyles
 
         ' The sleeve-side strip is narrower, ButtonWidth + 0.25 (0.75 for a 0.5 button), and
         ' extends toward +X, opposite the bodice strip.
-        ElbowDepth = (modStructures.udtSetting.ButtonWidth) + CDbl(0.25)
+        ElbowDepth = (modStructures.udtSetting.ButtonWidth) + 0.25
         P0.X = ShortTopPt.X + ElbowDepth
         P0.Y = ShortTopPt.Y
         P1.X = P0.X
@@ -1967,7 +1967,7 @@ Module modSheathDolmanStyles
 
         ' This mirrors the front routine. The wider strip goes toward +X on the caller's layer,
         ' and the narrower one toward -X on the back short sleeve layer.
-        ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + CDbl(0.375) 'defines the length of the elbow dart, two buttons and 3/8 inch
+        ElbowDepth = (modStructures.udtSetting.ButtonWidth * 2) + 0.375 'defines the length of the elbow dart, two buttons and 3/8 inch
         Call Locate(NeckPt, ShoulderPt, modDefaultStructures.udtDefault.SleeveShortLen + 6 + gdFShLth, ShortTopPt)
         Call Locate(ShortTopPt, NeckPt, modStructures.udtSetting.SleeveHemCir / 2, ShortBottomPt)
         Call LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, modGlobals.gdRAngle, ShortBottomPt)
@@ -2016,7 +2016,7 @@ Module modSheathDolmanStyles
 
         ' The sleeve-side strip is ButtonWidth + 0.25 wide, toward -X, on the back short sleeve
         ' layer.
-        ElbowDepth = (modStructures.udtSetting.ButtonWidth) + CDbl(0.25)
+        ElbowDepth = (modStructures.udtSetting.ButtonWidth) + 0.25
         P0.X = ShortTopPt.X - ElbowDepth
         P0.Y = ShortTopPt.Y
         P1.X = P0.X
@@ -2061,7 +2061,7 @@ Module modSheathDolmanStyles
         LegLength = LINELENGTH(TopWristPt, BottomWristPt)
 
         Call Locate(BottomWristPt, TopWristPt, LegLength / 4, P1)
-        Call Locate(BottomWristPt, TopWristPt, LegLength / 4 - CDbl(0.5), P2)
+        Call Locate(BottomWristPt, TopWristPt, LegLength / 4 - 0.5, P2)
         Call Locate(P1, TopWristPt, 1, P3)
         Call Locate(P1, TopWristPt, 1.5, P4)
 

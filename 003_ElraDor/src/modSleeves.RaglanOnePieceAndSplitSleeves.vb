@@ -15,8 +15,8 @@ Partial Module modSleeves
 
 	Friend Sub RaglanOnePieceSleeve()
 
-		Dim dB As Double = 0.0R
-		Dim dF As Double = 0.0R
+		Dim dB As Double = 0.0
+		Dim dF As Double = 0.0
 
 		Dim dpFCapTie As New Point2d
 		Dim dpFShldTie As New Point2d
@@ -352,7 +352,7 @@ Partial Module modSleeves
 
 			Call AddArcBP(dpBMidNeckLow, dpBMidChestLow, Cap2)
 
-			Call DrawSleeveUnderarmSeam(SlvLength, 0.0R)			'' Sleeve Underarm Seam
+			Call DrawSleeveUnderarmSeam(SlvLength, 0.0)			'' Sleeve Underarm Seam
 
 			' Calculate Bias Grain
 
@@ -525,7 +525,7 @@ Partial Module modSleeves
 			FElbowPt.x = FElbow
 			FElbowPt.y = ShldElbow
 
-			GetWristPts(SlvLength, 0.0R, BWristPt, FWristPt)
+			GetWristPts(SlvLength, 0.0, BWristPt, FWristPt)
 
 			' First Moving Front and Back Caps- Add Arc
 
@@ -715,9 +715,9 @@ Partial Module modSleeves
 
 	Friend Sub RuffleSleeve()
 
-		Dim SleeveLength As Double = 0.0R
-		Dim DartDepth As Double = 0.0R
-		Dim x As Double = 0.0R
+		Dim SleeveLength As Double = 0.0
+		Dim DartDepth As Double = 0.0
+		Dim x As Double = 0.0
 
 		Try
 
@@ -849,9 +849,9 @@ Partial Module modSleeves
 
 	Friend Sub ShortFlangeSleeve()
 
-		Dim SleeveLength As Double = 0.0R
-		Dim FlangeHeight As Double = 0.0R
-		Dim x As Double = 0.0R
+		Dim SleeveLength As Double = 0.0
+		Dim FlangeHeight As Double = 0.0
+		Dim x As Double = 0.0
 
 		Try
 
