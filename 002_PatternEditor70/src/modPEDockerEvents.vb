@@ -274,7 +274,7 @@ Module modPEDockerEvents
         Try
             bBoolRtnEnt = modPEGlobals.gActiveCAD.FirstSelected(lEHandle2)
             Do Until bBoolRtnEnt = False
-                If modPEGlobals.gActiveCAD.GetKind(lEHandle2) = 14 Then 'symbol
+                If modPEGlobals.gActiveCAD.GetKind(lEHandle2) = objSymbols Then 'symbol
                     'for every symbol selected modify entities
                     sSymName = modPEGlobals.gActiveCAD.GetSymbolName(lEHandle2)
                     'enter symbol definition
