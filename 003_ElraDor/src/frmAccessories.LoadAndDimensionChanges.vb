@@ -32,7 +32,7 @@ Partial Public Class frmAccessories
                 gsDrawBackCAD = CAD3
 
                 'Set the giGarmentType and sGarmentType
-                giGarmentType = 9
+                giGarmentType = gtAccessories
                 ' The string form of the garment type must be set here, because
                 ' LoadMainStylesListBox below reads it.
                 udtStyle.sGarmentType = GetGarmentTypeForSave(giGarmentType)

@@ -36,7 +36,7 @@ Partial Public Class frmBlouses
                 gsDrawBackCAD = CAD3
 
                 'Sets flags to control window processing
-                giGarmentType = 2
+                giGarmentType = gtTop
 
                 'Set style name to correct garment type to change save style and save look
                 udtStyle.sGarmentType = GetGarmentTypeForSave(giGarmentType)
@@ -54,7 +54,7 @@ Partial Public Class frmBlouses
                 ' loaded, its values already in the structures are kept.
                 If gbLoadStyle = False Then
                     'Initializes structures for new pattern
-                    udtDefault.GarmentType = 2
+                    udtDefault.GarmentType = gtTop
                     ' ResetStructures must run before the three default loads, or it would wipe
                     ' the values they just read.
                     ResetStructures()                                       'Initializes all structures for new style

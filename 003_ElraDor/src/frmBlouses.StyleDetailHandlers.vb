@@ -668,7 +668,7 @@ Partial Public Class frmBlouses
         giGarmentType = e.Item.Tag
         ' giGarmentType is updated before the check, so Tag 2 still changes the global value but
         ' skips GarmentChanged and leaves the form as it is.
-        If giGarmentType = 2 Then Exit Sub
+        If giGarmentType = gtTop Then Exit Sub
         GarmentChanged()
 
     End Sub

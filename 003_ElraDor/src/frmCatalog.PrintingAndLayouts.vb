@@ -49,7 +49,7 @@ Partial Public Class frmCatalog
         '    Date: 01.18.23
 
         If gbRetailMode Then
-            If giGarmentType = 9 Then              'Accessories
+            If giGarmentType = gtAccessories Then              'Accessories
                 AccesoriesDesignSettingsHTML()
             Else
                 HTMLDesignSettings()

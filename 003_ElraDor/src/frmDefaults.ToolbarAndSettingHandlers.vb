@@ -83,22 +83,22 @@ Partial Public Class frmDefaults
             ' The garment type codes are 1, 2, 3, 5, 6 and 8, and they map in order to
             ' chkGarment1..6. Any other code leaves every box and save flag unset.
             Select Case giGarmentType
-                Case 1
+                Case gtSloper
                     gbSaveSlopers = True
                     chkGarment1.Checked = True
-                Case 2
+                Case gtTop
                     gbSaveBlouses = True
                     chkGarment2.Checked = True
-                Case 3
+                Case gtDress
                     gbSaveDresses = True
                     chkGarment3.Checked = True
-                Case 5
+                Case gtJumpsuit
                     gbSaveJumpsuits = True
                     chkGarment4.Checked = True
-                Case 6
+                Case gtPants
                     gbSavePants = True
                     chkGarment5.Checked = True
-                Case 8
+                Case gtSkirt
                     gbSaveSkirts = True
                     chkGarment6.Checked = True
             End Select

@@ -595,7 +595,7 @@ Partial Public Class frmDresses
 		' giGarmentType is updated before the check. Type 3 returns without calling
 		' GarmentChanged, but the stored type still becomes 3.
 		giGarmentType = nIndex
-		If giGarmentType = 3 Then Exit Sub
+		If giGarmentType = gtDress Then Exit Sub
 		GarmentChanged()
 
 	End Sub

@@ -27,7 +27,7 @@ Partial Public Class frmDresses
                 gActiveCAD = CAD1
                 gsDrawFrontCAD = CAD2
                 gsDrawBackCAD = CAD3
-                giGarmentType = 3
+                giGarmentType = gtDress
                 udtStyle.sGarmentType = GetGarmentTypeForSave(giGarmentType)
 
                 'Set Main Components Flag
@@ -45,7 +45,7 @@ Partial Public Class frmDresses
                     'Do Nothing
                 Else
                     'Add The Default Garment
-                    udtDefault.GarmentType = 3
+                    udtDefault.GarmentType = gtDress
                     'Clear The Dynamic Structures
                     ResetStructures()
                     ' The defaults must be loaded before the combo boxes are filled below, so the

@@ -538,7 +538,7 @@ Partial Public Class frmJumpsuits
 
 		giGarmentType = e.Item.Tag
 		' Only a tag other than 5 runs GarmentChanged. Tag 5 leaves the current garment in place.
-		If giGarmentType <> 5 Then
+		If giGarmentType <> gtJumpsuit Then
 			GarmentChanged()
 		End If
 	End Sub

@@ -25,7 +25,7 @@ Partial Public Class frmPants
 
                 ' Must be set before GetGarmentTypeForSave, whose result selects which styles the
                 ' list box loads.
-                giGarmentType = 6
+                giGarmentType = gtPants
 
                 udtStyle.sGarmentType = GetGarmentTypeForSave(giGarmentType)
 
@@ -39,7 +39,7 @@ Partial Public Class frmPants
                 If gbLoadStyle = False Then
 
                     'give the GarmentType variable a value so it can be used throughout to make determinations
-                    udtDefault.GarmentType = 6
+                    udtDefault.GarmentType = gtPants
                     ResetStructures()
 
                     LoadFitDefaultsRecord(udtDefault.GarmentType)

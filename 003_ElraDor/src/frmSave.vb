@@ -49,7 +49,7 @@ Public Class frmSave
             lstStyles.SelectedIndex = -1
             'if garment type not set, initialize it
             If giGarmentType = 0 Then
-                giGarmentType = 1
+                giGarmentType = gtSloper
             End If
 
             gbTorsoFile = False
@@ -167,7 +167,7 @@ Public Class frmSave
                     CAD2.SaveBitmap(sImageName, lWidth, lHeight)
                 End If
                 'don't save back image for garment type 9
-                If giGarmentType <> 9 Then
+                If giGarmentType <> gtAccessories Then
                     sImageName = sImageFolder & udtStyle.StyleName & "_Back.png"
                     picStyleBack.Image = Nothing
                     If FileInUse(sImageName) = False Then
@@ -184,7 +184,7 @@ Public Class frmSave
                 End If
 
                 'don't save back image for garment type 9
-                If giGarmentType <> 9 Then
+                If giGarmentType <> gtAccessories Then
                     sImageName = sImageFolder & "Temp_Back.png"
                     If FileInUse(sImageName) = False Then
                         CAD3.SaveBitmap(sImageName, lWidth, lHeight)

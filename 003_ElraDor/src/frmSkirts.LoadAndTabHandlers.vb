@@ -58,7 +58,7 @@ Partial Public Class frmSkirts
                 gsDrawFrontCAD = CAD2
                 gsDrawBackCAD = CAD3
                 ' Garment type 8 must match udtDefault.GarmentType set for new styles below.
-                giGarmentType = 8
+                giGarmentType = gtSkirt
                 ' Depends on giGarmentType, so it must follow the assignment above.
                 udtStyle.sGarmentType = GetGarmentTypeForSave(giGarmentType)
                 'turn on flag for PageChanged event
@@ -67,7 +67,7 @@ Partial Public Class frmSkirts
                 LoadMainStylesListBox(udtStyle.sGarmentType)
                 If gbLoadStyle = False Then
                     'this is a new style, so reset everything
-                    udtDefault.GarmentType = 8
+                    udtDefault.GarmentType = gtSkirt
                     ' Resetting comes before the three defaults loads; the length check after them
                     ' reads the loaded settings.
                     ResetStructures()

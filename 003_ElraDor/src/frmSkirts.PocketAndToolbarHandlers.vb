@@ -216,7 +216,7 @@ Partial Public Class frmSkirts
         ' The global garment type is updated even when Tag 8 returns early below.
         giGarmentType = e.Item.Tag
 
-        If giGarmentType = 8 Then
+        If giGarmentType = gtSkirt Then
             Exit Sub
         End If
 

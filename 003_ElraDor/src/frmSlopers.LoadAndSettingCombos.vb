@@ -40,7 +40,7 @@ Partial Public Class frmSlopers
                 gsDrawBackCAD = CAD3
 
                 'Setup the Interface & Form for the Garment Type Being Edited
-                giGarmentType = 1
+                giGarmentType = gtSloper
                 ' Derived from the garment type set just above and passed to the styles list
                 ' below.
                 udtStyle.sGarmentType = GetGarmentTypeForSave(giGarmentType)
@@ -63,7 +63,7 @@ Partial Public Class frmSlopers
 
                     ' The defaults loaders below read this garment type. The whole block is
                     ' skipped when a style is being loaded.
-                    udtDefault.GarmentType = 1
+                    udtDefault.GarmentType = gtSloper
 
                     ' Initialize all Global Variables to Defaults and Initializes Combo Box Index
                     ' Before the First "DrawCad1" is Done This was Moved from UpdateStyle

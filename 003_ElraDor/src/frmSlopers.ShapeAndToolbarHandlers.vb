@@ -616,7 +616,7 @@ Partial Public Class frmSlopers
         giGarmentType = CInt(e.Item.Tag)
 
         ' Type 1 is accessories, which has no menu or image list update here.
-        If giGarmentType = 1 Then
+        If giGarmentType = gtSloper Then
             'accessories: do nothing
         Else
             'update the menu and image list controls

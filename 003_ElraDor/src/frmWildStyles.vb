@@ -148,15 +148,15 @@ Public Class frmWildStyles
             'And convert the measurements to fractions.
             Select Case giGarmentType
                 ' Types 0 and 9 match no case, so no lengths are calculated for them.
-                Case 2, 4, 7
+                Case gtTop, gtJacket, gtSheath
                     GetSheathLength()
                     GetSleeveLength()
-                Case 5, 6
+                Case gtJumpsuit, gtPants
                     GetPantLength()
-                Case 3
+                Case gtDress
                     GetSkirtLength()
                     GetSleeveLength()
-                Case 8
+                Case gtSkirt
                     GetSkirtLength()
             End Select
 

@@ -249,7 +249,7 @@ Module modCalcPantDarts
 
         ' For garment types 1 and 6 this replaces the FCwd and BCwd set in the fitted branch.
         Select Case giGarmentType
-            Case 1, 6
+            Case gtSloper, gtPants
                 FCwd = FHip - FGrain
                 BCwd = BHip - BGrain
 
@@ -271,7 +271,7 @@ Module modCalcPantDarts
         End If
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 CfWaistPt.X = Zero
                 CfWaistPt.Y = gdSideseam
                 CbWaistPt.X = -gdBodyWidth
@@ -339,7 +339,7 @@ Module modCalcPantDarts
         BWaistLenBefore = LINELENGTH(CbWaistPt, BSideWaist)
 
         Select Case giGarmentType
-            Case 1, 6
+            Case gtSloper, gtPants
                 ' center front drop
                 If udtSetting.CfDrop Then
                     ' For these types FMidHip still lies straight below on X = 0 here, because it
@@ -376,11 +376,11 @@ Module modCalcPantDarts
         End Select
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Locate(FMidHip, CfWaistPt, -0.25, FMidCrotch)
                 Locate(BMidHip, CbWaistPt, -0.25, BMidCrotch)
 
-            Case 1, 6
+            Case gtSloper, gtPants
                 ' women and men at the hip
                 Locate(FSideHip, FMidHip, FHip, FMidHip)
                 Locate(FMidHip, CfWaistPt, -0.25, FMidCrotch)

@@ -121,7 +121,7 @@ Module modCalcSheathHemlineInt
 
         ' Only a yoked dress skirt with ULength 3 uses the yoke depth; the style text must match
         ' "Yoked" exactly.
-        If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
+        If giGarmentType = gtDress And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
             dFSSPRadius = udtSetting.FYokeDepth
         Else
             ' Only the third argument is read here, as the front side length.
@@ -151,7 +151,7 @@ Module modCalcSheathHemlineInt
         Dim dBSSPRadius As Double
         Dim dpP0 As Point2d
 
-        If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
+        If giGarmentType = gtDress And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
             dBSSPRadius = udtSetting.FYokeDepth
         Else
             ' Only the fourth argument is read here, as the back side length.

@@ -98,7 +98,7 @@ Module modCalcSkirtDarts
 
         ''****************************************************************************
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             ' Dress skirts skip ease, stretch, side-seam move and drops entirely.
             Call GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip, FWaist, BWaist)
             Exit Sub

@@ -138,7 +138,7 @@ Module modChangeDesignerSettings
         Try
             ' Only garment types 3 and 8 use the knee-length skirt default.
             Select Case giGarmentType
-                Case 3, 8      'Skirt
+                Case gtDress, gtSkirt      'Skirt
                     udtSetting.FinLength = udtDefault.SkirtKneeLen
                 Case Else
                     udtSetting.FinLength = udtDefault.SheathShortLen

@@ -921,7 +921,7 @@ Module modChangeSettings
                 modStructures.udtSetting.RaiseWaist = 0
             Case 3
                 Select Case giGarmentType  'V1.20.00
-                    Case 3
+                    Case gtDress
                         Select Case modStructures.udtGlobal.iUnits
                             Case 0
                                 sngIncre = 1
@@ -938,7 +938,7 @@ Module modChangeSettings
                         End Select
                         ' A raise of 0 or less becomes 3.
                         If modStructures.udtSetting.RaiseWaist <= 0 Then modStructures.udtSetting.RaiseWaist = 3
-                    Case 5
+                    Case gtJumpsuit
                         Select Case modStructures.udtGlobal.iUnits
                             Case 0
                                 ' The top of the raise is Cf plus 2.75, less bust depth, less 3.
@@ -966,7 +966,7 @@ Module modChangeSettings
                 End Select
             Case 2
                 Select Case giGarmentType  'V1.20.00
-                    Case 3
+                    Case gtDress
                         Select Case modStructures.udtGlobal.iUnits
                             Case 0
                                 sngIncre = 1
@@ -982,7 +982,7 @@ Module modChangeSettings
                                 Loop
                         End Select
                         If modStructures.udtSetting.RaiseWaist <= 0 Then modStructures.udtSetting.RaiseWaist = 3
-                    Case 5
+                    Case gtJumpsuit
                         Select Case modStructures.udtGlobal.iUnits
                             Case 0
                                 Dim iMax As Double = System.Math.Round(modStructures.udtMeas.Cf + 2.75 - modStructures.udtMeas.BustDepth - 3, modStructures.udtGlobal.RoundUnits)

@@ -17,10 +17,10 @@ Module modClosureNavigation
             If gbSetHemShape = False Then EnableHemShapeByStyle()
 
             Select Case giGarmentType
-                Case 3 'Skirt / Dress
+                Case gtDress 'Skirt / Dress
                     EnableDressSkirtPleatsByStyle()
                     Call EnableDressSkirtStyles()
-                Case 2 ' Pants or Shorts
+                Case gtTop ' Pants or Shorts
                     EnablePleatsByStyle()
             End Select
 
@@ -84,9 +84,9 @@ Module modClosureNavigation
 
             If gbSetHemShape = False Then EnableHemShapeByStyle()
             Select Case giGarmentType
-                Case 3 'Skirt
+                Case gtDress 'Skirt
                     Call EnableDressSkirtPleatsByStyle()
-                Case 2 ' Pants or Shorts
+                Case gtTop ' Pants or Shorts
                     Call EnablePleatsByStyle()
             End Select
 

@@ -201,7 +201,7 @@ Module modCollarsNavigation
                         ResetFrontClosureOption()
                     End If
 
-                    If giGarmentType = 4 Then
+                    If giGarmentType = gtJacket Then
                         ' Lining code 1 is both the forced value and the index of the button
                         ' checked below. Button 1 is disabled yet checked, so the forced choice
                         ' shows but cannot be changed, and option 2 is unavailable. The same block
@@ -303,7 +303,7 @@ Module modCollarsNavigation
                     cmbCollarPoints.Enabled = True
                     chkCollarBand.Enabled = True
 
-                    If giGarmentType = 4 Then
+                    If giGarmentType = gtJacket Then
                         LiningBtns(1).Enabled = False
                         LiningBtns(2).Enabled = False
                         udtStyle.Lining = 1
@@ -376,7 +376,7 @@ Module modCollarsNavigation
 
                     cmbCollar.Enabled = True
 
-                    If giGarmentType = 4 Then
+                    If giGarmentType = gtJacket Then
                         LiningBtns(1).Enabled = False
                         LiningBtns(2).Enabled = False
                         udtStyle.Lining = 1
@@ -435,7 +435,7 @@ Module modCollarsNavigation
             End Select
 
             Select Case giGarmentType
-                Case 2, 4, 7
+                Case gtTop, gtJacket, gtSheath
                     'these are necks suitable for blouses, dresses, or tanks
                     EnablePleatsByStyle()
             End Select
@@ -792,7 +792,7 @@ Module modCollarsNavigation
                             ' front closure 6 with back closure 0 on any type. For example,
                             ' garment 5 with closure 0 gets none of these three, but with closure
                             ' 6 and no back closure it gets all three.
-                            If (giGarmentType <> 5 And (udtStyle.UClosure = 0)) Or ((udtStyle.UClosure = 6) And (udtStyle.BClosure = 0)) Then
+                            If (giGarmentType <> gtJumpsuit And (udtStyle.UClosure = 0)) Or ((udtStyle.UClosure = 6) And (udtStyle.BClosure = 0)) Then
                                 lstCollarStyles.Items.Add("Turtleneck", ctMaxSteps)
                                 lstCollarStyles.Items.Add("Henley", ctMaxSteps)
                                 lstCollarStyles.Items.Add("Tab", ctMaxSteps)

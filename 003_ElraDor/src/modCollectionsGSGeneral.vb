@@ -109,7 +109,7 @@ Module modCollectionsGSGeneral
                                 sImageName = udtImagePath.GuideSheets & "Seams\ShoulderPlacket.png"
                             Else
                                 Select Case giGarmentType
-                                    Case 4
+                                    Case gtJacket
                                         ' Garment type 4 with no back darts shows the shoulder
                                         ' eased instead of darted.
                                         If udtStyle.BDarts = 0 Then

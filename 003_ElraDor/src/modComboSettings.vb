@@ -79,7 +79,7 @@ Module modComboSettings
     Friend Sub SetComboCfDrop()
         ' For garment type 6 "No Sideseam", the wild-cut option is offered only when some drop is
         ' nonzero, and it is unchecked when all three are zero.
-        If giGarmentType = 6 Then
+        If giGarmentType = gtPants Then
             Select Case udtStyleText.LStyle
                 Case "No Sideseam"
                     If udtSetting.CfDrop = 0 And udtSetting.CbDrop = 0 And udtSetting.SsDrop = 0 Then
@@ -90,7 +90,7 @@ Module modComboSettings
                     End If
             End Select
         End If
-        If giGarmentType = 8 Then
+        If giGarmentType = gtSkirt Then
             Select Case udtStyleText.LStyle
                 Case "Wrap"
                     udtSetting.SsDrop = udtSetting.CfDrop
@@ -99,7 +99,7 @@ Module modComboSettings
         End If
     End Sub
     Friend Sub SetComboCbDrop()
-        If giGarmentType = 6 Then
+        If giGarmentType = gtPants Then
             Select Case udtStyleText.LStyle
                 ' Listed so that Jeans takes no action.
                 Case "Jeans"
@@ -112,7 +112,7 @@ Module modComboSettings
                     End If
             End Select
         End If
-        If giGarmentType = 8 Then
+        If giGarmentType = gtSkirt Then
             Select Case udtStyleText.LStyle
                 Case "Wrap"
                     udtSetting.SsDrop = udtSetting.CfDrop
@@ -121,7 +121,7 @@ Module modComboSettings
         End If
     End Sub
     Friend Sub SetComboSsDrop()
-        If giGarmentType = 6 Then
+        If giGarmentType = gtPants Then
             Select Case udtStyleText.LStyle
                 Case "No Sideseam"
                     If udtSetting.CfDrop = 0 And udtSetting.CbDrop = 0 And udtSetting.SsDrop = 0 Then
@@ -135,7 +135,7 @@ Module modComboSettings
         ' For a Wrap style the side-seam drop always follows the CF drop, so an edit to SsDrop is
         ' replaced by CfDrop. The combo copies cmbCfDrop's display text, which is already in
         ' display units.
-        If giGarmentType = 8 Then
+        If giGarmentType = gtSkirt Then
             Select Case udtStyleText.LStyle
                 Case "Wrap"
                     udtSetting.SsDrop = udtSetting.CfDrop
@@ -267,11 +267,11 @@ Module modComboSettings
         End Select
         ' Garment types 1 and 9 leave the hem combos untouched. Sleeve hem applies only to types
         ' 2, 3, 4, 5 and 7.
-        If giGarmentType <> 1 And giGarmentType <> 9 Then
+        If giGarmentType <> gtSloper And giGarmentType <> gtAccessories Then
             If udtSetting.SeamAll > 0 Then
                 cmbHemWidth.Enabled = True
                 Select Case giGarmentType
-                    Case 2, 3, 4, 5, 7
+                    Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                         cmbSleeveHemWidth.Enabled = True
                 End Select
                 ' A zero hem width is given 2 when a seam allowance exists.
@@ -281,7 +281,7 @@ Module modComboSettings
             Else
                 cmbHemWidth.Enabled = False
                 Select Case giGarmentType
-                    Case 2, 3, 4, 5, 7
+                    Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                         cmbSleeveHemWidth.Enabled = False
                 End Select
             End If
@@ -366,7 +366,7 @@ Module modComboSettings
     Friend Sub SetComboShoulderLength()
         Try
             Select Case giGarmentType
-                Case 1
+                Case gtSloper
                     udtStyle.ArmholeType = 1
                     GoTo EndSub
             End Select

@@ -1477,11 +1477,11 @@ Module modDartCalculations
 				' Align Waist with the Hip
 
 				Select Case giGarmentType
-					Case 6, 8
+					Case gtPants, gtSkirt
 						FSideWaist.X = -FHip
 						gdFrontWaist = FHip
 
-					Case 3, 5 ' 12.10.2020 Skirt with no Etension addition
+					Case gtDress, gtJumpsuit ' 12.10.2020 Skirt with no Etension addition
 
 						FSideWaist.X = -FHip
 						gdFrontWaist = FHip - TriWidth
@@ -1527,11 +1527,11 @@ Module modDartCalculations
 				' Align Waist with the Hip
 
 				Select Case giGarmentType
-					Case 6, 8
+					Case gtPants, gtSkirt
 						BSideWaist.X = -(gdBodyWidth - BHip)
 						gdBackWaist = BHip
 
-					Case 3, 5 ' 12.10.2020 Skirt with no Etension addition
+					Case gtDress, gtJumpsuit ' 12.10.2020 Skirt with no Etension addition
 
 						BSideWaist.X = -(gdBodyWidth - BHip)
 						gdBackWaist = BHip - TriWidth

@@ -20,14 +20,14 @@ Friend Module modDartsNavigation
             If Not gbSetFrontClosure Then EnableFrontClosuresByStyle()
             If Not gbSetFrontNeck Then EnableFrontNecklinesByStyle()
             If Not gbSetBackDarts Then EnableBackDartsByStyle()
-            If Not gbSetHemShape And giGarmentType <> 5 Then EnableHemShapeByStyle()
+            If Not gbSetHemShape And giGarmentType <> gtJumpsuit Then EnableHemShapeByStyle()
 
-            If giGarmentType <> 5 Then EnableHemSweepByStyle()
+            If giGarmentType <> gtJumpsuit Then EnableHemSweepByStyle()
 
             EnableWaistFitByStyle()
 
-            If giGarmentType <> 5 Then EnableCenterExtensionByStyle()
-            If giGarmentType <> 5 Then EnableTrainsByStyle()
+            If giGarmentType <> gtJumpsuit Then EnableCenterExtensionByStyle()
+            If giGarmentType <> gtJumpsuit Then EnableTrainsByStyle()
 
             ' Shoulder dart position applies only to front darts 4, 8 and 13 or back darts 1, 4
             ' and 5. Otherwise it is cleared to 0 and the box text is set to match.
@@ -50,7 +50,7 @@ Friend Module modDartsNavigation
             cmbHipEase.Enabled = True
             ' For garment type 3 at lengths 3 and 4 only, front dart 13 turns front dress waist
             ' styles off and any other front dart turns them on.
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
                 Select Case udtStyle.ULength
                     Case 3, 4
                         Select Case udtStyle.FDarts
@@ -218,7 +218,7 @@ Friend Module modDartsNavigation
             ' Other routines check this flag. SetFrontDartStyles skips EnableBackDartsByStyle
             ' while it is set, so the front and back passes do not call back into each other.
             gbSetBackDarts = True
-            If giGarmentType <> 5 Then EnableCenterExtensionByStyle()
+            If giGarmentType <> gtJumpsuit Then EnableCenterExtensionByStyle()
 
             If Not gbSetBackNeck Then EnableBackNecklinesByStyle()
             If Not gbSetFrontDarts Then EnableFrontDartsByStyle()
@@ -226,7 +226,7 @@ Friend Module modDartsNavigation
             If Not gbSetHemShape Then EnableHemShapeByStyle()
             EnableWaistFitByStyle()
 
-            If giGarmentType <> 5 Then EnableTrainsByStyle()
+            If giGarmentType <> gtJumpsuit Then EnableTrainsByStyle()
 
             If udtStyle.FDarts = 0 And udtStyle.BDarts = 0 Then
                 cmbShoulderDartPos.Enabled = False
@@ -273,8 +273,8 @@ Friend Module modDartsNavigation
                     EnableBackTorsoDarts(True, 0)
 
                     AllFormSettings.EnableWaistFit(False, WAIST_FIT_Styles.WfFlat)
-                    If giGarmentType <> 5 Then AllFormSettings.EnableHemShape(False)
-                    If giGarmentType <> 5 Then
+                    If giGarmentType <> gtJumpsuit Then AllFormSettings.EnableHemShape(False)
+                    If giGarmentType <> gtJumpsuit Then
                         cmbCbExtension.Enabled = False
                         cmbCbExtension.Text = "0"
                         udtSetting.CbExtension = 0
@@ -531,7 +531,7 @@ Friend Module modDartsNavigation
                 Case "Sleeveless"
                     Select Case giGarmentType
                         ' For garment type 5, Sleeveless at lengths 0 and 3 drops back dart 4.
-                        Case 5
+                        Case gtJumpsuit
                             EnableBackDarts(True)
                             Select Case udtStyle.ULength
                                 Case 0, 3
@@ -548,7 +548,7 @@ Friend Module modDartsNavigation
                     ' Halter with garment type 5 at length 3 offers no back dart at all; otherwise
                     ' only back darts 0 and 1.
                     Select Case giGarmentType
-                        Case 5
+                        Case gtJumpsuit
                             Select Case udtStyle.ULength
                                 Case 3
                                 Case Else
@@ -570,7 +570,7 @@ Friend Module modDartsNavigation
                     UBDartBtns(2).Enabled = True
             End Select
             ' Garment type 5 at length 0 never offers back dart 4, whatever the style.
-            If giGarmentType = 5 And udtStyle.ULength = 0 Then UBDartBtns(4).Enabled = False
+            If giGarmentType = gtJumpsuit And udtStyle.ULength = 0 Then UBDartBtns(4).Enabled = False
             ' Back necklines 13 and 16 override the style. Only back darts 0 and 2 stay available,
             ' and Sundress keeps all of them off.
             Select Case udtStyle.BNeckline
@@ -645,7 +645,7 @@ Friend Module modDartsNavigation
             ' Garment types 3 and 5 restrict darts by length: no dart 13 at length 0, and no dart
             ' 2 at lengths 2 and 3.
             Select Case giGarmentType
-                Case 3, 5
+                Case gtDress, gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 0
                             UFDartBtns(13).Enabled = False
@@ -821,9 +821,9 @@ Friend Module modDartsNavigation
             ' Waist darts copy the torso count for garment type 2, and for types 3 and 5 only at
             ' lengths 0, 3 and 4. Every other combination keeps its own waist dart count.
             Select Case giGarmentType
-                Case 2
+                Case gtTop
                     udtStyle.NumFWaistDarts = udtStyle.NumFTorsoDarts
-                Case 3, 5
+                Case gtDress, gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 0, 3, 4
                             udtStyle.NumFWaistDarts = udtStyle.NumFTorsoDarts
@@ -908,9 +908,9 @@ Friend Module modDartsNavigation
                 BTorsoDartBtns(udtStyle.NumBTorsoDarts).Checked = True
             End If
             Select Case giGarmentType
-                Case 2
+                Case gtTop
                     udtStyle.NumBWaistDarts = udtStyle.NumBTorsoDarts
-                Case 3, 5
+                Case gtDress, gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 0, 3, 4
                             udtStyle.NumBWaistDarts = udtStyle.NumBTorsoDarts

@@ -1563,7 +1563,7 @@ Module modDefaultSettingsHTML
         Select Case iGarmentType
             ' Garment type 1 shows only the seam allowance. Every other type, including unexpected
             ' values, also gets the hem allowance and facing width rows.
-            Case 1
+            Case gtSloper
                 '*******************************************************************************************************************
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf

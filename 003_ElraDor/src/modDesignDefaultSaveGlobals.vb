@@ -87,35 +87,35 @@ Module modDesignDefaultSaveGlobals
                 If CheckforTempDesignDefaultsRecord() Then UpdateTempDesignDefaults() Else SaveTempDesignDefaults()
             End If
             If gbSaveSlopers Then
-                udtDefault.GarmentType = 1
+                udtDefault.GarmentType = gtSloper
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSaveBlouses Then
-                udtDefault.GarmentType = 2
+                udtDefault.GarmentType = gtTop
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSaveDresses Then
-                udtDefault.GarmentType = 3
+                udtDefault.GarmentType = gtDress
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSaveJackets Then
-                udtDefault.GarmentType = 4
+                udtDefault.GarmentType = gtJacket
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSaveJumpsuits Then
-                udtDefault.GarmentType = 5
+                udtDefault.GarmentType = gtJumpsuit
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSavePants Then
-                udtDefault.GarmentType = 6
+                udtDefault.GarmentType = gtPants
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSaveSheaths Then
-                udtDefault.GarmentType = 7
+                udtDefault.GarmentType = gtSheath
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
             If gbSaveSkirts Then
-                udtDefault.GarmentType = 8
+                udtDefault.GarmentType = gtSkirt
                 If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
 

@@ -141,7 +141,7 @@ Friend Module modDesignDefaultSettings
         ' default to knee length. The option number and its name are set together and must stay
         ' matched.
         Select Case giGarmentType
-            Case 1, 2, 4
+            Case gtSloper, gtTop, gtJacket
                 udtSetting.FinLength = udtDefault.SheathShortLen
                 udtDefault.SheathFinLength = udtDefault.SheathShortLen
                 udtDefault.FinLength = udtDefault.SheathShortLen
@@ -180,7 +180,7 @@ Friend Module modDesignDefaultSettings
 
         ' LYokeDepth reads udtDefault.HipDepth, not udtSetting.HipDepth.
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 ' Garment type 6 uses half the hip depth. With a hip depth of 8, that gives 4 here
                 ' and 7 for the other types.
                 udtSetting.LYokeDepth = udtDefault.HipDepth / 2

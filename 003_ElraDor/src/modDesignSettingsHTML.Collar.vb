@@ -212,7 +212,7 @@ Partial Module modDesignSettingsHTML
 
         ' The lining row sits inside the collar section, between the band rows and the shawl/notch
         ' rows. It appears for garment type 4 whatever the collar style.
-        If giGarmentType = 4 Then
+        If giGarmentType = gtJacket Then
             'jacket lining
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td>" & vbCrLf

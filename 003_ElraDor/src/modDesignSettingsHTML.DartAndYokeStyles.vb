@@ -562,7 +562,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
-        SeamsAndEaseHTML(9)
+        SeamsAndEaseHTML(gtAccessories)
 
         AccessoryDesignSettings()
 

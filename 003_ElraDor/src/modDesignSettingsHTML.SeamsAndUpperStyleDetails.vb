@@ -126,7 +126,7 @@ Partial Module modDesignSettingsHTML
 
         Select Case giGarmentType
 
-            Case 9
+            Case gtAccessories
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
                 sBodyText += "<div class=""textLabel"">Seam Allowance:</div>" & vbCrLf
@@ -136,7 +136,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
-            Case 1
+            Case gtSloper
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
                 sBodyText += "<div class=""textLabel"">Seam Allowance:</div>" & vbCrLf
@@ -179,7 +179,7 @@ Partial Module modDesignSettingsHTML
         End Select
 
         ' Type 9 skips the whole ease section, including both spacer rows around it.
-        If giGarmentType <> 9 Then
+        If giGarmentType <> gtAccessories Then
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td>"
             sBodyText += "&nbsp;"
@@ -190,7 +190,7 @@ Partial Module modDesignSettingsHTML
 
                 ' Types 2, 3, 4, 5 and 7 always list chest ease. Type 1 lists it only for the
                 ' "Fitting Top" style, and other types never do.
-                Case 2, 3, 4, 5, 7
+                Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                     sBodyText += "<tr>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
                     sBodyText += "<div class=""textLabel"">Chest Ease:</div>" & vbCrLf
@@ -205,7 +205,7 @@ Partial Module modDesignSettingsHTML
 
             End Select
 
-            If giGarmentType = 1 Then
+            If giGarmentType = gtSloper Then
                 If udtStyleText.UStyle = "Fitting Top" Then
                     sBodyText += "<tr>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
@@ -240,7 +240,7 @@ Partial Module modDesignSettingsHTML
 
             ' Crotch ease appears for types 5 and 6, and for type 1 only with the "Fitting Pants"
             ' style.
-            If giGarmentType = 5 Or giGarmentType = 6 Then
+            If giGarmentType = gtJumpsuit Or giGarmentType = gtPants Then
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
                 sBodyText += "<div class=""textLabel"">Crotch Ease:</div>" & vbCrLf
@@ -251,7 +251,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
             End If
 
-            If giGarmentType = 1 Then
+            If giGarmentType = gtSloper Then
                 If udtStyleText.UStyle = "Fitting Pants" Then
                     sBodyText += "<tr>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
@@ -310,7 +310,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
-        If giGarmentType = 2 Then
+        If giGarmentType = gtTop Then
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
             sBodyText += "<div class=""textLabel"">Sheath Length:</div>" & vbCrLf
@@ -440,7 +440,7 @@ Partial Module modDesignSettingsHTML
 
             ' For garment type 4 the same SsBoxPleat flag is reported as a side vent.
             Select Case giGarmentType
-                Case 4  'bodice
+                Case gtJacket  'bodice
                     sBodyText += "<div class=""textLabel"">Side Vent:</div>" & vbCrLf
                 Case Else
                     sBodyText += "<div class=""textLabel"">Side Box Pleat:</div>" & vbCrLf
@@ -492,7 +492,7 @@ Partial Module modDesignSettingsHTML
 
             ' For garment type 4 the back kick pleat is reported as a back vent.
             Select Case giGarmentType
-                Case 4  'bodice
+                Case gtJacket  'bodice
                     sBodyText += "<div class=""textLabel"">Back Vent:</div>" & vbCrLf
                 Case Else
                     sBodyText += "<div class=""textLabel"">Kick Pleat:</div>" & vbCrLf
@@ -577,7 +577,7 @@ Partial Module modDesignSettingsHTML
 
         ' Raise Waistline is shown for Peplum on every garment type except 4.
         If udtStyleText.UStyle = "Peplum" Then
-            If giGarmentType <> 4 Then
+            If giGarmentType <> gtJacket Then
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
                 sBodyText += "<div class=""textLabel"">Raise Waistline:</div>" & vbCrLf
@@ -596,7 +596,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<td>" & vbCrLf
 
             Select Case giGarmentType
-                Case 4  'bodice
+                Case gtJacket  'bodice
                     sBodyText += "<div class=""textLabel"">Back Vent Height:</div>" & vbCrLf
                 Case Else
                     sBodyText += "<div class=""textLabel"">Kick Pleat Height:</div>" & vbCrLf

@@ -153,7 +153,7 @@ Partial Module modDesignSettingsHTML
 		
 		Select Case giGarmentType
 			' Garment type 5 shows no hem length row, although iFinLength is still computed above.
-			Case 5
+			Case gtJumpsuit
 				
 			Case Else
 				sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -223,7 +223,7 @@ Partial Module modDesignSettingsHTML
 		End If
 		
 		Select Case giGarmentType
-			Case 3, 5
+			Case gtDress, gtJumpsuit
 				'Put RaiseWaist in sBodyText
 				If udtStyle.ULength = 2 Or udtStyle.ULength = 3 Or udtStyle.ULength = 4 Then
 					sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -252,7 +252,7 @@ Partial Module modDesignSettingsHTML
 		
 		Select Case giGarmentType
 			' Types 3 and 5 get Raise Waistline or Blousing above in place of Hip Depth.
-			Case 3, 5
+			Case gtDress, gtJumpsuit
 			Case Else
 				'Put Hip Depth in sBodyText
 				sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -305,7 +305,7 @@ Partial Module modDesignSettingsHTML
 		
 		Select Case giGarmentType
 			' Types 3 and 5 show no centre front or centre back extension rows.
-			Case 3, 5
+			Case gtDress, gtJumpsuit
 			Case Else
 				'Put CFExtension in sBodyText
 				sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -385,7 +385,7 @@ Partial Module modDesignSettingsHTML
 		
 		' Waist depth rows exist only for garment type 3. A style value of 1 or less hides the
 		' matching row.
-		If giGarmentType = 3 Then
+		If giGarmentType = gtDress Then
 			''''''''''''''''''''''''''''''''''
 			'put Cf Waist Depth in sBodyText
 			If udtStyle.FWaistStyle > 1 Then

@@ -104,17 +104,17 @@ Partial Module modDesignSettingsHTML
         ' The garment sections run while the first table is still open, so they must add whole
         ' rows. Types 4, 7 and any other value add nothing, and the table is still closed below.
         Select Case giGarmentType
-            Case Is = 1
+            Case Is = gtSloper
                 SloperDesignSettingsHTML()
-            Case Is = 2
+            Case Is = gtTop
                 BlouseDesignSettingsHTML()
-            Case Is = 3
+            Case Is = gtDress
                 DressDesignSettingsHTML()
-            Case Is = 5
+            Case Is = gtJumpsuit
                 JumpsuitDesignSettingsHTML()
-            Case Is = 6
+            Case Is = gtPants
                 PantsDesignSettingsHTML()
-            Case Is = 8
+            Case Is = gtSkirt
                 SkirtDesignSettingsHTML()
         End Select
 
@@ -167,13 +167,13 @@ Partial Module modDesignSettingsHTML
                 Case Is = "frmPrint", "frmSave"
                     sBodyText = sBodyText & "<table>" & vbNewLine
                     Select Case giGarmentType
-                        Case Is = 1
+                        Case Is = gtSloper
                             PrintFitGarmentMeasurementsHTML(sBodyText)
-                        Case Is = 5
+                        Case Is = gtJumpsuit
                             PrintJumpsuitGarmentMeasurementsHTML(sBodyText)
-                        Case Is = 6
+                        Case Is = gtPants
                             PrintPantGarmentMeasurementsHTML(sBodyText)
-                        Case Is = 8
+                        Case Is = gtSkirt
                             PrintSkirtGarmentMeasurementsHTML(sBodyText)
                         ' Every garment type other than 1, 5, 6 and 8 uses the general measurement
                         ' layout, including blouse (2) and dress (3).

@@ -98,7 +98,7 @@ Module modDesignerDB
                 ' Types 6 and 8 keep their style in LStyle, and all others in UStyle. A stored 0
                 ' counts as unset and is replaced with 1, which also writes the default back into
                 ' udtStyle.
-                Case 6, 8
+                Case gtPants, gtSkirt
                     If udtStyle.LStyle = 0 Then
                         udtStyle.LStyle = 1
                     End If
@@ -201,7 +201,7 @@ Module modDesignerDB
                     ' the existence check, so a missing prefixed file falls back to "Blank", not
                     ' to the unprefixed name.
                     Select Case giGarmentType
-                        Case 1
+                        Case gtSloper
                             Select Case gsCurrentNav
                                 Case "Waist Fit"
                                     Select Case udtStyleText.UStyle
@@ -214,19 +214,19 @@ Module modDesignerDB
                                     End Select
                             End Select
 
-                        Case 6
+                        Case gtPants
                             Select Case gsCurrentNav
                                 Case "Waist Fit"
                                     sImageFile = "Pant" & sImageFile
                             End Select
 
-                        Case 8
+                        Case gtSkirt
                             Select Case gsCurrentNav
                                 Case "Waist Fit"
                                     sImageFile = "Skirt" & sImageFile
                             End Select
 
-                        Case 3
+                        Case gtDress
                             Select Case gsCurrentNav
                                 Case "Pleats", "Waist Fit", "Front Darts", "Back Darts", "Panel Style", "Inset Panel Style", "Train Style",
                                      "Bodice Length", "Number of Tiers", "Number of Flounces", "Number of Chevrons", "Inset Hem Style"
@@ -243,7 +243,7 @@ Module modDesignerDB
                                     End If
                             End Select
 
-                        Case 5
+                        Case gtJumpsuit
                             Select Case gsCurrentNav
                                 Case "Waist Fit"
                                     sImageFile = "Jumpsuit" & sImageFile
@@ -271,7 +271,7 @@ Module modDesignerDB
                                     End If
                             End Select
 
-                        Case 2
+                        Case gtTop
                             Select Case gsCurrentNav
                                 Case "Waist Fit", "Pleats", "Hem Shape", "Panel Style", "Inset Panel Style", "Hemline Treatment", "Train Style"
                                     sImageFile = "Top" & sImageFile
@@ -425,7 +425,7 @@ Module modDesignerDB
                 Case "Pleats"
                     ' Garment types other than 2, 3 and 8 get no pleat captions.
                     Select Case giGarmentType
-                        Case 2, 3
+                        Case gtTop, gtDress
                             ' Tags 1 to 5 are the centre front, centre back, sideseam, front kick
                             ' and back kick pleats (see ChangePleatCaptions).
                             ChangePleatCaptions(GalleryGrp, 1)
@@ -433,7 +433,7 @@ Module modDesignerDB
                             ChangePleatCaptions(GalleryGrp, 3)
                             ChangePleatCaptions(GalleryGrp, 4)
                             ChangePleatCaptions(GalleryGrp, 5)
-                        Case 8
+                        Case gtSkirt
                             ChangePleatCaptions(GalleryGrp, 1)
                             ChangePleatCaptions(GalleryGrp, 2)
                             ChangePleatCaptions(GalleryGrp, 3)
@@ -503,7 +503,7 @@ Module modDesignerDB
             Case "Front Darts", "Back Darts", "Number Front Torso Darts", "Number Back Torso Darts", "Number Front Waist Darts", "Number Back Waist Darts"
                 Select Case giGarmentType
                     ' Type 5 has its own darts folder.
-                    Case 5
+                    Case gtJumpsuit
                         GetImageSubPath = "DartsJumpsuits"
                     Case Else
                         GetImageSubPath = "Darts"
@@ -522,7 +522,7 @@ Module modDesignerDB
                 Select Case giGarmentType
                     ' For type 6 the Waist Fit images live in Hemlines, and every other garment
                     ' type uses Components.
-                    Case 6
+                    Case gtPants
                         GetImageSubPath = "Hemlines"
                     Case Else
                         GetImageSubPath = "Components"
@@ -669,7 +669,7 @@ Module modDesignerDB
                 Select Case giGarmentType
                     ' Types 5 and 6 read PantsHemline, and every other garment type reads
                     ' HemlineTreatment.
-                    Case 5, 6
+                    Case gtJumpsuit, gtPants
                         GetInitialGalleryItem = udtStyle.PantsHemline
                     Case Else
                         GetInitialGalleryItem = udtStyle.HemlineTreatment
@@ -718,11 +718,11 @@ Module modDesignerDB
             Case "Length", "PantLength", "SkirtLength", "BlouseLength", "SheathLength", "JacketLength"
                 ' Garment types not listed here leave the result at 0.
                 Select Case giGarmentType
-                    Case 2, 4, 7
+                    Case gtTop, gtJacket, gtSheath
                         GetInitialGalleryItem = udtStyle.SheathLenOption
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         GetInitialGalleryItem = udtStyle.SkirtLenOption
-                    Case 5, 6
+                    Case gtJumpsuit, gtPants
                         GetInitialGalleryItem = udtStyle.PantLenOption
                 End Select
 
@@ -1016,11 +1016,11 @@ Module modDesignerDB
         Dim sGarmentName As String = ""
 
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 sGarmentName = "Top"
-            Case 3
+            Case gtDress
                 sGarmentName = "Dress"
-            Case 5
+            Case gtJumpsuit
                 sGarmentName = "Jumpsuit"
         End Select
 
@@ -1111,7 +1111,7 @@ Module modDesignerDB
             GalleryCtrl.Gallery.Groups.Add(GalleryGrp)
 
             Select Case giGarmentType
-                Case 2, 4
+                Case gtTop, gtJacket
                     ' WaistFit 3 picks the unfitted images, 2 the semi-fitted ones, and any other
                     ' value the fitted ones.
                     Select Case udtStyle.WaistFit
@@ -1163,7 +1163,7 @@ Module modDesignerDB
                     End Select
 
 
-                Case 3
+                Case gtDress
                     Select Case udtStyle.WaistFit
                         Case 3 'Loose
                             sImageFile = "DressUnfittedStraight"
@@ -1280,7 +1280,7 @@ Module modDesignerDB
             GalleryCtrl.Gallery.Groups.Add(GalleryGrp)
 
             Select Case giGarmentType
-                Case 2, 4
+                Case gtTop, gtJacket
                     Select Case udtStyle.WaistFit
                         Case 3 'Loose
                             sImageFile = "TopUnfittedStraight"
@@ -1313,7 +1313,7 @@ Module modDesignerDB
                             iTag = 2
                             AddItemToGroup(GalleryGrp, sImageFile, sCaption, iTag, True)
                     End Select
-                Case 3
+                Case gtDress
                     Select Case udtStyle.WaistFit
                         Case 3 'Loose
                             ' For a loose type 3, all three items use the same "Dress" image and
@@ -1363,7 +1363,7 @@ Module modDesignerDB
                             AddItemToGroup(GalleryGrp, sImageFile, sCaption, iTag, True)
                     End Select
 
-                Case 7
+                Case gtSheath
                     Select Case udtStyle.WaistFit
                         Case 3 'Loose
                             sImageFile = "SheathUnfittedStraight"

@@ -24,31 +24,31 @@ Module modDesignerForm
             ' dependent options changed.
             Select Case giGarmentType
 
-                Case 1
+                Case gtSloper
 
                     SetSloperItems(sStyleGroup)
 
-                Case 2
+                Case gtTop
 
                     SetTopsItems(sStyleGroup, iItemTag)
 
-                Case 3
+                Case gtDress
 
                     SetDressesItems(sStyleGroup, iItemTag)
 
-                Case 5
+                Case gtJumpsuit
 
                     SetJumpsuitItems(sStyleGroup, iItemTag)
 
-                Case 6
+                Case gtPants
 
                     SetPantsItems(sStyleGroup, iItemTag, sItemCaption)
 
-                Case 8
+                Case gtSkirt
 
                     SetSkirtItems(sStyleGroup, iItemTag)
 
-                Case 9
+                Case gtAccessories
 
                     SetAccessoriesItems(sStyleGroup)
 
@@ -757,37 +757,37 @@ Module modDesignerForm
 
         Select Case giGarmentType
 
-            Case 2
+            Case gtTop
 
                 LoadTopsOptionCounts()
                 SetInitialTopsOptions()
                 SetStylesVisible()
 
-            Case 3
+            Case gtDress
 
                 LoadDressOptionCounts()
                 SetInitialTopsOptions()
                 SetStylesVisible()
 
-            Case 5
+            Case gtJumpsuit
 
                 LoadJumpsuitOptionCounts()
                 SetInitialTopsOptions()
                 SetStylesVisible()
 
-            Case 6
+            Case gtPants
 
                 LoadPantsOptionCounts()
                 SetInitialPantsOptions()
                 SetPantStylesVisible("Style")
 
-            Case 8
+            Case gtSkirt
 
                 LoadSkirtOptionCounts()
                 SetInitialSkirtOptions()
                 SetSkirtStylesVisible("Style")
 
-            Case 1
+            Case gtSloper
 
                 LoadFitGarmentOptionCounts()
 
@@ -804,37 +804,37 @@ Module modDesignerForm
 
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
 
                 GetFitGarmentCurrentNavItem()
 
                 FitGarmentNavigation(gsCurrentNav)
 
-            Case 2, 4
+            Case gtTop, gtJacket
 
                 GetTopsCurrentNavItem()
 
                 TopsNavigation(gsCurrentNav)
 
-            Case 3
+            Case gtDress
 
                 GetDressCurrentNavItem()
 
                 DressesNavigation(gsCurrentNav)
 
-            Case 5
+            Case gtJumpsuit
 
                 GetJumpsuitCurrentNavItem()
 
                 JumpsuitNavigation(gsCurrentNav)
 
-            Case 6
+            Case gtPants
 
                 GetPantsCurrentNavItem()
 
                 PantsNavigation(gsCurrentNav)
 
-            Case 8
+            Case gtSkirt
 
                 GetSkirtCurrentNavItem()
 
@@ -852,27 +852,27 @@ Module modDesignerForm
 
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
 
                 FitGarmentNavigation(gsPreviousNav)
 
-            Case 2, 4
+            Case gtTop, gtJacket
 
                 TopsNavigation(gsPreviousNav)
 
-            Case 3
+            Case gtDress
 
                 DressesNavigation(gsPreviousNav)
 
-            Case 5
+            Case gtJumpsuit
 
                 JumpsuitNavigation(gsPreviousNav)
 
-            Case 6
+            Case gtPants
 
                 PantsNavigation(gsPreviousNav)
 
-            Case 8
+            Case gtSkirt
 
                 SkirtNavigation(gsPreviousNav)
 
@@ -888,31 +888,31 @@ Module modDesignerForm
 
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
 
                 FitGarmentNavigation(gsCurrentNav)
 
-            Case 8
+            Case gtSkirt
 
                 SkirtNavigation(gsCurrentNav)
 
-            Case 6
+            Case gtPants
 
                 PantsNavigation(gsCurrentNav)
 
-            Case 5
+            Case gtJumpsuit
 
                 JumpsuitNavigation(gsCurrentNav)
 
-            Case 3
+            Case gtDress
 
                 DressesNavigation(gsCurrentNav)
 
-            Case 2, 4
+            Case gtTop, gtJacket
 
                 TopsNavigation(gsCurrentNav)
 
-            Case 9
+            Case gtAccessories
 
                 ' Accessories have no navigation steps, so the first style group is removed and
                 ' the main styles are reloaded. RemoveAt(0) throws if the gallery has no groups.
@@ -934,42 +934,42 @@ Module modDesignerForm
 
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
 
                 ShowForm(gsFormFlag)
 
                 LoadSloperControls()
 
-            Case 2
+            Case gtTop
 
                 ShowForm(gsFormFlag)
 
                 LoadBlouseControls()
 
-            Case 3
+            Case gtDress
 
                 ShowForm(gsFormFlag)
 
                 LoadDressControls()
 
-            Case 5
+            Case gtJumpsuit
 
                 ShowForm(gsFormFlag)
 
                 LoadJumpsuitControls()
 
-            Case 6
+            Case gtPants
 
                 ShowForm(gsFormFlag)
 
                 LoadPantControls()
 
-            Case 8
+            Case gtSkirt
 
                 ShowForm(gsFormFlag)
 
                 LoadSkirtControls()
-            Case 9
+            Case gtAccessories
 
                 ShowForm(gsFormFlag)
 

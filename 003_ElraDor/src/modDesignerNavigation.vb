@@ -231,7 +231,7 @@ Module modDesignerNavigation
                     ' Garment type 3 takes the dress-skirt pleat visibility set. Every other
                     ' value, including unexpected ones, takes the upper-body set.
                     Select Case giGarmentType
-                        Case Is = 3
+                        Case Is = gtDress
                             SetDressSkirtPleatOptionsVisible()
                         Case Else
                             SetUpperPleatOptionsVisible()
@@ -245,7 +245,7 @@ Module modDesignerNavigation
                     ' Same garment-type split as for pleats: type 3 uses the dress pocket set, all
                     ' others the blouse set.
                     Select Case giGarmentType
-                        Case Is = 3
+                        Case Is = gtDress
                             SetIntegratedDressPocketsVisible()
                         Case Else
                             SetIntegratedBlousePocketsVisible()
@@ -520,7 +520,7 @@ Module modDesignerNavigation
                     gsCurrentNav = gsPreviousNav
                     LoadStyleOptions(galleryStyle, sDBTable, gsCurrentNav, "Pleats")
                     Select Case giGarmentType
-                        Case Is = 3
+                        Case Is = gtDress
                             SetDressSkirtPleatOptionsVisible()
                         Case Else
                             SetUpperPleatOptionsVisible()
@@ -532,7 +532,7 @@ Module modDesignerNavigation
                     gsCurrentNav = gsPreviousNav
                     LoadStyleOptions(galleryStyle, sDBTable, gsCurrentNav, "IntegratedPocket")
                     Select Case giGarmentType
-                        Case Is = 3
+                        Case Is = gtDress
                             SetIntegratedDressPocketsVisible()
                         Case Else
                             SetIntegratedBlousePocketsVisible()

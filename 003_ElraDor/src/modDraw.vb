@@ -134,7 +134,7 @@ Module modDraw
             ' take LStyle and every other garment takes UStyle.
             If Not gbLoadStyle And udtStyle.StyleName = "" Then
                 Select Case giGarmentType
-                    Case 6, 8
+                    Case gtPants, gtSkirt
                         udtStyle.StyleName = udtStyleText.LStyle & "_" & GetGarmentTypeForStyleName()
                     Case Else
                         udtStyle.StyleName = udtStyleText.UStyle & "_" & GetGarmentTypeForStyleName()
@@ -143,7 +143,7 @@ Module modDraw
 
             Select Case giGarmentType
 
-                Case 1 'sloper
+                Case gtSloper 'sloper
 
                     webSummary = frmSlopers.webSummary
                     webDimensions = frmSlopers.webDimensions
@@ -190,7 +190,7 @@ Module modDraw
 
                     End Select
 
-                Case 2 'blouse
+                Case gtTop 'blouse
 
                     webSummary = frmBlouses.webSummary
                     webDimensions = frmBlouses.webDimensions
@@ -322,7 +322,7 @@ Module modDraw
 
                     cmbArmhole.Text = (Math.Round((udtSetting.ArmDropSetting * udtGlobal.dUnits), udtGlobal.RoundUnits)).ToString
 
-                Case 3 'dress
+                Case gtDress 'dress
 
                     webSummary = frmDresses.webSummary
                     webDimensions = frmDresses.webDimensions
@@ -446,7 +446,7 @@ Module modDraw
 
                     cmbArmhole.Text = (Math.Round((udtSetting.ArmDropSetting * udtGlobal.dUnits), udtGlobal.RoundUnits)).ToString
 
-                Case 5   'jumpsuit
+                Case gtJumpsuit   'jumpsuit
 
                     webSummary = frmJumpsuits.webSummary
                     webDimensions = frmJumpsuits.webDimensions
@@ -584,7 +584,7 @@ Module modDraw
 
                     cmbArmhole.Text = (Math.Round((udtSetting.ArmDropSetting * udtGlobal.dUnits), udtGlobal.RoundUnits)).ToString
 
-                Case 6   'pants
+                Case gtPants   'pants
 
                     webSummary = frmPants.webSummary
                     webDimensions = frmPants.webDimensions
@@ -599,7 +599,7 @@ Module modDraw
 
                     If gbCrotchToolFlag = False Then gActiveCAD.ZoomAllTool()
 
-                Case 8   'skirt
+                Case gtSkirt   'skirt
 
                     webSummary = frmSkirts.webSummary
                     webDimensions = frmSkirts.webDimensions
@@ -616,7 +616,7 @@ Module modDraw
                     End Select
                     gActiveCAD.ZoomAllTool()
 
-                Case 9   'accessories
+                Case gtAccessories   'accessories
 
                     webSummary = frmAccessories.webSummary
                     Select Case giComponentFlag
@@ -649,19 +649,19 @@ Module modDraw
             gActiveCAD.RedrawTool()
 
             Select Case giGarmentType
-                Case 9 'Accessories
+                Case gtAccessories 'Accessories
                     GetAccessoriesDrawing()
-                Case 1 'Slopers
+                Case gtSloper 'Slopers
                     GetSloperDrawing()
-                Case 2 'Blouses
+                Case gtTop 'Blouses
                     GetBlouseDrawing()
-                Case 3 'Dresses
+                Case gtDress 'Dresses
                     GetDressDrawing()
-                Case 5 'Jumpsuits
+                Case gtJumpsuit 'Jumpsuits
                     GetJumpsuitDrawing()
-                Case 6 'Pants
+                Case gtPants 'Pants
                     GetPantsDrawing()
-                Case 8 'Skirts
+                Case gtSkirt 'Skirts
                     GetSkirtDrawing()
             End Select
 
@@ -679,7 +679,7 @@ Module modDraw
 
             ' Accessories have no dimensions page. The jump skips it, and the label sits inside
             ' the same Try, so the method simply ends.
-            If giGarmentType = 9 Then GoTo Line10
+            If giGarmentType = gtAccessories Then GoTo Line10
             sNavigateURL = gsSystemPath & "\Contents\HTML\Dimensions.htm"
 
             GarmentMeasurementsHTML() 'create pattern dimensions
@@ -727,7 +727,7 @@ Line10:
 
             Select Case giGarmentType
 
-                Case 1 'Slopers
+                Case gtSloper 'Slopers
 
                     Select Case udtStyleText.UStyle
 
@@ -757,7 +757,7 @@ Line10:
 
                     End Select
 
-                Case 2 'Blouses
+                Case gtTop 'Blouses
 
                     Select Case giComponentFlag
                         Case 1 'bodice
@@ -859,7 +859,7 @@ Line10:
 
                     End Select
 
-                Case 3 'Dresses
+                Case gtDress 'Dresses
                     Select Case giComponentFlag
                         Case 1 'bodice
 
@@ -962,7 +962,7 @@ Line10:
 
                     End Select
 
-                Case 5 'Jumpsuits
+                Case gtJumpsuit 'Jumpsuits
 
                     Select Case giComponentFlag
 
@@ -1073,7 +1073,7 @@ Line10:
 
                     End Select
 
-                Case 6  '   Pants
+                Case gtPants  '   Pants
 
                     Select Case giComponentFlag
                         Case 5
@@ -1082,7 +1082,7 @@ Line10:
                             DrawPocket()
                     End Select
 
-                Case 8  '   Skirts
+                Case gtSkirt  '   Skirts
 
                     Select Case giComponentFlag
                         Case 4 'pocket
@@ -1094,7 +1094,7 @@ Line10:
                     End Select
                     gActiveCAD.ZoomAllTool()
 
-                Case 9  '   Accessories
+                Case gtAccessories  '   Accessories
 
                     Select Case giComponentFlag
                         Case 4 'pockets
@@ -1284,7 +1284,7 @@ Line10:
 
         Select Case giGarmentType
 
-            Case 2, 3, 5   'if blouse, dress or jumpsuit
+            Case gtTop, gtDress, gtJumpsuit   'if blouse, dress or jumpsuit
 
                 Select Case udtStyleText.UStyle
                     Case "Classic", "Tee Shirt", "Ballerina", "Criss Cross", "Scarf Wrap", "Deco", "Puzzle", "Peplum" 'centeredfront labels

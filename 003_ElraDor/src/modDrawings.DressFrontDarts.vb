@@ -405,7 +405,7 @@ Partial Module modDrawings
         Select Case giGarmentType
             ' Garment type is checked before style, so a jumpsuit always goes to the jumpsuit
             ' routine, even when its style is "Wrap Dress".
-            Case 5 'Jumpsuit
+            Case gtJumpsuit 'Jumpsuit
                 If udtStyle.NumFTorsoDarts > 0 Then Call GetJumpsuitFrontTorsoDartsDrawing()
             Case Else
                 If udtStyle.NumFTorsoDarts > 0 Then

@@ -349,7 +349,7 @@ Partial Module modDrawings
                     ' Garment type 6 is shorts, per the note. Shorts use one band symbol per
                     ' length whatever the sweep, so even an unmatched sweep still places a symbol.
                     ' Every other garment type goes through the sweep below.
-                    Case Is = 6 'shorts
+                    Case Is = gtPants 'shorts
                         Select Case iLength
                             Case 3
                                 SymbolName = "BandLong"

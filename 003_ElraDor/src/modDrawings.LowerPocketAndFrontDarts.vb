@@ -289,7 +289,7 @@ Partial Module modDrawings
                             ' Only garment type 2 filters by style and neckline. Every other type
                             ' always gets the seam.
                             Select Case giGarmentType
-                                Case 2
+                                Case gtTop
                                     Select Case udtStyleText.UStyle
                                         Case "Yoked", "Jumper", "Tie Top", "Criss Cross"
 

@@ -20,7 +20,7 @@ Partial Module modDrawings
                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                 End Select
                 Select Case giGarmentType
-                    Case 5 'Pant
+                    Case gtJumpsuit 'Pant
                         SymbolName = "PantCrotch"
                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                 End Select
@@ -39,7 +39,7 @@ Partial Module modDrawings
                         End Select
                         ' Garment type 3 gets the short panel only with ULength 4, while a dress
                         ' gets it below for every ULength.
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             SymbolName = "PrincessPanelShort"
                             PlaceDrawingSymbolBP(SymbolName, dpP0)
                             'place ruching if any
@@ -60,7 +60,7 @@ Partial Module modDrawings
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
                         End If
-                        If giGarmentType = 2 Then 'dress
+                        If giGarmentType = gtTop Then 'dress
                             If udtStyle.Ruching Then
                                 SymbolName = "SideRuchingShort"
                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
@@ -99,7 +99,7 @@ Partial Module modDrawings
                         SymbolName = "InsetPanelFront"
                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Select Case giGarmentType
-                            Case 5 'Pant
+                            Case gtJumpsuit 'Pant
                                 SymbolName = "PantCrotch"
                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
                         End Select
@@ -127,7 +127,7 @@ Partial Module modDrawings
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
                         End If
-                        If giGarmentType = 2 Then 'dress
+                        If giGarmentType = gtTop Then 'dress
                             'draw front ruching
                             If udtStyle.Ruching Then
                                 SymbolName = "RuchedInsetPanel"

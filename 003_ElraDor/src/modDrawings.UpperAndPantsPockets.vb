@@ -401,7 +401,7 @@ Partial Module modDrawings
                             Select Case giGarmentType
                                 ' Garment types 5 and 6 get a separate panel block from the other
                                 ' garment types.
-                                Case 5, 6
+                                Case gtJumpsuit, gtPants
                                     SymbolName = "PanelPantInseamPocket"
                                     Call PlaceDrawingSymbolBP(SymbolName, dpP0)
 

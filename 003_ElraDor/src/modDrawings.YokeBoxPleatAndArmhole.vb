@@ -309,7 +309,7 @@ Partial Module modDrawings
         ' call receives along with the other length and closure fields.
         GetDrawingLength(iLength, sLength, sPantLeg, sClosure, sBClosure)
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 ' With a front yoke this garment type places no box pleat here.
                 ' GetYokeFrontDrawing has its own box pleat placement keyed on the yoke seam.
                 If udtStyle.FYoke = False Then
@@ -356,7 +356,7 @@ Partial Module modDrawings
                         End Select
                     End If
                 End If
-            Case 8
+            Case gtSkirt
                 ' Garment type 8 places "BoxPleat" regardless of FYoke, with a single length
                 ' piece.
                 If udtStyle.CFBoxPleat = True Then
@@ -443,7 +443,7 @@ Partial Module modDrawings
             ' In this branch only the box pleat depends on FYoke. Kick and side pleats below are
             ' placed with or without a front yoke. Garment type 3 places neither kick nor side
             ' pleats.
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 If udtStyle.FYoke = False Then
                     If udtStyle.CFBoxPleat = True Then
                         ' Here the jewel pleat goes before the opening, and only three styles add

@@ -409,7 +409,7 @@ Partial Module modDrawingsBack
         Select Case giGarmentType
             ' Garment type 5 uses the jumpsuit torso routine and is gated on NumBTorsoDarts. Every
             ' other type is also gated on NumBTorsoDarts.
-            Case 5
+            Case gtJumpsuit
                 ' draw torso dart if necessary
                 If udtStyle.NumBTorsoDarts > 0 Then GetJumpsuitBackTorsoDartsDrawing()
             Case Else

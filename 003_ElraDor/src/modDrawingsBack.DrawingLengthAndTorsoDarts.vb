@@ -16,7 +16,7 @@ Partial Module modDrawingsBack
     Friend Sub GetDrawingLength(ByRef iLength As Integer, ByRef sLength As String, ByRef sPantLeg As String, ByRef sClosure As String, ByRef sBClosure As String)
         'Get the finished Skirt length.
         Select Case giGarmentType
-            Case 3, 8
+            Case gtDress, gtSkirt
                 If udtGlobal.InterfaceStyle = 0 Then
                     Select Case udtStyle.SkirtLenOption
                         Case 4, 5
@@ -33,7 +33,7 @@ Partial Module modDrawingsBack
                         iLength = 2
                     End If
                 End If
-            Case 4, 7
+            Case gtJacket, gtSheath
                 If udtGlobal.InterfaceStyle = 0 Then
                     ' A SheathLenOption outside 1 to 5 leaves iLength at whatever the caller
                     ' passed in.
@@ -59,7 +59,7 @@ Partial Module modDrawingsBack
                 End If
             ' Always 1. For type 5 the length name comes from PantLenOption below, so this value
             ' does not reach sLength.
-            Case 2, 5
+            Case gtTop, gtJumpsuit
                 iLength = 1
 
             ' Uses the same midpoint rule as the measured branch for types 4 and 7, whatever
@@ -77,7 +77,7 @@ Partial Module modDrawingsBack
         ' Types 5 and 6 take their length name from PantLenOption and ignore iLength. All other
         ' types name it from iLength, where anything other than 2 or 3 becomes "Short".
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 Select Case udtStyle.PantLenOption
                     Case 1
                         sLength = "Shorts"
@@ -142,7 +142,7 @@ Partial Module modDrawingsBack
         ' Types 6 and 8 read LClosure and only 1 sets a value. Other types read BClosure, where 1
         ' and 3 are the only mapped codes.
         Select Case giGarmentType
-            Case 6, 8
+            Case gtPants, gtSkirt
                 Select Case udtStyle.LClosure
                     Case 1
                         sBClosure = "Zip"

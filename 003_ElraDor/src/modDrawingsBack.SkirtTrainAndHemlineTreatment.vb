@@ -223,7 +223,7 @@ Partial Module modDrawingsBack
         ' TrainStyle, giGarmentType and ULength are compared by numeric code here, not by enum
         ' member, so these numbers have to stay in step with the underlying values. And evaluates
         ' both sides; neither side has side effects.
-        If udtStyle.TrainStyle = 2 And giGarmentType = 2 Then
+        If udtStyle.TrainStyle = 2 And giGarmentType = gtTop Then
             Select Case udtStyle.ULength
                 ' ULength codes 0, 1 and 2 share the plain waistline symbols and 3 picks the
                 ' Empire ones. Any other code places no waistline.

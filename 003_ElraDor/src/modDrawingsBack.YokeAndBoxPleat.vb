@@ -262,7 +262,7 @@ Partial Module modDrawingsBack
     Friend Sub GetBackBoxPleatDrawing()
         Call GetDrawingLength(iLength, sLength, sPantLeg, sClosure, sBClosure)
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 ' When BYoke is set this pleat is skipped here; GetYokeBackDrawing places the yoke
                 ' version from the same CbBoxPleat flag.
                 If Not udtStyle.BYoke Then
@@ -312,7 +312,7 @@ Partial Module modDrawingsBack
                 End If
             ' Type 8 reads CFBoxPleat and LStyle instead of CbBoxPleat and UStyle, and BYoke has
             ' no effect on it.
-            Case 8
+            Case gtSkirt
                 If udtStyle.CFBoxPleat Then
                     Select Case udtStyleText.LStyle
                         Case "Jeans", "Hip Hugger"
@@ -402,7 +402,7 @@ Partial Module modDrawingsBack
 
             ' Only the CbBoxPleat block is gated on BYoke. The side and kick pleats further down
             ' are drawn whether or not a back yoke is set.
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 If Not udtStyle.BYoke Then
                     If udtStyle.CbBoxPleat Then
                         Select Case udtStyleText.UStyle

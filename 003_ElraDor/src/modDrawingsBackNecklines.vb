@@ -160,7 +160,7 @@ Module modDrawingsBackNecklines
         End Select
 
         'Place Back Extension
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             ' Garment type 5 places the open extension for closures 0 and 2, whatever the
             ' neckline.
             Select Case udtStyle.BClosure
@@ -186,7 +186,7 @@ Module modDrawingsBackNecklines
                 ' type 20, the listed styles and BClosure 3.
                 Case 24, 25, 26, 27, 28, 29, 30, 31, 32, 37, 41, 42, 44, 45
                     Select Case giGarmentType
-                        Case 20
+                        Case gtPMB08
                             Select Case udtStyleText.UStyle
                                 Case "Katori Blouse Single", "Katori Blouse Double", "Katori Blouse Center", "Sari Blouse Classic", "Anarkali", "Sari Blouse Halter", "Sari Blouse Off Shoulder", "Sari Blouse One Shoulder", "Sari Blouse Overlapped", "Sari Blouse Pinafore", "Sari Blouse Strapless", "Sari Blouse Sundress"
                                     If udtStyle.BClosure = 3 Then
@@ -241,7 +241,7 @@ Module modDrawingsBackNecklines
 
         'Place Overblouse Extension with back vents or Straight bottom back for outerwear
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 ' These styles end at the empire extension. Other styles, and peplums other than
                 ' Waistband, get GetNecklineExtensionBackDrawing, which also places the empire
                 ' extension itself.
@@ -258,13 +258,13 @@ Module modDrawingsBackNecklines
                         GetNecklineExtensionBackDrawing()
                 End Select
 
-            Case 3, 5, 16
+            Case gtDress, gtJumpsuit, gtPMB05
                 GetNecklineExtensionBackDrawing()
             ' Garment type 6 places no bottom extension.
-            Case 6
+            Case gtPants
             Case Else
                 ' Of the remaining types only 19 and 20 get the length extension.
-                If giGarmentType = 19 OrElse giGarmentType = 20 Then
+                If giGarmentType = gtPMB07 OrElse giGarmentType = gtPMB08 Then
                     GetNecklineExtensionBackDrawing()
                 End If
         End Select
@@ -383,7 +383,7 @@ Module modDrawingsBackNecklines
         GetBackNeckAndClosure(sBClosure, sNeck)
 
         'Get closure draping of the back
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             ' For garment type 5, closure 0 gets "BackEmpire", and closures 0 and 2 get the pant
             ' crotch.
             If udtStyle.BClosure = 0 Then
@@ -473,7 +473,7 @@ Module modDrawingsBackNecklines
         Else
 
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     ' For garment type 5, only zipper and single overlap get a jumpsuit extension,
                     ' e.g. "ZipJumpsuit".
                     Select Case udtStyle.BClosure
@@ -792,7 +792,7 @@ Module modDrawingsBackNecklines
         End Select
 
         'Place F Open Back
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             SymbolName = "HalterFOpenBack"
             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
@@ -829,7 +829,7 @@ Module modDrawingsBackNecklines
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End Select
                 'Place F-Open Extension
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     SymbolName = "FOpenBandeau"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End If
@@ -1040,7 +1040,7 @@ Module modDrawingsBackNecklines
                     ' Garment type 5 adds the straight front opening only in the plain back case
                     ' without a yoke.
                     Select Case giGarmentType
-                        Case 5
+                        Case gtJumpsuit
                             SymbolName = "SundressBackStraight"
                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                             SymbolName = "SundressFOpenStraight"

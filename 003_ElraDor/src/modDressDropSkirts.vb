@@ -127,7 +127,7 @@ Module modDressDropSkirts
         End If
 
         Select Case giGarmentType
-            Case 3 'Dress
+            Case gtDress 'Dress
                 ' Writes back into udtStyle, so routines run after this one see the lower closure
                 ' copied from the upper closure, with 10 and 11 mapped to 1.
                 Select Case udtStyle.UClosure
@@ -206,7 +206,7 @@ Module modDressDropSkirts
             ' The whole sheath keeps the LClosure already set. The closure 3 overlap is a button
             ' width plus twice the half-button allowance plus 2; for a 0.5 button that is (0.25 +
             ' 0.25) * 2 + 2 = 3. Closures not listed leave both extensions as they were.
-            Case 8      'Whole Sheath
+            Case gtSkirt      'Whole Sheath
                 Cwd = (udtMeas.ChestCir + udtSetting.ChestEase) / 4 / 3
 
                 Select Case udtStyle.LClosure
@@ -527,7 +527,7 @@ Module modDressDropSkirts
 
         Dim PleatWidth As Double
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             DressDropSkirtBackSeams(CbWaistPt, CbHem)
         Else
             gActiveCAD.SetLayer(-1, lyLBack)
@@ -1723,7 +1723,7 @@ Module modDressDropSkirts
 
         CfWaistPt.X = 0.0
         Select Case giGarmentType
-            Case 3 'Dress
+            Case gtDress 'Dress
                 Select Case udtStyle.ULength
                     Case 3
                         FrontFinLength = -udtSetting.FinLength
@@ -1833,7 +1833,7 @@ Module modDressDropSkirts
 
             ' The whole sheath follows the same rule as ULength 1 and 2, with 1.346 as the
             ' three-tier divisor.
-            Case 8 'Whole Sheath
+            Case gtSkirt 'Whole Sheath
                 FrontFinLength = 0.0
                 CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
 
@@ -2006,7 +2006,7 @@ Module modDressDropSkirts
         GetHip(FHip, BHip)
 
         Select Case giGarmentType
-            Case 3 'Dress
+            Case gtDress 'Dress
                 Select Case udtStyle.ULength
                     Case 3
                         BackFinLength = -udtSetting.FinLength
@@ -2111,7 +2111,7 @@ Module modDressDropSkirts
                         End Select
                 End Select
 
-            Case 8 'Whole Sheath
+            Case gtSkirt 'Whole Sheath
                 BackFinLength = 0.0
                 CbWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
 
@@ -2284,7 +2284,7 @@ Module modDressDropSkirts
     Friend Sub GetDropFrontWaistHip(ByRef FSideWaist As Point2d, ByRef FSideHip As Point2d)
 
         Select Case giGarmentType
-            Case 3     'Dress
+            Case gtDress     'Dress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         Select Case udtStyleText.LStyle
@@ -2327,7 +2327,7 @@ Module modDressDropSkirts
                         End Select
                 End Select
 
-            Case 8      'Whole Sheath
+            Case gtSkirt      'Whole Sheath
                 FSideWaist.X = -FHip
                 FSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 FSideHip.X = -FHip
@@ -2343,7 +2343,7 @@ Module modDressDropSkirts
     Friend Sub GetDropBackWaistHip(ByRef BSideWaist As Point2d, ByRef BSideHip As Point2d)
 
         Select Case giGarmentType
-            Case 3     'Dress
+            Case gtDress     'Dress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         Select Case udtStyleText.LStyle
@@ -2386,7 +2386,7 @@ Module modDressDropSkirts
                         End Select
                 End Select
 
-            Case 8      'Whole Sheath
+            Case gtSkirt      'Whole Sheath
                 BSideWaist.X = -(gdBodyWidth - BHip)
                 BSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 BSideHip.X = -(gdBodyWidth - BHip)

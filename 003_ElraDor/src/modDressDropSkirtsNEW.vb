@@ -112,7 +112,7 @@ Module modDressDropSkirtsNEW
         End If
 
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 ' Upper closures 10 and 11 map to lower closure 1, and any other upper closure is
                 ' copied as is. This writes udtStyle.LClosure itself, so every later reader of
                 ' LClosure sees the mapped value, including the Select further down.
@@ -178,7 +178,7 @@ Module modDressDropSkirtsNEW
                                 CfWaistPt.Y = udtSetting.FinLength
                         End Select
                 End Select
-            Case 8
+            Case gtSkirt
                 ' Case 8 garments always take the yoke offset, whatever the length or style.
                 CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
         End Select
@@ -576,7 +576,7 @@ Module modDressDropSkirtsNEW
     ''' </summary>
     Friend Sub NEWDropSkirtBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d)
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             Call DressDropSkirtBackSeams(CbWaistPt, CbHem)
         Else
             gActiveCAD.SetLayer(-1, lyLBack)
@@ -592,7 +592,7 @@ Module modDressDropSkirtsNEW
                     CbWaistPt.Y = udtSetting.FinLength
             End Select
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     Select Case udtStyle.UClosure
                         Case 10, 11
                             udtStyle.LClosure = 1
@@ -621,7 +621,7 @@ Module modDressDropSkirtsNEW
                             End Select
                             If CbWaistPt.Y >= 0.0 Then CbWaistPt.Y = -0.5
                     End Select
-                Case 8
+                Case gtSkirt
                     ' Case 8 drops both extensions, so closure 1's hem allowance corner below sits
                     ' only SeamAll past CB.
                     FExtension = 0.0
@@ -890,7 +890,7 @@ Module modDressDropSkirtsNEW
                 CbWaistPt.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
         End Select
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.UClosure
                     Case 10, 11
                         udtStyle.LClosure = 1
@@ -920,7 +920,7 @@ Module modDressDropSkirtsNEW
                         End Select
                         If CbWaistPt.Y >= 0.0 Then CbWaistPt.Y = -0.5
                 End Select
-            Case 8
+            Case gtSkirt
                 FExtension = 0.0
                 BExtension = 0.0
                 CbWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
@@ -1956,7 +1956,7 @@ Module modDressDropSkirtsNEW
 
             ' ===== Gethering on Bodice Front============================
 
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 3
                         FrontFinLength = -udtSetting.FinLength
@@ -2053,7 +2053,7 @@ Module modDressDropSkirtsNEW
                                 FMidSideHem.Y = FSideWaist.Y / 1.343
                         End Select
                 End Select
-            Case 8
+            Case gtSkirt
                 FrontFinLength = 0.0
                 CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
 
@@ -2209,7 +2209,7 @@ Module modDressDropSkirtsNEW
 
         Call GetHip(FHip, BHip)
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 3
                         BackFinLength = -udtSetting.FinLength
@@ -2295,7 +2295,7 @@ Module modDressDropSkirtsNEW
                                 BMidSideHem.Y = BSideWaist.Y / 1.343
                         End Select
                 End Select
-            Case 8
+            Case gtSkirt
                 BackFinLength = 0.0
                 CbWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 BSideWaist.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
@@ -2446,7 +2446,7 @@ Module modDressDropSkirtsNEW
     Friend Sub NEWGetDropFrontWaistHip(ByRef FSideWaist As Point2d, ByRef FSideHip As Point2d)
 
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         Select Case udtStyleText.LStyle
@@ -2483,7 +2483,7 @@ Module modDressDropSkirtsNEW
                                 FSideHip.Y = -udtSetting.HipDepth
                         End Select
                 End Select
-            Case 8
+            Case gtSkirt
                 FSideWaist.X = -FHip
                 FSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 FSideHip.X = -FHip
@@ -2495,7 +2495,7 @@ Module modDressDropSkirtsNEW
     Friend Sub NEWGetDropBackWaistHip(ByRef BSideWaist As Point2d, ByRef BSideHip As Point2d)
 
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         Select Case udtStyleText.LStyle
@@ -2530,7 +2530,7 @@ Module modDressDropSkirtsNEW
                                 BSideHip.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         End Select
                 End Select
-            Case 8
+            Case gtSkirt
                 BSideWaist.X = -(gdBodyWidth - BHip)
                 BSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 BSideHip.X = -(gdBodyWidth - BHip)

@@ -539,7 +539,7 @@ Module modDressFormal
 
         '              UnderBust
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 ' The underbust line across to center back is drawn only for these garment type
                 ' and length combinations.
                 If udtStyle.ULength <> 4 Then
@@ -547,7 +547,7 @@ Module modDressFormal
                     dpP0.Y = WaistLeftDart.Y
                     AddLineBP(WaistLeftDart, dpP0)
                 End If
-            Case 5
+            Case gtJumpsuit
                 If udtStyle.ULength = 1 Then
                     dpP0.X = -gdBodyWidth
                     dpP0.Y = WaistLeftDart.Y

@@ -240,7 +240,7 @@ Module modDressesWrap
             Call AddLineBP(dpP0, CfHem)
 
             ' When giGarmentType is 5, no seam allowance is added to layer 100.
-            If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
+            If Not giGarmentType = gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
             dpP0.X = FArmDepth.X + 4
@@ -781,13 +781,13 @@ Module modDressesWrap
                 Call SheathFrontWaistDarts()
             End If
             
-            If Not giGarmentType = 5 Then
+            If Not giGarmentType = gtJumpsuit Then
                 ' The skirt starts from FSideWaist as the WaistFit handling above left it.
                 Call DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
 
 
-            If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
+            If Not giGarmentType = gtJumpsuit And udtSetting.SeamAll > 0 Then
                 AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
 
@@ -925,11 +925,11 @@ Module modDressesWrap
             End If
 
             'DRAWS FRONT SHEATH WITH DART   *****MODIFICATIONS OF SHEATH SKIRTS******************
-            If Not giGarmentType = 5 Then
+            If Not giGarmentType = gtJumpsuit Then
                 Call DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
 
-            If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
+            If Not giGarmentType = gtJumpsuit And udtSetting.SeamAll > 0 Then
                 AddSeams(lyUFront, colUFront, True)        'was True         'ADDS SEAMALLOWANCE TO FRONT BODICE for sheaths
             End If
 
@@ -1130,7 +1130,7 @@ Module modDressesWrap
                 Call SheathFrontWaistDarts()
             End If
 
-            If Not giGarmentType = 5 Then
+            If Not giGarmentType = gtJumpsuit Then
                 ' The princess skirt takes both waist dart legs, so it must follow their
                 ' calculation and the WaistFit handling.
                 Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
@@ -1147,11 +1147,11 @@ Module modDressesWrap
             Call DrawText(dpP0, lyUSFront)
 
             ' Both pieces skip the seam allowance when giGarmentType is 5.
-            If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
+            If Not giGarmentType = gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUFront, colUFront, True)         'was True
             End If
 
-            If Not giGarmentType = 5 And udtSetting.SeamAll > 0 Then
+            If Not giGarmentType = gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUSFront, colUSFront, True)        'was True
             End If
 

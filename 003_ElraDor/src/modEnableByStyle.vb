@@ -261,7 +261,7 @@ Module modEnableByStyle
                     ' Shoulder Cut Out keeps waist fit open only when it is not garment type 3, or
                     ' when it is type 3 with ULength 4. Otherwise the control is disabled with 1.
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             Select Case udtStyle.ULength
                                 Case 4
                                     ' This branch passes the default waist fit. The Case Else
@@ -292,7 +292,7 @@ Module modEnableByStyle
     Friend Sub EnableHemShapeByStyle()
         Try
             Select Case giGarmentType
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case udtStyleText.LStyle
                         Case "Cabana", "Ruched", "Shirred", "Asymmetrical", "Puzzle", "Side Panel", "Circle", "Handkerchief", "Tiered", "Inset Hem", "Flounced",
                 "Sarong", "Chevron", "Eight Panel", "Scarf Hem", "Wrap", "Slash Waist", "Contoured"
@@ -334,7 +334,7 @@ Module modEnableByStyle
                     End Select
             End Select
             Select Case giGarmentType
-                Case 2
+                Case gtTop
                     ' For garment type 2 with BClosure 3 or 4, the hem shape is forced to 1
                     ' ("Straight"). HemShapeBtns is indexed by the HemShape value, so the checked
                     ' button matches the field.
@@ -372,7 +372,7 @@ Module modEnableByStyle
             Select Case udtStyleText.UStyle
                 Case "Wrap Dress"
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             HemSweepBtns(3).Enabled = False
                             ' A sweep of 3 is turned back to 1 before hem shape is disabled, so a
                             ' Wrap Dress of garment type 3 never keeps sweep 3.
@@ -404,7 +404,7 @@ Module modEnableByStyle
     Friend Sub EnableHemSweepByStyle()
         Try
             Select Case giGarmentType
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case udtStyleText.LStyle
                         ' These skirt styles force sweep 1 ("Straight") and disable hip ease and
                         ' hip depth.
@@ -427,7 +427,7 @@ Module modEnableByStyle
                                 End If
                             End If
                     End Select
-                Case 2
+                Case gtTop
                     Select Case udtStyleText.UStyle
                         Case "Wrap Dress"
                             Call AllFormSettings.EnableHemlineSweep(True)
@@ -492,7 +492,7 @@ Module modEnableByStyle
     Friend Sub EnableHemlineTreatmentByStyle()
         Try
             Select Case giGarmentType
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case udtStyleText.LStyle
                         Case "Circle", "Handkerchief", "Tiered", "Inset Hem", "Flounced", "Sarong",
                 "Chevron", "Eight Panel", "Wrap", "Draped", "Slash Waist", "Asymmetrical", "Cabana", "Puzzle"
@@ -550,7 +550,7 @@ Module modEnableByStyle
     Friend Sub EnableCenterBackShapeByStyle()
         Try
             Select Case giGarmentType
-                Case 2
+                Case gtTop
                     Select Case udtStyleText.UStyle
                         Case "Ballerina", "Shoulder Cut Out", "Shoulder Drape", "One Shoulder", "Yoga Top", "Ribbing Inset", "Peplum"
                             Call AllFormSettings.EnableCbShape(False)
@@ -574,8 +574,8 @@ Module modEnableByStyle
                     Call AllFormSettings.EnableDressWaistLengths(True)
                     ' For garment type 5 these styles also lose button 0, and button 1 stays
                     ' usable. For every garment type they lose buttons 2 and 3.
-                    If giGarmentType = 5 Then ULengthBtns(0).Enabled = False
-                    If giGarmentType = 5 Then ULengthBtns(1).Enabled = True
+                    If giGarmentType = gtJumpsuit Then ULengthBtns(0).Enabled = False
+                    If giGarmentType = gtJumpsuit Then ULengthBtns(1).Enabled = True
                     ULengthBtns(3).Enabled = False
                     ULengthBtns(2).Enabled = False
                     ' ULength values 0, 2 and 3 are moved to 1 ("Waist Length") for every garment
@@ -588,7 +588,7 @@ Module modEnableByStyle
                     End Select
                 Case "Deco"
                     Call AllFormSettings.EnableDressWaistLengths(True)
-                    If giGarmentType = 5 Then ULengthBtns(0).Enabled = False
+                    If giGarmentType = gtJumpsuit Then ULengthBtns(0).Enabled = False
                     Select Case udtStyle.ULength
                         Case 0
                             udtStyle.ULength = 1
@@ -675,7 +675,7 @@ Module modEnableByStyle
     Friend Sub EnableCenterExtensionByStyle()
         Try
             Select Case giGarmentType
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case udtStyleText.LStyle
                         Case "Cabana", "Ruched", "Shirred", "Asymmetrical", "Puzzle", "Circle", "Handkerchief", "Tiered", "Inset Hem", "Flounced",
                             "Sarong", "Chevron", "Eight Panel", "Scarf Hem", "Draped", "Slash Waist", "Contoured"
@@ -685,7 +685,7 @@ Module modEnableByStyle
                             Call EnableCfExtension(True)
                             Call EnableCbExtension(True)
                     End Select
-                Case 2
+                Case gtTop
                     Select Case udtStyleText.UStyle
                         Case "Wrap Dress", "Yoga Top", "Puzzle"
                             Call EnableCfExtension(False)

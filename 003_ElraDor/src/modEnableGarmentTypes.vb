@@ -14,7 +14,7 @@ Module modEnableGarmentTypes
             AllFormSettings.EnableUpperStyleSettings()
             ' The sheath length changes only when gbLoadStyle is False, gbLengthChanged is True
             ' and the garment type is 2. It runs before the initial style settings are enabled.
-            If Not gbLoadStyle And gbLengthChanged And giGarmentType = 2 Then ChangeFinishedSheathLength(1)
+            If Not gbLoadStyle And gbLengthChanged And giGarmentType = gtTop Then ChangeFinishedSheathLength(1)
             AllFormSettings.EnableInitialStyleSettings()
             SetComboShoulderLength()
             LoadFrontNecklinesListBox()
@@ -36,25 +36,25 @@ Module modEnableGarmentTypes
             EnableArmShapeByStyle()
             EnableWaistFitByStyle()
             EnableYokesByStyle()
-            If giGarmentType = 2 Then EnableCenterBackShapeByStyle()
+            If giGarmentType = gtTop Then EnableCenterBackShapeByStyle()
             ' Garment type 5 skips the hem sweep, hem shape, hem treatment, center extension and
             ' train steps. It gets the jumpsuit pant styles below instead.
-            If Not giGarmentType = 5 Then EnableHemSweepByStyle()
+            If Not giGarmentType = gtJumpsuit Then EnableHemSweepByStyle()
             ' Both conditions must hold: the type is not 5 and gbSetHemShape is False.
-            If Not giGarmentType = 5 Then If Not gbSetHemShape Then EnableHemShapeByStyle()
-            If Not giGarmentType = 5 Then If Not gbSetHemTreatment Then EnableHemlineTreatmentByStyle()
-            If Not giGarmentType = 5 Then EnableCenterExtensionByStyle()
-            If Not giGarmentType = 5 Then EnableTrainsByStyle()
+            If Not giGarmentType = gtJumpsuit Then If Not gbSetHemShape Then EnableHemShapeByStyle()
+            If Not giGarmentType = gtJumpsuit Then If Not gbSetHemTreatment Then EnableHemlineTreatmentByStyle()
+            If Not giGarmentType = gtJumpsuit Then EnableCenterExtensionByStyle()
+            If Not giGarmentType = gtJumpsuit Then EnableTrainsByStyle()
 
-            If giGarmentType = 5 Then AllFormSettings.EnableJumpsuitPantStyles()
+            If giGarmentType = gtJumpsuit Then AllFormSettings.EnableJumpsuitPantStyles()
 
             ' Types 3 and 5 both get dress waist lengths. Pleats then differ: type 3 gets dress
             ' skirt pleats, type 2 gets pleats, and other types get none.
-            If giGarmentType = 3 Or giGarmentType = 5 Then EnableDressWaistLengthsByStyle()
+            If giGarmentType = gtDress Or giGarmentType = gtJumpsuit Then EnableDressWaistLengthsByStyle()
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     EnableDressSkirtPleatsByStyle()
-                Case 2
+                Case gtTop
                     EnablePleatsByStyle()
             End Select
         Catch ex As Exception
@@ -836,7 +836,7 @@ Module modEnableGarmentTypes
         '-------------------------------------------------------------------
         'Set the upper garment template style.
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 udtStyle.ULength = 0
                 udtStyleText.ULength = "No Waistline"
                 udtStyleText.UStyle = "Fitting Top"
@@ -862,7 +862,7 @@ Module modEnableGarmentTypes
                 udtStyle.SleeveStyle = 2
                 udtStyle.ArmholeType = 1    'Initialize the armhole style to standard
 
-            Case 5
+            Case gtJumpsuit
                 udtStyle.ULength = 0
                 udtStyleText.ULength = "No Waistline"
                 udtStyle.UClosure = 2
@@ -876,7 +876,7 @@ Module modEnableGarmentTypes
                 udtStyle.PantLegStyle = 1  '3/1/10
                 udtStyleText.PantLegStyle = "Slim Cut"
 
-            Case 3
+            Case gtDress
                 udtStyle.ULength = 1         'Initialize the upper length style display.
                 udtStyleText.ULength = "Waist Length"      'Initialize the upper length style text.
                 udtStyle.UClosure = 0
@@ -888,7 +888,7 @@ Module modEnableGarmentTypes
 
             ' Case 9 does not set UClosure, BClosure or LClosure, and nothing above resets them.
             ' They keep their previous values.
-            Case 9
+            Case gtAccessories
                 udtStyle.UStyle = 1         'bath wrap
                 udtStyleText.UStyle = "Bath Wrap"
                 '----Initialize the style sizes.--------------

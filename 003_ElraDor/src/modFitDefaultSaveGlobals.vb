@@ -96,7 +96,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveSlopers Then               'Slopers
-                udtDefault.GarmentType = 1
+                udtDefault.GarmentType = gtSloper
                 ' Only the sloper save copies the values into udtShell before its record is
                 ' written.
                 SetSloperOverlayGlobals()
@@ -108,7 +108,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveBlouses Then               'Blouses
-                udtDefault.GarmentType = 2
+                udtDefault.GarmentType = gtTop
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -117,7 +117,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveDresses Then               'dresses
-                udtDefault.GarmentType = 3
+                udtDefault.GarmentType = gtDress
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -126,7 +126,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveJackets Then               'Jackets
-                udtDefault.GarmentType = 4
+                udtDefault.GarmentType = gtJacket
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -135,7 +135,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveJumpsuits Then             'Jumpsuits
-                udtDefault.GarmentType = 5
+                udtDefault.GarmentType = gtJumpsuit
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -144,7 +144,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSavePants Then                 'Pants
-                udtDefault.GarmentType = 6
+                udtDefault.GarmentType = gtPants
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -153,7 +153,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveSheaths Then               'Sheaths
-                udtDefault.GarmentType = 7
+                udtDefault.GarmentType = gtSheath
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -162,7 +162,7 @@ Module modFitDefaultSaveGlobals
             End If
 
             If gbSaveSkirts Then                'Skirts
-                udtDefault.GarmentType = 8
+                udtDefault.GarmentType = gtSkirt
                 If CheckforFitDefaultsRecord() Then
                     UpdateFitDefaultsRecord()
                 Else
@@ -281,7 +281,7 @@ Module modFitDefaultSaveGlobals
         'the udtsetting record is being used to set the udtdefault record that the open settings form displays
         Select Case giGarmentType
             ' Torso fields for these types. Pants (6) and skirts (8) skip them.
-            Case 1, 2, 3, 4, 5, 7  'slopers, blouses, dresses, jackets, jumpsuits, sheaths
+            Case gtSloper, gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath  'slopers, blouses, dresses, jackets, jumpsuits, sheaths
                 'torso & skirt should be excluded for default garment only
                 udtDefault.ChestEase = udtSetting.ChestEase
                 udtDefault.SideArmPoint = udtSetting.SideArmPoint
@@ -315,7 +315,7 @@ Module modFitDefaultSaveGlobals
         udtDefault.HipEase = udtSetting.HipEase
         Select Case giGarmentType
             ' Crotch and knee fields for these types only.
-            Case 1, 5, 6  'slopers, jumpsuits, pants
+            Case gtSloper, gtJumpsuit, gtPants  'slopers, jumpsuits, pants
                 ' torso/blouse/jacket/dress use waist/hip ease for hiplines/waistline
                 udtDefault.CrotchEase = udtSetting.CrotchEase   'pants
                 udtDefault.FCrotchExt = udtSetting.FCrotchExt
@@ -333,7 +333,7 @@ Module modFitDefaultSaveGlobals
         End Select
         Select Case giGarmentType
             ' Waist-placement and dart fields for pants and skirts only.
-            Case 6, 8
+            Case gtPants, gtSkirt
                 udtDefault.SSMove = udtSetting.SSMove
                 udtDefault.PantHemMove = udtSetting.PantHemMove
                 udtDefault.CfDrop = udtSetting.CfDrop

@@ -132,7 +132,7 @@ Partial Module modGSArrays
 
                         ' Two piece bloomers need both ProgramFlag 2 and garment type 6. All other
                         ' type values get the infant step.
-                        If giGarmentType = 6 Then
+                        If giGarmentType = gtPants Then
                             giArrayCounter += 1
                             gsStepList(giArrayCounter) = "Sew Two Piece Bloomers"
                         Else

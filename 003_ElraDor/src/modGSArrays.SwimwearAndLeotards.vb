@@ -221,7 +221,7 @@ Partial Module modGSArrays
             End If
         Else
             'Masculine Leotards closed with drawstrings do not have a shoulder seam - see template
-            If giGarmentType = 11 Then
+            If giGarmentType = gtActivewear Then
                 If udtStyle.LStyle = 0 Then 'Masculine Leotard - there are no separate pants
                     giArrayCounter += 1 : gsStepList(giArrayCounter) = "Sew Leotard Shoulder and Side Seams"
                 End If

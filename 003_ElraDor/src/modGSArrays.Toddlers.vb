@@ -104,7 +104,7 @@ Partial Module modGSArrays
             Case "Kimono"
                 ' Garment type 13 gets a single kimono step plus the hem, skipping the usual seam
                 ' sequence.
-                If giGarmentType = 13 Then
+                If giGarmentType = gtInfants Then
                     giArrayCounter += 1
                     gsStepList(giArrayCounter) = "Sew Infant Kimono"
                     GetGSHem()
@@ -181,7 +181,7 @@ Partial Module modGSArrays
                 ' For type 13, both the numeric and the text neckline fields are set, keeping them
                 ' in step for the helpers called afterwards.
                 Select Case giGarmentType
-                    Case 13
+                    Case gtInfants
                         udtStyle.FNeckline = 22
                         udtStyleText.FNeckline = "Straight"
                         udtStyle.BNeckline = 16

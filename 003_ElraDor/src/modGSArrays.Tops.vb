@@ -125,8 +125,8 @@ Partial Module modGSArrays
         ' Skirt or pants steps are placed here, after the bodice seams and before the midriff or
         ' waistline step. Jeans and Peplum set gbGSWaistSeam to True only further down, so that
         ' does not trigger these calls in the same pass.
-        If gbGSWaistSeam And giGarmentType = 3 Then FillDressSkirtStepsArray()
-        If gbGSWaistSeam And giGarmentType = 5 Then FillJumpsuitPantsStepsArray()
+        If gbGSWaistSeam And giGarmentType = gtDress Then FillDressSkirtStepsArray()
+        If gbGSWaistSeam And giGarmentType = gtJumpsuit Then FillJumpsuitPantsStepsArray()
 
         ' These four styles add the midriff or waistline step in their own branches below, after
         ' their shoulder or neckline steps. The empty Case keeps them from getting it twice.
@@ -134,7 +134,7 @@ Partial Module modGSArrays
             Case "Criss Cross", "Infinity", "Ballerina", "Crossover"
             Case Else
                 Select Case giGarmentType
-                    Case 3, 5
+                    Case gtDress, gtJumpsuit
                         ' ULength 2 adds a midriff. Values 1, 3 and 4 add a bodice waistline
                         ' unless LStyle is "Draped". Any other value adds neither. The same rule
                         ' is repeated in the Ballerina, Criss Cross and Crossover branches, so
@@ -614,7 +614,7 @@ Partial Module modGSArrays
             Case "Victorian"
                 ' Garment type 3 skips the "Sew Victorian" step and gets closures and a hem
                 ' instead. Other types get the Victorian step and sleeves, with no hem.
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     GetGSClosures()
                     GetGSSleeves()
                     GetGSHem()

@@ -554,7 +554,7 @@ Module modGSBlouses
             ' With BClosure 1 the zipper item appears only when giGarmentType is 2. For other
             ' garment types the list starts at the center front seam with no closure item.
             Case 1  'yes
-                If giGarmentType = 2 Then  'insert the zipper in the bodice
+                If giGarmentType = gtTop Then  'insert the zipper in the bodice
                     AppendListItem("Insert zipper in the center back seam.", sBodyText)
                 End If
             Case Else  'no
@@ -713,7 +713,7 @@ Module modGSBlouses
                 ' BClosure 1 adds the zipper item only when giGarmentType is 2; any other closure
                 ' gets the interfacing item.
                 Case 1  'yes
-                    If giGarmentType = 2 Then  'insert the zipper in the bodice
+                    If giGarmentType = gtTop Then  'insert the zipper in the bodice
                         AppendListItem("Insert zipper in the center back seam.", sBodyText)
                     End If
                 Case Else  'no

@@ -863,13 +863,13 @@ Module modGSBras
         ' the style line only for "Body Shaper". Type 12 uses only the bodice style. Any other
         ' type leaves both empty, which gives "SWIMWEAR\ELASTIC\ShelfBra.png".
         Select Case giGarmentType
-            Case 10
+            Case gtFoundation
                 ' Example: "Body Shaper" becomes "BodyShaper" before the style line is appended.
                 sVariation = Replace(udtStyleText.UStyle, " ", "")
                 If udtStyleText.UStyle = "Body Shaper" Then
                     sSubVariation = Replace(udtStyleText.Styleline, " ", "")
                 End If
-            Case 12
+            Case gtSwimwear
                 sVariation = ""
                 sSubVariation = Replace(udtStyleText.BodiceStyle, " ", "")
         End Select

@@ -70,7 +70,7 @@ Module modGSClosures
         ' Types 8 and 18 use the skirt image for every gender. The gender-based image applies only
         ' to other garment types.
         Select Case giGarmentType
-            Case 8, 18
+            Case gtSkirt, gtPMB06
                 ' GuideSheets is joined by plain concatenation, so it must end with a path
                 ' separator for this name to land inside its CLOSURES folder.
                 sImageName = udtImagePath.GuideSheets + "CLOSURES\" + "ButtonHolesSkirts.png"
@@ -159,7 +159,7 @@ Module modGSClosures
         ' A garment that closes through the crotch gets the crotch image instead of a lower-edge
         ' image. Only for other garments does gbGSIsSeamHem choose between the seam and hem
         ' pictures. The UStyle texts must match the style names exactly, including case.
-        If giGarmentType = 5 Or udtStyleText.UStyle = "Bodysuit" Or udtStyleText.UStyle = "Combination" Or udtStyleText.UStyle = "Jumpsuit" Or udtStyleText.UStyle = "Playsuit" Then
+        If giGarmentType = gtJumpsuit Or udtStyleText.UStyle = "Bodysuit" Or udtStyleText.UStyle = "Combination" Or udtStyleText.UStyle = "Jumpsuit" Or udtStyleText.UStyle = "Playsuit" Then
             sImageName = udtImagePath.GuideSheets + "CLOSURES\" + "ButtonPlacketCrotch.png"
             PlaceImageWithCaptionAbove(sImageName, "")
         Else
@@ -187,7 +187,7 @@ Module modGSClosures
         InsertStepTitle(sStepTitle, sBodyText)
 
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
             Case Else
                 ' When SewButtonPlacket sends the call here, CollarStyle is already 5, 36, 37, 48
                 ' or 50. This note can therefore only appear for callers that arrive directly with
@@ -320,7 +320,7 @@ Module modGSClosures
         ' All other types use the neckline wording and GussetNeck.png. The two Select blocks must
         ' list the same types.
         Select Case giGarmentType
-            Case 6, 8, 18
+            Case gtPants, gtSkirt, gtPMB06
                 AppendListItem("With RIGHT sides together, pin the each side of the gusset to the opening above the gusset marking matching the top of the gusset to the seam line of the waistline.", sBodyText)
 
             Case Else
@@ -331,7 +331,7 @@ Module modGSClosures
 
         CreateNumberedList(sBodyText)
         Select Case giGarmentType
-            Case 6, 8, 18
+            Case gtPants, gtSkirt, gtPMB06
                 sImageName = udtImagePath.GuideSheets + "CLOSURES\" + "GussetSeam.png"
                 PlaceImageWithCaptionAbove(sImageName, "")
 
@@ -366,7 +366,7 @@ Module modGSClosures
         ' GetGSSideseamsGarmentType supplies the garment folder name. A Bodysuit built as garment
         ' type 11 uses the Jumpsuit folder with the NoWaistline subfolder instead.
         sGarment = GetGSSideseamsGarmentType()
-        If giGarmentType = 11 And udtStyleText.UStyle = "Bodysuit" Then
+        If giGarmentType = gtActivewear And udtStyleText.UStyle = "Bodysuit" Then
             sGarment = "Jumpsuit"
             sImagePath = "NoWaistline"
         End If
@@ -503,7 +503,7 @@ Module modGSClosures
         ' BClosure for the center back. If no code matches, sSeamName stays empty and sStepTitle
         ' keeps whatever the previous step left in the module field.
         Select Case giGarmentType
-            Case 6, 8, 18
+            Case gtPants, gtSkirt, gtPMB06
                 If udtStyle.LClosure = 2 Then
                     sSeamName = "center front"
                     sStepTitle = "Invisible Zipper in Center Front Seam"
@@ -570,7 +570,7 @@ Module modGSClosures
         ' types name sSeamName in the text. For types 5 and 6 with an LClosure other than 1, 2 or
         ' 6, no finishing items and no image are added, so the list ends after the fifth item.
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 Select Case udtStyle.LClosure
                     Case 2
                         AppendListItem("Change to a regular presser foot and stitch the front crotch curve below the zipper tape.", sBodyText)
@@ -731,15 +731,15 @@ Module modGSClosures
                 ' 7, and any unlisted type, leave sGarment empty, so the names become
                 ' ZipperFly1.png through ZipperFly3.png.
                 Select Case giGarmentType
-                    Case 5, 6
+                    Case gtJumpsuit, gtPants
                         sGarment = "Pants"
 
-                    Case 3, 8, 18
+                    Case gtDress, gtSkirt, gtPMB06
                         sGarment = "Skirt"
 
-                    Case 4
+                    Case gtJacket
 
-                    Case 7
+                    Case gtSheath
 
                 End Select
 
@@ -911,15 +911,15 @@ Module modGSClosures
                 ' As with the cut-on fly, types 4 and 7 leave sGarment empty. The images then
                 ' become ZipperFlySewnOn1.png through ZipperFlySewnOn4.png.
                 Select Case giGarmentType
-                    Case 5, 6
+                    Case gtJumpsuit, gtPants
                         sGarment = "Pants"
 
-                    Case 3, 8, 18
+                    Case gtDress, gtSkirt, gtPMB06
                         sGarment = "Skirt"
 
-                    Case 4
+                    Case gtJacket
 
-                    Case 7
+                    Case gtSheath
 
                 End Select
 
@@ -1120,15 +1120,15 @@ Module modGSClosures
                 ' Types 4 and 7 leave sGarment empty, so the images become ButtonFly1.png through
                 ' ButtonFly4.png.
                 Select Case giGarmentType
-                    Case 5, 6
+                    Case gtJumpsuit, gtPants
                         sGarment = "Pants"
 
-                    Case 3, 8, 18
+                    Case gtDress, gtSkirt, gtPMB06
                         sGarment = "Skirt"
 
-                    Case 4
+                    Case gtJacket
 
-                    Case 7
+                    Case gtSheath
 
                 End Select
 
@@ -1321,7 +1321,7 @@ Module modGSClosures
         ' and 14 then override it below.
         sStyle = Replace(udtStyleText.UStyle, " ", "")
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 ' For type 11 only the Classic style switches to the bodice style text. Dolman
                 ' keeps its own name, and any other style becomes Classic.
                 If udtStyleText.UStyle = "Classic" Then
@@ -1332,7 +1332,7 @@ Module modGSClosures
                     sStyle = "Classic"
                 End If
 
-            Case 14
+            Case gtHistoric
                 ' Type 14 sends the two gown styles to the Dolman image and every other style to
                 ' Classic.
                 If udtStyleText.UStyle = "Roman Dalmatic" Or udtStyleText.UStyle = "Romanesque Gown" Then

@@ -28,7 +28,7 @@ Module modGSDartsImages
         ' Code 100 is renamed before the file name is built. Garment type 11 uses the "Side"
         ' images and every other garment uses the "SideWaist" ones. Neither Case below matches
         ' 100, so this name is kept.
-        If giGarmentType = 11 Then
+        If giGarmentType = gtActivewear Then
             If udtStyle.FDarts = 100 Then sFDart = "Side"
         Else
             If udtStyle.FDarts = 100 Then sFDart = "SideWaist"
@@ -241,7 +241,7 @@ Module modGSDartsImages
         ' Garment types 6, 8 and 18 get only skirt pleat images. Type 3 gets the top set followed
         ' by the skirt set, and every other type gets only the top set.
         Select Case giGarmentType
-            Case 6, 8, 18
+            Case gtPants, gtSkirt, gtPMB06
                 sSkirtDirectory = "\DARTS\SKIRT\"
                 ' Both pleats use three images and a single pleat uses two. With neither pleat
                 ' set, nothing is placed.
@@ -260,7 +260,7 @@ Module modGSDartsImages
                     PlaceImagesTwoWithCaption(sImageName1, sImageName2, "", "")
                 End If
 
-            Case 3
+            Case gtDress
                 If udtStyle.CFBoxPleat And udtStyle.CbBoxPleat Then
                     sImageName1 = udtImagePath.GuideSheets & "\DARTS\DRESS\FRONT\TopCFPleat.png"
                     sImageName2 = udtImagePath.GuideSheets & "\DARTS\DRESS\BACK\TopCBPleat.png"

@@ -1135,9 +1135,9 @@ Module modGSDollSeams
         ' CPPants.png otherwise. Any other type uses CPSkirt.png for UClosure 6 and the
         ' back-style image otherwise.
         Select Case giGarmentType
-            Case 8
+            Case gtSkirt
                 sImageName = udtImagePath.GuideSheets & "CLOSURES\CPSkirt.png"
-            Case 6
+            Case gtPants
                 Select Case udtStyle.LClosure
                     Case 6
                         sImageName = udtImagePath.GuideSheets & "CLOSURES\SPPants.png"

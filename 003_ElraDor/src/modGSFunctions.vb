@@ -13,10 +13,10 @@ Module modGSFunctions
     ''' </summary>
     Friend Function GetGSStyleName() As String
         Select Case giGarmentType
-            Case 6, 8, 18
+            Case gtPants, gtSkirt, gtPMB06
                 Return udtStyleText.LStyle
         End Select
-        If giGarmentType = 12 Or udtStyleText.UStyle = "Leotard" Then
+        If giGarmentType = gtSwimwear Or udtStyleText.UStyle = "Leotard" Then
             Return udtStyleText.UStyle & " " & udtStyleText.BodiceStyle
         Else
             Return udtStyleText.UStyle
@@ -41,7 +41,7 @@ Module modGSFunctions
         End Select
         If gbSmallPatterns = True Then Return True 'shirt sleeve
         If giGarmentType = 14 Then Return True 'shirt sleeve
-        If giGarmentType = 13 Then Return True 'shirt sleeve
+        If giGarmentType = gtInfants Then Return True 'shirt sleeve
         If udtStyleText.UStyle = "Side Placket" And udtStyle.SleeveStyle > 0 Then Return True 'shirt sleeve
         ' This only sets the global gbShirtSleeve and does not return, so checks below still run.
         ' The flag is set but not cleared here, so it can stay True from an earlier call or from
@@ -91,7 +91,7 @@ Module modGSFunctions
 
         Select Case giGarmentType
 
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyleText.UStyle
                     ' On garment type 5 a caftan maps to "Oversized". On types outside 5 and 11 it
                     ' keeps its own "Caftan" name.
@@ -102,7 +102,7 @@ Module modGSFunctions
                     Case Else
                         Return "Classic"
                 End Select
-            Case 11
+            Case gtActivewear
                 Select Case udtStyleText.UStyle
                     Case "Leotard"
                         Return "Leotard"
@@ -226,7 +226,7 @@ Module modGSFunctions
         If udtStyleText.FNeckline = "Round" Then Return "Jewel"
 
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyleText.UStyle
                     Case "Classic", "Leotard", "Bodysuit"
                         ' Garment type 11 bodice styles outside these lists fall through to the
@@ -435,13 +435,13 @@ Module modGSFunctions
                 Case 2 'zipper
                     ' On small patterns a front zipper or placket on a jumpsuit moves the center
                     ' seam to the back. With no closure the seam goes to the front.
-                    If giGarmentType = 5 Then gbGSBCenterSeam = True
+                    If giGarmentType = gtJumpsuit Then gbGSBCenterSeam = True
                     sFClosure = "ZIP"
                 Case 3, 4
-                    If giGarmentType = 5 Then gbGSBCenterSeam = True
+                    If giGarmentType = gtJumpsuit Then gbGSBCenterSeam = True
                     sFClosure = "SNG"
                 Case Else
-                    If giGarmentType = 5 Then gbGSFCenterSeam = True
+                    If giGarmentType = gtJumpsuit Then gbGSFCenterSeam = True
                     sFClosure = "NC" 'no closure
             End Select
         Else 'grown-up
@@ -469,7 +469,7 @@ Module modGSFunctions
                     gbGSStitchBFacingHem = True
             End Select
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     gbGSIsSeamHem = True
                     gbGSStitchFFacingHem = False
                     gbGSStitchBFacingHem = False
@@ -488,7 +488,7 @@ Module modGSFunctions
                     sFClosure = "SNG"
 
                 Case 5
-                    If giGarmentType = 5 Or udtStyleText.UStyle = "Bodysuit" Then
+                    If giGarmentType = gtJumpsuit Or udtStyleText.UStyle = "Bodysuit" Then
                         sFClosure = "SNG"
                     Else
                         sFClosure = "BP" '/ BUTTONS(BP)
@@ -645,7 +645,7 @@ Module modGSFunctions
                 Case 3, 4, 8, 10, 11, 12, 13, 17
                     sFClosure = "SNG"
                 Case 5
-                    If giGarmentType = 5 Or udtStyleText.UStyle = "Bodysuit" Then
+                    If giGarmentType = gtJumpsuit Or udtStyleText.UStyle = "Bodysuit" Then
                         sFClosure = "SNG"
                     Else
                         sFClosure = "BP" '/ BUTTONS(BP)
@@ -836,17 +836,17 @@ Module modGSFunctions
 
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Return "Jumpsuit"
-            Case 20
+            Case gtPMB08
                 Select Case udtStyleText.UStyle
                     Case "Sari Blouse Classic", "Sari Blouse Overlapped", "Katori Blouse Single", "Katori Blouse Double", "Katori Blouse Center"
                         Return "Dress"
                 End Select
                 Return ""
-            Case 3
+            Case gtDress
                 Return "Dress"
-            Case 11
+            Case gtActivewear
 
                 Select Case udtStyleText.UStyle
                     Case "Leotard"
@@ -857,9 +857,9 @@ Module modGSFunctions
                         Return ""
                 End Select
 
-            Case 6
+            Case gtPants
                 Return "Pants"
-            Case 8, 18
+            Case gtSkirt, gtPMB06
                 Return "Skirt"
             Case Else
                 Return ""
@@ -881,17 +881,17 @@ Module modGSFunctions
             Case "15th Late Gown", "16th Early Gown"
             Case Else
                 Select Case giGarmentType
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Anarkali"
                                 Return "Dress"
                         End Select
                         Return ""
-                    Case 3
+                    Case gtDress
                         Return "Dress"
-                    Case 5
+                    Case gtJumpsuit
                         Return "Jumpsuit"
-                    Case 6
+                    Case gtPants
                         Return "Pants"
                     Case 8, 14, 18
                         Return "Skirt"
@@ -911,7 +911,7 @@ Module modGSFunctions
                 Return "Jumpsuit"
             Case Else
                 Select Case giGarmentType
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Sari Blouse Classic", "Sari Blouse Overlapped", "Katori Blouse Single", "Katori Blouse Double", "Katori Blouse Center", "Sari Blouse Sundress", "Sari Blouse Halter", "Sari Blouse One Shoulder", "Sari Blouse Off Shoulder", "Sari Blouse Strapless", "Anarkali"
                                 Return "Dress"
@@ -919,11 +919,11 @@ Module modGSFunctions
                                 Return "Sheath"
                         End Select
 
-                    Case 5
+                    Case gtJumpsuit
 
                         Return "Jumpsuit"
 
-                    Case 3
+                    Case gtDress
 
                         ' ULength 0 on garment type 3 is treated as a sheath. Any other length
                         ' gives a dress with a waist seam.
@@ -1090,21 +1090,21 @@ Module modGSFunctions
         End Select
 
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyle.ULength
                     Case 0, 4
                         Return "Sheath"
                     Case Else
                         Return "Dress"
                 End Select
-            Case 20
+            Case gtPMB08
                 Select Case udtStyleText.UStyle
                     Case "Sari Blouse Classic", "Sari Blouse Overlapped", "Katori Blouse Single", "Katori Blouse Double", "Katori Blouse Center", "Sari Blouse Sundress", "Sari Blouse Halter", "Sari Blouse One Shoulder", "Sari Blouse Off Shoulder", "Sari Blouse Strapless", "Anarkali"
                         Return "Dress"
                 End Select
 
                 Return "Sheath"
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 0, 4
                         Return "Sheath"
@@ -1112,7 +1112,7 @@ Module modGSFunctions
                     Case Else
                         Return "Dress"
                 End Select
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 0, 4
                         Return "Jumpsuit"
@@ -1131,7 +1131,7 @@ Module modGSFunctions
         Dim sBodiceLength As String = ""
 
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyle.ULength
                     Case 1, 3
                         gbGSWaistSeam = True
@@ -1143,7 +1143,7 @@ Module modGSFunctions
                         gbGSWaistSeam = False
                         sBodiceLength = "NoWaistline"
                 End Select
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 4
                         gbGSWaistSeam = True
@@ -1158,10 +1158,10 @@ Module modGSFunctions
                         gbGSWaistSeam = False
                         sBodiceLength = "" 'in case of legwear with no waistline
                 End Select
-            Case 8
+            Case gtSkirt
                 gbGSWaistSeam = False
                 sBodiceLength = "Waist"
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 2, 3
                         gbGSWaistSeam = True
@@ -1185,7 +1185,7 @@ Module modGSFunctions
     Friend Function GetGSCenterSeamsBodiceLength() As String
         Dim GetGSBodiceLength As String = ""
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyle.ULength
                     Case 1, 3, 4
                         gbGSWaistSeam = True
@@ -1194,7 +1194,7 @@ Module modGSFunctions
                         gbGSWaistSeam = False
                         GetGSBodiceLength = ""
                 End Select
-            Case 20
+            Case gtPMB08
                 Select Case udtStyleText.UStyle
                     ' These sari and katori styles return "Waist" but leave gbGSWaistSeam as it
                     ' was. Every other branch sets the flag.
@@ -1208,7 +1208,7 @@ Module modGSFunctions
                         GetGSBodiceLength = "NoWaistline"
                 End Select
 
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 1, 2, 3, 4
                         gbGSWaistSeam = True
@@ -1218,7 +1218,7 @@ Module modGSFunctions
                         GetGSBodiceLength = "NoWaistline"
                 End Select
 
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 2, 3
                         gbGSWaistSeam = True
@@ -1244,7 +1244,7 @@ Module modGSFunctions
     Friend Function GetGSWaistlineBodiceLength() As String
         Dim GetGSBodiceLength As String = ""
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyle.ULength
                     Case 3
                         GetGSBodiceLength = "Empire"
@@ -1265,14 +1265,14 @@ Module modGSFunctions
                     Case Else
 
                 End Select
-            Case 20
+            Case gtPMB08
                 Select Case udtStyleText.UStyle
                     Case "Anarkali"
                         GetGSBodiceLength = "Empire"
                     Case Else
                         GetGSBodiceLength = "Waist"
                 End Select
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1
                         GetGSBodiceLength = "Waist"
@@ -1333,7 +1333,7 @@ Module modGSFunctions
 
 
         ' A draped lower style on garment type 3 overrides every upper-style rule.
-        If giGarmentType = 3 And udtStyleText.LStyle = "Draped" Then Return "Bodice"
+        If giGarmentType = gtDress And udtStyleText.LStyle = "Draped" Then Return "Bodice"
 
         Select Case udtStyleText.UStyle
 
@@ -1343,7 +1343,7 @@ Module modGSFunctions
 
         ' Garment type 11 always returns in this block, so the style list below never applies to
         ' it.
-        If giGarmentType = 11 Then
+        If giGarmentType = gtActivewear Then
 
             Select Case udtStyleText.BodiceStyle
                 Case "Classic", "Tank"
@@ -1404,7 +1404,7 @@ Module modGSFunctions
 
         ' Garment type 11 always returns here, so the neckline and style rules below never apply
         ' to it.
-        If giGarmentType = 11 Then
+        If giGarmentType = gtActivewear Then
             Select Case udtStyleText.BodiceStyle
                 Case "Classic", "Tank"
                     Select Case udtStyle.FNeckline
@@ -1469,7 +1469,7 @@ Module modGSFunctions
 
     Friend Function GetGSFrontStyle() As String
         Select Case giGarmentType
-            Case 12
+            Case gtSwimwear
 
                 Select Case udtStyleText.BodiceStyle
                     Case "Spaghetti Strap"
@@ -1481,7 +1481,7 @@ Module modGSFunctions
 
                 End Select
 
-            Case 11
+            Case gtActivewear
                 Select Case udtStyleText.UStyle
                     Case "Classic", "Leotard", "Bodysuit"
                         Select Case udtStyleText.BodiceStyle
@@ -1510,17 +1510,17 @@ Module modGSFunctions
     Friend Function GetGSBackStyle() As String
 
         Select Case giGarmentType
-            Case 16, 19
+            Case gtPMB05, gtPMB07
                 Return "Classic" 'all styles are classic in garments
 
-            Case 20
+            Case gtPMB08
                 Select Case udtStyleText.UStyle
                     Case "Sari Blouse Classic", "Sari Blouse Overlapped", "Katori Blouse Single", "Katori Blouse Double", "Katori Blouse Center", "Sari Blouse Sundress", "Sari Blouse Halter", "Sari Blouse One Shoulder", "Sari Blouse Off Shoulder", "Sari Blouse Strapless"
                         Return "Sari"
                     Case Else
                         Return "Classic" 'all styles are classic in garments
                 End Select
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyleText.UStyle
                     Case "Halter", "Sundress"
                         Return "Straight"
@@ -1537,7 +1537,7 @@ Module modGSFunctions
             Return "Plunge"
         End If
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyleText.BodiceStyle
                     Case "Spaghetti Strap"
                         Return "StrappedScoop"
@@ -1574,9 +1574,9 @@ Module modGSFunctions
                 Return "Waist"
         End Select
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 Return ""
-            Case 3, 5, 20
+            Case gtDress, gtJumpsuit, gtPMB08
                 Select Case udtStyle.ULength
                     Case 0, 4
                         Return "Torso"
@@ -1598,7 +1598,7 @@ Module modGSFunctions
         End Select
         Select Case giGarmentType
 
-            Case 3, 5, 20
+            Case gtDress, gtJumpsuit, gtPMB08
                 Select Case udtStyle.ULength
                     Case 0, 4
                         Return "Torso"
@@ -1621,7 +1621,7 @@ Module modGSFunctions
                 Return "Sabrina" 'return back to sabrina
 
         End Select
-        If giGarmentType = 11 Then
+        If giGarmentType = gtActivewear Then
 
             If udtStyleText.UStyle = "Classic" Then
                 Select Case udtStyleText.BodiceStyle
@@ -1747,7 +1747,7 @@ Module modGSFunctions
                 Select Case giGarmentType
                     ' Garment type 18 always returns in this Select, so the general style list
                     ' after it is used only for other types.
-                    Case 18 'interlining
+                    Case gtPMB06 'interlining
                         Select Case udtStyleText.LStyle
                             Case "Double U Yoke", "Flared Hip Yoke", "Stepped Panel", "X Yoke", "Yoke with Side Pleats", "Yoked with Side Train"
                                 Return "Flared"
@@ -1793,7 +1793,7 @@ Module modGSFunctions
 
                     Case "Flounced"
                         Select Case giGarmentType
-                            Case 11
+                            Case gtActivewear
                                 Return "Flounced"
                             Case Else
                                 Return "Classic"
@@ -2041,7 +2041,7 @@ Module modGSFunctions
     ''' </summary>
     Friend Function GetCorsetClosure() As String
         Select Case giGarmentType
-            Case 10 'BraClosure
+            Case gtFoundation 'BraClosure
                 Select Case udtStyle.BraClosure
                     Case 1
                         Return "Back Hooks"

@@ -176,7 +176,7 @@ Module modGSGeneral
             Case "Sundress"
                 ' For garment type 13 the sundress uses one fixed straight neck diagram whatever
                 ' the front style and neck are.
-                If giGarmentType = 13 Then
+                If giGarmentType = gtInfants Then
                     sImageName2 = udtImagePath.GuideSheets & "GENERAL" & "\" & "AttachStraightNeckStraps.png"
                 Else
                     sImageName2 = udtImagePath.GuideSheets & "GENERAL" & "\" & "Attach" & sFStyle & sFNeck & "Straps.png"
@@ -275,7 +275,7 @@ Module modGSGeneral
         CreateNumberedList(sBodyText)
 
         Select Case giGarmentType
-            Case 11
+            Case gtActivewear
                 sImageName1 = udtImagePath.GuideSheets & "GENERAL" & "\" & "MakeHalterTies.png"
                 sImageName2 = udtImagePath.GuideSheets & "GENERAL" & "\" & "AttachHalterTies.png"
             Case Else

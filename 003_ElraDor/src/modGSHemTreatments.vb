@@ -184,7 +184,7 @@ Module modGSHemTreatments
         ' Garment types 5 and 6 get a closed flounce, with no cutting apart and no end finishing,
         ' whatever the closure settings.
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 AppendListItem("Hem or line the flounce as desired.", sBodyText)
                 AppendListItem("With RIGHT sides together, pin the flounce to the bottom seam line of the garment.", sBodyText)
 
@@ -319,7 +319,7 @@ Module modGSHemTreatments
 
         ' Same branching as the flounce for types 5 and 6 and UClosure 2, 3, 4, 8 and 0, 6.
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 AppendListItem("Stitch the handkerchief two sections together along both short seam lines.  Trim the seam allowances and press.", sBodyText)
                 AppendListItem("Hem or line the handkerchief flounce, as desired.", sBodyText)
                 AppendListItem("With RIGHT sides together, pin the handkerchief flounce to the bottom seam line of the garment matching the flounce seam lines with the sideseams of the garment.", sBodyText)
@@ -372,7 +372,7 @@ Module modGSHemTreatments
         ' The pleated section is joined into a loop only for garment types 5 and 6 or UClosure 0
         ' and 6. For other closures its short ends stay open.
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 AppendListItem("With RIGHT sides together, fold the pleated section in half matching the short ends and stitch the short ends together.", sBodyText)
 
             Case Else
@@ -463,7 +463,7 @@ Module modGSHemTreatments
         ' Types 5 and 6 get the one-item loop join. Other garment types first join the ruffle
         ' sections, and only UClosure 0 and 6 add the loop join.
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 AppendListItem("With RIGHT sides together, fold ruffle in half width-wise matching the short ends and stitch the short ends together.  You should now have a circular ruffle (not shown).", sBodyText)
             Case Else
                 AppendListItem("With RIGHT sides together, match the short ends and stitch the short ends together.  If 4 ruffle sections were cut, stitch the short ends of the other two sections to the short end of the section just sewn.", sBodyText)

@@ -89,7 +89,7 @@ Module modGSNavigation
                     ' Garment type 5 without closure 1 or 2 still gets the center seam step,
                     ' placed after any zipper step. Not applies to each comparison, so this test
                     ' is the exact complement of the closure test above.
-                    If giGarmentType = 5 Then
+                    If giGarmentType = gtJumpsuit Then
                         If Not udtStyle.UClosure = 2 And Not udtStyle.UClosure = 1 Then
                             giArrayCounter += 1
                             gsStepList(giArrayCounter) = "Sew Upper Center Seams"
@@ -130,7 +130,7 @@ Module modGSNavigation
                             End If
                     End Select
 
-                    If giGarmentType = 5 Then
+                    If giGarmentType = gtJumpsuit Then
                         If Not udtStyle.UClosure = 2 And Not udtStyle.BClosure = 1 Then
                             giArrayCounter += 1
                             gsStepList(giArrayCounter) = "Sew Upper Center Seams"
@@ -211,7 +211,7 @@ Module modGSNavigation
 
         ' And binds tighter than Or, so this reads (garment type 8 And lower style "Wrap") Or
         ' closure "Wrap Front". A "Wrap Front" closure takes this path for any garment type.
-        If giGarmentType = 8 And udtStyleText.LStyle = "Wrap" Or udtStyleText.LClosure = "Wrap Front" Then
+        If giGarmentType = gtSkirt And udtStyleText.LStyle = "Wrap" Or udtStyleText.LClosure = "Wrap Front" Then
             ' Wrap shape 1 puts the waistline steps before the wrap front. Any other shape puts
             ' the wrap front first.
             If udtStyle.SkirtWrapShape = 1 Then
@@ -447,7 +447,7 @@ Module modGSNavigation
     Friend Sub GetGSCollars()
 
         Select Case modGlobals.giGarmentType
-            Case 11
+            Case gtActivewear
                 Select Case udtStyle.CollarStyle
                     ' Collar 23 is a bound neckline rather than a collar. GetGSClosures also
                     ' leaves it out of its "Sew Collar" test.
@@ -521,7 +521,7 @@ Module modGSNavigation
         Select Case modGlobals.giGarmentType
             ' Garment types 5 and 6 use PantsHemline. Every other type uses HemlineTreatment and
             ' HemShape.
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 Select Case udtStyleText.LStyle
                     ' Running shorts get no hem step.
                     Case "Running Shorts"
@@ -564,7 +564,7 @@ Module modGSNavigation
 
                 Select Case udtStyleText.LStyle
                     Case "Bubble"
-                        If giGarmentType = 3 Then
+                        If giGarmentType = gtDress Then
                             giArrayCounter += 1
                             gsStepList(giArrayCounter) = "Sew Bubble Skirt"
 
@@ -712,7 +712,7 @@ Module modGSNavigation
 
             Case Else
                 Select Case modGlobals.giGarmentType
-                    Case 11
+                    Case gtActivewear
                         ' For garment type 11, only a garment with no collar gets a neckline step
                         ' here.
                         If udtStyle.CollarStyle = 0 Then
@@ -783,7 +783,7 @@ Module modGSNavigation
                 If udtStyleText.UStyle = "Panel Shirt" Or udtStyle.FDarts = 10 Then Exit Sub
                 ' This is the same exclusion as in GetGSShoulderSeams: a draped garment of type 3
                 ' gets neither side nor shoulder seam steps.
-                If giGarmentType = 3 And udtStyleText.LStyle = "Draped" Then Exit Sub
+                If giGarmentType = gtDress And udtStyleText.LStyle = "Draped" Then Exit Sub
                 ' With shirt sleeves set, "Sew Sleeve Seam" takes the place of the side seam step.
                 ' The casing and zipper steps below still follow.
                 If udtStyle.SleeveStyle > 0 And modGlobals.gbShirtSleeve = True Then
@@ -828,7 +828,7 @@ Module modGSNavigation
 
                 ' This pairs with the side-zipper exclusion in GetGSLowerClosures for inset-hem
                 ' skirts with side-panel pleats.
-                If giGarmentType = 3 And udtStyleText.LStyle = "Inset Hem" Then
+                If giGarmentType = gtDress And udtStyleText.LStyle = "Inset Hem" Then
                     If udtStyleText.InsetPleats = "Side Panel" Then
                         giArrayCounter += 1
                         gsStepList(giArrayCounter) = "Sew Inset Panel Skirt"
@@ -925,7 +925,7 @@ Module modGSNavigation
 
     Friend Sub GetGSShoulderSeams()
 
-        If giGarmentType = 3 And udtStyleText.LStyle = "Draped" Then Exit Sub
+        If giGarmentType = gtDress And udtStyleText.LStyle = "Draped" Then Exit Sub
 
         Select Case giGarmentType
             Case 14
@@ -944,7 +944,7 @@ Module modGSNavigation
 
                 End Select
 
-            Case 11
+            Case gtActivewear
                 ' Garment type 11 tests BodiceStyle for the strap and raglan cases, while other
                 ' garment types test UStyle.
                 Select Case udtStyleText.BodiceStyle
@@ -1017,7 +1017,7 @@ Module modGSNavigation
 
                 ' For garment types other than 6 and 13, waist codes 2, 11 and 13 add belt loops
                 ' after the waistband below.
-                If udtStyle.BeltLoops And Not (giGarmentType <> 6 And giGarmentType <> 13 And (udtStyle.LWaist = 2 Or udtStyle.LWaist = 11 Or udtStyle.LWaist = 13)) Then
+                If udtStyle.BeltLoops And Not (giGarmentType <> gtPants And giGarmentType <> gtInfants And (udtStyle.LWaist = 2 Or udtStyle.LWaist = 11 Or udtStyle.LWaist = 13)) Then
                     giArrayCounter += 1
                     gsStepList(giArrayCounter) = "Sew Belt Loops"
                 End If
@@ -1025,11 +1025,11 @@ Module modGSNavigation
 
                 Select Case giGarmentType
                     ' Garment type 13 always gets an elastic waist, whatever LWaist holds.
-                    Case 13
+                    Case gtInfants
                         giArrayCounter += 1
                         gsStepList(giArrayCounter) = "Sew Elastic Waist"
 
-                    Case 6
+                    Case gtPants
                         Select Case udtStyleText.LStyle
 
                             Case "Stretch Yoke", "Yoga Pants"

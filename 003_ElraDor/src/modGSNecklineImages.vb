@@ -182,7 +182,7 @@ Module modGSNecklineImages
                         ' precedence; otherwise the SNG front's hem shape names the file. For
                         ' example, sBHemShape "Hem" gives "NECKLINES\MAKE\HemFacingHem.png".
                         Case 0, 6
-                            If giGarmentType <> 5 And udtStyleText.UStyle <> "Bodysuit" And udtStyleText.UStyle <> "Jeans" And udtStyleText.PeplumStyle <> "Waistband" Then
+                            If giGarmentType <> gtJumpsuit And udtStyleText.UStyle <> "Bodysuit" And udtStyleText.UStyle <> "Jeans" And udtStyleText.PeplumStyle <> "Waistband" Then
                                 If sFClosure = "SNG" Or sBClosure = "SNG" Then
 
                                     'SNG
@@ -505,7 +505,7 @@ Module modGSNecklineImages
 
             Case "Sundress", "Sari Blouse Sundress"
                 ' Only garment type 13 gets a straight front. The back is straight in every case.
-                If giGarmentType = 13 Then
+                If giGarmentType = gtInfants Then
                     sFNeckINT = "Straight"
                     sFNeck = "Straight"
                 End If

@@ -768,7 +768,7 @@ Module modGSNecklines
                 ' A Sundress with garment type 13 uses the Straight image, the same as Playsuit
                 ' and BibTop. Other garment types use the standard image.
                 Select Case giGarmentType
-                    Case Is = 13
+                    Case Is = gtInfants
                         sImageName = udtImagePath.GuideSheets & "NECKLINES\FRONT\" & sFClosure & "\" & sFClosure & "StraightCleanFinishNeckline.png"
                         PlaceImageWithCaptionAbove(sImageName, "")
                     Case Else

@@ -17,22 +17,22 @@ Partial Module modGSPMBNumToCut
 
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
                 PMBFitGarmentGuide(sBodyText)
 
-            Case 2, 3, 4, 5, 7
+            Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                 FillTopStepsArray()
                 SheathGuideSheetSteps(sBodyText)
 
-            Case 6
+            Case gtPants
                 FillPantsStepsArray()
                 PantGuideSheetSteps(sBodyText)
 
-            Case 8
+            Case gtSkirt
                 FillSkirtsStepsArray()
                 SkirtGuideSheetSteps(sBodyText)
 
-            Case 9
+            Case gtAccessories
                 PMBAccessoriesGarmentGuide(sBodyText)
 
             Case 14
@@ -54,19 +54,19 @@ Partial Module modGSPMBNumToCut
                 ' names.
                 HistoricGuideSheetSteps(sBodyText)
 
-            Case 16
+            Case gtPMB05
                 FillPMB05Arrays()
                 PMB05GuideSheetSteps(sBodyText)
 
-            Case 18
+            Case gtPMB06
                 FillPMB06Arrays()
                 PMB06GuideSheetSteps(sBodyText)
 
-            Case 19
+            Case gtPMB07
                 FillPMB07Arrays()
                 PMB07GuideSheetSteps(sBodyText)
 
-            Case 20
+            Case gtPMB08
                 FillPMB08Arrays()
                 PMB08GuideSheetSteps(sBodyText)
 
@@ -81,16 +81,16 @@ Partial Module modGSPMBNumToCut
 
         Select Case giGarmentType
 
-            Case 16
+            Case gtPMB05
                 GetPMB05NumToCut(sBodyText)
 
-            Case 18
+            Case gtPMB06
                 GetPMB06NumToCut(sBodyText)
 
-            Case 19
+            Case gtPMB07
                 GetPMB07NumToCut(sBodyText)
 
-            Case 20
+            Case gtPMB08
                 GetPMB08NumToCut(sBodyText)
 
             Case 14
@@ -129,31 +129,31 @@ Partial Module modGSPMBNumToCut
 
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
                 GetPMBSlopersNumToCut(sBodyText)
 
-            Case 3
+            Case gtDress
                 GetPMBDressesNumToCut(sBodyText)
 
-            Case 2
+            Case gtTop
                 GetPMBBlousesNumToCut(sBodyText)
 
-            Case 4
+            Case gtJacket
                 GetPMBJacketsNumToCut(sBodyText)
 
-            Case 7
+            Case gtSheath
                 GetPMBSheathsNumToCut(sBodyText)
 
-            Case 5
+            Case gtJumpsuit
                 GetPMBJumpsuitsNumToCut(sBodyText)
 
-            Case 6
+            Case gtPants
                 GetPMBPantsNumToCut(sBodyText)
 
-            Case 8
+            Case gtSkirt
                 GetPMBSkirtsNumToCut(sBodyText)
 
-            Case 9
+            Case gtAccessories
                 GetPMBAccessoriesNumToCut(sBodyText)
 
         End Select
@@ -172,7 +172,7 @@ Partial Module modGSPMBNumToCut
         Dim iFZipHT As Integer, iBZipHT As Integer
 
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 Select Case udtStyleText.UStyle
                     Case "Fitting Dress", "Bodice Sloper", "Strapless Bodice", "Strapless Fitting Dress"
                         ' The zipper runs from centre back through hip depth, scaled by dUnits.
@@ -187,7 +187,7 @@ Partial Module modGSPMBNumToCut
                 ' zipper held in iZipHT. iFrontClosure stays 0, so no front block is written.
                 iBackClosure = 1
 
-            Case 2, 3, 4, 5, 7
+            Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                 Select Case udtStyleText.UStyle
                     Case "Bustier", "Victorian"
                         iFrontClosure = 3
@@ -221,7 +221,7 @@ Partial Module modGSPMBNumToCut
                         iFrontClosure = 4
                 End Select
 
-            Case 6
+            Case gtPants
                 Select Case udtStyle.LClosure
                     Case 2, 9
                         ' The zipper length is the distance from the waist drop down to hip depth.
@@ -253,7 +253,7 @@ Partial Module modGSPMBNumToCut
                         bWaist = False
                 End Select
 
-            Case 8, 18
+            Case gtSkirt, gtPMB06
                 Select Case udtStyle.LClosure
                     Case 3
                         iFrontClosure = 2
@@ -307,7 +307,7 @@ Partial Module modGSPMBNumToCut
                         AppendBulletItemArrow("gold", "Zipper Length: measure seam for zipper length", sBodyText)
                         Select Case giGarmentType
                             ' Pants and skirts skip the hip-depth note.
-                            Case 6, 8
+                            Case gtPants, gtSkirt
 
                             Case Else
                                 AppendBulletItemArrow("gold", "For garments longer than hip depth, zipper should extend past the fullest part of the body", sBodyText)

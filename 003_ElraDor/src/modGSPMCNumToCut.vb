@@ -20,7 +20,7 @@ Partial Friend Module modGSPMCNumToCut
                 PMCFitGarmentGuide(sBodyText)
             ' Leotard styles in these modes get leotard steps, and every other style gets the top
             ' steps.
-            Case MODE_BLOUSE, MODE_DRESS, MODE_PMCJACKET, MODE_PMCJUMPSUIT, 7
+            Case MODE_BLOUSE, MODE_DRESS, MODE_PMCJACKET, MODE_PMCJUMPSUIT, gtSheath
                 If udtStyleText.UStyle = "Leotard" Or udtStyleText.UStyle = "Skirted Leotard" Then
                     FillLeotardStepsArray()
                     LeotardGuideSheetSteps(sBodyText)

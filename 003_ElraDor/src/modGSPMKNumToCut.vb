@@ -15,23 +15,23 @@ Module modGSPMKNumToCut
         ' list for them. Values outside 1 to 9 write nothing.
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
                 JALTELIXFitGarmentGuide(sBodyText)
 
 
-            Case 2, 3, 4, 5, 7 'Blouse,Tunic, Dress, Jumpsuit, Cape
+            Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath 'Blouse,Tunic, Dress, Jumpsuit, Cape
                 FillTopStepsArray()
                 SheathGuideSheetSteps(sBodyText)
 
-            Case 6  'pants
+            Case gtPants  'pants
                 FillPantsStepsArray()
                 PantGuideSheetSteps(sBodyText)
 
-            Case 8 'Skirts
+            Case gtSkirt 'Skirts
                 FillSkirtsStepsArray()
                 SkirtGuideSheetSteps(sBodyText)
 
-            Case 9  'Accessories
+            Case gtAccessories  'Accessories
                 JALTELIXAccessoriesGarmentGuide(sBodyText)
 
 
@@ -51,25 +51,25 @@ Module modGSPMKNumToCut
         ' Types with no branch here, 4 and 7 included, get the heading with no cut list, followed
         ' by whatever GetJALTELIXNotions adds.
         Select Case giGarmentType
-            Case 1 'slopers
+            Case gtSloper 'slopers
                 Call GetJALTELIXSlopersNumToCut(sBodyText)
 
-            Case 3
+            Case gtDress
                 Call GetJALTELIXDressesNumToCut(sBodyText)
 
-            Case 2
+            Case gtTop
                 Call GetJALTELIXBlousesNumToCut(sBodyText)
 
-            Case 5 'Jumpsuits
+            Case gtJumpsuit 'Jumpsuits
                 Call GetJALTELIXJumpsuitsNumToCut(sBodyText)
 
-            Case 6  '  pants
+            Case gtPants  '  pants
                 Call GetJALTELIXPantsNumToCut(sBodyText)
 
-            Case 8 'Skirts
+            Case gtSkirt 'Skirts
                 Call GetJALTELIXSkirtsNumToCut(sBodyText)
 
-            Case 9  'Accessories
+            Case gtAccessories  'Accessories
                 Call GetJALTELIXAccessoriesNumToCut(sBodyText)
 
         End Select
@@ -96,7 +96,7 @@ Module modGSPMKNumToCut
         bAddMsg = False
 
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 Select Case udtStyleText.UStyle
                     Case "Fitting Top"
                         ' The result is stored in an Integer, so the sheet shows a whole number.
@@ -107,7 +107,7 @@ Module modGSPMKNumToCut
                 End Select
 
             ' Types 4 and 7 have no case here, so they never get notions.
-            Case 2, 3, 5 'tops, dresses and Jumpsuits
+            Case gtTop, gtDress, gtJumpsuit 'tops, dresses and Jumpsuits
                 Select Case udtStyle.UClosure
                     Case 2  'zipper
                         ' Example: Cf 14, FNeckDepth 3 and HipDepth 8 with dUnits 1 give a front
@@ -137,7 +137,7 @@ Module modGSPMKNumToCut
                 End Select
 
 
-            Case 6 '  pants
+            Case gtPants '  pants
                 Select Case udtStyle.LClosure
                     Case 2  'front zipper
                         ' Example: HipDepth 8 and CfDrop 1 with dUnits 1 give 7. The front, side
@@ -171,7 +171,7 @@ Module modGSPMKNumToCut
                 End Select
 
 
-            Case 8 'skirts
+            Case gtSkirt 'skirts
                 Select Case udtStyle.LClosure
                     Case 3 'buttons
                         i = 2
@@ -223,7 +223,7 @@ Module modGSPMKNumToCut
                         Select Case giGarmentType
                             'add for top and dresses close to hip
 
-                            Case 6, 8
+                            Case gtPants, gtSkirt
                             Case Else
                                 AppendBulletItemArrow("gold", "For garments longer than hip depth, zipper should extend past the fullest part of the body", sBodyText)
                         End Select

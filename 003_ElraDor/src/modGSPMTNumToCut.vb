@@ -13,11 +13,11 @@ Module modGSPMTNumToCut
     Friend Sub FillGSPMTArrays(ByRef sBodyText As String)
 
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 'PMT Slopers
                 PMTFitGarmentGuide(sBodyText)
             ' Leotard is picked by UStyle, so it applies in any of types 2, 4 and 5.
-            Case 2, 4, 5
+            Case gtTop, gtJacket, gtJumpsuit
                 'PMT Tops
                 If udtStyleText.UStyle = "Leotard" Then
                     ' Each Fill...StepsArray call comes before its GuideSheetSteps call. Keep that
@@ -29,11 +29,11 @@ Module modGSPMTNumToCut
                     FillTopStepsArray()
                     SheathGuideSheetSteps(sBodyText)
                 End If
-            Case 6
+            Case gtPants
                 'PMT Bottoms
                 FillPantsStepsArray()
                 PantGuideSheetSteps(sBodyText)
-            Case 9
+            Case gtAccessories
                 'PMT Accessories
                 PMTAccessoriesGarmentGuide(sBodyText)
         End Select
@@ -53,17 +53,17 @@ Module modGSPMTNumToCut
 
         'Garment specific
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 Call GetPMTSlopersNumToCut(sBodyText)
-            Case 2
+            Case gtTop
                 Call GetPMTShirtsNumToCut(sBodyText)
-            Case 4
+            Case gtJacket
                 Call GetPMTJacketsNumToCut(sBodyText)
-            Case 5
+            Case gtJumpsuit
                 Call GetPMTJumpsuitsNumToCut(sBodyText)
-            Case 6
+            Case gtPants
                 Call GetPMTPantsNumToCut(sBodyText)
-            Case 9
+            Case gtAccessories
                 Call GetPMTAccessoriesNumToCut(sBodyText)
         End Select
 
@@ -90,7 +90,7 @@ Module modGSPMTNumToCut
         'Garment specific
         Select Case giGarmentType
 
-            Case 1
+            Case gtSloper
                 Select Case udtStyleText.UStyle
                     Case "Fitting Shirt"
                         ' ZipperLengthB is an Integer, so the Double product is rounded to a whole
@@ -106,7 +106,7 @@ Module modGSPMTNumToCut
                 ' reaches the zipper block with all three lengths at 0.
                 ZipperCount = 1
 
-            Case 2, 4, 5
+            Case gtTop, gtJacket, gtJumpsuit
 
                 'Set variables
                 Select Case udtStyle.UClosure
@@ -138,7 +138,7 @@ Module modGSPMTNumToCut
                         ZipperCount = 2
                 End Select
 
-            Case 6
+            Case gtPants
                 'Set variables
                 Select Case udtStyle.LClosure
                     'Front Side opening
@@ -194,7 +194,7 @@ Module modGSPMTNumToCut
                     If udtSetting.ZipperType = 3 Then
                         Call AppendBulletItemArrow("gold", "Zipper Length: measure seam for zipper length", sBodyText)
                         Select Case giGarmentType
-                            Case 6, 8
+                            Case gtPants, gtSkirt
                                 'Do not call out zipper extend past the hipline for short garments
                             Case Else
                                 Call AppendBulletItemArrow("gold", "For garments longer than hip depth, zipper should extend past the fullest part of the body", sBodyText)
@@ -270,12 +270,12 @@ Module modGSPMTNumToCut
 
         'More Notions
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 Select Case udtStyleText.UStyle
                     Case "Fitting Leotard"
                         Call CutLeotardElastic(sBodyText)
                 End Select
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyleText.UStyle
                     Case "Leotard"
                         ' LeotardLegStyle 5 gets no leotard elastic.
@@ -283,7 +283,7 @@ Module modGSPMTNumToCut
                             Call CutLeotardElastic(sBodyText)
                         End If
                 End Select
-            Case 6
+            Case gtPants
                 Select Case udtStyleText.LStyle
                     Case "Bikini Briefs"
                         Call CutPantyElastic(sBodyText)

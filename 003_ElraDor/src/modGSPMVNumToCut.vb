@@ -7,22 +7,22 @@ Module modGSPMVNumToCut
     Friend Sub FillGSPMVArrays(ByRef sBodyText As String)
 
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 PMVFitGarmentGuide(sBodyText)
 
-            Case 2, 3, 4, 5, 7
+            Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                 FillTopStepsArray()
                 SheathGuideSheetSteps(sBodyText)
 
-            Case 6
+            Case gtPants
                 FillPantsStepsArray()
                 PantGuideSheetSteps(sBodyText)
 
-            Case 8
+            Case gtSkirt
                 FillSkirtsStepsArray()
                 SkirtGuideSheetSteps(sBodyText)
 
-            Case 9
+            Case gtAccessories
                 PMVAccessoriesGarmentGuide(sBodyText)
         End Select
 
@@ -34,15 +34,15 @@ Module modGSPMVNumToCut
         InsertGSHeading("Patterns to Cut", sBodyText)
 
         Select Case giGarmentType
-            Case 1 : GetPMBSlopersNumToCut(sBodyText)
-            Case 2 : GetPMBBlousesNumToCut(sBodyText)
-            Case 3 : GetPMBDressesNumToCut(sBodyText)
-            Case 4 : GetPMBJacketsNumToCut(sBodyText)
-            Case 5 : GetPMBJumpsuitsNumToCut(sBodyText)
-            Case 6 : GetPMBPantsNumToCut(sBodyText)
-            Case 7 : GetPMBSheathsNumToCut(sBodyText)
-            Case 8 : GetPMBSkirtsNumToCut(sBodyText)
-            Case 9 : GetPMBAccessoriesNumToCut(sBodyText)
+            Case gtSloper : GetPMBSlopersNumToCut(sBodyText)
+            Case gtTop : GetPMBBlousesNumToCut(sBodyText)
+            Case gtDress : GetPMBDressesNumToCut(sBodyText)
+            Case gtJacket : GetPMBJacketsNumToCut(sBodyText)
+            Case gtJumpsuit : GetPMBJumpsuitsNumToCut(sBodyText)
+            Case gtPants : GetPMBPantsNumToCut(sBodyText)
+            Case gtSheath : GetPMBSheathsNumToCut(sBodyText)
+            Case gtSkirt : GetPMBSkirtsNumToCut(sBodyText)
+            Case gtAccessories : GetPMBAccessoriesNumToCut(sBodyText)
         End Select
 
         GetPMBNotions(sBodyText)

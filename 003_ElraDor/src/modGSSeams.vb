@@ -23,7 +23,7 @@ Module modGSSeams
     ''' one of four zipper cases is written.
     ''' </summary>
     Friend Sub SewUpperCenterSeams(ByRef sBodyText As String)
-        If giGarmentType = 5 Or giGarmentType = 12 Or udtStyleText.UStyle = "Bodysuit" Then
+        If giGarmentType = gtJumpsuit Or giGarmentType = gtSwimwear Or udtStyleText.UStyle = "Bodysuit" Then
 
             ' Garment types 5 and 12 and the Bodysuit style are tested before gbSmallPatterns, so
             ' a small-pattern bodysuit still takes the jumpsuit routine. On both delegate paths
@@ -410,7 +410,7 @@ Module modGSSeams
         Const bArmhole As Boolean = True
         ' Only garment types 5 and 12 are delegated here. A Bodysuit of another type goes through
         ' the general side seam text.
-        If giGarmentType = 5 Or giGarmentType = 12 Then
+        If giGarmentType = gtJumpsuit Or giGarmentType = gtSwimwear Then
 
             SewJumpsuitSideseams(sBodyText)
         ElseIf gbSmallPatterns Then
@@ -590,10 +590,10 @@ Module modGSSeams
         ' Type 5, and type 11 in the Bodysuit style, join the bodice to pants. Every other type,
         ' including type 11 in other styles, joins it to a skirt.
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 AppendListItem("With RIGHT sides together, pin the bodice front to the pants front matching center front, sideseams, and darts or princess seams.", sBodyText)
                 AppendListItem("With RIGHT sides together, pin the bodice back to the pants back matching center back, sideseams, and darts or princess seams.", sBodyText)
-            Case 11
+            Case gtActivewear
                 If udtStyleText.UStyle = "Bodysuit" Then
                     AppendListItem("With RIGHT sides together, pin the bodice front to the pants front matching center front, sideseams, and darts or princess seams.", sBodyText)
                     AppendListItem("With RIGHT sides together, pin the bodice back to the pants back matching center back, sideseams, and darts or princess seams.", sBodyText)

@@ -78,7 +78,7 @@ Friend Module modGSSeamsImages
                         ' Garment type 3 with no length is drawn from the Sheath folders, which
                         ' have no bodice length level. Other types keep their garment and use the
                         ' NoWaistline folder.
-                        If giGarmentType = 3 Then
+                        If giGarmentType = gtDress Then
                             sGarment = "Sheath"
                         Else
                             sBodiceLength = "NoWaistline"
@@ -155,11 +155,11 @@ Friend Module modGSSeamsImages
 
                 ' Garment types 14 and 13 with the Sundress style take fixed toddler pictures and
                 ' leave before the front style switch; sName is built but not used on these paths.
-                If giGarmentType = 14 And udtStyleText.UStyle = "Sundress" Then
+                If giGarmentType = gtToddlers And udtStyleText.UStyle = "Sundress" Then
                     sImageName = udtImagePath.GuideSheets & "SEAMS\SIDE\SHEATH\UNFITTED\NCToddlerStraightSundress.png"
                     PlaceImageWithCaptionAbove(sImageName, "")
                     Exit Sub
-                ElseIf giGarmentType = 13 And udtStyleText.UStyle = "Sundress" Then
+                ElseIf giGarmentType = gtInfants And udtStyleText.UStyle = "Sundress" Then
                     sImageName = udtImagePath.GuideSheets & "SEAMS\SIDE\SHEATH\UNFITTED\NCToddlerFlaredSundress.png"
                     PlaceImageWithCaptionAbove(sImageName, "")
                     Exit Sub
@@ -193,7 +193,7 @@ Friend Module modGSSeamsImages
                         ' Garment type 5, the type this module treats as Jumpsuit, uses a plain
                         ' Dolman picture with no kimono style or sleeve finish in the name.
                         Select Case giGarmentType
-                            Case 5
+                            Case gtJumpsuit
                                 ' The Squared kimono style adds the gusset picture beside the seam
                                 ' picture.
                                 If udtStyleText.KimonoStyle = "Squared" Then
@@ -622,7 +622,7 @@ Friend Module modGSSeamsImages
 
         ' Checked before anything else is read, so the jumpsuit routine sets its own fit and
         ' bodice length.
-        If giGarmentType = 5 Or udtStyleText.UStyle = "Bodysuit" Then
+        If giGarmentType = gtJumpsuit Or udtStyleText.UStyle = "Bodysuit" Then
             JumpsuitWaistlineSeamPics()
             Exit Sub
         End If
@@ -1213,9 +1213,9 @@ Friend Module modGSSeamsImages
         ' left by an earlier routine. A jumpsuit always gets the Straight front and back pictures,
         ' but its make-belt picture still follows the MidriffStyle text.
         Select Case giGarmentType
-            Case 3, 4
+            Case gtDress, gtJacket
                 sGarment = "Dress"
-            Case 5
+            Case gtJumpsuit
                 sGarment = "Jumpsuit"
                 sMidriffStyleAbbr = "Straight"
         End Select

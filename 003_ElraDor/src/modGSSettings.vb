@@ -198,7 +198,7 @@ Module modGSSettings
 
         'Set Darts based on Parts
         Select Case giGarmentType
-            Case 3, 5, 20
+            Case gtDress, gtJumpsuit, gtPMB08
                 sLStyle = udtStyleText.LStyle
                 Select Case sLStyle
                     Case "A-Line", "Classic", "Culottes", "Flounced", "Pleated", "Scarf Hem",
@@ -226,7 +226,7 @@ Module modGSSettings
                                 bBMakeLowerPrincess = True
                         End Select
                 End Select
-            Case 6
+            Case gtPants
                 sLStyle = udtStyleText.LStyle
                 Select Case sLStyle
                     Case "Contoured"
@@ -277,10 +277,10 @@ Module modGSSettings
                                 bMakeLowerDarts = False
                         End Select
                 End Select
-            Case 4
+            Case gtJacket
 
-            Case 7
-            Case 8, 18
+            Case gtSheath
+            Case gtSkirt, gtPMB06
                 sLStyle = udtStyleText.LStyle
                 Select Case sLStyle
                     Case "Asymmetrical"

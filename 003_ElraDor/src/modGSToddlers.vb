@@ -340,7 +340,7 @@ Module modGSToddlers
             Select Case giGarmentType
                 ' Garment type 13 always uses the casing picture. Other types build the name from
                 ' NC, the skirt name returned above, and Sideseams.png.
-                Case 13
+                Case gtInfants
                     sImageName = udtImagePath.GuideSheets & "SEAMS\LOWER\SKIRTS\SIDE\NCCasingSideseams.png"
                 Case Else
                     sImageName = udtImagePath.GuideSheets & "SEAMS\LOWER\SKIRTS\SIDE\NC" & sStyle & "Sideseams.png"

@@ -797,7 +797,7 @@ Module modGSWaistlines
 				' Garment type 6 selects the Pants image, and every other type selects the Skirt
 				' image.
 				Select Case giGarmentType
-					Case 6
+					Case gtPants
 						sImageName = udtImagePath.GuideSheets & "WAISTLINES\InsetPanelPants.png"
 					Case Else
 						sImageName = udtImagePath.GuideSheets & "WAISTLINES\InsetPanelSkirt.png"
@@ -808,7 +808,7 @@ Module modGSWaistlines
 				AppendListItem("Press seam allowances up toward waistline.", sBodyText)
 				AppendListItem("Topstitch if desired.", sBodyText)
 				Select Case giGarmentType
-					Case 6
+					Case gtPants
 						sImageName = udtImagePath.GuideSheets & "WAISTLINES\JeansPantYoke.png"
 					Case Else
 						sImageName = udtImagePath.GuideSheets & "WAISTLINES\JeansSkirtYoke.png"
@@ -821,7 +821,7 @@ Module modGSWaistlines
 						AppendListItem("Press seam allowances up toward waistline.", sBodyText)
 						AppendListItem("Topstitch if desired.", sBodyText)
 						Select Case giGarmentType
-							Case 6
+							Case gtPants
 								sImageName = udtImagePath.GuideSheets & "WAISTLINES\JeansPantYoke.png"
 							Case Else
 								sImageName = udtImagePath.GuideSheets & "WAISTLINES\JeansSkirtYoke.png"
@@ -858,7 +858,7 @@ Module modGSWaistlines
 		CreateNumberedList(sBodyText)
 
 		Select Case giGarmentType
-			Case 6
+			Case gtPants
 				sImageName = udtImagePath.GuideSheets & "WAISTLINES\JeansPantYoke.png"
 			Case Else
 				sImageName = udtImagePath.GuideSheets & "WAISTLINES\JeansSkirtYoke.png"

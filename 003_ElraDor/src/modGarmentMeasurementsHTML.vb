@@ -80,16 +80,16 @@ Module modGarmentMeasurementsHTML
             Select Case giGarmentType
                 ' Any garment type not listed, including 0, falls through to the regular top
                 ' layout.
-                Case 1
+                Case gtSloper
                     'Fitting garment
                     PrintFitGarmentMeasurementsHTML(sBodyText)
-                Case 5
+                Case gtJumpsuit
                     'Jumpsuit
                     PrintJumpsuitGarmentMeasurementsHTML(sBodyText)
-                Case 6
+                Case gtPants
                     'Pants
                     PrintPantGarmentMeasurementsHTML(sBodyText)
-                Case 8
+                Case gtSkirt
                     'Skirt
                     PrintSkirtGarmentMeasurementsHTML(sBodyText)
                 Case Else

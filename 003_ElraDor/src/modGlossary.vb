@@ -1610,7 +1610,7 @@ Module modGlossary
                     ' Only garment types 5 and 6 get ZipperFlyCFSeam.png. Every other type gets
                     ' the skirt version of the centre-front seam picture.
                     Select Case giGarmentType
-                        Case 5, 6
+                        Case gtJumpsuit, gtPants
                             sImageName = udtImagePath.GuideSheets & "CLOSURES\ZipperFlyCFSeam.png"
                             Call PlaceGlossaryImageBelow(sImageName)
                         Case Else

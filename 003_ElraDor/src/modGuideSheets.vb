@@ -62,7 +62,7 @@ Module modGuideSheets
 
         ' Small patterns are used in WTD mode and for garment type 13. The only effect shown here
         ' is the extra introduction bullet about finishing edges before side seams.
-        If udtGlobal.ProgramFlag = MODE_WTD Or giGarmentType = 13 Then gbSmallPatterns = True
+        If udtGlobal.ProgramFlag = MODE_WTD Or giGarmentType = gtInfants Then gbSmallPatterns = True
 
         ' These flags are cleared on every run so that values from a previous garment cannot carry
         ' into this sheet.
@@ -152,7 +152,7 @@ Module modGuideSheets
 
         ' Garment type 9 gets no right/left cutting section. It also gets no back view in
         ' LoadStylePics.
-        If giGarmentType <> 9 Then CutRightLeftPatterns(sBodyText)
+        If giGarmentType <> gtAccessories Then CutRightLeftPatterns(sBodyText)
 
         EndTable(sBodyText)
         StartTable(sBodyText)
@@ -237,7 +237,7 @@ Module modGuideSheets
                                       sBodyText)
         End Select
         Select Case giGarmentType
-            Case 4
+            Case gtJacket
                 AppendBulletItemArrow("green", "This document does not cover tailoring techniques.", sBodyText)
         End Select
         AppendBulletItemArrow("green",
@@ -331,11 +331,11 @@ Module modGuideSheets
                 ' jumpsuit picture, and any other style of that garment type falls back to the top
                 ' picture.
                 Select Case giGarmentType
-                    Case 8
+                    Case gtSkirt
                         sImageName = udtImagePath.GuideSheets & "GENERAL\SkirtRLCutGuide.png"
-                    Case 6
+                    Case gtPants
                         sImageName = udtImagePath.GuideSheets & "GENERAL\PantsRLCutGuide.png"
-                    Case 5
+                    Case gtJumpsuit
                         sImageName = udtImagePath.GuideSheets & "GENERAL\JumpsuitRLCutGuide.png"
                     Case JUMPSUITSBODYSUITSLEOTARDS
                         Select Case udtStyleText.UStyle
@@ -371,7 +371,7 @@ Module modGuideSheets
         Select Case giGarmentType
             ' For these garment types, having neither a front nor a back closure adds a reminder
             ' that the neckline must pass over the head.
-            Case 2, 3, 4, 7, JUMPSUITSBODYSUITSLEOTARDS, 16
+            Case gtTop, gtDress, gtJacket, gtSheath, JUMPSUITSBODYSUITSLEOTARDS, gtPMB05
                 If udtStyle.UClosure = 0 And udtStyle.BClosure = 0 Then InsertNote _
                         ("You have chosen no closure for the front and back closures.  Make sure that " _
                          & "the neckline allows you to get this garment on over your head.", sBodyText)
@@ -454,7 +454,7 @@ Module modGuideSheets
                         AppendBulletItemArrow("gray", "Use very sharp scissors Or a sharp rotary cutter " &
                                               "To minimize stretching the fabric When cutting.", sBodyText)
                 End Select
-            Case 1
+            Case gtSloper
                 AppendBulletItemArrow("blue", "Use the Yardage Calculator to create a cutting guide and " &
                                       "determine fabric yardage requirements.", sBodyText)
             Case Else
@@ -587,7 +587,7 @@ Module modGuideSheets
                 sBodyText = sBodyText & "</td>" & vbCrLf
             End If
             ' Garment type 9 shows the front view only.
-            If Not giGarmentType = 9 Then
+            If Not giGarmentType = gtAccessories Then
                 sImageTitle = "Back View"
                 sImageName = udtImagePath.Temp & "Temp_Back.png"
                 If File.Exists(sImageName) Then

@@ -69,7 +69,7 @@ Module modHemlineTreatments
         dpP0.Y = dpP0.Y - 1
 
         Select Case giGarmentType
-            Case 3, 8   ' Skirt, Shorts 
+            Case gtDress, gtSkirt   ' Skirt, Shorts 
                 Select Case udtStyleText.LStyle
                     Case "Flounced" ' Flounced, Flounced Culottes
                         ' The cut count is two per tier plus four, so NumTiers 2 gives "Cut 8" and
@@ -93,7 +93,7 @@ Module modHemlineTreatments
                         bReturnVal = gActiveCAD.Last(glEHandle0)
                         SetNumCopiesXData(glEHandle0, 3)
                 End Select
-            Case 5, 6 ' pants, tights
+            Case gtJumpsuit, gtPants ' pants, tights
                 gsPieceName = "Cut 2"
                 DrawTextToAngle(dpP0, 0.0)
             Case Else   '' default is "Cut 4"
@@ -107,11 +107,11 @@ Module modHemlineTreatments
 
         ' Separate this piece
         Select Case giGarmentType
-            Case 5, 6 '' pant
+            Case gtJumpsuit, gtPants '' pant
                 ' Pants move the piece sideways past its own length plus 6. The other types move
                 ' it down.
                 dpP0.X = dLength + 6 : dpP0.Y = -(dWidth * 2)
-            Case 3, 8 '' shorts
+            Case gtDress, gtSkirt '' shorts
                 dpP0.X = 0.0 : dpP0.Y = -(udtSetting.RuffleWidth * 4)
             Case Else
                 dpP0.X = 0.0 : dpP0.Y = -(udtSetting.FinLength + (udtSetting.RuffleWidth * 4))
@@ -154,7 +154,7 @@ Module modHemlineTreatments
 
         '' ; compute ruffle length for hip and thigh if pants
         Select Case giGarmentType
-            Case 5, 6   'pants,  tights
+            Case gtJumpsuit, gtPants   'pants,  tights
                 ' Pants and tights use the two hemlines once, and other garments use them twice.
                 ' This writes the shared gdRuffleLength, so pieces drawn later read the new value.
                 gdRuffleLength = gdFHemline + gdBHemline
@@ -187,7 +187,7 @@ Module modHemlineTreatments
         AddCircleBP(dpP0, dpP1)
 
         Select Case giGarmentType
-            Case 3, 8 ' skirt, shorts
+            Case gtDress, gtSkirt ' skirt, shorts
                 Select Case udtStyleText.LStyle
                     Case "Flounced" ' Flounced, Flounced Culottes
                         ' The copy count is NumTiers + 1 for one to three tiers. Any other tier
@@ -215,7 +215,7 @@ Module modHemlineTreatments
                         SetDoNotCopyXData(glEHandle0)
                 End Select
 
-            Case 2, 4, 7 ''waistband, front band, back yoke
+            Case gtTop, gtJacket, gtSheath ''waistband, front band, back yoke
                 '' set do not copy xdata for form template
                 bReturnVal = gActiveCAD.Last(glEHandle0)
                 SetDoNotCopyXData(glEHandle0)
@@ -239,7 +239,7 @@ Module modHemlineTreatments
         dpP0.Y = dpP0.Y - 1
 
         Select Case giGarmentType
-            Case 3, 8 ''; skirt/shorts
+            Case gtDress, gtSkirt ''; skirt/shorts
                 If udtStyleText.LStyle = "Flounced" Then
                     gsPieceName = "Cut " & udtStyleText.NumTiers
                     dpP0.Y = dpP0.Y - 0.375
@@ -254,9 +254,9 @@ Module modHemlineTreatments
         ' Garment types not listed here, and shapes not matched in the inner selects, reach
         ' SeparatePieces with dpP0 still at the last label position.
         Select Case giGarmentType
-            Case 2, 4, 7 '' waistband, front band, back yoke
+            Case gtTop, gtJacket, gtSheath '' waistband, front band, back yoke
                 dpP0.X = -3 : dpP0.Y = -(udtSetting.FinLength + udtSetting.HemWidth + (udtSetting.RuffleWidth * 7))
-            Case 3 ''shorts, skirt
+            Case gtDress ''shorts, skirt
                 Select Case udtStyle.LStyle
                     Case 8  ''cabana
                         dpP0.X = udtSetting.FinLength + 8 : dpP0.Y = 3
@@ -275,9 +275,9 @@ Module modHemlineTreatments
 
                 End Select
 nextline:
-            Case 6
+            Case gtPants
                 dpP0.X = 12 : dpP0.Y = 8
-            Case 8 ''shorts
+            Case gtSkirt ''shorts
                 Select Case udtStyleText.LStyle
                     Case "Cabana"
                         dpP0.X = udtSetting.FinLength + 8 : dpP0.Y = 3
@@ -815,9 +815,9 @@ nextline:
         Select Case giGarmentType
             ' Pants, tights and any other unlisted type keep dpP0 at the label point when it is
             ' passed to SeparatePieces.
-            Case 2, 4, 7 '' waistband, front band, back yoke
+            Case gtTop, gtJacket, gtSheath '' waistband, front band, back yoke
                 dpP0.X = -3 : dpP0.Y = -(udtSetting.FinLength + (udtSetting.RuffleWidth * 8))
-            Case 3 ''shorts, skirt
+            Case gtDress ''shorts, skirt
                 Select Case udtStyle.ULength
                     Case 1, 2
                         dpP0.X = -3 : dpP0.Y = -(udtSetting.FinLength)
@@ -827,7 +827,7 @@ nextline:
 
                 End Select
 
-            Case 8 ''shorts
+            Case gtSkirt ''shorts
                 dpP0.X = -3 : dpP0.Y = -(udtSetting.FinLength)
 
         End Select
@@ -854,7 +854,7 @@ nextline:
         gActiveCAD.SetColor(-1, colRuffle)
 
         Select Case giGarmentType
-            Case 3, 8 '' skirt/shorts
+            Case gtDress, gtSkirt '' skirt/shorts
                 If udtStyleText.LStyle = "Flounced" Then   '' bands between flounces
                     ' Flounced skirts and shorts size from both hemlines doubled rather than from
                     ' gdRuffleLength. Both branches add SeamAll at each end.
@@ -908,7 +908,7 @@ nextline:
         DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
         Select Case giGarmentType
-            Case 3, 8 ''; skirt, shorts
+            Case gtDress, gtSkirt ''; skirt, shorts
                 If udtStyleText.LStyle = "Flounced" Then   '' bands between flounces
                     gsPieceName = "Cut " & ((udtStyle.NumTiers + 2) * 2)
                     DrawTextToAngle(dpP0, 0.0)
@@ -987,7 +987,7 @@ nextline:
 
         '' ; Separate this piece
         Select Case giGarmentType
-            Case 3, 8 ' skirt, shorts 
+            Case gtDress, gtSkirt ' skirt, shorts 
 
                 dpP0.X = -(gdBodyWidth + 10) : dpP0.Y = -(udtSetting.FinLength / 2)
                 SeparatePieces(lyRuffle, dpP0)
@@ -1149,13 +1149,13 @@ nextline:
         ' Flounced skirts and shorts use the two hemlines once. Pants and tights use PantHemCir,
         ' and everything else uses the shared gdRuffleLength.
         Select Case giGarmentType
-            Case 3, 8 ''shorts, skirt
+            Case gtDress, gtSkirt ''shorts, skirt
                 If udtStyleText.LStyle = "Flounced" Then '' band between flounces
                     RuffleLength = gdFHemline + gdBHemline
                 Else '' flounce
                     RuffleLength = gdRuffleLength ''for flouncs
                 End If
-            Case 5, 6 ''pants, tights
+            Case gtJumpsuit, gtPants ''pants, tights
                 RuffleLength = udtSetting.PantHemCir
             Case Else
                 RuffleLength = gdRuffleLength
@@ -1190,7 +1190,7 @@ nextline:
         ' Shorts get the centre front label only when LClosure is 1. Every other garment type goes
         ' by BClosure, where 1 or 3 gives centre front and anything else centre back.
         Select Case giGarmentType
-            Case 8 'shorts
+            Case gtSkirt 'shorts
                 If udtStyle.LClosure = 1 Then
                     DrawCFText(dpP0)
                 Else
@@ -1263,7 +1263,7 @@ nextline:
         DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
         Select Case giGarmentType
-            Case 3, 8 ''; skirt, shorts
+            Case gtDress, gtSkirt ''; skirt, shorts
                 If udtStyleText.LStyle = "Flounced" Then   '' bands between flounces
                     gsPieceName = "Cut " & ((udtStyle.NumTiers + 2) * 2)
                     DrawTextToAngle(dpP0, 0.0)
@@ -1279,7 +1279,7 @@ nextline:
                     SeparatePieces(lyRuffle, dpP0)
                 End If
 
-            Case 5, 6 '' tights, pants
+            Case gtJumpsuit, gtPants '' tights, pants
 
                 gsPieceName = "Cut 2"
                 DrawTextToAngle(dpP0, 0.0)
@@ -1355,7 +1355,7 @@ nextline:
         DrawText(dpP0, lyRuffle)
         dpP0.Y = dpP0.Y - 1
         Select Case giGarmentType
-            Case 3, 8 ''; skirt, shorts
+            Case gtDress, gtSkirt ''; skirt, shorts
                 If udtStyleText.LStyle = "Flounced" Then   '' bands between flounces
                     gsPieceName = "Cut " & ((udtStyle.NumTiers + 2) * 2)
                     DrawTextToAngle(dpP0, 0.0)
@@ -1626,10 +1626,10 @@ nextline:
 
         '' Separate this piece
         Select Case giGarmentType
-            Case 3, 8 ''; skirt shorts
+            Case gtDress, gtSkirt ''; skirt shorts
                 dpP0.X = 0 : dpP0.Y = -8
                 SeparatePieces(lyRuffle, dpP0)
-            Case 2
+            Case gtTop
                 Select Case udtStyleText.UStyle
                     Case "Mock Wrap"
                         dpP0.X = 17 : dpP0.Y = -4

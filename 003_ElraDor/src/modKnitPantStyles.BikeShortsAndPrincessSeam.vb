@@ -73,7 +73,7 @@ Partial Module modKnitPantStyles
 
             'Separate pieces for Jumpsuits
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     dpP0.X = 10
                     dpP0.Y = -25
                 Case Else
@@ -145,7 +145,7 @@ Partial Module modKnitPantStyles
 
         'Separate pieces for Jumpsuits
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 10
                 dpP0.Y = -25
             Case Else
@@ -272,7 +272,7 @@ Partial Module modKnitPantStyles
 
         'Separate pieces for Jumpsuits
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 10
                 dpP0.Y = -25
             Case Else
@@ -296,7 +296,7 @@ Partial Module modKnitPantStyles
             SlackFrontPantLength(Ss, Inseam)
             GetFrontKneeLine(FSideWaist, FSideHip, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee, InseamAtKnee)
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 If udtStyle.ULength = 0 Then
                     GetFrontDartPoint(DartPt1, dpP0)
                     Seam = GetFrontDartWidth(FWaist, Math.Abs(FSideHip.X))
@@ -361,7 +361,7 @@ Partial Module modKnitPantStyles
             AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 DrawJumpsuitFrontClosures()
             Else
 
@@ -479,7 +479,7 @@ Partial Module modKnitPantStyles
             Select Case udtStyle.PantLegStyle
                 Case 1, 2, 5
                     If udtSetting.SeamAll > 0 Then
-                        If giGarmentType = 5 Then
+                        If giGarmentType = gtJumpsuit Then
                             If udtStyle.ULength = 0 Then
                             Else
                                 DrawPrincessPantsFrontHemline(FCenterHem, FCenterHem, Ss, FSideHip, Inseam, FCrotchExt, CfWaistPt, FCrotchPt)
@@ -505,7 +505,7 @@ Partial Module modKnitPantStyles
 
             ' For jumpsuits the front pieces are raised by the waist height plus 3 (ULength 1 or
             ' 3) or plus 7 (ULength 2). The side front is also moved 4 left.
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 Select Case udtStyle.ULength
                     Case 1, 3
                         'Add Seams

@@ -85,7 +85,7 @@ Partial Module modKnitPantStyles
 
             Call AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 Call DrawJumpsuitFrontClosures()
             Else
                 Call AddLineBP(CfWaistPt, FMidHip)
@@ -111,7 +111,7 @@ Partial Module modKnitPantStyles
             End Select
 
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3
                             If udtSetting.SeamAll > 0 Then
@@ -293,7 +293,7 @@ Partial Module modKnitPantStyles
         End Select
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
@@ -437,7 +437,7 @@ Partial Module modKnitPantStyles
             Call AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     Call DrawJumpsuitFrontClosures()
                 Case Else
                     Call AddLineBP(CfWaistPt, FMidHip)
@@ -487,7 +487,7 @@ Partial Module modKnitPantStyles
             Call DrawStyleText(dpP0, lyLFront)
 
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3
                             dpP0.X = 0
@@ -625,7 +625,7 @@ Partial Module modKnitPantStyles
         Call DrawText(dpP0, lyLBack)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.X = gdBackXOffset

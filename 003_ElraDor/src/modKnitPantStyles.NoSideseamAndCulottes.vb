@@ -586,7 +586,7 @@ CulottesFront_Error:
         LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 DrawJumpsuitFrontClosures()
             Case Else
                 AddLineBP(CfWaistPt, FMidHip)
@@ -604,7 +604,7 @@ CulottesFront_Error:
         If udtSetting.SeamAll > 0 Then AddSeams(lyLCFront, colLCFront, True)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)

@@ -22,7 +22,7 @@ Partial Module modKnitPantStyles
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
                 Select Case giGarmentType
-                    Case 5  'Jumpsuit
+                    Case gtJumpsuit  'Jumpsuit
                         If udtStyle.ULength = 3 Then
                             Call EmpireSidePanel(dpP0, dpP0, dpP1)
                         Else
@@ -81,7 +81,7 @@ Partial Module modKnitPantStyles
         dpP0.Y = Ss.Y
         Call SeparatePieces(lyLSBack, dpP0)
         Select Case giGarmentType
-            Case 5  'Jumpsuit
+            Case gtJumpsuit  'Jumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.Y = -(CfWaistPt.Y + 3.0)
@@ -185,7 +185,7 @@ Partial Module modKnitPantStyles
             ' For a jumpsuit, the piece moves below the bodice by the waist height plus 3 or 7
             ' depending on ULength. The waist Y is kept in gdSloperYOffset.
             Select Case giGarmentType
-                Case 5  'Jumpsuit
+                Case gtJumpsuit  'Jumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3
                             dpP0.X = 0
@@ -290,7 +290,7 @@ Partial Module modKnitPantStyles
         ' The jumpsuit offset uses the front waist Y, so the front and back land at the same
         ' height.
         Select Case giGarmentType
-            Case 5  'Jumpsuit
+            Case gtJumpsuit  'Jumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.Y = -(CfWaistPt.Y + 3.0)

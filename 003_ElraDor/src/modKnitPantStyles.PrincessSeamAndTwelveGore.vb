@@ -12,7 +12,7 @@ Partial Module modKnitPantStyles
         ' For garment type 5, ULength 0 gives the dart a real width, and ULength 3 takes the dart
         ' legs from the empire dart points. Every other case gives a zero-width dart, where both
         ' legs sit on one point and only act as the princess seam line.
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             If udtStyle.ULength = 0 Then
                 GetBackDartPoint(DartPt1, dpP0)
                 dLength = GetBackDartWidth(BWaist, gdBodyWidth - Math.Abs(BSideHip.X))
@@ -115,7 +115,7 @@ Move_Back_Pattern:
 
         ' A type 5 garment with ULength 0 gets no center back line here. gdBCrotchLength still
         ' counts that segment.
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 0 Then
                 AddLineBP(BMidHip, CbWaistPt)
             End If
@@ -216,7 +216,7 @@ Move_Side_Back_Pattern:
 
             Case 1, 2, 5 ' only draw if these are the pant types
                 If udtSetting.SeamAll > 0 Then
-                    If giGarmentType = 5 Then
+                    If giGarmentType = gtJumpsuit Then
                         If udtStyle.ULength <> 0 Then
                             DrawPrincessPantsBackHemline(BCenterHem, BCenterHem, Ss, Inseam, BSideHip)
                         End If
@@ -232,7 +232,7 @@ Move_Side_Back_Pattern:
             DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
         End If
 
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             Select Case udtStyle.ULength
                 Case 1, 3
 
@@ -385,7 +385,7 @@ Move_Front_Pattern:
                     'Pants Skirt Front Casing
 
                 Case 1, 3, 5, 7    ' Casing - Front
-                    If giGarmentType = 5 Then
+                    If giGarmentType = gtJumpsuit Then
                         Select Case udtStyle.ULength
                             Case 3
                                 EmpireTenGoredFront(CfWaistPt, RDart1, RDart2)
@@ -406,7 +406,7 @@ Move_Front_Pattern:
             AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 DrawJumpsuitFrontClosures()
             Else
                 AddLineBP(CfWaistPt, FMidHip)
@@ -446,7 +446,7 @@ Move_Front_Pattern:
             ' For garment types 3 and 5, the waist between the seams is drawn unless ULength is 3.
             ' Other types draw it only for the no-casing waists 2, 4 and 6.
             Select Case giGarmentType
-                Case 3, 5
+                Case gtDress, gtJumpsuit
                     'Skirts and Dresses front
                     If udtStyle.ULength <> 3 Then
                         AddLineBP(LDart1, RDart2)
@@ -491,7 +491,7 @@ Move_Front_Pattern:
             gActiveCAD.SetColor(-1, colLSFront)
 
             Select Case giGarmentType
-                Case 3, 5
+                Case gtDress, gtJumpsuit
                     'Skirts and Dresses
                     If udtStyle.ULength <> 3 Then
                         AddLineBP(FSideWaist, LDart2)
@@ -610,7 +610,7 @@ Center_Front_and_Back:
             End If
 
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.Y = -(CfWaistPt.Y + 3)

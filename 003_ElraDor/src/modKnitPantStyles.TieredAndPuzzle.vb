@@ -65,7 +65,7 @@ Partial Module modKnitPantStyles
         LegLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
         ' For a jumpsuit with ULength 0 the centre back line is not drawn, but its length still
         ' counts toward gdBCrotchLength.
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 0 Then
                 AddLineBP(BMidHip, CbWaistPt)
             End If
@@ -82,7 +82,7 @@ Partial Module modKnitPantStyles
         If udtSetting.SeamAll > 0 Then AddSeams(lyLSSBack, colLSSBack, True)
         If udtSetting.SeamAll > 0 Then AddSeams(lyLCBack, colLCBack, True)
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
@@ -197,7 +197,7 @@ Partial Module modKnitPantStyles
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
             ' A jumpsuit draws its front closures in place of the centre front line. The straight
             ' centre front length is still added to gdFCrotchLength.
-            If giGarmentType = 5 Then 'j 
+            If giGarmentType = gtJumpsuit Then 'j 
                 DrawJumpsuitFrontClosures()
             Else
                 AddLineBP(CfWaistPt, FMidHip)
@@ -211,7 +211,7 @@ Partial Module modKnitPantStyles
             If udtSetting.SeamAll > 0 Then AddSeams(lyLSSFront, colLSSFront, True)
             If udtSetting.SeamAll > 0 Then AddSeams(lyLCFront, colLCFront, True)
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 1
                             If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
@@ -310,7 +310,7 @@ Partial Module modKnitPantStyles
         modMarkings.DrawGrainline(dpP0, dpP1)
         AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
         LegLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 0 Then
                 AddLineBP(BMidHip, CbWaistPt)
             End If
@@ -323,7 +323,7 @@ Partial Module modKnitPantStyles
         If udtSetting.SeamAll > 0 Then AddSeams(lyLSSBack, colLSSBack, True)
         If udtSetting.SeamAll > 0 Then AddSeams(lyLCBack, colLCBack, True)
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1
                         If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)

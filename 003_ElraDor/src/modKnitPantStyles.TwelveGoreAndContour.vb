@@ -66,7 +66,7 @@ Partial Module modKnitPantStyles
         ' See if back pant is straight or curved
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
-                If giGarmentType = 5 Then ' Make Jumpsuit
+                If giGarmentType = gtJumpsuit Then ' Make Jumpsuit
                     Select Case udtStyle.ULength
                         Case 3
                             Call modPeplumStyles.EmpireTenGoredBack(CbWaistPt, LDart1, LDart2)
@@ -124,7 +124,7 @@ Partial Module modKnitPantStyles
         ' unless ULength is 3. For other garments it is drawn only with waist styles 2, 4 and 6.
         ' For the other styles, the casing or peplum routines above supply the waist.
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 If udtStyle.ULength <> 3 Then
                     AddLineBP(LDart1, RDart2)
                 End If
@@ -162,7 +162,7 @@ Partial Module modKnitPantStyles
         ' This follows the same rule as the center panel's waist segment, applied to the side back
         ' panel.
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 If udtStyle.ULength <> 3 Then ' Make a L Waist line
                     AddLineBP(BSideWaist, RDart2)
                 End If
@@ -242,7 +242,7 @@ Partial Module modKnitPantStyles
         Call DrawText(dpP0, lyLSBack)
         '
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3
                         dpP0.X = gdBackXOffset - 8
@@ -332,7 +332,7 @@ Partial Module modKnitPantStyles
             AddArcBP(FMidHip, FMidCrotch, FCrotchPt) ' Curved crotch
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt) ' Returns the length of the crotch arc
             Select Case giGarmentType
-                Case 5 ' Make Jumpsuit
+                Case gtJumpsuit ' Make Jumpsuit
                     DrawJumpsuitFrontClosures()
                 Case Else
                     AddLineBP(CfWaistPt, FMidHip) ' Line from CF waist to first point

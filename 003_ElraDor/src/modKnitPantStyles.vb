@@ -197,7 +197,7 @@ Partial Module modKnitPantStyles
 
             ' Garment type 1 gets a horizontal marking along the hip line, from the mid hip to the
             ' side hip.
-            If giGarmentType = 1 Then
+            If giGarmentType = gtSloper Then
                 dpP0.X = FMidHip.X
                 dpP0.Y = FSideHip.Y
                 Call DrawMarkings(dpP0, FSideHip)
@@ -224,7 +224,7 @@ Partial Module modKnitPantStyles
             Call DrawGrainline(dpP0, dpP1)
             Call AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 Call DrawJumpsuitFrontClosures()
             Else
                 Call AddLineBP(CfWaistPt, FMidHip)
@@ -260,7 +260,7 @@ Partial Module modKnitPantStyles
             If udtStyle.LClosure = 15 Then Call FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
             If udtMeas.SeatedFigure Then Call DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3
                             ' Seams are added on layer 108 before the piece is moved, so they move
@@ -352,7 +352,7 @@ Partial Module modKnitPantStyles
 
         If udtMeas.SeatedFigure Then Call DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
 
-        If giGarmentType = 1 Then
+        If giGarmentType = gtSloper Then
             'add vertical line in the center
             dpP0.X = BMidHip.X
             dpP0.Y = BSideHip.Y
@@ -379,7 +379,7 @@ Partial Module modKnitPantStyles
 
         Call AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
         LegLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             ' ULength is tested as a Boolean here, so any nonzero value draws the back center
             ' line. With zero the line is skipped, but gdBCrotchLength below still adds its
             ' length.
@@ -416,7 +416,7 @@ Partial Module modKnitPantStyles
         End If
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = gdBackXOffset
                 Select Case udtStyle.ULength
                     Case 1, 3
@@ -510,7 +510,7 @@ Partial Module modKnitPantStyles
             ' Seams are added for every garment type before the piece is split or labeled.
             If udtSetting.SeamAll > 0 Then Call AddSeams(lyLFront, colLFront, True)
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3
                             dpP0.X = 0.0#
@@ -590,7 +590,7 @@ Partial Module modKnitPantStyles
         Call DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
 
         If udtSetting.SeamAll > 0 Then Call AddSeams(lyLBack, colLBack, True)
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             dpP0.X = -(gdBodyWidth - 2.0#)
             dpP0.Y = CbWaistPt.Y - 4.0#
             gsPieceName = "Back"

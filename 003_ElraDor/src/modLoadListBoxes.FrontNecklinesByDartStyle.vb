@@ -85,8 +85,8 @@ Partial Module modLoadListBoxes
                             lstFNeckStyles.Items.Add("Band", icSkinImage)
                             ' Straight and Sabrina are left out for garment type 4. The two tests
                             ' are separate, so changing one does not carry over to the other.
-                            If giGarmentType <> 4 Then lstFNeckStyles.Items.Add("Straight", icSkinImage)
-                            If giGarmentType <> 4 Then lstFNeckStyles.Items.Add("Sabrina", icSkinImage)
+                            If giGarmentType <> gtJacket Then lstFNeckStyles.Items.Add("Straight", icSkinImage)
+                            If giGarmentType <> gtJacket Then lstFNeckStyles.Items.Add("Sabrina", icSkinImage)
                             lstFNeckStyles.Items.Add("Stepped", icSkinImage)
                             lstFNeckStyles.Items.Add("Taj", icSkinImage)
                             lstFNeckStyles.Items.Add("Diagonal", icSkinImage)
@@ -395,7 +395,7 @@ Partial Module modLoadListBoxes
                             lstFNeckStyles.Items.Add("Shelley", icSkinImage)
                             ' Draped is left out for garment type 5. Sabrina below is added for
                             ' every garment type here, unlike in styles 3 and 5.
-                            If giGarmentType <> 5 Then lstFNeckStyles.Items.Add("Draped", icSkinImage)
+                            If giGarmentType <> gtJumpsuit Then lstFNeckStyles.Items.Add("Draped", icSkinImage)
                             lstFNeckStyles.Items.Add("Band", icSkinImage)
                             lstFNeckStyles.Items.Add("Sabrina", icSkinImage)
                             lstFNeckStyles.Items.Add("Pleated", icSkinImage)
@@ -427,7 +427,7 @@ Partial Module modLoadListBoxes
                             lstFNeckStyles.Items.Add("Square", icSkinImage)
                             lstFNeckStyles.Items.Add("Funnel", icSkinImage)
                             lstFNeckStyles.Items.Add("Shelley", icSkinImage)
-                            If giGarmentType <> 5 Then lstFNeckStyles.Items.Add("Draped", icSkinImage)
+                            If giGarmentType <> gtJumpsuit Then lstFNeckStyles.Items.Add("Draped", icSkinImage)
                             lstFNeckStyles.Items.Add("Band", icSkinImage)
                             lstFNeckStyles.Items.Add("Sabrina", icSkinImage)
                             lstFNeckStyles.Items.Add("Pleated", icSkinImage)

@@ -65,7 +65,7 @@ Module modMarkings
                     Case Else
                         ' Garment type 1 gets no centre front marks on this path. Only "Curved
                         ' Yokes" draws any.
-                        If Not giGarmentType = 1 Then
+                        If Not giGarmentType = gtSloper Then
                             Select Case udtStyleText.UStyle
                                 Case "Curved Yokes"
                                     Select Case udtStyleText.LStyle
@@ -189,7 +189,7 @@ Module modMarkings
                 ' The centre back neck mark is drawn in the hemline seam colour, SeamAll upward.
                 ' It is skipped for garment type 5 and for box pleats, kick pleats and hem shape
                 ' 2.
-                If Not giGarmentType = 5 Then
+                If Not giGarmentType = gtJumpsuit Then
                     If Not udtStyle.CbBoxPleat And Not udtStyle.BKickPleat And Not udtStyle.HemShape = 2 Then
                         dpP1.x = CbNeckPt.X
                         dpP1.Y = CbNeckPt.Y + udtSetting.SeamAll
@@ -203,7 +203,7 @@ Module modMarkings
                             ' For these hem shapes the centre back hem mark is also dropped when
                             ' there is a kick pleat or the garment type is 5.
                             Case 1, 4, 11 ' Princess, Narrowing Sheath, Contoured Slim
-                                If Not udtStyle.BKickPleat And Not giGarmentType = 5 Then
+                                If Not udtStyle.BKickPleat And Not giGarmentType = gtJumpsuit Then
                                     dpP1.x = CbHem.X
                                     dpP1.Y = CbHem.Y - HemAllowance
                                     Call DrawHemlineSeam(CbHem, dpP1)
@@ -231,8 +231,8 @@ Module modMarkings
                 If udtStyle.HemShape = 2 Then HemAllowance = udtSetting.SeamAll
                 Select Case giGarmentType
                     ' Garment types 3 and 5 draw nothing for these closures.
-                    Case 3, 5
-                    Case 1
+                    Case gtDress, gtJumpsuit
+                    Case gtSloper
                         Select Case udtStyleText.UStyle
                             Case "Fitting Dress", "Strapless Dress"
                                 dpP1.x = CbHem.X - udtSetting.SeamAll
@@ -305,7 +305,7 @@ Module modMarkings
         ' dpOffset is ByRef and is written only on matched branches. A HemlineSweep outside 1 to 3
         ' leaves it as the caller passed it, apart from the box pleat step at the end.
         Select Case giGarmentType
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         Select Case udtStyle.LYoke
@@ -347,7 +347,7 @@ Module modMarkings
 
             ' Same structure as garment type 8 above. The only difference is the type 7 yoke,
             ' which moves by the whole FinLength rather than a third.
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         Select Case udtStyle.LYoke
@@ -411,7 +411,7 @@ Module modMarkings
         Call GetHip(dHip, dBustLength)
 
         Select Case giGarmentType
-            Case 8
+            Case gtSkirt
                 Select Case udtStyle.HemlineSweep
                     Case 2
                         Select Case udtStyleText.LStyle
@@ -473,7 +473,7 @@ Module modMarkings
 
             ' Garment type 5 uses fixed distances chosen by FDarts. The only flare-based value is
             ' FDarts 11, at four times HemFlare.
-            Case 5
+            Case gtJumpsuit
                 Select Case udtStyle.FDarts
                     Case 8, 9, 12
                         dpOffset.x = -6
@@ -503,7 +503,7 @@ Module modMarkings
             ' For garment type 3 with component flag 5, the skirt offsets repeat the garment type
             ' 8 rules. Here the box pleat extra is applied only in the gored branch without hem
             ' flare.
-            Case 3
+            Case gtDress
                 Select Case giComponentFlag
                     Case 5
                         Select Case udtStyle.HemlineSweep
@@ -1650,10 +1650,10 @@ Module modMarkings
         ' Garment types 2, 4 and 7 draw on layer 104 and types 3 and 8 on layer 112. Any other
         ' type keeps whatever layer was current. The front kick pleat never sets a layer.
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack) 'UBack
                 gActiveCAD.SetColor(-1, colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 gActiveCAD.SetLayer(-1, lyLBack) 'LBack
                 gActiveCAD.SetColor(-1, colLBack)
         End Select
@@ -2851,7 +2851,7 @@ Module modMarkings
             Call LocateMid(dpP0, dpP1, dpMid)
 
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     ' For princess styles or back darts 1 to 3, each arc ends 0.5 off the far end
                     ' rather than on the line itself.
                     If udtStyleText.LStyle = "Princess" Or udtStyle.BDarts = 1 Or udtStyle.BDarts = 2 Or udtStyle.BDarts = 3 Then
@@ -3082,7 +3082,7 @@ Module modMarkings
         Select Case iPattern
             Case 1
                 Select Case giGarmentType
-                    Case 1
+                    Case gtSloper
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"
                                 iLayerNum = lyLFront
@@ -3102,7 +3102,7 @@ Module modMarkings
                                 LayerColor = colUFront
                         End Select
 
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLFront
@@ -3119,7 +3119,7 @@ Module modMarkings
                                         LayerColor = colLFront
                                 End Select
                         End Select
-                    Case 3, 16, 19
+                    Case gtDress, gtPMB05, gtPMB07
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 iLayerNum = lyUFront
@@ -3129,14 +3129,14 @@ Module modMarkings
                                 LayerColor = colLFront
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLFront
                         LayerColor = colLFront
                 End Select
 
             Case 2
                 Select Case giGarmentType
-                    Case 1
+                    Case gtSloper
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"
                                 iLayerNum = lyLBack
@@ -3149,7 +3149,7 @@ Module modMarkings
                     Case 2, 4, 5, 7, 14
                         iLayerNum = lyUBack
                         LayerColor = colUBack
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLBack
@@ -3165,7 +3165,7 @@ Module modMarkings
                                 End Select
                         End Select
 
-                    Case 3, 16, 19
+                    Case gtDress, gtPMB05, gtPMB07
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 iLayerNum = lyUBack
@@ -3175,7 +3175,7 @@ Module modMarkings
                                 LayerColor = colLBack
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLBack
                         LayerColor = colLBack
                 End Select
@@ -3198,7 +3198,7 @@ Module modMarkings
                                 LayerColor = colUSFront
                         End Select
 
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLSFront
@@ -3215,7 +3215,7 @@ Module modMarkings
                                 End Select
                         End Select
 
-                    Case 3, 16, 19
+                    Case gtDress, gtPMB05, gtPMB07
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 iLayerNum = lyUSFront
@@ -3225,7 +3225,7 @@ Module modMarkings
                                 LayerColor = colLSFront
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLSFront
                         LayerColor = colLSFront
                 End Select
@@ -3235,7 +3235,7 @@ Module modMarkings
                     Case 1, 2, 4, 5, 7, 14
                         iLayerNum = lyUSBack
                         LayerColor = colUSBack
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLSBack
@@ -3251,7 +3251,7 @@ Module modMarkings
                                 End Select
                         End Select
 
-                    Case 3, 16, 19
+                    Case gtDress, gtPMB05, gtPMB07
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 iLayerNum = lyUSBack
@@ -3261,7 +3261,7 @@ Module modMarkings
                                 LayerColor = colLSBack
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLSBack
                         LayerColor = colLSBack
                 End Select
@@ -3271,7 +3271,7 @@ Module modMarkings
                     Case 1, 2, 4, 5, 7, 14
                         iLayerNum = lyUCFront
                         LayerColor = colUCFront
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLCFront
@@ -3287,7 +3287,7 @@ Module modMarkings
                                 End Select
                         End Select
 
-                    Case 3, 16, 19
+                    Case gtDress, gtPMB05, gtPMB07
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 iLayerNum = lyUCFront
@@ -3297,7 +3297,7 @@ Module modMarkings
                                 LayerColor = colLCFront
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLCFront
                         LayerColor = colLCFront
 
@@ -3308,7 +3308,7 @@ Module modMarkings
                     Case 1, 2, 4, 5, 7, 14
                         iLayerNum = lyUCBack
                         LayerColor = colUCBack
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLCBack
@@ -3323,7 +3323,7 @@ Module modMarkings
                                         LayerColor = colLCBack
                                 End Select
                         End Select
-                    Case 3, 16, 19
+                    Case gtDress, gtPMB05, gtPMB07
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 iLayerNum = lyUCBack
@@ -3332,14 +3332,14 @@ Module modMarkings
                                 iLayerNum = lyLCBack
                                 LayerColor = colLCBack
                         End Select
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLCBack
                         LayerColor = colLCBack
                 End Select
 
             Case 5
                 Select Case giGarmentType
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLSSFront
@@ -3365,14 +3365,14 @@ Module modMarkings
                                 LayerColor = colLSSFront
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLSSFront
                         LayerColor = colLSSFront
                 End Select
 
             Case 6
                 Select Case giGarmentType
-                    Case 20
+                    Case gtPMB08
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
                                 iLayerNum = lyLSSBack
@@ -3398,7 +3398,7 @@ Module modMarkings
                                 LayerColor = colLSSBack
                         End Select
 
-                    Case 8, 18
+                    Case gtSkirt, gtPMB06
                         iLayerNum = lyLSSBack
                         LayerColor = colLSSBack
                 End Select

@@ -530,7 +530,7 @@ Module modMeasures
                     ' Chest ease is shown only for these garment types. For other types the chest
                     ' box keeps its old text, while the stored chest ease may still have been
                     ' reset above.
-                    Case 2, 3, 4, 5, 7
+                    Case gtTop, gtDress, gtJacket, gtJumpsuit, gtSheath
                         If udtSetting.ChestEase = 0 Then
                             If cmbChestEase IsNot Nothing Then cmbChestEase.Text = "0"
                         Else

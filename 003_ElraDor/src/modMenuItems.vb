@@ -174,7 +174,7 @@ AllDone:
                 Try
                     ' Garment type 9 (the dress mannequin) needs no sleeve, so it skips both
                     ' the sleeve check and the fit-defaults reminder.
-                    If giGarmentType = 9 Then
+                    If giGarmentType = gtAccessories Then
                         HideForm()
                         'Check for Reminders
                         If udtReminders.RemShow1 = 0 And udtReminders.RemOn1 Then
@@ -265,7 +265,7 @@ AllDone:
                     System.Windows.Forms.Application.DoEvents()
                     'Garment type 9 is the dress mannequin
 
-                    If giGarmentType <> 9 Then
+                    If giGarmentType <> gtAccessories Then
                         If CheckForSleeve() = False Then
                             sMsg1 = "The style of sleeve determines the size and shape of the armhole. You must choose a sleeve for this style prior to printing the style."
                             iResponse = CustomBox(sMsg1, 1)
@@ -277,12 +277,12 @@ AllDone:
                     ' If the image file is in use, it is not rewritten and the existing file
                     ' stays. Only non-mannequin garments get a back image from CAD3.
                     If FileInUse(sFilePath) = False Then CAD2.SaveBitmap(sFilePath, iWidth, iHeight)
-                    If giGarmentType <> 9 Then
+                    If giGarmentType <> gtAccessories Then
                         sFilePath = udtImagePath.Temp & "Temp_Back.png"
                         If FileInUse(sFilePath) = False Then CAD3.SaveBitmap(sFilePath, iWidth, iHeight)
                     End If
 
-                    If giGarmentType <> 9 Then
+                    If giGarmentType <> gtAccessories Then
                         If CheckforFitDefaultsRecord() = False And udtReminders.SetFitDefaults = True Then
                             udtReminders.Reminder = 5
                             iResponse = Reminders(1)
@@ -343,7 +343,7 @@ AllDone:
                     sGuideSheetPath = sPath & "Temp_Front.png"
                     If FileInUse(sGuideSheetPath) = False Then CAD2.SaveBitmap(sGuideSheetPath, iWidth, iHeight)
 
-                    If giGarmentType <> 9 Then
+                    If giGarmentType <> gtAccessories Then
 
                         sGuideSheetPath = sPath & "Temp_Back.png"
                         If FileInUse(sGuideSheetPath) = False Then CAD3.SaveBitmap(sGuideSheetPath, iWidth, iHeight)

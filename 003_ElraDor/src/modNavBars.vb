@@ -68,31 +68,31 @@ Module modNavBars
                ' LargeImageIndex equals the garment type, and any type not listed here is left out
                ' of every group.
                Select Case CInt(datRow.Item("GarmentType"))
-                  Case 1
+                  Case gtSloper
                      frmCatalog.barSlopers.ItemLinks.Add(garmentItem)
                      frmCatalog.barSlopers.LargeImageIndex = 1
                      frmCatalog.barSlopers.Visible = True
-                  Case 2
+                  Case gtTop
                      frmCatalog.barBlouses.ItemLinks.Add(garmentItem)
                      frmCatalog.barBlouses.LargeImageIndex = 2
                      frmCatalog.barBlouses.Visible = True
-                  Case 3
+                  Case gtDress
                      frmCatalog.barDresses.ItemLinks.Add(garmentItem)
                      frmCatalog.barDresses.LargeImageIndex = 3
                      frmCatalog.barDresses.Visible = True
-                  Case 5
+                  Case gtJumpsuit
                      frmCatalog.barJumpsuits.ItemLinks.Add(garmentItem)
                      frmCatalog.barJumpsuits.LargeImageIndex = 5
                      frmCatalog.barJumpsuits.Visible = True
-                  Case 6
+                  Case gtPants
                      frmCatalog.barPants.ItemLinks.Add(garmentItem)
                      frmCatalog.barPants.LargeImageIndex = 6
                      frmCatalog.barPants.Visible = True
-                  Case 8
+                  Case gtSkirt
                      frmCatalog.barSkirts.ItemLinks.Add(garmentItem)
                      frmCatalog.barSkirts.LargeImageIndex = 8
                      frmCatalog.barSkirts.Visible = True
-                  Case 9
+                  Case gtAccessories
                      frmCatalog.barAccessory.ItemLinks.Add(garmentItem)
                      frmCatalog.barAccessory.LargeImageIndex = 9
                      frmCatalog.barAccessory.Visible = True
@@ -155,19 +155,19 @@ Module modNavBars
 
             ' Types 1 and 9 get an item but are never added to a group.
             Select Case CInt(datRow.Item("GarmentType"))
-               Case 2
+               Case gtTop
                   frmWildStyles.barBlouses.ItemLinks.Add(garmentItem)
                   frmWildStyles.barBlouses.Visible = True
-               Case 3
+               Case gtDress
                   frmWildStyles.barDresses.ItemLinks.Add(garmentItem)
                   frmWildStyles.barDresses.Visible = True
-               Case 5
+               Case gtJumpsuit
                   frmWildStyles.barJumpsuits.ItemLinks.Add(garmentItem)
                   frmWildStyles.barJumpsuits.Visible = True
-               Case 6
+               Case gtPants
                   frmWildStyles.barPants.ItemLinks.Add(garmentItem)
                   frmWildStyles.barPants.Visible = True
-               Case 8
+               Case gtSkirt
                   frmWildStyles.barSkirts.ItemLinks.Add(garmentItem)
                   frmWildStyles.barSkirts.Visible = True
             End Select

@@ -49,7 +49,7 @@ Module modNecklineClosuresBack
         ' Cut On trains get only the centre-back line, with no text, allowances or pleat. Garment
         ' type 3 runs to the hem; others stop at Y 0.
         If udtStyleText.TrainStyle = "Cut On" Then          'May 31, 2019
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
                 Call AddLineBP(CbNeckPt, CbHem)             'Pajamas
             Else
                 dpP1.X = CbHem.X : dpP1.Y = 0.0
@@ -128,7 +128,7 @@ Module modNecklineClosuresBack
                 dpP0.X = CbNeckPt.X + 0.125 : dpP0.Y = CbNeckPt.Y - 1.0  'Feb 29, 2020
                 Call DrawCBText(dpP0)
             Case Else
-                If giGarmentType = 5 Then              'Must draw full line on left of front
+                If giGarmentType = gtJumpsuit Then              'Must draw full line on left of front
                     Call AddLineBP(CbNeckPt, CbHem)
                 Else                                        'Minimize change to original coding
                     Select Case udtStyle.BNeckline
@@ -152,7 +152,7 @@ Module modNecklineClosuresBack
                     If Not udtStyle.BKickPleat Then
                         Select Case udtStyle.UClosure
                             Case 10, 11                          'Separating Zipper
-                                If giGarmentType = 3 Then
+                                If giGarmentType = gtDress Then
                                     Call AddLineBP(CbNeckPt, CbHem)
                                 Else : Call DrawCB(CbNeckPt, CbHem)
                                 End If
@@ -182,7 +182,7 @@ Module modNecklineClosuresBack
                             Case 10, 11                          'Separating Zipper
                                 ' Garment type 3 with a separating zipper gets no place-on-fold
                                 ' note.
-                                If giGarmentType = 3 Then
+                                If giGarmentType = gtDress Then
                                 Else
                                     dpP0.X = -(gdBodyWidth - 0.25) : dpP0.Y = CbHem.Y + 1.0
                                     Call DrawPlaceOnFoldText(dpP0, gdRAngle)
@@ -195,7 +195,7 @@ Module modNecklineClosuresBack
                         End Select
                     End If
                     If udtSetting.SeamAll > 0.0 Then
-                        If giGarmentType <> 5 Then                                              'Left Front
+                        If giGarmentType <> gtJumpsuit Then                                              'Left Front
                             ' The neck-end allowance line, SeamAll long, is drawn only without box
                             ' or kick pleat and when HemShape is not 2.
                             If Not udtStyle.CbBoxPleat And Not udtStyle.BKickPleat And udtStyle.HemShape <> 2 Then
@@ -209,7 +209,7 @@ Module modNecklineClosuresBack
                                         ' DrawCenterBack set to the hem width. Other shapes use
                                         ' SeamAll.
                                         Case 1, 3, 4, 11       '(CircSkirts)
-                                            If Not udtStyle.BKickPleat And giGarmentType <> 5 Then   'Left front single line
+                                            If Not udtStyle.BKickPleat And giGarmentType <> gtJumpsuit Then   'Left front single line
                                                 dpP1.X = CbHem.X : dpP1.Y = CbHem.Y - HemAllowance
                                                 Call DrawCB(CbHem, dpP1)
                                             End If
@@ -308,7 +308,7 @@ Module modNecklineClosuresBack
                         Call Locate(CbNeckPt, CbHem, udtMeas.Cb / 2.0, P0)
                         Call CircleMarking(P0)
                     End If
-                    If giGarmentType = 1 Then
+                    If giGarmentType = gtSloper Then
                         ' Fitting Tops get a three-line outline SeamAll outside centre back.
                         If udtStyleText.UStyle = "Fitting Top" Then                         'New Aug 25, 2019
                             dpP0.X = CbHem.X - udtSetting.SeamAll : dpP0.Y = CbHem.Y
@@ -332,9 +332,9 @@ Module modNecklineClosuresBack
 
                     If udtSetting.SeamAll > 0.0 Then                                    'Add Hemline Seams New Jul 26 2019
                         ' Garment types 1, 3 and 5 get no hem allowance lines here.
-                        If giGarmentType <> 1 Then                                      'Overlay Pajama Jacket
+                        If giGarmentType <> gtSloper Then                                      'Overlay Pajama Jacket
                             If udtStyle.HemShape = 2 Then HemAllowance = udtSetting.SeamAll
-                            If giGarmentType <> 3 And giGarmentType <> 5 Then
+                            If giGarmentType <> gtDress And giGarmentType <> gtJumpsuit Then
                                 dpP0.X = CbNeckPt.X - udtSetting.SeamAll : dpP0.Y = CbHem.Y
                                 dpP1.X = CbHem.X - udtSetting.SeamAll : dpP1.Y = CbHem.Y - HemAllowance
                                 Call DrawHemlineSeam(dpP0, dpP1)
@@ -424,12 +424,12 @@ Module modNecklineClosuresBack
         CbHem.X = -gdBodyWidth : CbHem.Y = BackFinLength - udtSetting.CbExtension 'Point at full finished length
 
         ' Garment type 3 replaces the caller's hem allowance with SeamAll.
-        If giGarmentType = 3 Then HemAllowance = udtSetting.SeamAll                         'New from Jun 05, 2019
+        If giGarmentType = gtDress Then HemAllowance = udtSetting.SeamAll                         'New from Jun 05, 2019
 
         gActiveCAD.SetLayer(-1, iLayerNum)
         gActiveCAD.SetColor(-1, LayerColor)
         If udtStyleText.TrainStyle = "Cut On" Then              'May 31, 2019
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
                 dpP1.X = -gdBodyWidth : dpP1.Y = BackFinLength          'Pajamas
             Else : dpP1.X = -gdBodyWidth : dpP1.Y = 0.0 'Knit Dress version
             End If

@@ -362,7 +362,7 @@ Module modNecklineClosuresFront
                                     ' Garment type 5 draws the center front directly. Necklines 1,
                                     ' 2 and 23 also extend the fold by SeamAll past the neck and
                                     ' by HemAllowance past the hem.
-                                    If giGarmentType = 5 Then 'Lingerie vs Shapewear
+                                    If giGarmentType = gtJumpsuit Then 'Lingerie vs Shapewear
                                         Select Case udtStyle.FNeckline
                                             Case 14
 
@@ -639,7 +639,7 @@ Module modNecklineClosuresFront
                                 Case "Classic Vest", "Pinafore Vest", "Crop Top", "Cropped", "Oversized", "Oversized Shirt"
                                     Call AddLineBP(dpP0, CfHem)
                                 Case Else
-                                    If giGarmentType = 5 Then
+                                    If giGarmentType = gtJumpsuit Then
                                         Call AddLineBP(dpP0, CfHem)
                                     Else
                                         If giComponentFlag = 2 Then '--and both are folded
@@ -681,7 +681,7 @@ Module modNecklineClosuresFront
                 Case "Classic Vest", "Pinafore Vest", "Crop Top", "Cropped", "Oversized", "Oversized Shirt"
 
                 Case Else
-                    If giGarmentType <> 5 Then
+                    If giGarmentType <> gtJumpsuit Then
                         If giComponentFlag <> 2 Then
 
                             If udtStyle.HemlineTreatment = 0 Then ' full
@@ -777,7 +777,7 @@ Module modNecklineClosuresFront
                         Case "Crop Top", "Cropped", "Oversized", "Oversized Shirt"
                             Call AddLineBP(dpP0, CfHem)
                         Case Else
-                            If giGarmentType = 5 Then
+                            If giGarmentType = gtJumpsuit Then
                                 Call AddLineBP(dpP0, CfHem)
                             Else
                                 Call DrawHemline(dpP0, CfHem)
@@ -797,7 +797,7 @@ Module modNecklineClosuresFront
 
 
         If udtSetting.SeamAll > 0 Then
-            If giGarmentType <> 5 Then 'lingerie
+            If giGarmentType <> gtJumpsuit Then 'lingerie
                 If udtStyle.HemlineTreatment = 0 Then ' full
                     ' Any hem shape other than 1 takes the seam allowance as its hem depth. This
                     ' seam finish is not limited to HemShape 1, unlike the other closures.
@@ -865,7 +865,7 @@ Module modNecklineClosuresFront
         Select Case udtStyle.HemShape
             Case 1
 
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     Call AddLineBP(dpP0, CfHem)
                 Else
                     ' This test reads the text field udtStyleText.HemlineTreatment, while the seam
@@ -938,7 +938,7 @@ Module modNecklineClosuresFront
         'draw hemline
 
         If udtSetting.SeamAll > 0 Then
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 If udtStyle.HemlineTreatment = 0 Then ' full
                     Select Case udtStyle.HemShape
                         Case 1
@@ -1104,9 +1104,9 @@ Module modNecklineClosuresFront
                         Select Case udtStyle.HemShape  ' nfz
                             Case 1 ' nfz
                                 If giComponentFlag <> 2 Then
-                                    If giGarmentType <> 3 Then
+                                    If giGarmentType <> gtDress Then
                                         If udtStyle.FNeckline <> 14 Then
-                                            If giGarmentType <> 5 Then
+                                            If giGarmentType <> gtJumpsuit Then
                                                 dpP0.X = FExtension + udtSetting.SeamAll
                                                 dpP0.Y = CfHem.Y
                                                 dpP1.X = FExtension + udtSetting.SeamAll
@@ -1155,7 +1155,7 @@ Module modNecklineClosuresFront
         dpCFHem.Y = 0
 
         Select Case giGarmentType
-            Case 3, 5 ' Lingerie
+            Case gtDress, gtJumpsuit ' Lingerie
 
                 Select Case udtStyle.ULength
 
@@ -1262,9 +1262,9 @@ Module modNecklineClosuresFront
 
         If udtSetting.SeamAll > 0 Then
 
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
 
-                If giGarmentType <> 5 Then '-- none of this is for lingerie
+                If giGarmentType <> gtJumpsuit Then '-- none of this is for lingerie
                     Select Case udtStyle.HemShape
                         Case 1
                             ' For the text treatment "None", the hem allowance line is drawn in
@@ -1325,7 +1325,7 @@ Module modNecklineClosuresFront
         Select Case giGarmentType
             ' Only garment types 2, 4, 7, 3 and 5 are drawn; any other type draws nothing. This
             ' routine draws no seam allowances.
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
 
                 Select Case udtStyleText.UStyle
                     Case "Peplum", "Crop Top", "Cropped"
@@ -1370,7 +1370,7 @@ Module modNecklineClosuresFront
                             Call AddLineBP(gdpFNeckPt, dpP1)
                         End If
                 End Select
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 Select Case udtStyle.ULength
                     Case 4
                         dpP0.X = 0
@@ -1483,7 +1483,7 @@ Module modNecklineClosuresFront
             HemAllowance = udtSetting.SeamAll
         End If
         ' Garment type 3 also takes the seam allowance as its hem depth in this routine.
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             HemAllowance = udtSetting.SeamAll
         End If
         Select Case udtStyle.UClosure

@@ -69,7 +69,7 @@ Module modNecklineFacings
 		' DrawCenterFrontFacing), so a minus sign puts it below the zero line. For example,
 		' HipDepth 8 gives -4 for type 5.
 		Select Case giGarmentType
-			Case 20
+			Case gtPMB08
 				Select Case udtStyle.ULength
 					Case 1, 0, 4
 						FrontFinLength = -udtSetting.FinLength
@@ -78,11 +78,11 @@ Module modNecklineFacings
 				End Select
 				BackFinLength = FrontFinLength
 
-			Case 5
+			Case gtJumpsuit
 				FrontFinLength = -udtSetting.HipDepth / 2
 				BackFinLength = -udtSetting.HipDepth / 2
 
-			Case 3, 16
+			Case gtDress, gtPMB05
 
 				'front fin length
 				Select Case udtStyle.FNeckline
@@ -265,10 +265,10 @@ Module modNecklineFacings
 		' Garment types not listed keep whatever fin lengths the module fields hold from an
 		' earlier call.
 		Select Case giGarmentType
-			Case 2, 3, 4, 7
+			Case gtTop, gtDress, gtJacket, gtSheath
 				FrontFinLength = -udtSetting.FinLength
 				BackFinLength = -udtSetting.FinLength
-			Case 5
+			Case gtJumpsuit
 				FrontFinLength = -udtSetting.HipDepth / 2
 				BackFinLength = -udtSetting.HipDepth / 2
 		End Select
@@ -317,7 +317,7 @@ Module modNecklineFacings
 		GetCfNeckPoint(CfNeckPt)
 		GetCbNeckPoint(CbNeckPt)
 		Select Case giGarmentType
-			Case 5
+			Case gtJumpsuit
 				FrontFinLength = -udtSetting.HipDepth / 2
 				BackFinLength = -udtSetting.HipDepth / 2
 				HemAllowance = udtSetting.SeamAll
@@ -506,7 +506,7 @@ Module modNecklineFacings
 								AddArcBP(FShoulderPt, dpP1, dpP0)
 
 							Case Else
-								If giGarmentType = 4 Then 'pant
+								If giGarmentType = gtJacket Then 'pant
 									If udtStyle.Lining = 2 Then
 										dpP0.X = -FacingWidth
 										dpP0.Y = CfNeckPt.Y - FacingWidth
@@ -583,7 +583,7 @@ Module modNecklineFacings
 								AddArcBP(P1, dpP1, dpP0)
 
 							Case 2 'pants
-								If giGarmentType = 4 Then 'pants
+								If giGarmentType = gtJacket Then 'pants
 									dpP0.X = 0
 									dpP0.Y = CfNeckPt.Y
 									dpP1.X = -0.25
@@ -804,7 +804,7 @@ Module modNecklineFacings
 					Case 10	'vee front closure
 
 						Select Case giGarmentType
-							Case 2, 4, 7
+							Case gtTop, gtJacket, gtSheath
 								Select Case udtStyleText.UStyle
 
 									Case "Peplum"
@@ -851,7 +851,7 @@ Module modNecklineFacings
 										AddLineBP(dpP0, CfHem)
 								End Select
 
-							Case 3, 5	'archive
+							Case gtDress, gtJumpsuit	'archive
 
 								Select Case udtStyle.ULength
 									Case 4
@@ -918,7 +918,7 @@ Module modNecklineFacings
 									Case Else
 
 										Select Case giGarmentType
-											Case 4
+											Case gtJacket
 												dpP0.X = FExtension
 												dpP0.Y = FrontFinLength
 												dpP1.X = -FacingWidth
@@ -947,7 +947,7 @@ Module modNecklineFacings
 								AddLineBP(dpP0, dpP1)
 
 							Case 4, 7, 9, 10, 15, 18, 45
-								If giGarmentType = 4 Then
+								If giGarmentType = gtJacket Then
 									dpP0.X = FExtension
 									dpP0.Y = FrontFinLength
 									dpP1.X = -FacingWidth

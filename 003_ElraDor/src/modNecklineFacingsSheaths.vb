@@ -257,7 +257,7 @@ Module modNecklineFacingsSheaths
             gsPieceName = "Facing Front"
             Call DrawText(dpP0, lyFacingFront)
             ' Garment type 5 gets no seam allowance even when SeamAll is above 0.
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -338,7 +338,7 @@ Module modNecklineFacingsSheaths
             dpP0.Y = ShoulderRight.Y
             gsPieceName = "Facing Front"
             Call DrawText(dpP0, lyFacingFront)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -422,7 +422,7 @@ Module modNecklineFacingsSheaths
             dpP0.Y = ShoulderRight.Y - 1
             gsPieceName = "Facing Front"
             Call DrawText(dpP0, lyFacingFront)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -507,7 +507,7 @@ Module modNecklineFacingsSheaths
             dpP0.Y = ShoulderRight.Y - 1
             gsPieceName = "Facing Front"
             Call DrawText(dpP0, lyFacingFront)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyFacingFront, colFacingFront, True)
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name

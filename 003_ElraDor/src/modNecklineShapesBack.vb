@@ -233,7 +233,7 @@ Friend Module modNecklineShapesBack
 			dpP1.Y = CBNeckPt.Y + udtSetting.BNeckHeight
 			Select Case giGarmentType
 				' Garment type 1 gets marking lines instead of a pattern arc.
-				Case 1
+				Case gtSloper
 					DrawArcMarkings(CBNeckPt, dpP1, BNeckPt)
 				Case Else
 					AddArcBP(CBNeckPt, dpP1, BNeckPt)
@@ -279,13 +279,13 @@ Friend Module modNecklineShapesBack
 			Case 0
 				' Garment type 5 draws the neck edge as a pattern line. Other types draw it as
 				' markings, with the seam line drawn separately.
-				If giGarmentType = 5 Then
+				If giGarmentType = gtJumpsuit Then
 					AddLineBP(CBNeckPt, BNeckPt)
 				Else
 					DrawMarkings(CBNeckPt, BNeckPt)
 				End If
 				gdBNeckLength = LINELENGTH(CBNeckPt, BNeckPt)
-				If giGarmentType <> 5 Then
+				If giGarmentType <> gtJumpsuit Then
 					If udtSetting.SeamAll > 0 Then
 						' Each end is stepped SeamAll along the neck line and then turned by
 						' gdRAngle. Int1 is where the line through these two points meets the CB
@@ -319,13 +319,13 @@ Friend Module modNecklineShapesBack
 			Case 0
 				dpP1.X = -(gdBodyWidth - 0.25) + udtSetting.BNeckWidth
 				dpP1.Y = CBNeckPt.Y + 0.25 + udtSetting.BNeckHeight
-				If giGarmentType = 5 Then
+				If giGarmentType = gtJumpsuit Then
 					AddArcBP(CBNeckPt, dpP1, BNeckPt)
 				Else
 					DrawArcMarkings(CBNeckPt, dpP1, BNeckPt)
 				End If
 				gdBNeckLength = LENGTHOFARC(CBNeckPt, dpP1, BNeckPt)
-				If giGarmentType <> 5 Then
+				If giGarmentType <> gtJumpsuit Then
 					If udtSetting.SeamAll > 0 Then
 						dpP1.X = CBNeckPt.X + 0.25 + udtSetting.BNeckWidth
 						dpP1.Y = CBNeckPt.Y + 0.25 + udtSetting.BNeckHeight

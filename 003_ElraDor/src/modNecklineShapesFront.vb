@@ -355,7 +355,7 @@ Module modNecklineShapesFront
                         NeckTop.Y = NeckTop.Y
                         ' Garment type 1 draws the curve as markings instead of an outline. Every
                         ' other type draws the outline.
-                        If giGarmentType = 1 Then
+                        If giGarmentType = gtSloper Then
                             DrawArcMarkings(NeckTop, dpP1, FNeckPt)
                         Else
                             AddArcBP(NeckTop, dpP1, FNeckPt)
@@ -375,7 +375,7 @@ Module modNecklineShapesFront
                 ' both.
                 dpP2.X = gdpFNeckPt.X + 11 / 16
                 dpP2.Y = CfNeckPt.Y + 13 / 16
-                If giGarmentType = 1 Then
+                If giGarmentType = gtSloper Then
                     DrawArcMarkings(CfNeckPt, dpP1, dpP2)
                 Else
                     AddArcBP(CfNeckPt, dpP1, dpP2)
@@ -404,7 +404,7 @@ Module modNecklineShapesFront
             Case Else
                 dpP1.X = -0.25
                 dpP1.Y = CfNeckPt.Y
-                If giGarmentType = 1 Then
+                If giGarmentType = gtSloper Then
                     DrawArcMarkings(FNeckPt, dpP1, CfNeckPt)
                 Else
                     AddArcBP(FNeckPt, dpP1, CfNeckPt)

@@ -33,7 +33,7 @@ Module modNecklines
                     Case 20, 33
                     Case Else
                         ' Garment types 3 and 5 keep the full length.
-                        If giGarmentType = 3 Or giGarmentType = 5 Then DrawCenterFront(SideDartAngle, BustAdj, FrontFinLength, FExtension, HemAllowance, iLayerNum, LayerColor) Else DrawCenterFront(SideDartAngle, BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension, HemAllowance, iLayerNum, LayerColor)
+                        If giGarmentType = gtDress Or giGarmentType = gtJumpsuit Then DrawCenterFront(SideDartAngle, BustAdj, FrontFinLength, FExtension, HemAllowance, iLayerNum, LayerColor) Else DrawCenterFront(SideDartAngle, BustAdj, FrontFinLength - udtSetting.CfExtension, FExtension, HemAllowance, iLayerNum, LayerColor)
                 End Select
         End Select
     End Sub
@@ -43,17 +43,17 @@ Module modNecklines
         CalcNeckShoulderPoints(0)
         If udtGlobal.InterfaceStyle = 1 Then Call AllFormSettings.EnableNeckShape()
         ' Unlike the front, only garment type 3 keeps the full back length here.
-        If giGarmentType = 3 Then DrawBackNeckline(BackFinLength, lyUBack, colUBack) Else DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyUBack, colUBack)
+        If giGarmentType = gtDress Then DrawBackNeckline(BackFinLength, lyUBack, colUBack) Else DrawBackNeckline(BackFinLength - udtSetting.CbExtension, lyUBack, colUBack)
         Select Case udtStyle.BNeckline
             Case 28, 30
                 ' Other upper lengths draw no centre back line for back necklines 28 and 30.
                 Select Case udtStyle.ULength
                     Case 0, 4
                         'Avoids the semicircle hem with all the other necklines
-                        If giGarmentType = 3 Then DrawCenterBack(BackFinLength, HemAllowance, BExtension, 104, colUBack) Else DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
+                        If giGarmentType = gtDress Then DrawCenterBack(BackFinLength, HemAllowance, BExtension, 104, colUBack) Else DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
                 End Select
             Case Else
-                If giGarmentType = 3 Then DrawCenterBack(BackFinLength, HemAllowance, BExtension, 104, colUBack) Else DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
+                If giGarmentType = gtDress Then DrawCenterBack(BackFinLength, HemAllowance, BExtension, 104, colUBack) Else DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
         End Select
     End Sub
     Friend Sub RaglanNecklines(BustAdj As Double, FinLength As Double, BackFinLength As Double, HemAllowance As Double)

@@ -42,7 +42,7 @@ Partial Module modPantLengths
             Select Case udtStyle.PantLegStyle
                 Case 2
                     Select Case giGarmentType '3,4,6
-                        Case 6 'overalls
+                        Case gtPants 'overalls
                             Select Case LStyle
                                 Case "Wrap Pants"
                                     dpP0 = BSideHip : AddLineBP(BSideHip, Ss)
@@ -69,7 +69,7 @@ Partial Module modPantLengths
                     If udtStyle.PantsHemline = 3 Then
                         Locate(Inseam, BCrotchPt, udtSetting.GodetHeight, dpP1) : FilledCircleMarking(dpP1)
                     End If
-                    If giGarmentType = 5 Then  '5 and udtstyle.ustyle= 10 'overalls
+                    If giGarmentType = gtJumpsuit Then  '5 and udtstyle.ustyle= 10 'overalls
                         If udtStyle.UStyle = 10 Then
                             If udtSetting.SeamAll > 0 Then
                                 dpP0.X = BSideHip.X : dpP0.Y = BSideHip.Y - (1 + udtSetting.HipShape)
@@ -126,7 +126,7 @@ Partial Module modPantLengths
                     LinePt(KneeInseamPt, Inseam, LegLength, -dAngle, Inseam) : AddLineBP(KneeInseamPt, Inseam)
                 Case 4 '3,4,6
                     Select Case giGarmentType
-                        Case 6 'overalls
+                        Case gtPants 'overalls
                             Select Case LStyle
                                 Case "Wrap Pants"
                                     dpP0 = BSideHip : AddLineBP(BSideHip, Ss)
@@ -161,7 +161,7 @@ Partial Module modPantLengths
                     If udtStyle.PantsHemline = 3 Then
                         Locate(Inseam, dpP2, udtSetting.GodetHeight, dpP1) : FilledCircleMarking(dpP1)
                     End If
-                    If giGarmentType = 5 Then '5 and udtstyle.ustyle= 10 'overalls
+                    If giGarmentType = gtJumpsuit Then '5 and udtstyle.ustyle= 10 'overalls
                         ' This branch tests udtStyleText.UStyle = "Overalls", whereas the leg
                         ' style 2 branch tests udtStyle.UStyle = 10.
                         If udtStyleText.UStyle = "Overalls" Then
@@ -210,7 +210,7 @@ Partial Module modPantLengths
             End Select
         Else 'Shorts Below Waist
             Select Case giGarmentType
-                Case 6 'overalls
+                Case gtPants 'overalls
                     Select Case LStyle
                         Case "Wrap Pants"
                             AddLineBP(BSideHip, Ss)

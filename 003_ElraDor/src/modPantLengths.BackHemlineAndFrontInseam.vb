@@ -36,7 +36,7 @@ Partial Module modPantLengths
                 GoTo NextPart
         End Select
 
-        If udtMeas.SeatedFigure And Not (giGarmentType = 5) Then
+        If udtMeas.SeatedFigure And Not (giGarmentType = gtJumpsuit) Then
             ' This writes back into the shared settings, so a zero CbExtension stays at 1 after
             ' this call. The seated seam then always drops by at least 1.
             If udtSetting.CbExtension = 0 Then udtSetting.CbExtension = 1
@@ -207,7 +207,7 @@ NextPart:
                     Case 1, 2, 5
                         ' The back hem allowance is drawn only for leg styles 1, 2 and 5, only
                         ' when there is a seam allowance, and never for garment type 1.
-                        If udtSetting.SeamAll > 0 And Not (giGarmentType = 1) Then DrawPantBackHemAllowance(Ss, Inseam, BSideHip)
+                        If udtSetting.SeamAll > 0 And Not (giGarmentType = gtSloper) Then DrawPantBackHemAllowance(Ss, Inseam, BSideHip)
                 End Select
         End Select
     End Sub
@@ -248,7 +248,7 @@ NextPart:
                     dpP0.X = FSideHip.X
                     dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     Select Case giGarmentType
-                        Case 6
+                        Case gtPants
                             ' For this garment type, No Sideseam draws no side seam at all.
                             If udtStyleText.LStyle = "No Sideseam" Then
                             Else
@@ -354,7 +354,7 @@ NextPart:
                     dpP0.X = FSideHip.X
                     dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     Select Case giGarmentType
-                        Case 6
+                        Case gtPants
                             If udtStyleText.LStyle = "No Sideseam" Then
                             Else
                                 If udtStyleText.LStyle = "Side Placket" Then
@@ -444,7 +444,7 @@ NextPart:
             End Select
         Else
             Select Case giGarmentType
-                Case 6
+                Case gtPants
                     Select Case udtStyleText.LStyle
                         Case "No Sideseam"
                         Case "Wrap Pants"

@@ -706,7 +706,7 @@ Partial Module modPantLengths
 
             ' Only pants (giGarmentType 6) use PantCuffWidth. Every other garment uses
             ' SleeveCuffWidth.
-            If giGarmentType = 6 Then
+            If giGarmentType = gtPants Then
                 Width = udtSetting.PantCuffWidth
             Else
                 Width = udtSetting.SleeveCuffWidth

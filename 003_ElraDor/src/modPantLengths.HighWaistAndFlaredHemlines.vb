@@ -11,7 +11,7 @@ Partial Module modPantLengths
 
             ' Garment type 6 takes the pant cuff width; all other types take the sleeve cuff
             ' width.
-            If giGarmentType = 6 Then
+            If giGarmentType = gtPants Then
                 OverLap = udtSetting.PantCuffWidth
             Else
                 OverLap = udtSetting.SleeveCuffWidth
@@ -57,7 +57,7 @@ Partial Module modPantLengths
         Try
             Dim OverLap As Double
 
-			If giGarmentType = 6 Then
+			If giGarmentType = gtPants Then
 				OverLap = udtSetting.PantCuffWidth
 			Else
 				OverLap = udtSetting.SleeveCuffWidth

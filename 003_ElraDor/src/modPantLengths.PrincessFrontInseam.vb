@@ -300,7 +300,7 @@ REM ***** PANTS FRONT HEMLINES *****
                             DrawHemline(Inseam, FCenterHem)
                         Case Else
                             Select Case giGarmentType
-                                Case 5
+                                Case gtJumpsuit
                                     Select Case udtStyle.ULength
                                         ' Garment type 5 with ULength 0 gets plain lines instead
                                         ' of hemlines.
@@ -437,7 +437,7 @@ REM ***** PANTS FRONT HEMLINES *****
                                     AddLineBP(Ss, dpP0)
                                 Case Else
                                     Select Case giGarmentType
-                                        Case 5
+                                        Case gtJumpsuit
                                             Select Case udtStyle.ULength
                                                 Case 0
                                                     AddLineBP(Ss, dpP0)
@@ -477,7 +477,7 @@ REM ***** PANTS FRONT HEMLINES *****
                                     AddLineBP(dpP0, Inseam)
                                 Case Else
                                     Select Case giGarmentType
-                                        Case 5
+                                        Case gtJumpsuit
                                             Select Case udtStyle.ULength
                                                 Case 0
                                                     AddLineBP(dpP0, Inseam)

@@ -42,10 +42,10 @@ Partial Module modPantLengths
                 Select Case giGarmentType
                     ' 2 * FinLength - FinLength comes to one FinLength. For example, FinLength 20
                     ' raises the hem working line by 20.
-                    Case 5, 6 : CFHemHW.Y = FCenterHem.Y - (2 * udtSetting.FinLength - udtSetting.FinLength)
+                    Case gtJumpsuit, gtPants : CFHemHW.Y = FCenterHem.Y - (2 * udtSetting.FinLength - udtSetting.FinLength)
                     ' The hem working line is raised by (SkirtGathers - 1) * FinLength. For
                     ' example, SkirtGathers 1.5 and FinLength 20 give 10.
-                    Case 8 : CFHemHW.Y = FCenterHem.Y - ((udtSetting.SkirtGathers * udtSetting.FinLength) - udtSetting.FinLength)
+                    Case gtSkirt : CFHemHW.Y = FCenterHem.Y - ((udtSetting.SkirtGathers * udtSetting.FinLength) - udtSetting.FinLength)
                 End Select
                 ' The panel hem takes the centre hem's Y so that the hemline across the side seam
                 ' component is level.
@@ -154,8 +154,8 @@ Partial Module modPantLengths
             Case "Ruched"
                 CBHemHW.X = BCenterHem.X
                 Select Case giGarmentType
-                    Case 5, 6 : CBHemHW.Y = BCenterHem.Y - (2 * udtSetting.FinLength - udtSetting.FinLength)
-                    Case 8 : CBHemHW.Y = BCenterHem.Y - ((udtSetting.SkirtGathers * udtSetting.FinLength) - udtSetting.FinLength)
+                    Case gtJumpsuit, gtPants : CBHemHW.Y = BCenterHem.Y - (2 * udtSetting.FinLength - udtSetting.FinLength)
+                    Case gtSkirt : CBHemHW.Y = BCenterHem.Y - ((udtSetting.SkirtGathers * udtSetting.FinLength) - udtSetting.FinLength)
                 End Select
                 CBPanelHemHW.X = BPanelHem.X : CBPanelHemHW.Y = CBHemHW.Y
             Case "12 Gore"

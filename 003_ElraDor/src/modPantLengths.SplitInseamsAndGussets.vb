@@ -482,7 +482,7 @@ Module modPantLengths
         ' Costume pieces are placed from the module-level CfWaistPt and FinLength, shifted further
         ' in X for the "Puzzle" style. Other garments are placed from gdSideseam.
         Select Case giGarmentType
-            Case 8 'COSTUME
+            Case gtSkirt 'COSTUME
                 If udtStyleText.LStyle = "Puzzle" Then
                     dpP0.X = CfWaistPt.X + 15
                     dpP0.Y = udtSetting.FinLength - 5

@@ -448,7 +448,7 @@ Partial Module modPantLengths
                 ' For a seated figure this draws one arc dipped 1 below the hem midpoint, sets
                 ' gdFHemline and returns early. No hem allowance is drawn. Panel styles and
                 ' garment type 5 skip this step.
-                If udtMeas.SeatedFigure And giGarmentType <> 5 Then
+                If udtMeas.SeatedFigure And giGarmentType <> gtJumpsuit Then
                     udtSetting.CfExtension = 1
                     udtSetting.CbExtension = 1
                     'draw tapered Inseam
@@ -668,7 +668,7 @@ Partial Module modPantLengths
                 Select Case udtStyle.PantLegStyle
                     Case 1, 2, 5 'regular, tapered, palazzzo
                         'add hem seam allowance line
-                        If udtSetting.SeamAll > 0 And giGarmentType <> 1 Then
+                        If udtSetting.SeamAll > 0 And giGarmentType <> gtSloper Then
                             DrawPantFrontHemAllowance(Ss, Inseam, FSideHip)
                         End If
                 End Select

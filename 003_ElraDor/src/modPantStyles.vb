@@ -163,7 +163,7 @@ Module modPantStyles
             ' Garment type 5 extends the pieces above the waist by one seam allowance; every other
             ' type extends them by two waistband widths.
             Select Case giGarmentType
-                Case 5
+                Case gtJumpsuit
                     SideseamWaist = udtSetting.SeamAll
                 Case Else
                     SideseamWaist = udtSetting.WaistbandWidth * 2
@@ -342,7 +342,7 @@ Module modPantStyles
             ' Jumpsuits draw closures in place of the center front line, but the crotch length
             ' below still counts that line.
             Select Case giGarmentType
-                Case 5   ' jumpsuit
+                Case gtJumpsuit   ' jumpsuit
                     DrawJumpsuitFrontClosures()
                 Case Else
                     AddLineBP(CfWaistPt, FMidHip)
@@ -356,13 +356,13 @@ Module modPantStyles
 
             ' The crotch tuck needs a seated figure that is not a jumpsuit; the hip dart needs
             ' only a seated figure.
-            If udtMeas.SeatedFigure And giGarmentType <> 5 Then DrawPantsCrotchTuck(FMidHip, FSideHip)
+            If udtMeas.SeatedFigure And giGarmentType <> gtJumpsuit Then DrawPantsCrotchTuck(FMidHip, FSideHip)
             If udtMeas.SeatedFigure Then DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
             If udtStyle.LClosure = 15 Then FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
             ' For capri and shorts, seams go on 108 before it moves, with shorts 4 lower than
             ' capri. Full length moves the piece, shifts it to layer 100 and seams it there.
             Select Case giGarmentType
-                Case 5   ' jumpsuit
+                Case gtJumpsuit   ' jumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3  'Jumpsuit Capri Length
                             If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
@@ -464,7 +464,7 @@ Module modPantStyles
         LegLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
         ' A jumpsuit with ULength 0 omits the center back line, yet gdBCrotchLength still includes
         ' its length.
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 0 Then AddLineBP(BMidHip, CbWaistPt)
         Else
             AddLineBP(BMidHip, CbWaistPt)
@@ -474,7 +474,7 @@ Module modPantStyles
         If udtStyle.LClosure = 15 Then BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
 
         Select Case giGarmentType
-            Case 5   ' jumpsuit
+            Case gtJumpsuit   ' jumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3  'Jumpsuit Capri Length
                         If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)
@@ -552,7 +552,7 @@ Module modPantStyles
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
 
             Select Case giGarmentType
-                Case 5   ' jumpsuit
+                Case gtJumpsuit   ' jumpsuit
                     DrawJumpsuitFrontClosures()
                 Case Else
                     AddLineBP(CfWaistPt, FMidHip)
@@ -565,7 +565,7 @@ Module modPantStyles
             dpP1.X = P0.X : dpP1.Y = Ss.Y + 0.5
             AddArcBP(Ss, dpP1, Inseam)
             Select Case giGarmentType
-                Case 5   ' jumpsuit
+                Case gtJumpsuit   ' jumpsuit
                     Select Case udtStyle.ULength
                         Case 1, 3  'Jumpsuit Capri Length
                             If udtSetting.SeamAll > 0 Then AddSeams(lyLFront, colLFront, True)
@@ -643,14 +643,14 @@ Module modPantStyles
         AddArcBP(Inseam, dpP1, Ss)
         AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
         LegLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 0 Then AddLineBP(BMidHip, CbWaistPt)
         Else
             AddLineBP(BMidHip, CbWaistPt)
         End If
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
         Select Case giGarmentType
-            Case 5   ' jumpsuit
+            Case gtJumpsuit   ' jumpsuit
                 Select Case udtStyle.ULength
                     Case 1, 3  'Jumpsuit Capri Length
                         If udtSetting.SeamAll > 0 Then AddSeams(lyLBack, colLBack, True)

@@ -25,7 +25,7 @@ Partial Module modPatterns
 		gActiveCAD.ClearDrawing()
 
 		Select Case giGarmentType
-			Case 2
+			Case gtTop
 				Select Case udtStyleText.UStyle
 					Case "Classic", "Tee Shirt", "Sleeveless", "Raglan", "Peplum", "Dolman", "Kimono", "Puzzle", "Ribbing Inset", "Warm Up"
 						' A PanelStyle other than 1 with an InsetPanel other than 1 or 2 draws no
@@ -80,7 +80,7 @@ Partial Module modPatterns
 						' after the front.
 						BackNecklineFacings()
 				End Select
-			Case 3
+			Case gtDress
 				Select Case udtStyleText.UStyle
 					Case "Ballet"
 						SheathOffShoulderFacingFront()
@@ -132,7 +132,7 @@ Partial Module modPatterns
 							End If
 						End If
 				End Select
-			Case 5
+			Case gtJumpsuit
 				Select Case udtStyleText.UStyle
 					Case "Classic", "Tee Shirt", "Sleeveless", "Raglan", "Dolman", "Kimono"
 						If udtStyle.PanelStyle > 0 Then
@@ -228,13 +228,13 @@ Partial Module modPatterns
 				CapSleeve()
 			Case 27, 38
 				Select Case giGarmentType
-					Case 2
+					Case gtTop
 						DrawBlouse()
-					Case 3
+					Case gtDress
 						DrawDressBodice()
-					Case 7
+					Case gtSheath
 						'draw suit jacket
-					Case 5
+					Case gtJumpsuit
 						DrawJumpsuit()
 				End Select
 			Case 31
@@ -291,29 +291,29 @@ Partial Module modPatterns
 				End Select
 			Case 22
 				Select Case giGarmentType
-					Case 2
+					Case gtTop
 						DrawBlouse()
-					Case 5
+					Case gtJumpsuit
 						DrawJumpsuit()
-					Case 3
+					Case gtDress
 						DrawDressBodice()
 				End Select
 			Case 23
 				Select Case giGarmentType
-					Case 3
+					Case gtDress
 						DrawDressBodice()
-					Case 5
+					Case gtJumpsuit
 						DrawJumpsuit()
-					Case 2
+					Case gtTop
 						DrawBlouse()
 				End Select
 			Case 24
 				Select Case giGarmentType
-					Case 3
+					Case gtDress
 						DrawDressBodice()
-					Case 5
+					Case gtJumpsuit
 						DrawJumpsuit()
-					Case 2
+					Case gtTop
 						DrawBlouse()
 				End Select
 			Case 25

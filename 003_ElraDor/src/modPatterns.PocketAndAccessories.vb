@@ -156,7 +156,7 @@ Partial Module modPatterns
                 WeltPocket()
             Case 3
                 Select Case giGarmentType
-                    Case 2
+                    Case gtTop
                         ' Short garments get the upper inseam pocket: with HipDepth 8, FinLength 9
                         ' uses it and FinLength 9.5 uses the full inseam pocket.
                         If udtSetting.FinLength <= udtSetting.HipDepth + 1 Then

@@ -1953,7 +1953,7 @@ Module modPeplumStyles
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
         'give superlength to be used
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 ' Midriffs for garment types 3 and 5 are RaiseWaist high, while belts are
                 ' BeltWidth high.
                 dFbsHgt = udtSetting.RaiseWaist
@@ -1964,7 +1964,7 @@ Module modPeplumStyles
 
         'Adjust for the type of belt
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 ' With WaistFit 3 the midriff top equals the empire length, so both edges match
                 ' and the side is straight.
                 If udtStyle.WaistFit = 3 Then
@@ -2066,7 +2066,7 @@ Module modPeplumStyles
             Case Else
                 ' Type 5 uses a plain CF line; other garments mark CF inset by SeamAll at both
                 ' ends, as the mirror line unless CFBoxPleat is set.
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     AddLineBP(dpP0, Q)
                 Else
                     dpP0.X = 0
@@ -2194,7 +2194,7 @@ Module modPeplumStyles
         'Labelling
         'Return printing location
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 gsPieceName = "Midriff Front"
             Case Else
                 gsPieceName = "Belt Front"
@@ -2245,7 +2245,7 @@ Module modPeplumStyles
 
         'give superlength to be used
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 ' For garment types 3 and 5 the height is RaiseWaist, as in the front.
                 dBbsHgt = udtSetting.RaiseWaist
             Case Else
@@ -2256,7 +2256,7 @@ Module modPeplumStyles
         dBbsLgb = gdEmpireBWaistLength
 
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 If udtStyle.WaistFit = 3 Then
                     dBbsLgt = dBbsLgb
                 Else
@@ -2322,7 +2322,7 @@ Module modPeplumStyles
                 dpP1.Y = dBbsHgt
                 AddLineBP(dpP0, dpP1)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     dpP0.X = -gdBodyWidth
                     dpP0.Y = 0
                     dpP1.X = -gdBodyWidth
@@ -2436,7 +2436,7 @@ Module modPeplumStyles
         End If
 
         Select Case giGarmentType
-            Case 3, 5
+            Case gtDress, gtJumpsuit
                 gsPieceName = "Midriff Back"
             Case Else
                 gsPieceName = "Belt Back"
@@ -2480,7 +2480,7 @@ Module modPeplumStyles
         Dim dRaise As Double, dFSideWaist, dFCfWaist As Double
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 gActiveCAD.SetLayer(-1, lyLFront)
                 gActiveCAD.SetColor(-1, colLFront)
             Case Else
@@ -2497,7 +2497,7 @@ Module modPeplumStyles
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Call modCalcPantDarts.GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                                                     FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch,
                                                     BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem,
@@ -2553,7 +2553,7 @@ Module modPeplumStyles
                 'dpP0 represents the cf waist
                 AddLineBP(dpP0, CfWaistPt)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     AddLineBP(dpP0, CfWaistPt)
                 Else
                     Call modMarkings.DrawCF(dpP0, CfWaistPt)  'need to find the last line drawn (last parameter)
@@ -2590,7 +2590,7 @@ Module modPeplumStyles
         ' The layer moved must be the one the piece was drawn on, so this choice repeats the one
         ' at the top.
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 modMarkings.SeparatePieces(lyLFront, dpP0)
             Case Else
                 Select Case udtStyleText.LStyle
@@ -2613,7 +2613,7 @@ Module modPeplumStyles
         Dim dBsDartStart As Double = 0
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 gActiveCAD.SetLayer(-1, lyLBack)
                 gActiveCAD.SetColor(-1, colLBack)
             Case Else
@@ -2628,7 +2628,7 @@ Module modPeplumStyles
         End Select
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Call modCalcPantDarts.GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                                                     FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch,
                                                     BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem,
@@ -2667,7 +2667,7 @@ Module modPeplumStyles
                 dpP1.Y = CbWaistPt.Y
                 AddLineBP(dpP0, dpP1)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     dpP0.X = -gdBodyWidth
                     dpP0.Y = 0
                     dpP1.X = -gdBodyWidth
@@ -2713,7 +2713,7 @@ Module modPeplumStyles
         dpP0.Y = MovePt.Y
         ' The layer moved must match the layer chosen at the top.
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 modMarkings.SeparatePieces(lyLBack, dpP0)
             Case Else
                 Select Case udtStyleText.LStyle
@@ -2745,7 +2745,7 @@ Module modPeplumStyles
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
 
                 Call modCalcPantDarts.GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                                                     FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch,
@@ -2796,7 +2796,7 @@ Module modPeplumStyles
                 'dpP0 represents the cf waist
                 AddLineBP(dpP0, CfWaistPt)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     AddLineBP(dpP0, CfWaistPt)
                 Else
                     Call modMarkings.DrawCF(dpP0, CfWaistPt)  'need to find the last line drawn (last parameter)
@@ -2856,7 +2856,7 @@ Module modPeplumStyles
         gActiveCAD.SetColor(-1, colLBack)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
 
                 Call modCalcPantDarts.GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                                                     FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch,
@@ -2920,7 +2920,7 @@ Module modPeplumStyles
             Case 1
                 AddLineBP(dpP0, CbWaistPt)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     dpP0.X = -gdBodyWidth
                     dpP0.Y = 0
                     AddLineBP(dpP0, CbWaistPt)
@@ -3000,12 +3000,12 @@ Module modPeplumStyles
         Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Call modCalcPantDarts.GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                                                     FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch,
                                                     BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem,
                                                     FCrotchExt, BCrotchExt)
-            Case 3
+            Case gtDress
                 Call modCalcSkirtDarts.GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         End Select
 
@@ -3041,7 +3041,7 @@ Module modPeplumStyles
                 'dpP0 represents the cf waist
                 AddLineBP(dpP0, CfWaistPt)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     AddLineBP(dpP0, CfWaistPt)
                 Else
                     Call modMarkings.DrawCF(dpP0, CfWaistPt)  'need to find the last line drawn (last parameter)
@@ -3063,7 +3063,7 @@ Module modPeplumStyles
         AddLineBP(dpP0, dpP1)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 gActiveCAD.SetLayer(-1, lyLSSFront)
                 gActiveCAD.SetColor(-1, colLSSFront)
             Case Else
@@ -3092,7 +3092,7 @@ Module modPeplumStyles
         AddLineBP(dpP0, dpP1)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 gActiveCAD.SetLayer(-1, lyLSFront)
                 gActiveCAD.SetColor(-1, colLSFront)
             Case Else
@@ -3146,12 +3146,12 @@ Module modPeplumStyles
         gActiveCAD.SetColor(-1, colLBack)
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 Call modCalcPantDarts.GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip,
                                                     FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch,
                                                     BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem,
                                                     FCrotchExt, BCrotchExt)
-            Case 3
+            Case gtDress
                 Call modCalcSkirtDarts.GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
         End Select
 
@@ -3174,7 +3174,7 @@ Module modPeplumStyles
             Case 1
                 AddLineBP(dpP0, dpP1)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     dpP0.X = -gdBodyWidth
                     dpP0.Y = 0
                     dpP1.X = -gdBodyWidth
@@ -3205,7 +3205,7 @@ Module modPeplumStyles
 
         'draw 2nd base line
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 gActiveCAD.SetLayer(-1, lyLSSBack)
                 gActiveCAD.SetColor(-1, colLSSBack)
             Case Else
@@ -3233,7 +3233,7 @@ Module modPeplumStyles
 
         'draw first back layer
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 gActiveCAD.SetLayer(-1, lyLSBack)
                 gActiveCAD.SetColor(-1, colLSBack)
             Case Else
@@ -3311,7 +3311,7 @@ Module modPeplumStyles
                 'dpP0 represents the cf waist
                 AddLineBP(dpP0, CfWaistPt)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     AddLineBP(dpP0, CfWaistPt)
                 Else
                     Call modMarkings.DrawCF(dpP0, CfWaistPt)  'need to find the last line drawn (last parameter)
@@ -3356,7 +3356,7 @@ Module modPeplumStyles
                 dpP1.Y = dRaise
                 AddLineBP(dpP0, dpP1)
             Case Else
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     dpP0.X = -gdBodyWidth
                     dpP0.Y = 0
                     dpP1.X = -gdBodyWidth

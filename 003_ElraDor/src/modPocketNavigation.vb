@@ -11,13 +11,13 @@ Module modPocketNavigation
     Friend Sub EnablePocketsTab()
         ' Garment types not listed fall to the general rules keyed on the upper style.
         Select Case giGarmentType
-            Case 3 'Dresses
+            Case gtDress 'Dresses
                 EnableIntegratedDressPockets()
-            Case 5 'Jumpsuit
+            Case gtJumpsuit 'Jumpsuit
                 EnableIntegratedJumpsuitPockets()
-            Case 8 'Skirt
+            Case gtSkirt 'Skirt
                 EnableIntegratedSkirtPockets()
-            Case 6 'Pants
+            Case gtPants 'Pants
                 EnableIntegratedPantsPockets()
             Case Else
                 EnableIntegratedPocketStyles()

@@ -31,7 +31,7 @@ Module modSetComponentOptions
                 Select Case giGarmentType
                     ' For type 3 with ULength 1 or 2, fit 3 also re-evaluates the dress skirt
                     ' styles.
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 1, 2
                                 EnableDressSkirtStyles()
@@ -163,7 +163,7 @@ Module modSetComponentOptions
 
         'set garment length
         Select Case giGarmentType
-            Case 3, 8
+            Case gtDress, gtSkirt
                 ' Garment types 3 and 8 store the box value as the finished length as it stands.
                 ' Every other type subtracts Cb, which reverses SetSheathLength. Example: dUnits
                 ' 1, Cb 16 and a box value of "36" give FinLength 20. The box must hold a number,
@@ -181,7 +181,7 @@ Module modSetComponentOptions
     Friend Sub SetHemSweepOptions()
 
         ' Wrap shape options apply only to garment type 3, and only with closure 4.
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             If udtStyle.UClosure = 4 Then
                 EnableSkirtWrapShape(True)
             Else
@@ -193,28 +193,28 @@ Module modSetComponentOptions
             Case 1, 3
                 If gbSetHemShape = False Then EnableHemShapeByStyle()
                 Select Case giGarmentType
-                    Case 8
+                    Case gtSkirt
                         EnableSkirtPleatsByStyle()
-                    Case 3
+                    Case gtDress
                         EnableDressSkirtPleatsByStyle()
-                    Case 2
+                    Case gtTop
                         EnablePleatsByStyle()
                 End Select
                 cmbFlare.Enabled = False
                 cmbFlareDepth.Enabled = False
                 ' Garment type 7 gets train 1 back with sweep 1 or 3.
-                If giGarmentType = 7 Then TrainStyleBtns(1).Enabled = True
+                If giGarmentType = gtSheath Then TrainStyleBtns(1).Enabled = True
             Case 2
                 ' Sweep 2 locks the hem shape. From the other side, SetHemShapeStyles disables
                 ' sweep 2 for several shapes and moves a selected sweep 2 back to 1.
                 EnableHemShape(False)
                 EnableHemTreatment(True)
                 Select Case giGarmentType
-                    Case 8
+                    Case gtSkirt
                         EnableSkirtPleatsByStyle()
-                    Case 3
+                    Case gtDress
                         EnableDressSkirtPleatsByStyle()
-                    Case 2
+                    Case gtTop
                         EnablePleatsByStyle()
                 End Select
                 cmbFlare.Enabled = True
@@ -238,7 +238,7 @@ Module modSetComponentOptions
                     cmbFlare.Text = CInt(udtSetting.HemFlare * udtGlobal.dUnits).ToString
                 End If
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         ' For a dress with closure 4, sweep 2 rules out wrap shape 6 and resets
                         ' the wrap shape to 1 "Straight".
                         If udtStyle.UClosure = 4 Then
@@ -249,7 +249,7 @@ Module modSetComponentOptions
                         End If
                 End Select
                 Select Case giGarmentType
-                    Case 2, 3
+                    Case gtTop, gtDress
                         ' Train 1 is not offered with sweep 2 on garment types 2 and 3, and a
                         ' selected train 1 falls back to 0 "No Train".
                         TrainStyleBtns(1).Enabled = False
@@ -276,7 +276,7 @@ Module modSetComponentOptions
             gbSetHemShape = True
             'straight, straight sweep, shaped
             Select Case giGarmentType
-                Case 2
+                Case gtTop
                     EnableFrontClosures(True)
                     EnableBackClosures(True)
                     Select Case udtStyle.HemShape
@@ -385,7 +385,7 @@ Module modSetComponentOptions
                             End If
                             cmbFHemDepth.Enabled = True
                     End Select
-                Case 3
+                Case gtDress
                     If gbSetFrontClosure = False Then EnableFrontClosuresByStyle()
                     If gbSetBackClosure = False Then EnableBackClosuresByStyle()
                     Select Case udtStyle.HemShape
@@ -496,7 +496,7 @@ Module modSetComponentOptions
                             End If
                             cmbFHemDepth.Enabled = True
                     End Select
-                Case 8
+                Case gtSkirt
                     EnableSkirtPleatsByStyle()
                     Select Case udtStyle.HemShape
                         Case 1
@@ -560,11 +560,11 @@ Module modSetComponentOptions
             ' This runs after the shape branch, so pleat availability reflects the sweep and
             ' treatment changes made above. Type 8 is evaluated a second time here.
             Select Case giGarmentType
-                Case 8
+                Case gtSkirt
                     EnableSkirtPleatsByStyle()
-                Case 3
+                Case gtDress
                     EnableDressSkirtPleatsByStyle()
-                Case 2
+                Case gtTop
                     EnablePleatsByStyle()
             End Select
             gbSetHemShape = False

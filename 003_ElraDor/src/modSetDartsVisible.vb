@@ -506,7 +506,7 @@ Module modSetDartsVisible
                 udtCount.NumFTorsoDarts = GetOptionCount("NumFTorsoDarts")
             End If
             ' For garment types 3 and 5 HemShape is not refreshed and keeps its earlier value.
-            If giGarmentType <> 3 And giGarmentType <> 5 Then 'headbands and jumpsuits
+            If giGarmentType <> gtDress And giGarmentType <> gtJumpsuit Then 'headbands and jumpsuits
                 udtCount.HemShape = GetOptionCount("HemShape")
             End If
             udtCount.UClosure = GetOptionCount("UClosure")
@@ -557,7 +557,7 @@ Module modSetDartsVisible
             End If
             udtCount.BNeck = GetOptionCount("BNeck")
             udtCount.BClosure = GetOptionCount("BClosure")
-            If giGarmentType <> 3 And giGarmentType <> 5 Then 'headbands and jumpsuits
+            If giGarmentType <> gtDress And giGarmentType <> gtJumpsuit Then 'headbands and jumpsuits
                 udtCount.HemShape = GetOptionCount("HemShape")
             End If
             ' Must follow the refreshes above. Back dart 3 clears the back neckline count and back

@@ -88,12 +88,12 @@ Partial Module modSetNavigationItems
                                 gsCurrentNav = "Train Style"
                             ElseIf udtCount.Pleats Then
                                 gsCurrentNav = "Pleats"
-                            ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                            ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                                 ' Garment type 4 leads to Jacket Length and type 7 to Sheath
                                 ' Length, each only with SheathLenOption set. Any other garment
                                 ' type goes straight to the end page.
                                 gsCurrentNav = "Jacket Length"
-                            ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                            ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                                 gsCurrentNav = "Sheath Length"
                             Else
                                 ' Integrated Pocket is the last page, so Next is turned off and
@@ -147,9 +147,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -592,9 +592,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Pleats"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -820,9 +820,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -846,9 +846,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -889,9 +889,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -905,9 +905,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -919,9 +919,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -934,9 +934,9 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Waist"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -946,9 +946,9 @@ Partial Module modSetNavigationItems
                 Case "Train Waist"
                     If udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
-                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
@@ -956,9 +956,9 @@ Partial Module modSetNavigationItems
                         navDraft.Enabled = True
                     End If
                 Case "Pleats"
-                    If giGarmentType = 4 And udtCount.SheathLenOption Then
+                    If giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
-                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
                         gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"

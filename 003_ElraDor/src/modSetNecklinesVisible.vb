@@ -298,7 +298,7 @@ Module modSetNecklinesVisible
                 If udtStyle.FNeckline <> 14 Then
 
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             udtStyle.UClosure = 0
                             udtStyleText.UClosure = "No Closure"
                             udtStyle.BClosure = 1
@@ -318,7 +318,7 @@ Module modSetNecklinesVisible
             Case 12
                 If udtStyle.FNeckline <> 13 Then
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             udtStyle.UClosure = 0
                             udtStyleText.UClosure = "No Closure"
                             udtStyle.BClosure = 1
@@ -337,7 +337,7 @@ Module modSetNecklinesVisible
             Case 10
                 If udtStyle.FNeckline <> 29 Then
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             udtStyle.UClosure = 0
                             udtStyleText.UClosure = "No Closure"
                             udtStyle.BClosure = 1
@@ -357,7 +357,7 @@ Module modSetNecklinesVisible
                 If udtStyle.FNeckline <> 30 And udtStyle.FNeckline <> 43 Then
 
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             udtStyle.UClosure = 0
                             udtStyleText.UClosure = "No Closure"
                             udtStyle.BClosure = 1
@@ -895,7 +895,7 @@ Module modSetNecklinesVisible
             End If
 
             ' Garment type 5 hides 13, 8 and 20 without moving the selection.
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 'can't have pockets
                 SetGalleryItemVisible(GalleryGrp, 13, bVisible)
                 SetGalleryItemVisible(GalleryGrp, 8, bVisible)
@@ -1210,7 +1210,7 @@ Module modSetNecklinesVisible
                     SetGalleryItemVisible(GalleryGrp, 5, bVisible)
             End Select
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 SetGalleryItemVisible(GalleryGrp, 17, bVisible)
             End If
 
@@ -1812,7 +1812,7 @@ Module modSetNecklinesVisible
 
             ' Garment type 5 hides 9, 11 and 38 for every neckline, and the closure test below
             ' hides them again for that type.
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 '--- set men's vest pockets to false ---
                 SetGalleryItemVisible(GalleryGrp, 11, bVisible)
                 SetGalleryItemVisible(GalleryGrp, 38, bVisible)
@@ -2037,7 +2037,7 @@ Module modSetNecklinesVisible
             ' closures. Otherwise a front closure (neither 0 nor 6) together with any back closure
             ' hides them. Example: UClosure 3 with BClosure 1 hides them, while UClosure 3 with
             ' BClosure 0 does not.
-            If giGarmentType = 5 Or
+            If giGarmentType = gtJumpsuit Or
                 (udtStyle.UClosure <> 0 And
                  udtStyle.UClosure <> 6 And
                  udtStyle.BClosure <> 0) Then

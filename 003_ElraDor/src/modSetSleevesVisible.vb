@@ -205,7 +205,7 @@ Module modSetSleevesVisible
                     SetGalleryItemVisible(GalleryGrp, 20, bVisible)
                     ' VB's Or evaluates every operand. Blouson (27) is hidden when any one of
                     ' these holds: garment type 4, a Yoked style, or front neckline 20 or 33.
-                    If giGarmentType = 4 Or udtStyleText.UStyle = "Yoked" Or udtStyle.FNeckline = 20 Or udtStyle.FNeckline = 33 Then
+                    If giGarmentType = gtJacket Or udtStyleText.UStyle = "Yoked" Or udtStyle.FNeckline = 20 Or udtStyle.FNeckline = 33 Then
                         SetGalleryItemVisible(GalleryGrp, 27, bVisible)
                     End If
                     ' Set In (1) is hidden only when FDarts is 10.

@@ -130,9 +130,9 @@ Module modSetStylesVisible
 
                 Case "Pleats"
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             SetDressSkirtPleatOptionsVisible()
-                        Case 2, 4, 7
+                        Case gtTop, gtJacket, gtSheath
                             SetUpperPleatOptionsVisible()
 
                     End Select
@@ -144,7 +144,7 @@ Module modSetStylesVisible
                     ' 3 becomes sweep 1, "Straight".
                     GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     Select Case giGarmentType
-                        Case 2
+                        Case gtTop
 
                             SetGalleryItemVisible(GalleryGrp, 3, bVisible)
                             If udtStyle.HemlineSweep = 3 Then
@@ -187,7 +187,7 @@ Module modSetStylesVisible
 
                 Case "Hem Shape"
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             SetDressSkirtHemShapeVisible()
                         Case Else
                             SetUpperHemShapeVisible()
@@ -195,8 +195,8 @@ Module modSetStylesVisible
 
                 Case "Bodice Length"
                     GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
-                    If giGarmentType = 5 Then SetGalleryItemVisible(GalleryGrp, 4, bVisible)
-                    If giGarmentType = 3 Then SetGalleryItemVisible(GalleryGrp, 0, bVisible)
+                    If giGarmentType = gtJumpsuit Then SetGalleryItemVisible(GalleryGrp, 4, bVisible)
+                    If giGarmentType = gtDress Then SetGalleryItemVisible(GalleryGrp, 0, bVisible)
                     Select Case udtStyleText.UStyle
                         Case "Raglan", "Criss Cross"
                             SetGalleryItemVisible(GalleryGrp, 2, bVisible)
@@ -226,7 +226,7 @@ Module modSetStylesVisible
                     ' Train item 1 is the only item hidden on this page.
                     GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
                     Select Case giGarmentType
-                        Case 3
+                        Case gtDress
                             SetTrainsCutOn()
                         Case Else
                             Select Case udtStyleText.UStyle
@@ -416,8 +416,8 @@ Module modSetStylesVisible
 
         GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
         ' Type 5 hides item 4 and type 3 hides item 0.
-        If giGarmentType = 5 Then SetGalleryItemVisible(GalleryGrp, 4, bVisible)
-        If giGarmentType = 3 Then SetGalleryItemVisible(GalleryGrp, 0, bVisible)
+        If giGarmentType = gtJumpsuit Then SetGalleryItemVisible(GalleryGrp, 4, bVisible)
+        If giGarmentType = gtDress Then SetGalleryItemVisible(GalleryGrp, 0, bVisible)
         Select Case udtStyleText.UStyle
             Case "Criss Cross", "Ballerina", "Twist"
                 SetGalleryItemVisible(GalleryGrp, 3, bVisible)
@@ -433,7 +433,7 @@ Module modSetStylesVisible
 
         End Select
 
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             ' Assigns the same group again.
             GalleryGrp = galleryStyle.Gallery.Groups.Item(0)
             SetGalleryItemVisible(GalleryGrp, 0, bVisible) 'slacks

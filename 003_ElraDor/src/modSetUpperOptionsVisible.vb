@@ -348,7 +348,7 @@ Module modSetUpperOptionsVisible
                     modDesignerDB.SetGalleryItemVisible(GalleryGrp, 4, bVisible)
             End Select
             Select Case modGlobals.giGarmentType
-                Case 2, 5 'Sweater, Wrist Length Cuffs 
+                Case gtTop, gtJumpsuit 'Sweater, Wrist Length Cuffs 
                     modDesignerDB.SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                     modDesignerDB.SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                     modDesignerDB.SetGalleryItemVisible(GalleryGrp, 3, bVisible)

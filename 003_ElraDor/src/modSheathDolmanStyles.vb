@@ -202,7 +202,7 @@ Module modSheathDolmanStyles
             gdFArmLength = LINELENGTH(ShoulderPt, FArmDepth)
 			
             ' Garment type 5 gets neither the skirt nor seam allowances.
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 			
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
@@ -211,7 +211,7 @@ Module modSheathDolmanStyles
 			
             ' Seam allowances are added while the pieces still sit in drafting position;
             ' SeparatePieces moves them afterwards.
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 			
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 			
@@ -311,14 +311,14 @@ Module modSheathDolmanStyles
 
         '----------------------------------------------------
         'draw the skirt backside
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
         'drawing - add seamline to back 'Back side sleeve- sep piece
         '   Note the 1.5 separation is not needed
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         ' With SleeveLength 10, the detachable sleeve moves to X = -44 and the back to -49;
         ' otherwise the back moves to -36.
         If modStructures.udtStyle.SleeveDetachable = True Then
@@ -479,7 +479,7 @@ Module modSheathDolmanStyles
 			
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 			
-            If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 			
             'label the front pieces
             dpP0.X = ShoulderRight.X + 2
@@ -492,8 +492,8 @@ Module modSheathDolmanStyles
             gsPieceName = "Side Front"
             Call DrawText(dpP0, lyUSFront)
 			
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 			
             dpP0.X = -4
             dpP0.Y = 0
@@ -626,7 +626,7 @@ Module modSheathDolmanStyles
         gdBArmLength = LINELENGTH(ShoulderPt, BArmDepth) 'measure the back underarm seamline
 		
         'drawing - draw the sides and backsides of the skirt
-        If giGarmentType <> 5 Then Call DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
 		
         '----------------------------------------------------
         'draw the skirt backside
@@ -640,8 +640,8 @@ Module modSheathDolmanStyles
         gsPieceName = "Side Back"
         Call DrawText(dpP0, lyUSBack)
 		
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
 		
         'drawing - add seamline to back 'Back side sleeve- sep piece
         '   Note the 1.5 separation is not needed
@@ -858,7 +858,7 @@ Module modSheathDolmanStyles
             End Select
 			
             If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 			
             dpP0.X = gdpFShldPt.X + 2
             dpP0.Y = YokeTuckPoint.Y - 2
@@ -869,8 +869,8 @@ Module modSheathDolmanStyles
             gsPieceName = "Yoke Front"
             Call DrawText(dpP0, lyYFront)
 			
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyYFront, colYFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyYFront, colYFront, True)
 			
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 			
@@ -1091,7 +1091,7 @@ Module modSheathDolmanStyles
         If modStructures.udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
 		
         'draw sheath-good for simple Dolman baseline cuts
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 		
         '----------------------------------------------------
         'draw the skirt backside
@@ -1104,8 +1104,8 @@ Module modSheathDolmanStyles
         gsPieceName = "Yoke Back"
         Call DrawText(dpP0, lyYBack)
 		
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyYBack, colYBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyYBack, colYBack, True)
         ' The back and the yoke move to the same X, -32 for SleeveLength 10, and the yoke moves a
         ' further 4 along Y.
         dpP0.X = -((modStructures.udtSetting.SleeveLength + 6) * 2)
@@ -1302,7 +1302,7 @@ Module modSheathDolmanStyles
             Call DrawGrainline(dpP0, dpP1)
 			
             If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 			
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = YokeTuckPoint.Y - 2
@@ -1318,9 +1318,9 @@ Module modSheathDolmanStyles
             gsPieceName = "Yoke Front"
             Call DrawText(dpP0, lyYFront)
 			
-            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
-            If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyYFront, colYFront, True)
+            If giGarmentType <> gtJumpsuit And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(lyYFront, colYFront, True)
 			
             If udtStyle.KimonoStyle = 2 Then Call DrawGusset()
 			
@@ -1541,7 +1541,7 @@ Module modSheathDolmanStyles
         If modStructures.udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
 		
         'draw sheath-good for simple Dolman baseline cuts
-        If giGarmentType <> 5 Then Call DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
 		
         '----------------------------------------------------
         'draw the skirt backside
@@ -1558,9 +1558,9 @@ Module modSheathDolmanStyles
         gsPieceName = "Yoke Back"
         Call DrawText(dpP0, lyYBack)
 		
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyYBack, colYBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyYBack, colYBack, True)
 		
         ' With SleeveLength 10 the back moves to -32, the side back to -20, and the yoke to -32,
         ' shifted 4 along Y.
@@ -1735,7 +1735,7 @@ Module modSheathDolmanStyles
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
             If modStructures.udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 
             dpP0.X = ShoulderRight.X + 3
             dpP0.Y = FArmDepth.Y - 1
@@ -1804,7 +1804,7 @@ Module modSheathDolmanStyles
             dpP1.Y = FrontFinLength
             ' For garment type 3 with ULength 4 the centre bottom is a solid line. Otherwise it is
             ' a marking, with hem-width markings when seams are on.
-            If giGarmentType = 3 And udtStyle.ULength = 4 Then
+            If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                 Call AddLineBP(dpP0, dpP1)
             Else
                 Call DrawMarkings(dpP0, dpP1)
@@ -1824,8 +1824,8 @@ Module modSheathDolmanStyles
                 End If
             End If
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             dpP0.X = -4
             dpP0.Y = 0

@@ -225,8 +225,8 @@ Module modSheathHalters
             End If
 
             ' When giGarmentType is 5, no skirt portion and no seam allowance are added.
-            If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit Then DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             ' dpP0 is shared with the back routines, so it is set just before the label is drawn.
             dpP0.X = ShoulderPt.X + 2
@@ -365,8 +365,8 @@ Module modSheathHalters
                 SheathFrontWaistDarts()
             End If
 
-            If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit Then DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             Select Case udtStyle.BDarts
                 Case 1
@@ -433,13 +433,13 @@ Module modSheathHalters
                 SheathBackWaistDarts()
             End If
 
-            If giGarmentType <> 5 Then DrawSheathBackSkirt(BSideWaist, BHip)
+            If giGarmentType <> gtJumpsuit Then DrawSheathBackSkirt(BSideWaist, BHip)
             dpP0.X = -(gdBodyWidth - 2)
             dpP0.Y = BArmDepth.Y - 2
             gsPieceName = "Back"
             DrawText(dpP0, lyUBack)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
             ' gdBackXOffset keeps the shift used for the back so later pieces can be placed
             ' relative to it.
             GetSeparatePiecesBackOffset(dpP0)
@@ -607,7 +607,7 @@ Module modSheathHalters
                 SheathFrontWaistDarts()
             End If
 
-            If giGarmentType <> 5 Then DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 
             dpP0.X = ShoulderRight.X + 2
             dpP0.Y = FArmDepth.Y - 1
@@ -618,8 +618,8 @@ Module modSheathHalters
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
             DrawText(dpP0, lyUSFront)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUSFront, colUSFront, True)
             ' Only the Side Front layer is moved off. The Front stays where it was drafted.
             GetSeparatePiecesFrontOffset(dpP0)
             SeparatePieces(lyUSFront, dpP0)
@@ -707,7 +707,7 @@ Module modSheathHalters
             SheathBackWaistDarts()
         End If
 
-        If giGarmentType <> 5 Then DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = BArmDepth.Y - 2
@@ -718,8 +718,8 @@ Module modSheathHalters
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Side Back"
         DrawText(dpP0, lyUSBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUSBack, colUSBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUSBack, colUSBack, True)
         ' Side Back is placed first and its offset kept. The Back then goes 3 further left; for
         ' example, an offset X of 10 puts it at 7.
         GetSeparatePiecesBackOffset(dpP0)

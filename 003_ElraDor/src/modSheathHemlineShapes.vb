@@ -66,7 +66,7 @@ Module modSheathHemlineShapes
 	Friend Sub GetSkirtFinLength(ByRef FrontFinLength As Double, ByRef BackFinLength As Double, ByRef SideFrontFinLength As Double, ByRef SideBackFinLength As Double, ByRef HemAllowance As Double)
 		'Returns the front and back finlenth
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 1
                         Select Case udtStyle.HemShape
@@ -306,7 +306,7 @@ Module modSheathHemlineShapes
                         End Select
                 End Select
             ' Slip offsets start at the waist line. A dropped center goes FrontHemDepth below it.
-            Case 8 'slip
+            Case gtSkirt 'slip
                 Select Case udtStyle.HemShape
                     Case 3 '/* Dropped center front skirt*/
                         FrontFinLength = -udtSetting.FrontHemDepth
@@ -348,7 +348,7 @@ Module modSheathHemlineShapes
 			' Pant-skirt. Length 2 raises all offsets by RaiseWaist and length 1 lowers them by
 			' Blousing. Any other length drops all four by half of HipDepth (HipDepth 8 gives -4).
 			' HemAllowance is always SeamAll.
-			Case 5 'pantskirt
+			Case gtJumpsuit 'pantskirt
 				Select Case udtStyle.ULength
 					Case 2
 						FrontFinLength = udtSetting.RaiseWaist
@@ -729,7 +729,7 @@ Module modSheathHemlineShapes
 	''' </summary>
 	Friend Sub GetDressWaistLength(ByRef FrontFinLength As Double, ByRef BackFinLength As Double)
 		Select Case giGarmentType
-			Case 3, 5  'Sheath/Princess
+			Case gtDress, gtJumpsuit  'Sheath/Princess
 				Select Case udtStyle.ULength 'one piece dress has waist length option
 					Case 1
 						FrontFinLength = 0.0#
@@ -761,7 +761,7 @@ Module modSheathHemlineShapes
 
 		GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 		Select Case giGarmentType
-			Case 3
+			Case gtDress
 				Select Case udtStyle.ULength
 					' Shorter lengths ignore FrontFinLength. The center hem sits at FrontHemDepth
 					' for a dropped front, or at CfExtension otherwise, and the side hem sits on
@@ -812,7 +812,7 @@ Module modSheathHemlineShapes
                         End Select
                 End Select
 			' Slip: the center uses FrontFinLength, but the side hem stays at Y 0.
-			Case 8
+			Case gtSkirt
                 CfHem.X = 0.0#
                 CfHem.Y = FrontFinLength - udtSetting.CfExtension
 				Select Case udtStyle.HemlineSweep
@@ -839,7 +839,7 @@ Module modSheathHemlineShapes
 
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         CbHem.X = -gdBodyWidth
@@ -887,7 +887,7 @@ Module modSheathHemlineShapes
                                 BSideHem.Y = SideBackFinLength
                         End Select
                 End Select
-            Case 8
+            Case gtSkirt
                 Select Case udtStyle.HemShape
                     Case 7 'dropped center back skirt
                         CbHem.X = -gdBodyWidth
@@ -926,10 +926,10 @@ Module modSheathHemlineShapes
         ' components 1 and 3 and the lower layers for component 5. Any other combination keeps the
         ' current layer.
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSSFront)
@@ -962,10 +962,10 @@ Module modSheathHemlineShapes
         ' gdFHemline below.
         Xleng = LINELENGTH(FSideHem, FPanelHem)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1008,10 +1008,10 @@ Module modSheathHemlineShapes
         ' discarded.
         gdFHemline = LINELENGTH(FPanelHem, FCenterHem) + Xleng
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUFront)
@@ -1069,10 +1069,10 @@ Module modSheathHemlineShapes
     ''' </summary>
     Friend Sub SkirtBackPrincessPanelHemShapes(ByRef CbHem As modStructures.Point2d, ByRef BCenterHem As modStructures.Point2d, ByRef BPanelHem As modStructures.Point2d, ByRef WaistLeftDart As modStructures.Point2d, ByRef WaistRightDart As modStructures.Point2d, ByRef SideWaistRightDart As modStructures.Point2d, ByRef SideWaistLeftDart As modStructures.Point2d, ByRef BLDartPoint As modStructures.Point2d, ByRef SideBLDartPoint As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSSBack)
@@ -1100,10 +1100,10 @@ Module modSheathHemlineShapes
         Dim Xleng As Double
         Xleng = LINELENGTH(BSideHem, BPanelHem)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1138,10 +1138,10 @@ Module modSheathHemlineShapes
         End If
         gdBHemline = LINELENGTH(BPanelHem, BCenterHem) + Xleng
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUBack)
@@ -1198,10 +1198,10 @@ Module modSheathHemlineShapes
         modNecklineCalculations.GetExtensions(XbustD, xLength0)
 
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSSFront)
@@ -1232,10 +1232,10 @@ Module modSheathHemlineShapes
         Xleng = LINELENGTH(FSideHem, FPanelHem)
 
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1276,10 +1276,10 @@ Module modSheathHemlineShapes
         ' counted.
         gdFHemline = LINELENGTH(FPanelHem, FCenterHem) + Xleng
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUFront)
@@ -1341,10 +1341,10 @@ Module modSheathHemlineShapes
                 BSTemp.Y = CBTemp.Y
         End Select
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSSBack)
@@ -1371,10 +1371,10 @@ Module modSheathHemlineShapes
         End If
         Xleng = LINELENGTH(BSideHem, BPanelHem)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1409,10 +1409,10 @@ Module modSheathHemlineShapes
         ' Measured on the unlowered points, as in the front.
         gdBHemline = LINELENGTH(BPanelHem, BCenterHem) + Xleng
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 3
                         gActiveCAD.SetLayer(-1, lyUBack)

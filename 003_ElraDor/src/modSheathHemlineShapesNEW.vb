@@ -44,7 +44,7 @@ Module modSheathHemlineShapesNEW
 		' Calculate hemline finish lengths based on waist style and
 		' hemline shape.
 		Select Case giGarmentType
-			Case 3
+			Case gtDress
 				Select Case udtStyle.ULength
 					Case 1
 						Select Case udtStyle.HemShape
@@ -275,7 +275,7 @@ Module modSheathHemlineShapesNEW
 								End Select
 						End Select
 				End Select
-			Case 8
+			Case gtSkirt
 				Select Case udtStyle.HemShape
 					Case 3
 						FrontFinLength = -udtSetting.FrontHemDepth
@@ -314,7 +314,7 @@ Module modSheathHemlineShapesNEW
 						SideBackFinLength = 0.0#
 						HemAllowance = udtSetting.HemWidth
 				End Select
-			Case 5
+			Case gtJumpsuit
 				Select Case udtStyle.ULength
 					Case 2
 						FrontFinLength = udtSetting.RaiseWaist
@@ -1104,7 +1104,7 @@ Module modSheathHemlineShapesNEW
 	''' </summary>
 	Friend Sub NEWGetDressWaistLength(ByRef FrontFinLength As Double, ByRef BackFinLength As Double)
 		Select Case giGarmentType
-			Case 3, 5
+			Case gtDress, gtJumpsuit
 				Select Case udtStyle.ULength
 					Case 1
 						FrontFinLength = 0.0#
@@ -1137,7 +1137,7 @@ Module modSheathHemlineShapesNEW
 		GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
 		Select Case giGarmentType
-			Case 3
+			Case gtDress
 				Select Case udtStyle.ULength
 					' Lengths 0 to 2 keep the side hem on the waist line at Y = 0, and only the
 					' centre drops. A length outside 0 to 4 leaves both points unchanged.
@@ -1201,7 +1201,7 @@ Module modSheathHemlineShapesNEW
 							FSideHem.Y = SideFrontFinLength
 						End If
 				End Select
-			Case 8
+			Case gtSkirt
 				CfHem.X = 0.0#
 				CfHem.Y = FrontFinLength - udtSetting.CfExtension
 				If udtStyle.HemlineSweep = DEGREE3 Then
@@ -1230,7 +1230,7 @@ Module modSheathHemlineShapesNEW
 		GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
 		Select Case giGarmentType
-			Case 3
+			Case gtDress
 				Select Case udtStyle.ULength
 					Case 1, 2
 						CbHem.X = -gdBodyWidth
@@ -1293,7 +1293,7 @@ Module modSheathHemlineShapesNEW
 							BSideHem.Y = SideBackFinLength
 						End If
 				End Select
-			Case 8
+			Case gtSkirt
 
 				Select Case udtStyle.HemShape
 					Case 7
@@ -1334,10 +1334,10 @@ Module modSheathHemlineShapesNEW
 		GetExtensions(FrontNeckExt, SideSeamLength)
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSSFront)
 				gActiveCAD.SetColor(-1, colUSSFront)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSSFront)
@@ -1375,10 +1375,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSFront)
 				gActiveCAD.SetColor(-1, colUSFront)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1430,10 +1430,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUFront)
 				gActiveCAD.SetColor(-1, colUFront)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUFront)
@@ -1498,10 +1498,10 @@ Module modSheathHemlineShapesNEW
 	''' </summary>
 	Friend Sub NEWSkirtBackPrincessPanelHemShapes(ByRef CbHem As modStructures.Point2d, ByRef BCenterHem As modStructures.Point2d, ByRef BPanelHem As modStructures.Point2d, ByRef WaistLeftDart As modStructures.Point2d, ByRef WaistRightDart As modStructures.Point2d, ByRef SideWaistRightDart As modStructures.Point2d, ByRef SideWaistLeftDart As modStructures.Point2d, ByRef BLDartPoint As modStructures.Point2d, ByRef SideBLDartPoint As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSSBack)
 				gActiveCAD.SetColor(-1, colUSSBack)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSSBack)
@@ -1535,10 +1535,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSBack)
 				gActiveCAD.SetColor(-1, colUSBack)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1580,10 +1580,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUBack)
 				gActiveCAD.SetColor(-1, colUBack)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUBack)
@@ -1653,10 +1653,10 @@ Module modSheathHemlineShapesNEW
 		GetExtensions(FrontNeckExt, SideSeamLength)
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSSFront)
 				gActiveCAD.SetColor(-1, colUSSFront)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSSFront)
@@ -1690,10 +1690,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSFront)
 				gActiveCAD.SetColor(-1, colUSFront)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1744,10 +1744,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUFront)
 				gActiveCAD.SetColor(-1, colUFront)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUFront)
@@ -1814,10 +1814,10 @@ Module modSheathHemlineShapesNEW
 
 		End Select
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSSBack)
 				gActiveCAD.SetColor(-1, colUSSBack)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSSBack)
@@ -1851,10 +1851,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUSBack)
 				gActiveCAD.SetColor(-1, colUSBack)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1898,10 +1898,10 @@ Module modSheathHemlineShapesNEW
 		'25 apr 08
 
 		Select Case giGarmentType
-			Case 2, 4, 7
+			Case gtTop, gtJacket, gtSheath
 				gActiveCAD.SetLayer(-1, lyUBack)
 				gActiveCAD.SetColor(-1, colUBack)
-			Case 3, 8
+			Case gtDress, gtSkirt
 				Select Case giComponentFlag
 					Case DEFAULT_FLAG, W_SECTION
 						gActiveCAD.SetLayer(-1, lyUBack)

@@ -152,14 +152,14 @@ Module modSheathKimonoStyles
 		End If
 
 		' Garment type 5 skips the skirt and the seam allowances on the body pieces.
-		If giGarmentType <> 5 Then
+		If giGarmentType <> gtJumpsuit Then
 			DrawSheathFrontSkirt(FSideWaist, FHip)
 		End If
 		dpP0.X = gdpFShldPt.X + 2
 		dpP0.Y = Depth + 2
 		gsPieceName = "Front"
 		DrawStyleText(dpP0, lyUFront)
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUFront, colUFront, True)
 		End If
 		' Only style 2, constructed through the arm depth, needs a gusset. It is drawn from each
@@ -334,14 +334,14 @@ Module modSheathKimonoStyles
 			SheathBackWaistDarts()
 		End If
 
-		If giGarmentType <> 5 Then
+		If giGarmentType <> gtJumpsuit Then
 			DrawSheathBackSkirt(BSideWaist, BHip)
 		End If
 		dpP0.X = -(gdBodyWidth - 3)
 		dpP0.Y = Depth + 2
 		gsPieceName = "Back"
 		DrawText(dpP0, lyUBack)
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUBack, colUBack, True)
 		End If
 		' The back is shifted left by twice SleeveLength plus 6 so that it clears the front's
@@ -524,7 +524,7 @@ Module modSheathKimonoStyles
 			SheathFrontWaistDarts()
 		End If
 
-		If giGarmentType <> 5 Then
+		If giGarmentType <> gtJumpsuit Then
 			DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 		End If
 		'************ PLACE FRONT PIECE DESCRIPTION 'FRONT' *************************
@@ -539,10 +539,10 @@ Module modSheathKimonoStyles
 		gsPieceName = "Side Front"
 		DrawText(dpP0, lyUSFront)
 
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUFront, colUFront, True)
 		End If
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUSFront, colUSFront, True)
 		End If
 		' Only the side front is moved. The front stays in place.
@@ -766,7 +766,7 @@ Module modSheathKimonoStyles
 			SheathBackWaistDarts()
 		End If
 
-		If giGarmentType <> 5 Then
+		If giGarmentType <> gtJumpsuit Then
 			DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
 		End If
 		'************ PLACE BACK PIECE DESCRIPTION 'BACK' *************************
@@ -781,10 +781,10 @@ Module modSheathKimonoStyles
 		gsPieceName = "Side Back"
 		DrawText(dpP0, lyUSBack)
 
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUBack, colUBack, True)
 		End If
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUSBack, colUSBack, True)
 		End If
 		' The back is moved 3 further than the side back, so the two pieces don't overlap. Each
@@ -1021,7 +1021,7 @@ Module modSheathKimonoStyles
 			SheathFrontWaistDarts()
 		End If
 
-		If giGarmentType <> 5 Then
+		If giGarmentType <> gtJumpsuit Then
 			DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 		End If
 		'************ PLACE FRONT PIECE DESCRIPTION 'FRONT' *************************
@@ -1090,7 +1090,7 @@ Module modSheathKimonoStyles
 		dpP1.X = FUDartPoint.X : dpP1.Y = FrontFinLength
 		' Garment type 3 with ULength 4 gets a solid hem edge. Every other case gets a marking
 		' line, plus the hem-width fold lines when seam allowance is on.
-		If giGarmentType = 3 And udtStyle.ULength = 4 Then
+		If giGarmentType = gtDress And udtStyle.ULength = 4 Then
 			AddLineBP(dpP0, dpP1)
 		Else
 			DrawMarkings(dpP0, dpP1)
@@ -1109,10 +1109,10 @@ Module modSheathKimonoStyles
 				DrawMarkings(dpP0, dpP1)
 			End If
 		End If
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUFront, colUFront, True)
 		End If
-		If giGarmentType <> 5 And (udtSetting.SeamAll > 0) Then
+		If giGarmentType <> gtJumpsuit And (udtSetting.SeamAll > 0) Then
 			AddSeams(lyUSFront, colUSFront, True)
 		End If
 		dpP0.X = -4 : dpP0.Y = 0

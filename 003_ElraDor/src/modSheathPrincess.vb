@@ -212,7 +212,7 @@ Module modSheathPrincess
                 SheathFrontWaistDarts()
             End If
             ' Garment type 5 gets no skirt part here and no seam allowances below.
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
@@ -221,11 +221,11 @@ Module modSheathPrincess
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
             ' Seam allowances are added per layer and only when SeamAll is positive.
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
@@ -320,7 +320,7 @@ Module modSheathPrincess
         If udtStyle.NumBTorsoDarts > 0 Then
             SheathBackWaistDarts()
         End If
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
@@ -328,12 +328,12 @@ Module modSheathPrincess
         gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
 
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
@@ -439,7 +439,7 @@ Module modSheathPrincess
             If udtStyle.NumFTorsoDarts > 0 Then
                 SheathFrontWaistDarts()
             End If
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
@@ -447,11 +447,11 @@ Module modSheathPrincess
             gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
@@ -535,7 +535,7 @@ Module modSheathPrincess
         If udtStyle.NumBTorsoDarts > 0 Then
             SheathBackWaistDarts()
         End If
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
@@ -543,11 +543,11 @@ Module modSheathPrincess
         gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
@@ -637,7 +637,7 @@ Module modSheathPrincess
             If udtStyle.NumFTorsoDarts > 0 Then
                 SheathFrontWaistDarts()
             End If
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
@@ -645,11 +645,11 @@ Module modSheathPrincess
             gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
@@ -725,7 +725,7 @@ Module modSheathPrincess
         If udtStyle.NumBTorsoDarts > 0 Then
             SheathBackWaistDarts()
         End If
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
@@ -733,11 +733,11 @@ Module modSheathPrincess
         gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
@@ -861,7 +861,7 @@ Module modSheathPrincess
             dpP1.X = SideWaistLeftDart.X - 1 : dpP1.Y = FrontFinLength + 3
             DrawGrainline(dpP0, dpP1)
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessPanelFrontSkirt(FUDartPoint, SideFUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, FSideWaist, FHip)
             End If
@@ -871,15 +871,15 @@ Module modSheathPrincess
             gsPieceName = "Front Center Panel" : DrawText(dpP0, lyUSFront)
             dpP0.X = FArmDepth.X + 1 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSSFront, colUSSFront, True)
             End If
@@ -983,7 +983,7 @@ Module modSheathPrincess
         dpP1.X = BArmDepth.X - 2 : dpP1.Y = BackFinLength + 3
         DrawGrainline(dpP0, dpP1)
 
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessPanelBackSkirt(BUDartPoint, SideBUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, BSideWaist, BHip)
         End If
@@ -993,15 +993,15 @@ Module modSheathPrincess
         gsPieceName = "Back Center Panel" : DrawText(dpP0, lyUSBack)
         dpP0.X = BArmDepth.X - 3 : dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSSBack)
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSSBack, colUSSBack, True)
         End If
@@ -1097,7 +1097,7 @@ Module modSheathPrincess
             If udtStyle.NumFTorsoDarts > 0 Then
                 SheathFrontWaistDarts()
             End If
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
@@ -1105,11 +1105,11 @@ Module modSheathPrincess
             gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
@@ -1182,7 +1182,7 @@ Module modSheathPrincess
         If udtStyle.NumBTorsoDarts > 0 Then
             SheathBackWaistDarts()
         End If
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
@@ -1191,12 +1191,12 @@ Module modSheathPrincess
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
 
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
 
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
@@ -1322,7 +1322,7 @@ Module modSheathPrincess
             dpP1.X = SideWaistLeftDart.X - 1 : dpP1.Y = FrontFinLength + 3
             DrawGrainline(dpP0, dpP1)
 
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessPanelFrontSkirt(FUDartPoint, SideFUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, FSideWaist, FHip)
             End If
@@ -1332,15 +1332,15 @@ Module modSheathPrincess
             gsPieceName = "Front Center Panel" : DrawText(dpP0, lyUSFront)
             dpP0.X = FArmDepth.X + 1 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSSFront, colUSSFront, True)
             End If
@@ -1442,7 +1442,7 @@ Module modSheathPrincess
         dpP0.X = BArmDepth.X - 2 : dpP0.Y = BArmDepth.Y - 2
         dpP1.X = BArmDepth.X - 2 : dpP1.Y = BackFinLength + 3
         DrawGrainline(dpP0, dpP1)
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessPanelBackSkirt(BUDartPoint, SideBUDartPoint, WaistRightDart, SideWaistRightDart, WaistLeftDart, SideWaistLeftDart, BSideWaist, BHip)
         End If
@@ -1452,15 +1452,15 @@ Module modSheathPrincess
         gsPieceName = "Back Center Panel" : DrawText(dpP0, lyUSBack)
         dpP0.X = BArmDepth.X - 3 : dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSSBack)
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSSBack, colUSSBack, True)
         End If
@@ -1706,11 +1706,11 @@ Module modSheathPrincess
             gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 4 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
@@ -1807,7 +1807,7 @@ Module modSheathPrincess
         dpP0.X = WaistRightDart.X : dpP0.Y = 0
         AddLineBP(BUDartPoint, dpP0)
 
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
@@ -1815,11 +1815,11 @@ Module modSheathPrincess
         gsPieceName = "Back" : DrawText(dpP0, lyUBack)
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If
@@ -1893,7 +1893,7 @@ Module modSheathPrincess
             ' Garment type 3 gets a plain bottom line. All other types get a hemline, with its
             ' length kept in gdFHemline and a hem allowance when SeamAll is positive.
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     dpP0.X = 0 : dpP0.Y = FrontFinLength
                     dpP1.X = ArmscyeTop.X : dpP1.Y = FrontFinLength
                     AddLineBP(dpP0, dpP1)
@@ -1914,7 +1914,7 @@ Module modSheathPrincess
                     End If
             End Select
 
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
@@ -1981,7 +1981,7 @@ Module modSheathPrincess
         AddArcBP(dpP0, dpP1, dpP2)
 
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 dpP0.X = -gdBodyWidth : dpP0.Y = FrontFinLength
                 dpP1.X = ArmscyeTop.X : dpP1.Y = FrontFinLength
                 AddLineBP(dpP0, dpP1)
@@ -2000,7 +2000,7 @@ Module modSheathPrincess
                 End If
 
         End Select
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
@@ -2078,7 +2078,7 @@ Module modSheathPrincess
         DrawGrainline(dpP0, dpP1)
 
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 dpP0.X = FArmPoint.X : dpP0.Y = FrontFinLength
                 dpP1.X = BArmPoint.X : dpP1.Y = FrontFinLength
                 AddLineBP(dpP0, dpP1)
@@ -2104,7 +2104,7 @@ Module modSheathPrincess
         gdFHemline = gdFHemline + LegLength / 2
         gdBHemline = gdBHemline + LegLength / 2
 
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSFront, colUSFront, True)
         End If
@@ -2215,7 +2215,7 @@ Module modSheathPrincess
             If udtStyle.NumFTorsoDarts > 0 Then
                 SheathFrontWaistDarts()
             End If
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
             Else
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
@@ -2223,11 +2223,11 @@ Module modSheathPrincess
             gsPieceName = "Front" : DrawStyleText(dpP0, lyUFront)
             dpP0.X = FArmDepth.X + 2 : dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front" : DrawText(dpP0, lyUSFront)
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+            If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
             Else
                 AddSeams(lyUSFront, colUSFront, True)
             End If
@@ -2317,7 +2317,7 @@ Module modSheathPrincess
         If udtStyle.NumBTorsoDarts > 0 Then
             SheathBackWaistDarts()
         End If
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
         Else
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
@@ -2326,11 +2326,11 @@ Module modSheathPrincess
         dpP0.X = BUDartPoint.X + 2 : dpP0.Y = BUDartPoint.Y + 1
         gsPieceName = "Side Back" : DrawText(dpP0, lyUSBack)
 
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType = 5 Or udtSetting.SeamAll <= 0 Then
+        If giGarmentType = gtJumpsuit Or udtSetting.SeamAll <= 0 Then
         Else
             AddSeams(lyUSBack, colUSBack, True)
         End If

@@ -149,9 +149,9 @@ Friend Module modSheathRaglanStyles
 
             If udtStyle.NumFTorsoDarts > 0 Then SheathFrontWaistDarts()
 
-            If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then DrawSheathFrontSkirt(FSideWaist, FHip)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUFront, colUFront, True)
 
             'Draw back pattern shape
             SheathRaglanBack()
@@ -233,7 +233,7 @@ Friend Module modSheathRaglanStyles
 
         If udtStyle.NumBTorsoDarts > 0 Then SheathBackWaistDarts()               'add dart to back waist
 
-        If giGarmentType <> 5 Then DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
@@ -241,7 +241,7 @@ Friend Module modSheathRaglanStyles
         gsPieceName = "Back"
         DrawText(dpP0, lyUBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then AddSeams(lyUBack, colUBack, True)
 
         'separate pieces
         GetSeparatePiecesBackOffset(dpP0)
@@ -391,7 +391,7 @@ Friend Module modSheathRaglanStyles
             If udtStyle.NumFTorsoDarts > 0 Then SheathFrontWaistDarts()
 
             'draw skirt, front skirt on mid front for English dart
-            If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then DrawSheathFrontSkirt(FSideWaist, FHip)
 
             'add text for piece
             dpP0.X = gdpFShldPt.X + 2
@@ -599,7 +599,7 @@ Friend Module modSheathRaglanStyles
         If udtStyle.NumBTorsoDarts > 0 Then SheathBackWaistDarts()
 
         'coped down version of front skirt
-        If giGarmentType <> 5 Then DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = 0                  'sets where pieces will be aligned
         dpP0.Y = FTopWrist.Y

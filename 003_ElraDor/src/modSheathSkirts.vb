@@ -97,7 +97,7 @@ Module modSheathSkirts
                 ' Garment type 3 with ULength 4 always gets the straight skirt, whatever
                 ' HemlineSweep holds.
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 4
                                 Call SheathStraightSkirtFront(FSideWaist, FHip)
@@ -155,7 +155,7 @@ Module modSheathSkirts
                 End Select
             Case Else
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 4
                                 Call SheathStraightSkirtBack(BSideWaist, BHip)
@@ -193,7 +193,7 @@ Module modSheathSkirts
                 Call SheathPrincessShirtTailHemShapeFront(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             Case Else
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 4
                                 Call SheathPrincessStraightSkirtFront(WaistRightDart, WaistLeftDart, FUDartPoint, FSideWaist, FHip)
@@ -221,7 +221,7 @@ Module modSheathSkirts
                 Call SheathPrincessShirtTailHemShapeBack(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
             Case Else
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 4
                                 Call SheathPrincessStraightSkirtBack(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
@@ -260,7 +260,7 @@ Module modSheathSkirts
                                             ByRef FSideWaist As modStructures.Point2d,
                                             ByVal FHip As Double)
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Call SheathPrincessPanelStraightSkirtFront(WaistRightDart, WaistLeftDart, SideWaistRightDart, SideWaistLeftDart, FUDartPoint, SideFUDartPoint, FSideWaist, FHip)
             Case Else
                 Select Case udtStyle.HemlineSweep
@@ -283,7 +283,7 @@ Module modSheathSkirts
                                             ByRef BSideWaist As modStructures.Point2d,
                                             ByVal BHip As Double)
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Call SheathPrincessPanelStraightSkirtBack(BUDartPoint, SideBUDartPoint, WaistRightDart, WaistLeftDart, SideWaistRightDart, SideWaistLeftDart, BSideWaist, BHip)
             Case Else
                 Select Case udtStyle.HemlineSweep
@@ -309,13 +309,13 @@ Module modSheathSkirts
                 Call SheathStraightSkirtFrontForSidePlacket(FSideWaist, FHip, lyUFront, colUFront)
             Case Else
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         ' Chooses the layer and colour for the drawing calls that follow. Garment
                         ' types not listed, and type 3 or 8 with component flags other than 1, 2,
                         ' 3 or 5, keep whatever layer was chosen before.
                         gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUFront)
@@ -331,7 +331,7 @@ Module modSheathSkirts
                     ' For shorts (type 3 with ULength 3) both the waist X and the hip X come from
                     ' gdpFSideWaist. FSideWaist is ByRef, so the caller's side waist point is
                     ' overwritten as well.
-                    If giGarmentType = 3 And udtStyle.ULength = 3 Then
+                    If giGarmentType = gtDress And udtStyle.ULength = 3 Then
                         ' Altering Hip Line for Shorts that uses the standard front waist fit
                         FSideWaist.X = gdpFSideWaist.X
                         FSideHip.X = gdpFSideWaist.X
@@ -346,7 +346,7 @@ Module modSheathSkirts
                 ' Hip-line markings from centre front are drawn only for garment type 1, and only
                 ' when the hem falls below the hip line.
                 If FSideHem.Y < -udtSetting.HipDepth Then
-                    If giGarmentType = 1 Then
+                    If giGarmentType = gtSloper Then
                         dpP0.X = 0
                         dpP0.Y = FSideHip.Y
                         Call DrawMarkings(dpP0, FSideHip)
@@ -535,7 +535,7 @@ Module modSheathSkirts
                 ' Garment type 3 with ULength 4 always uses the plain hem shapes. A "Cut On" train
                 ' is drawn only for other lengths.
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         If udtStyle.ULength = 4 Then
                             SkirtFrontHemShapes(CfHem, FSideHem)
                         Else
@@ -581,10 +581,10 @@ Module modSheathSkirts
                 SheathStraightSkirtBackForSidePlacket(BSideWaist, BHip, lyUBack, colUBack)
             Case Else
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUBack)
@@ -595,7 +595,7 @@ Module modSheathSkirts
                         End Select
                 End Select
                 If udtStyle.WaistFit = 3 Then
-                    If giGarmentType = 3 And udtStyle.ULength = 3 Then
+                    If giGarmentType = gtDress And udtStyle.ULength = 3 Then
                         ' Altering Hip Line for Shorts that uses the standard front waist fit
                         BSideWaist.X = gdpBSideWaist.X
                         BSideHip.X = gdpBSideWaist.X
@@ -607,7 +607,7 @@ Module modSheathSkirts
                 ' Back hip markings run from centre back at -gdBodyWidth, and only for garment
                 ' type 1 with a hem below the hip.
                 If BSideHem.Y < -udtSetting.HipDepth Then
-                    If giGarmentType = 1 Then
+                    If giGarmentType = gtSloper Then
                         dpP0.X = -gdBodyWidth
                         dpP0.Y = BSideHip.Y
                         Call DrawMarkings(dpP0, BSideHip)
@@ -765,7 +765,7 @@ Module modSheathSkirts
                     End If
                 End If
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         If udtStyle.ULength = 4 Then
                             SkirtBackHemShapes(dpBHem, BSideHem)
                         Else
@@ -787,7 +787,7 @@ Module modSheathSkirts
                 ' For garment type 3 the back kick pleat is drawn only for component 5. It is
                 ' placed from the back side hem level.
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         If giComponentFlag = 5 Then
                             If udtStyle.BKickPleat Then
                                 Call DrawBackKickPleat(BSideHem.Y)
@@ -844,10 +844,10 @@ Module modSheathSkirts
         ' dNeckOffset is only read for neckline 29 below.
         Call GetExtensions(dNeckOffset, dNeckAngle)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUFront)
@@ -973,10 +973,10 @@ Module modSheathSkirts
     ''' </summary>
     Friend Sub SheathFlaredSkirtBack(ByRef CbHem As modStructures.Point2d, ByRef BSideWaist As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUBack)
@@ -1111,7 +1111,7 @@ Module modSheathSkirts
                 ' The dart end starts at -LFDartLength and is moved only if the hem rises above
                 ' it.
                 FLDartPoint.Y = -udtSetting.LFDartLength
-                If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                     ' Controlling WaistLine style at FRONT
                     Select Case udtStyle.FWaistStyle
                         Case 1
@@ -1147,7 +1147,7 @@ Module modSheathSkirts
                 ' The side-front layer is chosen after the dart point is settled. Garment type 3
                 ' with a length other than ULength 4 uses 109; all other cases use 102.
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 4
                                 gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1239,7 +1239,7 @@ Module modSheathSkirts
                 If udtMeas.SeatedFigure And Not udtStyle.ULength = 4 Then
                     If udtSetting.FinLength > (udtSetting.HipDepth + 4) Then
                         Select Case giGarmentType
-                            Case 3
+                            Case gtDress
                                 Select Case udtStyle.ULength
                                     Case 4
                                         gActiveCAD.SetLayer(-1, lyUFront)
@@ -1270,7 +1270,7 @@ Module modSheathSkirts
                         dpP1.Y = FSideHip.Y - 0.5
                         Call DrawMarkings(dpP0, dpP1)
                         Select Case giGarmentType
-                            Case 3
+                            Case gtDress
                                 Select Case udtStyle.ULength
                                     Case 4
                                         gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1289,7 +1289,7 @@ Module modSheathSkirts
                     End If
                 End If
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         If udtStyle.ULength = 4 Then
                             Call SkirtFrontPrincessHemShapes(dpFHem, FCenterHem, WaistRightDart, WaistLeftDart, FLDartPoint, FSideHip, FSideHem)
                         Else
@@ -1298,7 +1298,7 @@ Module modSheathSkirts
                                     ' With TrainStyle 1 on garment type 3, the train and hem
                                     ' shapes are drawn only for ULength 3. Other lengths draw
                                     ' neither.
-                                    If giGarmentType = 3 And udtStyle.ULength = 3 Then
+                                    If giGarmentType = gtDress And udtStyle.ULength = 3 Then
                                         Call CutOnTrainPrincessFront(dpFHem, FCenterHem, FSideHem)
                                         Call SkirtFrontPrincessHemShapes(dpFHem, FCenterHem, WaistRightDart, WaistLeftDart, FLDartPoint, FSideHip, FSideHem)
                                     End If
@@ -1338,7 +1338,7 @@ Module modSheathSkirts
                     BSideHip.Y = -udtSetting.HipDepth
                 End If
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 CalcBackSkirtHemline(dpBHem, BSideHip, BSideHem)
@@ -1365,7 +1365,7 @@ Module modSheathSkirts
                 ' Getting the Intersection of Hemline with the Dart Line
                 BLDartPoint.X = BLDartPoint.X
                 BLDartPoint.Y = -udtSetting.LBDartLength
-                If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                     ' Controlling WaistLine style at BACK
                     Select Case udtStyle.BWaistStyle
                         Case 1
@@ -1395,7 +1395,7 @@ Module modSheathSkirts
                     End If
                 End If
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.ULength
                             Case 4
                                 gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1484,20 +1484,20 @@ Module modSheathSkirts
                     End If
                 End If
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         If udtStyle.ULength = 4 Then
                             Call SkirtBackPrincessHemShapes(dpBHem, BCenterHem, WaistLeftDart, WaistRightDart, BLDartPoint, BSideHip, BSideHem)
                         Else
                             Select Case udtStyle.TrainStyle
                                 Case 1
-                                    If giGarmentType = 3 And udtStyle.ULength = 3 Then
+                                    If giGarmentType = gtDress And udtStyle.ULength = 3 Then
                                         Call CutOnTrainPrincessBack(dpBHem, BCenterHem, BSideHem)
                                         Call SkirtBackPrincessHemShapes(dpBHem, BCenterHem, WaistLeftDart, WaistRightDart, BLDartPoint, BSideHip, BSideHem)
                                     End If
                                 Case Else
                                     ' Yoked shorts (type 3, ULength 3) draw no back hem shape
                                     ' here.
-                                    If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
+                                    If giGarmentType = gtDress And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
                                         ' do Nothing
                                     Else
                                         Call SkirtBackPrincessHemShapes(dpBHem, BCenterHem, WaistLeftDart, WaistRightDart, BLDartPoint, BSideHip, BSideHem)
@@ -1533,10 +1533,10 @@ Module modSheathSkirts
             FSideHem.Y = 0
             'Front Flared Princess Skirt
             Select Case giGarmentType
-                Case 1, 2, 4, 7
+                Case gtSloper, gtTop, gtJacket, gtSheath
                     gActiveCAD.SetLayer(-1, lyUSFront)
                     gActiveCAD.SetColor(-1, colUSFront)
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case giComponentFlag
                         Case 1, 2, 3
                             gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1569,7 +1569,7 @@ Module modSheathSkirts
                 ' Each gore edge is turned by an angle worked from a third of HemFlare. For
                 ' example, HemFlare 3 gives each edge the angle for 1 unit over its leg.
                 dAngle = INCHtoRAD(FSideWaist, dpP1, udtSetting.HemFlare / 3)
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     ' Garment type 3 skips the waist-to-dart-point leg but still marks the dart
                     ' point.
                     Call AddLineBP(WaistLeftDart, FLDartPoint)
@@ -1605,7 +1605,7 @@ Module modSheathSkirts
                     SideHemDart.Y = FLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideFrontHem)
                     Call LinePt(SideHemDart, SideFrontHem, LegLength, dAngle, SideFrontHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistLeftDart, FLDartPoint)
                     End If
                     Call AddLineBP(SideHemDart, SideFrontHem)
@@ -1615,7 +1615,7 @@ Module modSheathSkirts
                     SideHemDart.Y = FLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideFrontHem)
                     Call LinePt(SideHemDart, SideFrontHem, LegLength, dAngle, SideFrontHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistLeftDart, FLDartPoint)
                     End If
                     Call AddLineBP(SideHemDart, SideFrontHem)
@@ -1641,7 +1641,7 @@ Module modSheathSkirts
                     SideHemDart.Y = FSideHip.Y
                     LegLength = LINELENGTH(SideHemDart, SideFrontHem)
                     Call LinePt(SideHemDart, SideFrontHem, LegLength, dAngle, SideFrontHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistLeftDart, FLDartPoint)
                     End If
                     Call AddLineBP(FLDartPoint, SideHemDart)
@@ -1651,7 +1651,7 @@ Module modSheathSkirts
                     SideHemDart.Y = FLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideFrontHem)
                     Call LinePt(SideHemDart, SideFrontHem, LegLength, dAngle, SideFrontHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistLeftDart, FLDartPoint)
                     End If
                     Call AddLineBP(SideHemDart, SideFrontHem)
@@ -1689,10 +1689,10 @@ Module modSheathSkirts
             ' centre hem is added below when it is drawn.
             gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
             Select Case giGarmentType
-                Case 1, 2, 4, 7
+                Case gtSloper, gtTop, gtJacket, gtSheath
                     gActiveCAD.SetLayer(-1, lyUFront)
                     gActiveCAD.SetColor(-1, colUFront)
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case giComponentFlag
                         Case 1, 2, 3
                             gActiveCAD.SetLayer(-1, lyUFront)
@@ -1706,7 +1706,7 @@ Module modSheathSkirts
             ' the centre edge turns from the dart point. For deeper flares it first runs straight
             ' down to SideHemDart.
             If udtSetting.FlareDepth = 0 Then
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistRightDart, FLDartPoint)
                 End If
                 Call FilledRectangleMarking(FLDartPoint)
@@ -1716,7 +1716,7 @@ Module modSheathSkirts
                 Call LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
                 Call AddLineBP(FLDartPoint, FCenterHem)
             ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistRightDart, FLDartPoint)
                 End If
                 Call FilledRectangleMarking(FLDartPoint)
@@ -1726,7 +1726,7 @@ Module modSheathSkirts
                 Call LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
                 Call AddLineBP(FLDartPoint, FCenterHem)
             Else
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistRightDart, FLDartPoint)
                 End If
                 Call FilledRectangleMarking(FLDartPoint)
@@ -1770,10 +1770,10 @@ Module modSheathSkirts
             BSideHip.Y = -udtSetting.HipDepth
             'Back Flared Princess Skirt
             Select Case giGarmentType
-                Case 1, 2, 4, 7
+                Case gtSloper, gtTop, gtJacket, gtSheath
                     gActiveCAD.SetLayer(-1, lyUSBack)
                     gActiveCAD.SetColor(-1, colUSBack)
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case giComponentFlag
                         Case 1, 2, 3
                             gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1804,7 +1804,7 @@ Module modSheathSkirts
                 ' The back gore edges use a third of HemFlare each, the same as the front
                 ' princess.
                 dAngle = INCHtoRAD(BSideWaist, dpP1, udtSetting.HemFlare / 3)
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistRightDart, BLDartPoint)
                 End If
                 Call FilledCircleMarking(BLDartPoint)
@@ -1836,7 +1836,7 @@ Module modSheathSkirts
                     SideHemDart.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistRightDart, BLDartPoint)
                     End If
                     Call AddLineBP(SideHemDart, SideBackHem)
@@ -1846,7 +1846,7 @@ Module modSheathSkirts
                     SideHemDart.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistRightDart, BLDartPoint)
                     End If
                     Call AddLineBP(SideHemDart, SideBackHem)
@@ -1867,7 +1867,7 @@ Module modSheathSkirts
                     SideHemDart.Y = BSideHip.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistRightDart, BLDartPoint)
                     End If
                     Call AddLineBP(BLDartPoint, SideHemDart)
@@ -1877,7 +1877,7 @@ Module modSheathSkirts
                     SideHemDart.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideHemDart, SideBackHem)
                     Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
-                    If giGarmentType <> 3 Then
+                    If giGarmentType <> gtDress Then
                         Call AddLineBP(WaistRightDart, BLDartPoint)
                     End If
                     Call AddLineBP(SideHemDart, SideBackHem)
@@ -1911,10 +1911,10 @@ Module modSheathSkirts
             ' hem length gdHemLength is added once it is measured at the end of this routine.
             gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
             Select Case giGarmentType
-                Case 1, 2, 4, 7
+                Case gtSloper, gtTop, gtJacket, gtSheath
                     gActiveCAD.SetLayer(-1, lyUBack)
                     gActiveCAD.SetColor(-1, colUBack)
-                Case 3, 8
+                Case gtDress, gtSkirt
                     Select Case giComponentFlag
                         Case 1, 2, 3
                             gActiveCAD.SetLayer(-1, lyUBack)
@@ -1925,7 +1925,7 @@ Module modSheathSkirts
                     End Select
             End Select
             If udtSetting.FlareDepth = 0 Then
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistLeftDart, BLDartPoint)
                 End If
                 Call FilledCircleMarking(BLDartPoint)
@@ -1935,7 +1935,7 @@ Module modSheathSkirts
                 Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 Call AddLineBP(BLDartPoint, BCenterHem)
             ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistLeftDart, BLDartPoint)
                 End If
                 Call FilledCircleMarking(BLDartPoint)
@@ -1945,7 +1945,7 @@ Module modSheathSkirts
                 Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 Call AddLineBP(BLDartPoint, BCenterHem)
             Else
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(WaistLeftDart, BLDartPoint)
                 End If
                 Call FilledCircleMarking(BLDartPoint)
@@ -1993,7 +1993,7 @@ Module modSheathSkirts
         gActiveCAD.SetColor(-1, colUFront)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             ' Garment type 3 ends at the hip less RaiseWaist, so HipDepth 8 and RaiseWaist 1 give
             ' -7, and its hem allowance is SeamAll. Other garments use FinLength and HemWidth.
             FrontFinLength = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
@@ -2137,7 +2137,7 @@ Module modSheathSkirts
         gActiveCAD.SetColor(-1, colUFront)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             FrontFinLength = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
             HemAllowance = udtSetting.SeamAll
         Else
@@ -2411,7 +2411,7 @@ Module modSheathSkirts
         ' dp2 marks the side panel's dart edge at hem level for the panel hem shapes.
         dp2.Y = FSideHem.Y
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 4
                         gActiveCAD.SetLayer(-1, lyUSSFront)
@@ -2428,7 +2428,7 @@ Module modSheathSkirts
             CalcFrontSideHemInt(FSideWaist, FSideHip, FSideHem)
             ' For garments other than type 3 and lengths other than ULength 4, the side hem is
             ' dropped to -FinLength after the intersection.
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 FSideHem.Y = -udtSetting.FinLength
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
@@ -2447,7 +2447,7 @@ Module modSheathSkirts
                 If FSideWaist.Y <> FSideHem.Y Then Call AddLineBP(FSideWaist, FSideHem)
             End If
         ElseIf FSideHem.Y = -udtSetting.HipDepth Then
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 FSideHem.Y = -udtSetting.FinLength
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
@@ -2487,7 +2487,7 @@ Module modSheathSkirts
         Else
             dpP1.X = FSideHip.X
             dpP1.Y = FSideHip.Y + 0.25
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 FSideHem.Y = -udtSetting.FinLength
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
@@ -2540,7 +2540,7 @@ Module modSheathSkirts
         dp2.X = SideBUDartPoint.X
         dp2.Y = BSideHem.Y
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 4
                         gActiveCAD.SetLayer(-1, lyUSSBack)
@@ -2555,7 +2555,7 @@ Module modSheathSkirts
         End Select
         If BSideHem.Y >= -udtSetting.LBDartLength Then
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 BSideHem.Y = -udtSetting.FinLength
             End If
             If BSideWaist.X > BSideHem.X Then
@@ -2570,7 +2570,7 @@ Module modSheathSkirts
                 End If
             End If
         ElseIf BSideHem.Y = -udtSetting.HipDepth Then
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 BSideHem.Y = -udtSetting.FinLength
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
@@ -2586,14 +2586,14 @@ Module modSheathSkirts
                     End If
                 End If
             Else
-                If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+                If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                     BSideHem.Y = -udtSetting.FinLength
                 End If
                 If BSideWaist.Y <> BSideHem.Y Then Call AddLineBP(BSideWaist, BSideHem)
             End If
         ElseIf BSideHem.Y > -udtSetting.HipDepth Then
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 BSideHem.Y = -udtSetting.FinLength
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
@@ -2609,7 +2609,7 @@ Module modSheathSkirts
                     End If
                 End If
             Else
-                If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+                If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                     BSideHem.Y = -udtSetting.FinLength
                 End If
                 If BSideWaist.Y <> BSideHem.Y Then Call AddLineBP(BSideWaist, BSideHem)
@@ -2617,7 +2617,7 @@ Module modSheathSkirts
         Else
             dpP1.X = BSideHip.X
             dpP1.Y = BSideHip.Y + 0.25
-            If giGarmentType <> 3 And Not udtStyle.ULength = 4 Then
+            If giGarmentType <> gtDress And Not udtStyle.ULength = 4 Then
                 BSideHem.Y = -udtSetting.FinLength
             End If
             If BSideWaist.X > dpP1.X Then
@@ -2669,10 +2669,10 @@ Module modSheathSkirts
         FSideHem.X = -FHip
         FSideHem.Y = 0
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSFront)
                 gActiveCAD.SetColor(-1, colUSSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSSFront)
@@ -2699,7 +2699,7 @@ Module modSheathSkirts
             ' HemFlare 5 gives each edge the angle for 1 unit over its leg.
             dAngle = INCHtoRAD(FSideWaist, dpP1, udtSetting.HemFlare / 5)
             'If to hide left dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(SideWaistLeftDart, SideFLDartPoint)
             End If
             Call FilledRectangleMarking(SideFLDartPoint)
@@ -2735,7 +2735,7 @@ Module modSheathSkirts
                 Call LinePt(SideHemDart, dp2, LegLength, dAngle, dp2)
                 dp2.Y = FSideHem.Y
                 'If to hide left dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistLeftDart, SideFLDartPoint)
                 End If
                 Call AddLineBP(SideHemDart, dp2)
@@ -2747,7 +2747,7 @@ Module modSheathSkirts
                 Call LinePt(SideHemDart, dp2, LegLength, dAngle, dp2)
                 dp2.Y = FSideHem.Y
                 'If to hide left dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistLeftDart, SideFLDartPoint)
                 End If
                 Call AddLineBP(SideHemDart, dp2)
@@ -2773,7 +2773,7 @@ Module modSheathSkirts
                 Call LinePt(SideHemDart, dp2, LegLength, dAngle, dp2)
                 dp2.Y = FSideHem.Y
                 'If to hide left dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistLeftDart, SideFLDartPoint)
                 End If
                 Call AddLineBP(SideFLDartPoint, SideHemDart)
@@ -2785,7 +2785,7 @@ Module modSheathSkirts
                 Call LinePt(SideHemDart, dp2, LegLength, dAngle, dp2)
                 dp2.Y = FSideHem.Y
                 'If to hide left dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistLeftDart, SideFLDartPoint)
                 End If
                 Call AddLineBP(SideHemDart, dp2)
@@ -2821,10 +2821,10 @@ Module modSheathSkirts
         ' Each panel's straight hem length is kept so the three can be summed into gdFHemline.
         dSideHemLength = LINELENGTH(FSideHem, dp2)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSFront)
                 gActiveCAD.SetColor(-1, colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSFront)
@@ -2849,11 +2849,11 @@ Module modSheathSkirts
             dpP1.Y = dpSideHem.Y
             dAngle = INCHtoRAD(SideFLDartPoint, dpP1, udtSetting.HemFlare / 5)
             'If to hide right dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(SideWaistRightDart, SideFLDartPoint)
             End If
             'If to hide left dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistLeftDart, FLDartPoint)
             End If
             Call FilledRectangleMarking(FLDartPoint)
@@ -2882,7 +2882,7 @@ Module modSheathSkirts
             Call LinePt(SideHemDart, SideFrontHem, LegLength, dAngle, SideFrontHem)
             SideFrontHem.Y = dpSideHem.Y
             'If to hide left dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistLeftDart, FLDartPoint)
             End If
             Call AddLineBP(FLDartPoint, SideHemDart)
@@ -2912,10 +2912,10 @@ Module modSheathSkirts
         Call DrawHemline(dpSideHem, SideFrontHem)
         dSideFrontHemLength = LINELENGTH(dpSideHem, SideFrontHem)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUFront)
                 gActiveCAD.SetColor(-1, colUFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUFront)
@@ -2926,7 +2926,7 @@ Module modSheathSkirts
                 End Select
         End Select
         If udtSetting.FlareDepth = 0 Then
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistRightDart, FLDartPoint)
             End If
             Call FilledRectangleMarking(FLDartPoint)
@@ -2939,7 +2939,7 @@ Module modSheathSkirts
             FCenterHem.Y = FrontFinLength
             Call AddLineBP(FLDartPoint, FCenterHem)
         ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistRightDart, FLDartPoint)
             End If
             Call FilledRectangleMarking(FLDartPoint)
@@ -2950,7 +2950,7 @@ Module modSheathSkirts
             FCenterHem.Y = FrontFinLength
             Call AddLineBP(FLDartPoint, FCenterHem)
         Else
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistRightDart, FLDartPoint)
             End If
             Call FilledRectangleMarking(FLDartPoint)
@@ -3002,10 +3002,10 @@ Module modSheathSkirts
         BSideHip.X = -(gdBodyWidth - BHip)
         BSideHip.Y = -udtSetting.HipDepth
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSBack)
                 gActiveCAD.SetColor(-1, colUSSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSSBack)
@@ -3030,7 +3030,7 @@ Module modSheathSkirts
             ' The back panel edges use a fifth of HemFlare each, the same as the front panels.
             dAngle = INCHtoRAD(BSideWaist, dpP1, udtSetting.HemFlare / 5)
             'If to hide right dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
             End If
             Call FilledCircleMarking(SideBLDartPoint)
@@ -3061,7 +3061,7 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(SideHemDart, dp2)
                 Call LinePt(SideHemDart, dp2, LegLength, -dAngle, dp2)
                 'If to hide right dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
                 End If
                 Call AddLineBP(SideHemDart, dp2)
@@ -3097,7 +3097,7 @@ Module modSheathSkirts
                 ' hems join.
                 dp2.Y = BSideHem.Y
                 'If to hide right dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
                 End If
                 Call AddLineBP(SideBLDartPoint, SideHemDart)
@@ -3109,7 +3109,7 @@ Module modSheathSkirts
                 Call LinePt(SideHemDart, dp2, LegLength, -dAngle, dp2)
                 dp2.Y = BSideHem.Y
                 'If to hide right dart
-                If giGarmentType <> 3 Then
+                If giGarmentType <> gtDress Then
                     Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
                 End If
                 Call AddLineBP(SideHemDart, dp2)
@@ -3144,10 +3144,10 @@ Module modSheathSkirts
         Call DrawHemline(BSideHem, dp2)
         dSideHemLength = LINELENGTH(BSideHem, dp2)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSBack)
                 gActiveCAD.SetColor(-1, colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSBack)
@@ -3173,11 +3173,11 @@ Module modSheathSkirts
             dpP1.Y = dpSideHem.Y
             dAngle = INCHtoRAD(SideBLDartPoint, dpP1, udtSetting.HemFlare / 5)
             'If to hide right dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistRightDart, BLDartPoint)
             End If
             'If to hide left dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(SideWaistLeftDart, SideBLDartPoint)
             End If
             Call FilledCircleMarking(BLDartPoint)
@@ -3206,7 +3206,7 @@ Module modSheathSkirts
             Call LinePt(SideHemDart, SideBackHem, LegLength, -dAngle, SideBackHem)
             SideBackHem.Y = dpSideHem.Y
             'If to hide right dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistRightDart, BLDartPoint)
             End If
             Call AddLineBP(BLDartPoint, SideHemDart)
@@ -3237,10 +3237,10 @@ Module modSheathSkirts
         Call DrawHemline(dpSideHem, SideBackHem)
         dSideBackHemLength = LINELENGTH(dpSideHem, SideBackHem)
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack)
                 gActiveCAD.SetColor(-1, colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUBack)
@@ -3252,7 +3252,7 @@ Module modSheathSkirts
         End Select
         If udtSetting.FlareDepth = 0 Then
             'If to hide left dart
-            If giGarmentType <> 3 Then
+            If giGarmentType <> gtDress Then
                 Call AddLineBP(WaistLeftDart, BLDartPoint)
             End If
             Call FilledCircleMarking(BLDartPoint)

@@ -215,7 +215,7 @@ Module modSheathStyles
 			'----------------------------------------------------------------------------------
 			modMarkings.DrawBustPt(BustAdj)
 
-			If modGlobals.giGarmentType = 1 Then ' Single front marking and front waist mark
+			If modGlobals.giGarmentType = gtSloper Then ' Single front marking and front waist mark
 				dpP0.X = 0.0#
 				dpP0.Y = FArmDepth.Y
 				modMarkings.DrawMarkings(dpP0, FArmDepth)
@@ -466,7 +466,7 @@ Module modSheathStyles
 		End Select
 
 		' Type 1 gets marks from the center back to the arm depth and to the side waist.
-		If modGlobals.giGarmentType = 1 Then ' Single back marking and back waist mark
+		If modGlobals.giGarmentType = gtSloper Then ' Single back marking and back waist mark
 			dpP0.X = -modGlobals.gdBodyWidth
 			dpP0.Y = BArmDepth.Y
 			modMarkings.DrawMarkings(dpP0, BArmDepth)

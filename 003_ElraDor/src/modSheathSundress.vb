@@ -120,11 +120,11 @@ Module modSheathSundress
                 Call SheathFrontWaistDarts()
             End If
             ' Garment type 5 gets neither a skirt nor seam allowances.
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 Call DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
             'Add Seams
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUFront, colUFront, True)
             End If
 
@@ -186,10 +186,10 @@ Module modSheathSundress
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             Call DrawSheathBackSkirt(BSideWaist, BHip)
         End If
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             Call AddSeams(lyUBack, colUBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 1)
@@ -398,7 +398,7 @@ Module modSheathSundress
             If udtStyle.NumFTorsoDarts > 0 Then
                 Call SheathFrontWaistDarts()
             End If
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 Call DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
             dpP0.X = -4
@@ -409,10 +409,10 @@ Module modSheathSundress
             dpP0.Y = P0.Y - 1 / 4
             gsPieceName = "Yoke Front"
             Call DrawText(dpP0, lyYFront)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUFront, colUFront, True)
             End If
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyYFront, colYFront, True)
             End If
             ' The front yoke is moved 4 in Y before the back is drafted.
@@ -562,7 +562,7 @@ Module modSheathSundress
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             Call DrawSheathBackSkirt(BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1)
@@ -573,10 +573,10 @@ Module modSheathSundress
         dpP0.Y = P0.Y - 1 / 4
         gsPieceName = "Yoke Back"
         Call DrawText(dpP0, lyYBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             Call AddSeams(lyUBack, colUBack, True)
         End If
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             Call AddSeams(lyYBack, colYBack, True)
         End If
         Call GetSeparatePiecesBackOffset(dpP0)

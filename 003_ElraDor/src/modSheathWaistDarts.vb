@@ -72,7 +72,7 @@ Module modSheathWaistDarts
         ' WaistHeight moves the dart mouth down by Blousing or RaiseWaist for ULength 1 and 2.
         ' Garment types not listed keep False and 0 from the declarations.
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 ' The Wrap style of type 2 draws no lower dart.
                 If udtStyleText.UStyle = "Wrap" Then
                     WaistStyleFDartHem = False
@@ -81,10 +81,10 @@ Module modSheathWaistDarts
                     WaistStyleFDartHem = True
                     WaistHeight = 0
                 End If
-            Case 1, 4, 7
+            Case gtSloper, gtJacket, gtSheath
                 WaistStyleFDartHem = True
                 WaistHeight = 0
-            Case 3
+            Case gtDress
                 ' Type 3 draws a lower dart only for ULength 4. ULength values other than 1, 2 and
                 ' 4 keep WaistHeight at its initial 0.
                 If udtStyle.ULength = 4 Then
@@ -98,7 +98,7 @@ Module modSheathWaistDarts
                     Case 4
                         WaistHeight = 0
                 End Select
-            Case 5
+            Case gtJumpsuit
                 ' Type 5 draws a lower dart only for ULength 0. Its Case Else sets WaistHeight 0
                 ' for every other length.
                 If udtStyle.ULength = 0 Then
@@ -207,7 +207,7 @@ Module modSheathWaistDarts
         gdpLeftDartInt1.Y = CfHem.Y
         WaistDartCenter.Y = CfHem.Y
 
-        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
             Select Case udtStyle.FWaistStyle
                 Case 1
                     ' Y decreases downward, so CfHem.Y > -LFDartLength means the hem lies above
@@ -229,7 +229,7 @@ Module modSheathWaistDarts
             End Select
         Else
             If WaistStyleFDartHem = True Then
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     gbFDartHemInt = False
                 Else
                     ' The same hem rule applies to the other garment types that draw a lower dart,
@@ -260,7 +260,7 @@ Module modSheathWaistDarts
                         ' For type 3 with ULength 4 the legs run straight to the lowered
                         ' FLDartPoint instead of to computed hem crossings. The center line ends
                         ' at that same level.
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, FLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, FLDartPoint)
                             dpP0.X = FUDartPoint.X
@@ -304,7 +304,7 @@ Module modSheathWaistDarts
         ' For types 3 and 5, unless ULength is 4, FDarts 8, 9 and 12 switch to layer 102 with
         ' colUSFront before the extra darts are drawn. FDarts 13 skips the first dart without this
         ' switch.
-        If giGarmentType = 3 Or giGarmentType = 5 Then
+        If giGarmentType = gtDress Or giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.FDarts
                     Case 8, 9, 12
@@ -383,7 +383,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, FLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, FLDartPoint)
                             dpP0.X = FUDartPoint.X
@@ -449,7 +449,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, FLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, FLDartPoint)
                             dpP0.X = FUDartPoint.X
@@ -513,7 +513,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, FLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, FLDartPoint)
                             dpP0.X = FUDartPoint.X
@@ -564,10 +564,10 @@ Module modSheathWaistDarts
 
         ' Unlike the front, type 2 always draws a lower back dart, with no Wrap exception.
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 WaistStyleBDartHem = True
                 WaistHeight = 0
-            Case 3
+            Case gtDress
                 If udtStyle.ULength = 4 Then
                     WaistStyleBDartHem = True
                 End If
@@ -579,7 +579,7 @@ Module modSheathWaistDarts
                     Case 4
                         WaistHeight = 0
                 End Select
-            Case 5
+            Case gtJumpsuit
                 If udtStyle.ULength = 0 Then
                     WaistStyleBDartHem = True
                 End If
@@ -653,7 +653,7 @@ Module modSheathWaistDarts
                 WaistDartCenter.Y = CbHem.Y
         End Select
 
-        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
             Select Case udtStyle.BWaistStyle
                 Case 1
                     ' Same rule as the front. A hem above -LBDartLength stops the lower dart point
@@ -673,7 +673,7 @@ Module modSheathWaistDarts
         Else
             If WaistStyleBDartHem = True Then
                 ' Type 5 never cuts the back dart at the hem here.
-                If giGarmentType = 5 Then
+                If giGarmentType = gtJumpsuit Then
                     gbBDartHemInt = False
                 Else
                     If CbHem.Y > -udtSetting.LBDartLength Then
@@ -698,7 +698,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, BLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, BLDartPoint)
                             dpP0.X = BUDartPoint.X
@@ -734,7 +734,7 @@ Module modSheathWaistDarts
 
         ' For types 3 and 5, unless ULength is 4, BDarts 1 to 3 switch to layer 105 with colUSBack
         ' for the extra darts. BDarts 4 skips the first dart without switching.
-        If giGarmentType = 3 Or giGarmentType = 5 Then
+        If giGarmentType = gtDress Or giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.BDarts
                     Case 1 To 3
@@ -810,7 +810,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, BLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, BLDartPoint)
                             dpP0.X = BUDartPoint.X
@@ -877,7 +877,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, BLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, BLDartPoint)
                             dpP0.X = BUDartPoint.X
@@ -940,7 +940,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             Call modMarkings.DrawDartLeg(WaistRightDart, BLDartPoint)
                             Call modMarkings.DrawDartLeg(WaistLeftDart, BLDartPoint)
                             dpP0.X = BUDartPoint.X
@@ -988,10 +988,10 @@ Module modSheathWaistDarts
         ' Only types 2, 4 and 7 always draw the lower part here. Type 1 and the Wrap style are not
         ' special-cased.
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 WaistStyleFDartHem = True
                 WaistHeight = 0
-            Case 3
+            Case gtDress
                 If udtStyle.ULength = 4 Then
                     WaistStyleFDartHem = True
                 End If
@@ -1003,7 +1003,7 @@ Module modSheathWaistDarts
                     Case 4
                         WaistHeight = 0
                 End Select
-            Case 5
+            Case gtJumpsuit
                 If udtStyle.ULength = 0 Then
                     WaistStyleFDartHem = True
                 End If
@@ -1065,7 +1065,7 @@ Module modSheathWaistDarts
                 WaistRightDart.X = FUDartPoint.X + FWDart / 2
         End Select
 
-        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
             Select Case udtStyle.FWaistStyle
                 Case 1
                     If CfHem.Y > -udtSetting.LFDartLength Then
@@ -1108,7 +1108,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = FLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1154,7 +1154,7 @@ Module modSheathWaistDarts
 
         End Select
 
-        If giGarmentType = 3 Or giGarmentType = 5 Then
+        If giGarmentType = gtDress Or giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.FDarts
                     Case 8, 9, 12
@@ -1212,7 +1212,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = FLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1274,7 +1274,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = FLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1335,7 +1335,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartLeg(FUDartPoint, dpP1)
                 If WaistStyleFDartHem = True Then
                     If gbFDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = FLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1381,10 +1381,10 @@ Module modSheathWaistDarts
         gbBDartHemInt = False
 
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 WaistStyleBDartHem = True
                 WaistHeight = 0
-            Case 3
+            Case gtDress
                 If udtStyle.ULength = 4 Then
                     WaistStyleBDartHem = True
                 End If
@@ -1396,7 +1396,7 @@ Module modSheathWaistDarts
                     Case 4
                         WaistHeight = 0
                 End Select
-            Case 5
+            Case gtJumpsuit
                 If udtStyle.ULength = 0 Then
                     WaistStyleBDartHem = True
                 End If
@@ -1443,7 +1443,7 @@ Module modSheathWaistDarts
                 WaistRightDart.X = BUDartPoint.X - BWDart / 2
         End Select
 
-        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
             Select Case udtStyle.BWaistStyle
                 Case 1
                     If CbHem.Y > -udtSetting.LBDartLength Then
@@ -1483,7 +1483,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = BLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1521,7 +1521,7 @@ Module modSheathWaistDarts
                 End If
         End Select
 
-        If giGarmentType = 3 Or giGarmentType = 5 Then
+        If giGarmentType = gtDress Or giGarmentType = gtJumpsuit Then
             If udtStyle.ULength <> 4 Then
                 Select Case udtStyle.BDarts
                     Case 1 To 3
@@ -1577,7 +1577,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = BLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1640,7 +1640,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = BLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -1704,7 +1704,7 @@ Module modSheathWaistDarts
                 Call modMarkings.DrawDartCenter(BUDartPoint, dpP0)
                 If WaistStyleBDartHem = True Then
                     If gbBDartHemInt = True Then
-                        If giGarmentType = 3 And udtStyle.ULength = 4 Then
+                        If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                             P0.X = WaistRightDart.X
                             P0.Y = BLDartPoint.Y
                             Call modMarkings.DrawDartLeg(WaistRightDart, P0)
@@ -2120,13 +2120,13 @@ Module modSheathWaistDarts
         gbFDartHemInt = False
 
         Select Case giGarmentType
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 WaistStyleFDartHem = True
-            Case 3
+            Case gtDress
                 If udtStyle.ULength = 4 Then
                     WaistStyleFDartHem = True
                 End If
-            Case 5
+            Case gtJumpsuit
                 If udtStyle.ULength = 0 Then
                     WaistStyleFDartHem = True
                 End If

@@ -192,12 +192,12 @@ Module modSheathYoked
             End If
             ' Garment type 5 gets neither skirt nor seam allowances. Allowances also need SeamAll
             ' above 0.
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -297,13 +297,13 @@ Module modSheathYoked
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         Call GetSeparatePiecesBackOffset(dpP0)
         Call SeparatePieces(lyUBack, dpP0)
@@ -419,12 +419,12 @@ Module modSheathYoked
             If udtStyle.NumFTorsoDarts > 0 Then
                 Call SheathFrontWaistDarts()
             End If
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -510,14 +510,14 @@ Module modSheathYoked
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             Call DrawSheathBackSkirt(BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
 
         Call GetSeparatePiecesBackOffset(dpP0)
         Call SeparatePieces(lyUBack, dpP0)
@@ -662,7 +662,7 @@ Module modSheathYoked
                 FSideWaist.X = FArmDepth.X
             End If
             Call AddLineBP(FSideWaist, SideSeamPt) 'sideseam
-            If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip) ' skirt
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip) ' skirt
             dpP0.X = DartIntersectPt.X + 1
             dpP0.Y = Depth
             gsPieceName = "Front"
@@ -676,9 +676,9 @@ Module modSheathYoked
             gsPieceName = "Side Front"
             Call DrawText(dpP0, lyUSFront) ' Draw text
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUCFront, colUCFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUCFront, colUCFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             dpP0.X = -4
             dpP0.Y = 4
@@ -775,12 +775,12 @@ Module modSheathYoked
             End If
             Call AddLineBP(FSideWaist, dpP) 'sideseam
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
             dpP0.X = -4
             dpP0.Y = ptSeamline.Y - 1
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -853,14 +853,14 @@ Module modSheathYoked
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             Call DrawSheathBackSkirt(BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = ExtendedSeamlinePt.Y - 1
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
         Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
@@ -943,13 +943,13 @@ Module modSheathYoked
             If udtStyle.NumFTorsoDarts > 0 Then
                 Call SheathFrontWaistDarts()
             End If
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 Call DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
             dpP0.X = -4 : dpP0.Y = Depth
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -1027,13 +1027,13 @@ Module modSheathYoked
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
         Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
@@ -1183,12 +1183,12 @@ Module modSheathYoked
             If udtStyle.NumFTorsoDarts > 0 Then
                 Call SheathFrontWaistDarts()
             End If
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
             dpP0.X = FArmDepth.X + 3
             dpP0.Y = Depth
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront) ' Draw text
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
@@ -1326,7 +1326,7 @@ Module modSheathYoked
                 Call SheathFrontWaistDarts()
             End If
 
-            If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             dpP0.X = FUDartPoint.X + 0.5
             dpP0.Y = Depth
             gsPieceName = "Front"
@@ -1336,8 +1336,8 @@ Module modSheathYoked
             gsPieceName = "Side Front"
             Call DrawText(dpP0, lyUSFront)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
 
             Call GetSeparatePiecesFrontOffset(dpP0)
             Call SeparatePieces(lyUSFront, dpP0)
@@ -1469,7 +1469,7 @@ Module modSheathYoked
         If udtStyle.NumBTorsoDarts > 0 Then
             Call SheathBackWaistDarts()
         End If
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             Call DrawSheathPrincessBackSkirt(BLDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
         dpP0.X = -(gdBodyWidth - 1)
@@ -1481,8 +1481,8 @@ Module modSheathYoked
         gsPieceName = "Side Back"
         Call DrawText(dpP0, lyUSBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSBack, colUSBack, True)
 
         ' The side back is separated first and its offset saved. The back then moves 3 less in X
         ' than that offset, and gdBackXOffset records this second value.

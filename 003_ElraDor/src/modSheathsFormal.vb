@@ -131,8 +131,8 @@ Module modSheathsFormal
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             ' The skirt is left out when giGarmentType is 5. Seams are then also skipped, because
             ' AddSeams would otherwise run on the bodice alone.
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
             dpP0.X = FUDartPoint.X
             dpP0.Y = FArmDepth.Y - 2
             gsPieceName = "Front"
@@ -174,12 +174,12 @@ Module modSheathsFormal
             Call AddLineBP(BArmDepth, BSideWaist)
         End If
         If udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = BArmDepth.Y - 2
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         Call GetSeparatePiecesBackOffset(dpP0)
         Call SeparatePieces(lyUBack, dpP0)
         gdBackXOffset = dpP0.X
@@ -260,7 +260,7 @@ Module modSheathsFormal
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
             '- If back is not mirrored, change back to front 
             giFBodySide = 1
@@ -299,8 +299,8 @@ Module modSheathsFormal
             Call FilledCircleMarking(P0)
             Call FilledCircleMarking(P1)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -423,7 +423,7 @@ Module modSheathsFormal
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
             ' The princess skirt takes both waist dart legs so the skirt splits at the same seam
             ' as the bodice.
-            If giGarmentType <> 5 Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 
             dpP0.X = ShoulderRight.X + 3
             dpP0.Y = FArmDepth.Y - 1
@@ -474,7 +474,7 @@ Module modSheathsFormal
             dpP1.Y = FrontFinLength
             ' Garment type 3 with ULength 4 closes the hem with a plain line. Otherwise hem
             ' markings are drawn, plus a hem-width box when seam allowance is on.
-            If giGarmentType = 3 And udtStyle.ULength = 4 Then
+            If giGarmentType = gtDress And udtStyle.ULength = 4 Then
                 Call AddLineBP(dpP0, dpP1)
             Else
                 Call DrawMarkings(dpP0, dpP1)
@@ -491,8 +491,8 @@ Module modSheathsFormal
                     Call DrawMarkings(dpP0, dpP1)
                 End If
             End If
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUSFront, colUSFront, True)
             ' Only the side front layer is moved apart. The centre front stays in place.
             Call GetSeparatePiecesFrontOffset(dpP0)
             Call SeparatePieces(lyUSFront, dpP0)
@@ -555,7 +555,7 @@ Module modSheathsFormal
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
             '- If back is not mirrored, change back to front 
             giFBodySide = 1
@@ -587,8 +587,8 @@ Module modSheathsFormal
                 Call AddLineBP(FArmDepth, X1)
             End If
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(X1, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(X1, FHip)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -670,7 +670,7 @@ Module modSheathsFormal
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, lyUFront)
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
             '- If back is not mirrored, change back to front 
             giFBodySide = 1
@@ -706,8 +706,8 @@ Module modSheathsFormal
                     Call AddLineBP(FArmDepth, FSideWaist)
             End Select
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
+            If giGarmentType <> gtJumpsuit Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUFront, colUFront, True)
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(st, ex)
@@ -757,7 +757,7 @@ Module modSheathsFormal
             Call AddLineBP(BArmDepth, BSideWaist)
         End If
         If udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
         giBBodySide = 1
         ' Mirrors the arm depth about X = -gdBodyWidth, the centre back line. With gdBodyWidth 10
         ' and BChest 4, the first side sits at -6 and this side at -14.
@@ -786,12 +786,12 @@ Module modSheathsFormal
             Call AddLineBP(BArmDepth, BSideWaist)
         End If
         If udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If giGarmentType <> gtJumpsuit Then Call DrawSheathBackSkirt(BSideWaist, BHip)
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
         gsPieceName = "Back"
         Call DrawText(dpP0, lyUBack)
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then Call AddSeams(lyUBack, colUBack, True)
         ' The offset used for separation is kept in gdBackXOffset for later placement.
         Call GetSeparatePiecesBackOffset(dpP0)
         Call SeparatePieces(lyUBack, dpP0)

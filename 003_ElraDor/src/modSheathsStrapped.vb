@@ -170,11 +170,11 @@ Module modSheathsStrapped
             End If
 
             'hemline.
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 AddSeams(lyUFront, colUFront, True)
             End If
 
@@ -274,11 +274,11 @@ Module modSheathsStrapped
             End If
 
             'hemline.
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 AddSeams(lyUFront, colUFront, True)
             End If
 
@@ -345,7 +345,7 @@ Module modSheathsStrapped
         End If
 
         'hemline.
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             DrawSheathBackSkirt(BSideWaist, BHip)
         End If
 
@@ -353,7 +353,7 @@ Module modSheathsStrapped
         gsPieceName = "Back"
         DrawText(dpP0, lyUBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             AddSeams(lyUBack, colUBack, True)
         End If
 
@@ -471,7 +471,7 @@ Module modSheathsStrapped
             End If
 
             'hemline.
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 DrawSheathPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
             End If
 
@@ -482,11 +482,11 @@ Module modSheathsStrapped
             gsPieceName = "Side Front"
             DrawText(dpP0, lyUSFront)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 AddSeams(lyUFront, colUFront, True)
             End If
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 AddSeams(lyUSFront, colUSFront, True)
             End If
 
@@ -575,7 +575,7 @@ Module modSheathsStrapped
         End If
 
         'hemline.
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
         End If
 
@@ -586,11 +586,11 @@ Module modSheathsStrapped
         gsPieceName = "Side Back"
         DrawText(dpP0, lyUSBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             AddSeams(lyUBack, colUBack, True)
         End If
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             AddSeams(lyUSBack, colUSBack, True)
         End If
 

@@ -167,7 +167,7 @@ Module modShirtStyles
             DrawMarkings(dpP0, dpP1)
 
             ' Garment type 5 gets neither the skirt nor the seam allowances here.
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 DrawSheathFrontSkirt(FSideWaist, Math.Abs(FSideWaist.X))
             End If
 
@@ -178,7 +178,7 @@ Module modShirtStyles
 
             Call DrawStyleText(dpP0, lyUFront)
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUFront, colUFront, True)
             End If
 
@@ -259,7 +259,7 @@ Module modShirtStyles
 
         DrawMarkings(dpP0, dpP1)
 
-        If giGarmentType <> 5 Then
+        If giGarmentType <> gtJumpsuit Then
             DrawSheathBackSkirt(BSideWaist, Math.Abs(BSideWaist.X))
         End If
 
@@ -270,7 +270,7 @@ Module modShirtStyles
 
         Call DrawText(dpP0, lyUBack)
 
-        If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+        If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
             Call AddSeams(lyUBack, colUBack, True)
         End If
 
@@ -1335,11 +1335,11 @@ Module modShirtStyles
             End If
 
             ' The skirt width here comes from FHip, not from the side waist distance.
-            If giGarmentType <> 5 Then
+            If giGarmentType <> gtJumpsuit Then
                 DrawSheathFrontSkirt(FSideWaist, FHip)
             End If
 
-            If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
+            If giGarmentType <> gtJumpsuit And udtSetting.SeamAll > 0 Then
                 Call AddSeams(lyUFront, colUFront, True)
             End If
 

@@ -73,7 +73,7 @@ Module modSkirtHemlineShapes
                         FSideHem.y = SideFrontFinLength
                 End Select
 
-            Case Is = 3
+            Case Is = gtDress
                 Select Case udtStyle.ULength
                     Case Is = cMiniLength
                         Select Case udtStyle.HemShape
@@ -169,7 +169,7 @@ Module modSkirtHemlineShapes
                 End Select
 
             ' Garment types 2, 4, 5 and 7 ignore length and hem shape.
-            Case 2, 4, 5, 7
+            Case gtTop, gtJacket, gtJumpsuit, gtSheath
                 CfHem.x = 0
                 CfHem.y = FrontFinLength - udtSetting.CfExtension
                 If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
@@ -187,7 +187,7 @@ Module modSkirtHemlineShapes
                 End If
 
 
-            Case Is = 8
+            Case Is = gtSkirt
                 Select Case udtStyle.HemShape
                     Case Is = 9
                         CfHem.x = 0
@@ -239,7 +239,7 @@ Module modSkirtHemlineShapes
                         BSideHem.y = SideBackFinLength
                 End Select
 
-            Case Is = 3
+            Case Is = gtDress
                 Select Case udtStyle.ULength
                     ' Mini length on the back has no hem shape 9 branch, unlike the front.
                     Case Is = cMiniLength
@@ -312,7 +312,7 @@ Module modSkirtHemlineShapes
                                 End If
                         End Select
                 End Select
-            Case 2, 4, 5, 7
+            Case gtTop, gtJacket, gtJumpsuit, gtSheath
                 CbHem.x = -gdBodyWidth
                 CbHem.y = BackFinLength - udtSetting.CbExtension
                 If udtStyle.HemlineSweep = cSweepHem Then  'Tapered
@@ -329,7 +329,7 @@ Module modSkirtHemlineShapes
                     BSideHem.y = SideBackFinLength
                 End If
 
-            Case Is = 8
+            Case Is = gtSkirt
 
                 Select Case udtStyle.HemShape
                     Case 6, 7, 9
@@ -392,7 +392,7 @@ Module modSkirtHemlineShapes
 
                 Select Case giGarmentType
                     ' Garment type 3 never sets gdFHemline in this block.
-                    Case Is = 3
+                    Case Is = gtDress
                         Select Case giComponentFlag
                             ' For component flags 1 to 3, the hem length goes into gdFStWaistLen.
                             Case 1, 2, 3
@@ -489,7 +489,7 @@ Module modSkirtHemlineShapes
                                 If udtSetting.CfExtension = 0 Then
                                     'IF KEEP SEAM ALLOWANCE LINE, DRAW IT BELOW
                                     Select Case giGarmentType
-                                        Case Is = 3
+                                        Case Is = gtDress
                                             If giComponentFlag = 5 Then
                                                 If udtStyleText.SkirtWrapShape = "Straight" Then
                                                     DrawStraightFrontHemline(FSideHem)
@@ -615,7 +615,7 @@ Module modSkirtHemlineShapes
                 dpP0.y = CbHem.y
 
                 Select Case giGarmentType
-                    Case Is = 3
+                    Case Is = gtDress
                         Select Case giComponentFlag
                             ' For component flags 1 to 3, the hem length also goes into
                             ' gdBStWaistLen.
@@ -688,7 +688,7 @@ Module modSkirtHemlineShapes
                             If udtSetting.CbExtension = 0 Then
                                 'IF KEEP SEAM ALLOWANCE LINE, DRAW IT BELOW
                                 Select Case giGarmentType
-                                    Case Is = 3
+                                    Case Is = gtDress
                                         If giComponentFlag = 5 Then
                                             If udtStyleText.SkirtWrapShape = "Straight" Then
                                                 DrawStraightBackHemline(CbHem, BSideHem)
@@ -775,10 +775,10 @@ Module modSkirtHemlineShapes
                 ' layer 102 with colUSFront. Garment types not listed keep the current layer and
                 ' colour.
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSFront)
@@ -843,10 +843,10 @@ Module modSkirtHemlineShapes
 
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         If giComponentFlag = 5 Then
                             gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
@@ -893,14 +893,14 @@ Module modSkirtHemlineShapes
                                 AddLineBP(dpP0, FCenterHem)
                             Case Else
                                 Select Case giGarmentType
-                                    Case Is = 8
+                                    Case Is = gtSkirt
                                         Select Case udtStyleText.SkirtWrapShape
                                             Case Is = "Diagonal", "Rounded"
                                                 AddLineBP(CfHem, FCenterHem)
                                             Case Else
                                                 DrawHemline(CfHem, FCenterHem)
                                         End Select
-                                    Case Is = 3
+                                    Case Is = gtDress
                                         Select Case udtStyleText.SkirtWrapShape
                                             Case Is = "Diagonal", "Rounded"
                                                 AddLineBP(CfHem, FCenterHem)
@@ -954,10 +954,10 @@ Module modSkirtHemlineShapes
 
             Case 3, 9
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSFront)
@@ -985,10 +985,10 @@ Module modSkirtHemlineShapes
                 AddLineBP(FSideHem, FInt)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUFront)
@@ -1011,10 +1011,10 @@ Module modSkirtHemlineShapes
 
             Case Is = 4
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1044,10 +1044,10 @@ Module modSkirtHemlineShapes
                 AddLineBP(dpP0, FCenterHem)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUFront)
@@ -1090,10 +1090,10 @@ Module modSkirtHemlineShapes
                 FindInt(FCenterHem, dpP0, dpP1, CfHem, FInt)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1115,10 +1115,10 @@ Module modSkirtHemlineShapes
                 AddLineBP(dpP1, FInt)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUFront)
@@ -1149,10 +1149,10 @@ Module modSkirtHemlineShapes
             Case Is = 7
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSFront)
                         gActiveCAD.SetColor(-1, colUSFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSFront)
@@ -1179,10 +1179,10 @@ Module modSkirtHemlineShapes
                 AddLineBP(FSideHem, FCenterHem)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUFront)
                         gActiveCAD.SetColor(-1, colUFront)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         If giComponentFlag = 5 Then
                             gActiveCAD.SetLayer(-1, lyLFront)
                             gActiveCAD.SetColor(-1, colLFront)
@@ -1221,10 +1221,10 @@ Module modSkirtHemlineShapes
         Select Case udtStyle.HemShape
             Case 1, 8, 11
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1274,10 +1274,10 @@ Module modSkirtHemlineShapes
                 End If
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUBack)
@@ -1334,10 +1334,10 @@ Module modSkirtHemlineShapes
 
             Case 3, 4
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1371,10 +1371,10 @@ Module modSkirtHemlineShapes
                 End If
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUBack)
@@ -1402,10 +1402,10 @@ Module modSkirtHemlineShapes
 
             Case 7, 9
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1432,10 +1432,10 @@ Module modSkirtHemlineShapes
                 AddLineBP(BSideHem, BInt)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUBack)
@@ -1458,10 +1458,10 @@ Module modSkirtHemlineShapes
 
             Case Is = 5
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUSBack)
                         gActiveCAD.SetColor(-1, colUSBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUSBack)
@@ -1491,10 +1491,10 @@ Module modSkirtHemlineShapes
                 AddLineBP(dpP1, BInt)
 
                 Select Case giGarmentType
-                    Case 1, 2, 4, 7
+                    Case gtSloper, gtTop, gtJacket, gtSheath
                         gActiveCAD.SetLayer(-1, lyUBack)
                         gActiveCAD.SetColor(-1, colUBack)
-                    Case 3, 8
+                    Case gtDress, gtSkirt
                         Select Case giComponentFlag
                             Case 1, 2, 3
                                 gActiveCAD.SetLayer(-1, lyUBack)
@@ -1530,14 +1530,14 @@ Module modSkirtHemlineShapes
         GetHip(Hip, WaistToThigh)
 
         Select Case giGarmentType
-            Case Is = 8
+            Case Is = gtSkirt
                 CfHem.x = 0
                 ' Measured from FinLength. Example: FinLength 30 and KneeDepth 4 put the center at
                 ' 28 and the side at 24.
                 CfHem.y = udtSetting.FinLength - (udtSetting.KneeDepth / 2)
                 FSideHem.x = -(Hip - 2)
                 FSideHem.y = udtSetting.FinLength - (udtSetting.KneeDepth + 2)    '2 hem toward waistline
-            Case Is = 3
+            Case Is = gtDress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         CfHem.x = 0
@@ -1572,13 +1572,13 @@ Module modSkirtHemlineShapes
         GetHip(Hip, WaistToThigh)
 
         Select Case giGarmentType
-            Case Is = 8
+            Case Is = gtSkirt
                 CbHem.x = -gdBodyWidth
                 ' Example: FinLength 30 and KneeDepth 4 put center back at 20 and the side at 24.
                 CbHem.y = udtSetting.FinLength - (udtSetting.KneeDepth + 6)    'KH - 6
                 BSideHem.x = -(gdBodyWidth - (WaistToThigh - 2))
                 BSideHem.y = udtSetting.FinLength - (udtSetting.KneeDepth + 2)    '2 hem toward waistline
-            Case Is = 3
+            Case Is = gtDress
                 Select Case udtStyle.ULength
                     Case 1, 2
                         CbHem.x = -gdBodyWidth

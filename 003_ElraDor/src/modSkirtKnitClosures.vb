@@ -85,7 +85,7 @@ Module modSkirtKnitClosures
             ' closure, with UClosure 10 or 11 mapped to closure 1. This replaces the LClosure of 4
             ' set for wraps above, which is why the wrap check is repeated before drawing.
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     dWaistHeight = 0
                     Select Case udtStyle.UClosure
                         Case 10 To 11
@@ -130,7 +130,7 @@ Module modSkirtKnitClosures
                             ' 8.
                             FExtension = (-gdpFSideWaist.X) - 1
                     End Select
-                Case 6, 8
+                Case gtPants, gtSkirt
                     Select Case udtStyle.LClosure
                         Case 3
                             ' Closure 3 overlap is twice (half the button + dExtension) plus 2. A
@@ -353,7 +353,7 @@ Module modSkirtKnitClosures
                                 DrawHemline(CfHem, dpP1)
                             Else
                                 ' Garment type 1 gets no hem extension on CF here.
-                                If giGarmentType <> 1 Then
+                                If giGarmentType <> gtSloper Then
                                     If udtStyleText.LStyle = "Gored" Then
                                         dpP1.X = CfHem.X
                                         dpP1.Y = CfHem.Y - HemAllowance
@@ -425,7 +425,7 @@ Module modSkirtKnitClosures
                     ' LWaist 1 on garments other than type 3. Otherwise it is an outline line.
                     Select Case udtStyle.LWaist
                         Case 1
-                            If giGarmentType = 3 Then
+                            If giGarmentType = gtDress Then
                                 AddLineBP(dpP0, dpP1)
                             Else
                                 DrawMarkings(dpP0, dpP1)
@@ -525,7 +525,7 @@ Module modSkirtKnitClosures
                     ' Garment type 8 straight wraps get a marking at 2 × FDartPosition, which is 2
                     ' inside the Straight edge of 2 × FDartPosition + 2. FDartPosition 3 puts the
                     ' marking at 6 and the edge at 8.
-                    If giGarmentType = 8 Then
+                    If giGarmentType = gtSkirt Then
                         If udtStyleText.SkirtWrapShape = "Straight" Then
                             dpP0.X = (udtSetting.FDartPosition * 2)
                             dpP0.Y = CfHem.Y
@@ -658,7 +658,7 @@ Module modSkirtKnitClosures
 
                     ' Garment type 8 closure 3 marks CF at half the button plus dExtension. A 1.0
                     ' button puts the mark at X 1.0, inside the extension edge at 4.
-                    If giGarmentType = 8 Then
+                    If giGarmentType = gtSkirt Then
                         If udtStyle.LClosure = 3 Then
                             dpP0.X = udtSetting.ButtonWidth / 2 + (dExtension)
                             dpP0.Y = CfHem.Y
@@ -699,7 +699,7 @@ Module modSkirtKnitClosures
                     ' This redraws the X = 0 edge from the waist to the hem as an outline line.
                     ' Gored skirts with HemlineSweep 2 do so only with one or two gores.
                     Select Case giGarmentType
-                        Case 3, 8
+                        Case gtDress, gtSkirt
                             Select Case udtStyleText.LStyle
                                 Case "Gored"
                                     If udtStyle.HemlineSweep = 2 Then
@@ -732,7 +732,7 @@ Module modSkirtKnitClosures
                     If udtSetting.SeamAll > 0 Then
                         If udtStyleText.HemlineTreatment = "None" Then
                             Select Case giGarmentType
-                                Case 3, 8
+                                Case gtDress, gtSkirt
                                     Select Case udtStyleText.LStyle
                                         Case "Gored"
                                             If udtStyle.HemlineSweep = 2 Then
@@ -808,11 +808,11 @@ Module modSkirtKnitClosures
             End Select
 
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     If udtStyleText.LStyle = "Wrap" And udtStyleText.SkirtWrapShape <> "Straight" Then
                         SkirtFrontFacing(CfWaistPt, CfHem, FSideHem, FExtension)
                     End If
-                Case 8
+                Case gtSkirt
                     If udtStyle.LClosure = 4 And udtStyleText.SkirtWrapShape <> "Straight" Then
                         SkirtFrontFacing(CfWaistPt, CfHem, FSideHem, FExtension)
                     End If
@@ -836,7 +836,7 @@ Module modSkirtKnitClosures
     Friend Sub SkirtBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d)
         ' Dresses, garment type 3, take their own path. SkirtBackSeamsDresses has no handler of
         ' its own and sits outside this method's Try, so an exception there reaches the caller.
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             SkirtBackSeamsDresses(CbWaistPt, CbHem)
         Else
             Try
@@ -963,7 +963,7 @@ Module modSkirtKnitClosures
                             'Seam allowance
                             If udtSetting.SeamAll > 0 Then
                                 ' Garment type 1 gets no CB hem allowance here.
-                                If giGarmentType <> 1 Then
+                                If giGarmentType <> gtSloper Then
                                     If udtStyleText.HemlineTreatment = "None" Then
                                         If udtStyleText.LStyle = "Gored" Then
                                             If udtStyle.HemlineSweep = 2 Then
@@ -1175,7 +1175,7 @@ Module modSkirtKnitClosures
                                                     If udtSetting.CbDrop = udtSetting.SsDrop And udtStyleText.SkirtWrapShape = "Straight" And udtStyleText.HemShape <> "V-Back" And udtStyleText.HemShape <> "V-Center" And udtStyleText.HemShape <> "V-Front" And udtStyleText.HemShape <> "Shirred" Then
                                                         dpP1.X = CbWaistPt.X
                                                         dpP1.Y = CbHem.Y - HemAllowance
-                                                        If giGarmentType <> 1 Then DrawCB(CbHem, dpP1)
+                                                        If giGarmentType <> gtSloper Then DrawCB(CbHem, dpP1)
                                                     Else
                                                         dpP1.X = CbWaistPt.X
                                                         dpP1.Y = CbHem.Y - HemAllowance
@@ -1257,7 +1257,7 @@ Module modSkirtKnitClosures
 
                 'Seam allowance
                 If udtSetting.SeamAll > 0 Then
-                    If giGarmentType <> 1 Then
+                    If giGarmentType <> gtSloper Then
                         ' The allowance box is drawn only without a hemline treatment and with
                         ' CbExtension 0.
                         If udtStyleText.HemlineTreatment = "None" And udtSetting.CbExtension = 0 Then
@@ -1436,7 +1436,7 @@ Module modSkirtKnitClosures
         ' 2 and more than two gores draw no CF here.
         Select Case giGarmentType
             'Foldline
-            Case 3, 8, 16, 18
+            Case gtDress, gtSkirt, gtPMB05, gtPMB06
                 Select Case udtStyleText.LStyle
                     Case "Gored"
                         If udtStyle.HemlineSweep = 2 Then
@@ -1499,7 +1499,7 @@ Module modSkirtKnitClosures
             ' SeamAll deep with one.
             If udtStyleText.HemlineTreatment = "None" Then
                 Select Case giGarmentType
-                    Case 3, 8, 16, 18
+                    Case gtDress, gtSkirt, gtPMB05, gtPMB06
                         Select Case udtStyleText.LStyle
                             Case "Gored"
                                 If udtStyle.HemlineSweep = 2 Then

@@ -25,9 +25,9 @@ Module modSkirtLengths
         ' Garment types 1, 2, 4 and 7 take the full hem width. Types 3 and 8 take the seam
         ' allowance for components 1 to 3 and the hem width for component 5.
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 HemAllowance = udtSetting.HemWidth
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         HemAllowance = udtSetting.SeamAll
@@ -80,9 +80,9 @@ DONTHANG:
     Friend Sub DrawStraightBackHemline(ByVal CbHem As Point2d, ByVal BSideHem As Point2d) 'Draws Simple Straight Backs
         ' Garment type 1 is listed here, as in the front, and takes the full hem width.
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 HemAllowance = udtSetting.HemWidth
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         HemAllowance = udtSetting.SeamAll
@@ -128,10 +128,10 @@ DONTHANG:
     ''' </summary>
     Friend Sub DrawStraightPrincessFrontHemline(ByVal CfHem As Point2d, ByVal FSideHem As Point2d, ByVal FCenterHem As Point2d)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
                 HemAllowance = udtSetting.HemWidth
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
@@ -167,9 +167,9 @@ DONTHANG:
             End Select
         End If
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
@@ -204,10 +204,10 @@ DONTHANG:
     ''' </summary>
     Friend Sub DrawStraightPrincessBackHemline(ByVal CbHem As Point2d, ByVal BSideHem As Point2d, ByVal BCenterHem As Point2d)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
                 HemAllowance = udtSetting.HemWidth
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
@@ -220,7 +220,7 @@ DONTHANG:
         ' For garment type 8, and for lining type 3 with ULength 1 or 2, an "Inset Hem" style
         ' draws nothing on the centre back piece.
         Select Case giGarmentType
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Inset Hem"
                     Case Else
@@ -235,7 +235,7 @@ DONTHANG:
                         dpP1.X = CbHem.X : dpP1.Y = BSideHem.Y - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
                 End Select
-            Case 3 'Simple Lining
+            Case gtDress 'Simple Lining
                 Select Case udtStyle.ULength
                     Case 1, 2
                         Select Case udtStyleText.LStyle
@@ -271,9 +271,9 @@ DONTHANG:
                 End If
         End Select
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
@@ -307,10 +307,10 @@ DONTHANG:
     Friend Sub DrawStraightPrincessPanelFrontHemline(ByRef CfHem As Point2d, ByRef FCenterHem As Point2d, _
                                                      ByRef FPanelHem As Point2d, ByRef FSideHem As Point2d)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
                 HemAllowance = udtSetting.HemWidth
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUFront) : gActiveCAD.SetColor(-1, colUFront)
@@ -338,9 +338,9 @@ DONTHANG:
         dpP1.X = FCenterHem.X - udtSetting.SeamAll : dpP1.Y = CfHem.Y - HemAllowance
         DrawHemlineSeam(dpP0, dpP1)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSFront) : gActiveCAD.SetColor(-1, colUSFront)
@@ -387,9 +387,9 @@ DONTHANG:
         End Select
         ' Garment types 1, 2, 4 and 7 switch to layer 103 for the side piece.
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSFront) : gActiveCAD.SetColor(-1, colUSSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSSFront) : gActiveCAD.SetColor(-1, colUSSFront)
@@ -419,10 +419,10 @@ DONTHANG:
     Friend Sub DrawStraightPrincessPanelBackHemline(ByRef CbHem As Point2d, ByRef BCenterHem As Point2d, _
                                                     ByRef BPanelHem As Point2d, ByRef BSideHem As Point2d)
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
                 HemAllowance = udtSetting.HemWidth
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUBack) : gActiveCAD.SetColor(-1, colUBack)
@@ -441,9 +441,9 @@ DONTHANG:
             DrawHemlineSeam(dpP0, dpP1)
         End If
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSBack) : gActiveCAD.SetColor(-1, colUSBack)
@@ -486,9 +486,9 @@ DONTHANG:
         End Select
         ' Garment types 1, 2, 4 and 7 move to layer 106 for the side piece.
         Select Case giGarmentType
-            Case 1, 2, 4, 7
+            Case gtSloper, gtTop, gtJacket, gtSheath
                 gActiveCAD.SetLayer(-1, lyUSSBack) : gActiveCAD.SetColor(-1, colUSSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1, 2, 3
                         gActiveCAD.SetLayer(-1, lyUSSBack) : gActiveCAD.SetColor(-1, colUSSBack)
@@ -647,7 +647,7 @@ DONTHANG:
         LinePt(CenterHip, SkirtFrontHipLine, udtSetting.SeamAll, -gdRAngle, SkirtFrontHipLine)
         Locate(SkirtFrontHemLine, SkirtFrontHipLine, -HemAllowance, SkirtCFHemLine)
         Select Case giGarmentType
-            Case 8
+            Case gtSkirt
                 ' For a two-gore dress, P0 lies HemAllowance along a slant toward (0, CfHem.Y +
                 ' 10) instead of directly off the centre front hem.
                 If udtStyle.NumGores = 2 Then
@@ -715,7 +715,7 @@ DONTHANG:
         LinePt(CenterHip, SkirtBackHipLine, udtSetting.SeamAll, gdRAngle, SkirtBackHipLine)
         Locate(SkirtBackHemLine, SkirtBackHipLine, -HemAllowance, SkirtCBHemLine)
         Select Case giGarmentType
-            Case 8
+            Case gtSkirt
                 ' The back also slants the centre point for four gores, and draws that short seam
                 ' regardless of SkirtWrapShape.
                 If udtStyle.NumGores = 2 Or udtStyle.NumGores = 4 Then

@@ -137,7 +137,7 @@ Module modSkirtNavigation
             Case "Gored"
                 GoreBtns(1).Enabled = True
                 GoreBtns(2).Enabled = True
-                If giGarmentType = 8 Then
+                If giGarmentType = gtSkirt Then
                     cmbFDartPosition.Enabled = True
                     cmbBDartPosition.Enabled = True
                 End If
@@ -169,7 +169,7 @@ Module modSkirtNavigation
 
             Case "Ruched"
                 cmbSkirtGathers.Enabled = True
-                If giGarmentType = 8 Then
+                If giGarmentType = gtSkirt Then
                     cmbFDartPosition.Enabled = True
                     cmbBDartPosition.Enabled = True
                 End If
@@ -208,7 +208,7 @@ Module modSkirtNavigation
                 TierBtns(2).Enabled = True
                 TierBtns(3).Enabled = True
             Case "Stretch Yoke"
-                If giGarmentType = 8 Then
+                If giGarmentType = gtSkirt Then
                     cmbWaistband.Enabled = False
                 End If
                 cmbHipDepth.Enabled = False
@@ -216,7 +216,7 @@ Module modSkirtNavigation
                 cmbHipDepth.Enabled = False
                 cmbFlareDepth.Enabled = True
                 cmbFlare.Enabled = False
-                If giGarmentType = 8 Then
+                If giGarmentType = gtSkirt Then
                     cmbSsMove.Enabled = False
                 End If
         End Select
@@ -244,7 +244,7 @@ Module modSkirtNavigation
         '
         ' Any waist style shows the sides and centers
         '
-        If giGarmentType = 8 Then
+        If giGarmentType = gtSkirt Then
             cmbCfDrop.Enabled = True
             cmbCbDrop.Enabled = True
             cmbSsDrop.Enabled = True
@@ -330,7 +330,7 @@ Module modSkirtNavigation
 
         cmbTrainLength.Enabled = False
 
-        If giGarmentType = 8 Then
+        If giGarmentType = gtSkirt Then
             cmbWaistband.Enabled = True
             cmbLowWaist.Enabled = True
             cmbButton.Enabled = False
@@ -478,7 +478,7 @@ Module modSkirtNavigation
 
     Friend Sub SetSkirtYokeOptions()
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 cmbSkirtGathers.Enabled = False
                 cmbPleatWidth.Enabled = False
                 Select Case udtStyle.LYoke
@@ -504,7 +504,7 @@ Module modSkirtNavigation
                         AllFormSettings.EnableHemlineSweep(False)
                         AllFormSettings.EnableHemShape(False)
                 End Select
-            Case 8
+            Case gtSkirt
                 cmbSkirtGathers.Enabled = False
                 cmbPleatWidth.Enabled = False
                 Select Case udtStyle.LYoke
@@ -551,7 +551,7 @@ Module modSkirtNavigation
 
     Friend Sub SetSkirtGores()
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 ' Only gore counts 1 and 2 change the train button. Any other count leaves it as
                 ' it was.
                 Select Case udtStyle.NumGores
@@ -565,7 +565,7 @@ Module modSkirtNavigation
                             TrainStyleBtns(udtStyle.TrainStyle).Checked = True
                         End If
                 End Select
-            Case 8
+            Case gtSkirt
                 Select Case udtStyle.NumGores
                     Case 1
                         LClosureBtns(3).Enabled = True

@@ -336,7 +336,7 @@ Partial Module modSkirtStyles
                 BSideHem.Y = P1.Y
                 ' Garment type 3 takes its closure from BClosure; every other type uses LClosure.
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.BClosure
                             Case 1
                                 Call AddLineBP(CbWaistPt, P1)
@@ -381,7 +381,7 @@ Partial Module modSkirtStyles
                 BSideHem.X = BSideHip.X
                 BSideHem.Y = P2.Y
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.BClosure
                             Case 1
                                 Call AddLineBP(CbWaistPt, P2)
@@ -430,7 +430,7 @@ Partial Module modSkirtStyles
                 BSideHem.X = BSideHip.X
                 BSideHem.Y = P3.Y
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.BClosure
                             Case 1
                                 Call AddLineBP(CbWaistPt, P3)

@@ -213,7 +213,7 @@ Partial Module modSkirtStyles
         ' Any garment type other than 3 or 8, or a style no case matches, leaves dRadius and lH at
         ' 0.
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 lCF = udtStyle.UClosure
                 Select Case udtStyle.ULength
                     Case 1
@@ -254,7 +254,7 @@ Partial Module modSkirtStyles
                         End Select
                         lH = udtSetting.FinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist)
                 End Select
-            Case 8
+            Case gtSkirt
                 lCF = udtStyle.LClosure
                 Select Case udtStyleText.LStyle
                     Case "Circle"
@@ -403,7 +403,7 @@ Partial Module modSkirtStyles
 
             ' Any garment type or style not matched here leaves dWidth, dHeight and lCF at 0.
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     lCF = udtStyle.UClosure
                     Select Case udtStyle.ULength
                         Case 1
@@ -442,8 +442,8 @@ Partial Module modSkirtStyles
                             dHeight = udtSetting.FinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist)
                     End Select
 
-                Case 2, 4
-                    If giGarmentType = 2 Then
+                Case gtTop, gtJacket
+                    If giGarmentType = gtTop Then
                         lCF = udtStyle.UClosure
                     Else
                         lCF = udtStyle.Closure
@@ -451,7 +451,7 @@ Partial Module modSkirtStyles
                     dWidth = (udtMeas.WaistCir + udtSetting.WaistEase) / (2 * PI) * 2
                     dHeight = udtSetting.FinLength
 
-                Case 8
+                Case gtSkirt
                     lCF = udtStyle.LClosure
                     Select Case udtStyleText.LStyle
                         Case "Yoked"

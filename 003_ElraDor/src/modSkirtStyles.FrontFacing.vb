@@ -271,7 +271,7 @@ Partial Module modSkirtStyles
     End If
     ' Garment type 6 moves the piece farther along X (35 against 20) when the layer is separated.
     Select Case giGarmentType
-      Case 6
+      Case gtPants
         dpP0.X = 35 : dpP0.Y = 0
       Case Else
         dpP0.X = 20 : dpP0.Y = 0

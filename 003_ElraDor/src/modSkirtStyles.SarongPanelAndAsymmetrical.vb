@@ -180,7 +180,7 @@ Partial Module modSkirtStyles
             ' below are still set.
             Select Case udtStyle.LWaist
                 Case 1, 3
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Select Case udtStyle.ULength
                             Case 3      'long tunic
                                 dpP0.X = CfWaistPt.X : dpP0.Y = CfWaistPt.Y + udtSetting.RaiseWaist
@@ -478,7 +478,7 @@ Partial Module modSkirtStyles
         '***CENTER FRONT***
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     Select Case udtStyle.ULength
                         Case 3      '***long tunic***
                             EmpireFrontBothSides(CfWaistPt)
@@ -528,7 +528,7 @@ Partial Module modSkirtStyles
 
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     ' For the long tunic no right waist line is drawn here; EmpireFrontBothSides
                     ' above is the only waist drawing in that case.
                     If udtStyle.ULength = 3 Then      '***long tunic***

@@ -51,7 +51,7 @@ Partial Module modSkirtStyles
 			Select Case udtStyle.LWaist
 				Case 1, 3, 5, 7
 					'   Empire Band
-					If giGarmentType = 3 Then
+					If giGarmentType = gtDress Then
 						Select Case udtStyle.ULength
 							Case 3
 								EmpireTenGoredFront(CfWaistPt, RDart1, RDart2)
@@ -121,7 +121,7 @@ Partial Module modSkirtStyles
 			gActiveCAD.SetLayer(-1, lyLSFront)
 			gActiveCAD.SetColor(-1, colLSFront)
 
-			If giGarmentType = 3 Then
+			If giGarmentType = gtDress Then
 				' For a dress, the panel waist line is drawn here unless ULength 3, where
 				' EmpireTenGoredFront has already shaped it. For a separate skirt, only waist
 				' variants 2, 4 and 6 draw it on this layer.
@@ -157,7 +157,7 @@ Partial Module modSkirtStyles
 			gActiveCAD.SetLayer(-1, lyLSSFront)
 			gActiveCAD.SetColor(-1, colLSSFront)
 
-			If giGarmentType = 3 Then
+			If giGarmentType = gtDress Then
 				If udtStyle.ULength <> 3 Then AddLineBP(FSideWaist, LDart2)
 			Else
 				Select Case udtStyle.LWaist
@@ -291,7 +291,7 @@ Partial Module modSkirtStyles
 		Select Case udtStyle.LWaist
 			Case 1, 3, 5, 7
 				'   Band
-				If giGarmentType = 3 Then
+				If giGarmentType = gtDress Then
 					Select Case udtStyle.ULength
 						Case 3
 							EmpireTenGoredBack(CbWaistPt, LDart1, LDart2)
@@ -353,7 +353,7 @@ Partial Module modSkirtStyles
 		gActiveCAD.SetLayer(-1, lyLSBack)
 		gActiveCAD.SetColor(-1, colLSBack)
 
-		If giGarmentType = 3 Then
+		If giGarmentType = gtDress Then
 			If udtStyle.ULength <> 3 Then AddLineBP(LDart1, RDart2)
 		Else
 			Select Case udtStyle.LWaist
@@ -383,7 +383,7 @@ Partial Module modSkirtStyles
 		gActiveCAD.SetLayer(-1, lyLSSBack)
 		gActiveCAD.SetColor(-1, colLSSBack)
 
-		If giGarmentType = 3 Then
+		If giGarmentType = gtDress Then
 			If udtStyle.ULength <> 3 Then AddLineBP(BSideWaist, LDart2)
 		Else
 			Select Case udtStyle.LWaist
@@ -506,7 +506,7 @@ Partial Module modSkirtStyles
 			Select Case udtStyle.LWaist
 				Case 1, 3, 5, 7
 					'   Empire Band
-					If giGarmentType = 3 Then
+					If giGarmentType = gtDress Then
 						Select Case udtStyle.ULength
 							Case 3
 								EmpireTenGoredFront(CfWaistPt, RDart1, RDart2)
@@ -570,7 +570,7 @@ Partial Module modSkirtStyles
 			gActiveCAD.SetLayer(-1, lyLSFront)
 			gActiveCAD.SetColor(-1, colLSFront)
 
-			If giGarmentType = 3 Then
+			If giGarmentType = gtDress Then
 				If udtStyle.ULength <> 3 Then AddLineBP(LDart1, RDart2)
 			Else
 				Select Case udtStyle.LWaist
@@ -602,7 +602,7 @@ Partial Module modSkirtStyles
 			gActiveCAD.SetLayer(-1, lyLSSFront)
 			gActiveCAD.SetColor(-1, colLSSFront)
 
-			If giGarmentType = 3 Then
+			If giGarmentType = gtDress Then
 				If udtStyle.ULength <> 3 Then AddLineBP(FSideWaist, LDart2)
 			Else
 				Select Case udtStyle.LWaist

@@ -69,7 +69,7 @@ Partial Module modSkirtStyles
             Else 'straight
                 AddArcBP(FSideWaist, FMidHip, FSideHip)
             End If
-            If giGarmentType = 1 Then  'garment type 1 = skirt; 2 = dress; 3 = culotte
+            If giGarmentType = gtSloper Then  'garment type 1 = skirt; 2 = dress; 3 = culotte
                 ' The centre-fold marking at hip level is drawn only for a skirt (garment type 1).
                 dpP0.X = 0 : dpP0.Y = FSideHip.Y
                 DrawMarkings(dpP0, FSideHip) 'skirt centerfold
@@ -159,7 +159,7 @@ Partial Module modSkirtStyles
             AddArcBP(BSideWaist, BMidHip, BSideHip)
         End If
 
-        If giGarmentType = 1 Then  'garment type 1 = skirt; 2 = dress; 3 = culotte
+        If giGarmentType = gtSloper Then  'garment type 1 = skirt; 2 = dress; 3 = culotte
             dpP0.X = -gdBodyWidth : dpP0.Y = BSideHip.Y
             DrawMarkings(dpP0, BSideHip) 'skirt centerfold
         End If
@@ -290,7 +290,7 @@ Partial Module modSkirtStyles
             gActiveCAD.SetColor(-1, colLSFront)
             ' For a culotte (garment type 3) the side front waist line is drawn unless ULength is
             ' 3. For other garments it is drawn only for LWaist 2, 4 and 6.
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
                 If udtStyle.ULength <> 3 Then
                     AddLineBP(FSideWaist, LDart1)
                 End If
@@ -426,7 +426,7 @@ Partial Module modSkirtStyles
         End If
         gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             If udtStyle.ULength <> 3 Then
                 AddLineBP(BSideWaist, RDart1)
             End If

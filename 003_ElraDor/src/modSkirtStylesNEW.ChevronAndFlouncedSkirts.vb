@@ -393,7 +393,7 @@ Partial Module modSkirtStylesNEW
                 ' Garment type 3 takes the back closure setting. Every other garment type takes
                 ' the left closure setting.
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.BClosure
                             Case 1
                                 modFunctionCalls.AddLineBP(CbWaistPt, P1)
@@ -441,7 +441,7 @@ Partial Module modSkirtStylesNEW
                 BSideHem.Y = P2.Y
 
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.BClosure
                             Case 1
                                 modFunctionCalls.AddLineBP(CbWaistPt, P2)
@@ -493,7 +493,7 @@ Partial Module modSkirtStylesNEW
                 BSideHem.Y = P3.Y
 
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         Select Case udtStyle.BClosure
                             Case 1
                                 modFunctionCalls.AddLineBP(CbWaistPt, P3)

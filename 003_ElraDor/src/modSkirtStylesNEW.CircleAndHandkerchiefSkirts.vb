@@ -198,7 +198,7 @@ Partial Module modSkirtStylesNEW
         GetExtensions(FExtension, BExtension)
         'Length
         Select Case giGarmentType
-            Case 3 'Skirt
+            Case gtDress 'Skirt
                 iClosureType = udtStyle.UClosure
 
                 Select Case udtStyle.ULength
@@ -244,7 +244,7 @@ Partial Module modSkirtStylesNEW
                         End Select
                         SkirtLen = udtSetting.FinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist)
                 End Select
-            Case 8
+            Case gtSkirt
                 iClosureType = udtStyle.LClosure
                 Select Case udtStyleText.LStyle
                     Case "Circle"
@@ -401,7 +401,7 @@ Partial Module modSkirtStylesNEW
             GetExtensions(FExtension, BExtension)
             'Length
             Select Case giGarmentType
-                Case 3 'Skirt
+                Case gtDress 'Skirt
                     iClosureType = udtStyle.UClosure
                     Select Case udtStyle.ULength
                         Case 1
@@ -442,11 +442,11 @@ Partial Module modSkirtStylesNEW
                             End Select
                             skirtLen = udtSetting.FinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist)
                     End Select
-                Case 2, 4
+                Case gtTop, gtJacket
                     iClosureType = udtStyle.UClosure
                     Radius = ((udtMeas.WaistCir + udtSetting.WaistEase) / (2 * pi)) * 2
                     skirtLen = udtSetting.FinLength
-                Case 8
+                Case gtSkirt
                     iClosureType = udtStyle.LClosure
                     Select Case udtStyleText.LStyle
                         Case "Yoked"

@@ -39,7 +39,7 @@ Partial Module modSkirtStylesNEW
 
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     Select Case udtStyle.ULength
                         Case 3
                             Call EmpireTenGoredBack(CbWaistPt, LDart1, LDart2)
@@ -97,7 +97,7 @@ Partial Module modSkirtStylesNEW
         gActiveCAD.SetColor(-1, colLSBack)
 
         ' Only these cases draw this waist segment here.
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             If udtStyle.ULength <> 3 Then Call AddLineBP(LDart1, RDart2)
         Else
             Select Case udtStyle.LWaist
@@ -123,7 +123,7 @@ Partial Module modSkirtStylesNEW
         gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             If udtStyle.ULength <> 3 Then Call AddLineBP(BSideWaist, LDart2)
         Else
             Select Case udtStyle.LWaist
@@ -253,7 +253,7 @@ Partial Module modSkirtStylesNEW
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Call AddLineBP(CfWaistPt, FSideWaist)
                     Else
                         Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
@@ -345,7 +345,7 @@ Partial Module modSkirtStylesNEW
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Call AddLineBP(CbWaistPt, BSideWaist)
                     Else
                         Call DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip)
@@ -448,7 +448,7 @@ Partial Module modSkirtStylesNEW
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Call AddLineBP(CfWaistPt, FSideWaist)
                     Else
                         Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
@@ -538,7 +538,7 @@ Partial Module modSkirtStylesNEW
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Call AddLineBP(CbWaistPt, BSideWaist)
                     Else
                         Call DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip)

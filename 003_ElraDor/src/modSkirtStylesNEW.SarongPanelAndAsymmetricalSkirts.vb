@@ -302,7 +302,7 @@ Partial Module modSkirtStylesNEW
             Select Case udtStyle.LWaist
 
                 Case 1, 3
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Select Case udtStyle.ULength
                             Case 3 ' Mini Short
 
@@ -716,7 +716,7 @@ Partial Module modSkirtStylesNEW
 
             Case 1, 3, 5, 7
                 'Draw Waist Casing if Selected
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     Select Case udtStyle.ULength
 
                         Case 3
@@ -781,7 +781,7 @@ Partial Module modSkirtStylesNEW
         Select Case udtStyle.LWaist
 
             Case 1, 3, 5, 7
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
 
                     If udtStyle.ULength <> 3 Then
                         AddLineBP(CfWaistPt, LSideWaist)

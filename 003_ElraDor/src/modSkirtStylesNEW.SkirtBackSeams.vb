@@ -21,7 +21,7 @@ Partial Module modSkirtStylesNEW
         Dim i As Int32 = 0
         Dim dYokeHi As Double = 0
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             ' This call sits before the Try, so an exception raised while drawing a dress is not
             ' handled by this sub's Catch.
             SkirtBackSeamsDresses(CbWaistPt, CbHem)
@@ -177,7 +177,7 @@ Partial Module modSkirtStylesNEW
                         ' The hem corner is drawn only when there is a seam allowance and the
                         ' garment type is not 1. It steps across by SeamAll at HemAllowance past
                         ' the hem, then back up to the hem line.
-                        If giGarmentType <> 1 Then
+                        If giGarmentType <> gtSloper Then
                             If udtStyleText.HemlineTreatment = "None" Then
                                 If udtStyleText.LStyle = "Gored" Then
                                     If udtStyle.HemlineSweep = 2 Then
@@ -418,7 +418,7 @@ Partial Module modSkirtStylesNEW
                                                 dpP1.Y = CbHem.Y - HemAllowance
                                             ' For garment type 1 this combination draws no hem
                                             ' extension at all.
-                                            If giGarmentType <> 1 Then
+                                            If giGarmentType <> gtSloper Then
                                                 DrawCB(CbHem, dpP1)
                                             End If
 
@@ -510,7 +510,7 @@ Partial Module modSkirtStylesNEW
 
                 'Draw Back Hem
                 If udtSetting.SeamAll > 0 Then
-                    If giGarmentType <> 1 Then
+                    If giGarmentType <> gtSloper Then
                         ' Hem corners for closures 1 and 2 are drawn only when there is no
                         ' treatment and no centre-back extension.
                         If udtStyleText.HemlineTreatment = "None" And udtSetting.CbExtension = 0 Then

@@ -189,7 +189,7 @@ Partial Module modSkirtStylesNEW
         DrawText(dpP0, lyFacingFront)
         If udtSetting.SeamAll > 0 Then AddSeams(lyFacingFront, colFacingFront, True)
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 dpP0.X = 35
                 dpP0.Y = 0
             Case Else

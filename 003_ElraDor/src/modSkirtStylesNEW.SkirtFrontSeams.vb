@@ -66,7 +66,7 @@ Partial Module modSkirtStylesNEW
 
             'FRONT SKIRT LAYOUT
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     ' Garment type 3 draws no waistband allowance, whatever LWaist gave above.
                     WaistbandWidthIfAny = 0
                     Select Case udtStyle.UClosure
@@ -105,7 +105,7 @@ Partial Module modSkirtStylesNEW
                             ' here.
                             GetExtensions(FExtension, BExtension)
                     End Select
-                Case 6, 8
+                Case gtPants, gtSkirt
                     Select Case udtStyle.LClosure
                         Case 3
                             ' The extension is twice (half the button plus BButtonExt) plus 2.
@@ -313,7 +313,7 @@ Partial Module modSkirtStylesNEW
                                 DrawHemline(CfHem, dpP1)
                             Else 'If Not UDTCADStyle.HemlineTreatment Then
                                 ' Garment type 1 gets no hem extension at centre front here.
-                                If giGarmentType <> 1 Then
+                                If giGarmentType <> gtSloper Then
                                     If udtStyleText.LStyle = "Gored" Then
                                         dpP1.x = CfHem.x
                                         dpP1.y = CfHem.y - HemAllowance
@@ -383,7 +383,7 @@ Partial Module modSkirtStylesNEW
                     ' marking. Everywhere else it is a cut line.
                     Select Case udtStyle.LWaist
                         Case 1
-                            If giGarmentType = 3 Then
+                            If giGarmentType = gtDress Then
                                 AddLineBP(dpP0, dpP1)
                             Else
                                 DrawMarkings(dpP0, dpP1)
@@ -469,7 +469,7 @@ Partial Module modSkirtStylesNEW
                             AddLineBP(CfHem, dpP2)
                     End Select  'Select Case UDTCADStyle.WrapBottom
 
-                    If giGarmentType = 8 Then
+                    If giGarmentType = gtSkirt Then
                         Select Case udtStyleText.SkirtWrapShape
                             Case "Straight"
                                 ' For a straight wrap on type 8, FExtension is 2 × FDartPosition +
@@ -562,7 +562,7 @@ Partial Module modSkirtStylesNEW
                     dpP1.y = CfWaistPt.y
                     AddLineBP(dpP0, dpP1)
                     'DART FOR PRINCES
-                    If giGarmentType = 8 Then
+                    If giGarmentType = gtSkirt Then
                         If udtStyle.LClosure = 3 Then
                             ' The line sits at half the closure-3 extension less 1. With
                             ' ButtonWidth 1.0, BButtonExt is 0.5, the edge is at 4.0 and this line
@@ -607,7 +607,7 @@ Partial Module modSkirtStylesNEW
                     dpP0.x = 0
                     dpP0.y = CfWaistPt.y
                     Select Case giGarmentType
-                        Case 3, 8
+                        Case gtDress, gtSkirt
                             Select Case udtStyleText.LStyle
                                 Case "Gored"
                                     ' With HemlineSweep 2, gored skirts draw the centre front only
@@ -637,7 +637,7 @@ Partial Module modSkirtStylesNEW
                     If udtSetting.SeamAll > 0.0# Then 'and creates the seam allowance if any and not on a hemfold.
                         If udtStyleText.HemlineTreatment = "None" Then
                             Select Case giGarmentType
-                                Case 3, 8
+                                Case gtDress, gtSkirt
                                     Select Case udtStyleText.LStyle
                                         Case "Gored"
                                             If udtStyle.HemlineSweep = 2 Then
@@ -713,13 +713,13 @@ Partial Module modSkirtStylesNEW
             End Select 'closure
 
             Select Case giGarmentType
-                Case 3
+                Case gtDress
                     ' Only shaped wraps get a separate facing. A straight wrap's edge is already
                     ' drawn above.
                     If udtStyleText.LStyle = "Wrap" And udtStyleText.SkirtWrapShape <> "Straight" Then
                         SkirtFrontFacing(CfWaistPt, CfHem, FSideHem, FExtension)
                     End If
-                Case 8
+                Case gtSkirt
                     ' LClosure is 4 for every wrap, so any shaped wrap on type 8 gets the facing.
                     If udtStyle.LClosure = 4 Then
                         If udtStyleText.SkirtWrapShape <> "Straight" Then

@@ -80,7 +80,7 @@ Partial Module modSkirtStylesNEW
             End Select
 
             ' Garment type 1 gets a hip-level marking from centre X 0 to the side hip.
-            If giGarmentType = 1 Then
+            If giGarmentType = gtSloper Then
 
                 dpP0.X = 0
                 dpP0.Y = FSideHip.Y
@@ -232,7 +232,7 @@ Partial Module modSkirtStylesNEW
 
         End Select
 
-        If giGarmentType = 1 Then
+        If giGarmentType = gtSloper Then
 
             ' The back is laid out toward negative X, so the hip marking starts at -gdBodyWidth
             ' rather than 0.
@@ -491,7 +491,7 @@ Partial Module modSkirtStylesNEW
             ' here.
             Select Case giGarmentType
 
-                Case 3
+                Case gtDress
 
                     If Not udtStyle.ULength = 3 Then
                         AddLineBP(FSideWaist, LDart1)
@@ -758,7 +758,7 @@ Partial Module modSkirtStylesNEW
         'draw the CB to the dart
         Select Case giGarmentType
 
-            Case 3
+            Case gtDress
 
                 If Not udtStyle.ULength = 3 Then
 

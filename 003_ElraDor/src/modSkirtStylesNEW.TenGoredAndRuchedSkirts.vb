@@ -62,7 +62,7 @@ Partial Module modSkirtStylesNEW
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
 
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
 
                     Select Case udtStyle.ULength
                         Case 3
@@ -140,7 +140,7 @@ Partial Module modSkirtStylesNEW
             ' With garment type 3 and ULength 3, the empire helper has already drawn this waist
             ' edge. Otherwise the edge is drawn here only for waist styles 2, 4 and 6, and the odd
             ' styles leave it out.
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
 
                 If Not udtStyle.ULength = 3 Then AddLineBP(LDart1, RDart2)
             Else
@@ -175,7 +175,7 @@ Partial Module modSkirtStylesNEW
             gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
 
                 If Not udtStyle.ULength = 3 Then AddLineBP(FSideWaist, LDart2)
             Else
@@ -331,7 +331,7 @@ Partial Module modSkirtStylesNEW
 
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
 
                 Select Case udtStyle.ULength
                     Case 3
@@ -394,7 +394,7 @@ Partial Module modSkirtStylesNEW
         gActiveCAD.SetLayer(-1, lyLSBack)
         gActiveCAD.SetColor(-1, colLSBack)
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
 
             If Not udtStyle.ULength = 3 Then AddLineBP(LDart1, RDart2)
         Else
@@ -431,7 +431,7 @@ Partial Module modSkirtStylesNEW
         gActiveCAD.SetLayer(-1, lyLSSBack)
         gActiveCAD.SetColor(-1, colLSSBack)
 
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
 
             If Not udtStyle.ULength = 3 Then AddLineBP(BSideWaist, LDart2)
         Else
@@ -580,7 +580,7 @@ Partial Module modSkirtStylesNEW
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
 
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
 
                     Select Case udtStyle.ULength
                         Case 3
@@ -643,7 +643,7 @@ Partial Module modSkirtStylesNEW
             gActiveCAD.SetLayer(-1, lyLSFront)
             gActiveCAD.SetColor(-1, colLSFront)
 
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
 
                 If Not udtStyle.ULength = 3 Then AddLineBP(LDart1, RDart2)
             Else
@@ -678,7 +678,7 @@ Partial Module modSkirtStylesNEW
             gActiveCAD.SetLayer(-1, lyLSSFront)
             gActiveCAD.SetColor(-1, colLSSFront)
 
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
 
                 If Not udtStyle.ULength = 3 Then AddLineBP(FSideWaist, LDart2)
             Else

@@ -351,7 +351,7 @@ Module modSkirtsKnits
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
                 ' For garment type 3 the right back waist is a plain line with no casing.
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     AddLineBP(CbWaistPt, RBSideWaist)
                 Else
                     DrawSkirtBackCasing(CbWaistPt, RBSideWaist, RBSideHip)
@@ -464,7 +464,7 @@ Module modSkirtsKnits
             'Right Front Skirt Waist Panel
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         If udtStyle.ULength = 3 Then
                             ' For ULength 3 this raises CfWaistPt, which also moves the Section 1
                             ' label because that label is placed from CfWaistPt.Y later.
@@ -839,7 +839,7 @@ Module modSkirtsKnits
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7
                 Select Case giGarmentType
-                    Case 3
+                    Case gtDress
                         If udtStyle.ULength = 3 Then
                             EmpireSidePanel(dpP0, dpP0, dpP1)
                         Else
@@ -1055,7 +1055,7 @@ Module modSkirtsKnits
             'locate side seams positions
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Select Case udtStyle.ULength
                             Case 3
                                 EmpireFrontBothSides(CfWaistPt)
@@ -1078,7 +1078,7 @@ Module modSkirtsKnits
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         'Only gather the left side
                         If udtStyle.ULength = 3 Then
                         Else
@@ -1212,7 +1212,7 @@ Module modSkirtsKnits
             Select Case giGarmentType
                 ' With ULength 3, type 3 draws no right waist. Otherwise type 3 draws it without
                 ' the giFBodySide toggle that other types use.
-                Case 3 'For peplum styles
+                Case gtDress 'For peplum styles
                     If udtStyle.ULength = 3 Then
                         'Do nothing for empire peplum
                     Else

@@ -147,7 +147,7 @@ Module modSkirtsYoked
                 Case 1, 3, 5, 7  'Casing
                     ' Garment type 3 with ULength 3 draws the empire front in place of the casing.
                     ' Other lengths draw a plain waist line.
-                    If giGarmentType = 3 Then
+                    If giGarmentType = gtDress Then
                         Select Case udtStyle.ULength
                             Case Is = 3
                                 EmpireFront(CfWaistPt)
@@ -209,7 +209,7 @@ Module modSkirtsYoked
         BMidHip.Y = BSideHip.Y + 1 / 4
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7  'Casing
-                If giGarmentType = 3 Then
+                If giGarmentType = gtDress Then
                     Select Case udtStyle.ULength
                         Case Is = 3
                             EmpireBack(CbWaistPt)
@@ -272,13 +272,13 @@ Module modSkirtsYoked
 
         ' Other garment types and other lower closures leave cfExt and BackOffset at 0.
         Select Case giGarmentType
-            Case 3 'Blouse - Bodice Front Closure
+            Case gtDress 'Blouse - Bodice Front Closure
                 ' This writes the upper closure into udtStyle.LClosure, so the Select below and
                 ' every later reader follow the upper closure.
                 udtStyle.LClosure = udtStyle.UClosure
                 GetExtensions(cfExt, BackOffset)
 
-            Case 8 'Mini Skirt and Culottes
+            Case gtSkirt 'Mini Skirt and Culottes
                 Select Case udtStyle.LClosure
                     Case Is = 3
                         ' ButtonWidth 1 gives MirrorOffset 0.5 and cfExt (0.5 + 0.5) * 2 + 2 = 4;
@@ -346,7 +346,7 @@ Module modSkirtsYoked
 
         ' Garment types other than 3 and 8 draw no center-back edge here.
         Select Case giGarmentType
-            Case 3  'Blouse - Bodice Front Closure
+            Case gtDress  'Blouse - Bodice Front Closure
 
                 'Community Bee 6 - A217-218 Mirror Line should be added for every pattern piece in this version
                 Select Case udtStyle.BClosure
@@ -388,7 +388,7 @@ Module modSkirtsYoked
                         bReturnVal = gActiveCAD.Last(glEHandle0)
                         SetMirrorLineXData(glEHandle0)
                 End Select
-            Case 8  'Mini Skirt & Culottes Closures
+            Case gtSkirt  'Mini Skirt & Culottes Closures
                 Select Case udtStyle.LClosure
                     Case 1
                         AddLineBP(CbWaistPt, CbHem)

@@ -247,7 +247,7 @@ Partial Module modSleeves
                             ' On the attached sleeve, hem allowance is added only without a cuff,
                             ' when giGarmentType is not 1 and SeamAll is above 0. The detachable
                             ' branch adds it for every straight non-placket sleeve.
-                            If giGarmentType <> 1 Then
+                            If giGarmentType <> gtSloper Then
                                 If udtStyleText.SleeveHemShape = "Straight" And udtStyleText.UStyle <> "Side Placket" Then
                                     If udtSetting.SeamAll > 0 Then AddSleeveHem(FWristPt, BWristPt, udtSetting.SleeveHemWidth)
                                 End If

@@ -74,7 +74,7 @@ Partial Module modSleeves
 
                                 ' Garment type 1 never gets a hem allowance on this path, even
                                 ' when SeamAll is set.
-                                If giGarmentType <> 1 Then
+                                If giGarmentType <> gtSloper Then
                                     If udtSetting.SeamAll > 0 Then
                                         AddSleeveHem(FWristPt, BWristPt, udtSetting.SleeveHemWidth)
                                     End If

@@ -205,7 +205,7 @@ Partial Module modSleeves
             FElbowPt.X = FElbow
             FElbowPt.Y = ShldElbow 'front underarm elbow point
 
-            If giGarmentType = 1 Then DrawMarkings(FUarmPt, BUArmPt)
+            If giGarmentType = gtSloper Then DrawMarkings(FUarmPt, BUArmPt)
 
 
             'Capline Between Armscythe and Cap1

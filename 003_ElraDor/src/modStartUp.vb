@@ -47,11 +47,11 @@ Module modStartUp
         ' Only types 1, 2, 3, 5, 6 and 8 reload their own combo boxes here. Type 9 and any other
         ' value reload none.
         Select Case giGarmentType
-            Case 1 'Sloper
+            Case gtSloper 'Sloper
                 'Reload the Flats Combobox
                 LoadSloperComboBoxes()
 
-            Case 2 'Blouse
+            Case gtTop 'Blouse
                 'Preload the Back Ease Combobox
                 LoadBlouseComboBoxes()
                 'Reload the Sleeve Comboboxes
@@ -59,7 +59,7 @@ Module modStartUp
                 'Preload the Collar Comboboxes
                 LoadCollarComboBoxes()
 
-            Case 3 'Dress
+            Case gtDress 'Dress
                 'Preload the Back Ease Combobox
                 LoadDressComboBoxes()
                 'Reload the Sleeve Comboboxes
@@ -67,7 +67,7 @@ Module modStartUp
                 'Preload the Collar Comboboxes
                 LoadCollarComboBoxes()
 
-            Case 5 'Jumpsuits
+            Case gtJumpsuit 'Jumpsuits
                 'Preload the Back Ease Combobox
                 LoadJumpsuitComboBoxes()
                 'Reload the Sleeve Comboboxes
@@ -75,18 +75,18 @@ Module modStartUp
                 'Preload the Collar Comboboxes
                 LoadCollarComboBoxes()
 
-            Case 6 'Pants
+            Case gtPants 'Pants
                 'Reload the comboboxes
                 LoadPantsComboBoxes()
 
-            Case 8 'Skirt
+            Case gtSkirt 'Skirt
                 'Reload the comboboxes
                 LoadSkirtComboBoxes()
 
         End Select
 
         ' Every type except 1 reloads the ease combo boxes, including 0 and 9.
-        If giGarmentType <> 1 Then
+        If giGarmentType <> gtSloper Then
             'Reload the ease comboboxes
             LoadEaseComboBoxes()
         End If
@@ -138,25 +138,25 @@ Module modStartUp
             ' Types 0, 4 and 7 match no case, so nothing is shown or loaded, even though
             ' gsFormFlag was already updated.
             Select Case giGarmentType
-                Case 1
+                Case gtSloper
                     ShowForm(gsFormFlag)
                     LoadSloperControls()
-                Case 2
+                Case gtTop
                     ShowForm(gsFormFlag)
                     LoadBlouseControls()
-                Case 3
+                Case gtDress
                     ShowForm(gsFormFlag)
                     LoadDressControls()
-                Case 5
+                Case gtJumpsuit
                     ShowForm(gsFormFlag)
                     LoadJumpsuitControls()
-                Case 6
+                Case gtPants
                     ShowForm(gsFormFlag)
                     LoadPantControls()
-                Case 8
+                Case gtSkirt
                     ShowForm(gsFormFlag)
                     LoadSkirtControls()
-                Case 9
+                Case gtAccessories
                     ShowForm(gsFormFlag)
                     LoadAccessoriesControls()
 
@@ -221,25 +221,25 @@ Module modStartUp
     Friend Function GetGarmentType(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case 1
+            Case gtSloper
                 Return ("Fit Garment")
 
-            Case 2
+            Case gtTop
                 Return ("Top")
 
-            Case 3
+            Case gtDress
                 Return ("Dress")
 
-            Case 5
+            Case gtJumpsuit
                 Return ("Jumpsuit")
 
-            Case 6
+            Case gtPants
                 Return ("Pants")
 
-            Case 8
+            Case gtSkirt
                 Return ("Skirt")
 
-            Case 9
+            Case gtAccessories
                 Return ("Accessory")
 
         End Select
@@ -254,25 +254,25 @@ Module modStartUp
     Friend Function GetGarmentTypeForDesigner(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case 1
+            Case gtSloper
                 Return ("FitGarment")
 
-            Case 2
+            Case gtTop
                 Return ("Top")
 
-            Case 3
+            Case gtDress
                 Return ("Dress")
 
-            Case 5
+            Case gtJumpsuit
                 Return ("Jumpsuit")
 
-            Case 6
+            Case gtPants
                 Return ("Pants")
 
-            Case 8
+            Case gtSkirt
                 Return ("Skirt")
 
-            Case 9
+            Case gtAccessories
                 Return ("Accessories")
 
         End Select
@@ -287,31 +287,31 @@ Module modStartUp
     Friend Function GetFormNameForCreateStyle() As String
 
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 Return ("frmSlopers")
 
-            Case 2
+            Case gtTop
                 Return ("frmBlouses")
 
-            Case 3
+            Case gtDress
                 Return ("frmDresses")
 
-            Case 4
+            Case gtJacket
                 Return ("frmJackets")
 
-            Case 5
+            Case gtJumpsuit
                 Return ("frmJumpsuits")
 
-            Case 6
+            Case gtPants
                 Return ("frmPants")
 
-            Case 7
+            Case gtSheath
                 Return ("frmSheaths")
 
-            Case 8
+            Case gtSkirt
                 Return ("frmSkirts")
 
-            Case 9
+            Case gtAccessories
                 Return ("frmAccessories")
 
         End Select
@@ -327,25 +327,25 @@ Module modStartUp
     Friend Function GetGarmentTypeForSave(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case 1
+            Case gtSloper
                 Return ("FitGarments")
 
-            Case 2
+            Case gtTop
                 Return ("Tops")
 
-            Case 3
+            Case gtDress
                 Return ("Dresses")
 
-            Case 5
+            Case gtJumpsuit
                 Return ("Jumpsuits")
 
-            Case 6
+            Case gtPants
                 Return ("Pants")
 
-            Case 8
+            Case gtSkirt
                 Return ("Skirts")
 
-            Case 9
+            Case gtAccessories
                 Return ("Accessories") 'this is where the records are saved
 
         End Select
@@ -356,25 +356,25 @@ Module modStartUp
     Friend Function GetGarmentTypeForDesignerMainStyles(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case 1
+            Case gtSloper
                 Return ("FitGarments")
 
-            Case 2
+            Case gtTop
                 Return ("Tops")
 
-            Case 3
+            Case gtDress
                 Return ("Dresses")
 
-            Case 5
+            Case gtJumpsuit
                 Return ("Jumpsuits")
 
-            Case 6
+            Case gtPants
                 Return ("Pants")
 
-            Case 8
+            Case gtSkirt
                 Return ("Skirts")
 
-            Case 9
+            Case gtAccessories
                 Return ("Accessories")
 
         End Select
@@ -389,25 +389,25 @@ Module modStartUp
     Friend Function GetGarmentTypeForSummaries(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case 1 'Sloper
+            Case gtSloper 'Sloper
                 Return (gsSystemPath & "\Summaries\FitGarments")
 
-            Case 2 'Blouse
+            Case gtTop 'Blouse
                 Return (gsSystemPath & "\Summaries\Tops")
 
-            Case 3 'Dress
+            Case gtDress 'Dress
                 Return (gsSystemPath & "\Summaries\Dresses")
 
-            Case 5 'Jumpsuits
+            Case gtJumpsuit 'Jumpsuits
                 Return (gsSystemPath & "\Summaries\Jumpsuits")
 
-            Case 6 'Pants/Shorts
+            Case gtPants 'Pants/Shorts
                 Return (gsSystemPath & "\Summaries\Pants")
 
-            Case 8 'Skirt
+            Case gtSkirt 'Skirt
                 Return (gsSystemPath & "\Summaries\Skirts")
 
-            Case 9 'Accessories
+            Case gtAccessories 'Accessories
                 Return (gsSystemPath & "\Summaries\Accessories")
 
         End Select
@@ -421,25 +421,25 @@ Module modStartUp
     Friend Function GetGarmentTypeForStyleName() As String
 
         Select Case giGarmentType
-            Case 1 'Sloper
+            Case gtSloper 'Sloper
                 Return ("Fit_Garment")
 
-            Case 2 'Blouse
+            Case gtTop 'Blouse
                 Return ("Top")
 
-            Case 3 'Dress
+            Case gtDress 'Dress
                 Return ("Dress")
 
-            Case 5
+            Case gtJumpsuit
                 Return ("Jumpsuit")
 
-            Case 6
+            Case gtPants
                 Return ("Pants")
 
-            Case 8
+            Case gtSkirt
                 Return ("Skirt")
 
-            Case 9
+            Case gtAccessories
                 Return ("Accessory")
 
 
@@ -557,8 +557,8 @@ Module modStartUp
                     ' designer rather than on frmSlopers.
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 1
-                        udtDefault.GarmentType = 1
+                        giGarmentType = gtSloper
+                        udtDefault.GarmentType = gtSloper
                         giComponentFlag = 1 'Get the Garment Name
                         'Set for reference
                         gsDrawFrontCAD = frmDesigner.CAD2
@@ -589,7 +589,7 @@ Module modStartUp
                         ' Forcing gsFormFlag and giGarmentType here keeps them in step with the
                         ' screen actually shown.
                         gsFormFlag = "frmSlopers"
-                        giGarmentType = 1
+                        giGarmentType = gtSloper
                         frmSlopers.MdiParent = frmMain
                         frmSlopers.WindowState = FormWindowState.Maximized
                         frmSlopers.Show()
@@ -598,8 +598,8 @@ Module modStartUp
                 Case "frmBlouses"
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 2
-                        udtDefault.GarmentType = 2
+                        giGarmentType = gtTop
+                        udtDefault.GarmentType = gtTop
                         giComponentFlag = 1 'Get the Garment Name
                         'Set for reference
                         gsDrawFrontCAD = frmDesigner.CAD2
@@ -627,7 +627,7 @@ Module modStartUp
                         webDimensions = frmBlouses.webDimensions
 
                         gsFormFlag = "frmBlouses"
-                        giGarmentType = 2
+                        giGarmentType = gtTop
                         frmBlouses.MdiParent = frmMain
                         frmBlouses.WindowState = FormWindowState.Maximized
                         frmBlouses.Show()
@@ -636,8 +636,8 @@ Module modStartUp
                 Case "frmDresses"
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 3
-                        udtDefault.GarmentType = 3
+                        giGarmentType = gtDress
+                        udtDefault.GarmentType = gtDress
                         giComponentFlag = 1 'Get the Garment Name
 
                         'Set for reference
@@ -666,7 +666,7 @@ Module modStartUp
                         webDimensions = frmDresses.webDimensions
 
                         gsFormFlag = "frmDresses"
-                        giGarmentType = 3
+                        giGarmentType = gtDress
                         frmDresses.MdiParent = frmMain
                         frmDresses.WindowState = FormWindowState.Maximized
                         frmDresses.Show()
@@ -675,8 +675,8 @@ Module modStartUp
                 Case "frmJumpsuits"
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 5
-                        udtDefault.GarmentType = 5
+                        giGarmentType = gtJumpsuit
+                        udtDefault.GarmentType = gtJumpsuit
                         giComponentFlag = 1 'Get the Garment Name
                         'Set for reference
                         gsDrawFrontCAD = frmDesigner.CAD2
@@ -705,7 +705,7 @@ Module modStartUp
                         webDimensions = frmJumpsuits.webDimensions
 
                         gsFormFlag = "frmJumpsuits"
-                        giGarmentType = 5
+                        giGarmentType = gtJumpsuit
                         frmJumpsuits.MdiParent = frmMain
                         frmJumpsuits.WindowState = FormWindowState.Maximized
                         frmJumpsuits.Show()
@@ -714,8 +714,8 @@ Module modStartUp
                 Case "frmPants"
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 6
-                        udtDefault.GarmentType = 6
+                        giGarmentType = gtPants
+                        udtDefault.GarmentType = gtPants
                         giComponentFlag = 5 'Get the Garment Name
 
                         ' Pants and skirts use giComponentFlag 5, show the designer before taking
@@ -751,7 +751,7 @@ Module modStartUp
                         webDimensions = frmPants.webDimensions
 
                         gsFormFlag = "frmPants"
-                        giGarmentType = 6
+                        giGarmentType = gtPants
                         frmPants.MdiParent = frmMain
                         frmPants.WindowState = FormWindowState.Maximized
                         frmPants.Show()
@@ -760,8 +760,8 @@ Module modStartUp
                 Case "frmSkirts"
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 8
-                        udtDefault.GarmentType = 8 ' the udtDefault is set from siGarmentType in Settings
+                        giGarmentType = gtSkirt
+                        udtDefault.GarmentType = gtSkirt ' the udtDefault is set from siGarmentType in Settings
                         giComponentFlag = 5
                         'giComponentFlag was to 5 to open the pants automatically, when opens to dresses just first time, so I added udtDefault.GarmentType = 8 to load the garmenttype of the selected wildstyle
 
@@ -794,7 +794,7 @@ Module modStartUp
                         webDimensions = frmSkirts.webDimensions
 
                         gsFormFlag = "frmSkirts"
-                        giGarmentType = 8
+                        giGarmentType = gtSkirt
                         frmSkirts.MdiParent = frmMain
                         frmSkirts.WindowState = FormWindowState.Maximized
                         frmSkirts.Show()
@@ -803,8 +803,8 @@ Module modStartUp
                 Case "frmAccessories"
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 9
-                        udtDefault.GarmentType = 9
+                        giGarmentType = gtAccessories
+                        udtDefault.GarmentType = gtAccessories
                         giComponentFlag = 1 'Get the Garment Name
                         'Set for reference
                         gsDrawFrontCAD = frmDesigner.CAD2
@@ -833,7 +833,7 @@ Module modStartUp
                         webSummary = frmAccessories.webSummary
 
                         gsFormFlag = "frmAccessories"
-                        giGarmentType = 9
+                        giGarmentType = gtAccessories
                         frmAccessories.MdiParent = frmMain
                         frmAccessories.WindowState = FormWindowState.Maximized
                         frmAccessories.Show()
@@ -846,8 +846,8 @@ Module modStartUp
                     'Should never get here, making the form go to designer
                     If udtGlobal.InterfaceStyle = 0 And gbOpenFromDesigner = False And gbLoadStyle = False Then
                         gsFormFlag = "frmDesigner"
-                        giGarmentType = 2
-                        udtDefault.GarmentType = 2
+                        giGarmentType = gtTop
+                        udtDefault.GarmentType = gtTop
                         giComponentFlag = 1 'Get the Garment Name
 
                         'Set for reference
@@ -877,7 +877,7 @@ Module modStartUp
                         webDimensions = frmSlopers.webDimensions
 
                         gsFormFlag = "frmSlopers"
-                        giGarmentType = 1
+                        giGarmentType = gtSloper
                         frmSlopers.MdiParent = frmMain
                         frmSlopers.WindowState = FormWindowState.Maximized
                         frmSlopers.Show()
@@ -1239,25 +1239,25 @@ Module modStartUp
     Friend Function GetGarmentTypeForPatterns(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case 1 'Sloper
+            Case gtSloper 'Sloper
                 Return gsSystemPath & "\Patterns\FitGarments"  'was Slopers
 
-            Case 2 'Blouse
+            Case gtTop 'Blouse
                 Return gsSystemPath & "\Patterns\Tops"  'was Blouses
 
-            Case 3 'Dress
+            Case gtDress 'Dress
                 Return gsSystemPath & "\Patterns\Dresses"
 
-            Case 5 'Jumpsuits
+            Case gtJumpsuit 'Jumpsuits
                 Return gsSystemPath & "\Patterns\Jumpsuits"
 
-            Case 6 'Pants/Shorts
+            Case gtPants 'Pants/Shorts
                 Return gsSystemPath & "\Patterns\Pants"
 
-            Case 8 'Skirt
+            Case gtSkirt 'Skirt
                 Return gsSystemPath & "\Patterns\Skirts"
 
-            Case 9 'Accessories
+            Case gtAccessories 'Accessories
                 Return gsSystemPath & "\Patterns\Accessories"
 
         End Select

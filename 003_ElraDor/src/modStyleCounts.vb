@@ -157,9 +157,9 @@ Module modStyleCounts
 
         Dim sTable As String = ""
         Select Case giGarmentType
-            Case 2 : sTable = "TopsOptionCounts"
-            Case 3 : sTable = "DressOptionCounts"
-            Case 5 : sTable = "JumpsuitOptionCounts"
+            Case gtTop : sTable = "TopsOptionCounts"
+            Case gtDress : sTable = "DressOptionCounts"
+            Case gtJumpsuit : sTable = "JumpsuitOptionCounts"
         End Select
 
         Try
@@ -573,11 +573,11 @@ Module modStyleCounts
                         ' which restores the groups the panel rules hid. Other garment types are
                         ' left unchanged.
                         Select Case giGarmentType
-                            Case 2
+                            Case gtTop
                                 LoadTopsOptionCounts()
-                            Case 3
+                            Case gtDress
                                 LoadDressOptionCounts()
-                            Case 5
+                            Case gtJumpsuit
                                 LoadJumpsuitOptionCounts()
                         End Select
                     End If

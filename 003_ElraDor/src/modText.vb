@@ -222,7 +222,7 @@ Friend Sub DrawCFText(ByVal dpP0 As Point2d)
   ' For garment types 6 and 8, a closure not listed leaves sText empty, and an empty string is
   ' still passed to AddTextBP.
   Select Case giGarmentType
-    Case 6, 8
+    Case gtPants, gtSkirt
       Select Case udtStyleText.LClosure
         Case "Front Zipper", "Zipper Fly", "Button Fly"
           sText = "Center Front"

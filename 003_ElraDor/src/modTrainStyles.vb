@@ -199,7 +199,7 @@ Module modTrainStyles
         ' type or style with no matching case leaves Y at 0.
         CbWaist.X = -gdBodyWidth
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         Select Case udtStyle.ULength
@@ -249,10 +249,10 @@ Module modTrainStyles
                         End Select
 
                 End Select
-            Case 2, 4, 7
+            Case gtTop, gtJacket, gtSheath
                 CbWaist.X = -gdBodyWidth
                 CbWaist.Y = 0
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Gathered"
                         Dim CBSkirtGather As Double = (udtSetting.SkirtGathers * (udtMeas.WaistCir + udtSetting.WaistEase) / 4)
@@ -311,10 +311,10 @@ Module modTrainStyles
         ' Layer and color follow the garment type and the component flag. Any other combination
         ' keeps whatever layer was set before.
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUSFront)
                 Call gActiveCAD.SetColor(Color:=colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUSFront)
@@ -349,10 +349,10 @@ Module modTrainStyles
         Call AddLineBP(FCenterHem, APC1)
         '-----Side Mark
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUFront)
                 Call gActiveCAD.SetColor(Color:=colUFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUFront)
@@ -382,7 +382,7 @@ Module modTrainStyles
         Dim FlareTop As Point2D
 
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 3
                         CbWaist.X = -gdBodyWidth
@@ -401,14 +401,14 @@ Module modTrainStyles
                         CbWaist.X = -gdBodyWidth
                         CbWaist.Y = udtSetting.FinLength
                 End Select
-            Case 2
+            Case gtTop
                 CbWaist.X = -gdBodyWidth
                 If udtStyle.BClosure = 1 Then
                     CbWaist.Y = -udtSetting.HipDepth
                 Else
                     CbWaist.Y = 0
                 End If
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         CbWaist.X = -gdBodyWidth
@@ -427,10 +427,10 @@ Module modTrainStyles
         End Select
 
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUSBack)
                 Call gActiveCAD.SetColor(Color:=colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUSBack)
@@ -465,10 +465,10 @@ Module modTrainStyles
         Call LinePt(FlareTop, CbHem, LegLength, DEG2RAD(-45), P0)
         Call Locate(FlareTop, P0, LegLength + udtSetting.TrainLength, P1)
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUBack)
                 Call gActiveCAD.SetColor(Color:=colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUBack)
@@ -484,7 +484,7 @@ Module modTrainStyles
         Call AddLineBP(CbWaist, FlareTop)
         ' With a back closure on garment type 2 the center back starts at -HipDepth. This line
         ' fills in from the waist at 0 down to that point.
-        If udtStyle.BClosure = 1 And giGarmentType = 2 Then
+        If udtStyle.BClosure = 1 And giGarmentType = gtTop Then
             dpP0.X = CbWaist.X
             dpP0.Y = 0
             Call AddLineBP(dpP0, CbWaist)
@@ -599,7 +599,7 @@ Module modTrainStyles
         Dim CbWaist As Point2D
         CbWaist.X = -gdBodyWidth
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 3
                         Select Case udtStyle.LStyle
@@ -623,10 +623,10 @@ Module modTrainStyles
                         CbWaist.X = -gdBodyWidth
                         CbWaist.Y = udtSetting.FinLength - 0.25
                 End Select
-            Case 2
+            Case gtTop
                 CbWaist.X = -gdBodyWidth
                 CbWaist.Y = 0
-            Case 8
+            Case gtSkirt
                 Select Case udtStyle.LStyle
                     Case 6
                         CbWaist.X = -gdBodyWidth
@@ -664,10 +664,10 @@ Module modTrainStyles
 
     Friend Sub CutOnTrainFlaredPrincessFront(CfHem As Point2D, FCenterHem As Point2D, SideFrontHem As Point2D, CenterPivot As Point2D, FSidePivot As Point2D, FSideHem As Point2D)
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUSFront)
                 Call gActiveCAD.SetColor(Color:=colUSFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUSFront)
@@ -692,10 +692,10 @@ Module modTrainStyles
         Call AddArcBP(FTHem1, dpP0, FTHem)
         '-----Side Mark
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUFront)
                 Call gActiveCAD.SetColor(Color:=colUFront)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUFront)
@@ -723,7 +723,7 @@ Module modTrainStyles
         Dim Flare As Point2D
         Dim FlareTop As Point2D
         Select Case giGarmentType
-            Case 3
+            Case gtDress
                 Select Case udtStyle.ULength
                     Case 3
                         CbWaist.X = -gdBodyWidth
@@ -742,10 +742,10 @@ Module modTrainStyles
                         CbWaist.X = -gdBodyWidth
                         CbWaist.Y = udtSetting.FinLength - 0.25
                 End Select
-            Case 2
+            Case gtTop
                 CbWaist.X = -gdBodyWidth
                 CbWaist.Y = 0
-            Case 8
+            Case gtSkirt
                 Select Case udtStyle.LStyle
                     Case 6
                         CbWaist.X = -gdBodyWidth
@@ -757,10 +757,10 @@ Module modTrainStyles
         End Select
 
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUSBack)
                 Call gActiveCAD.SetColor(Color:=colUSBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUSBack)
@@ -788,10 +788,10 @@ Module modTrainStyles
         Call LinePt(FlareTop, CbHem, LegLength, DEG2RAD(-45), P0)
         Call Locate(FlareTop, P0, LegLength + udtSetting.TrainLength, P1)
         Select Case giGarmentType
-            Case 2
+            Case gtTop
                 Call gActiveCAD.SetLayer(Layer:=lyUBack)
                 Call gActiveCAD.SetColor(Color:=colUBack)
-            Case 3, 8
+            Case gtDress, gtSkirt
                 Select Case giComponentFlag
                     Case 1
                         Call gActiveCAD.SetLayer(Layer:=lyUBack)

@@ -77,7 +77,7 @@ Module modWaistCasings
 DrawSkirtFrontCasingContinue:
             ' Cameo skirts (garment type 3) draw the waist through the empire routines and the
             ' jumpsuit dart routine. The casing geometry below is not built for them.
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
                 'properly account for front waist darts on Cameo Skirts
                 Select Case udtStyle.ULength
                     Case 1, 2
@@ -366,7 +366,7 @@ DrawSkirtFrontCasingContinue:
 DrawSkirtBackCasingContinue:
             ' Cameo skirts draw the back waist through the empire routines and add back darts when
             ' NumBTorsoDarts is positive. Side Panel is excluded from the darts.
-            If giGarmentType = 3 Then
+            If giGarmentType = gtDress Then
                 'properly account for front waist darts on Cameo Skirts
                 Select Case udtStyle.ULength
                     Case 1, 2
@@ -591,7 +591,7 @@ DrawSkirtBackCasingContinue:
                 End Select
         End Select
         'draw front waist line
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             'properly account for front waist darts on Cameo Skirts
             Select Case udtStyle.ULength
                 Case 1, 2
@@ -821,7 +821,7 @@ DrawSkirtBackCasingContinue:
             dPlacketWidth = udtSetting.ButtonWidth + 0.375 + udtSetting.SeamAll
         End If
         'draw back waist line
-        If giGarmentType = 3 Then
+        If giGarmentType = gtDress Then
             'properly account for front waist darts on Cameo Skirts
             Select Case udtStyle.ULength
                 Case 1, 2
@@ -1410,7 +1410,7 @@ DrawSkirtBackCasingContinue:
             End Select
             'draw front waist line
 DrawPantsFrontCasingContinue:
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 'properly account for front waist darts on Cameo Pants
                 Select Case udtStyle.ULength
                     Case 1, 2
@@ -1662,7 +1662,7 @@ DrawPantsFrontCasingContinue:
             End Select
             'draw back waist line
 DrawPantsBackCasingContinue:
-            If giGarmentType = 5 Then
+            If giGarmentType = gtJumpsuit Then
                 'properly account for front waist darts on Cameo Pants
                 Select Case udtStyle.ULength
                     Case 1, 2
@@ -1840,7 +1840,7 @@ DrawPantsBackCasingContinue:
                         dPlacketWidth = 2
                 End Select
         End Select
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             'properly account for front waist darts on Cameo Pants
             Select Case udtStyle.ULength
                 Case 1, 2
@@ -2003,7 +2003,7 @@ DrawPantsBackCasingContinue:
             dPlacketWidth = udtSetting.ButtonWidth + 0.375 + udtSetting.SeamAll
         End If
         'draw back waist line
-        If giGarmentType = 5 Then
+        If giGarmentType = gtJumpsuit Then
             'properly account for front waist darts on Cameo Pants
             Select Case udtStyle.ULength
                 Case 1, 2
@@ -2576,7 +2576,7 @@ DrawPantsBackCasingContinue:
         ' Garment type 6 places the separated piece 3 beyond the CF waist Y. Other types use a
         ' fixed Y of 5.
         Select Case giGarmentType
-            Case Is = 6
+            Case Is = gtPants
                 dpP0.X = 0
                 dpP0.Y = CfWaistPt.Y + 3
             Case Else
@@ -2646,7 +2646,7 @@ DrawPantsBackCasingContinue:
         ' The back piece is separated at BSideHip.X, so it sits beside the front piece, which uses
         ' X = 0.
         Select Case giGarmentType
-            Case Is = 6
+            Case Is = gtPants
                 dpP0.X = BSideHip.X
                 dpP0.Y = CbWaistPt.Y + 3
             Case Else
@@ -2919,7 +2919,7 @@ DrawPantsBackCasingContinue:
         ' Garment type 6 chooses the hem allowance from PantsHemline. Other types use
         ' HemlineTreatment. A positive value means SeamAll is used; otherwise HemWidth is used.
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 If udtStyle.PantsHemline > 0 Then
                     HemAllowance = udtSetting.SeamAll
                 Else
@@ -2940,7 +2940,7 @@ DrawPantsBackCasingContinue:
             Case 2, 6
                 AddLineBP(TempPt1, FSideWaist)
         End Select
-        If giGarmentType = 2 Then
+        If giGarmentType = gtTop Then
             AddLineBP(TempPt1, FSideWaist)
         End If
         ' The hem end of the placket is found along the hem-to-waist line and turned with
@@ -2991,7 +2991,7 @@ DrawPantsBackCasingContinue:
         Dim TempPt1, TempPt2 As Point2d
         dFPlacketWidth = udtSetting.ButtonWidth * 2 + 0.375 + udtSetting.SeamAll
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 If udtStyle.PantsHemline > 0 Then
                     HemAllowance = udtSetting.SeamAll
                 Else
@@ -3012,7 +3012,7 @@ DrawPantsBackCasingContinue:
             Case 2, 6
                 AddLineBP(TempPt1, BSideWaist)
         End Select
-        If giGarmentType = 2 Then
+        If giGarmentType = gtTop Then
             AddLineBP(TempPt1, BSideWaist)
         End If
         AddLineBP(TempPt1, TempPt2)
@@ -3195,7 +3195,7 @@ DrawPantsBackCasingContinue:
         End If
         ' Garment type 6 places the piece 3 beyond the CF waist Y. Other types use a fixed Y of 5.
         Select Case giGarmentType
-            Case Is = 6
+            Case Is = gtPants
                 dpP0.X = 0
                 dpP0.Y = CfWaistPt.Y + 3
             Case Else
@@ -3256,7 +3256,7 @@ DrawPantsBackCasingContinue:
         ' The back facing is separated at BSideHip.X, which keeps it clear of the front facing
         ' placed at X = 0.
         Select Case giGarmentType
-            Case Is = 6
+            Case Is = gtPants
                 dpP0.X = BSideHip.X
                 dpP0.Y = CbWaistPt.Y + 3
             Case Else

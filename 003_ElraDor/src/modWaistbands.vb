@@ -73,14 +73,14 @@ Module modWaistbands
         ' For garment types other than 5, 6 and 8, dpP0 still holds the label point, and
         ' SeparatePieces receives that.
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 Select Case udtStyleText.LStyle
                     Case "Tap Pants", "Tap Shorts"
                         dpP0.X = 0 : dpP0.Y = 15
                     Case Else
                         dpP0.X = 0 : dpP0.Y = gdSideseam + (udtSetting.WaistbandWidth * 2)
                 End Select
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + (udtSetting.WaistbandWidth * 8)
@@ -132,7 +132,7 @@ Module modWaistbands
         ' closures 0 and 1 step in by the back length, and the remaining closures step in by the
         ' front length.
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 FExtension = 0
                 ' With F 8 and B 9 the full band is (8 + 9) * 2 = 34, and the notches fall at -9,
                 ' -25 and -17. Centre back sits at both X = 0 and X = -34.
@@ -407,21 +407,21 @@ Module modWaistbands
         ' style not listed, dpP0 still holds the label point (-4, WaistbandWidth), and that is
         ' what SeparatePieces receives.
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 Select Case udtStyleText.UStyle
                     Case "Fitting Skirt"
                         dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + 7
                     Case "Fitting Pants"
                         dpP0.X = 0 : dpP0.Y = gdSideseam + 7
                 End Select
-            Case 6
+            Case gtPants
                 Select Case udtStyleText.LStyle
                     Case "Tap Pants"
                         dpP0.X = 0 : dpP0.Y = 15
                     Case Else
                         dpP0.X = 0 : dpP0.Y = gdSideseam + 7
                 End Select
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Handkerchief"
                         dpP0.X = udtSetting.FinLength : dpP0.Y = 5
@@ -440,11 +440,11 @@ Module modWaistbands
                     Case Else
                         dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + 7
                 End Select
-            Case 4
+            Case gtJacket
                 ' Garment type 4 places the band below the origin instead of above it.
                 dpP0.X = 0 : dpP0.Y = -(udtSetting.FinLength + 6)
-            Case 5
-            Case 7
+            Case gtJumpsuit
+            Case gtSheath
         End Select
 
         SeparatePieces(lyWaistband, dpP0)
@@ -571,9 +571,9 @@ Module modWaistbands
 
         ' For garment types other than 5, 6 and 8, dpP0 keeps the label point (-1, -1).
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 dpP0.X = 4 : dpP0.Y = gdSideseam
-            Case 8
+            Case gtSkirt
                 dpP0.X = 4 : dpP0.Y = udtSetting.FinLength
         End Select
 
@@ -602,17 +602,17 @@ Module modWaistbands
         ' Garment type 5 uses the front length and a fixed height of 2 instead of twice
         ' WaistbandWidth. Garment types not listed leave WaistLength at 0.
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 WaistLength = gdFWaistLength
                 WaistHeight = 2
-            Case 6
+            Case gtPants
                 Select Case udtStyle.LWaist
                     Case 10, 12
                         WaistLength = gdFWaistLength
                     Case Else
                         WaistLength = (gdFWaistLength + gdBWaistLength) * 2
                 End Select
-            Case 8
+            Case gtSkirt
                 Select Case udtStyle.LWaist
                     Case 10, 12
                         WaistLength = gdFWaistLength
@@ -622,7 +622,7 @@ Module modWaistbands
         End Select
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = -WaistLength : dpP0.Y = 0
                 dpP1.X = -WaistLength : dpP1.Y = WaistHeight
                 AddLineBP(dpP0, dpP1)
@@ -639,7 +639,7 @@ Module modWaistbands
                 dpP0.X = -WaistLength : dpP0.Y = WaistHeight
                 dpP1.X = FExtension : dpP1.Y = WaistHeight
                 AddLineBP(dpP0, dpP1)
-            Case 6 ' Pants
+            Case gtPants ' Pants
                 Select Case udtStyle.LClosure
                     Case 0
                         dpP0.X = -WaistLength : dpP0.Y = 0
@@ -726,7 +726,7 @@ Module modWaistbands
                     Case 4
                     Case 5
                 End Select
-            Case 8 ' Ladies Skirt '----------------------------------------------------------------------------------------------------
+            Case gtSkirt ' Ladies Skirt '----------------------------------------------------------------------------------------------------
                 Select Case udtStyle.LClosure
                     Case 0 ' Center Back
                         dpP0.X = -WaistLength : dpP0.Y = 0 ' Bottom Waistband 2
@@ -823,7 +823,7 @@ Module modWaistbands
 
 
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 Select Case udtStyleText.LStyle
                     Case "Pull On"
                         dpP0.X = 0 : dpP0.Y = gdSideseam + 5 + 2
@@ -837,7 +837,7 @@ Module modWaistbands
                         dpP0.X = 0 : dpP0.Y = gdSideseam + 5 + 2
                         SeparatePieces(lyWaistband, dpP0)
                 End Select
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + 8
@@ -900,11 +900,11 @@ Module modWaistbands
                 Select Case giGarmentType
                     ' Garment type 6 closes the left end with a plain edge. Garment type 8 marks
                     ' it with a centre-back line extended by SeamAll.
-                    Case 6
+                    Case gtPants
                         dpP0.X = -gdBWaistLength : dpP0.Y = 0
                         dpP1.X = -gdBWaistLength : dpP1.Y = udtSetting.WaistbandWidth * 2
                         AddLineBP(dpP0, dpP1)
-                    Case 8
+                    Case gtSkirt
                         dpP0.X = -gdBWaistLength : dpP0.Y = -udtSetting.SeamAll
                         dpP1.X = -gdBWaistLength : dpP1.Y = (udtSetting.WaistbandWidth * 2) + udtSetting.SeamAll
                         DrawCB(dpP0, dpP1)
@@ -929,9 +929,9 @@ Module modWaistbands
         ' For garment types other than 6 and 8, dpP0 still holds the label point when
         ' SeparatePieces is called.
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 dpP0.X = -(gdBodyWidth - 3) : dpP0.Y = gdSideseam + 5
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         dpP0.X = -(gdBodyWidth - 3) : dpP0.Y = udtSetting.FinLength + 8
@@ -964,10 +964,10 @@ Module modWaistbands
         End If
 
         Select Case giGarmentType
-            Case 1
+            Case gtSloper
                 FExtension = 0
                 BExtension = 2
-            Case 8
+            Case gtSkirt
                 Select Case udtStyleText.LClosure
                     Case "Button Front"
                         Select Case udtStyle.LWaist
@@ -1000,7 +1000,7 @@ Module modWaistbands
                         FExtension = 1.5
                         BExtension = 0
                 End Select
-            Case 6
+            Case gtPants
                 Select Case udtStyleText.LClosure
                     Case "No Closure"
                         FExtension = 0
@@ -1015,11 +1015,11 @@ Module modWaistbands
                         FExtension = 1.5
                         BExtension = 0
                 End Select
-            Case 4
+            Case gtJacket
                 FExtension = (udtSetting.ButtonWidth / 2) + ButtonExtension
                 BExtension = 0
-            Case 5
-            Case 7
+            Case gtJumpsuit
+            Case gtSheath
         End Select
 
     End Sub
@@ -1154,10 +1154,10 @@ Module modWaistbands
         End If
 
         Select Case giGarmentType
-            Case 6
+            Case gtPants
                 dpP0.X = 0 : dpP0.Y = gdSideseam + 5
                 SeparatePieces(lyWaistband, dpP0)
-            Case 8
+            Case gtSkirt
                 dpP0.X = 0 : dpP0.Y = udtSetting.FinLength + 5
                 SeparatePieces(lyWaistband, dpP0)
         End Select
@@ -1216,7 +1216,7 @@ Module modWaistbands
         DrawText(dpP0, lyStraps)
 
         Select Case giGarmentType
-            Case 5, 6
+            Case gtJumpsuit, gtPants
                 Select Case udtStyleText.LStyle
                     Case "Dojo Pants"
                         ' Dojo pants use a fixed offset of 8 above the side-seam length rather
@@ -1225,7 +1225,7 @@ Module modWaistbands
                     Case Else
                         dpP0.X = -(gdFWaistLength + gdBWaistLength) : dpP0.Y = gdSideseam + (udtSetting.WaistbandWidth * 5)
                 End Select
-            Case 8
+            Case gtSkirt
                 ' For skirts the strip is shifted left by the full waist length and raised
                 ' FinLength plus five band widths.
                 dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2) : dpP0.Y = udtSetting.FinLength + (udtSetting.WaistbandWidth * 5)

@@ -56,7 +56,7 @@ Module modYokes
 
         ' Garment type 5 gets a Y offset of 10, and every other type gets 5.
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 0 : dpP0.Y = 10
             Case Else
                 dpP0.X = 0 : dpP0.Y = 5
@@ -105,7 +105,7 @@ Module modYokes
         End If
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 ' This sub takes X from gdBackXOffset, while the other back yokes take it from
                 ' GetSeparatePiecesBackOffset.
                 dpP0.X = gdBackXOffset : dpP0.Y = 10
@@ -164,7 +164,7 @@ Module modYokes
         End If
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 0 : dpP0.Y = 10
             Case Else
                 dpP0.X = 0 : dpP0.Y = 5
@@ -219,7 +219,7 @@ Module modYokes
         ' would stay at the label position.
         GetSeparatePiecesBackOffset(dpP0)
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.Y = 10
             Case Else
                 dpP0.Y = 5
@@ -300,7 +300,7 @@ Module modYokes
         End If
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 0 : dpP0.Y = 10
             Case Else
                 dpP0.X = 0 : dpP0.Y = 5
@@ -374,7 +374,7 @@ Module modYokes
         End If
         GetSeparatePiecesBackOffset(dpP0)
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.Y = 10
             Case Else
                 dpP0.Y = 5
@@ -422,7 +422,7 @@ Module modYokes
             AddSeams(lyYFront, colYFront, True)
         End If
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 0 : dpP0.Y = 10
             Case Else
                 ' The Y offset here is 4, against 5 on the back shoulder yoke.
@@ -469,7 +469,7 @@ Module modYokes
         End If
         GetSeparatePiecesBackOffset(dpP0)
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.Y = 10
             Case Else
                 dpP0.Y = 5
@@ -549,7 +549,7 @@ Module modYokes
             AddSeams(lyYFront, colYFront, True)
         End If
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 dpP0.X = 0 : dpP0.Y = 10
             Case Else
                 dpP0.X = 0 : dpP0.Y = 4
@@ -613,7 +613,7 @@ Module modYokes
         End If
 
         Select Case giGarmentType
-            Case 5
+            Case gtJumpsuit
                 ' The tuxedo front also moves 4 in X, unlike the other front yokes, which move
                 ' only in Y.
                 dpP0.X = 4 : dpP0.Y = 10
