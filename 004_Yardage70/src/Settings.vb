@@ -561,7 +561,7 @@ Module Settings
     Friend Function GetGarmentTypeName(ByVal iGarmentType As Integer) As String
         Select Case iGarmentType
 
-            Case 2
+            Case gtTop
                 Select Case udtGlobal.Program
                     Case "PMC7", "JALTELIX7"
                         Return "Tops"
@@ -572,7 +572,7 @@ Module Settings
 
                 End Select
 
-            Case 6
+            Case gtPants
                 Select Case udtGlobal.Program
                     Case "PMV7"
                         Return "Pants/Skirts"
@@ -583,27 +583,27 @@ Module Settings
         End Select
 
         Select Case iGarmentType
-            Case 1
+            Case gtSloper
                 Return "Fit Garments"
-            Case 3
+            Case gtDress
                 Return "Dresses"
-            Case 4
+            Case gtJacket
                 Return "Jackets"
-            Case 5
+            Case gtJumpsuit
                 Return "Jumpsuits"
-            Case 7
+            Case gtSheath
                 Return "Sheaths"
-            Case 8
+            Case gtSkirt
                 Return "Skirts"
-            Case 10
+            Case gtFoundation
                 Return "Foundation"
-            Case 11
+            Case gtActivewear
                 Return "Activewear"
-            Case 13
+            Case gtInfants
                 Return "Infants"
-            Case 12
+            Case gtSwimwear
                 Return "Swimwear"
-            Case 9
+            Case gtAccessories
                 Return "Accessories"
             Case Else
                 Return "Fit Garments"

@@ -401,48 +401,48 @@ Public Class frmLayoutDetails
             Case "PMC7"
                 Select Case iGarmentType
                     Case 7
-                        iConvertGarment = 8
+                        iConvertGarment = gtSkirt
                     Case 8
-                        iConvertGarment = 12
+                        iConvertGarment = gtSwimwear
                     Case 9
-                        iConvertGarment = 13
+                        iConvertGarment = gtInfants
                     Case 10
-                        iConvertGarment = 9
+                        iConvertGarment = gtAccessories
                 End Select
             Case "JALTELIX7"
                 Select Case iGarmentType
                     Case 4
-                        iConvertGarment = 5
+                        iConvertGarment = gtJumpsuit
                     Case 5
-                        iConvertGarment = 6
+                        iConvertGarment = gtPants
                     Case 6
-                        iConvertGarment = 8
+                        iConvertGarment = gtSkirt
                     Case 7
-                        iConvertGarment = 9
+                        iConvertGarment = gtAccessories
                 End Select
             Case "PMT7"
                 Select Case iGarmentType
                     Case 3
-                        iConvertGarment = 4
+                        iConvertGarment = gtJacket
                     Case 4
-                        iConvertGarment = 5
+                        iConvertGarment = gtJumpsuit
                     Case 5
-                        iConvertGarment = 6
+                        iConvertGarment = gtPants
                     Case 6
-                        iConvertGarment = 9
+                        iConvertGarment = gtAccessories
                 End Select
             Case "PMV7"
                 Select Case iGarmentType
                     Case 2
-                        iConvertGarment = 10
+                        iConvertGarment = gtFoundation
                     Case 3
-                        iConvertGarment = 11
+                        iConvertGarment = gtActivewear
                     Case 4
-                        iConvertGarment = 6
+                        iConvertGarment = gtPants
                     Case 5
-                        iConvertGarment = 12
+                        iConvertGarment = gtSwimwear
                     Case 6
-                        iConvertGarment = 9
+                        iConvertGarment = gtAccessories
                 End Select
         End Select
 
