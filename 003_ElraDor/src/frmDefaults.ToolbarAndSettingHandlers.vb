@@ -10,7 +10,7 @@ Imports DevExpress.Utils
 Partial Public Class frmDefaults
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private ReadOnly garmentTypeCodes As Integer() = {1, 2, 3, 5, 6, 8}
+    Private ReadOnly garmentTypeCodes As Integer() = {gtSloper, gtTop, gtDress, gtJumpsuit, gtPants, gtSkirt}
 
     ''' <summary>
     ''' Loads the saved or current defaults for giGarmentType, fills the editors, and ticks the
