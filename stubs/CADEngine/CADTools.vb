@@ -704,8 +704,7 @@ Namespace CADEngine.NET
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
             MyBase.OnMouseMove(e)
-            Dim v As ViewMap = View()
-            Dim p As DPt = v.ToWorld(e.X, e.Y)
+            Dim p As DPt = View().ToWorld(e.X, e.Y)
             If e.Button <> MouseButtons.None AndAlso (Math.Abs(e.X - mDown.X) > 3 OrElse Math.Abs(e.Y - mDown.Y) > 3) Then mDragging = True
             If mDragging AndAlso (mToolId = T_AUTOPAN OrElse e.Button = MouseButtons.Middle) Then
                 Dim dx As Double = p.X - mMouse.X, dy As Double = p.Y - mMouse.Y

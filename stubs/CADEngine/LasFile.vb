@@ -499,8 +499,7 @@ Namespace CADEngine.NET
                 Using bmp As New Bitmap(w, hgt)
                     Using gr As Graphics = Graphics.FromImage(bmp)
                         gr.Clear(Color.White)
-                        Dim v As ViewMap = ViewMap.Fit(x0, y0, x1, y1, w, hgt, 0.05)
-                        Render(gr, v, False, 0)
+                        Render(gr, ViewMap.Fit(x0, y0, x1, y1, w, hgt, 0.05), False, 0)
                     End Using
                     Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(fileName))
                     If Not Directory.Exists(dir) Then Directory.CreateDirectory(dir)

@@ -226,8 +226,7 @@ Namespace DevExpress.XtraBars
 
         ''' <summary>Puts the bars back where SaveLayoutToXml found them.</summary>
         Public Sub RestoreLayoutFromXml(xmlFile As String)
-            Dim xBars As XElement = XElement.Load(xmlFile)
-            For Each x As XElement In xBars.Elements("Bar")
+            For Each x As XElement In XElement.Load(xmlFile).Elements("Bar")
                 For Each b As Bar In Bars
                     If b.BarName = CStr(x.Attribute("Name")) Then
                         b.DockStyle = CType([Enum].Parse(GetType(BarDockStyle), CStr(x.Attribute("DockStyle"))), BarDockStyle)

@@ -152,8 +152,7 @@ Namespace DevExpress.XtraEditors
         ' Draws a frame with the caption in a band across its top.
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             e.Graphics.Clear(BackColor)
-            Dim rcCaption As New Rectangle(0, 0, Width - 1, CaptionHeight)
-            e.Graphics.FillRectangle(SystemBrushes.Control, rcCaption)
+            e.Graphics.FillRectangle(SystemBrushes.Control, New Rectangle(0, 0, Width - 1, CaptionHeight))
             e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, Width - 1, Height - 1)
             Dim clrText As Color = If(AppearanceCaption.Options.UseForeColor, AppearanceCaption.ForeColor, ForeColor)
             TextRenderer.DrawText(e.Graphics, Text, CaptionFont, New Rectangle(4, 0, Width - 8, CaptionHeight), If(Enabled, clrText, SystemColors.GrayText), TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)

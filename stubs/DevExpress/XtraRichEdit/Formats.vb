@@ -214,8 +214,7 @@ Namespace DevExpress.XtraRichEdit.Model
                        End Sub
 
             Do While i < s.Length
-                Dim ch As Char = s(i)
-                Select Case ch
+                Select Case s(i)
                     Case "{"c
                         stack.Push(st.Clone()) : i += 1
                         If s.Substring(i).StartsWith("\*") Then st.Skip = True : st.Dest = "*" : i += 2
@@ -252,8 +251,7 @@ Namespace DevExpress.XtraRichEdit.Model
                         If mt.Success Then
                             i += mt.Length
                             Dim w As String = mt.Groups(1).Value
-                            Dim bHas As Boolean = mt.Groups(2).Success
-                            Dim n As Integer = If(bHas, CInt(mt.Groups(2).Value), 1)
+                            Dim n As Integer = If(mt.Groups(2).Success, CInt(mt.Groups(2).Value), 1)
                             Select Case w
                                 Case "fonttbl", "fldinst", "pict"
                                     st.Skip = True : st.Dest = w : sbDest.Clear()

@@ -226,8 +226,7 @@ Namespace DevExpress.XtraRichEdit.UI
         Protected Overrides Sub OnClick(link As BarItemLink)
             Dim ctl As RichEditControl = RichEditBarController.ControlOf(Me)
             If ctl IsNot Nothing Then
-                Dim iPos As Integer = ctl.mBox.SelectionStart
-                ctl.Document.InsertText(ctl.Document.CreatePosition(iPos), ChrW(12))
+                ctl.Document.InsertText(ctl.Document.CreatePosition(ctl.mBox.SelectionStart), ChrW(12))
             End If
             MyBase.OnClick(link)
         End Sub
