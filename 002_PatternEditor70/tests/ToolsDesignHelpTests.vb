@@ -114,9 +114,9 @@ Public Class ToolsDesignHelpTests
                  Dock.txtGRSts.Text = "3" : Dock.txtGRRows.Text = "2" : Dock.txtGRHeight.Text = "10" : Dock.txtGRWidth.Text = "20"
                  Dock.cmdGRApply.PerformClick()
                  Dim l As List(Of Long) = Live().Where(Function(h) Cad.GetLayer(h) = 18).ToList()
-                 Xunit.Assert.Equal(24, l.Where(Function(h) Cad.GetKind(h) = 1).Count())
-                 Xunit.Assert.Equal(6, l.Where(Function(h) Cad.GetKind(h) = 2).Count())
-                 Xunit.Assert.Contains(New PointF(50, 15), l.Where(Function(h) Cad.GetKind(h) = 2).Select(Function(h) P(h, 0)))
+                 Xunit.Assert.Equal(24, l.Where(Function(h) Cad.GetKind(h) = PatternEditor70.Constants.objLines).Count())
+                 Xunit.Assert.Equal(6, l.Where(Function(h) Cad.GetKind(h) = PatternEditor70.Constants.objPoints).Count())
+                 Xunit.Assert.Contains(New PointF(50, 15), l.Where(Function(h) Cad.GetKind(h) = PatternEditor70.Constants.objPoints).Select(Function(h) P(h, 0)))
                  m.btnViewGrid.PerformClick()
                  Xunit.Assert.False(Cad.GetLayerDisplay(18))
                  m.btnViewGrid.PerformClick()
@@ -204,8 +204,7 @@ Public Class ToolsDesignHelpTests
     Public Sub Notches_PlacesASlitNotchOnTheEdge()
         OnUi(Sub()
                  Start()
-                 Dim a As Long = Line(800, 800, 810, 800)
-                 Cad.SetSelected(a, True)
+                 Cad.SetSelected(Line(800, 800, 810, 800), True)
                  Dim lBefore As List(Of Long) = Live()
                  EngineCommand(2150)
                  Click(800, 800)
@@ -743,7 +742,7 @@ Public Class ToolsDesignHelpTests
                  While b
                      Dim x0, y0, x1, y1 As Double
                      c.GetPoint(h, 0, x0, y0) : c.GetPoint(h, 1, x1, y1)
-                     If c.IsValid(h) AndAlso c.GetKind(h) = 1 Then l.Add(FormattableString.Invariant($"{x0},{y0} {x1},{y1}"))
+                     If c.IsValid(h) AndAlso c.GetKind(h) = PatternEditor70.Constants.objLines Then l.Add(FormattableString.Invariant($"{x0},{y0} {x1},{y1}"))
                      b = c.Next(h)
                  End While
                  Xunit.Assert.Equal({"0,0 2,0", "2,0 2,1"}, l)

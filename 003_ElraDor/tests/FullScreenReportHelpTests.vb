@@ -67,8 +67,7 @@ Public Class FullScreenReportHelpTests
                         F.frmSkirts.tbFullScreen.PerformClick() : Application.DoEvents()
                         Dim fs As ElraDor.frmFullScreen = F.frmFullScreen
                         Dim cad As CADEngine.NET.CADControl = fs.CADAll
-                        Dim nSet As Integer = frEntities(cad).Count
-                        lst.Add("full screen " & fs.Visible & " pieces' entities " & nSet)
+                        lst.Add("full screen " & fs.Visible & " pieces' entities " & frEntities(cad).Count)
                         ' Line and arc.
                         fs.tbLI.PerformClick() : cad.SetXYPoint(0, -30) : cad.SetXYPoint(10, -30) : Application.DoEvents()
                         Dim hL As Long = cad.GetLastHandle()
@@ -267,7 +266,7 @@ Public Class FullScreenReportHelpTests
                                  Dim ok As Boolean = cad.FirstSelected(h)
                                  While ok
                                      Dim d As Double
-                                     If {1, 3, 8}.Contains(CInt(cad.GetKind(h))) AndAlso cad.EntityLength(h, d) Then dSum += d
+                                     If {ElraDor.modConstants.objLines, ElraDor.modConstants.objCircles, ElraDor.modConstants.objArcs}.Contains(CInt(cad.GetKind(h))) AndAlso cad.EntityLength(h, d) Then dSum += d
                                      ok = cad.NextSelected(h)
                                  End While
                                  ' What full screen's selection handler runs (frmFullScreen.CADAll_OnSelectObject).

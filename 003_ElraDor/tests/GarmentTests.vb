@@ -51,7 +51,7 @@ Public Class GarmentTests
         For Each oSketch In {New With {.Cad = ElraDor.modGlobals.gsDrawFrontCAD, .Names = r.Front}, New With {.Cad = ElraDor.modGlobals.gsDrawBackCAD, .Names = r.Back}}
             ok = oSketch.Cad.First(h)
             While ok
-                If oSketch.Cad.GetKind(h) = 14 Then oSketch.Names.Add(oSketch.Cad.GetSymbolName(h))
+                If oSketch.Cad.GetKind(h) = ElraDor.modConstants.objSymbols Then oSketch.Names.Add(oSketch.Cad.GetSymbolName(h))
                 ok = oSketch.Cad.Next(h)
             End While
         Next
@@ -211,12 +211,12 @@ Public Class GarmentTests
                                Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
                                Dim dReach As Double = ElraDor.modStructures.udtSetting.SeamAll + ElraDor.modStructures.udtSetting.HemWidth + 0.03
                                ' The front and the back.
-                               For Each iLayer As Integer In {108, 112}
+                               For Each iLayer As Integer In {ElraDor.modLayerConstants.lyLFront, ElraDor.modLayerConstants.lyLBack}
                                    Dim lstPiece As New List(Of PointF), lstSeam As New List(Of PointF)
                                    Dim h As Long
                                    Dim ok As Boolean = cad.First(h)
                                    While ok
-                                       If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) Then
+                                       If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = ElraDor.modConstants.objLines OrElse cad.GetKind(h) = ElraDor.modConstants.objArcs) Then
                                            Dim r, g, b As Long, dLen, x0, y0, x, y As Double
                                            cad.GetColorRGB(h, r, g, b)
                                            Dim c As Color = ElraDor.modAAConvert.colSeams
@@ -526,8 +526,7 @@ Public Class GarmentTests
                                    fnItem("tbDecimal").PerformClick()
                                    fnItem("tbEase").PerformClick()
                                    sRow &= " " & String.Join(",", lstShown)
-                                   Dim sSwitch As String = If(f.Name = "frmDresses", "btnBlouses", "btnDresses")
-                                   fnItem(sSwitch).PerformClick()
+                                   fnItem(If(f.Name = "frmDresses", "btnBlouses", "btnDresses")).PerformClick()
                                    Application.DoEvents()
                                    sRow &= " switch=" & ElraDor.modGlobals.gsFormFlag & "/" & Application.OpenForms(ElraDor.modGlobals.gsFormFlag).Visible
                                    lst.Add(sRow)
@@ -584,7 +583,7 @@ Public Class GarmentTests
         bLeft = True
         For Each h As Long In GarmentHandles(cad)
             Dim x, y As Double
-            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colMirror)) Then
+            If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = ElraDor.modConstants.objLines OrElse cad.GetKind(h) = ElraDor.modConstants.objArcs) AndAlso (GarmentInColour(cad, h, c) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline) OrElse GarmentInColour(cad, h, ElraDor.modAAConvert.colMirror)) Then
                 Dim i As Integer = 0
                 While cad.GetPoint(h, i, x, y)
                     bLeft = bLeft AndAlso x < 0.001
@@ -593,7 +592,7 @@ Public Class GarmentTests
                 End While
                 cad.GetPoint(h, i - 1, x, y)
                 lstEnds.Add(New PointF(x, y))
-            ElseIf bWaist AndAlso cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = 1 AndAlso GarmentInColour(cad, h, ElraDor.modAAConvert.colMarking) Then
+            ElseIf bWaist AndAlso cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, h, ElraDor.modAAConvert.colMarking) Then
                 Dim x1, y1 As Double
                 cad.GetPoint(h, 0, x, y) : cad.GetPoint(h, 1, x1, y1)
                 lstMarks.Add({New PointF(x, y), New PointF(x1, y1)})
@@ -611,8 +610,8 @@ Public Class GarmentTests
     Public Sub GarmentTopsClassicFrontAndBackAreWhole()
         Dim lstOpen As New List(Of String), bLeft, bBack As Boolean
         GarmentTops(Sub(f)
-                        lstOpen.AddRange(GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft))
-                        lstOpen.AddRange(GarmentOpenEnds(104, ElraDor.modLayerConstants.colUBack, bBack))
+                        lstOpen.AddRange(GarmentOpenEnds(ElraDor.modLayerConstants.lyUFront, ElraDor.modLayerConstants.colUFront, bLeft))
+                        lstOpen.AddRange(GarmentOpenEnds(ElraDor.modLayerConstants.lyUBack, ElraDor.modLayerConstants.colUBack, bBack))
                     End Sub)
         Assert.True(bLeft, "The front has points right of centre front.")
         Assert.Empty(lstOpen)
@@ -714,7 +713,7 @@ Public Class GarmentTests
                                Application.DoEvents()
                                GarmentStyle(Application.OpenForms("frmSlopers"), "Fitting Top")
                                Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 104 AndAlso GarmentIsHem(cad, k))
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyUBack AndAlso GarmentIsHem(cad, k))
                                    Dim x0, y0, x1, y1 As Double
                                    cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
                                    If Math.Abs(y0 - y1) > 0.01 OrElse Math.Abs(x0 - x1) < 1 Then lstStray.Add(x0 & "," & y0 & " " & x1 & "," & y1)
@@ -725,8 +724,7 @@ Public Class GarmentTests
 
     ' The tops form's sleeve tab, sSleeve picked in its sleeve list.
     Private Shared Sub GarmentSleeve(f As Form, sSleeve As String)
-        Dim frm As ElraDor.frmBlouses = CType(f, ElraDor.frmBlouses)
-        frm.tabAll.SelectedTabPageIndex = 2
+        CType(f, ElraDor.frmBlouses).tabAll.SelectedTabPageIndex = 2
         Application.DoEvents()
         GarmentStyle(f, sSleeve, "lstSleeveStyles")
     End Sub
@@ -747,7 +745,7 @@ Public Class GarmentTests
                         GarmentSleeve(f, "Fit/Flare")
                         iHem = ElraDor.modStructures.udtStyle.SleeveHemShape
                         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                        dElbow = {119, 120}.Select(Function(l) GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = l AndAlso cad.GetKind(h) = 1).Select(Function(h) GarmentWidth(cad, h)).Where(Function(w) w > 2).Min()).ToArray()
+                        dElbow = {ElraDor.modLayerConstants.lySleeve, ElraDor.modLayerConstants.lyUSleeve}.Select(Function(l) GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = l AndAlso cad.GetKind(h) = ElraDor.modConstants.objLines).Select(Function(h) GarmentWidth(cad, h)).Where(Function(w) w > 2).Min()).ToArray()
                     End Sub)
         Assert.Equal(1, iHem)
         Assert.Equal(dElbow(0), dElbow(1), 3)
@@ -787,7 +785,7 @@ Public Class GarmentTests
                                    lstUnits.Add(ElraDor.modStructures.udtGlobal.iUnits)
                                    Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
                                    Dim lstX As New List(Of Double)
-                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modAAConvert.colMarking))
+                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modAAConvert.colMarking))
                                        Dim x0, y0, x1, y1 As Double
                                        cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
                                        If Math.Abs(x0 - x1) < 0.001 AndAlso Math.Abs(Math.Abs(y0 - y1) - 0.25) < 0.001 Then lstX.Add(x0)
@@ -821,7 +819,7 @@ Public Class GarmentTests
 
     ' A line in the hem's colour.
     Private Shared Function GarmentIsHem(cad As CADEngine.NET.CADControl, h As Long) As Boolean
-        Return cad.GetKind(h) = 1 AndAlso GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)
+        Return cad.GetKind(h) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, h, ElraDor.modAAConvert.colHemline)
     End Function
 
     ' The layers of CAD1 that hold an entity that pick takes, in order.
@@ -882,7 +880,7 @@ Public Class GarmentTests
                                    F.frmWildStyles.GetStyleName(sRow.Split("|"c)(0), CInt(sRow.Split("|"c)(1)))
                                    F.frmWildStyles.btnOpen.PerformClick()
                                    Application.DoEvents()
-                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentLayers(AddressOf GarmentIsHem) & " / " & GarmentLayers(Function(cad, h) cad.GetKind(h) = 8))
+                                   lst.Add(sRow.Split("|"c)(0) & ": " & GarmentLayers(AddressOf GarmentIsHem) & " / " & GarmentLayers(Function(cad, h) cad.GetKind(h) = ElraDor.modConstants.objArcs))
                                    If sRow.EndsWith("|5") Then lstHigh.AddRange(GarmentAboveTheNeck())
                                    Dim frmOpen As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag), bLeft As Boolean
                                    Dim tab As DevExpress.XtraTab.XtraTabControl = GarmentControl(Of DevExpress.XtraTab.XtraTabControl)(frmOpen, "tabAll")
@@ -890,7 +888,7 @@ Public Class GarmentTests
                                    If sRow.EndsWith("|6") OrElse sRow.EndsWith("|8") Then lstList.Add(GarmentControl(Of DevExpress.XtraEditors.ImageListBoxControl)(frmOpen, "lstMainStyles").Text)
                                    Dim colLower() As Color = {ElraDor.modLayerConstants.colLFront, ElraDor.modLayerConstants.colLSFront, ElraDor.modLayerConstants.colLBack, ElraDor.modLayerConstants.colLSBack}
                                    For i As Integer = 0 To 3
-                                       lstWaist.AddRange(GarmentOpenEnds({108, 109, 112, 113}(i), colLower(i), bLeft, True).Select(Function(s) sRow & " " & s))
+                                       lstWaist.AddRange(GarmentOpenEnds({ElraDor.modLayerConstants.lyLFront, ElraDor.modLayerConstants.lyLSFront, ElraDor.modLayerConstants.lyLBack, ElraDor.modLayerConstants.lyLSBack}(i), colLower(i), bLeft, True).Select(Function(s) sRow & " " & s))
                                    Next
                                    For Each c As DevExpress.XtraEditors.CheckEdit In {"optSkirtLength", "optPantLength", "optSheathLength", "optSlvLength"}.SelectMany(Function(s) Enumerable.Range(1, 6).SelectMany(Function(i) frmOpen.Controls.Find(s & i, True))).OfType(Of DevExpress.XtraEditors.CheckEdit)().Where(Function(x) x.Checked).ToList()
                                        tab.SelectedTabPage = tab.TabPages.First(Function(p) p.Contains(c))
@@ -982,7 +980,7 @@ Public Class GarmentTests
             Function(cad, h)
                 Dim x, y As Double
                 For i As Integer = 0 To 2
-                    If cad.GetKind(h) <> 7 AndAlso cad.GetPoint(h, i, x, y) AndAlso Math.Abs(x) < 0.001 AndAlso Math.Abs(y) < 0.001 Then Return True
+                    If cad.GetKind(h) <> ElraDor.modConstants.objText AndAlso cad.GetPoint(h, i, x, y) AndAlso Math.Abs(x) < 0.001 AndAlso Math.Abs(y) < 0.001 Then Return True
                 Next
                 Return False
             End Function
@@ -1050,7 +1048,7 @@ Public Class GarmentTests
                                GarmentStyle(f, "Cowl", "lstFNeckStyles")
                                sBlousing = GarmentCombo(f, "cmbBlousing")
                                Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyUFront AndAlso cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
                                    For i As Integer = 0 To 1
                                        Dim x, y As Double
                                        cad.GetPoint(h, i, x, y)
@@ -1125,7 +1123,7 @@ Public Class GarmentTests
                                Dim colPiece() As Color = {ElraDor.modLayerConstants.colLSFront, ElraDor.modLayerConstants.colLSSFront, ElraDor.modLayerConstants.colLSBack, ElraDor.modLayerConstants.colLSSBack}
                                Dim bLeft As Boolean
                                For i As Integer = 0 To 3
-                                   lstOpen.AddRange(GarmentOpenEnds({109, 110, 113, 114}(i), colPiece(i), bLeft, True))
+                                   lstOpen.AddRange(GarmentOpenEnds({ElraDor.modLayerConstants.lyLSFront, ElraDor.modLayerConstants.lyLSSFront, ElraDor.modLayerConstants.lyLSBack, ElraDor.modLayerConstants.lyLSSBack}(i), colPiece(i), bLeft, True))
                                Next
                            End Sub, tsStart.Evaluation, True)
         Assert.Empty(lstOpen)
@@ -1149,7 +1147,7 @@ Public Class GarmentTests
                                Application.DoEvents()
                                Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
                                Dim dDrop As Double = ElraDor.modStructures.udtSetting.TrainLength / 2
-                               Dim lstLines As List(Of Long) = GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 113 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLSBack)).ToList()
+                               Dim lstLines As List(Of Long) = GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyLSBack AndAlso cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLSBack)).ToList()
                                For Each h As Long In lstLines
                                    Dim x0, y0, x1, y1 As Double
                                    cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
@@ -1175,7 +1173,7 @@ Public Class GarmentTests
     Private Shared Function GarmentFrontRight(bPiece As Boolean) As Double
         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
         Dim dRight As Double = Double.MinValue
-        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso (cad.GetKind(k) = 1 OrElse cad.GetKind(k) = 8))
+        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyUFront AndAlso (cad.GetKind(k) = ElraDor.modConstants.objLines OrElse cad.GetKind(k) = ElraDor.modConstants.objArcs))
             Dim x0, y0, x1, y1 As Double
             If (Not bPiece OrElse GarmentInColour(cad, h, ElraDor.modLayerConstants.colUFront)) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dRight = Math.Max(dRight, x1)
         Next
@@ -1205,7 +1203,7 @@ Public Class GarmentTests
 
     ' A straight line across a piece in the piece's colour, front (108) or back (112).
     Private Shared Function GarmentIsLevel(cad As CADEngine.NET.CADControl, h As Long) As Boolean
-        Return cad.GetKind(h) = 1 AndAlso (GarmentInColour(cad, h, ElraDor.modLayerConstants.colLFront) OrElse GarmentInColour(cad, h, ElraDor.modLayerConstants.colLBack)) AndAlso
+        Return cad.GetKind(h) = ElraDor.modConstants.objLines AndAlso (GarmentInColour(cad, h, ElraDor.modLayerConstants.colLFront) OrElse GarmentInColour(cad, h, ElraDor.modLayerConstants.colLBack)) AndAlso
             GarmentWidth(cad, h) > 1
     End Function
 
@@ -1276,8 +1274,8 @@ Public Class GarmentTests
                                Assert.True(ElraDor.modStructures.udtStyle.SsBoxPleat)
                                Assert.Equal("Stretch Yoke", ElraDor.modStructures.udtStyleText.LStyle)
                                Dim bLeft As Boolean
-                               lstOpen.AddRange(GarmentOpenEnds(108, ElraDor.modLayerConstants.colLFront, bLeft))
-                               lstOpen.AddRange(GarmentOpenEnds(112, ElraDor.modLayerConstants.colLBack, bLeft))
+                               lstOpen.AddRange(GarmentOpenEnds(ElraDor.modLayerConstants.lyLFront, ElraDor.modLayerConstants.colLFront, bLeft))
+                               lstOpen.AddRange(GarmentOpenEnds(ElraDor.modLayerConstants.lyLBack, ElraDor.modLayerConstants.colLBack, bLeft))
                            End Sub, tsStart.Evaluation, True)
         Assert.Empty(lstOpen)
     End Sub
@@ -1294,7 +1292,7 @@ Public Class GarmentTests
                                    tsClick(c)
                                    Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
                                    Dim lstLevel As New List(Of Double())
-                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 108 AndAlso GarmentIsLevel(cad, k))
+                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyLFront AndAlso GarmentIsLevel(cad, k))
                                        Dim x0, y0 As Double
                                        cad.GetPoint(h, 0, x0, y0)
                                        lstLevel.Add({y0, GarmentWidth(cad, h)})
@@ -1320,7 +1318,7 @@ Public Class GarmentTests
                             GarmentStyle(f, sCollar, "lstCollarStyles")
                             Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD, bLeft As Boolean
                             ' The ends on the centre back (x 0) meet its fold line.
-                            lst.Add(sCollar & " " & ElraDor.modStructures.udtStyle.CollarStyle & " " & (GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 116).Count() > 10) & String.Join(" ", GarmentOpenEnds(116, ElraDor.modLayerConstants.colUCollar, bLeft).Where(Function(e) Not e.Contains("{X=0,"))))
+                            lst.Add(sCollar & " " & ElraDor.modStructures.udtStyle.CollarStyle & " " & (GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = ElraDor.modLayerConstants.lyUCollar).Count() > 10) & String.Join(" ", GarmentOpenEnds(116, ElraDor.modLayerConstants.colUCollar, bLeft).Where(Function(e) Not e.Contains("{X=0,"))))
                         Next
                     End Sub)
         Assert.Equal({"Dress Shirt 50 True", "Wing Tip 41 True", "Pleated 40 True", "Bow Tie 42 True", "Square 43 True"}, lst)
@@ -1337,7 +1335,7 @@ Public Class GarmentTests
                         Application.DoEvents()
                         GarmentStyle(f, "Sailor Inset", "lstCollarStyles")
                         Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 117 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLCollar))
+                        For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyLCollar AndAlso cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colLCollar))
                             Dim x0, y0, x1, y1 As Double
                             cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
                             If Math.Abs(x0 - x1) > 0.001 AndAlso Math.Abs(y0 - y1) > 0.001 Then lst.Add(x0 & "," & y0 & " " & x1 & "," & y1)
@@ -1359,7 +1357,7 @@ Public Class GarmentTests
                             frm.tabAll.SelectedTabPageIndex = 3
                             Application.DoEvents()
                             ' The facing's lowest point.
-                            lst.Add(GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 129).Min(Function(h)
+                            lst.Add(GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = ElraDor.modLayerConstants.lyFacingFront).Min(Function(h)
                                                                                                      Dim x0, y0, x1, y1 As Double
                                                                                                      cad.GetEntityExtents(h, x0, y0, x1, y1)
                                                                                                      Return y0
@@ -1398,7 +1396,7 @@ Public Class GarmentTests
                         dEdge = GarmentFrontRight(True)
                         dOverlap = ElraDor.modStructures.udtSetting.ButtonWidth / 2 + 0.25
                         Dim bLeft As Boolean
-                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                        lstOpen = GarmentOpenEnds(ElraDor.modLayerConstants.lyUFront, ElraDor.modLayerConstants.colUFront, bLeft)
                     End Sub)
         Assert.Equal(3 * dOverlap, dEdge, 3)
         Assert.Empty(lstOpen)
@@ -1413,7 +1411,7 @@ Public Class GarmentTests
                         For Each sDart As String In {"optFDarts2", "optFDarts6", "optFDarts7"}
                             tsClick(GarmentControl(Of Control)(f, sDart))
                             Dim bLeft As Boolean
-                            lstOpen.AddRange(GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft).Select(Function(s) sDart & " " & s))
+                            lstOpen.AddRange(GarmentOpenEnds(ElraDor.modLayerConstants.lyUFront, ElraDor.modLayerConstants.colUFront, bLeft).Select(Function(s) sDart & " " & s))
                         Next
                     End Sub)
         Assert.Empty(lstOpen)
@@ -1431,7 +1429,7 @@ Public Class GarmentTests
                             lst.Add(sNeck & " " & ElraDor.modStructures.udtStyle.UClosure & " " & ElraDor.modStructures.udtStyleText.UClosure)
                         Next
                         Dim bLeft As Boolean
-                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                        lstOpen = GarmentOpenEnds(ElraDor.modLayerConstants.lyUFront, ElraDor.modLayerConstants.colUFront, bLeft)
                     End Sub)
         Assert.Equal({"Vee Front 10 Vee Front", "Scoop 3 Single Breasted"}, lst)
         Assert.Empty(lstOpen)
@@ -1448,10 +1446,10 @@ Public Class GarmentTests
                         ElraDor.modGlobals.gbReleaseMode = False
                         For Each sPick As String() In {({"Classic", "lstMainStyles"}), ({"Diagonal Keyhole", "lstFNeckStyles"})}
                             GarmentStyle(f, sPick(0), sPick(1))
-                            lstArcs.Add(GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = 100 AndAlso cad.GetKind(h) = 8 AndAlso GarmentInColour(cad, h, ElraDor.modLayerConstants.colUFront)).Count())
+                            lstArcs.Add(GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = ElraDor.modLayerConstants.lyUFront AndAlso cad.GetKind(h) = ElraDor.modConstants.objArcs AndAlso GarmentInColour(cad, h, ElraDor.modLayerConstants.colUFront)).Count())
                         Next
                         iNeck = ElraDor.modStructures.udtStyle.FNeckline
-                        lstOpen = GarmentOpenEnds(100, ElraDor.modLayerConstants.colUFront, bLeft)
+                        lstOpen = GarmentOpenEnds(ElraDor.modLayerConstants.lyUFront, ElraDor.modLayerConstants.colUFront, bLeft)
                     End Sub)
         Assert.Equal(43, iNeck)
         Assert.Equal(lstArcs(0) + 1, lstArcs(1))
@@ -1489,7 +1487,7 @@ Public Class GarmentTests
                                iDarts = ElraDor.modStructures.udtStyle.FDarts
                                dSeam = ElraDor.modGlobals.gdFSideseamLength
                                Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = 100 AndAlso cad.GetKind(k) = 1 AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyUFront AndAlso cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
                                    Dim x0, y0, x1, y1 As Double
                                    cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
                                    If Math.Abs(Math.Min(y0, y1)) < 0.001 AndAlso Math.Max(y0, y1) > 1 Then lstSeam.Add(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2))

@@ -559,7 +559,7 @@ Public Class SavePrintTests
                         F.frmBlouses.lstSleeveStyles.SelectedIndex = F.frmBlouses.lstSleeveStyles.Items.IndexOf("Set In")
                         tsClick(F.frmBlouses.lstSleeveStyles)
                         tsClick(F.frmBlouses.optSlvLength2)
-                        dHeight(0) = spLayerHeight(119)
+                        dHeight(0) = spLayerHeight(ElraDor.modLayerConstants.lySleeve)
                         F.frmBlouses.tbSave.PerformClick()
                         Application.DoEvents()
                         F.frmSave.txtStyleName.Text = "Elbow Top"
@@ -570,7 +570,7 @@ Public Class SavePrintTests
                         Application.DoEvents()
                         F.frmBlouses.tabAll.SelectedTabPageIndex = 2
                         Application.DoEvents()
-                        dHeight(1) = spLayerHeight(119)
+                        dHeight(1) = spLayerHeight(ElraDor.modLayerConstants.lySleeve)
                     End Sub, bClassic:=True, iGarment:=2, iAnswer:=2)
         Assert.True(dHeight(0) > 0, "No sleeve drawn.")
         Assert.Equal(dHeight(0), dHeight(1), 3)
@@ -591,7 +591,7 @@ Public Class SavePrintTests
                         F.frmPants.cmbWaistband.SelectedIndex = F.frmPants.cmbWaistband.Properties.Items.IndexOf(2.0)
                         Application.DoEvents()
                         sWidth(0) = F.frmPants.cmbWaistband.Text
-                        dHeight(0) = spLayerHeight(135)
+                        dHeight(0) = spLayerHeight(ElraDor.modLayerConstants.lyWaistband)
                         F.frmPants.tbSave.PerformClick()
                         Application.DoEvents()
                         F.frmSave.txtStyleName.Text = "Wide Band Pants"
@@ -603,7 +603,7 @@ Public Class SavePrintTests
                         F.frmPants.tabAll.SelectedTabPageIndex = 2
                         Application.DoEvents()
                         sWidth(1) = F.frmPants.cmbWaistband.Text
-                        dHeight(1) = spLayerHeight(135)
+                        dHeight(1) = spLayerHeight(ElraDor.modLayerConstants.lyWaistband)
                     End Sub, bClassic:=True, iGarment:=6, iAnswer:=2)
         Assert.Equal({"2", "2"}, sWidth)
         Assert.True(dHeight(0) > 0, "No waistband drawn.")

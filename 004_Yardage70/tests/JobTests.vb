@@ -51,7 +51,7 @@ Public Class JobTests
                  Xunit.Assert.True(IO.File.Exists(Path("\Contents\HTML\PMPrintHelp.htm")))
                  Xunit.Assert.False(IO.File.Exists(Path("\Contents\Printed.las")))
                  Xunit.Assert.True(IO.File.Exists(sReprint))
-                 Xunit.Assert.Equal(2, Ents(7, 15).Count)
+                 Xunit.Assert.Equal(2, Ents(Yardage70.Constants.objText, Yardage70.Constants.lyText).Count)
              End Sub)
     End Sub
 
@@ -59,8 +59,7 @@ Public Class JobTests
     Public Sub Reprint_ListsAndPrintsAPastPrint()
         OnUi(Sub()
                  Laid(True)
-                 Dim sDir As String = IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Contents", "Reprints", "YC")
-                 Main.CAD1.SaveLAS(IO.Path.Combine(sDir, "Again.las"))
+                 Main.CAD1.SaveLAS(IO.Path.Combine(Yardage70.modYCGlobals.gsSystemPath, "Contents", "Reprints", "YC", "Again.las"))
                  IO.Directory.CreateDirectory(Printouts())
                  For Each s As String In IO.Directory.GetFiles(Printouts(), "Again_p*.png") : IO.File.Delete(s) : Next
                  WhenShown(Of Yardage70.frmReprint)(Sub(f)
@@ -116,11 +115,10 @@ Public Class JobTests
     Public Sub UngroupAndGroup_MakeLooseLinesAPieceAgain()
         OnUi(Sub()
                  Laid()
-                 Dim h As Long = Ents(14)(4)
-                 Main.CAD1.SetSelected(h, True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(4), True)
                  qAnswers.Enqueue(2)
                  Main.btnUngroup.PerformClick()
-                 Xunit.Assert.Equal(4, Ents(14).Count)
+                 Xunit.Assert.Equal(4, Ents(Yardage70.Constants.objSymbols).Count)
                  Dim lLoose As List(Of Long) = Ents().Where(Function(e) Main.CAD1.GetLayer(e) = 105).ToList()
                  Xunit.Assert.Equal(7, lLoose.Count)
                  ' Setup now refuses the loose lines.
@@ -129,8 +127,8 @@ Public Class JobTests
                  lstUser.Clear()
                  For Each e As Long In lLoose : Main.CAD1.SetSelected(e, True) : Next
                  Main.btnGroup.PerformClick()
-                 Xunit.Assert.Equal(5, Ents(14).Count)
-                 Xunit.Assert.Empty(Ents().Where(Function(e) Main.CAD1.GetLayer(e) = 105 AndAlso Main.CAD1.GetKind(e) <> 14))
+                 Xunit.Assert.Equal(5, Ents(Yardage70.Constants.objSymbols).Count)
+                 Xunit.Assert.Empty(Ents().Where(Function(e) Main.CAD1.GetLayer(e) = 105 AndAlso Main.CAD1.GetKind(e) <> Yardage70.Constants.objSymbols))
              End Sub)
     End Sub
 
@@ -138,11 +136,10 @@ Public Class JobTests
     Public Sub CopyFlipRotate_ChangeTheSelectedPiece()
         OnUi(Sub()
                  Laid()
-                 Dim h As Long = Ents(14)(0)
-                 Main.CAD1.SetSelected(h, True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(0), True)
                  Main.btnCopy.PerformClick()
-                 Xunit.Assert.Equal(6, Ents(14).Count)
-                 Dim hFront As Long = Ents(14)(0)
+                 Xunit.Assert.Equal(6, Ents(Yardage70.Constants.objSymbols).Count)
+                 Dim hFront As Long = Ents(Yardage70.Constants.objSymbols)(0)
                  Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(hFront, True)
                  Main.btnFlipH.PerformClick()
                  Dim sx, sy As Double
@@ -162,11 +159,11 @@ Public Class JobTests
     Public Sub Undo_TakesBackTheLastCommand()
         OnUi(Sub()
                  Laid()
-                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(0), True)
                  Main.btnCopy.PerformClick()
-                 Xunit.Assert.Equal(6, Ents(14).Count)
+                 Xunit.Assert.Equal(6, Ents(Yardage70.Constants.objSymbols).Count)
                  Main.btnUndo.PerformClick()
-                 Xunit.Assert.Equal(5, Ents(14).Count)
+                 Xunit.Assert.Equal(5, Ents(Yardage70.Constants.objSymbols).Count)
              End Sub)
     End Sub
 
@@ -174,9 +171,9 @@ Public Class JobTests
     Public Sub Delete_ErasesTheSelection()
         OnUi(Sub()
                  Laid()
-                 Main.CAD1.SetSelected(Ents(14)(2), True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(2), True)
                  Main.btnDel.PerformClick()
-                 Xunit.Assert.Equal(4, Ents(14).Count)
+                 Xunit.Assert.Equal(4, Ents(Yardage70.Constants.objSymbols).Count)
              End Sub)
     End Sub
 
@@ -185,7 +182,7 @@ Public Class JobTests
         OnUi(Sub()
                  Laid()
                  Dim a(3), b(3) As Double
-                 Main.CAD1.SetSelected(Ents(14)(4), True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(4), True)
                  Main.btnZoomSelected.PerformClick()
                  Main.CAD1.GetCurrentZoom(a(0), a(1), a(2), a(3))
                  Main.btnZoomAll.PerformClick()
@@ -224,11 +221,11 @@ Public Class JobTests
     Public Sub Keys_SpaceRepeatsTheCommandAndEscapeEndsIt()
         OnUi(Sub()
                  Laid()
-                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(0), True)
                  Main.btnCopy.PerformClick()
-                 Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(Ents(14)(1), True)
+                 Main.CAD1.DeSelectAll() : Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(1), True)
                  Key(Keys.Space)
-                 Xunit.Assert.Equal(7, Ents(14).Count)
+                 Xunit.Assert.Equal(7, Ents(Yardage70.Constants.objSymbols).Count)
                  Key(Keys.Escape)
                  Xunit.Assert.False(Main.CAD1.IsAnythingSelected())
                  Xunit.Assert.Equal(0, Yardage70.modYCGlobals.glCurrUserTool)
@@ -246,7 +243,7 @@ Public Class JobTests
                  Laid()
                  Main.btnSelect.PerformClick()
                  Try
-                     ClickOn(Ents(14)(0)) : ClickOn(Ents(14)(1))
+                     ClickOn(Ents(Yardage70.Constants.objSymbols)(0)) : ClickOn(Ents(Yardage70.Constants.objSymbols)(1))
                      Xunit.Assert.Equal(2, Main.CAD1.GetSelectionCount())
                  Finally
                      Main.btnSelect.PerformClick()
@@ -286,7 +283,7 @@ Public Class JobTests
                  Setup("45", False)
                  Main.btnCalculate.PerformClick()
                  Xunit.Assert.Equal(0, Yardage70.modYCStructures.udtLayout.FLength, 6)
-                 Dim h As Long = Ents(14)(0), x0, y0, x1, y1, s As Double
+                 Dim h As Long = Ents(Yardage70.Constants.objSymbols)(0), x0, y0, x1, y1, s As Double
                  Main.CAD1.GetEntityExtents(h, x0, y0, x1, y1)
                  ClickOn(h)
                  Yardage70.modYCGlobals.gbDrawingHasChanged = False
@@ -313,7 +310,7 @@ Public Class JobTests
     Public Sub ObjectInfo_DescribesTheSelectedPiece()
         OnUi(Sub()
                  Laid()
-                 Main.CAD1.SetSelected(Ents(14)(0), True)
+                 Main.CAD1.SetSelected(Ents(Yardage70.Constants.objSymbols)(0), True)
                  Dim sInfo As String = ""
                  WhenShown(Of Yardage70.frmObjectInfo)(Sub(f)
                                                             sInfo = f.txtObjectInfo.Text
@@ -338,7 +335,7 @@ Public Class JobTests
                  Dim fl As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
                  Main.CAD1.GetType().GetMethod("OnMouseDown", fl).Invoke(Main.CAD1, {m})
                  Main.CAD1.GetType().GetMethod("OnMouseUp", fl).Invoke(Main.CAD1, {m})
-                 Xunit.Assert.Single(Ents(7).Where(Function(h) Main.CAD1.GetTextString(h) = "Blue cotton, 45 in"))
+                 Xunit.Assert.Single(Ents(Yardage70.Constants.objText).Where(Function(h) Main.CAD1.GetTextString(h) = "Blue cotton, 45 in"))
              End Sub)
     End Sub
 

@@ -119,7 +119,7 @@ Friend Module UiThread
         Yardage70.My.MyProject.Forms.frmYardageMain.Show()
         Application.DoEvents()
         bStartRetail = Yardage70.modYCGlobals.gbRetailMode
-        iStartPieces = Ents(14).Count
+        iStartPieces = Ents(Yardage70.Constants.objSymbols).Count
         bStartActive = Yardage70.modYCGlobals.gActiveCAD Is Main.CAD1
     End Sub
     Friend bStartActive As Boolean
