@@ -679,7 +679,7 @@ Module modImportJALTELIX5Styles
                         udtSetting.FrontHemDepth = CType(pDr("FrontHemDepth"), Integer)
 
                     If Not System.DBNull.Value.Equals(pDr("BackHemDepth")) Then _
-                        udtSetting.FrontHemDepth = CType(pDr("BackHemDepth"), Integer)
+                        udtSetting.BackHemDepth = CType(pDr("BackHemDepth"), Integer)
 
                     If Not System.DBNull.Value.Equals(pDr("RaiseWaist")) Then _
                         udtSetting.RaiseWaist = CType(pDr("RaiseWaist"), Double)
