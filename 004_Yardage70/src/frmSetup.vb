@@ -25,7 +25,7 @@ Public Class frmSetup
 
             ' A zero stored length is replaced by 72 before display.
             If udtLayout.FLength = 0 Then udtLayout.FLength = 72
-            udtLayout.DisplayLength = CInt(72 * udtGlobal.dUnits)
+            udtLayout.DisplayLength = Math.Round(udtLayout.FLength * udtGlobal.dUnits, 2)
             txtFLength.Text = udtLayout.DisplayLength.ToString
 
 

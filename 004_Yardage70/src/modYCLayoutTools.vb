@@ -32,15 +32,7 @@ Module modYCLayoutTools
                 If iKind = KindOf.kSymbol Then
 
                     bRc = gActiveCAD.GetSymScale(lIndex, ptSS.X, ptSS.Y)
-                    ' Only an exact -1 turns back to 1; any other Y scale, such as 2, becomes -1.
-                    If ptSS.Y = -1 Then
-                        ptSS.Y = 1
-                    Else
-                        ptSS.Y = -1
-                    End If
-                    ' X is forced to 1, so a symbol flipped horizontally, such as scale (-1, -1),
-                    ' ends as (1, 1).
-                    ptSS.X = 1
+                    ptSS.Y = -ptSS.Y
                     SetSymbolScaleBP(lIndex, ptSS)
 
                 End If
@@ -63,8 +55,7 @@ Module modYCLayoutTools
     End Sub
 
     ''' <summary>
-    ''' Mirrors each selected symbol left to right; Y is forced to 1 in the same way as X in
-    ''' FlipVertical.
+    ''' Mirrors each selected symbol left to right.
     ''' </summary>
     Friend Sub FlipHorizontal()
 
@@ -87,12 +78,7 @@ Module modYCLayoutTools
 
                     bRc = gActiveCAD.GetSymScale(lIndex, ptSS.X, ptSS.Y)
 
-                    If ptSS.X = -1 Then
-                        ptSS.X = 1
-                    Else
-                        ptSS.X = -1
-                    End If
-                    ptSS.Y = 1
+                    ptSS.X = -ptSS.X
 
                     SetSymbolScaleBP(lIndex, ptSS)
 

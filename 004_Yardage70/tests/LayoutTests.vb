@@ -78,6 +78,10 @@ Public Class LayoutTests
                  Main.CAD1.GetEntityExtents(lWalls(3), x0, y0, x1, y1)
                  Xunit.Assert.Equal(48, x0, 6)
                  Xunit.Assert.Equal(-45, y0, 6)
+                 ' Setup opened again, its layout not saved, shows and keeps the calculated length.
+                 qAnswers.Enqueue(1)
+                 Setup("45", False)
+                 Xunit.Assert.Equal(48, Yardage70.modYCStructures.udtLayout.FLength, 6)
              End Sub)
     End Sub
 

@@ -166,6 +166,7 @@ Friend Module Yardage
         Yardage70.modYCGlobals.gbDrawingHasChanged = False
         Yardage70.modYCGlobals.glCurrUserTool = 0
         Yardage70.modYCGlobals.gbRetailMode = bRetail
+        Yardage70.modYCStructures.udtLayout = Nothing
     End Sub
 
     ' The pieces dragged down onto the fabric (below Y = 0), as a user lays them out.
