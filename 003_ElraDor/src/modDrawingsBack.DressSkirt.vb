@@ -520,10 +520,10 @@ Partial Module modDrawingsBack
                                     Case Is = 3
                                         Select Case iLength
                                             Case Is = 3
-                                                SymbolName = "FiveTierLong"
+                                                SymbolName = "FiveTierGatheredLong"
                                                 Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                             Case Else
-                                                SymbolName = "FiveTierKnee"
+                                                SymbolName = "FiveTierGatheredKnee"
                                                 Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                         End Select
                                 End Select

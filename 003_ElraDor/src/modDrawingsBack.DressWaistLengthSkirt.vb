@@ -413,10 +413,10 @@ Partial Module modDrawingsBack
                             Case 3
                                 Select Case iLength
                                     Case 3
-                                        SymbolName = "FiveTierLong"
+                                        SymbolName = "FiveTierGatheredLong"
                                         Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
-                                        SymbolName = "FiveTierKnee"
+                                        SymbolName = "FiveTierGatheredKnee"
                                         Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End Select
                         End Select

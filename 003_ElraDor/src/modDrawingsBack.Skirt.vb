@@ -408,10 +408,10 @@ Partial Module modDrawingsBack
                                 Case 3
                                     Select Case iLength
                                         Case 3 'Long
-                                            SymbolName = "FiveTierLong"
+                                            SymbolName = "FiveTierGatheredLong"
                                             Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                         Case Else 'Knee
-                                            SymbolName = "FiveTierKnee"
+                                            SymbolName = "FiveTierGatheredKnee"
                                             Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     End Select
                             End Select

@@ -1622,7 +1622,7 @@ Module modDressPrincess
         ' The lower front armhole arc runs from FArmPoint to FArmDepth, bowed 0.05 left of and
         ' 0.25 above FArmPoint. Its length goes into gdFArmBot.
         gdFArmBot = modCalculations.LENGTHOFARC(FArmPoint, dpP1, FArmDepth)
-        gdBArmLength = gdFArmTop + gdFArmBot
+        gdFArmLength = gdFArmTop + gdFArmBot
         ' Draw rectangle at the Left side of the panel over the curve
         '       Add the remainder of the resulting line segments from front & sides.
         '       get armtops arc length

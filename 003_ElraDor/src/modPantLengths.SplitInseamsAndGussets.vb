@@ -278,13 +278,14 @@ Module modPantLengths
                         AddLineBP(Ss, dpP1) 'ADD SS SEAM SLIT
                     End If
                 End If
-                ' Inseam slit arc runs from ShortsInseam to a point at the same X on the knee
-                ' line, bowing 0.25 past it in Y.
+                ' Inseam slit runs from ShortsInseam straight down to the knee line at the same X.
+                ' Its three arc points would share that X, so no arc passes through them and it is
+                ' drawn as a line, as the bell bottom does for equal X.
                 dpP1.X = ShortsInseam.X
                 dpP1.Y = KneeEnd.Y + 0.25
                 dpP2.X = ShortsInseam.X
                 dpP2.Y = KneeEnd.Y
-                AddArcBP(ShortsInseam, dpP1, dpP2) 'ADD INSEAM SEAM SLIT
+                AddLineBP(ShortsInseam, dpP2) 'ADD INSEAM SEAM SLIT
                 AddLineBP(Inseam, ShortsInseam)
 
             Case 5 'BELL BOTTOM

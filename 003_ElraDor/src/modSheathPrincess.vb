@@ -2047,7 +2047,7 @@ Module modSheathPrincess
         dpP1.X = FArmPoint.X - 1 / 20 : dpP1.Y = FArmPoint.Y - 1 / 4
         AddArcBP(FArmPoint, dpP1, FArmDepth)
         gdFArmBot = LENGTHOFARC(FArmPoint, dpP1, FArmDepth)
-        gdBArmLength = gdFArmTop + gdFArmBot
+        gdFArmLength = gdFArmTop + gdFArmBot
         FilledRectangleMarking(FArmPoint)
 
         dpP1.X = FArmPoint.X : dpP1.Y = FrontFinLength

@@ -1166,11 +1166,20 @@ DrawSkirtBackCasingContinue:
         gActiveCAD.SetLayer(-1, lyLSSFront)
         gActiveCAD.SetColor(-1, colLSSFront)
         DrawMarkings(RDart2, FSideWaist)
-        ' Here the Side Placket style takes the closure-dependent lines. Every other style draws
-        ' the placket outline with the current dPlacketWidth. When that width is 0, the outline
-        ' starts at the side waist itself.
+        ' The Side Placket style draws the placket outline with its dPlacketWidth. Every other
+        ' style takes the closure-dependent lines.
         Select Case udtStyleText.LStyle
             Case "Side Placket"
+                dpP0.X = FSideWaist.X - dPlacketWidth
+                dpP0.Y = FSideWaist.Y
+                AddLineBP(dpP0, SsTopPt)
+                dpP1.X = FSideWaist.X - dPlacketWidth / 2
+                dpP1.Y = FSideWaist.Y
+                Locate(SsTopPt, CfTopPt, dPlacketWidth / 2, P0)
+                DrawMarkings(P0, dpP1)
+                Locate(SsTopPt, CfTopPt, dPlacketWidth, P0)
+                DrawMarkings(FSideWaist, P0)
+            Case Else
                 Select Case udtStyle.LClosure
                     Case 6, 16
                         Locate(FSideWaist, CfWaistPt, -dPlacketWidth, dpP0)
@@ -1184,16 +1193,6 @@ DrawSkirtBackCasingContinue:
                     Case Else
                         AddLineBP(FSideWaist, SsTopPt)
                 End Select
-            Case Else
-                dpP0.X = FSideWaist.X - dPlacketWidth
-                dpP0.Y = FSideWaist.Y
-                AddLineBP(dpP0, SsTopPt)
-                dpP1.X = FSideWaist.X - dPlacketWidth / 2
-                dpP1.Y = FSideWaist.Y
-                Locate(SsTopPt, CfTopPt, dPlacketWidth / 2, P0)
-                DrawMarkings(P0, dpP1)
-                Locate(SsTopPt, CfTopPt, dPlacketWidth, P0)
-                DrawMarkings(FSideWaist, P0)
         End Select
         AddLineBP(SsTopPt, RDart2MidPt)
         Select Case udtStyle.LWaist

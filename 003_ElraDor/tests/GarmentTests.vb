@@ -1499,4 +1499,84 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The Flounced skirt with a gathered flounce of 5 tiers: the back sketch places the gathered
+    ' five-tier piece, as the front sketch does.
+    <Fact>
+    Public Sub GarmentSkirtFlouncedBackSketchTakesItsFlounce()
+        Dim r As GarmentShot = Nothing
+        GarmentSymbols("StraightKnee", "FiveTierGatheredKnee", "FiveTierKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Classic")
+                               ' The shipped styles hold no Flounced row: the style is set as its row sets it.
+                               ElraDor.modStructures.udtStyleText.LStyle = "Flounced"
+                               tsClick(f.optFlounce2)
+                               tsClick(f.optTiers3)
+                               r = GarmentShoot()
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Contains("FiveTierGatheredKnee", r.Front)
+        Assert.Equal(r.Front, r.Back)
+    End Sub
+
+    ' The dress and the top with the Inset panel on the side (the ruched side style): the
+    ' dimensions page gives the front armhole as long as its two arcs, the front's from the
+    ' shoulder down to the armhole point and the side panel's from there to the underarm notch.
+    <Fact>
+    Public Sub GarmentRuchedSideRecordsItsFrontArmhole()
+        Dim lstArcs As New List(Of String), lstPage As New List(Of String)
+        GarmentSymbols("Classic")
+        tsRun(sGarmentDir, Sub()
+                               For Each sButton As String In {"btnDresses", "btnBlouses"}
+                                   ElraDor.modStartUp.ShowForm("frmWelcome")
+                                   CType(ElraDor.My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), Button).PerformClick()
+                                   Application.DoEvents()
+                                   Dim f As Form = Application.OpenForms(ElraDor.modGlobals.gsFormFlag)
+                                   GarmentStyle(f, "Classic")
+                                   tsClick(GarmentControl(Of Control)(f, "optPanel2"))
+                                   tsClick(GarmentControl(Of Control)(f, "optInset2"))
+                                   Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                                   ' An arc's first point, last point and length.
+                                   Dim Arc = Function(h As Long)
+                                                 Dim a(4) As Double
+                                                 cad.GetPoint(h, 0, a(0), a(1)) : cad.GetPoint(h, 2, a(2), a(3)) : cad.EntityLength(h, a(4))
+                                                 Return a
+                                             End Function
+                                   Dim Arcs = Function(iLayer As Integer, c As Color) GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = ElraDor.modConstants.objArcs AndAlso GarmentInColour(cad, h, c)).Select(Arc).ToList()
+                                   ' The panel's front arc is its right one; the front's arc ends at its height, coming down.
+                                   Dim aPanel() As Double = Arcs(ElraDor.modLayerConstants.lyUSFront, ElraDor.modLayerConstants.colUSFront).OrderBy(Function(a) a(0)).Last()
+                                   Dim aFront() As Double = Arcs(ElraDor.modLayerConstants.lyUFront, ElraDor.modLayerConstants.colUFront).First(Function(a) Math.Abs(a(3) - aPanel(1)) < 0.001 AndAlso a(1) > a(3))
+                                   lstArcs.Add(f.Name & " " & Math.Round(aFront(4) + aPanel(4), 1))
+                                   lstPage.Add(f.Name & " " & Text.RegularExpressions.Regex.Match(GarmentPage("Dimensions.htm"), "Front Armhole Length: (\S+)").Groups(1).Value)
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(lstArcs, lstPage)
+    End Sub
+
+    ' The 10 gore skirt's side front gore with no placket: its side above the waist is a cut line
+    ' alone, with no placket markings laid along it.
+    <Fact>
+    Public Sub GarmentSkirtTenGoreSideFrontHasNoPlacketMarks()
+        Dim lstOnCut As New List(Of String), iClosure As Integer
+        GarmentSymbols("StraightKnee")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmSkirts = GarmentOpen(Of ElraDor.frmSkirts)("btnSkirts", "Gored")
+                               tsClick(f.optGores2)
+                               iClosure = ElraDor.modStructures.udtStyle.LClosure
+                               Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
+                               Dim Ends = Function(h As Long)
+                                              Dim x0, y0, x1, y1 As Double
+                                              cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+                                              Return {New PointF(x0, y0), New PointF(x1, y1)}
+                                          End Function
+                               Dim Apart = Function(p As PointF, q As PointF) Math.Sqrt((p.X - q.X) ^ 2 + (p.Y - q.Y) ^ 2)
+                               Dim lstGore As List(Of Long) = GarmentHandles(cad).Where(Function(h) cad.GetLayer(h) = ElraDor.modLayerConstants.lyLSSFront AndAlso cad.GetKind(h) = ElraDor.modConstants.objLines).ToList()
+                               For Each m As PointF() In lstGore.Where(Function(h) GarmentInColour(cad, h, ElraDor.modAAConvert.colMarking)).Select(Ends)
+                                   For Each c As PointF() In lstGore.Where(Function(h) GarmentInColour(cad, h, ElraDor.modLayerConstants.colLSSFront)).Select(Ends)
+                                       If m.All(Function(p) Apart(p, c(0)) + Apart(p, c(1)) - Apart(c(0), c(1)) < 0.001) Then lstOnCut.Add(m(0).ToString() & " " & m(1).ToString())
+                                   Next
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(0, iClosure)
+        Assert.Empty(lstOnCut)
+    End Sub
+
 End Class
