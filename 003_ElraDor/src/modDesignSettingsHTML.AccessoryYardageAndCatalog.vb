@@ -96,7 +96,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<div class=""textLabel"">" & "Opening Height:" & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
-            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtAccess.Length * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If
@@ -107,7 +107,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<div class=""textLabel"">" & "Opening Width:" & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
-            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtAccess.Width * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If

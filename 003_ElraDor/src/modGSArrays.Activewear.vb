@@ -270,12 +270,11 @@ Partial Module modGSArrays
 
                         Call GetGSClosures()
 
-                        ' These neckline codes take only the neckline and side-seam calls, with no
-                        ' shoulder-seam or collar step.
+                        ' These neckline codes take only the neckline call, with no shoulder-seam or
+                        ' collar step.
                         Select Case udtStyle.FNeckline
                             Case 12, 14, 34, 35, 42                                         'Semi Bodysuit, Halter, Bandeau, Sweetheart, Straight neck
                                 Call GetGSNecklines()
-                                Call GetGSSideseams()
 
                             Case Else
 

@@ -44,7 +44,7 @@ Module modResetComponentOptions
 
                 Case "Twist"
                     udtStyle.FDarts = enumFrontVertical.CenterDart
-                    udtStyleText.FDarts = "Center"
+                    udtStyleText.FDarts = "Center Front"
 
                 Case Else
 

@@ -210,6 +210,7 @@ Module modSetInitialDesignerOptions
 				udtStyleText.BDarts = "No Darts"
 			Case "Twist"
 				udtStyle.FDarts = enumNumFTorsoDarts.eOneCenterFrontVeeDart
+				udtStyleText.FDarts = "Center Front"
 				udtStyle.FNeckline = enumNeckline.eStraightVee
 				udtStyleText.FNeckline = "Straight Vee"
 				udtStyle.BNeckline = enumNeckline.eJewel

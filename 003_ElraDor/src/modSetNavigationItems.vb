@@ -202,9 +202,9 @@ Partial Module modSetNavigationItems
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
-                ' This chain ends at Hemline Sweep with no Else. When none of its tests is true,
-                ' gsCurrentNav keeps "Yokes", the buttons are left as they were, and that same
-                ' name is recorded below. The same holds for every Case here that has no Else.
+                ' This chain matches the one on the center back page. A Case here with no Else
+                ' keeps its page name when none of its tests is true: the buttons are left as
+                ' they were, and that same name is recorded below.
                 Case "Yokes"
                     If udtStyle.FYoke Or udtStyle.BYoke Then
                         gsCurrentNav = "Yoke Seam"
@@ -228,11 +228,35 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' After the yoke seam page the chain goes on as from Yokes, but without the yoke
-                ' seam and panel pages.
+                ' seam and panel pages, and it ends at Hemline Sweep with no Else.
                 Case "Yoke Seam"
                     If udtCount.FDarts Then
                         gsCurrentNav = "Front Darts"

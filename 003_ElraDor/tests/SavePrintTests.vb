@@ -117,6 +117,48 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' The Style Summary tab of a Twist top, of a Peplum top with a belted front of width 3, and of
+    ' an Armband Case (the designer catalog's Styles rows hold them): the summary gives Twist's
+    ' center front dart, the belt width, and the case's opening height and width.
+    <Fact>
+    Public Sub spStyleSummaryGivesTheStyleDetails()
+        Dim sDir As String = tsNewFolder()
+        tsRows(sDir, "JALTELIX7Designer.sdf", "INSERT INTO Styles(Tops, TopsImage, TopsTags, Accessories, AccessoriesImage, AccessoriesTags) VALUES ('Peplum', 'Peplum', 5, 'Armband Case', 'ArmbandCase', 5)")
+        tsRows(sDir, "JALTELIX7Designer.sdf", "INSERT INTO Styles(Tops, TopsImage, TopsTags) VALUES ('Twist', 'Twist', 6)")
+        Dim sSummary As String = IO.Path.Combine(sDir, "Contents", "HTML", "Summary.htm")
+        Dim sTwist As String = "", sBelted As String = "", sArmband As String = ""
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        F.frmBlouses.lstMainStyles.SelectedIndex = F.frmBlouses.lstMainStyles.Items.IndexOf("Twist")
+                        tsClick(F.frmBlouses.lstMainStyles)
+                        F.frmBlouses.tabPatterns.SelectedTabPageIndex = 1
+                        Application.DoEvents()
+                        sTwist = spText(sSummary)
+                        F.frmBlouses.tabPatterns.SelectedTabPageIndex = 0
+                        F.frmBlouses.lstMainStyles.SelectedIndex = F.frmBlouses.lstMainStyles.Items.IndexOf("Peplum")
+                        tsClick(F.frmBlouses.lstMainStyles)
+                        tsClick(F.frmBlouses.chkBeltFront)
+                        F.frmBlouses.cmbBeltWidth.SelectedIndex = F.frmBlouses.cmbBeltWidth.Properties.Items.IndexOf(3.0)
+                        F.frmBlouses.tabPatterns.SelectedTabPageIndex = 1
+                        Application.DoEvents()
+                        sBelted = spText(sSummary)
+                    End Sub, bClassic:=True, iGarment:=2, iAnswer:=2)
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        F.frmAccessories.lstMainStyles.SelectedIndex = F.frmAccessories.lstMainStyles.Items.IndexOf("Armband Case")
+                        tsClick(F.frmAccessories.lstMainStyles)
+                        F.frmAccessories.tabPatterns.SelectedTabPageIndex = 1
+                        Application.DoEvents()
+                        sArmband = spText(sSummary)
+                    End Sub, bClassic:=True, iGarment:=9, iAnswer:=2)
+        Assert.Contains("Front Darts: Center Front ", sTwist)
+        Assert.Contains("Belted Front: Yes", sBelted)
+        Assert.Contains("Belt Width: 3 ", sBelted)
+        Assert.Contains("Style: Armband Case", sArmband)
+        Assert.Contains("Opening Height: 4 Opening Width: 3 ", sArmband)
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     ' A skirt saved, then, back on the skirt, saved again under its name with the question to
     ' replace it answered No: the saved pattern set is left as it was.
     <Fact>
@@ -898,6 +940,37 @@ Public Class SavePrintTests
         Assert.NotEqual(iFirst, iPicked)
         Assert.Equal(iFirst, iReset)
         Assert.Contains("Reset all style options?", tsShown)
+    End Sub
+
+    ' The tops designer with Twist picked (the designer catalog's rows hold it and offer only its
+    ' yoke, sleeve and collar pages): the summary gives Twist's center front dart, and Next from
+    ' the yoke page, no yoke chosen, goes on to the sleeve and collar pages, then to the last page.
+    <Fact>
+    Public Sub spDesignerTopsPagesFollowTheStyle()
+        Dim sDir As String = tsNewFolder()
+        tsRows(sDir, "JALTELIX7Designer.sdf", "INSERT INTO Styles(Tops, TopsImage, TopsTags) VALUES ('Twist', 'Classic', 5)")
+        tsRows(sDir, "JALTELIX7Designer.sdf", "INSERT INTO TopsOptionCounts VALUES (5, 0, 0, 0, 0, 1, 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 0, 0)")
+        Dim lst As New List(Of String)
+        Dim sSummary As String = ""
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                        F.frmWelcome.btnBlouses.PerformClick()
+                        Application.DoEvents()
+                        F.frmDesigner.galleryStyle.Gallery.Groups(0).Items.First(Function(x) x.Caption = "Twist").PerformClick()
+                        Application.DoEvents()
+                        sSummary = spText(IO.Path.Combine(sDir, "Contents", "HTML", "Summary.htm"))
+                        For i As Integer = 1 To 5
+                            F.frmDesigner.btnNext.PerformClick()
+                            Application.DoEvents()
+                            lst.Add(ElraDor.modGlobals.gsCurrentNav)
+                            If Not ElraDor.modControlArrays.navNext.Enabled Then Exit For
+                        Next
+                    End Sub, bClassic:=True, iAnswer:=2)
+        Assert.Contains("Front Darts: Center Front ", sSummary)
+        Assert.Equal({"Yokes", "Sleeve Style", "Collar Style", "Integrated Pocket"}, lst)
+        Assert.Equal("", tsErrors(sDir))
     End Sub
 
     ' The skirt designer switched to dresses from its garment menu: the designer's title, garment
