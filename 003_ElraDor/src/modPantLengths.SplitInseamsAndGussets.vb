@@ -278,11 +278,8 @@ Module modPantLengths
                         AddLineBP(Ss, dpP1) 'ADD SS SEAM SLIT
                     End If
                 End If
-                ' Inseam slit runs from ShortsInseam straight down to the knee line at the same X.
-                ' Its three arc points would share that X, so no arc passes through them and it is
-                ' drawn as a line, as the bell bottom does for equal X.
-                dpP1.X = ShortsInseam.X
-                dpP1.Y = KneeEnd.Y + 0.25
+                ' Inseam slit runs from ShortsInseam straight down to the knee line at the same X,
+                ' a line as the bell bottom draws for equal X.
                 dpP2.X = ShortsInseam.X
                 dpP2.Y = KneeEnd.Y
                 AddLineBP(ShortsInseam, dpP2) 'ADD INSEAM SEAM SLIT
