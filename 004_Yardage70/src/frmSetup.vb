@@ -142,15 +142,13 @@ Public Class frmSetup
             frmYardageMain.btnShowStripes.Enabled = True
             frmYardageMain.btnShowStripes.Enabled = True
             EnableToolbox(True)
+            gbLayoutSet = True
+            gbStyleSaved = False
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralErrorNoDialog(sProcName, ex)
+            GeneralError(sProcName, ex)
         Finally
-            ' Runs on success and on error alike, so the layout is flagged as set and unsaved even
-            ' when a step above threw.
-            gbLayoutSet = True
-            gbStyleSaved = False
             Me.Dispose()
         End Try
     End Sub
@@ -180,11 +178,7 @@ Public Class frmSetup
         End Select
     End Sub
 
-    ''' <summary>
-    ''' Also runs when optWidth3 changes, so txtFWidth is written both here and in
-    ''' optWidth3_CheckedChanged.
-    ''' </summary>
-    Private Sub optWidth2_CheckedChanged(sender As Object, e As EventArgs) Handles optWidth2.CheckedChanged, optWidth3.CheckedChanged
+    Private Sub optWidth2_CheckedChanged(sender As Object, e As EventArgs) Handles optWidth2.CheckedChanged
 
         Select Case udtGlobal.iUnits
             Case UNITS_METRIC

@@ -47,6 +47,14 @@ Public Class LayoutTests
         OnUi(Sub()
                  Example()
                  LayPieces()
+                 ' An emptied selvage box: Apply says it failed and sets no layout.
+                 WhenShown(Of Yardage70.frmSetup)(Sub(f)
+                                                       f.txtFWidth.Text = "60" : f.txtTop.Text = ""
+                                                       f.btnApply.PerformClick()
+                                                   End Sub)
+                 Main.btnSetup.PerformClick()
+                 Xunit.Assert.Contains("cmdApply_Click", lstShown.Single())
+                 Xunit.Assert.False(Yardage70.modYCGlobals.gbLayoutSet)
                  Setup("60", True)
                  Xunit.Assert.True(Yardage70.modYCGlobals.gbLayoutSet)
                  Xunit.Assert.True(Main.btnCalculate.Enabled)
