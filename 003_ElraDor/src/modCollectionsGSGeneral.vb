@@ -10,8 +10,7 @@ Module modCollectionsGSGeneral
     ''' </summary>
     Private sStepTitle As String
     ''' <summary>
-    ''' Keeps its value between calls. A step that assigns no image for a style places whatever path
-    ''' the previous step left here.
+    ''' Keeps its value between calls.
     ''' </summary>
     Private sImageName As String = ""
     ''' <summary>
@@ -228,6 +227,8 @@ Module modCollectionsGSGeneral
                 ' selection comes before the list here, so this item prints as the last number.
                 AppendListItem("Finish sleeve hem, as desired.", sBodyText)
                 sImageName = udtImagePath.GuideSheets & "COLLECTIONS\" & sCollection & "\Kaftan23.png"
+            Case Else
+                sImageName = ""
         End Select
 
         'Insert entire numbered list.

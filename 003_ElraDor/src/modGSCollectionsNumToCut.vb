@@ -861,7 +861,7 @@ Module modGSCollectionsNumToCut
         Select Case udtStyleText.UStyle
             ' Anarkali and Kaftan 1 share the sari blouse front. The neckline set that forces a
             ' two-piece front is longer than the one used in the other section.
-            Case "Sari Blouse Classic", "Anarkali", "Sari Blouse Halter",
+            Case "Sari Blouse Classic", "Anarkali", "Sari Blouse Halter", "Sari Blouse Off Shoulder",
                  "Sari Blouse Overlapped", "Sari Blouse Sundress", "Kaftan 1"
                 Select Case udtStyle.FNeckline
                     Case 9, 10, 18, 40, 45, 46, 50, 51, 56, 59

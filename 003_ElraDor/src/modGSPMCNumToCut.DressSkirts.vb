@@ -64,10 +64,8 @@ Partial Module modGSPMCNumToCut
                                 AppendBulletItemArrow("blue", "Yoke Skirt Style " & udtStyleText.LYoke & " Front: Cut 2", sBodyText)
                         End Select
 
-                        ' Here only BClosure 1 splits the back. Values 2 through 5 fall to Cut 1
-                        ' on fold, unlike the other back pieces in this routine.
                         Select Case udtStyle.BClosure        '--BClosure:   0 = None  1 = Open Back/Center 1/4  2 = Open Back/Center 9/16  3 = Center 11/16  4 = Center 1  5 = Center 5/4
-                            Case 1                      'OBC-both  '--Moved Open Back/Center 2011
+                            Case 1, 2, 3, 4, 5          'OBC-both  '--Moved Open Back/Center 2011
                                 AppendBulletItemArrow("blue", "Yoke Skirt Style " & udtStyleText.LYoke & " Back: Cut 2", sBodyText)
                             Case Else
                                 AppendBulletItemArrow("blue", "Yoke Skirt Style " & udtStyleText.LYoke & " Back: Cut 1 on fold", sBodyText)

@@ -689,7 +689,7 @@ Module modGSToddlers
     ''' </summary>
     Friend Sub SewToddlerShirtSleeveSideSeams(ByRef sBodyText As String)
         Dim sStyle As String = GetGSStyleForShirtSleeve()
-        Dim sPHCode As String = ""
+        Dim sPHCode As String = udtImagePath.GuideSheets & "SEAMS\SIDE\JUMPSUIT\NOWAISTLINE\UNFITTED\"
 
         giStepCounter += 1
         sStepTitle = "Sew Side and Underarm Seams"
