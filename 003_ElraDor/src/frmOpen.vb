@@ -332,11 +332,18 @@ Public Class frmOpen
 
             GetCurrentZoomBP(ptLLextents, ptURextents)
 
-            ' The merged file goes one unit to the right of the current extents. For example, an
-            ' upper-right X of 40 gives an insertion X of 41. Y keeps the Point2d default.
+            ' A merged drawing goes one unit to the right of the current extents. For example, an
+            ' upper-right X of 40 gives an insertion X of 41. Y keeps the Point2d default. An
+            ' image is added as a bitmap entity instead.
             ptURextents.X = ptURextents.X + 1
             insertionPt.X = ptURextents.X
-            gActiveCAD.MergeDXFWithPoint(filename, insertionPt.X, insertionPt.Y)
+            fileExtension = GetFileExtension(filename).ToLower
+            Select Case fileExtension
+                Case ".bmp", ".jpg", ".jpeg", ".png"
+                    bOK = gActiveCAD.AddBitmapEntity(filename)
+                Case Else
+                    gActiveCAD.MergeDXFWithPoint(filename, insertionPt.X, insertionPt.Y)
+            End Select
 
             If udtGlobal.UngroupOnOpenFlag = True Then
                 If CheckBlocks() Then

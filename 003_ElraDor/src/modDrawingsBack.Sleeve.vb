@@ -188,8 +188,8 @@ Partial Module modDrawingsBack
                     End Select
                 End If
             ' Cape symbols are chosen by WaistFit first, then HemlineSweep, then length. With
-            ' WaistFit 1, sweep 2 gives flared Med and Long, and sweep 3 gives the tapered or
-            ' straight names. Any other sweep gives the straight set.
+            ' WaistFit 1, sweep 2 gives flared Med and Long, and sweep 3 gives tapered Med and
+            ' Long. Short and elbow, and any other sweep, give the straight set.
             Case 100
                 Select Case udtStyle.WaistFit
                     Case 1
@@ -204,7 +204,7 @@ Partial Module modDrawingsBack
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case 3
                                         Select Case iLength
-                                            Case 1
+                                            Case 3
                                                 SymbolName = "CapeBackTaperedMed"
                                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                             Case Else
@@ -213,7 +213,7 @@ Partial Module modDrawingsBack
                                         End Select
                                     Case 4
                                         Select Case iLength
-                                            Case 1
+                                            Case 4
                                                 SymbolName = "CapeBackTaperedLong"
                                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                             Case Else

@@ -423,8 +423,7 @@ Module modNecklineCalculations
         dpFront.X = dpShoulder.X + 1 / 4 - udtSetting.FChestWidth
         dpFront.Y = gdpFShldPt.Y - (gdpFShldPt.Y - Depth) / 2 + udtSetting.FChestLevel - udtSetting.Armdrop
         gdpFArmscyeInt.X = dpFront.X
-        ' The armhole point's height comes straight from the caller's value.
-        gdpFArmscyeInt.Y = CfAtNeck
+        gdpFArmscyeInt.Y = dpFront.Y
     End Sub
 
 End Module

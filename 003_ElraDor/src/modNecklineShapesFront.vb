@@ -236,7 +236,7 @@ Module modNecklineShapesFront
                 AddArcBP(dpP0, dpP1, dpCfNeckPnt)
 
             Case giNeck_YokeStraight
-                ' This fills gdpFArmscyeInt at the height of the CF neck. The yoke edge is a
+                ' This fills gdpFArmscyeInt, the point on the upper armhole. The yoke edge is a
                 ' straight line from CF to that point.
                 CalcFrontUpperArmscyeInt(dpCfNeckPnt.Y)
                 Select Case udtStyle.FDarts
@@ -2319,8 +2319,8 @@ sameassquare:
         GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
         CfNeckPt.X = 0
-        ' For example, Cf 14 and BustAdj 0.25 give 13.5 for the armhole intersection. The depth
-        ' test below subtracts FNeckDepth from this lowered value.
+        ' For example, Cf 14 and BustAdj 0.25 give 13.5. The depth test below subtracts
+        ' FNeckDepth from this lowered value.
         CfNeckPt.Y = udtMeas.Cf - 1 + (BustAdj * 2)
         CalcFrontUpperArmscyeInt(CfNeckPt.Y)
         ' The neck edge ends StrapWidth toward CF from the armhole intersection.

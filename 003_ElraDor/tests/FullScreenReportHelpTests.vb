@@ -195,6 +195,29 @@ Public Class FullScreenReportHelpTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' Full screen's Open lists pictures beside the drawings: a shipped picture opened is added to
+    ' the set as a picture.
+    <Fact>
+    Public Sub frFullScreenOpensAPicture()
+        Dim sDir As String = tsNewFolder(), lst As New List(Of Integer)
+        tsRun(sDir, Sub()
+                        ElraDor.My.MyProject.Forms.frmSkirts.tbFullScreen.PerformClick() : Application.DoEvents()
+                        Dim cad As CADEngine.NET.CADControl = ElraDor.My.MyProject.Forms.frmFullScreen.CADAll
+                        Dim n As Integer = frEntities(cad).Count
+                        tsOnDialog = Sub(dlg As Form)
+                                         Dim fo As ElraDor.frmOpen = dlg
+                                         frOpenFolder(fo.TreeView, IO.Path.Combine(sDir, "Drawings", "Images"))
+                                         fo.lvwFiles.Items.Cast(Of ListViewItem)().First(Function(li) li.Text = "Classic Shirt.png").Selected = True
+                                         fo.btnOpen.PerformClick()
+                                     End Sub
+                        ElraDor.My.MyProject.Forms.frmFullScreen.tbFO.PerformClick() : Application.DoEvents()
+                        lst.Add(frEntities(cad).Count - n)
+                        lst.Add(cad.GetKind(cad.GetLastHandle()))
+                    End Sub, bClassic:=True, iGarment:=8)
+        Assert.Equal({1, CInt(CADEngine.NET.Kind.KIND_BITMAP)}, lst)
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     ' Job 4's clicks in full screen: each click on the drawing gives the tool one point, so two
     ' clicks with the line tool draw one line, also after a length typed into the command line and
     ' sent with Enter; the distance measured between two clicks stays on the command line after

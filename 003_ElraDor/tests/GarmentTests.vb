@@ -1499,6 +1499,23 @@ Public Class GarmentTests
         Assert.False(IO.File.Exists(sGarmentError), "GeneralError logged an error.")
     End Sub
 
+    ' The Strapped jumpsuit takes the front armhole level of the jumpsuit's fit defaults: its
+    ' front strap point on the armhole rises with the armhole, as far as the level.
+    <Fact>
+    Public Sub GarmentJumpsuitStrappedFrontStrapFollowsItsArmhole()
+        Dim lst As New List(Of Double)
+        GarmentSymbols("Classic", "FrontCrotch", "BackCrotch")
+        tsRun(sGarmentDir, Sub()
+                               Dim f As ElraDor.frmJumpsuits = GarmentOpen(Of ElraDor.frmJumpsuits)("btnJumpsuits", "Classic")
+                               For Each d As Double In {0, 1}
+                                   ElraDor.modDefaultStructures.udtDefault.FChestLevel = d
+                                   GarmentStyle(f, "Strapped")
+                                   lst.Add(ElraDor.modGlobals.gdpFArmscyeInt.Y)
+                               Next
+                           End Sub, tsStart.Evaluation, True)
+        Assert.Equal(lst(0) + 1, lst(1), 3)
+    End Sub
+
     ' The Flounced skirt with a gathered flounce of 5 tiers: the back sketch places the gathered
     ' five-tier piece, as the front sketch does.
     <Fact>
