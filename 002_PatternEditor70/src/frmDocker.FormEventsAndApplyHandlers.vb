@@ -227,9 +227,9 @@ Private Sub frmDocker_Load(sender As Object,
                 Case 2218 'show SK if used after Specification command
                     Select Case udtGlobal.iUnits
                         Case 0
-                            txtSKTextHeight.Text = "0.5"
+                            txtSKTextHeight.Text = CStr(0.5)
                         Case 1
-                            txtSKTextHeight.Text = "1.25"
+                            txtSKTextHeight.Text = CStr(1.25)
                     End Select
 
                     'Set text height to standard text height (kluge)
@@ -879,55 +879,61 @@ Private Sub frmDocker_Load(sender As Object,
         Dim iCol, iRow As Integer
         Dim dHeight, dWidth As Double
 
-        ' The checks run in the order columns, rows, height, width, and stop at the first empty
-        ' box. Only emptiness is checked here.
-        If txtGRSts.Text = "" Then
-            sMsg = "Please enter the number grid columns."
-            iResponse = CustomBox(sMsg, 1)
-            Exit Sub
+        Try
+            ' The checks run in the order columns, rows, height, width, and stop at the first empty
+            ' box. Only emptiness is checked here.
+            If txtGRSts.Text = "" Then
+                sMsg = "Please enter the number grid columns."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
 
-        Else
-            ' CInt rounds a fractional count to even, so "2.5" gives 2 columns and "3.5" gives 4.
-            iCol = CInt(txtGRSts.Text)
-        End If
+            Else
+                ' CInt rounds a fractional count to even, so "2.5" gives 2 columns and "3.5" gives 4.
+                iCol = CInt(txtGRSts.Text)
+            End If
 
-        If txtGRRows.Text = "" Then
-            sMsg = "Please enter the number grid rows."
-            iResponse = CustomBox(sMsg, 1)
-            Exit Sub
+            If txtGRRows.Text = "" Then
+                sMsg = "Please enter the number grid rows."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
 
-        Else
-            iRow = CInt(txtGRRows.Text)
-        End If
+            Else
+                iRow = CInt(txtGRRows.Text)
+            End If
 
-        'Check grid height
-        If txtGRHeight.Text = "" Then
-            sMsg = "Please enter the height for each grid cell."
-            iResponse = CustomBox(sMsg, 1)
-            Exit Sub
+            'Check grid height
+            If txtGRHeight.Text = "" Then
+                sMsg = "Please enter the height for each grid cell."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
 
-        Else
-            ' Cell sizes are divided by dUnits to turn the shown unit into drawing units, in the
-            ' same way as the text height.
-            dHeight = CDbl(txtGRHeight.Text) / udtGlobal.dUnits
-        End If
+            Else
+                ' Cell sizes are divided by dUnits to turn the shown unit into drawing units, in the
+                ' same way as the text height.
+                dHeight = CDbl(txtGRHeight.Text) / udtGlobal.dUnits
+            End If
 
 
-        'Check grid width
-        If txtGRWidth.Text = "" Then
-            sMsg = "Please enter the width for each grid cell."
-            iResponse = CustomBox(sMsg, 1)
-            Exit Sub
-        Else
-            dWidth = CDbl(txtGRWidth.Text) / udtGlobal.dUnits
-        End If
+            'Check grid width
+            If txtGRWidth.Text = "" Then
+                sMsg = "Please enter the width for each grid cell."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
+            Else
+                dWidth = CDbl(txtGRWidth.Text) / udtGlobal.dUnits
+            End If
 
-        'Set global grid color to combo-box in docker
-        'Needed in line tool step when drawing lines
-        GridColor = cboGRColorEdit.Color
+            'Set global grid color to combo-box in docker
+            'Needed in line tool step when drawing lines
+            GridColor = cboGRColorEdit.Color
 
-        ' GridColor must be set before this call, because the line step of the grid reads it.
-        GridEvent(dHeight, dWidth, iRow, iCol)
+            ' GridColor must be set before this call, because the line step of the grid reads it.
+            GridEvent(dHeight, dWidth, iRow, iCol)
+
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
     End Sub
 
 

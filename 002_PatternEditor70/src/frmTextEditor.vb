@@ -237,7 +237,7 @@ Public Class frmTextEditor
         CD1.Title = "Open Document"
         CD1.FileName = ""
         CD1.DefaultExt = ".rtf"
-        CD1.CheckFileExists = False
+        CD1.CheckFileExists = True
         CD1.CheckPathExists = False
         CD1.Filter = "Rich Text (*.rtf)|*.rtf"
         'Get file's name
@@ -249,7 +249,12 @@ Public Class frmTextEditor
         Else : sFileName = CD1.FileName
         End If
 
-        txtText.LoadFile(sFileName)
+        Try
+            txtText.LoadFile(sFileName)
+        Catch ex As System.Exception
+            Dim sMethod As String = MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sMethod, ex)
+        End Try
     End Sub
 
     Private Sub btnHelp_Click(eventSender As Object, eventArgs As EventArgs) Handles btnHelp.ItemClick

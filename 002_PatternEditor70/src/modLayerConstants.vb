@@ -14,6 +14,7 @@ Module modLayerConstants
     Friend Const XDataRuleText = 47
     Friend Const XDataTNotch = 80
     Friend Const XDataCastleNotch = 81
+    Friend Const XDataUNotch = 83
     'NotchStuff.pvb
     Friend Const XDataVSlitNotch = 4
 

@@ -889,11 +889,11 @@ Module modPEDockerEvents
             frmMain.lblCmd.Text = "" 'after done
             'Deselect all items - so object isn't moved
             bBoolRtn = modPEGlobals.gActiveCAD.DeSelectAll()
-            ' This restores the default of a quarter inch. With inches the text is ".25". With
+            ' This restores the default of a quarter inch. With inches the text is 0.25. With
             ' metric it is 0.25 scaled by dUnits, e.g. 6.35 if dUnits were 25.4.
             Select Case udtGlobal.iUnits
                 Case 0 'inches
-                    frmDocker.txtSQ.Text = ".25"
+                    frmDocker.txtSQ.Text = CStr(0.25)
                 Case 1 'metric
                     frmDocker.txtSQ.Text = (0.25 * udtGlobal.dUnits).ToString
             End Select

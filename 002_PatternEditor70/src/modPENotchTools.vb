@@ -242,6 +242,7 @@ Module modPENotchTools
                 Bool = gActiveCAD.Last(EHandle)
                 Bool = gActiveCAD.SetCurrentEntity(EHandle)
                 Bool = gActiveCAD.SetSelected(EHandle, True)
+                Bool = gActiveCAD.SetXData(EHandle, 5, XDataUNotch)
 
                 AddLineBP(p2, p3)
                 Bool = gActiveCAD.Last(EHandle)

@@ -179,8 +179,13 @@ Public Class StartAndKeysTests
                                     End Sub
                  t.Start()
                  Editor.btnImport.PerformClick()
-                 t.Dispose()
                  Xunit.Assert.Equal("Sew with a 5/8 seam.", Editor.txtText.Text.Trim())
+                 ' A file that is not valid rich text is reported, not thrown.
+                 IO.File.WriteAllText(sFile, "{\rtf1\ansi Sew with a 5/8 seam.\'zz\par}")
+                 t.Start()
+                 Editor.btnImport.PerformClick()
+                 t.Dispose()
+                 Xunit.Assert.Contains("btnImport_Click", lstShown.Last())
                  Editor.btnCancel.PerformClick()
              End Sub)
     End Sub

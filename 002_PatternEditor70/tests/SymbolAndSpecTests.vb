@@ -115,6 +115,26 @@ Public Class SymbolAndSpecTests
              End Sub)
     End Sub
 
+    ' Where the culture writes a decimal comma, the panel's own text height is still half an inch.
+    <Xunit.Fact>
+    Public Sub Specification_TextHeightUnderADecimalComma()
+        OnUi(Sub()
+                 Dim oCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                 Try
+                     Ready()
+                     Dim lBefore As List(Of Long) = Entities()
+                     Main.btnSpec.PerformClick()
+                     Pt(2410, 2400) : Pt(2415, 2400)
+                     Docker.cmdSKApply.PerformClick()
+                     Pt(2412, 2401)
+                     Xunit.Assert.Equal(0.5, Main.CAD1.GetTextHeight(NewSince(lBefore).Single()), 6)
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = oCulture
+                 End Try
+             End Sub)
+    End Sub
+
     ' Fill symbol fills the picked symbol with the colour chosen.
     <Xunit.Fact>
     Public Sub FillSymbol_FillsThePickedSymbol()

@@ -103,14 +103,17 @@ Public Class ToolsDesignHelpTests
              End Sub)
     End Sub
 
-    ' Set Grid draws rows x columns boxes with a centre point each on the grid layer; View Grid
-    ' hides it; Delete Grid (answered Yes) removes it.
+    ' Set Grid reports a count that is no number, and draws rows x columns boxes with a centre point
+    ' each on the grid layer; View Grid hides it; Delete Grid (answered Yes) removes it.
     <Xunit.Fact>
     Public Sub SetViewAndDeleteGrid()
         OnUi(Sub()
                  Start()
                  Dim m As PatternEditor70.frmMain = PatternEditor70.My.MyProject.Forms.frmMain
                  m.btnSetGrid.PerformClick()
+                 Dock.txtGRSts.Text = "1.2.3"
+                 Dock.cmdGRApply.PerformClick()
+                 Xunit.Assert.Contains("cmdGRApply_Click", lstShown.Last())
                  Dock.txtGRSts.Text = "3" : Dock.txtGRRows.Text = "2" : Dock.txtGRHeight.Text = "10" : Dock.txtGRWidth.Text = "20"
                  Dock.cmdGRApply.PerformClick()
                  Dim l As List(Of Long) = Live().Where(Function(h) Cad.GetLayer(h) = 18).ToList()
@@ -215,6 +218,26 @@ Public Class ToolsDesignHelpTests
                  Dim l As List(Of Long) = Live().Except(lBefore).ToList()
                  Xunit.Assert.Equal({14L}, l.Select(Function(h) Cad.GetKind(h)))
                  Xunit.Assert.Equal(New PointF(804, 800), P(l(0), 0))
+             End Sub)
+    End Sub
+
+    ' A U notch, like the other kinds, tags a line of its symbol with its type in slot 5.
+    <Xunit.Fact>
+    Public Sub Notches_UNotchTagsItsType()
+        OnUi(Sub()
+                 Start()
+                 Cad.SetSelected(Line(820, 800, 830, 800), True)
+                 Dim lBefore As List(Of Long) = Live()
+                 EngineCommand(2150)
+                 Click(820, 800)
+                 UserClick(Dock.optNT2)
+                 Dock.txtNTDepth.Text = "0.5" : Dock.txtNTWidth.Text = "0.5" : Dock.txtNTDist.Text = "4"
+                 Dock.cmdNTApply.PerformClick()
+                 Dim sName As String = Cad.GetSymbolName(Live().Except(lBefore).Single())
+                 Dim sFile As String = ProgramFile("Contents", "unotch.las")
+                 Cad.SaveLAS(sFile)
+                 Dim l As IEnumerable(Of String) = IO.File.ReadAllLines(sFile).SkipWhile(Function(x) Not x.StartsWith("BLOCK" & vbTab & sName & vbTab)).TakeWhile(Function(x) x <> "ENDBLOCK")
+                 Xunit.Assert.Contains(l, Function(x) x.StartsWith("ENT" & vbTab) AndAlso x.Split(ControlChars.Tab)(7).Split(";"c).Contains("5=" & PatternEditor70.modLayerConstants.XDataUNotch))
              End Sub)
     End Sub
 
