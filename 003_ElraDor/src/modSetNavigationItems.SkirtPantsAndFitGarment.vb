@@ -280,6 +280,17 @@ Module modSetNavigationItems
                     ElseIf udtCount.PantsHemline Then
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtStyle.PantsHemline = 3 Then
+                        ' Godets have no page of their own, so the chain goes on as from
+                        ' Hemline Treatment.
+                        If udtCount.SkortPanel = True And udtStyle.LWaist <> 1 Then
+                            gsCurrentNav = "Skort Panel"
+                        ElseIf udtCount.PantLenOption Then
+                            gsCurrentNav = "Pant Length"
+                        Else
+                            gsCurrentNav = "Integrated Pocket"
+                            navNext.Enabled = False
+                            navDraft.Enabled = True
+                        End If
                     ElseIf udtCount.SkortPanel = True And udtStyle.LWaist <> 1 Then
                         ' Skort Panel is offered only when the waist choice is not 1.
                         gsCurrentNav = "Skort Panel"
@@ -300,6 +311,17 @@ Module modSetNavigationItems
                     ElseIf udtCount.PantsHemline Then
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtStyle.PantsHemline = 3 Then
+                        ' Godets have no page of their own, so the chain goes on as from
+                        ' Hemline Treatment.
+                        If udtCount.SkortPanel = True And udtStyle.LWaist <> 1 Then
+                            gsCurrentNav = "Skort Panel"
+                        ElseIf udtCount.PantLenOption Then
+                            gsCurrentNav = "Pant Length"
+                        Else
+                            gsCurrentNav = "Integrated Pocket"
+                            navNext.Enabled = False
+                            navDraft.Enabled = True
+                        End If
                     ElseIf udtCount.SkortPanel = True And udtStyle.LWaist <> 1 Then
                         gsCurrentNav = "Skort Panel"
                     ElseIf udtCount.PantLenOption Then
@@ -375,7 +397,7 @@ Module modSetNavigationItems
                     navNext.Enabled = False
                     navDraft.Enabled = True
                 ' Any unlisted step restarts the trouser chain from Waist Fit, without the
-                ' PantsHemline = 3 stop.
+                ' PantsHemline = 3 test.
                 Case Else
                     If udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"

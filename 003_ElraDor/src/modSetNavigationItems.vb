@@ -24,8 +24,7 @@ Partial Module modSetNavigationItems
                     ' turns on Draft.
                     Select Case udtStyleText.UStyle
                         ' These two styles skip the center back, yoke and panel pages and go
-                        ' straight to the underarm page. That page's chain has no Sleeve Length
-                        ' step.
+                        ' straight to the underarm page.
                         Case "Dolman", "Kimono"
                             gsCurrentNav = "Kimono/Dolman Underarm Style"
                         Case "Peplum"
@@ -177,6 +176,28 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
+                    ElseIf udtCount.HemlineSweep Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -197,6 +218,28 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
+                    ElseIf udtCount.HemlineSweep Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -279,9 +322,8 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
                     End If
-                ' From the underarm page the chain covers darts, necklines, closures, waist fit
-                ' and hemline sweep only. The sleeve, collar and hem-shape pages are not reached
-                ' from here.
+                ' From the underarm page the chain goes on as from the center back page, from the
+                ' darts on. It has no Raglan test, as only Dolman and Kimono reach this page.
                 Case "Kimono/Dolman Underarm Style"
                     If udtCount.FDarts Then
                         gsCurrentNav = "Front Darts"
@@ -301,8 +343,30 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' A belted front or back adds the belt page before the darts.
                 Case "Peplum Style"
@@ -594,9 +658,6 @@ Partial Module modSetNavigationItems
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
                     End If
-                ' Here Pleats is tested before TrainStyle, the reverse of the other chains. With
-                ' both set, the pleats page comes first and the train pages are not reached from
-                ' it.
                 Case "Waist Fit"
                     If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
                         gsCurrentNav = "Raglan Sleeve Style"
@@ -612,10 +673,10 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hem Shape"
                     ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
                         gsCurrentNav = "Hemline Treatment"
-                    ElseIf udtCount.Pleats Then
-                        gsCurrentNav = "Pleats"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
                     ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
                     ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
@@ -658,6 +719,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' This chain has no Side Placket test. Each sleeve detail page depends only on its
                 ' flag.
@@ -692,6 +761,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' Sleeve Length is reached from Sleeve Style or Raglan Sleeve Style, or directly
                 ' for Dolman, Kimono and Warm Up. The same Side Placket exclusion as on Sleeve
@@ -725,6 +802,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Underarm Seam"
                     If udtCount.SleeveHemShape And udtStyleText.UStyle <> "Side Placket" Then
@@ -753,6 +838,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' From this page on the Side Placket test is not repeated. SleeveCuff and
                 ' SleevePlacket depend only on their flags.
@@ -779,6 +872,16 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Cuff"
                     If udtCount.SleevePlacket Then
@@ -801,6 +904,16 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Placket"
                     If udtCount.CollarStyle Then
@@ -821,10 +934,19 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' The collar pages run roll type, then shawl, then lapel, each skipped when its
-                ' flag is not set. Collar Style and Collar Roll Type have an Else that ends the
-                ' wizard. The shared shawl and lapel Case has none.
+                ' flag is not set.
                 Case "Collar Style"
                     If udtCount.CollarRollType Then
                         gsCurrentNav = "Collar Roll Type"
@@ -853,8 +975,6 @@ Partial Module modSetNavigationItems
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
-                ' This chain has no HemlineSweep test, so the hemline sweep page is not offered
-                ' after the roll type page.
                 Case "Collar Roll Type"
                     If udtCount.CollarShawlType Then
                         gsCurrentNav = "Shawl Collar Style"
@@ -862,6 +982,8 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.Linings Then
                         gsCurrentNav = "Facings and Linings"
+                    ElseIf udtCount.HemlineSweep Then
+                        gsCurrentNav = "Hemline Sweep"
                     ElseIf udtCount.HemShape Then
                         gsCurrentNav = "Hem Shape"
                     ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
@@ -891,6 +1013,16 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Facings and Linings"
                     If udtCount.HemlineSweep Then
@@ -903,6 +1035,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Hemline Sweep"
                     If udtCount.HemShape Then

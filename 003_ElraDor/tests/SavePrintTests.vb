@@ -973,6 +973,62 @@ Public Class SavePrintTests
         Assert.Equal("", tsErrors(sDir))
     End Sub
 
+    ' Next in the tops and pants designers goes on to the last page whatever the style leaves set
+    ' (the catalog's counts rows): Dolman with no options from its underarm page to its sleeve
+    ' pages; Classic with only panel, sleeve and collar options from the panel page; Waist Fit with
+    ' a train and pleats to Train Style; Collar Roll Type with a hemline sweep to Hemline Sweep;
+    ' Classic pants with no options and Godets as hemline (3) from Style.
+    <Fact>
+    Public Sub spDesignerPagesGoOnToTheLastPage()
+        Dim sDir As String = tsNewFolder()
+        tsRows(sDir, "JALTELIX7Designer.sdf", "UPDATE TopsOptionCounts SET FNeck = 0, BNeck = 0, UClosure = 0, BClosure = 0, Yoke = 0, FDarts = 0, BDarts = 0, NumFTorsoDarts = 0, NumBTorsoDarts = 0, CollarStyle = 0, SleeveStyle = 0, HemlineSweep = 0, HemlineTreatment = 0, HemShape = 0, WaistFit = 0, Pleats = 0, PanelStyle = 0")
+        tsRows(sDir, "JALTELIX7Designer.sdf", "UPDATE TopsOptionCounts SET CollarStyle = 1, SleeveStyle = 1, PanelStyle = 1 WHERE Tag = 1")
+        tsRows(sDir, "JALTELIX7Designer.sdf", "UPDATE PantsOptionCounts SET Waistline = 0, Closure = 0, PantLegStyle = 0, SkortPanel = 0, Hemline = 0, PantLenOption = 0, WaistFit = 0")
+        Dim lst As New List(Of String)
+        tsRun(sDir, Sub()
+                        Dim F = ElraDor.My.MyProject.Forms
+                        Dim NextOn = Sub()
+                                         For i As Integer = 1 To 6
+                                             F.frmDesigner.btnNext.PerformClick()
+                                             Application.DoEvents()
+                                             lst.Add(ElraDor.modGlobals.gsCurrentNav)
+                                             If Not ElraDor.modControlArrays.navNext.Enabled Then Exit For
+                                         Next
+                                         lst.Add("|")
+                                     End Sub
+                        Dim Pick = Sub(sStyle As String) F.frmDesigner.galleryStyle.Gallery.Groups(0).Items.First(Function(x) x.Caption = sStyle).PerformClick()
+                        ElraDor.modDefaultStructures.udtDefault.InterfaceStyle = ElraDor.modEnumerators.InterfaceType.Designer
+                        ElraDor.modStructures.udtGlobal.InterfaceStyle = 0
+                        F.frmWelcome.btnBlouses.PerformClick()
+                        Application.DoEvents()
+                        Pick("Dolman")
+                        NextOn()
+                        F.frmDesigner.btnReset.PerformClick()
+                        Pick("Classic")
+                        NextOn()
+                        ' The flags set as the designer's pages set them, then Next on the page named.
+                        For Each sPage As String In {"Waist Fit", "Collar Roll Type"}
+                            ElraDor.modStructures.udtCount = Nothing
+                            ElraDor.modStructures.udtCount.TrainStyle = True
+                            ElraDor.modStructures.udtCount.Pleats = True
+                            ElraDor.modStructures.udtCount.HemlineSweep = (sPage = "Collar Roll Type")
+                            ElraDor.modGlobals.gsCurrentNav = sPage
+                            ElraDor.modControlArrays.navNext.Enabled = True
+                            NextOn()
+                        Next
+                        F.frmDesigner.btnPants.PerformClick()
+                        Application.DoEvents()
+                        Pick("Classic")
+                        ElraDor.modStructures.udtStyle.PantsHemline = 3
+                        NextOn()
+                    End Sub, bClassic:=True, iAnswer:=2)
+        Assert.Equal({"Kimono/Dolman Underarm Style", "Sleeve Length", "Sleeve Cuff", "Integrated Pocket", "|",
+                      "Panel Style", "Sleeve Style", "Collar Style", "Integrated Pocket", "|",
+                      "Train Style", "Pleats", "Integrated Pocket", "|", "Hemline Sweep", "Train Style", "Pleats", "Integrated Pocket", "|",
+                      "Integrated Pocket", "|"}, lst)
+        Assert.Equal("", tsErrors(sDir))
+    End Sub
+
     ' The skirt designer switched to dresses from its garment menu: the designer's title, garment
     ' type and first wizard page follow it, the chart's fit and design defaults for dresses are
     ' loaded in place of those for skirts, and Draft then drafts a dress.
