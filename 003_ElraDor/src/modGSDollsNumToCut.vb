@@ -1064,13 +1064,13 @@ Module modGSDollsNumToCut
                 Call AppendBulletItemArrow("blue", "Front/Back: Cut 1 on fold", sBodyText)
 
             Case "Yoked"
-                ' LClosure 6 keeps both yoke pieces on the fold; GetWTDNotions takes its zipper
-                ' length from SsDrop. Any closure other than 1 and 6 cuts the yoke front in 2.
+                ' LClosure 0 and 6 keep both yoke pieces on the fold; GetWTDNotions takes 6's zipper
+                ' length from SsDrop. Any closure other than 0, 1 and 6 cuts the yoke front in 2.
                 Select Case udtStyle.LClosure
                     Case 1
                         Call AppendBulletItemArrow("blue", "Yoke Front: Cut 1 on fold", sBodyText)
                         Call AppendBulletItemArrow("blue", "Yoke Back: Cut 2", sBodyText)
-                    Case 6
+                    Case 0, 6
                         Call AppendBulletItemArrow("blue", "Yoke Front: Cut 1 on fold", sBodyText)
                         Call AppendBulletItemArrow("blue", "Yoke Back: Cut 1 on fold", sBodyText)
                     Case Else

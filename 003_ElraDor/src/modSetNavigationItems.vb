@@ -245,9 +245,7 @@ Partial Module modSetNavigationItems
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
-                ' This chain matches the one on the center back page. A Case here with no Else
-                ' keeps its page name when none of its tests is true: the buttons are left as
-                ' they were, and that same name is recorded below.
+                ' This chain matches the one on the center back page.
                 Case "Yokes"
                     If udtStyle.FYoke Or udtStyle.BYoke Then
                         gsCurrentNav = "Yoke Seam"
@@ -299,7 +297,7 @@ Partial Module modSetNavigationItems
                         navDraft.Enabled = True
                     End If
                 ' After the yoke seam page the chain goes on as from Yokes, but without the yoke
-                ' seam and panel pages, and it ends at Hemline Sweep with no Else.
+                ' seam and panel pages.
                 Case "Yoke Seam"
                     If udtCount.FDarts Then
                         gsCurrentNav = "Front Darts"
@@ -319,8 +317,32 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then
+                        gsCurrentNav = "Raglan Sleeve Style"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' From the underarm page the chain goes on as from the center back page, from the
                 ' darts on. It has no Raglan test, as only Dolman and Kimono reach this page.
@@ -390,8 +412,28 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' Belt and midriff pages share one chain, which starts at the dart pages.
                 Case "Belt Style", "Midriff Style"
@@ -413,8 +455,28 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' A ULength value of 2 adds the midriff page. Otherwise the dart and neckline
                 ' pages are skipped and the chain goes on to the closures.
@@ -427,8 +489,28 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtCount.SleeveStyle Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' As from Number Back Torso Darts, a Raglan top goes on to Raglan Sleeve Style
                 ' before the SleeveStyle test; Back Darts and Number Front Torso Darts do the same.
@@ -465,6 +547,16 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Back Darts"
                     If udtCount.NumFTorsoDarts Then
@@ -497,6 +589,16 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Number Front Torso Darts"
                     If udtCount.NumBTorsoDarts Then
@@ -527,6 +629,16 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Number Back Torso Darts"
                     If udtCount.FNeck Then
@@ -557,6 +669,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Front Neckline"
                     If udtCount.BNeck Then
@@ -585,6 +705,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Back Neckline"
                     If udtCount.UClosure Then
@@ -611,6 +739,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Front Closure"
                     If udtCount.BClosure Then
@@ -635,6 +771,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Back Closure"
                     If udtCount.WaistFit Then
@@ -657,6 +801,14 @@ Partial Module modSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = gtJacket And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = gtSheath And udtCount.SheathLenOption Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Waist Fit"
                     If udtStyleText.UStyle = "Raglan" And gsCurrentNav <> "Raglan Sleeve Style" And udtStyleText.UStyle <> "Warm Up" Then

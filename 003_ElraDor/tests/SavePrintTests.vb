@@ -977,7 +977,8 @@ Public Class SavePrintTests
     ' (the catalog's counts rows): Dolman with no options from its underarm page to its sleeve
     ' pages; Classic with only panel, sleeve and collar options from the panel page; Waist Fit with
     ' a train and pleats to Train Style; Collar Roll Type with a hemline sweep to Hemline Sweep;
-    ' Classic pants with no options and Godets as hemline (3) from Style.
+    ' Peplum Style with only a collar to Collar Style; a jacket's Front Neckline with only its
+    ' length to Jacket Length; Classic pants with no options and Godets as hemline (3) from Style.
     <Fact>
     Public Sub spDesignerPagesGoOnToTheLastPage()
         Dim sDir As String = tsNewFolder()
@@ -1006,12 +1007,16 @@ Public Class SavePrintTests
                         F.frmDesigner.btnReset.PerformClick()
                         Pick("Classic")
                         NextOn()
-                        ' The flags set as the designer's pages set them, then Next on the page named.
-                        For Each sPage As String In {"Waist Fit", "Collar Roll Type"}
+                        ' The flags set as the designer's pages set them, then Next on the page named:
+                        ' a Peplum with only a collar left, a jacket with only its length left.
+                        For Each sPage As String In {"Waist Fit", "Collar Roll Type", "Peplum Style", "Front Neckline"}
                             ElraDor.modStructures.udtCount = Nothing
-                            ElraDor.modStructures.udtCount.TrainStyle = True
-                            ElraDor.modStructures.udtCount.Pleats = True
+                            ElraDor.modStructures.udtCount.TrainStyle = (sPage = "Waist Fit" Or sPage = "Collar Roll Type")
+                            ElraDor.modStructures.udtCount.Pleats = ElraDor.modStructures.udtCount.TrainStyle
                             ElraDor.modStructures.udtCount.HemlineSweep = (sPage = "Collar Roll Type")
+                            ElraDor.modStructures.udtCount.CollarStyle = (sPage = "Peplum Style")
+                            ElraDor.modStructures.udtCount.SheathLenOption = (sPage = "Front Neckline")
+                            If sPage = "Front Neckline" Then ElraDor.modGlobals.giGarmentType = ElraDor.modConstants.gtJacket
                             ElraDor.modGlobals.gsCurrentNav = sPage
                             ElraDor.modControlArrays.navNext.Enabled = True
                             NextOn()
@@ -1025,6 +1030,7 @@ Public Class SavePrintTests
         Assert.Equal({"Kimono/Dolman Underarm Style", "Sleeve Length", "Sleeve Cuff", "Integrated Pocket", "|",
                       "Panel Style", "Sleeve Style", "Collar Style", "Integrated Pocket", "|",
                       "Train Style", "Pleats", "Integrated Pocket", "|", "Hemline Sweep", "Train Style", "Pleats", "Integrated Pocket", "|",
+                      "Collar Style", "Integrated Pocket", "|", "Jacket Length", "Integrated Pocket", "|",
                       "Integrated Pocket", "|"}, lst)
         Assert.Equal("", tsErrors(sDir))
     End Sub
