@@ -666,9 +666,6 @@ Module modPeplumStyles
 
             giFBodySide = 1
 
-            'reset sidewaist pt with fullness added
-            FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
-
             modMarkings.DrawBustPt(BustAdj)
 
             Select Case udtStyle.FNeckline

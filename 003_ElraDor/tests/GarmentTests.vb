@@ -1037,28 +1037,34 @@ Public Class GarmentTests
         Assert.Contains("Front Waist Style: Straight Back Waist Style: Pointed Up ", sSummary)
     End Sub
 
-    ' The dress's Cowl neckline with a blousing: the cowl front's two halves, drawn either side of
-    ' centre front, each take the blousing once, so their lowest points are level.
+    ' The dress's Cowl neckline with a blousing, at Waist Length (the dress's cowl front) and at
+    ' Midriff Waist with the style picked again (the peplum cowl front): the two halves, drawn
+    ' either side of centre front, each take the blousing once, so their lowest points are level.
     <Fact>
     Public Sub GarmentDressCowlFrontHalvesEndLevel()
-        Dim lstLeft As New List(Of Double), lstRight As New List(Of Double), sBlousing As String = Nothing
+        Dim lstGap As New List(Of Double), sBlousing As String = Nothing
         GarmentSymbols("Classic")
         tsRun(sGarmentDir, Sub()
                                Dim f As ElraDor.frmDresses = GarmentOpen(Of ElraDor.frmDresses)("btnDresses", "Classic")
-                               GarmentStyle(f, "Cowl", "lstFNeckStyles")
-                               sBlousing = GarmentCombo(f, "cmbBlousing")
                                Dim cad As CADEngine.NET.CADControl = ElraDor.modGlobals.gActiveCAD
-                               For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyUFront AndAlso cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
-                                   For i As Integer = 0 To 1
-                                       Dim x, y As Double
-                                       cad.GetPoint(h, i, x, y)
-                                       If x < -0.001 Then lstLeft.Add(y)
-                                       If x > 0.001 Then lstRight.Add(y)
+                               For Each bMidriff As Boolean In {False, True}
+                                   If bMidriff Then tsClick(f.optBodLength2) : GarmentStyle(f, "Classic")
+                                   GarmentStyle(f, "Cowl", "lstFNeckStyles")
+                                   sBlousing = GarmentCombo(f, "cmbBlousing")
+                                   Dim lstLeft As New List(Of Double), lstRight As New List(Of Double)
+                                   For Each h As Long In GarmentHandles(cad).Where(Function(k) cad.GetLayer(k) = ElraDor.modLayerConstants.lyUFront AndAlso cad.GetKind(k) = ElraDor.modConstants.objLines AndAlso GarmentInColour(cad, k, ElraDor.modLayerConstants.colUFront))
+                                       For i As Integer = 0 To 1
+                                           Dim x, y As Double
+                                           cad.GetPoint(h, i, x, y)
+                                           If x < -0.001 Then lstLeft.Add(y)
+                                           If x > 0.001 Then lstRight.Add(y)
+                                       Next
                                    Next
+                                   lstGap.Add(lstLeft.Min() - lstRight.Min())
                                Next
                            End Sub, tsStart.Evaluation, True)
         Assert.NotEqual("0", sBlousing)
-        Assert.Equal(lstLeft.Min(), lstRight.Min(), 3)
+        Assert.Equal({0.0, 0.0}, lstGap.Select(Function(d) Math.Round(d, 3)))
     End Sub
 
     ' The yoked Sundress at Drop Waist (its sheath back): the back side waist is placed from the
